@@ -1,0 +1,32 @@
+Imports System.CodeDom.Compiler
+Imports System.ComponentModel
+Imports System.Diagnostics
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+Imports System.Xml
+Imports Belbenix.Logging
+Imports System.Xml.Schema
+Imports WelviNo
+
+Namespace API21
+
+    ''' <summary>
+    ''' Same shape as popricelist but with its own root element, sopricelist. The two cannot share a
+    ''' class because the class name sets the element name.
+    ''' </summary>
+    <System.Serializable()>
+    <System.Diagnostics.DebuggerStepThrough()>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.0.30319.17929")>
+    <System.ComponentModel.DesignerCategoryAttribute("code")>
+    <System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, [Namespace]:="http://tempuri.org/api.v2.1")>
+    <System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://tempuri.org/api.v2.1", IsNullable:=False)>
+    Public Class sopricelist
+        Public Property pricelistname As String
+        Public Property datefrom As datefrom
+        Public Property dateto As dateto
+        Public Property status As String
+
+    End Class
+
+End Namespace

@@ -1,0 +1,27 @@
+Namespace API21
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.0.30319.17929"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://tempuri.org/api.v2.1"),  _
+ System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://tempuri.org/api.v2.1", IsNullable:=false)>  _
+Public Class record_wuadjjournalentries
+
+    Private wujournalentriesField() As wujournalentry
+
+    ''' <summary>
+    ''' The property becomes a &lt;wujournalentries&gt; wrapper with one &lt;wujournalentry&gt;
+    ''' child per entry. Nothing entries are skipped, and a Nothing array omits the wrapper
+    ''' entirely.
+    ''' </summary>
+    <System.Xml.Serialization.XmlArrayItemAttribute("wujournalentry", IsNullable:=false)>  _
+    Public Property wujournalentries() As wujournalentry()
+        Get
+            Return Me.wujournalentriesField
+        End Get
+        Set(ByVal value As wujournalentry())
+            Me.wujournalentriesField = value
+        End Set
+    End Property
+End Class
+End Namespace

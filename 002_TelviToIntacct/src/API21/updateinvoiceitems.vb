@@ -1,0 +1,28 @@
+Namespace API21
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.0.30319.17929"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://tempuri.org/api.v2.1"),  _
+ System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://tempuri.org/api.v2.1", IsNullable:=false)>  _
+Public Class updateinvoiceitems
+
+    Private itemsField() As Object
+
+    ''' <summary>
+    ''' Each entry is written as &lt;lineitem&gt; or &lt;updatelineitem&gt; according to its runtime
+    ''' type, in array order. An entry of any other type makes serialization throw
+    ''' InvalidOperationException.
+    ''' </summary>
+    <System.Xml.Serialization.XmlElementAttribute("lineitem", GetType(lineitem)),  _
+     System.Xml.Serialization.XmlElementAttribute("updatelineitem", GetType(updatelineitem))>  _
+    Public Property Items() As Object()
+        Get
+            Return Me.itemsField
+        End Get
+        Set(ByVal value As Object())
+            Me.itemsField = value
+        End Set
+    End Property
+End Class
+End Namespace

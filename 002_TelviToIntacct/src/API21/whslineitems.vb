@@ -1,0 +1,26 @@
+Namespace API21
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.0.30319.17929"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://tempuri.org/api.v2.1"),  _
+ System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://tempuri.org/api.v2.1", IsNullable:=false)>  _
+Public Class whslineitems
+
+    Private whslineitemField() As whslineitem
+
+    ''' <summary>
+    ''' Entries are written as repeated &lt;whslineitem&gt; elements directly under the root, with
+    ''' no wrapper. If the array is Nothing, the root is sent with no children.
+    ''' </summary>
+    <System.Xml.Serialization.XmlElementAttribute("whslineitem")>  _
+    Public Property whslineitem() As whslineitem()
+        Get
+            Return Me.whslineitemField
+        End Get
+        Set(ByVal value As whslineitem())
+            Me.whslineitemField = value
+        End Set
+    End Property
+End Class
+End Namespace

@@ -1,0 +1,26 @@
+namespace TeltaTia
+{
+    /// <summary>
+    /// Level of an official, as a numeric code with a label. -1 means unset.
+    /// </summary>
+    public class WC_CapWiz_JSONOfficial_Level : WC_DataStructureBase
+    {
+        #region Class Variables =================================================
+        /// <summary>
+        /// -1 marks "no level", so 0 can still be a real code.
+        /// </summary>
+        private int mint_code = -1;
+        private string mstr_label = "";
+        #endregion
+        #region Constructors =================================================
+        public WC_CapWiz_JSONOfficial_Level()
+        {
+
+        }
+        #endregion
+        #region Public Functions =================================================
+        public int code { get { return mint_code; } set { mint_code = value; OnPropertyChanged("code"); } }
+        public string label { get { return mstr_label; } set { mstr_label = value; OnPropertyChanged("label"); } }
+        #endregion
+    }
+}

@@ -1,0 +1,23 @@
+using System;
+
+namespace TeltaTia
+{
+    /// <summary>
+    /// County lookup entry: icon, text and link only, with no key field.
+    /// </summary>
+    [Serializable()]
+    public class WC_County_Optimized : WC_DataStructureBase
+    {
+        #region Properties
+
+
+        public string Icon { get; set; }
+
+        public string IconText { get; set; }
+
+        public string URL { get; set; }
+
+
+        #endregion
+    }
+}

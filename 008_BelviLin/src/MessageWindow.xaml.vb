@@ -1,0 +1,3 @@
+Public Class MessageWindow
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class WC_DialogWindowNoBorder
+    Inherits System.Windows.Window
+
+End Class

@@ -1,0 +1,5 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class ctrl_profile_confirmation
+End Class

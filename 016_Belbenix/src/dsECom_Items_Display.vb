@@ -1,0 +1,2 @@
+Partial Class dsECom_Items_Display
+End Class

@@ -1,0 +1,8 @@
+Partial Class dsGLTransactions
+    Partial Public Class TransactionsDataTable
+
+    End Class
+    Partial Public Class TransactionsRow
+
+    End Class
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsInvoicePayments
+End Class

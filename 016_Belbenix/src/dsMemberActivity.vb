@@ -1,0 +1,3 @@
+Partial Class dsMemberActivity
+
+End Class

@@ -1,0 +1,2 @@
+Partial Public Class dsPaymentSelector2
+End Class

@@ -1,0 +1,616 @@
+Option Strict Off
+Option Explicit On
+
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+Partial Public Class dsProfiles
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class ProfileRow
+        Inherits Global.System.Data.DataRow
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property HomePhone() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.HomePhoneColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'HomePhone' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.HomePhoneColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CellPhone() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.CellPhoneColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CellPhone' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.CellPhoneColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Ext() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.ExtColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Ext' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.ExtColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Fax() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.FaxColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Fax' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.FaxColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Email() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.EmailColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Email' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.EmailColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Website() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.WebsiteColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Website' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.WebsiteColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Member() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.MemberColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Member' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.MemberColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Prospect() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.ProspectColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Prospect' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.ProspectColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Employee() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.EmployeeColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Employee' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.EmployeeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Vendor() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.VendorColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Vendor' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.VendorColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ReportName() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.ReportNameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ReportName' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.ReportNameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ASF() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.ASFColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ASF' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.ASFColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property EmployeesFT() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.EmployeesFTColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'EmployeesFT' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.EmployeesFTColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property EmployeesPT() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.EmployeesPTColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'EmployeesPT' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.EmployeesPTColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property NAICSCode() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.NAICSCodeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'NAICSCode' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.NAICSCodeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SicCode() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.SicCodeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SicCode' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.SicCodeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Referredby() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.ReferredbyColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Referredby' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.ReferredbyColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SalFormal() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.SalFormalColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SalFormal' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.SalFormalColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SalInformal() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.SalInformalColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SalInformal' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.SalInformalColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SalMailLabel() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.SalMailLabelColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SalMailLabel' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.SalMailLabelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sal4() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.Sal4Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Sal4' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.Sal4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sal5() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.Sal5Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Sal5' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.Sal5Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sal6() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.Sal6Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Sal6' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.Sal6Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Gender() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.GenderColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Gender' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.GenderColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SSN() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.SSNColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SSN' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.SSNColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property TaxID() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.TaxIDColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'TaxID' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.TaxIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property BirthDate() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.BirthDateColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'BirthDate' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.BirthDateColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DateCreated() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.DateCreatedColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.DateCreatedColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DateChanged() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.DateChangedColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.DateChangedColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC1() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC1Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC1' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC2() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC2Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC2' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC3() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC3Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC3' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC4() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC4Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC4' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC5() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC5Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC5' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC5Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC6() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC6Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC6' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC6Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC7() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC7Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC7' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC7Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC8() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC8Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC8' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC8Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC9() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC9Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC9' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC9Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UC10() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UC10Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UC10' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UC10Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UserName() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableProfile.UserNameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UserName' in table 'Profile' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfile.UserNameColumn) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsProfilesAndInvoiceData
+End Class

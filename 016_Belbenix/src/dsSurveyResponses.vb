@@ -1,0 +1,2 @@
+Partial Class dsSurveyResponses
+End Class

@@ -1,0 +1,260 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmBudgetTypeCodes
+    Inherits WC_WindowsForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmBudgetTypeCodes))
+        Me.txtID = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cmdExcelExport = New System.Windows.Forms.Button()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtCode = New System.Windows.Forms.TextBox()
+        Me.txtDescr = New System.Windows.Forms.TextBox()
+        Me.dgCodes = New System.Windows.Forms.DataGrid()
+        Me.dsCodes = New System.Data.DataSet()
+        Me.cmdCancel = New System.Windows.Forms.Button()
+        Me.cmdDelete = New System.Windows.Forms.Button()
+        Me.cmdSave = New System.Windows.Forms.Button()
+        Me.cmdNew = New System.Windows.Forms.Button()
+        Me.daCodes = New System.Data.SqlClient.SqlDataAdapter()
+        Me.SqlDeleteCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlSelectCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlConnection1 = New System.Data.SqlClient.SqlConnection()
+        Me.SqlUpdateCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.dgCodes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsCodes, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'txtID
+        '
+        Me.txtID.Location = New System.Drawing.Point(592, 40)
+        Me.txtID.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.txtID.Name = "txtID"
+        Me.txtID.ReadOnly = True
+        Me.txtID.Size = New System.Drawing.Size(93, 22)
+        Me.txtID.TabIndex = 12
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(18, 16)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(320, 25)
+        Me.Label1.TabIndex = 11
+        Me.Label1.Text = "BUDGET TYPE CODES:"
+        '
+        'cmdExcelExport
+        '
+        Me.cmdExcelExport.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdExcelExport.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.cmdExcelExport.Image = CType(resources.GetObject("cmdExcelExport.Image"), System.Drawing.Image)
+        Me.cmdExcelExport.Location = New System.Drawing.Point(731, 142)
+        Me.cmdExcelExport.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.cmdExcelExport.Name = "cmdExcelExport"
+        Me.cmdExcelExport.Size = New System.Drawing.Size(32, 25)
+        Me.cmdExcelExport.TabIndex = 33
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.txtCode)
+        Me.GroupBox1.Controls.Add(Me.txtDescr)
+        Me.GroupBox1.Controls.Add(Me.txtID)
+        Me.GroupBox1.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(20, 89)
+        Me.GroupBox1.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.GroupBox1.Size = New System.Drawing.Size(697, 78)
+        Me.GroupBox1.TabIndex = 32
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Selected Code"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(589, 23)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(21, 14)
+        Me.Label4.TabIndex = 15
+        Me.Label4.Text = "ID"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(142, 23)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(77, 14)
+        Me.Label3.TabIndex = 14
+        Me.Label3.Text = "Description"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(9, 23)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(86, 14)
+        Me.Label2.TabIndex = 13
+        Me.Label2.Text = "Budget Type"
+        '
+        'txtCode
+        '
+        Me.txtCode.Location = New System.Drawing.Point(10, 40)
+        Me.txtCode.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.txtCode.Name = "txtCode"
+        Me.txtCode.Size = New System.Drawing.Size(127, 22)
+        Me.txtCode.TabIndex = 6
+        '
+        'txtDescr
+        '
+        Me.txtDescr.Location = New System.Drawing.Point(145, 40)
+        Me.txtDescr.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.txtDescr.MaxLength = 254
+        Me.txtDescr.Name = "txtDescr"
+        Me.txtDescr.Size = New System.Drawing.Size(439, 22)
+        Me.txtDescr.TabIndex = 7
+        '
+        'dgCodes
+        '
+        Me.dgCodes.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dgCodes.CaptionBackColor = System.Drawing.SystemColors.Control
+        Me.dgCodes.CaptionForeColor = System.Drawing.SystemColors.ControlText
+        Me.dgCodes.CaptionText = "Codes"
+        Me.dgCodes.DataMember = ""
+        Me.dgCodes.DataSource = Me.dsCodes
+        Me.dgCodes.HeaderForeColor = System.Drawing.SystemColors.ControlText
+        Me.dgCodes.Location = New System.Drawing.Point(20, 176)
+        Me.dgCodes.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.dgCodes.Name = "dgCodes"
+        Me.dgCodes.PreferredColumnWidth = 350
+        Me.dgCodes.ReadOnly = True
+        Me.dgCodes.Size = New System.Drawing.Size(743, 302)
+        Me.dgCodes.TabIndex = 31
+        '
+        'dsCodes
+        '
+        Me.dsCodes.DataSetName = "NewDataSet"
+        Me.dsCodes.Locale = New System.Globalization.CultureInfo("en-US")
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.Location = New System.Drawing.Point(333, 44)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.Size = New System.Drawing.Size(104, 23)
+        Me.cmdCancel.TabIndex = 37
+        Me.cmdCancel.Text = "Cancel"
+        '
+        'cmdDelete
+        '
+        Me.cmdDelete.Location = New System.Drawing.Point(229, 44)
+        Me.cmdDelete.Name = "cmdDelete"
+        Me.cmdDelete.Size = New System.Drawing.Size(104, 23)
+        Me.cmdDelete.TabIndex = 36
+        Me.cmdDelete.Text = "Delete"
+        '
+        'cmdSave
+        '
+        Me.cmdSave.Location = New System.Drawing.Point(125, 44)
+        Me.cmdSave.Name = "cmdSave"
+        Me.cmdSave.Size = New System.Drawing.Size(104, 23)
+        Me.cmdSave.TabIndex = 35
+        Me.cmdSave.Text = "Save"
+        '
+        'cmdNew
+        '
+        Me.cmdNew.Location = New System.Drawing.Point(21, 44)
+        Me.cmdNew.Name = "cmdNew"
+        Me.cmdNew.Size = New System.Drawing.Size(104, 23)
+        Me.cmdNew.TabIndex = 34
+        Me.cmdNew.Text = "New"
+        '
+        'daCodes
+        '
+        Me.daCodes.DeleteCommand = Me.SqlDeleteCommand1
+        Me.daCodes.InsertCommand = Me.SqlInsertCommand1
+        Me.daCodes.SelectCommand = Me.SqlSelectCommand1
+        Me.daCodes.UpdateCommand = Me.SqlUpdateCommand1
+        '
+        'SqlSelectCommand1
+        '
+        Me.SqlSelectCommand1.Connection = Me.SqlConnection1
+        '
+        'SqlConnection1
+        '
+        Me.SqlConnection1.ConnectionString = Global.BelreNo.WC_ApplicationManager.ApplicationInstance.ConnectionString
+        Me.SqlConnection1.FireInfoMessageEventOnUserErrors = False
+        '
+        'frmBudgetTypeCodes
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
+        Me.ClientSize = New System.Drawing.Size(779, 490)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Controls.Add(Me.cmdDelete)
+        Me.Controls.Add(Me.cmdSave)
+        Me.Controls.Add(Me.cmdNew)
+        Me.Controls.Add(Me.cmdExcelExport)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.dgCodes)
+        Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.Name = "frmBudgetTypeCodes"
+        Me.Text = "Budget Type Codes"
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.dgCodes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsCodes, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents txtID As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmdExcelExport As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCode As System.Windows.Forms.TextBox
+    Friend WithEvents txtDescr As System.Windows.Forms.TextBox
+    Friend WithEvents dgCodes As System.Windows.Forms.DataGrid
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents cmdNew As System.Windows.Forms.Button
+    Friend WithEvents dsCodes As System.Data.DataSet
+    Friend WithEvents daCodes As System.Data.SqlClient.SqlDataAdapter
+    Friend WithEvents SqlDeleteCommand1 As System.Data.SqlClient.SqlCommand
+    Friend WithEvents SqlInsertCommand1 As System.Data.SqlClient.SqlCommand
+    Friend WithEvents SqlSelectCommand1 As System.Data.SqlClient.SqlCommand
+    Friend WithEvents SqlUpdateCommand1 As System.Data.SqlClient.SqlCommand
+    Friend WithEvents SqlConnection1 As System.Data.SqlClient.SqlConnection
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+End Class

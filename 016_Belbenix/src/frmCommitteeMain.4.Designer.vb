@@ -1,0 +1,4 @@
+Partial Class frmCommitteeMain
+    Inherits WC_WindowsForm
+
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Enter returns DialogResult.Yes, Esc returns No; ControlBox is off.
+''' </summary>
+Public Class frmHbaExcludeTransactionWarning
+End Class

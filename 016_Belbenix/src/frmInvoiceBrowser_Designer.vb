@@ -1,0 +1,4 @@
+Partial Class frmInvoiceBrowser
+    Inherits WC_WindowsForm
+
+End Class

@@ -1,0 +1,77 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class frmInvoiceDateDueUpdate
+    Inherits Belbenix.WC_WindowsForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.dteDateDue = New System.Windows.Forms.DateTimePicker()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cmdUpdate = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'dteDateDue
+        '
+        Me.dteDateDue.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dteDateDue.Location = New System.Drawing.Point(13, 28)
+        Me.dteDateDue.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.dteDateDue.Name = "dteDateDue"
+        Me.dteDateDue.Size = New System.Drawing.Size(186, 22)
+        Me.dteDateDue.TabIndex = 0
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(13, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(186, 14)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "New invoice date due value:"
+        '
+        'cmdUpdate
+        '
+        Me.cmdUpdate.Location = New System.Drawing.Point(13, 56)
+        Me.cmdUpdate.Name = "cmdUpdate"
+        Me.cmdUpdate.Size = New System.Drawing.Size(75, 23)
+        Me.cmdUpdate.TabIndex = 2
+        Me.cmdUpdate.Text = "Update"
+        Me.cmdUpdate.UseVisualStyleBackColor = True
+        '
+        'frmInvoiceDateDueUpdate
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(269, 89)
+        Me.Controls.Add(Me.cmdUpdate)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.dteDateDue)
+        Me.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.Name = "frmInvoiceDateDueUpdate"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Invoice Date Due Update"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents dteDateDue As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmdUpdate As System.Windows.Forms.Button
+End Class

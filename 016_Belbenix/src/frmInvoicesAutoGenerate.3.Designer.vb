@@ -1,0 +1,77 @@
+Partial Class frmInvoicesAutoGenerate
+    Inherits WC_WindowsForm
+
+
+    Friend WithEvents cellColumnManagerRow1BillingExpireDate As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1Inactive As Xceed.Grid.DataCell
+    Friend WithEvents celldataRowTemplate1BillingExpires As Xceed.Grid.DataCell
+    Friend WithEvents celldataRowTemplate1BillingExpireDate As Xceed.Grid.DataCell
+    Friend WithEvents cmdtest As System.Windows.Forms.Button
+    Friend WithEvents txtEmail As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents colAttention As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1Attention As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents colItemName As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1ItemName As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1ItemName As Xceed.Grid.DataCell
+    Friend WithEvents SqlSelectCommand1 As System.Data.SqlClient.SqlCommand
+    Friend WithEvents colDateInactive As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1DateInactive As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1DateInactive As Xceed.Grid.DataCell
+    Friend WithEvents colContract As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1Contract As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1Contract As Xceed.Grid.DataCell
+    Friend WithEvents colFairShare As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1FairShare As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1FairShare As Xceed.Grid.DataCell
+    Friend WithEvents colPledgeID As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1PledgeID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1PledgeID As Xceed.Grid.DataCell
+    Friend WithEvents colBTName As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTName As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTName As Xceed.Grid.DataCell
+    Friend WithEvents colBTAddress1 As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTAddress1 As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTAddress1 As Xceed.Grid.DataCell
+    Friend WithEvents colBTAddress2 As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTAddress2 As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTAddress2 As Xceed.Grid.DataCell
+    Friend WithEvents colBTCity As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTCity As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTCity As Xceed.Grid.DataCell
+    Friend WithEvents colBTState As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTState As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTState As Xceed.Grid.DataCell
+    Friend WithEvents colBTZip As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTZip As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTZip As Xceed.Grid.DataCell
+    Friend WithEvents colBTZipExt As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1BTZipExt As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1BTZipExt As Xceed.Grid.DataCell
+    Friend WithEvents colSTName As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1STName As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1STName As Xceed.Grid.DataCell
+    Friend WithEvents colSTAddress1 As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1STAddress1 As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1STAddress1 As Xceed.Grid.DataCell
+    Friend WithEvents colSTAddress2 As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1STAddress2 As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1STAddress2 As Xceed.Grid.DataCell
+    Friend WithEvents colSTCity As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1STCity As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate1STCity As Xceed.Grid.DataCell
+    Friend WithEvents colSTState As Xceed.Grid.DataBoundColumn
+    Friend WithEvents cellColumnManagerRow1STState As Xceed.Grid.ColumnManagerCell
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmInvoicesMain
+    Inherits Belbenix.WC_WindowsForm
+
+    Friend WithEvents cellColumnManagerRow2ChangedBy As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2ChangedBy As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2SoldBy As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2SoldBy As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2ApplyDate As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2ApplyDate As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2ServicePeriod_StartPeriod As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2ServicePeriod_StartPeriod As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2ServicePeriod_EndPeriod As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2ServicePeriod_EndPeriod As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2CommissionPercent As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2CommissionPercent As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2CommissionAmount As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2CommissionAmount As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow2EventSignUpID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate2EventSignUpID As Xceed.Grid.DataCell
+    Friend WithEvents dgAdjustments As Xceed.Grid.GridControl
+    Friend WithEvents GroupByRow3 As Xceed.Grid.GroupByRow
+    Friend WithEvents ColumnManagerRow3 As Xceed.Grid.ColumnManagerRow
+    Friend WithEvents dataRowTemplate3 As Xceed.Grid.DataRow
+    Friend WithEvents cellColumnManagerRow3AdjustmentTypeDisplay As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3AdjustmentTypeDisplay As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3AdjustmentID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3AdjustmentID As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3AdjustmentAmount As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3AdjustmentAmount As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3AdjustmentDate As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3AdjustmentDate As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3ApplyDate As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3ApplyDate As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3Descr As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3Descr As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3ProfileID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3ProfileID As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3ReferenceNum As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3ReferenceNum As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3InvoiceNum As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3InvoiceNum As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3InvoiceLineItemID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3InvoiceLineItemID As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3PaymentID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3PaymentID As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3UnappliedPaymentID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3UnappliedPaymentID As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3AdjustmentTypeID As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3AdjustmentTypeID As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3AdjustmentType As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3AdjustmentType As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3DateCreated As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3DateCreated As Xceed.Grid.DataCell
+    Friend WithEvents cellColumnManagerRow3DateChanged As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents celldataRowTemplate3DateChanged As Xceed.Grid.DataCell
+End Class

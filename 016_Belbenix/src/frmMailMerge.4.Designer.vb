@@ -1,0 +1,4 @@
+Partial Class frmMailMerge
+    Inherits WC_WindowsForm
+
+End Class

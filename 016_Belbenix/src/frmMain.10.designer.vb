@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits WC_WindowsForm
+
+    Friend WithEvents MemberLifetimeValueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CapWizSyncToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceCodesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceItemCategoriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceShippingTypesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceOptionTypesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceItemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceTransactionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BrowseeCommerceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator44 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExternalWebServiceUsersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ECommerceImportTrackingNumbersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator45 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MemberCountsAsOfSpecifiedDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SingleEventSurveyResponsesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesFunnelByIndividualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewSinceStartDateBySalespersonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesProspectsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BelbeNixNewsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RevenueRecognitionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator46 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReceivesCommunicationToMembersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccrualRevenueRecognitionSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BannerCodesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BannerTypesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserDepartmentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlCommonTasks As System.Windows.Forms.Panel
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lnkKnowledgeBase As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdMyNavigationView As System.Windows.Forms.Button
+    Friend WithEvents ToolStripPanelCommonReports As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents toolstripCommonReports As System.Windows.Forms.ToolStrip
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents tpCommonReports As TabPage
+    Friend WithEvents tpCommonProfiles As TabPage
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmMessageStatus
+    Inherits Belbenix.WC_WindowsForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmMessageStatus
+    Inherits WC_WindowsForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmPaymentBrowser
+    Inherits WC_WindowsForm
+    
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmPaymentBrowser
+    Inherits Belbenix.WC_WindowsForm
+
+End Class

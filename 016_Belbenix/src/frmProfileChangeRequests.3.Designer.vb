@@ -1,0 +1,4 @@
+Partial Class frmProfileChangeRequests
+    Inherits WC_WindowsForm
+
+End Class

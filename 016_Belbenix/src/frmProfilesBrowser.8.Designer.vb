@@ -1,0 +1,55 @@
+Partial Class frmProfilesBrowser
+    Inherits WC_WindowsForm
+
+    Public WithEvents celldataRowTemplate2ReferralsPast12Months As Xceed.Grid.DataCell
+    Public WithEvents cellColumnManagerRow2ReferralsPast12Months As Xceed.Grid.ColumnManagerCell
+    Public WithEvents colLastLoginDate As Xceed.Grid.DataBoundColumn
+    Public WithEvents celldataRowTemplate2LastLoginDate As Xceed.Grid.DataCell
+    Public WithEvents cellColumnManagerRow2LastLoginDate As Xceed.Grid.ColumnManagerCell
+    Public WithEvents colLastContactDate As Xceed.Grid.DataBoundColumn
+    Public WithEvents celldataRowTemplate2LastContactDate As Xceed.Grid.DataCell
+    Public WithEvents cellColumnManagerRow2LastContactDate As Xceed.Grid.ColumnManagerCell
+    Public WithEvents colLastContactType As Xceed.Grid.DataBoundColumn
+    Public WithEvents celldataRowTemplate2LastContactType As Xceed.Grid.DataCell
+    Public WithEvents cellColumnManagerRow2LastContactType As Xceed.Grid.ColumnManagerCell
+    Public WithEvents colContactsPast12Months As Xceed.Grid.DataBoundColumn
+    Public WithEvents celldataRowTemplate2ContactsPast12Months As Xceed.Grid.DataCell
+    Public WithEvents cellColumnManagerRow2ContactsPast12Months As Xceed.Grid.ColumnManagerCell
+    Friend WithEvents chkARB As System.Windows.Forms.CheckBox
+    Public WithEvents celldataRowTemplate2NextContactDate As Xceed.Grid.DataCell
+    Friend WithEvents chklstProfileTypes As System.Windows.Forms.CheckedListBox
+    Friend WithEvents tpProfileType As System.Windows.Forms.TabPage
+    Friend WithEvents lblProfileType As System.Windows.Forms.Label
+    Public WithEvents MenuItem21 As System.Windows.Forms.MenuItem
+    Public WithEvents MenuItem22 As System.Windows.Forms.MenuItem
+    Public WithEvents MenuItem23 As System.Windows.Forms.MenuItem
+    Public WithEvents MenuItem24 As System.Windows.Forms.MenuItem
+    Public WithEvents MenuItem25 As System.Windows.Forms.MenuItem
+    Public WithEvents lblRelatedToMemberRelationType As System.Windows.Forms.Label
+    Public WithEvents lblRelatedToMemberRelationRole As System.Windows.Forms.Label
+    Public WithEvents lblIncludeProfileWithRelationType As System.Windows.Forms.Label
+    Public WithEvents lblIncludeProfileWithRelationRole As System.Windows.Forms.Label
+    Public WithEvents ddRelatedToMemberRelationType As System.Windows.Forms.ComboBox
+    Public WithEvents ddRelatedToMemberRelationRole As System.Windows.Forms.ComboBox
+    Public WithEvents ddIncludeProfileWithRelationType As System.Windows.Forms.ComboBox
+    Public WithEvents ddIncludeProfileWithRelationRole As System.Windows.Forms.ComboBox
+    Public WithEvents bwAssignProfilesToUser As System.ComponentModel.BackgroundWorker
+    Friend WithEvents tpEvents As System.Windows.Forms.TabPage
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents chkEventExcludeOneOf As System.Windows.Forms.CheckBox
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents Label32 As System.Windows.Forms.Label
+    Public WithEvents chkEventExcludeAll As System.Windows.Forms.CheckBox
+    Public WithEvents chkEventIncludeOneOf As System.Windows.Forms.CheckBox
+    Public WithEvents chkEventIncludeAll As System.Windows.Forms.CheckBox
+    Public WithEvents cmdEventIdAdd As System.Windows.Forms.Button
+    Public WithEvents rdoEventIdInclude As System.Windows.Forms.RadioButton
+    Public WithEvents rdoEventIdExclude As System.Windows.Forms.RadioButton
+    Public WithEvents lstEventIdsInclude As System.Windows.Forms.ListBox
+    Public WithEvents lstEventIdsExclude As System.Windows.Forms.ListBox
+    Public WithEvents Label33 As System.Windows.Forms.Label
+    Public WithEvents Label34 As Label
+    Friend WithEvents ddEventProfileType As ComboBox
+    Friend WithEvents numEventId As NumericUpDown
+End Class

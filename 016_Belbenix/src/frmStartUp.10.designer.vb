@@ -1,0 +1,4 @@
+Partial Class frmStartUp
+    Inherits WC_WindowsForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmStartUp
+    Inherits Belbenix.WC_WindowsForm
+
+End Class

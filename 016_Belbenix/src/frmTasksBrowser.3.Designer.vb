@@ -1,0 +1,4 @@
+Partial Class frmTasksBrowser
+    Inherits Belbenix.WC_WindowsForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmTasksBrowser
+    Inherits WC_WindowsForm
+
+End Class

@@ -1,0 +1,5 @@
+Imports Xceed.Grid
+
+Partial Public Class frmTemplateManager
+    Inherits Belbenix.WC_WindowsForm
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Placeholder section holding only the empty "Affiliate Info" group box.
+''' </summary>
+Public Class ucMainTabAffiliatesSection
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Placeholder section holding only the empty "Individual Info" group box.
+''' </summary>
+Public Class ucMainTabIndividualSection
+
+End Class

@@ -1,0 +1,143 @@
+Imports System.Data.SqlClient
+Imports System.ComponentModel
+
+Public Class WC_Fax
+    Inherits System.ComponentModel.Component
+
+#Region " Component Designer generated code "
+
+    Public Sub New(ByVal Container As System.ComponentModel.IContainer)
+        MyClass.New()
+
+        'Required for Windows.Forms Class Composition Designer support
+        Container.Add(Me)
+    End Sub
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Component Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    'Component overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Component Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Component Designer
+    'It can be modified using the Component Designer.
+    'Do not modify it using the code editor.
+    Friend WithEvents SqlConnection1 As System.Data.SqlClient.SqlConnection
+    Friend WithEvents SqlCommand1 As System.Data.SqlClient.SqlCommand
+    <DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim appReader As New System.Configuration.AppSettingsReader
+        Me.SqlConnection1 = New System.Data.SqlClient.SqlConnection
+        Me.SqlCommand1 = New System.Data.SqlClient.SqlCommand
+        Try
+            Me.SqlConnection1.ConnectionString = CStr(appReader.GetValue("SqlConnection1.ConnectionString" _
+                    , GetType(System.String)))
+        Catch ex As Exception
+
+        End Try
+        
+        '
+        'SqlCommand1
+        '
+        Me.SqlCommand1.Connection = Me.SqlConnection1
+
+    End Sub
+
+#End Region
+
+    Private mstr_FaxUsername As String = ""
+    Private mstr_FaxPassword As String = ""
+
+    Public ReadOnly Property GetFaxPassword() As String
+        Get
+            Return mstr_FaxPassword
+        End Get
+
+    End Property
+
+    Public ReadOnly Property GetFaxUsername() As String
+        Get
+            Return mstr_FaxUsername
+        End Get
+
+    End Property
+
+
+    Public Function GetFaxStatusDescription(ByVal iStatusNum As Integer) As String
+        Dim Status As String = ""
+        Select Case iStatusNum
+            Case 0
+                Status = "OK"
+            Case 3220
+                Status = "The receiving fax machine is not compatible"
+            Case 3223
+                Status = "Transmission error"
+            Case 3224
+                Status = "Transmission error (after page break)"
+            Case 3230
+                Status = "Transmission error"
+            Case 3231
+                Status = "The receiving fax machine is not compatible"
+            Case 3233
+                Status = "The receiving fax machine is not compatible"
+            Case 3264
+                Status = "The receiving fax machine is not compatible"
+            Case 3268
+                Status = "Transmission error (after page break)"
+            Case 3912
+                Status = "Phone number not operational"
+            Case 3921
+                Status = "Phone number not operational"
+            Case 3933
+                Status = "Busy"
+            Case 3935
+                Status = "No answer (might be out of paper)"
+            Case 3936
+                Status = "Human voice answer"
+            Case 3937
+                Status = "Human voice answer"
+            Case 3938
+                Status = "Phone number not operational"
+            Case 6001
+                Status = "Unassigned(Number)"
+            Case 6017
+                Status = "Busy"
+            Case 6027
+                Status = "Phone number not operational"
+            Case 8021
+                Status = "No answer (might be out of paper)"
+            Case -1
+                Status = "Pre-processing"
+            Case -2
+                Status = "Ready"
+            Case -3
+                Status = "Sending"
+            Case 204000
+                Status = "Rendering error"
+            Case 204001
+                Status = "Rendering error "
+            Case 205000
+                Status = "Quota exceeded (Out of money)"
+            Case Else
+                Status = "Unknown Status Code"
+        End Select
+        Return Status
+    End Function
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class dsEventList
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class dsEventPrice
+
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsVertProperty
+End Class

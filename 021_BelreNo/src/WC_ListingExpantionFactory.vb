@@ -1,0 +1,61 @@
+Imports WelviNo
+
+Public Class WC_ListingExpantionFactory
+    ''' <summary>
+    ''' Builds the extra listing details for one association vertical. Only the apartment vertical
+    ''' gets any; every other vertical gets an empty list.
+    ''' </summary>
+    Public Shared Function GetListingExpansions(ByVal AssociationVerticalTypeID As WC_AssociationInfo.VerticalType,
+                                                Optional ByVal ProfileTypes As List(Of WC_ProfileType.VerticalProfileType) = Nothing) As List(Of IWC_ListingExpantion)
+        Dim ListingExpansions As New List(Of IWC_ListingExpantion)
+
+        ' A missing profile-type list is treated exactly like an empty one.
+        If ProfileTypes Is Nothing Then ProfileTypes = New List(Of WC_ProfileType.VerticalProfileType)
+
+        'Vertical Apartment
+        If AssociationVerticalTypeID = WC_AssociationInfo.VerticalType.Apartments Then
+
+            ' Works on a copy, so the defaults added below never end up in the caller's list.
+            Dim ProfileTypeSearchList As New List(Of WC_ProfileType.VerticalProfileType)
+            ProfileTypeSearchList.AddRange(ProfileTypes)
+            ' If no profile types are given, every apartment profile type is searched, so all four
+            ' expansions are returned.
+            If ProfileTypeSearchList.Count = 0 Then
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentIndividual)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentOwner)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Individual)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Management)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentAssociation)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.OtherPropertyOwner)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Other)
+            End If
+
+            Dim b1 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentIndividual)
+            Dim b2 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentOwner)
+
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Individual) = True Then
+                ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Individual())
+            End If
+
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Management) = True Then
+                ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_ManagementCompany())
+            End If
+
+            ' ResidentAssociation profiles get the owner expansion.
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentAssociation) = True Then
+                ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Owner())
+            End If
+
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.OtherPropertyOwner) = True Then
+                ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Property())
+            End If
+
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Other) = True Then
+            End If
+        End If
+
+        Return ListingExpansions
+
+    End Function
+
+End Class

@@ -1,0 +1,4 @@
+Public Class WC_ObservableCollection
+    Inherits System.Collections.ObjectModel.ObservableCollection(Of Object)
+
+End Class

@@ -1,0 +1,5 @@
+Public Class WC_SystemURL
+    Inherits WC_SystemURLManager
+
+
+End Class

@@ -1,0 +1,3 @@
+Public Class WC_WPFThreadHelper
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class ucMainMenu
+    Inherits Global.BeltaNo.WC_UserControl
+
+End Class

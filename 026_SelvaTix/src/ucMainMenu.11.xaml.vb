@@ -1,0 +1,6 @@
+Imports BeltaNo
+
+Partial Public Class ucMainMenu
+    Inherits WC_UserControl
+
+End Class
