@@ -16,6 +16,13 @@ namespace Belbenix.Integration.Bigcommerce
     public class BigcommerceApiClient : IBigcommerceApiClient
     {
         public const string API_BASE = "https://api.bigcommerce.com";
+
+        /// <summary>
+        /// Root the store URLs are built on: the BigcommerceApiBase appSetting when set, else
+        /// API_BASE. Read when a client is constructed.
+        /// </summary>
+        public static string ApiBase { get; set; } =
+            System.Configuration.ConfigurationManager.AppSettings["BigcommerceApiBase"] ?? API_BASE;
         IBigcommerceHttpClient _bigcommerceHttpClient;
         private readonly string _storeHash;
         private readonly string _clientId;
@@ -48,7 +55,7 @@ namespace Belbenix.Integration.Bigcommerce
             _authToken = apiKeysProvider.GetAuthToken();
             _storeHash = apiKeysProvider.GetStoreHash();
 
-            _apiV2BasePath = $"{API_BASE}/stores/{_storeHash}/v2";
+            _apiV2BasePath = $"{ApiBase}/stores/{_storeHash}/v2";
 
 
             InitializeHttpClient();
@@ -60,7 +67,7 @@ namespace Belbenix.Integration.Bigcommerce
             _authToken = authToken;
             _storeHash = storeHash;
 
-            _apiV2BasePath = $"{API_BASE}/stores/{_storeHash}/v2";
+            _apiV2BasePath = $"{ApiBase}/stores/{_storeHash}/v2";
 
 
             InitializeHttpClient();
