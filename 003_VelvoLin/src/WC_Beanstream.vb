@@ -1132,8 +1132,8 @@ Public Class WC_Beanstream
 
 	Private mobj_CurrencyType As BeanstreamCurrencyType
 	Private mbol_Testmode As Boolean = False
-	Private mstr_APIServiceURL As String = "https://www.beanstream.com/scripts/process_transaction.asp"
-	Private mstr_BillingChangeAPIServiceURL = "https://www.beanstream.com/scripts/recurring_billing.asp"
+	Private mstr_APIServiceURL As String = My.Settings.Beanstream_APIServiceURL
+	Private mstr_BillingChangeAPIServiceURL = My.Settings.Beanstream_BillingChangeAPIServiceURL
 	Private mstr_ReportingApi As String = "https://www.beanstream.com/api/v1/reports"
 	Private mstr_ServiceVersion = "1.3"
 

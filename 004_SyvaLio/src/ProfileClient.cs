@@ -19,7 +19,7 @@ namespace SyvaLio
     {
         private readonly WebApiHelper _webApiHelper = new WebApiHelper();
 
-        public ProfileClient(HttpClient httpClient) : base(httpClient)
+        public ProfileClient(HttpClient httpClient) : base(httpClient, null)
         {
         }
 

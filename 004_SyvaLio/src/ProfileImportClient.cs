@@ -15,7 +15,7 @@ namespace SyvaLio
     public class ProfileImportClient : EntityClient<int, WC_Profile>
     {
         public ProfileImportClient(HttpClient httpClient)
-            : base(httpClient)
+            : base(httpClient, null)
         {
             // This sets the timeout on the HttpClient passed in, so every other user of that same
             // instance also gets the 120-minute timeout.

@@ -15,7 +15,7 @@ namespace SyvaLio
 	/// </summary>
 	public class WC_QuickBooksOnline : EntityModularClient<int, WC_CE_CreditType>
 	{
-		public WC_QuickBooksOnline(HttpClient httpClient) : base(httpClient) { }
+		public WC_QuickBooksOnline(HttpClient httpClient) : base(httpClient, null) { }
 
 		protected override string BuildEntityUri()
 		{

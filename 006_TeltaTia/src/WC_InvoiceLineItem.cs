@@ -2,7 +2,6 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.ComponentModel;
-using TeltaTia.Infrastructure;
 using TeltaTia.Revenue;
 
 namespace TeltaTia

@@ -1,4 +1,3 @@
-using MicroserviceUtilities;
 
 namespace TeltaTia
 {

@@ -1,5 +1,4 @@
 using System;
-using MicroserviceUtilities;
 
 namespace TeltaTia
 {

@@ -77,7 +77,7 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
     Private Sub DoAdjustments()
         WizardInformationMessage = "Processing adjustments..."
         ' Lets the UI draw the message before the blocking save.
-        WC_WPFApplicationHelper.DoEvents()
+        BeltaNo.WC_WPFApplicationHelper.DoEvents()
         Dim lst_NewAdjustments As New List(Of WC_Adjustment)
         Dim mgr_Adjustments As New WC_AdjustmentManager
 
@@ -140,7 +140,7 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
     Private Sub DoCreditCardRefunds()
         Dim mgr_CCTransaction As New WC_RefundManager
         WizardInformationMessage = "Processing credit card refunds..."
-        WC_WPFApplicationHelper.DoEvents()
+        BeltaNo.WC_WPFApplicationHelper.DoEvents()
         For Each foundRefund As WC_CreditCardTransaction In mobj_CCTransactionsMarkedForRefundCollection
             Dim refundtype As Integer = -1
             ' Partial when less than the original charge, full when equal. refundtype stays -1
@@ -256,7 +256,7 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
                     GetInvoicesBySelectedProfile()
                     SelectedInvoiceNum = 0
                     UpdateInvoiceProperties()
-                    WC_WPFApplicationHelper.DoEvents()
+                    BeltaNo.WC_WPFApplicationHelper.DoEvents()
                 End If
             Case EnumWizardPageName.SaveAdjustment
                 If SelectedInvoiceNum > 0 And SelectedProfileID > 0 Then

@@ -251,7 +251,7 @@ Public Class WC_ObservableCollection_Pivot(Of T)
             Me.CollectionView.SortDescriptions.Add(sortMonth)
         End If
 
-        For Each item In Me.CollectionView
+        For Each item As Object In Me.CollectionView
             ' A fresh row is built for every item. Further down it is merged into an earlier row
             ' when its segment value is already present.
             Dim dynObj As WC_DynamicObject = WC_DynamicObject.CreatePivotDynamicObjectFromCollection(PivotSegmentPropertyName, PivotPropertyName, PivotValueType, Me.CollectionView)

@@ -76,10 +76,10 @@ Public Class WC_AuthorizeNet
 
     '---Constant URL path to API services.---
     'PROD
-    Private mstr_APIServiceURL As String = "https://api.authorize.net/soap/v1/Service.asmx"
+    Private mstr_APIServiceURL As String = My.Settings.AuthorizeNet_APIServiceURL
 
     'TEST
-    Private mstr_APIServiceTestURL As String = "https://apitest.authorize.net/soap/v1/Service.asmx"
+    Private mstr_APIServiceTestURL As String = My.Settings.AuthorizeNet_APIServiceTestURL
 
 #End Region
 
@@ -822,7 +822,7 @@ Public Class WC_AuthorizeNet
         Dim CheckHistory As List(Of ws_AuthorizeNetServiceAPI.TransactionSummaryType) = New List(Of ws_AuthorizeNetServiceAPI.TransactionSummaryType)
         Dim SB As StringBuilder = New StringBuilder
 
-        Dim AuthNetSoapAPIGateway As WC_AuthNetSoapAPIUtilities = New WC_AuthNetSoapAPIUtilities()
+        Dim AuthNetSoapAPIGateway As IG_AuthNetSoapAPIUtilities = New IG_AuthNetSoapAPIUtilities()
         AuthNetSoapAPIGateway.APIURL = mstr_APIServiceTestURL
         AuthNetSoapAPIGateway.Username = AuthNetUsername
         AuthNetSoapAPIGateway.TransactionKey = AuthNetTransKey
@@ -1035,9 +1035,9 @@ Public Class WC_AuthorizeNet
             'If we are not in test mode, then set it to NOT BE IN TEST MODE for live processing.
             If mbol_IsTestMode Then
                 ' The endpoint follows the combined test flag set at the top of the method.
-                wbcCreditCardTransaction.BaseAddress = "https://test.authorize.net/gateway/transact.dll"
+                wbcCreditCardTransaction.BaseAddress = My.Settings.AuthorizeNet_GatewayTestURL
             Else
-                wbcCreditCardTransaction.BaseAddress = "https://secure.authorize.net/gateway/transact.dll"
+                wbcCreditCardTransaction.BaseAddress = My.Settings.AuthorizeNet_GatewayURL
             End If
 
             bytResponse = wbcCreditCardTransaction.UploadValues(wbcCreditCardTransaction.BaseAddress, "POST", nvcString)
@@ -1186,7 +1186,7 @@ Public Class WC_AuthorizeNet
         'Send the request to authorize.net
         Try
 
-            wbcCreditCardTransaction.BaseAddress = "https://secure.authorize.net/gateway/transact.dll"
+            wbcCreditCardTransaction.BaseAddress = My.Settings.AuthorizeNet_GatewayURL
             bytResponse = wbcCreditCardTransaction.UploadValues(wbcCreditCardTransaction.BaseAddress, "POST", nvcString)
             strResponse = System.Text.Encoding.ASCII.GetString(bytResponse).Split(",".ToCharArray())
 
@@ -1279,7 +1279,7 @@ Public Class WC_AuthorizeNet
         'Send the request to authorize.net
         Try
 
-            wbcCreditCardTransaction.BaseAddress = "https://secure.authorize.net/gateway/transact.dll"
+            wbcCreditCardTransaction.BaseAddress = My.Settings.AuthorizeNet_GatewayURL
             bytResponse = wbcCreditCardTransaction.UploadValues(wbcCreditCardTransaction.BaseAddress, "POST", nvcString)
             strResponse = System.Text.Encoding.ASCII.GetString(bytResponse).Split(",".ToCharArray())
 
@@ -1375,7 +1375,7 @@ Public Class WC_AuthorizeNet
         'Send the request to authorize.net
         Try
 
-            wbcCreditCardTransaction.BaseAddress = "https://secure.authorize.net/gateway/transact.dll"
+            wbcCreditCardTransaction.BaseAddress = My.Settings.AuthorizeNet_GatewayURL
             bytResponse = wbcCreditCardTransaction.UploadValues(wbcCreditCardTransaction.BaseAddress, "POST", nvcString)
             strResponse = System.Text.Encoding.ASCII.GetString(bytResponse).Split(",".ToCharArray())
 
@@ -1431,7 +1431,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.CreateCustomerProfileResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -1556,7 +1556,7 @@ Public Class WC_AuthorizeNet
         Dim oCardType As New ws_AuthorizeNetServiceAPI.CreditCardType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
 
@@ -1659,7 +1659,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.CreateCustomerProfileTransactionResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
 
         'Initialize and define auth capture object.
@@ -1841,7 +1841,7 @@ Public Class WC_AuthorizeNet
         Dim strAllResponses As String = ""
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         'Create new objects.
         Dim oTransaction As New ws_AuthorizeNetServiceAPI.ProfileTransactionType
@@ -1903,7 +1903,7 @@ Public Class WC_AuthorizeNet
         Dim strAllResponses As String = ""
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         'Create new objects.
         Dim oTransaction As New ws_AuthorizeNetServiceAPI.ProfileTransactionType
@@ -2124,7 +2124,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.DeleteCustomerProfileResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -2175,7 +2175,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.DeleteCustomerPaymentProfileResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -2219,7 +2219,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.GetCustomerProfileResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -2247,7 +2247,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.GetCustomerPaymentProfileResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -2283,7 +2283,7 @@ Public Class WC_AuthorizeNet
         Dim oResponse As New ws_AuthorizeNetServiceAPI.UpdateCustomerProfileResponseType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -2338,7 +2338,7 @@ Public Class WC_AuthorizeNet
         Dim oCardType As New ws_AuthorizeNetServiceAPI.CreditCardType
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         Try
             'Set the properties of the connection object.
@@ -2422,7 +2422,7 @@ Public Class WC_AuthorizeNet
         Dim intCOUNT As Integer = 0
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
 
         'Create subscription request object.
         Dim oSubscription As New ws_AuthorizeNetServiceAPI.ARBSubscriptionType
@@ -2594,7 +2594,7 @@ Public Class WC_AuthorizeNet
         Dim strStatus As String = ""
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
         Dim oResponse As New ws_AuthorizeNetServiceAPI.ARBGetSubscriptionStatusResponseType
 
         Try
@@ -2629,7 +2629,7 @@ Public Class WC_AuthorizeNet
         Dim intCOUNT As Integer = 0
 
         'Create SDK Utility object.
-        Dim oSUtil As New WC_AuthNetSoapAPIUtilities
+        Dim oSUtil As New IG_AuthNetSoapAPIUtilities
         Dim oResponse As New ws_AuthorizeNetServiceAPI.ARBCancelSubscriptionResponseType
 
         Try
@@ -2681,7 +2681,7 @@ Public Class WC_AuthorizeNet
     Public Function LookupArbTransactions(Optional ByVal startDate As Date? = Nothing, Optional ByVal endDate As Date? = Nothing) As List(Of WC_ArbTransaction)
         ' AuthNet has an ARB transaction reporting issue.  We need to perform a period query over a range or dates and aggregate the results from the Settled and Unsettled batches
 
-        Dim SoapGateway As WC_AuthNetSoapAPIUtilities = New WC_AuthNetSoapAPIUtilities
+        Dim SoapGateway As IG_AuthNetSoapAPIUtilities = New IG_AuthNetSoapAPIUtilities
         ' The reporting gateway is built for live mode and replaced by a test-mode one when
         ' IsTestMode is set, together with the SOAP URL.
         Dim RestReportingGateway As AuthorizeNet.ReportingGateway = New AuthorizeNet.ReportingGateway(mstr_Username, mstr_TransactionKey, AuthorizeNet.ServiceMode.Live)
@@ -2712,7 +2712,7 @@ Public Class WC_AuthorizeNet
 
     End Function
 
-    Private Sub appendArbTransactions(ByVal transactions As List(Of AuthorizeNet.Transaction), ByRef arbTransactions As List(Of WC_ArbTransaction), ByVal soapGateway As WC_AuthNetSoapAPIUtilities)
+    Private Sub appendArbTransactions(ByVal transactions As List(Of AuthorizeNet.Transaction), ByRef arbTransactions As List(Of WC_ArbTransaction), ByVal soapGateway As IG_AuthNetSoapAPIUtilities)
 
         ' Every reported transaction costs one SOAP GetTransactionDetails call, even ones that the
         ' subscription filter below then drops.

@@ -24,25 +24,25 @@ Public Class WC_PayPal
         [Order]
     End Enum
 
-    Private mstr_TestModeAPIUsername As String = "<API_USERNAME>"
-    Private mstr_TestModeAPIPassword As String = "<API_PASSWORD>"
+    Private mstr_TestModeAPIUsername As String = My.Settings.PayPal_TestModeAPIUsername
+    Private mstr_TestModeAPIPassword As String = My.Settings.PayPal_TestModeAPIPassword
     ''' <summary>
     ''' The Environment value picks the PayPal endpoint used by CallerServices. Test mode swaps in
     ''' all four test values together.
     ''' </summary>
-    Private mstr_TestModeEnvironment As String = "Sandbox"
-    Private mstr_TestModeSignatureHash As String = "<API_SIGNATURE>"
+    Private mstr_TestModeEnvironment As String = My.Settings.PayPal_TestModeEnvironment
+    Private mstr_TestModeSignatureHash As String = My.Settings.PayPal_TestModeSignatureHash
 
-    Private mstr_APIUsername As String = "<API_USERNAME>"
-    Private mstr_APIPassword As String = "<API_PASSWORD>"
-    Private mstr_Environment As String = "Live"
-    Private mstr_SignatureHash As String = "<API_SIGNATURE>"
+    Private mstr_APIUsername As String = My.Settings.PayPal_APIUsername
+    Private mstr_APIPassword As String = My.Settings.PayPal_APIPassword
+    Private mstr_Environment As String = My.Settings.PayPal_Environment
+    Private mstr_SignatureHash As String = My.Settings.PayPal_SignatureHash
 
     ''' <summary>
     ''' This URL is used only by GetPayPalTransactions and GetPaymentStatus. They build their own
     ''' SOAP binding with the live username, password and signature instead of a profile.
     ''' </summary>
-    Private mstr_PayPalAPIURL As String = "https://api-3t.paypal.com/2.0/"
+    Private mstr_PayPalAPIURL As String = My.Settings.PayPal_APIURL
 
     Private mstr_Subject As String = ""
     Private mstr_IPAddress As String = ""
@@ -735,6 +735,7 @@ Public Class WC_PayPal
 
             If voidRes.Ack = AckCodeType.Success Or voidRes.Ack = AckCodeType.SuccessWithWarning Then
                 mstr_ProcessingResult = "Success.  Void Processed."
+                bolVoided = True
             Else
                 '' throw out error
                 mstr_ProcessingResult = voidRes.Ack.ToString

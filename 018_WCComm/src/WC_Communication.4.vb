@@ -5,6 +5,88 @@ Partial Public Class WC_Communication
 
 #Region " Component Designer generated code "
 
+    'NOTE: The following procedure is required by the Component Designer
+    'It can be modified using the Component Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim appReader As New System.Configuration.AppSettingsReader
+        Me.components = New System.ComponentModel.Container
+        Me.conClientDB = New System.Data.SqlClient.SqlConnection
+        Me.SqlCommand1 = New System.Data.SqlClient.SqlCommand
+        Me.daMessageQueue = New System.Data.SqlClient.SqlDataAdapter
+        Me.SqlSelectCommand1 = New System.Data.SqlClient.SqlCommand
+        Me.daCommunicationQueue = New System.Data.SqlClient.SqlDataAdapter
+        Me.SqlSelectCommand2 = New System.Data.SqlClient.SqlCommand
+        Me.SqlInsertCommand = New System.Data.SqlClient.SqlCommand
+        Me.daMessageAttachment = New System.Data.SqlClient.SqlDataAdapter
+        Me.SqlSelectCommand3 = New System.Data.SqlClient.SqlCommand
+        Me.daProfile = New System.Data.SqlClient.SqlDataAdapter
+        Me.SqlSelectCommand4 = New System.Data.SqlClient.SqlCommand
+        Me.DsMessageQueue1 = New WC_Comm.dsMessageQueue
+        Me.DsCommunicationQueue1 = New WC_Comm.dsCommunicationQueue
+        Me.DsMessageAttachment1 = New WC_Comm.dsMessageAttachment
+        Me.DsProfile1 = New WC_Comm.dsProfile
+        '
+        'conClientDB: SendMessages and the other methods set the customer database's connection string.
+        'The AppManager database, which lists the customers, comes from the AppManagerConnectionString setting.
+        '
+        Try
+            Me.mstr_AppManagerConnectionString = CStr(appReader.GetValue("AppManagerConnectionString", GetType(System.String)))
+        Catch ex As Exception
+
+        End Try
+        '
+        'SqlCommand1
+        '
+        Me.SqlCommand1.Connection = Me.conClientDB
+        '
+        'daMessageQueue
+        '
+        Me.SqlSelectCommand1.CommandText = "Select * From COM_MessageQueue"
+        Me.SqlSelectCommand1.Connection = Me.conClientDB
+        Me.daMessageQueue.SelectCommand = Me.SqlSelectCommand1
+        Me.daMessageQueue.TableMappings.Add("Table", "COM_MessageQueue")
+        '
+        'daCommunicationQueue
+        '
+        Me.SqlSelectCommand2.CommandText = "Select * From COM_CommunicationQueue"
+        Me.SqlSelectCommand2.Connection = Me.conClientDB
+        Me.SqlInsertCommand.CommandText = "INSERT INTO COM_CommunicationQueue(MessageID, ProfileID, ContactID, FaxNum, Email, Fax, SendTO, SendTODisplayName, SendCC, SendBCC, DateCreated, DateChanged, ChangedBy) " & _
+            "VALUES (@MessageID, @ProfileID, @ContactID, @FaxNum, @Email, @Fax, @SendTO, @SendTODisplayName, @SendCC, @SendBCC, @DateCreated, @DateChanged, @ChangedBy)"
+        Me.SqlInsertCommand.Connection = Me.conClientDB
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@MessageID", System.Data.SqlDbType.Int, 4, "MessageID"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@ContactID", System.Data.SqlDbType.Int, 4, "ContactID"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@FaxNum", System.Data.SqlDbType.VarChar, 50, "FaxNum"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Email", System.Data.SqlDbType.Bit, 1, "Email"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Fax", System.Data.SqlDbType.Bit, 1, "Fax"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@SendTO", System.Data.SqlDbType.VarChar, 255, "SendTO"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@SendTODisplayName", System.Data.SqlDbType.VarChar, 255, "SendTODisplayName"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@SendCC", System.Data.SqlDbType.VarChar, 255, "SendCC"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@SendBCC", System.Data.SqlDbType.VarChar, 255, "SendBCC"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@DateCreated", System.Data.SqlDbType.DateTime, 8, "DateCreated"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"))
+        Me.SqlInsertCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@ChangedBy", System.Data.SqlDbType.VarChar, 50, "ChangedBy"))
+        Me.daCommunicationQueue.SelectCommand = Me.SqlSelectCommand2
+        Me.daCommunicationQueue.InsertCommand = Me.SqlInsertCommand
+        Me.daCommunicationQueue.TableMappings.Add("Table", "COM_CommunicationQueue")
+        '
+        'daMessageAttachment
+        '
+        Me.SqlSelectCommand3.CommandText = "Select * From COM_MessageAttachement"
+        Me.SqlSelectCommand3.Connection = Me.conClientDB
+        Me.daMessageAttachment.SelectCommand = Me.SqlSelectCommand3
+        Me.daMessageAttachment.TableMappings.Add("Table", "COM_MessageAttachement")
+        '
+        'daProfile
+        '
+        Me.SqlSelectCommand4.CommandText = "Select * From Profile"
+        Me.SqlSelectCommand4.Connection = Me.conClientDB
+        Me.daProfile.SelectCommand = Me.SqlSelectCommand4
+        Me.daProfile.TableMappings.Add("Table", "Profile")
+
+    End Sub
+
 #End Region
 
 #Region "Public Methods"

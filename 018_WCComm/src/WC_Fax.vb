@@ -79,6 +79,61 @@ Public Class WC_Fax
     End Property
 
 
+    ''' <summary>
+    ''' Reads the fax account (Fax_Username, Fax_Password) from the customer database's Settings
+    ''' table. With several rows the last one wins; with none, or when the read fails (logged), the
+    ''' fields keep their values and the service then refuses the account.
+    ''' </summary>
+    Private Sub GetFaxSettings(ByVal ConnectionString As String)
+        Try
+            Me.SqlConnection1.ConnectionString = ConnectionString
+            Me.SqlCommand1.CommandText = "Select Fax_Username, Fax_Password from Settings"
+            Me.SqlConnection1.Open()
+            Dim reader As SqlDataReader = Me.SqlCommand1.ExecuteReader()
+            While reader.Read()
+                mstr_FaxUsername = reader.Item("Fax_Username").ToString()
+                mstr_FaxPassword = reader.Item("Fax_Password").ToString()
+            End While
+            reader.Close()
+        Catch ex As Exception
+            Dim objEventLog As New WC_EventLog("WC_Communication")
+            objEventLog.WriteToEventLog("Fax Settings Not Read:  " & ex.GetBaseException.ToString, WC_EventLog.EventType.EventError)
+        Finally
+            If Me.SqlConnection1.State = ConnectionState.Open Then Me.SqlConnection1.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Faxes one file through the InterFax web service under the customer's fax account and
+    ''' returns what the service answers, as text: the transaction ID, or a negative error code.
+    ''' The file type sent is the file's extension (FaxMessage.txt goes as TXT). The service address
+    ''' comes from the InterFaxURL setting when it is set. A failure is logged through WC_EventLog
+    ''' (which throws when sending locally) and gives "".
+    ''' </summary>
+    Public Function SendFax(ByVal ConnectionString As String, ByVal FaxNumber As String, ByVal FilePath As String, ByVal FileSize As String, ByVal Subject As String, ByVal SendLocally As Boolean) As String
+        Dim sTransactionID As String = ""
+        Try
+            GetFaxSettings(ConnectionString)
+
+            ' The setting is read before the proxy is made: under Mono, outside the first AppDomain,
+            ' making a web service proxy switches the application settings to web.config ones.
+            Dim sInterFaxURL As String = System.Configuration.ConfigurationSettings.AppSettings("InterFaxURL")
+            Dim objInterFax As New cc.interfax.www.InterFax
+            If Not sInterFaxURL Is Nothing Then
+                objInterFax.Url = sInterFaxURL
+            End If
+
+            Dim FileData() As Byte = System.IO.File.ReadAllBytes(FilePath)
+            Dim FileType As String = System.IO.Path.GetExtension(FilePath).TrimStart("."c).ToUpper
+
+            sTransactionID = objInterFax.SendfaxEx(mstr_FaxUsername, mstr_FaxPassword, FaxNumber, FileData, FileType, FileSize, Date.Now, False, "", Subject, "").ToString
+        Catch ex As Exception
+            Dim objEventLog As New WC_EventLog("WC_Communication")
+            objEventLog.WriteToEventLog("Fax To " & FaxNumber & " Not Sent:  " & ex.GetBaseException.ToString, WC_EventLog.EventType.EventError)
+        End Try
+        Return sTransactionID
+    End Function
+
     Public Function GetFaxStatusDescription(ByVal iStatusNum As Integer) As String
         Dim Status As String = ""
         Select Case iStatusNum

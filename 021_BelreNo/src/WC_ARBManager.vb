@@ -109,15 +109,15 @@ Public Class WC_ARBManager
                 ' A record with ARBID 0 has never been stored, so it is always inserted, whatever
                 ' state it was marked with. This keeps Update and Delete from running against a
                 ' row that does not exist.
-                If obj.ARBID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.ARBID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 ' Records left in the None state match no case and are skipped, so unchanged rows
                 ' cause no database work.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DB_Conn.Connection, DB_Tran)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DB_Conn.Connection, DB_Tran)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DB_Conn.Connection, DB_Tran)
                 End Select
             Next
@@ -125,7 +125,7 @@ Public Class WC_ARBManager
             ' States are cleared only after Commit succeeds. If any statement fails, the loop is
             ' never reached and every record keeps its pending state.
             For Each obj As WelviNo.WC_ARB In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.None
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             BelreNo.WC_SQLTransaction.RollBackTransaction(DB_Tran, ex)

@@ -80,14 +80,14 @@ Public Class WC_AccountManager
         Try
 
             For Each obj As WelviNo.WC_Account In objCollection
-                If obj.ID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.ID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 ' Items in any other state, such as NoChanges, are skipped.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataObj.Connection, ObjTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataObj.Connection, ObjTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataObj.Connection, ObjTransaction)
                 End Select
             Next
@@ -95,7 +95,7 @@ Public Class WC_AccountManager
             ' States are reset to NoChanges only after the commit, so a failed save leaves every
             ' item's pending state as it was.
             For Each obj As WelviNo.WC_Account In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(ObjTransaction, ex)

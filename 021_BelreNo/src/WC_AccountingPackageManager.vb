@@ -104,14 +104,14 @@ Public Class WC_AccountingPackageManager
                 ' A zero ID means the row was never stored, so it is inserted whatever state the
                 ' caller set. This rule is applied before the state is read.
                 If obj.AccountingPackageID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, objData.Connection, objTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.HasBeenModified
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, objData.Connection, objTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletePending
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, objData.Connection, objTran)
                 End Select
             Next
@@ -120,7 +120,7 @@ Public Class WC_AccountingPackageManager
             ' States are cleared only after a successful commit. After a rollback every object
             ' keeps its state, so saving the same list again repeats the same work.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ClearState
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

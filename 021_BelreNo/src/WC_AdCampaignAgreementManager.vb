@@ -108,16 +108,16 @@ Public Class WC_AdCampaignAgreementManager
                 ' A zero AgreementID always means insert, whatever state the object was marked
                 ' with. This keeps a new object flagged UPDATE or DELETE from running against id
                 ' 0.
-                If obj.AgreementID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.INSERT
+                If obj.AgreementID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 ' Objects in any other state, such as SAVED, are skipped.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.INSERT
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' The shared connection and transaction are passed down, so each call's
                         ' own WC_Data runs inside this transaction.
                         Insert(obj, db.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.UPDATE
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DELETE
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, Transaction)
                 End Select
             Next
@@ -126,7 +126,7 @@ Public Class WC_AdCampaignAgreementManager
             ' States are reset only after Commit succeeds. If any step fails, every object keeps
             ' its state and the same list can be saved again.
             For Each obj As WC_AdCampaignAgreement In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.SAVED
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Transaction, ex)

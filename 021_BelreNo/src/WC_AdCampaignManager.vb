@@ -8,7 +8,7 @@ Imports System.Xml.Linq
 ''' </summary>
 Public Class WC_AdCampaignManager
 
-    Public Sub Insert(ByVal obj As WelviNo.WC_AdCampaign, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
+    Public Sub Insert(ByVal obj As TeltaTia.WC_AdCampaign, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
         Try
             ' The column list and the value list must stay in the same order. AdCampaignID is left
             ' out because the database generates it. Descr, Notes and Status are passed with
@@ -30,7 +30,7 @@ Public Class WC_AdCampaignManager
         End Try
     End Sub
 
-    Public Sub Update(ByVal obj As WelviNo.WC_AdCampaign, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
+    Public Sub Update(ByVal obj As TeltaTia.WC_AdCampaign, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
         Try
             Dim strSQL As String = "Update AdCampaign Set AgreementID = " & obj.AgreementID.ToString() & ", ProfileID = " & obj.ProfileID.ToString() & ", SalesID = " & obj.SalesID.ToString() & ", AdCampaignTypeID = " & obj.AdCampaignTypeID.ToString() & ", Descr = " & WC_Data.GetStringSQLValue(obj.Descr, 254) & ", Notes = " & WC_Data.GetStringSQLValue(obj.Notes, 4000) & ", Quota = " & obj.Quota.ToString() & ", Target = " & obj.Target.ToString() & ", InitialInvestmentRecoup = " & obj.InitialInvestmentRecoup.ToString() & ", Split_Client = " & obj.Split_Client.ToString() & ", Split_Seller = " & obj.Split_Seller.ToString() & ", AssignedTo = " & obj.AssignedTo.ToString() & ", StartDate = " & WC_Data.GetDateSQLValue(obj.StartDate) & ", EndDate = " & WC_Data.GetDateSQLValue(obj.EndDate) & ", Closed = " & WC_Data.GetBooleanSQLValue(obj.Closed) & ", WorkingWithProfileID = " & obj.WorkingWithProfileID.ToString() & ", Status = " & WC_Data.GetStringSQLValue(obj.Status, 50) & ", AdAgreementYearID = " & obj.AdAgreementYearID.ToString() & ", PhaseID = " & obj.PhaseID.ToString() & " Where AdCampaignID = " & obj.AdCampaignID.ToString()
 
@@ -46,7 +46,7 @@ Public Class WC_AdCampaignManager
         End Try
     End Sub
 
-    Public Sub Delete(ByVal obj As WelviNo.WC_AdCampaign, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
+    Public Sub Delete(ByVal obj As TeltaTia.WC_AdCampaign, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
         Try
             Dim strSQL As String = "Delete From AdCampaign Where AdCampaignID = " & obj.AdCampaignID.ToString
 
@@ -66,7 +66,7 @@ Public Class WC_AdCampaignManager
     ''' Writes the whole list in one transaction, inserting, updating or deleting each object
     ''' according to its collection state.
     ''' </summary>
-    Public Sub Save(ByVal objCollection As List(Of WelviNo.WC_AdCampaign))
+    Public Sub Save(ByVal objCollection As List(Of TeltaTia.WC_AdCampaign))
 
         Dim objData As New WC_Data("")
 
@@ -77,22 +77,22 @@ Public Class WC_AdCampaignManager
 
         Try
             'Insert/Update/Delete
-            For Each obj As WelviNo.WC_AdCampaign In objCollection
+            For Each obj As TeltaTia.WC_AdCampaign In objCollection
                 ' An ID of 0 forces an insert whatever state the caller set, so a never-saved
                 ' campaign marked as modified or deleted is still inserted rather than skipped.
                 If obj.AdCampaignID = 0 Then
-                    obj.ObjectCollectionState = WC_ObjectCollectionState.MarkedAsNew
+                    obj.ObjectCollectionState = WC_ObjectCollectionState.Added
                 End If
 
                 ' Objects marked as unchanged match no case and are not written.
                 Select Case obj.ObjectCollectionState
-                    Case WC_ObjectCollectionState.MarkedAsNew
+                    Case WC_ObjectCollectionState.Added
                         ' Insert writes the new identity back into AdCampaignID, so saving the
                         ' same list again updates these rows instead of inserting them twice.
                         Me.Insert(obj, objData.Connection, trnAdCampaign)
-                    Case WC_ObjectCollectionState.MarkedAsModified
+                    Case WC_ObjectCollectionState.Modified
                         Me.Update(obj, objData.Connection, trnAdCampaign)
-                    Case WC_ObjectCollectionState.MarkedAsDeleted
+                    Case WC_ObjectCollectionState.Removed
                         Me.Delete(obj, objData.Connection, trnAdCampaign)
                 End Select
             Next
@@ -100,10 +100,10 @@ Public Class WC_AdCampaignManager
             'Commit Transaction
             trnAdCampaign.Commit()
             'Mark all as unchaged
-            For Each obj As WelviNo.WC_AdCampaign In objCollection
+            For Each obj As TeltaTia.WC_AdCampaign In objCollection
                 ' States are reset only after Commit succeeds; if any statement fails, every
                 ' object keeps its state and the same list can be passed to Save again.
-                obj.ObjectCollectionState = WC_ObjectCollectionState.MarkedAsUnChanged
+                obj.ObjectCollectionState = WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             'If an error occurs, rollback the transaction
@@ -114,8 +114,8 @@ Public Class WC_AdCampaignManager
 
     End Sub
 
-    Public Function GetAdCampaignList(ByVal AdCampaignIDs As List(Of Integer)) As List(Of WelviNo.WC_AdCampaign)
-        Dim objCollection As New List(Of WelviNo.WC_AdCampaign)
+    Public Function GetAdCampaignList(ByVal AdCampaignIDs As List(Of Integer)) As List(Of TeltaTia.WC_AdCampaign)
+        Dim objCollection As New List(Of TeltaTia.WC_AdCampaign)
 
         Dim objData As New WC_Data("")
         Try
@@ -126,7 +126,7 @@ Public Class WC_AdCampaignManager
 
                 objData.OpenDataReader(strSQL, CommandType.Text, Nothing)
                 While objData.DataReader.Read
-                    Dim obj As New WelviNo.WC_AdCampaign
+                    Dim obj As New TeltaTia.WC_AdCampaign
                     MapDataReaderToObject(objData.DataReader, obj)
                     ' Records the loaded values as the object's original values, so the freshly
                     ' read object starts out with nothing changed.
@@ -144,7 +144,7 @@ Public Class WC_AdCampaignManager
         Return objCollection
     End Function
 
-    Public Sub MapDataReaderToObject(ByVal DataReader As System.Data.SqlClient.SqlDataReader, ByVal obj As WelviNo.WC_AdCampaign)
+    Public Sub MapDataReaderToObject(ByVal DataReader As System.Data.SqlClient.SqlDataReader, ByVal obj As TeltaTia.WC_AdCampaign)
         ' Each property is set only when its column is in the reader, so a query that selects
         ' fewer columns leaves the rest at their defaults.
         If WC_Data.DataReaderHasColumn("AdCampaignID", DataReader) = True Then obj.AdCampaignID = WC_Data.GetDataReaderItemValue("AdCampaignID", DataReader)
@@ -304,11 +304,11 @@ order by CampaignName asc
                 strYear = intYear.ToString()
                 For Each AgreementID As Integer In lstAgreementIDs
                     If AdAgreementHasANonCampaignCampaign(AgreementID) = False Then
-                        Dim objAdAgreement As New WelviNo.WC_AdCampaignAgreement
+                        Dim objAdAgreement As New TeltaTia.WC_AdCampaignAgreement
                         Dim adamAdAgreement As New WC_AdCampaignAgreementManager
                         objAdAgreement = adamAdAgreement.GetAdCampaignAgreement(AgreementID)
 
-                        Dim objAdCampaign As New WelviNo.WC_AdCampaign
+                        Dim objAdCampaign As New TeltaTia.WC_AdCampaign
                         objAdCampaign.AgreementID = AgreementID
                         objAdCampaign.ProfileID = objAdAgreement.ProfileID
                         objAdCampaign.AdCampaignTypeID = 5 'Non-Campaign

@@ -99,15 +99,15 @@ Public Class WC_AdCampaignOrderDetailsManager
                 ' has no stored row yet. Zero overrides any state the caller set, and such an item
                 ' is always inserted.
                 If obj.OrderDetailID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, DataAccessObject.Connection, InsertTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.EditedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, DataAccessObject.Connection, InsertTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, DataAccessObject.Connection, InsertTransaction)
                 End Select
             Next
@@ -119,7 +119,7 @@ Public Class WC_AdCampaignOrderDetailsManager
             ' marked NotModified, so a second Save of the same list does not try to delete them
             ' again.
             For Each obj As WC_DataStructureBase In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NotModified
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -58,23 +58,23 @@ Public Class WC_AdCampaignOrderManager
     Try
       For Each Obj As WC_AdCampaignOrder In objCollection
         If Obj.OrderID = 0 Then 'jic there's an attempt to delete something that wasn't ever "new'ly saved
-          Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.oc_New
+          Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
         End If
         Select Case Obj.ObjectCollectionState
-          Case WC_DataStructureBase.WC_ObjectCollectionState.oc_New
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Added
             Insert(Obj, data.Connection, objSqlTransaction)
 
-          Case WC_DataStructureBase.WC_ObjectCollectionState.oc_Dirty
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
             Update(Obj, data.Connection, objSqlTransaction)
 
-          Case WC_DataStructureBase.WC_ObjectCollectionState.oc_Del
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
             Delete(Obj, data.Connection, objSqlTransaction)
 
         End Select
       Next
       objSqlTransaction.Commit()
       For Each Obj As WC_AdCampaignOrder In objCollection
-        Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.oc_Clean
+        Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
       Next
       Return
     Catch ex As Exception 'jic

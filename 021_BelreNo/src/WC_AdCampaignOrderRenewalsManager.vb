@@ -7,7 +7,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
     Public Sub New()
     End Sub
 
-    Public Sub Insert(ByVal obj As WelviNo.WC_AdCampaignOrderRenewals, Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
+    Public Sub Insert(ByVal obj As TeltaTia.WC_AdCampaignOrderRenewals, Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
             Dim strSQL As String = "Insert Into AdCampaignOrderRenewals(" & _
                                     "Notes, " & _
@@ -38,7 +38,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
         End Try
     End Sub
 
-    Public Sub Update(ByVal obj As WelviNo.WC_AdCampaignOrderRenewals, Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
+    Public Sub Update(ByVal obj As TeltaTia.WC_AdCampaignOrderRenewals, Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
             Dim strSQL As String = "Update AdCampaignOrderRenewals " & _
                                     "Set Notes = " & WC_Data.GetStringSQLValue(obj.Notes, Integer.MaxValue) & _
@@ -59,7 +59,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
         End Try
     End Sub
 
-    Public Sub Delete(ByVal obj As WelviNo.WC_AdCampaignOrderRenewals, Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
+    Public Sub Delete(ByVal obj As TeltaTia.WC_AdCampaignOrderRenewals, Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
             ' Only the ID is used, so the other properties need not be loaded.
             Dim strSQL As String = "Delete From AdCampaignOrderRenewals Where AdCampaignOrderRenewalsID = " & obj.AdCampaignOrderRenewalsID.ToString
@@ -75,12 +75,12 @@ Public Class WC_AdCampaignOrderRenewalsManager
         End Try
     End Sub
 
-    Public Sub Save(ByVal objCollection As List(Of WelviNo.WC_AdCampaignOrderRenewals))
+    Public Sub Save(ByVal objCollection As List(Of TeltaTia.WC_AdCampaignOrderRenewals))
         Dim data As WC_Data = New WC_Data("")
         data.Connection.Open()
         Dim Transaction As SqlClient.SqlTransaction = data.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
         Try
-            For Each obj As WelviNo.WC_AdCampaignOrderRenewals In objCollection
+            For Each obj As TeltaTia.WC_AdCampaignOrderRenewals In objCollection
                 ' An ID of 0 always forces the Added state. An unsaved object that is marked
                 ' Modified or MarkedForDelete is therefore inserted, not skipped.
                 If obj.AdCampaignOrderRenewalsID = 0 Then
@@ -95,7 +95,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, data.Connection, Transaction)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDelete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, data.Connection, Transaction)
 
                 End Select
@@ -105,7 +105,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
             ' the list, now as Unchanged.
             Transaction.Commit()
 
-            For Each obj As WelviNo.WC_AdCampaignOrderRenewals In objCollection
+            For Each obj As TeltaTia.WC_AdCampaignOrderRenewals In objCollection
                 obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
@@ -115,9 +115,9 @@ Public Class WC_AdCampaignOrderRenewalsManager
         End Try
     End Sub
 
-    Public Function GetAdCampaignOrderRenewalsList(ByVal AdCampaignOrderRenewalsIDs As List(Of Int32)) As List(Of WelviNo.WC_AdCampaignOrderRenewals)
-        Dim list As List(Of WelviNo.WC_AdCampaignOrderRenewals) = New List(Of WelviNo.WC_AdCampaignOrderRenewals)
-        Dim obj As WelviNo.WC_AdCampaignOrderRenewals
+    Public Function GetAdCampaignOrderRenewalsList(ByVal AdCampaignOrderRenewalsIDs As List(Of Int32)) As List(Of TeltaTia.WC_AdCampaignOrderRenewals)
+        Dim list As List(Of TeltaTia.WC_AdCampaignOrderRenewals) = New List(Of TeltaTia.WC_AdCampaignOrderRenewals)
+        Dim obj As TeltaTia.WC_AdCampaignOrderRenewals
 
         Dim data As WC_Data = New WC_Data("")
 
@@ -129,7 +129,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
 
                 data.OpenDataReader(strSQL, CommandType.Text, Nothing)
                 Do While data.DataReader.Read
-                    obj = New WelviNo.WC_AdCampaignOrderRenewals
+                    obj = New TeltaTia.WC_AdCampaignOrderRenewals
                     Me.MapDataReaderToObject(data.DataReader, obj)
                     ' This is called after mapping, so the recorded original values are the loaded
                     ' ones and not the defaults.
@@ -148,9 +148,9 @@ Public Class WC_AdCampaignOrderRenewalsManager
         Return list
     End Function
 
-    Public Function GetTop1AdCampaignOrderRenewalsListByOrderID(ByVal OrderIDs As List(Of Int32)) As List(Of WelviNo.WC_AdCampaignOrderRenewals)
-        Dim list As List(Of WelviNo.WC_AdCampaignOrderRenewals) = New List(Of WelviNo.WC_AdCampaignOrderRenewals)
-        Dim obj As WelviNo.WC_AdCampaignOrderRenewals
+    Public Function GetTop1AdCampaignOrderRenewalsListByOrderID(ByVal OrderIDs As List(Of Int32)) As List(Of TeltaTia.WC_AdCampaignOrderRenewals)
+        Dim list As List(Of TeltaTia.WC_AdCampaignOrderRenewals) = New List(Of TeltaTia.WC_AdCampaignOrderRenewals)
+        Dim obj As TeltaTia.WC_AdCampaignOrderRenewals
 
         Dim data As WC_Data = New WC_Data("")
 
@@ -164,7 +164,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
 
                 data.OpenDataReader(strSQL, CommandType.Text, Nothing)
                 Do While data.DataReader.Read
-                    obj = New WelviNo.WC_AdCampaignOrderRenewals
+                    obj = New TeltaTia.WC_AdCampaignOrderRenewals
                     Me.MapDataReaderToObject(data.DataReader, obj)
                     obj.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
                     list.Add(obj)
@@ -184,7 +184,7 @@ Public Class WC_AdCampaignOrderRenewalsManager
     ''' <summary>
     ''' Public so that other queries returning these columns can reuse the mapping.
     ''' </summary>
-    Public Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As WelviNo.WC_AdCampaignOrderRenewals)
+    Public Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As TeltaTia.WC_AdCampaignOrderRenewals)
         ' Each column is mapped only when the reader has it. A narrower select leaves the other
         ' properties at their current values.
         If WC_Data.DataReaderHasColumn("AdCampaignOrderRenewalsID", DataReader) = True Then

@@ -95,15 +95,15 @@ Public Class WC_AdCampaignOrderStatusManager
         ' An ID of 0 means the row has never been saved, so it is inserted whatever state it
         ' carries. A new object marked Update or Delete is still inserted.
         If obj.OrderStatusID = 0 Then
-          obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+          obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
         End If
         ' Objects in any other state, such as NoChange, match no case and are skipped.
         Select Case obj.ObjectCollectionState
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Added
             Insert(obj, objData.Connection, objTransaction)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
             Update(obj, objData.Connection, objTransaction)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
             Delete(obj, objData.Connection, objTransaction)
         End Select
       Next
@@ -111,7 +111,7 @@ Public Class WC_AdCampaignOrderStatusManager
 
       'manually set the view object collection state to nochange
       For Each obj In objCollection
-        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
       Next
 
     Catch ex As Exception

@@ -86,14 +86,14 @@ Public Class WC_AdProfileAttributesManager
         ' An ID of 0 forces an insert whatever the object's state, so an unsaved object marked
         ' Update or Delete is still inserted.
         If obj.AdProfileAttributesID = 0 Then
-          obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+          obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
         End If
         Select Case obj.ObjectCollectionState
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Added
             Insert(obj, objData.Connection, objTransaction)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
             Update(obj, objData.Connection, objTransaction)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
             Delete(obj, objData.Connection, objTransaction)
         End Select
       Next
@@ -101,7 +101,7 @@ Public Class WC_AdProfileAttributesManager
 
       'manually set the view object collection state to nochange
       For Each obj In objCollection
-        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
       Next
 
     Catch ex As Exception

@@ -100,7 +100,7 @@ Public Class WC_AdProfileMappingManager
                 ' States are cleared only after Commit succeeds. After a failure they stay as they
                 ' were, so calling Save again replays the same batch. Deleted records stay in the
                 ' list with state none.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.none
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTransaction, ex)

@@ -91,7 +91,7 @@ Public Class WC_AdUnitTypeManager
             For Each obj As WC_AdUnitType In objCollection
                 ' Runs only after a successful Commit; on failure the states stay pending for
                 ' another Save.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.none
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTransaction, ex)

@@ -90,16 +90,16 @@ Public Class WC_AddressTypeManager
                 ' Any row whose AddressTypeID is 0 is inserted whatever state it was marked with,
                 ' so a new row flagged Modify or Delete is still added.
                 If row.AddressTypeID = 0 Then
-                    row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Rows in NoChanges, or any state not listed, are skipped and cost no round trip.
                 Select Case row.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(row, DataAccessLayer.Connection, TransactionObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modify
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(row, DataAccessLayer.Connection, TransactionObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(row, DataAccessLayer.Connection, TransactionObject)
                 End Select
             Next
@@ -109,7 +109,7 @@ Public Class WC_AddressTypeManager
             ' States are reset to NoChanges only after the commit succeeds, so on failure every
             ' row keeps the state it had and the save can be repeated.
             For Each row In objCollection
-                row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -138,14 +138,14 @@ Public Class WC_AdjustmentTypeManager
                 ' An ID of 0 overrides whatever state the item carries, so such an item is always
                 ' inserted, even if it was marked deleted.
                 If Obj.AdjustmentTypeID = 0 Then
-                    Obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case Obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(Obj, DB.Connection, Transaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.ObjectChanged
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(Obj, DB.Connection, Transaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(Obj, DB.Connection, Transaction)
                 End Select
             Next
@@ -155,7 +155,7 @@ Public Class WC_AdjustmentTypeManager
 
             ' Items marked as deleted are reset as well and stay in the list.
             For Each Obj As WelviNo.WC_DataStructureBase In objCollection
-                Obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Normal
+                Obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Transaction, ex)

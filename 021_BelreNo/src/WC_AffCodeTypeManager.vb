@@ -104,13 +104,13 @@ Public Class WC_AffCodeTypeManager
             For Each obj In objCollection
                 ' A key of 0 forces NewRecord whatever the earlier state, so an unsaved item
                 ' marked for deletion is inserted.
-                If obj.AffCodeTypeID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                If obj.AffCodeTypeID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsMarkedForDeletion
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -118,7 +118,7 @@ Public Class WC_AffCodeTypeManager
             ' States are reset only after the commit. On failure items keep their states. An item
             ' whose insert ran keeps its new key but stays NewRecord, so a retry inserts it again.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsUnchanged
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objSqlTransaction, ex)

@@ -105,13 +105,13 @@ Public Class WC_AffProManager
             For Each obj As WC_AffPro In objCollection
                 ' A row with AffProID 0 has no database row yet, so it is always inserted,
                 ' whatever state it carried.
-                If obj.AffProID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                If obj.AffProID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, db.Connection, objTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsUpdated
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, objTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsDeleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, objTransaction)
                     ' IsLoaded and any other state are left untouched, so unchanged items cost no
                     ' query.
@@ -122,7 +122,7 @@ Public Class WC_AffProManager
             ' States are reset to IsLoaded only after Commit succeeds; if any insert, update or
             ' delete fails, the objects keep their states and the same list can be saved again.
             For Each obj As WC_AffPro In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsLoaded
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTransaction, ex)

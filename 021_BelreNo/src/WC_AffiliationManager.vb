@@ -117,13 +117,13 @@ Public Class WC_AffiliationManager
             For Each obj In objCollection
                 ' A key of 0 forces NewRecord whatever the earlier state, so an unsaved item
                 ' marked for deletion is inserted rather than ignored.
-                If obj.AffID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                If obj.AffID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objDataAccessLayer.Connection, objSqlTransaction)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objDataAccessLayer.Connection, objSqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsMarkedForDeletion
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objDataAccessLayer.Connection, objSqlTransaction)
                 End Select
             Next
@@ -132,7 +132,7 @@ Public Class WC_AffiliationManager
             ' inserted item keeps its new AffID but is still NewRecord, so a retry inserts it
             ' again.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsUnchanged
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objSqlTransaction, ex)

@@ -168,7 +168,7 @@ Public Class WC_ApplicationManager
     Private mobj_Interfax As wsinterfax.InterFax
     Private WithEvents mobj_SecurityManager As New WC_SecurityManager
 
-    Private mobj_SystemSettings As WelviNo.WC_SystemSettings = Nothing
+    Private mobj_SystemSettings As TeltaTia.WC_SystemSettings = Nothing
 
 
 #End Region
@@ -404,9 +404,9 @@ Public Class WC_ApplicationManager
 
         Try
             Dim obj_AppManagerCustomerManager As New WC_AppManager_CustomerManager
-            Dim obj_AppManagerCustomer As WelviNo.WC_AppManager_Customer
+            Dim obj_AppManagerCustomer As TeltaTia.WC_AppManager_Customer
             obj_AppManagerCustomer = obj_AppManagerCustomerManager.GetCustomerByLicKey(LicenseKey)
-            For Each obj_PropertyInfo As System.Reflection.PropertyInfo In GetType(WelviNo.WC_AppManager_Customer).GetProperties
+            For Each obj_PropertyInfo As System.Reflection.PropertyInfo In GetType(TeltaTia.WC_AppManager_Customer).GetProperties
                 Dim str_PropertyName As String = obj_PropertyInfo.Name
                 Dim obj_Value As Object = obj_PropertyInfo.GetValue(obj_AppManagerCustomer)
                 ApplicationInstance.SetApplicationSettingValue(str_PropertyName, obj_Value)
@@ -2402,7 +2402,7 @@ Public Class WC_ApplicationManager
     ''' The first entry of the settings list is used. If the lookup throws or returns no rows,
     ''' the result is Nothing and the next read tries again.
     ''' </summary>
-    Public Property SystemSettings As WelviNo.WC_SystemSettings
+    Public Property SystemSettings As TeltaTia.WC_SystemSettings
         Get
             If mobj_SystemSettings Is Nothing Then
                 Try
@@ -2414,7 +2414,7 @@ Public Class WC_ApplicationManager
             End If
             Return mobj_SystemSettings
         End Get
-        Set(value As WelviNo.WC_SystemSettings)
+        Set(value As TeltaTia.WC_SystemSettings)
             mobj_SystemSettings = value
         End Set
     End Property

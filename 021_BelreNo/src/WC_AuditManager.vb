@@ -164,13 +164,13 @@ Public Class WC_AuditManager
             For Each obj In objCollection
                 ' An object with AuditID 0 has no database row yet, so it is treated as new
                 ' whatever state it carries.
-                If obj.AuditID = 0 Then obj.ObjectCollectionState = WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.AuditID = 0 Then obj.ObjectCollectionState = WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, db.Connection, sqlTrans)
-                    Case WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, sqlTrans)
-                    Case WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, sqlTrans)
                 End Select
             Next
@@ -180,7 +180,7 @@ Public Class WC_AuditManager
             ' States are reset only after a successful commit. After a failure the objects keep
             ' their pending states and can be saved again.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.UpToDate
+                obj.ObjectCollectionState = WC_DataStructure.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
 

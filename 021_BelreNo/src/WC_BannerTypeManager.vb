@@ -80,15 +80,15 @@ Public Class WC_BannerTypeManager
 				' An object with BannerTypeID 0 is always inserted, whatever state it carried,
 				' even Delete or Update.
 				If obj.BannerTypeID = 0 Then
-					obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+					obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 				End If
 				' Objects in any other state, such as NoChange, are skipped and not written.
 				Select Case obj.ObjectCollectionState
-					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Insert(obj, objData.Connection, objSQLTransaction)
-					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Update(obj, objData.Connection, objSQLTransaction)
-					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Delete(obj, objData.Connection, objSQLTransaction)
 				End Select
 			Next
@@ -97,7 +97,7 @@ Public Class WC_BannerTypeManager
 			' States are reset to NoChange only after a successful commit. On failure they
 			' stay as they were, so the same list can be saved again.
 			For Each obj As WelviNo.WC_BannerType In objCollection
-				obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+				obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 			Next
 
 		Catch ex As Exception

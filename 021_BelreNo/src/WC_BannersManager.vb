@@ -98,7 +98,7 @@ Public Class WC_BannersManager
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(o, dm.Connection, tx)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(o, dm.Connection, tx)
 
                 End Select

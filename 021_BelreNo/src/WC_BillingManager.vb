@@ -50,12 +50,12 @@ Public Class WC_BillingManager
                 ' written after the insert.
                 obj.BillingID = objData.ExecuteInsertCommand(strSQL, TransactionConnection, TransactionObject)
                 If WC_AuditManager.AuditBilling() Then
-                    objAuditManager.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Add, "Billing", "BillingID", obj.BillingID, "", UserNum, TransactionConnection, TransactionObject)
+                    objAuditManager.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Insert, "Billing", "BillingID", obj.BillingID, "", UserNum, TransactionConnection, TransactionObject)
                 End If
             Else
                 obj.BillingID = objData.ExecuteInsertCommand(strSQL)
                 If WC_AuditManager.AuditBilling() Then
-                    objAuditManager.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Add, "Billing", "BillingID", obj.BillingID, "", UserNum)
+                    objAuditManager.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Insert, "Billing", "BillingID", obj.BillingID, "", UserNum)
                 End If
             End If
             objData.Dispose()
@@ -161,9 +161,9 @@ Public Class WC_BillingManager
                 Select Case obj.ObjectCollectionState
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, TransactionObject)
                 End Select
 
@@ -175,7 +175,7 @@ Public Class WC_BillingManager
             ' Deleted objects are marked Saved as well, so the caller has to drop them from its
             ' own list.
             For Each obj As WC_Billing In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Saved
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' After a rollback the states are left as they were. Inserted objects keep the

@@ -146,17 +146,17 @@ Public Class WC_BudgetManager : Inherits WC_DataManagerBase
             For Each obj As WC_Budget In objCollection
                 ' Any entry without an ID is treated as new, whatever state it carried before.
                 If obj.BudgetID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Entries in any other state, such as IsOld, are passed over without a database
                 ' call.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsDirty
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsDeleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -166,7 +166,7 @@ Public Class WC_BudgetManager : Inherits WC_DataManagerBase
             ' States are reset only after the commit. After a failure the entries keep their
             ' states, so the same list can be saved again.
             For Each obj As WC_Budget In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsOld
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' An error from any entry rolls back every change already made for this list.

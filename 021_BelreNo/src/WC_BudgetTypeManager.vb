@@ -117,15 +117,15 @@ Public Class WC_BudgetTypeManager : Inherits WC_DataManagerBase
             TransactionObject = localTransaction
             For Each obj As WC_BudgetType In objCollection
                 If obj.BudgetTypeID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsDirty
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsDeleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -133,7 +133,7 @@ Public Class WC_BudgetTypeManager : Inherits WC_DataManagerBase
             localTransaction.Commit()
 
             For Each obj As WC_BudgetType In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsOld
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(localTransaction, ex)

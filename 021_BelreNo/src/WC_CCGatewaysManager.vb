@@ -101,13 +101,13 @@ Public Class WC_CCGatewaysManager
             For Each obj In objCollection
                 ' An ID of 0 means the row was never stored, so it is always inserted, whatever
                 ' state the caller set.
-                If obj.CCGatewayID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.CCGatewayID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DAL.Connection, CurrentTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DAL.Connection, CurrentTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DAL.Connection, CurrentTransaction)
                 End Select
             Next
@@ -116,7 +116,7 @@ Public Class WC_CCGatewaysManager
             ' object marked for a retry.
             CurrentTransaction.Commit()
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoAction
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -125,7 +125,7 @@ Public Class WC_CE_CreditTypeManager
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessObject.Connection, transactionObject)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessObject.Connection, transactionObject)
 
                 End Select

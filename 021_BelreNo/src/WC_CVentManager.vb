@@ -276,7 +276,7 @@ Public Class WC_CVentManager
                     If WC_EmailUtilities.IsValidEmail(objProfile.Email) Then
                         Dim objWCMapExisting As WC_ExternalSystemMap
                         Dim objExternalSystemMapManager As New WC_ExternalSystemMapManager
-                        objWCMapExisting = objExternalSystemMapManager.GetWCSystemMapFromWCID(objProfile.ProfileId, WC_ExternalSystemMap.WCIDTypeEnum.Profile, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTContactID)
+                        objWCMapExisting = objExternalSystemMapManager.GetWCSystemMapFromWCID(objProfile.ProfileId, WC_ExternalSystemMap.WCIDTypeEnum.Profile, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentContact)
                         ' A profile is sent when forced, when it has no mapping yet, or when
                         ' the profile or its company changed after the mapping's last update.
                         ' A mapping returned with an ID of 0 or less matches none of these,
@@ -337,7 +337,7 @@ Public Class WC_CVentManager
                                             objWCMapExisting = New WC_ExternalSystemMap
                                             objWCMapExisting.DateCreated = DateTime.Now
                                             objWCMapExisting.DateChanged = DateTime.Now
-                                            objWCMapExisting.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTContactID
+                                            objWCMapExisting.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVentContact
                                             objWCMapExisting.ExternalID = objReturnResults(0).Id
                                             objWCMapExisting.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.Profile
                                             objWCMapExisting.WCID = objProfile.ProfileId
@@ -434,7 +434,7 @@ Public Class WC_CVentManager
                                 ' produced by the first insert. No transaction spans the three
                                 ' inserts, so a failure part-way leaves the earlier rows in
                                 ' place and is recorded by the catch at 406.
-                                If Not mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(objEvent.Id, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTEventID) Then
+                                If Not mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(objEvent.Id, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentEvent) Then
                                     WC_JobSchedulerManager.LogSchedulerAction("Importing " + objWCEvent.EventName + " (" + objEvent.Id.ToString + ")", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info)
                                     mobj_EventManager.Insert(objWCEvent)
                                     Dim objWCEventPrice As New WC_EventPrice
@@ -447,13 +447,13 @@ Public Class WC_CVentManager
                                     mobj_EventItemManager.Insert(objWCEventPrice)
                                     Dim objWCMap As New WC_ExternalSystemMap
                                     objWCMap.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.Event
-                                    objWCMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTEventID
+                                    objWCMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVentEvent
                                     objWCMap.WCID = objWCEvent.EventId
                                     objWCMap.ExternalID = objEvent.Id
                                     mobj_ExternalSystemManager.Insert(objWCMap)
                                 Else
                                     WC_JobSchedulerManager.LogSchedulerAction("Updating " + objWCEvent.EventName + " (" + objEvent.Id.ToString + ")", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info)
-                                    Dim intEventID As Integer = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(objEvent.Id, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTEventID).WCID
+                                    Dim intEventID As Integer = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(objEvent.Id, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentEvent).WCID
                                     objWCEvent = mobj_EventManager.GetEvent(intEventID)
                                     ' Title and location are always overwritten from CVENT on
                                     ' update.
@@ -495,7 +495,7 @@ Public Class WC_CVentManager
         WC_JobSchedulerManager.LogSchedulerAction("****Importing Registrations From CVENT****", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info)
         Try
             Me.LoginIfNecessary()
-            Dim lstExternalSystemMapsForEvents As List(Of WC_ExternalSystemMap) = mobj_ExternalSystemManager.GetAllExternalSystemMapsForWCIDTypeAndExternalIDType(WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTEventID)
+            Dim lstExternalSystemMapsForEvents As List(Of WC_ExternalSystemMap) = mobj_ExternalSystemManager.GetAllExternalSystemMapsForWCIDTypeAndExternalIDType(WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentEvent)
             Dim lstRegistrationImportExceptions As New List(Of Dictionary(Of String, Object))
 
             For Each objExternalSystemMap As WC_ExternalSystemMap In lstExternalSystemMapsForEvents
@@ -537,11 +537,11 @@ Public Class WC_CVentManager
                                                 ' This throw, and the ones below, are caught per
                                                 ' registration at 745. The message is appended and
                                                 ' the next registration is processed.
-                                                If Not mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(objInvitee.EventId, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTEventID) Then
+                                                If Not mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(objInvitee.EventId, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentEvent) Then
                                                     Throw New Exception("CVENT EventId " + objInvitee.EventId + " has not been synced with SyvaTix yet.  Please sync it before importing Registrations.")
                                                 End If
 
-                                                intEventID = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(objInvitee.EventId, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTEventID).WCID
+                                                intEventID = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(objInvitee.EventId, WC_ExternalSystemMap.WCIDTypeEnum.Event, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentEvent).WCID
                                                 objWCEventSignUp.EventID = intEventID
                                                 ' Event items must be loaded with the event, because
                                                 ' the first item's price is assigned to new
@@ -556,8 +556,8 @@ Public Class WC_CVentManager
                                                 ' checked first. A name-and-email match within the
                                                 ' event is the fallback, so a sign-up entered by
                                                 ' hand is linked rather than duplicated.
-                                                If mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(strInviteeIDString, WC_ExternalSystemMap.WCIDTypeEnum.EventSignUp, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTRegistrationID) Then
-                                                    intEventSignUpID = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(strInviteeIDString, WC_ExternalSystemMap.WCIDTypeEnum.EventSignUp, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTRegistrationID).WCID
+                                                If mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(strInviteeIDString, WC_ExternalSystemMap.WCIDTypeEnum.EventSignUp, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentRegistration) Then
+                                                    intEventSignUpID = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(strInviteeIDString, WC_ExternalSystemMap.WCIDTypeEnum.EventSignUp, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentRegistration).WCID
                                                 End If
                                                 If intEventSignUpID = 0 Then
                                                     intEventSignUpID = mobj_EventSignUpManager.GetEventSignUpIDInEventForNameAndEmail(intEventID,
@@ -603,8 +603,8 @@ Public Class WC_CVentManager
                                                             ' sign-up. A guest matched only by name and email
                                                             ' gets no mapping here, so the same lookup repeats
                                                             ' on later runs.
-                                                            If mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(objGuest.GuestId, WC_ExternalSystemMap.WCIDTypeEnum.EventSignUpAttendee, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTGuestID) Then
-                                                                intAttendeeID = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(objGuest.GuestId, WC_ExternalSystemMap.WCIDTypeEnum.EventSignUpAttendee, WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTGuestID).WCID
+                                                            If mobj_ExternalSystemManager.HasExternalSystemMapFromExternalID(objGuest.GuestId, WC_ExternalSystemMap.WCIDTypeEnum.EventAttendee, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentGuest) Then
+                                                                intAttendeeID = mobj_ExternalSystemManager.GetExternalSystemMapFromExternalID(objGuest.GuestId, WC_ExternalSystemMap.WCIDTypeEnum.EventAttendee, WC_ExternalSystemMap.ExternalIDTypeEnum.CVentGuest).WCID
                                                             End If
                                                             If intAttendeeID = 0 Then
                                                                 intAttendeeID = mobj_EventSignUpManager.GetAttendeeIDInSignUpForNameAndEmail(objWCEventSignUp.EventSignUpID,
@@ -654,8 +654,8 @@ Public Class WC_CVentManager
 
                                                                 'create ExternalSystemMap
                                                                 Dim objWCMap As New WC_ExternalSystemMap
-                                                                objWCMap.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.EventSignUpAttendee
-                                                                objWCMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTGuestID
+                                                                objWCMap.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.EventAttendee
+                                                                objWCMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVentGuest
                                                                 objWCMap.WCID = objWCEventAttendee.AttendeeID
                                                                 objWCMap.ExternalID = objWCEventAttendee.ObjectData.ToString
                                                                 mobj_ExternalSystemManager.Insert(objWCMap)
@@ -871,15 +871,15 @@ Public Class WC_CVentManager
                                                     ' sign-up and attendees have already been saved by
                                                     ' it before their IDs are recorded.
                                                     objWCMap.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.EventSignUp
-                                                    objWCMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTRegistrationID
+                                                    objWCMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVentRegistration
                                                     objWCMap.WCID = objWCEventSignUp.EventSignUpID
                                                     objWCMap.ExternalID = strInviteeIDString
                                                     mobj_ExternalSystemManager.Insert(objWCMap)
                                                     For Each objWCEventAttendee In objWCEventSignUp.AttendeesForSignUp
                                                         'create ExternalSystemMap for each attendee
                                                         Dim objWCMap2 As New WC_ExternalSystemMap
-                                                        objWCMap2.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.EventSignUpAttendee
-                                                        objWCMap2.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVENTGuestID
+                                                        objWCMap2.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.EventAttendee
+                                                        objWCMap2.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.CVentGuest
                                                         objWCMap2.WCID = objWCEventAttendee.AttendeeID
                                                         ' The primary attendee has no guest ID, so its
                                                         ' mapping is stored with an empty external ID.

@@ -125,9 +125,9 @@ Public Class WC_CapWiz_MessageManager
                 Select Case item.ObjectCollectionState
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(item, objData.Connection, objTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(item, objData.Connection, objTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(item, objData.Connection, objTransaction)
                 End Select
             Next

@@ -177,9 +177,9 @@ Public Class WC_CapWiz_OfficialsManager
                 Select Case obj.ObjectCollectionState
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataAccessLayer.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessLayer.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessLayer.Connection, TransactionObject)
                 End Select
             Next
@@ -189,7 +189,7 @@ Public Class WC_CapWiz_OfficialsManager
             TransactionObject.Commit()
 
             For Each obj As WC_CapWiz_Officials In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.None
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' On any failure the whole batch goes through the rollback path, so no part of the

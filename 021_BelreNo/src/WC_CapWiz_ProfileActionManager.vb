@@ -163,16 +163,16 @@ Public Class WC_CapWiz_ProfileActionManager
 				' Any item with ID 0 is inserted, whatever state it was given. An item marked for
 				' delete that was never saved is inserted, not skipped.
 				If objCapWiz_ProfileAction.ID = 0 Then
-					objCapWiz_ProfileAction.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.WC_NewForInsert
+					objCapWiz_ProfileAction.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 				End If
 
 				' Items in any other state, including unchanged ones, produce no statement.
 				Select Case objCapWiz_ProfileAction.ObjectCollectionState
-					Case WC_DataStructureBase.WC_ObjectCollectionState.WC_NewForInsert
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Me.Insert(objCapWiz_ProfileAction, dataAccessLayer.Connection, objSQLTransaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.WC_MarkedForUpdate
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Me.Update(objCapWiz_ProfileAction, dataAccessLayer.Connection, objSQLTransaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.WC_MarkedForDelete
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Me.Delete(objCapWiz_ProfileAction, dataAccessLayer.Connection, objSQLTransaction)
 				End Select
 			Next
@@ -181,7 +181,7 @@ Public Class WC_CapWiz_ProfileActionManager
 			' States are reset only after Commit succeeds, so after a failure each item keeps the
 			' state it had. Deleted items also end as ExistsUnchanged and stay in the list.
 			For Each objCapWiz_ProfileAction As WelviNo.WC_CapWiz_ProfileAction In objCollection
-				objCapWiz_ProfileAction.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.WC_ExistsUnchanged
+				objCapWiz_ProfileAction.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 			Next
 		Catch ex As Exception
 			WC_SQLTransaction.RollBackTransaction(objSQLTransaction, ex)

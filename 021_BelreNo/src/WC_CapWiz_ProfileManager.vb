@@ -157,17 +157,17 @@ Public Class WC_CapWiz_ProfileManager
             For Each obj As WelviNo.WC_CapWiz_Profile In objCollection
                 ' An ID of 0 means the object was never stored, so it is inserted whatever state
                 ' it carried.
-                If obj.ID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.ID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 ' Objects in any other state, such as None, are skipped.
                 Select Case obj.ObjectCollectionState
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' Passing the shared connection and transaction makes each statement part
                         ' of the batch instead of running on its own connection.
                         Insert(obj, objData.Connection, transObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, transObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, transObject)
                 End Select
             Next
@@ -179,7 +179,7 @@ Public Class WC_CapWiz_ProfileManager
             For Each obj As WelviNo.WC_CapWiz_Profile In objCollection
                 ' States are reset only after Commit succeeds, so after a failure the objects keep
                 ' their pending states.
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.None
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

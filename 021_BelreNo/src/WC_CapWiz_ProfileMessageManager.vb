@@ -118,17 +118,17 @@ Public Class WC_CapWiz_ProfileMessageManager
 			For Each objCapWiz_ProfileMessage As WelviNo.WC_CapWiz_ProfileMessage In objCollection
 				' ID 0 always means insert and overrides any state already set on the item.
 				If objCapWiz_ProfileMessage.ID = 0 Then
-					objCapWiz_ProfileMessage.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.WC_NewForInsert
+					objCapWiz_ProfileMessage.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 				End If
 
 				' Unchanged items, or items in any state not listed here, are left out of the
 				' batch.
 				Select Case objCapWiz_ProfileMessage.ObjectCollectionState
-					Case WC_DataStructureBase.WC_ObjectCollectionState.WC_NewForInsert
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Me.Insert(objCapWiz_ProfileMessage, dataAccessLayer.Connection, objSQLTransaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.WC_MarkedForUpdate
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Me.Update(objCapWiz_ProfileMessage, dataAccessLayer.Connection, objSQLTransaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.WC_MarkedForDelete
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Me.Delete(objCapWiz_ProfileMessage, dataAccessLayer.Connection, objSQLTransaction)
 				End Select
 			Next
@@ -137,7 +137,7 @@ Public Class WC_CapWiz_ProfileMessageManager
 			' This runs only after Commit. If any statement fails, the items keep their states,
 			' and deleted items are not removed from the list.
 			For Each objCapWiz_ProfileMessage As WelviNo.WC_CapWiz_ProfileMessage In objCollection
-				objCapWiz_ProfileMessage.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.WC_ExistsUnchanged
+				objCapWiz_ProfileMessage.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 			Next
 		Catch ex As Exception
 			WC_SQLTransaction.RollBackTransaction(objSQLTransaction, ex)

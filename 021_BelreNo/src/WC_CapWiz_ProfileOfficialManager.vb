@@ -114,14 +114,14 @@ Public Class WC_CapWiz_ProfileOfficialManager
         Try
             For Each itm In objCollection
                 If itm.ID = 0 Then
-                    itm.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    itm.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case itm.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(itm, objData.Connection, objTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(itm, objData.Connection, objTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(itm, objData.Connection, objTransaction)
                 End Select
             Next

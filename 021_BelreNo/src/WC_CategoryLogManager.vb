@@ -14,7 +14,7 @@ Public Class WC_CategoryLogManager
     ''' Adds one category view row and stores the returned value in obj.ID. The transaction is
     ''' honored only when its connection is also given; otherwise the insert runs on its own.
     ''' </summary>
-    Public Sub Insert(ByVal obj As WelviNo.WC_CategoryLog, _
+    Public Sub Insert(ByVal obj As TeltaTia.WC_CategoryLog, _
                       Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, _
                       Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
@@ -48,7 +48,7 @@ Public Class WC_CategoryLogManager
     ''' Rewrites all six columns of the row matching obj.ID, so unchanged values must still be set
     ''' on the object.
     ''' </summary>
-    Public Sub Update(ByVal obj As WelviNo.WC_CategoryLog, _
+    Public Sub Update(ByVal obj As TeltaTia.WC_CategoryLog, _
                       Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, _
                       Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
@@ -79,7 +79,7 @@ Public Class WC_CategoryLogManager
     ''' <summary>
     ''' Deletes by ID only; no other property is read.
     ''' </summary>
-    Public Sub Delete(ByVal obj As WelviNo.WC_CategoryLog, _
+    Public Sub Delete(ByVal obj As TeltaTia.WC_CategoryLog, _
                       Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, _
                       Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
@@ -102,13 +102,13 @@ Public Class WC_CategoryLogManager
     ''' All rows are written in one transaction on one connection. On any failure the batch goes to
     ''' RollBackTransaction and no state is reset.
     ''' </summary>
-    Public Sub Save(ByVal objCollection As List(Of WelviNo.WC_CategoryLog))
+    Public Sub Save(ByVal objCollection As List(Of TeltaTia.WC_CategoryLog))
         Dim db As New WC_Data("")
         db.Connection.Open()
         Dim SQLTransaction As SqlClient.SqlTransaction = db.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
 
         Try
-            For Each obj As WelviNo.WC_CategoryLog In objCollection
+            For Each obj As TeltaTia.WC_CategoryLog In objCollection
                 ' ID 0 forces an insert regardless of the marked state. None and any other state
                 ' are left alone.
                 If obj.ID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
@@ -117,15 +117,15 @@ Public Class WC_CategoryLogManager
                         Insert(obj, db.Connection, SQLTransaction)
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, SQLTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, SQLTransaction)
                 End Select
             Next
             ' Commit comes before resetting states, so objects keep their pending state if the
             ' commit fails.
             SQLTransaction.Commit()
-            For Each obj As WelviNo.WC_CategoryLog In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.None
+            For Each obj As TeltaTia.WC_CategoryLog In objCollection
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
             Return
         Catch ex As Exception
@@ -142,15 +142,15 @@ Public Class WC_CategoryLogManager
     ''' No ORDER BY, so the result order is not tied to the order of IDs, and IDs without a row are
     ''' left out.
     ''' </summary>
-    Public Function GetCategoryLogList(ByVal IDs As List(Of Integer)) As List(Of WelviNo.WC_CategoryLog)
-        Dim List As List(Of WelviNo.WC_CategoryLog) = New List(Of WelviNo.WC_CategoryLog)
+    Public Function GetCategoryLogList(ByVal IDs As List(Of Integer)) As List(Of TeltaTia.WC_CategoryLog)
+        Dim List As List(Of TeltaTia.WC_CategoryLog) = New List(Of TeltaTia.WC_CategoryLog)
         Dim db As New WC_Data("")
         Try
             Dim SQLselectCommand As String = "Select * From CategoryLog Where ID in (" & WC_ListHelper.ConvertListToCommaSeperatedString(IDs, False) & ")"
 
             db.OpenDataReader(SQLselectCommand, CommandType.Text, Nothing)
             While db.DataReader.Read
-                Dim ObjectFromDB As New WelviNo.WC_CategoryLog
+                Dim ObjectFromDB As New TeltaTia.WC_CategoryLog
                 MapDataReaderToObject(db.DataReader(), ObjectFromDB)
                 ' Loaded values become the originals, so the object starts out unchanged.
                 ObjectFromDB.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
@@ -172,7 +172,7 @@ Public Class WC_CategoryLogManager
     ''' <summary>
     ''' Only columns present in the reader are copied; the others keep their current values.
     ''' </summary>
-    Public Shared Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As WelviNo.WC_CategoryLog)
+    Public Shared Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As TeltaTia.WC_CategoryLog)
         If WC_Data.DataReaderHasColumn("ID", DataReader) = True Then obj.ID = WC_Data.GetDataReaderItemValue("ID", DataReader)
         If WC_Data.DataReaderHasColumn("CategoryID", DataReader) = True Then obj.CategoryID = WC_Data.GetDataReaderItemValue("CategoryID", DataReader)
         If WC_Data.DataReaderHasColumn("SubCategoryID", DataReader) = True Then obj.SubCategoryID = WC_Data.GetDataReaderItemValue("SubCategoryID", DataReader)

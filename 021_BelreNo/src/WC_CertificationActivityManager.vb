@@ -174,7 +174,7 @@ Public Class WC_CertificationActivityManager
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
 
                 End Select

@@ -82,15 +82,15 @@ Public Class WC_CheckBookManager
                 ' An ID of 0 means the row was never stored, so the item is inserted whatever
                 ' state it carried. This includes an item marked DeletedItem.
                 If obj.CheckbookID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Items in any other state, such as Unchanged, send no statement.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, dao.Connection, SqlTransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ChangedItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, dao.Connection, SqlTransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, dao.Connection, SqlTransactionObject)
                 End Select
 

@@ -113,14 +113,14 @@ Public Class WC_ClassTypeManager
             For Each obj As WC_ClassType In objCollection
                 ' An ID of 0 forces an insert, even for an item marked DeletedItem.
                 If obj.ClassTypeID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ChangedItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj)
                 End Select
 
@@ -155,14 +155,14 @@ Public Class WC_ClassTypeManager
 
             For Each obj As WC_ClassType In objCollection
                 If obj.ClassTypeID > 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ChangedItem
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                 Else
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ChangedItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj)
                 End Select
             Next

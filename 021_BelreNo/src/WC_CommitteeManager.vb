@@ -134,7 +134,7 @@ Public Class WC_CommitteeManager
                         Insert(obj)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
 
@@ -143,7 +143,7 @@ Public Class WC_CommitteeManager
             objTransaction.Commit()
 
             For Each obj As WC_Committee In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToBeIgnored
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
 

@@ -141,9 +141,9 @@ Public Class WC_CommitteeMemberManager
                 Select Case objBase.ObjectCollectionState
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(objBase)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(objBase)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDeletion
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(objBase)
                 End Select
             Next
@@ -151,7 +151,7 @@ Public Class WC_CommitteeMemberManager
             ' goes to the Catch before this point and every object keeps its state.
             v_Transaction.Commit()
             For Each objBase As WelviNo.WC_CommitteeMember In objCollection
-                objBase.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.None
+                objBase.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' The exception that stopped the batch is handed over with the transaction to be

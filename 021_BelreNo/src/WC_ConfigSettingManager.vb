@@ -283,14 +283,14 @@ Partial Public Class WC_ConfigSettingManager
                     ' Any setting with SettingID 0 is treated as new and inserted, whatever state
                     ' it carried before.
                     If obj.SettingID = 0 Then
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                     End If
                     Select Case obj.ObjectCollectionState
-                        Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                        Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                             Me.Insert(obj, dac.Connection, objSQLTransaction)
-                        Case WC_DataStructureBase.WC_ObjectCollectionState.UpdatedObject
+                        Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                             Me.Update(obj, dac.Connection, objSQLTransaction)
-                        Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                        Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                             Me.Delete(obj, dac.Connection, objSQLTransaction)
                     End Select
                 Next
@@ -300,7 +300,7 @@ Partial Public Class WC_ConfigSettingManager
                 objSQLTransaction.Commit()
 
                 For Each obj As WC_ConfigSetting In objCollection
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
                 Next
 
                 SaveConfigXML(objCollection)

@@ -203,20 +203,20 @@ Public Class WC_ContactManager
                 ' marked Update or Delete is inserted instead. Any other ContactId follows its own
                 ' state, and NoChange does nothing.
                 If currentObj.ContactId = 0 Then
-                    currentObj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    currentObj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case currentObj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' All three calls share this connection and transaction, so the whole list
                         ' is committed or rolled back as one unit.
                         Insert(currentObj,
                                oData.Connection,
                                transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(currentObj,
                                oData.Connection,
                                transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(currentObj,
                                oData.Connection,
                                transaction)
@@ -227,7 +227,7 @@ Public Class WC_ContactManager
             ' States are reset to NoChange only after Commit succeeds. If any statement fails,
             ' every object keeps the state it had on entry.
             For Each currentObj As WC_Contact In objCollection
-                currentObj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                currentObj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' The rollback and the handling of ex are left to WC_SQLTransaction.

@@ -84,16 +84,16 @@ Public Class WC_ContactTypeManager
                 ' ContactType is both the key and the ID; a row with 0 there is inserted whatever
                 ' state it was marked with, even Delete.
                 If row.ContactType = 0 Then
-                    row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Rows in NoChanges or any unlisted state are left out of the batch.
                 Select Case row.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(row, DataAccessLayer.Connection, TransactionObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modify
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(row, DataAccessLayer.Connection, TransactionObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(row, DataAccessLayer.Connection, TransactionObject)
                 End Select
             Next
@@ -103,7 +103,7 @@ Public Class WC_ContactTypeManager
             ' States go back to NoChanges only once the commit has succeeded; on failure rows keep
             ' their states for another try.
             For Each row In objCollection
-                row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                row.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -85,17 +85,17 @@ End Sub
                 ' A record whose ID is still 0 has never been saved, so it is inserted whatever
                 ' state it carries. This includes an unsaved record that is marked for update or
                 ' delete.
-                If oConversionLogDetail.ConversionDetailID = 0 Then oConversionLogDetail.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.insert_record
+                If oConversionLogDetail.ConversionDetailID = 0 Then oConversionLogDetail.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 ' Records in no_change or any other state fall through with no command, so nothing
                 ' is written for them.
                 Select Case oConversionLogDetail.OBjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.insert_record
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' Every command runs on this one connection inside oTX, so the whole list
                         ' commits or rolls back together.
                         Insert(oConversionLogDetail, oData.Connection, oTX)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.update_record
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(oConversionLogDetail, oData.Connection, oTX)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.delete_record
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(oConversionLogDetail, oData.Connection, oTX)
                 End Select
             Next
@@ -106,7 +106,7 @@ End Sub
             For Each p As WC_DataStructureBase In objCollection
                 ' States are reset only after the commit succeeds. If any command fails, every
                 ' object keeps its state. Deleted records stay in the list, now marked no_change.
-                p.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.no_change
+                p.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(oTX, ex)

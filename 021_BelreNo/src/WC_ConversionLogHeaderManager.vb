@@ -92,16 +92,16 @@ End Sub
 
                 ' A header whose ID is still 0 is inserted whatever state it carries, even if it
                 ' is marked for update or delete.
-                If oConversion.ConversionHeaderID = 0 Then oConversion.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.insert_record
+                If oConversion.ConversionHeaderID = 0 Then oConversion.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 ' Headers in no_change or any other state fall through with no command.
                 Select Case oConversion.OBjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.insert_record
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' All commands share this connection and oTX, so the list is written as
                         ' one unit.
                         Insert(oConversion, oData.Connection, oTX)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.update_record
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(oConversion, oData.Connection, oTX)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.delete_record
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(oConversion, oData.Connection, oTX)
                 End Select
             Next
@@ -112,7 +112,7 @@ End Sub
             For Each p As WC_DataStructureBase In objCollection
                 ' States are cleared only after a successful commit. On failure every header keeps
                 ' its state. Deleted headers stay in the list, now marked no_change.
-                p.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.no_change
+                p.OBjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(oTX, ex)

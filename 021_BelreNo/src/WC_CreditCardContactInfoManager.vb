@@ -81,16 +81,16 @@ Public Class WC_CreditCardContactInfoManager
                 ' An ID of 0 always forces Add, whatever state was set. A new object marked Update
                 ' or Delete is therefore inserted instead.
                 If obj.ID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Any other state, such as NoChangesMade, is skipped without touching the
                 ' database.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataAccessLayer.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessLayer.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessLayer.Connection, Transaction)
                 End Select
             Next
@@ -98,7 +98,7 @@ Public Class WC_CreditCardContactInfoManager
             ' States are reset only after Commit succeeds. If the batch fails, each object keeps
             ' the state it had.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChangesMade
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' Any failure in the loop or in Commit rolls back every write in the batch.

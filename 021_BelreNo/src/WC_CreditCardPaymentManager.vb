@@ -171,14 +171,14 @@ Public Class WC_CreditCardPaymentManager
         Try
             For Each obj As WC_CreditCardPayment In objCollection
                 If obj.CC_PaymentID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, DA.Connection, SqlTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ModifiedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, DA.Connection, SqlTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeleteObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, DA.Connection, SqlTran)
                 End Select
             Next
@@ -186,7 +186,7 @@ Public Class WC_CreditCardPaymentManager
             SqlTran.Commit()
 
             For Each obj As WC_CreditCardPayment In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ObjectInSync
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -226,15 +226,15 @@ Public Class WC_CreditCardTransactionManager
                 ' An ID of 0 means the row was never stored, so it is inserted whatever state it
                 ' was marked with.
                 If obj.ID = 0 Then
-                    obj.ObjectCollectionState = WC_CreditCardTransaction.WC_ObjectCollectionState.isNew
+                    obj.ObjectCollectionState = WC_CreditCardTransaction.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_CreditCardTransaction.WC_ObjectCollectionState.isNew
+                    Case WC_CreditCardTransaction.WC_ObjectCollectionState.Added
                         Insert(obj, DA.Connection, sqlTransaction)
-                    Case WC_CreditCardTransaction.WC_ObjectCollectionState.isDirty
+                    Case WC_CreditCardTransaction.WC_ObjectCollectionState.Modified
                         Update(obj, DA.Connection, sqlTransaction)
-                    Case WC_CreditCardTransaction.WC_ObjectCollectionState.isDeleted
+                    Case WC_CreditCardTransaction.WC_ObjectCollectionState.Removed
                         Delete(obj, DA.Connection, sqlTransaction)
                 End Select
 
@@ -247,7 +247,7 @@ Public Class WC_CreditCardTransactionManager
             ' Reset Object States.
             Dim obj2 As WC_CreditCardTransaction
             For Each obj2 In objCollection
-                obj2.ObjectCollectionState = WC_CreditCardTransaction.WC_ObjectCollectionState.isUnchanged
+                obj2.ObjectCollectionState = WC_CreditCardTransaction.WC_ObjectCollectionState.Unchanged
             Next obj2
 
         Catch ex As Exception

@@ -27,7 +27,7 @@ Public Class WC_DataQueryManager
 
 #Region " Add, Update, Delete "
 
-    Public Sub Insert(ByVal obj As WelviNo.WC_DataQuery,
+    Public Sub Insert(ByVal obj As TeltaTia.WC_DataQuery,
                       Optional ByVal TransactionConnection As SqlConnection = Nothing,
                       Optional ByVal TransactionObject As SqlTransaction = Nothing)
         obj.DateCreated = Date.Now().ToString
@@ -64,7 +64,7 @@ Public Class WC_DataQueryManager
         End Try
     End Sub
 
-    Public Sub Update(ByVal obj As WelviNo.WC_DataQuery,
+    Public Sub Update(ByVal obj As TeltaTia.WC_DataQuery,
                       Optional ByVal TransactionConnection As SqlConnection = Nothing,
                       Optional ByVal TransactionObject As SqlTransaction = Nothing)
         obj.DateChanged = Date.Now().ToString
@@ -96,7 +96,7 @@ Public Class WC_DataQueryManager
         End Try
     End Sub
 
-    Public Sub Delete(ByVal obj As WelviNo.WC_DataQuery,
+    Public Sub Delete(ByVal obj As TeltaTia.WC_DataQuery,
                       Optional ByVal TransactionConnection As SqlConnection = Nothing,
                       Optional ByVal TransactionObject As SqlTransaction = Nothing)
         Try
@@ -129,26 +129,26 @@ Public Class WC_DataQueryManager
         End Try
     End Sub
 
-    Public Sub Save(ByVal objCollection As List(Of WelviNo.WC_DataQuery))
+    Public Sub Save(ByVal objCollection As List(Of TeltaTia.WC_DataQuery))
         Dim objData As New WC_Data
         objData.Connection.Open()
         Dim transaction As SqlTransaction = objData.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
 
         Try
-            For Each obj As WelviNo.WC_DataQuery In objCollection
+            For Each obj As TeltaTia.WC_DataQuery In objCollection
                 If obj.ID = 0 Then
-                    obj.ObjectCollectionState = WC_ObjectCollectionState.objState_Add
+                    obj.ObjectCollectionState = WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
 
-                    Case WC_ObjectCollectionState.objState_Add
+                    Case WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, transaction)
 
-                    Case WC_ObjectCollectionState.objState_Edit
+                    Case WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, transaction)
 
-                    Case WC_ObjectCollectionState.objState_Delete
+                    Case WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, transaction)
 
                 End Select
@@ -157,8 +157,8 @@ Public Class WC_DataQueryManager
 
             'After changes are made to the objects in memory,and the object's state change saved to the database - 
             'set the ObjectCollectionState for each object to Original.
-            For Each obj As WelviNo.WC_DataQuery In objCollection
-                obj.ObjectCollectionState = WC_ObjectCollectionState.objState_Original
+            For Each obj As TeltaTia.WC_DataQuery In objCollection
+                obj.ObjectCollectionState = WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(transaction, ex)
@@ -171,8 +171,8 @@ Public Class WC_DataQueryManager
 
 #Region " GetByID, GetAll, Exists, Find Routines "
 
-    Public Function GetDataQueryList(ByVal IDs As List(Of Integer)) As List(Of WelviNo.WC_DataQuery)
-        Dim objCollection As New List(Of WelviNo.WC_DataQuery)
+    Public Function GetDataQueryList(ByVal IDs As List(Of Integer)) As List(Of TeltaTia.WC_DataQuery)
+        Dim objCollection As New List(Of TeltaTia.WC_DataQuery)
         Dim objData As New WC_Data
         Try
             If IDs.Count > 0 Then
@@ -182,7 +182,7 @@ Public Class WC_DataQueryManager
                     WC_ListHelper.ConvertListToCommaSeperatedString(IDs, False) & ")"
                 objData.OpenDataReader(strSQL)
                 While objData.DataReader.Read
-                    Dim obj As New WelviNo.WC_DataQuery
+                    Dim obj As New TeltaTia.WC_DataQuery
                     'Call to objects implementation of MapDataReaderToObject.
                     MapDataReaderToObject(objData.DataReader, obj)
                     obj.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
@@ -198,8 +198,8 @@ Public Class WC_DataQueryManager
         Return objCollection
     End Function
 
-    Public Function GetDataQueryList() As List(Of WelviNo.WC_DataQuery)
-        Dim objCollection As New List(Of WelviNo.WC_DataQuery)
+    Public Function GetDataQueryList() As List(Of TeltaTia.WC_DataQuery)
+        Dim objCollection As New List(Of TeltaTia.WC_DataQuery)
         Dim objData As New WC_Data
         Try
             Dim strSQL As String = "Select DataQuery.*, " &
@@ -207,7 +207,7 @@ Public Class WC_DataQueryManager
                                         "From DataQuery"
             objData.OpenDataReader(strSQL)
             While objData.DataReader.Read
-                Dim obj As New WelviNo.WC_DataQuery
+                Dim obj As New TeltaTia.WC_DataQuery
                 'Call to objects implementation of MapDataReaderToObject.
                 MapDataReaderToObject(objData.DataReader, obj)
                 obj.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
@@ -222,12 +222,12 @@ Public Class WC_DataQueryManager
         Return objCollection
     End Function
 
-    Public Function GetDataQuery(ByVal DataQueryID As Integer) As WelviNo.WC_DataQuery
-        Dim obj As New WelviNo.WC_DataQuery
+    Public Function GetDataQuery(ByVal DataQueryID As Integer) As TeltaTia.WC_DataQuery
+        Dim obj As New TeltaTia.WC_DataQuery
         Dim objData As New WC_Data
         Try
             If DataQueryID > 0 Then
-                Dim objCollection As List(Of WelviNo.WC_DataQuery)
+                Dim objCollection As List(Of TeltaTia.WC_DataQuery)
                 objCollection = GetDataQueryList(WC_ListHelper.ConvertIntegerToListOfInteger(DataQueryID))
                 If objCollection.Count > 0 Then obj = objCollection.Item(0)
             End If
@@ -239,8 +239,8 @@ Public Class WC_DataQueryManager
         Return obj
     End Function
 
-    Public Function GetDataQuerysForUser(ByVal UserNum As Integer) As List(Of WelviNo.WC_DataQuery)
-        Dim objCollection As New List(Of WelviNo.WC_DataQuery)
+    Public Function GetDataQuerysForUser(ByVal UserNum As Integer) As List(Of TeltaTia.WC_DataQuery)
+        Dim objCollection As New List(Of TeltaTia.WC_DataQuery)
         Dim objData As New WC_Data
         Try
             If UserNum > 0 Then
@@ -249,7 +249,7 @@ Public Class WC_DataQueryManager
                                     "From DataQuery Where UserNum = 0 or UserNum = " & UserNum.ToString
                 objData.OpenDataReader(strSQL)
                 While objData.DataReader.Read
-                    Dim obj As New WelviNo.WC_DataQuery
+                    Dim obj As New TeltaTia.WC_DataQuery
                     'Call to objects implementation of MapDataReaderToObject.
                     MapDataReaderToObject(objData.DataReader, obj)
                     obj.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
@@ -265,8 +265,8 @@ Public Class WC_DataQueryManager
         Return objCollection
     End Function
 
-    Public Function GetDataQuerysForUserNoXML(ByVal UserNum As Integer) As List(Of WelviNo.WC_DataQuery)
-        Dim objCollection As New List(Of WelviNo.WC_DataQuery)
+    Public Function GetDataQuerysForUserNoXML(ByVal UserNum As Integer) As List(Of TeltaTia.WC_DataQuery)
+        Dim objCollection As New List(Of TeltaTia.WC_DataQuery)
         Dim objData As New WC_Data
         Try
             If UserNum > 0 Then
@@ -275,7 +275,7 @@ Public Class WC_DataQueryManager
                                         "From DataQuery Where UserNum = 0 or UserNum = " & UserNum.ToString
                 objData.OpenDataReader(strSQL)
                 While objData.DataReader.Read
-                    Dim obj As New WelviNo.WC_DataQuery
+                    Dim obj As New TeltaTia.WC_DataQuery
                     'Call to objects implementation of MapDataReaderToObject.
                     MapDataReaderToObject(objData.DataReader, obj)
                     obj.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
@@ -291,8 +291,8 @@ Public Class WC_DataQueryManager
         Return objCollection
     End Function
 
-    Public Function GetDataQuerysNoXML() As List(Of WelviNo.WC_DataQuery)
-        Dim objCollection As New List(Of WelviNo.WC_DataQuery)
+    Public Function GetDataQuerysNoXML() As List(Of TeltaTia.WC_DataQuery)
+        Dim objCollection As New List(Of TeltaTia.WC_DataQuery)
         Dim objData As New WC_Data
         Try
             Dim strSQL As String = "Select [ID], UserNum, Name, Descr, [SQL], DateCreated, DateChanged, ChangedBy, IsRawSQL, " &
@@ -300,7 +300,7 @@ Public Class WC_DataQueryManager
                                         "From DataQuery "
             objData.OpenDataReader(strSQL)
             While objData.DataReader.Read
-                Dim obj As New WelviNo.WC_DataQuery
+                Dim obj As New TeltaTia.WC_DataQuery
                 'Call to objects implementation of MapDataReaderToObject.
                 MapDataReaderToObject(objData.DataReader, obj)
                 obj.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
@@ -373,7 +373,7 @@ Public Class WC_DataQueryManager
 
 #Region " SQL Query Constructor "
 
-    Public Function GetSQLForDataQuery(ByVal objQuery As WelviNo.WC_DataQuery) As String
+    Public Function GetSQLForDataQuery(ByVal objQuery As TeltaTia.WC_DataQuery) As String
         Dim str_SQL As String = ""
         If objQuery.IsRawSQL = True Then
             str_SQL = objQuery.SQL
@@ -435,7 +435,7 @@ Public Class WC_DataQueryManager
                     Select Case dqf.DataType.ToString.ToLower
                         Case "system.string", "system.date", "system.datetime"
                             Select Case dqf.FilterComparer
-                                Case WelviNo.WC_DataQueryField.FilterComparerEnum.BeginsWith
+                                Case WelviNo.WC_DataQueryField.FilterComparerEnum.StartsWith
                                     sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "(" & dqf.FieldName & " " & dqf.FilterComparerSQLValue.ToString & " " & WC_Data.GetSQLValueString(dqf.FilterValue, dqf.DataType).Insert(Len(dqf.FilterValue) + 1, "%"))
                                 Case WelviNo.WC_DataQueryField.FilterComparerEnum.EndsWith
                                     sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "(" & dqf.FieldName & " " & dqf.FilterComparerSQLValue.ToString & " " & WC_Data.GetSQLValueString(dqf.FilterValue, dqf.DataType).Insert(Len(dqf.FilterValue) + 1, "%").Insert(1, "%"))
@@ -471,7 +471,7 @@ Public Class WC_DataQueryManager
                     Select Case dqf.DataType.ToString.ToLower
                         Case "system.string", "system.date", "system.datetime"
                             Select Case dqf.FilterComparer
-                                Case WelviNo.WC_DataQueryField.FilterComparerEnum.BeginsWith
+                                Case WelviNo.WC_DataQueryField.FilterComparerEnum.StartsWith
                                     sb_Filter.Append(" " & dqf.FieldName & " " & dqf.FilterComparerSQLValue.ToString & " " & WC_Data.GetSQLValueString(dqf.FilterValue, dqf.DataType).Insert(Len(dqf.FilterValue) + 1, "%"))
                                 Case WelviNo.WC_DataQueryField.FilterComparerEnum.EndsWith
                                     sb_Filter.Append(" " & dqf.FieldName & " " & dqf.FilterComparerSQLValue.ToString & " " & WC_Data.GetSQLValueString(dqf.FilterValue, dqf.DataType).Insert(Len(dqf.FilterValue) + 1, "%").Insert(1, "%"))
@@ -530,7 +530,7 @@ Public Class WC_DataQueryManager
 
 #Region " Map DataReader To Object "
 
-    Public Sub MapDataReaderToObject(ByVal DataReader As SqlDataReader, ByVal obj As WelviNo.WC_DataQuery)
+    Public Sub MapDataReaderToObject(ByVal DataReader As SqlDataReader, ByVal obj As TeltaTia.WC_DataQuery)
         If WC_Data.DataReaderHasColumn("ID", DataReader) = True Then
             obj.ID = WC_Data.GetDataReaderItemValue("ID", DataReader)
         End If
@@ -586,35 +586,35 @@ Public Class WC_DataQueryManager
 
 #Region " Shared Helper Routines "
 
-    Public Shared Function GetSQL(ByVal objQuery As WelviNo.WC_DataQuery) As String
+    Public Shared Function GetSQL(ByVal objQuery As TeltaTia.WC_DataQuery) As String
         Dim objDQManager As New WC_DataQueryManager
         Dim str_SQL As String = objDQManager.GetSQLForDataQuery(objQuery)
         Return str_SQL
     End Function
 
-    Public Shared Function GetXMLDefinition(ByVal objQuery As WelviNo.WC_DataQuery) As String
+    Public Shared Function GetXMLDefinition(ByVal objQuery As TeltaTia.WC_DataQuery) As String
         'User the base object ToXML to return a well formatted XML definition string for the data query.
         Dim xmlStr As String = ""
-        xmlStr = WC_XMLUtilities.FormatXml(WelviNo.WC_DataStructureBase.ToXml(objQuery, GetType(WelviNo.WC_DataQuery)))
+        xmlStr = WC_XMLUtilities.FormatXml(WelviNo.WC_DataStructureBase.ToXml(objQuery, GetType(TeltaTia.WC_DataQuery)))
         Return xmlStr
     End Function
 
-    Public Shared Function GetDataQueryFromXMLDefinition(ByVal XML As String) As WelviNo.WC_DataQuery
+    Public Shared Function GetDataQueryFromXMLDefinition(ByVal XML As String) As TeltaTia.WC_DataQuery
         'User the base object FromXML to take an XML definition which is a string serialized form of a 
-        'WelviNo.WC_DataQuery object, and return and WC_DataQuery object.
-        Return WelviNo.WC_DataStructureBase.FromXml(XML, GetType(WelviNo.WC_DataQuery))
+        'TeltaTia.WC_DataQuery object, and return and WC_DataQuery object.
+        Return WelviNo.WC_DataStructureBase.FromXml(XML, GetType(TeltaTia.WC_DataQuery))
     End Function
 
-    Public Shared Function GetDataQueryFromXMLFile(ByVal XMLFilePath As String) As WelviNo.WC_DataQuery
+    Public Shared Function GetDataQueryFromXMLFile(ByVal XMLFilePath As String) As TeltaTia.WC_DataQuery
         'User the base object FromXMLFile to take an XML definitionin a file path  and return and WC_DataQuery object.
-        Return WelviNo.WC_DataStructureBase.FromXmlFile(XMLFilePath, GetType(WelviNo.WC_DataQuery))
+        Return WelviNo.WC_DataStructureBase.FromXmlFile(XMLFilePath, GetType(TeltaTia.WC_DataQuery))
     End Function
 
-    Public Shared Sub CopyDataQueryObject(ByVal Source As WelviNo.WC_DataQuery, _
-                                          ByVal Destination As WelviNo.WC_DataQuery)
-        Dim objEmptyQuery As New WelviNo.WC_DataQuery
+    Public Shared Sub CopyDataQueryObject(ByVal Source As TeltaTia.WC_DataQuery, _
+                                          ByVal Destination As TeltaTia.WC_DataQuery)
+        Dim objEmptyQuery As New TeltaTia.WC_DataQuery
 
-        Dim xmlDQ As WelviNo.WC_DataQuery = GetDataQueryFromXMLDefinition(Source.XMLDefinition)
+        Dim xmlDQ As TeltaTia.WC_DataQuery = GetDataQueryFromXMLDefinition(Source.XMLDefinition)
 
         Destination.Name = xmlDQ.Name
         Destination.ID = xmlDQ.ID

@@ -112,15 +112,15 @@ Public Class WC_DatabaseViewNamesManager
 			For Each obj As WC_DatabaseViewNames In objCollection
 				' Any object with ViewNameID 0 is inserted, whatever state it was marked with,
 				' including Deleted.
-				If obj.ViewNameID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Inserted
+				If obj.ViewNameID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
 				' Objects in any other state, such as Original, are skipped.
 				Select Case obj.ObjectCollectionState
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Inserted
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Insert(obj, objData.Connection, Transaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Update(obj, objData.Connection, Transaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Delete(obj, objData.Connection, Transaction)
 				End Select
 			Next
@@ -130,7 +130,7 @@ Public Class WC_DatabaseViewNamesManager
 			Transaction.Commit()
 
 			For Each obj As WC_DatabaseViewNames In objCollection
-				obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Original
+				obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 			Next
 
 		Catch ex As Exception

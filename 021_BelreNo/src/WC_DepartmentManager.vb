@@ -56,19 +56,19 @@ Public Class WC_DepartmentManager
         Dim Tran As SqlClient.SqlTransaction = MyWCData.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
         Try
             For Each obj As WC_Department In objCollection
-                If obj.DepartmentID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.DepartmentID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, MyWCData.Connection, Tran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, MyWCData.Connection, Tran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, MyWCData.Connection, Tran)
                 End Select
             Next
             Tran.Commit()
             For Each obj As WC_Department In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.AllProcessingComplete
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Tran, ex)

@@ -1650,7 +1650,7 @@ Imports WelviNo
         Dim lobj_Listing As New WC_ListingManager
         If listingId > 0 Then
             Dim lstr_ListingURL As String = lstr_SearchBaseURL
-            Dim lobj_Listing_Record As WelviNo.WC_Listing = lobj_Listing.GetListing(listingId)
+            Dim lobj_Listing_Record As TeltaTia.WC_Listing = lobj_Listing.GetListing(listingId)
             If lobj_Listing_Record IsNot Nothing AndAlso lobj_Listing_Record.ListingID > 0 Then
                 lstr_ListingURL = lobj_Listing.GetListingDetailsPageURLWithListingId(lobj_Listing_Record.ListingCategory_Category, lobj_Listing_Record.ProperDisplayName, listingId)
             End If

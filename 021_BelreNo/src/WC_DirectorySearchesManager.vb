@@ -15,7 +15,7 @@ Public Class WC_DirectorySearchesManager
     ''' holds its new key. The transaction is used only when its connection is passed too. A
     ''' transaction given without a connection is dropped, and the insert runs on its own.
     ''' </summary>
-    Public Sub Insert(ByVal obj As WelviNo.WC_DirectorySearches, _
+    Public Sub Insert(ByVal obj As TeltaTia.WC_DirectorySearches, _
                       Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, _
                       Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
@@ -64,7 +64,7 @@ Public Class WC_DirectorySearchesManager
     ''' current values, not only the changed ones. The same connection and transaction rule as
     ''' Insert applies.
     ''' </summary>
-    Public Sub Update(ByVal obj As WelviNo.WC_DirectorySearches, _
+    Public Sub Update(ByVal obj As TeltaTia.WC_DirectorySearches, _
                       Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, _
                       Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
@@ -102,7 +102,7 @@ Public Class WC_DirectorySearchesManager
     ''' <summary>
     ''' Removes the row by ID alone; no other property of obj is read.
     ''' </summary>
-    Public Sub Delete(ByVal obj As WelviNo.WC_DirectorySearches, _
+    Public Sub Delete(ByVal obj As TeltaTia.WC_DirectorySearches, _
                       Optional ByVal TransactionConnection As SqlClient.SqlConnection = Nothing, _
                       Optional ByVal TransactionObject As SqlClient.SqlTransaction = Nothing)
         Try
@@ -125,13 +125,13 @@ Public Class WC_DirectorySearchesManager
     ''' Writes the whole list in one transaction on one connection. Either every insert, update and
     ''' delete lands, or on failure the batch is handed to RollBackTransaction.
     ''' </summary>
-    Public Sub Save(ByVal objCollection As List(Of WelviNo.WC_DirectorySearches))
+    Public Sub Save(ByVal objCollection As List(Of TeltaTia.WC_DirectorySearches))
         Dim db As New WC_Data("")
         db.Connection.Open()
         Dim SQLTransaction As SqlClient.SqlTransaction = db.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
 
         Try
-            For Each obj As WelviNo.WC_DirectorySearches In objCollection
+            For Each obj As TeltaTia.WC_DirectorySearches In objCollection
                 ' An ID of 0 always means a new row, so such an object is inserted whatever state
                 ' it was marked with, even Deleted. Objects in any state other than the three
                 ' below are skipped.
@@ -141,15 +141,15 @@ Public Class WC_DirectorySearchesManager
                         Insert(obj, db.Connection, SQLTransaction)
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, SQLTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, SQLTransaction)
                 End Select
             Next
             ' States are reset only after the commit, so if the commit throws, the objects still
             ' show what was pending.
             SQLTransaction.Commit()
-            For Each obj As WelviNo.WC_DirectorySearches In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.None
+            For Each obj As TeltaTia.WC_DirectorySearches In objCollection
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
             ' Finally still runs after this Return, so the connection is disposed on both paths.
             Return
@@ -167,15 +167,15 @@ Public Class WC_DirectorySearchesManager
     ''' Loads the rows whose IDs are listed. There is no ORDER BY, so rows come back in no set
     ''' order, and IDs with no row are simply absent from the result.
     ''' </summary>
-    Public Function GetDirectorySearchesList(ByVal IDs As List(Of Integer)) As List(Of WelviNo.WC_DirectorySearches)
-        Dim List As List(Of WelviNo.WC_DirectorySearches) = New List(Of WelviNo.WC_DirectorySearches)
+    Public Function GetDirectorySearchesList(ByVal IDs As List(Of Integer)) As List(Of TeltaTia.WC_DirectorySearches)
+        Dim List As List(Of TeltaTia.WC_DirectorySearches) = New List(Of TeltaTia.WC_DirectorySearches)
         Dim db As New WC_Data("")
         Try
             Dim SQLselectCommand As String = "Select * From DirectorySearches Where ID in (" & WC_ListHelper.ConvertListToCommaSeperatedString(IDs, False) & ")"
 
             db.OpenDataReader(SQLselectCommand, CommandType.Text, Nothing)
             While db.DataReader.Read
-                Dim ObjectFromDB As New WelviNo.WC_DirectorySearches
+                Dim ObjectFromDB As New TeltaTia.WC_DirectorySearches
                 MapDataReaderToObject(db.DataReader(), ObjectFromDB)
                 ' Marks the loaded values as the original ones, so a freshly read object starts
                 ' out unchanged.
@@ -199,7 +199,7 @@ Public Class WC_DirectorySearchesManager
     ''' Copies only the columns the reader actually has, so a narrower select leaves the other
     ''' properties as they were. It is Shared, so any reader over this table can use it.
     ''' </summary>
-    Public Shared Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As WelviNo.WC_DirectorySearches)
+    Public Shared Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As TeltaTia.WC_DirectorySearches)
         If WC_Data.DataReaderHasColumn("ID", DataReader) = True Then obj.ID = WC_Data.GetDataReaderItemValue("ID", DataReader)
         If WC_Data.DataReaderHasColumn("SearchGroupID", DataReader) = True Then obj.SearchGroupID = WC_Data.GetDataReaderItemValue("SearchGroupID", DataReader)
         If WC_Data.DataReaderHasColumn("SearchedFor", DataReader) = True Then obj.SearchedFor = WC_Data.GetDataReaderItemValue("SearchedFor", DataReader)
@@ -236,9 +236,9 @@ Public Class WC_DirectorySearchesManager
             Dim SearchDate As String = Date.Now.ToString()
 
             Dim Result As String = ""
-            Dim SearchLog = New List(Of WelviNo.WC_DirectorySearches)
+            Dim SearchLog = New List(Of TeltaTia.WC_DirectorySearches)
             For Each ListingID As Integer In WC_ListHelper.ConvertCSVToListOfInteger(ListingIDsCSV, False)
-                Dim obj As New WelviNo.WC_DirectorySearches
+                Dim obj As New TeltaTia.WC_DirectorySearches
                 obj.EntityID = EntityID
                 obj.IPAddress = "0.0.0.0"
                 obj.MembersOnly = False

@@ -160,13 +160,13 @@ Public Class WC_eCom_ItemTypeCustomFieldManager
             For Each obj In objCollection
                 ' An id of zero or less means the row was never stored, so it is inserted whatever
                 ' state it carries, even Delete.
-                If obj.ItemTypeCustomFieldID <= 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.ItemTypeCustomFieldID <= 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -175,7 +175,7 @@ Public Class WC_eCom_ItemTypeCustomFieldManager
             ' its state and the same list can be saved again.
             objTrans.Commit()
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.None
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTrans, ex)

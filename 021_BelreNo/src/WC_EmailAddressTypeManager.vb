@@ -68,14 +68,14 @@ Public Class WC_EmailAddressTypeManager
 
             For Each obj As WC_EmailAddressType In objCollection
                 If obj.EmailAddressTypeID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.RecordToBeAdded
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.RecordToBeAdded
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Call Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.RecordToBeUpdated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Call Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.RecordToBeDeleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Call Delete(obj)
                 End Select
             Next
@@ -83,7 +83,7 @@ Public Class WC_EmailAddressTypeManager
             dataAccessTransaction.Commit()
 
             For Each obj As WC_EmailAddressType In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DataUnchanged
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -93,18 +93,18 @@ Public Class WC_EventAttendeesHTManager
                 'and will therefore not issue a Delete command for data that was Added to the collection and
                 'Deleted before the GetChanges was performed.
                 If Obj.AttendeeID = 0 Then
-                    Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Items in any other state, such as IsSaved, fall through the Select and issue no
                 ' command.
                 Select Case Obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' Every Insert, Update and Delete gets the same connection and
                         ' transaction, so the whole batch commits together or not at all.
                         Insert(Obj, objWC_Data.Connection, objTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsUpdated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(Obj, objWC_Data.Connection, objTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsDeleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(Obj, objWC_Data.Connection, objTransaction)
                 End Select
             Next
@@ -115,7 +115,7 @@ Public Class WC_EventAttendeesHTManager
             For Each Obj As WC_EventAttendeesHT In objCollection
                 ' Deleted items are marked IsSaved too, so they stay in the list and the caller
                 ' must remove them itself if it reuses the collection.
-                Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsSaved
+                Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch Ex As Exception
             ' The transaction is rolled back for any failure in the loop or in the commit, and the

@@ -216,16 +216,16 @@ Public Class WC_EventCustomRegFieldAvailValueManager
                 ' An object with ID 0 has never been stored, so it is always inserted,
                 ' whatever state it was flagged with.
                 If obj.ID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.SQLInsert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Objects in any other state, such as NoChanges, are skipped.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.SQLInsert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.SQLUpdate
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.SQLDelete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj)
                 End Select
             Next obj
@@ -233,7 +233,7 @@ Public Class WC_EventCustomRegFieldAvailValueManager
             ' States are reset only after Commit. If any step fails, the objects keep their
             ' pending states.
             For Each obj As WC_EventCustomRegFieldAvailValue In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' Any failure in the loop or in Commit rolls back the whole batch.

@@ -129,13 +129,13 @@ Public Class WC_EventCustomRegFieldAvailValuesCreditTypeManager
             For Each obj As WC_EventCustomRegFieldAvailValuesCreditType In objCollection
                 ' A row with ID 0 has never been stored, so it is always inserted, even if its
                 ' state says Update or Delete.
-                If obj.ID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.ID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj)
                 End Select
             Next
@@ -145,7 +145,7 @@ Public Class WC_EventCustomRegFieldAvailValuesCreditTypeManager
 
             'Mark all objects as saved
             For Each obj As WC_EventCustomRegFieldAvailValuesCreditType In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ManagerSave
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -202,15 +202,15 @@ Public Class WC_EventCustomRegFieldManager
             For Each obj As WC_EventCustomRegField In objCollection
                 'Insert new objects with ID = 0
                 If obj.ID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                     ' Unchanged and any other state are skipped without touching the database.
                     Case Else
@@ -405,7 +405,7 @@ Public Class WC_EventCustomRegFieldManager
         obj.EventID = EventID
         obj.FieldName = "Meal Choice"
         obj.DataType = GetType(Integer)
-        obj.UIControlType = WC_CustomField.UIControlTypeEnum.DropDown
+        obj.UIControlType = WC_CustomField.UIControlTypeEnum.DropdownList
         obj.Visible = -1
         obj.Required = -1
         obj.StaffOnly = False
@@ -416,7 +416,7 @@ Public Class WC_EventCustomRegFieldManager
         obj2.EventID = EventID
         obj2.FieldName = "Testimonial"
         obj2.DataType = GetType(String)
-        obj2.UIControlType = WC_CustomField.UIControlTypeEnum.TextArea
+        obj2.UIControlType = WC_CustomField.UIControlTypeEnum.TextboxMultiLine
         obj2.Visible = -1
         obj2.Required = 0
         obj2.StaffOnly = False
@@ -438,7 +438,7 @@ Public Class WC_EventCustomRegFieldManager
         obj4.EventID = EventID
         obj4.FieldName = "Favorite Ice Cream Flavor"
         obj4.DataType = GetType(String)
-        obj4.UIControlType = WC_CustomField.UIControlTypeEnum.DropDown
+        obj4.UIControlType = WC_CustomField.UIControlTypeEnum.DropdownList
         obj4.Visible = -1
         obj4.Required = 0
         obj4.StaffOnly = False

@@ -82,13 +82,13 @@ Public Class WC_EventFeeManager
                         Insert(obj, WC_Data.Connection, SqlTransaction)
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.modified
                         Update(obj, WC_Data.Connection, SqlTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, WC_Data.Connection, SqlTransaction)
                 End Select
             Next
             SqlTransaction.Commit()
             For Each obj As WelviNo.WC_EventFee In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.retrieved
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(SqlTransaction, ex)

@@ -519,7 +519,7 @@ Public Class WC_EventManager
             ' WC_EventFeeManager.Save.
             If Not obj.EventFees Is Nothing AndAlso obj.EventFees.Count > 0 Then
                 For Each objEventFee In obj.EventFees
-                    objEventFee.ObjectCollectionState = WC_EventFee.WC_ObjectCollectionState.Delete
+                    objEventFee.ObjectCollectionState = WC_EventFee.WC_ObjectCollectionState.Removed
                 Next
 
                 Dim objEventFeeManager As New WC_EventFeeManager()
@@ -548,15 +548,15 @@ Public Class WC_EventManager
                 ' An EventId of 0 forces Insert whatever the state, so an unsaved event marked
                 ' Delete is inserted.
                 If obj.EventId = 0 Then
-                    obj.ObjectCollectionState = WC_Event.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WC_Event.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_Event.WC_ObjectCollectionState.Insert
+                    Case WC_Event.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objTransaction)
-                    Case WC_Event.WC_ObjectCollectionState.Update
+                    Case WC_Event.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objTransaction)
-                    Case WC_Event.WC_ObjectCollectionState.Delete
+                    Case WC_Event.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objTransaction)
                 End Select
             Next
@@ -566,7 +566,7 @@ Public Class WC_EventManager
             objTransaction.Commit()
 
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_Event.WC_ObjectCollectionState.Unknown
+                obj.ObjectCollectionState = WC_Event.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

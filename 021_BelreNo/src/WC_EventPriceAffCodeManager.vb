@@ -113,15 +113,15 @@ Public Class WC_EventPriceAffCodeManager
             For Each _objCustomSuggestedReplacement As WC_EventPriceAffCode In objCollection
                 ' A zero ID always means insert, whatever state was set on the object, even
                 ' Delete_Object.
-                If _objCustomSuggestedReplacement.ID = 0 Then _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.New_Object
+                If _objCustomSuggestedReplacement.ID = 0 Then _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 ' Objects in any other state, such as Fresh_Object, are skipped.
                 Select Case _objCustomSuggestedReplacement.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.New_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(_objCustomSuggestedReplacement, _Data.Connection, _SqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(_objCustomSuggestedReplacement, _Data.Connection, _SqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(_objCustomSuggestedReplacement, _Data.Connection, _SqlTransaction)
                 End Select
             Next
@@ -131,7 +131,7 @@ Public Class WC_EventPriceAffCodeManager
             ' States are reset only after the commit succeeds. On failure every object keeps
             ' its pending state.
             For Each _objCustomSuggestedReplacement As WC_EventPriceAffCode In objCollection
-                _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Fresh_Object
+                _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

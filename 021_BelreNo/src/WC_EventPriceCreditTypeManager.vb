@@ -119,14 +119,14 @@ Public Class WC_EventPriceCreditTypeManager
             For Each _objCustomSuggestedReplacement As WC_EventPriceCreditType In objCollection
                 ' A zero EventPriceCreditTypeID always forces an insert, whatever state the
                 ' object carries.
-                If _objCustomSuggestedReplacement.EventPriceCreditTypeID = 0 Then _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.New_Object
+                If _objCustomSuggestedReplacement.EventPriceCreditTypeID = 0 Then _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 Select Case _objCustomSuggestedReplacement.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.New_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(_objCustomSuggestedReplacement, _Data.Connection, _SqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(_objCustomSuggestedReplacement, _Data.Connection, _SqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(_objCustomSuggestedReplacement, _Data.Connection, _SqlTransaction)
                 End Select
             Next
@@ -136,7 +136,7 @@ Public Class WC_EventPriceCreditTypeManager
             ' States become Fresh_Object only after a successful commit. A failed batch leaves
             ' them pending.
             For Each _objCustomSuggestedReplacement As WC_EventPriceCreditType In objCollection
-                _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Fresh_Object
+                _objCustomSuggestedReplacement.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -102,7 +102,7 @@ Public Class WC_EventPriceManager
                 For Each objEventPriceAffCode As WC_EventPriceAffCode In obj.AffCodeRestrictions
                     ' Every restriction is forced to Inserted, whatever state it had, because a
                     ' new price cannot have existing child rows to update.
-                    objEventPriceAffCode.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Inserted
+                    objEventPriceAffCode.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Next
                 objEventPriceAffCodeManager.Save(obj.AffCodeRestrictions)
             End If
@@ -110,7 +110,7 @@ Public Class WC_EventPriceManager
             'If this event price has credit type, save them now
             If obj.CECreditTypes.Count > 0 Then
                 For Each objEventPriceCreditType As WC_EventPriceCreditType In obj.CECreditTypes
-                    objEventPriceCreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Inserted
+                    objEventPriceCreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Next
                 Dim objEventPriceCreditTypeManager As New WC_EventPriceCreditTypeManager
                 objEventPriceCreditTypeManager.Save(obj.CECreditTypes)
@@ -200,7 +200,7 @@ Public Class WC_EventPriceManager
             'if this event price has aff code restrictions, delete them now
             If obj.AffCodeRestrictions.Count > 0 Then
                 For Each objEventPriceAffCode As WC_EventPriceAffCode In obj.AffCodeRestrictions
-                    objEventPriceAffCode.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    objEventPriceAffCode.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                 Next
                 Dim objEventPriceAffCodeManager As New WC_EventPriceAffCodeManager
                 objEventPriceAffCodeManager.Save(obj.AffCodeRestrictions)
@@ -209,7 +209,7 @@ Public Class WC_EventPriceManager
             'If this event price has credit type, delete them now
             If obj.CECreditTypes.Count > 0 Then
                 For Each objEventPriceCreditType As WC_EventPriceCreditType In obj.CECreditTypes
-                    objEventPriceCreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    objEventPriceCreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                 Next
                 Dim objEventPriceCreditTypeManager As New WC_EventPriceCreditTypeManager
                 objEventPriceCreditTypeManager.Save(obj.CECreditTypes)
@@ -270,14 +270,14 @@ Public Class WC_EventPriceManager
         Try
             For Each obj As WC_EventPrice In objCollection
                 'check if this object is actually marked as new
-                If obj.EventPriceID = 0 Then obj.ObjectCollectionState = WC_EventPrice.WC_ObjectCollectionState.Inserted
+                If obj.EventPriceID = 0 Then obj.ObjectCollectionState = WC_EventPrice.WC_ObjectCollectionState.Added
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_EventPrice.WC_ObjectCollectionState.Inserted
+                    Case WC_EventPrice.WC_ObjectCollectionState.Added
                         Insert(obj, objWC_Data.Connection, objWC_SQLTransaction)
-                    Case WC_EventPrice.WC_ObjectCollectionState.Updated
+                    Case WC_EventPrice.WC_ObjectCollectionState.Modified
                         Update(obj, objWC_Data.Connection, objWC_SQLTransaction)
-                    Case WC_EventPrice.WC_ObjectCollectionState.Deleted
+                    Case WC_EventPrice.WC_ObjectCollectionState.Removed
                         Delete(obj, objWC_Data.Connection, objWC_SQLTransaction)
                 End Select
             Next
@@ -319,7 +319,7 @@ Public Class WC_EventPriceManager
                 objEventPrice.StartDate = Date.Today
                 objEventPrice.EndDate = DateAdd(DateInterval.Day, 1, objEvent.EventEndDate)
 
-                objEventPrice.ObjectCollectionState = WC_EventPrice.WC_ObjectCollectionState.Updated
+                objEventPrice.ObjectCollectionState = WC_EventPrice.WC_ObjectCollectionState.Modified
             End If
         Next
 

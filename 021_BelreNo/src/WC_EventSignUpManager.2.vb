@@ -22,15 +22,15 @@ Partial Public Class WC_EventSignUpManager
             For Each objEventSignUp As WC_EventSignUp In objCollection
                 ' A sign-up with EventSignUpID 0 is always inserted, even if it was marked for
                 ' update or delete.
-                If objEventSignUp.EventSignUpID = 0 Then objEventSignUp.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If objEventSignUp.EventSignUpID = 0 Then objEventSignUp.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case objEventSignUp.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(objEventSignUp, objData.Connection, objTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(objEventSignUp, objData.Connection, objTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(objEventSignUp, objData.Connection, objTrans)
                 End Select
             Next
@@ -42,7 +42,7 @@ Partial Public Class WC_EventSignUpManager
             ' States are reset to Current only after the commit succeeds. After a rollback, every
             ' item keeps its mark, so the same batch can be saved again.
             For Each objEventSignUp As WC_EventSignUp In objCollection
-                objEventSignUp.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Current
+                objEventSignUp.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTrans, ex)

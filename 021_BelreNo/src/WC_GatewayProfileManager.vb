@@ -111,7 +111,7 @@ Public Class WC_GatewayProfileManager
     Public Function CheckCOFConfigAndGatewayCountAndGetCustomerProfile(ByVal ProfileId As Integer, GatewayId As Integer) As WC_GatewayCustomerProfile
         Dim Result As WC_GatewayCustomerProfile = Nothing
 
-        Dim SS As New WelviNo.WC_SystemSettings
+        Dim SS As New TeltaTia.WC_SystemSettings
         Dim SM As New WC_SystemSettingsManager
         If Me.ConnectionString2 <> "" Then
             SM.ConnectionString = Me.ConnectionString2
@@ -140,7 +140,7 @@ Public Class WC_GatewayProfileManager
     End Function
     Public Function CheckCOFEnabledConfigSetting() As Boolean
 
-        Dim SS As New WelviNo.WC_SystemSettings
+        Dim SS As New TeltaTia.WC_SystemSettings
         Dim SM As New WC_SystemSettingsManager
         If Me.ConnectionString2 <> "" Then
             SM.ConnectionString = Me.ConnectionString2

@@ -111,14 +111,14 @@ Public Class WC_GatewayTypeManager
         Try
             For Each obj As WC_GatewayType In objCollection
                 If obj.GatewayTypeID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, DA.Connection, SqlTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ModifiedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, DA.Connection, SqlTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeleteObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, DA.Connection, SqlTran)
                 End Select
             Next
@@ -126,7 +126,7 @@ Public Class WC_GatewayTypeManager
             SqlTran.Commit()
 
             For Each obj As WC_GatewayType In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ObjectInSync
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -130,15 +130,15 @@ Public Class WC_GridStateManager
                 If obj.ID = 0 Then
                     ' An ID of 0 forces an insert whatever state was set, so a new object
                     ' marked Update or Delete is still inserted.
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Objects in any other state, such as NoChange, are skipped with no SQL.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataLayer.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataLayer.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataLayer.Connection, Transaction)
                 End Select
             Next 'obj
@@ -148,7 +148,7 @@ Public Class WC_GridStateManager
             For Each obj In objCollection
                 ' States are reset only after a successful commit. On rollback every object
                 ' keeps the state it had going in.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Transaction, ex)

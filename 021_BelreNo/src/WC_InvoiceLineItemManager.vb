@@ -107,7 +107,7 @@ Public Class WC_InvoiceLineItemManager
 
                 Dim Auditor As New WC_AuditManager
                 Auditor.IsOfflineProcess = mbol_IsOfflineProcess
-                Auditor.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Added, "InvoiceLineItem", "LineItemID", obj.LineItemID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
+                Auditor.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Insert, "InvoiceLineItem", "LineItemID", obj.LineItemID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
             End If
 
         Catch ex As Exception
@@ -198,7 +198,7 @@ Public Class WC_InvoiceLineItemManager
                 InvoiceManger.UpdateTotalCost(obj.InvoiceNum, TransactionConnection, TransactionObject)
 
                 Dim Auditor As New WC_AuditManager
-                Auditor.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Updated, "InvoiceLineItem", "LineItemID", obj.LineItemID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
+                Auditor.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Update, "InvoiceLineItem", "LineItemID", obj.LineItemID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
             End If
 
         Catch ex As Exception
@@ -240,7 +240,7 @@ Public Class WC_InvoiceLineItemManager
                 InvoiceMgr.UpdateTotalCost(obj.InvoiceNum, TransactionConnection, TransactionObject)
 
                 Dim Auditor As New WC_AuditManager
-                Auditor.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Deleted, "InvoiceLineItem", "LineItemID", obj.LineItemID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
+                Auditor.CreateAuditRecordsForDataObject(obj, WC_Audit.AuditActionTypeEnum.Delete, "InvoiceLineItem", "LineItemID", obj.LineItemID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
             End If
         Catch ex As Exception
             Throw ex
@@ -273,16 +273,16 @@ Public Class WC_InvoiceLineItemManager
                 ' carries. An unsaved item marked DeletedObject is therefore inserted, not
                 ' skipped.
                 If Obj.LineItemID = 0 Then
-                    Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.AddedObject
+                    Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Items in any other state, UnchangedObject included, match no case and are left
                 ' untouched.
                 Select Case Obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.AddedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(Obj, DBConnection, DBTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ModifiedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(Obj, DBConnection, DBTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(Obj, DBConnection, DBTransaction)
                 End Select
             Next
@@ -299,7 +299,7 @@ Public Class WC_InvoiceLineItemManager
             ' after the commit. On failure they keep their values, so a later Save repeats the
             ' same operations.
             For Each Obj In objCollection
-                Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.UnchangedObject
+                Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' The transaction in use goes to the rollback helper, whether Save began it or the

@@ -443,14 +443,14 @@ Public Class WC_InvoiceManager
                 ' A record with no invoice number has never been stored. It is inserted whatever
                 ' state it was marked with, including changed or marked for deletion.
                 If objCurrent.InvoiceNum = 0 Then
-                    objCurrent.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ObjectAdded
+                    objCurrent.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case objCurrent.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ObjectAdded
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(objCurrent, datCurrent.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ObjectChanged
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(objCurrent, datCurrent.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ObjectMarkedForDeletion
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(objCurrent, datCurrent.Connection, TransactionObject)
                 End Select
             Next
@@ -459,7 +459,7 @@ Public Class WC_InvoiceManager
             ' States are set to Saved only after the commit, and for every record in the list,
             ' including those that needed no action. After a failure, no state is changed.
             For Each objCurrent As WC_Invoice In objCollection
-                objCurrent.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ObjectSaved
+                objCurrent.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -221,14 +221,14 @@ Partial Public Class WC_InvoicePaymentManager
         Try
             For Each Item In objCollection
                 If Item.PaymentID = 0 Then
-                    Item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case Item.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(Item, TempCon, TempTrans)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(Item, TempCon, TempTrans)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(Item, TempCon, TempTrans)
                 End Select
             Next
@@ -238,7 +238,7 @@ Partial Public Class WC_InvoicePaymentManager
                 DataObject.Dispose()
             End If
             For Each Item In objCollection
-                Item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoAction
+                Item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(TempTrans, ex)

@@ -103,14 +103,14 @@ Public Class WC_JobApplicationManager
                 ' An item whose ApplicationID is 0 is always inserted, whatever state it carries.
                 ' An unsaved item marked UpdateItem or DeleteItem is therefore inserted rather
                 ' than skipped.
-                If oItem.ApplicationID = 0 Then oItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                If oItem.ApplicationID = 0 Then oItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 Select Case oItem.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(oItem, objData.Connection, objTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.UpdateItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(oItem, objData.Connection, objTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeleteItem
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(oItem, objData.Connection, objTran)
                     ' Items in NoChange or any other state are left alone.
                     Case Else
@@ -122,7 +122,7 @@ Public Class WC_JobApplicationManager
             objTran.Commit()
 
             For Each oItem As WC_JobApplication In objCollection
-                oItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                oItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

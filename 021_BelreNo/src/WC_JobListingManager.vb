@@ -97,7 +97,7 @@ Public Class WC_JobListingManager
 					Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 
                         Update(obj, db.Connection, objTransaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, objTransaction)
 				End Select
 			Next
@@ -107,7 +107,7 @@ Public Class WC_JobListingManager
 			For Each obj In objCollection
 				' States are reset only after a successful commit. After a failure every object
 				' keeps its Added, Modified or Deleted state, so the same list can be saved again.
-				obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Initial
+				obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 			Next
 
 		Catch ex As Exception

@@ -282,14 +282,14 @@ Public Class WC_JobManager
             For Each obj As WC_Job In objCollection
                 ' A JobID of 0 overrides any other state, including IsDeleted, so such an item is
                 ' always inserted.
-                If obj.JobID = 0 Then obj.ObjectCollectionState = WC_ObjectCollectionState.IsNew
+                If obj.JobID = 0 Then obj.ObjectCollectionState = WC_ObjectCollectionState.Added
                 ' Items in any other state, such as IsClean, are skipped.
                 Select Case obj.ObjectCollectionState
-                    Case WC_ObjectCollectionState.IsNew
+                    Case WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_ObjectCollectionState.IsDirty
+                    Case WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_ObjectCollectionState.IsDeleted
+                    Case WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -301,7 +301,7 @@ Public Class WC_JobManager
             For Each obj As WC_Job In objCollection
                 ' States are marked clean only after the commit succeeds. If anything throws,
                 ' every item keeps its earlier state.
-                obj.ObjectCollectionState = WC_ObjectCollectionState.IsClean
+                obj.ObjectCollectionState = WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             'In the case of an error, roll back the transaction and throw the error

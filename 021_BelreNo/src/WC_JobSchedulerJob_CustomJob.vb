@@ -18,7 +18,12 @@ Public Class WC_JobSchedulerJob_CustomJob
     ' Custom Job EMail Type Addition
     Private mlst_FooterSummaryFields As New List(Of WC_NameValueValue)
 
-    Public Sub Execute(context As IJobExecutionContext) Implements IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(context As IJobExecutionContext)
         Try
             WC_JobSchedulerManager.LogSchedulerAction("Executing Custom Job", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info, Nothing)
 

@@ -12,7 +12,12 @@ Imports System.Web.UI
 Public Class WC_JobSchedulerJob_DatabaseMaintenanceInternal
     Implements IJob
 
-    Public Sub Execute(context As IJobExecutionContext) Implements IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(context As IJobExecutionContext)
         Try
             WC_JobSchedulerManager.LogSchedulerAction("Executing Database Maintenance Internal", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info, context.JobDetail.JobDataMap)
 

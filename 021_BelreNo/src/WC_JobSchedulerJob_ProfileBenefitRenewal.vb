@@ -11,7 +11,12 @@ Public Class WC_JobSchedulerJob_ProfileBenefitRenewal
     ''' <summary>
     ''' The body is empty, so each scheduled run returns at once and Quartz records success.
     ''' </summary>
-    Public Sub Execute(ByVal context As Quartz.IJobExecutionContext) Implements Quartz.IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(ByVal context As Quartz.IJobExecutionContext)
 
     End Sub
 

@@ -13,7 +13,12 @@ Public Class WC_JobSchedulerJob_WebsiteMaintenanceInternal
 
 #Region "Private Methods"
 
-    Public Sub Execute(ByVal context As Quartz.IJobExecutionContext) Implements Quartz.IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(ByVal context As Quartz.IJobExecutionContext)
         Try
 
             '----------------------------------------------------------------

@@ -263,7 +263,7 @@ Delete from QRTZ_Job_Details
             ' Any call that schedules a job also starts the scheduler. RunJobNow relies on this
             ' when it creates a missing job.
             If (Not WC_Scheduler.GetScheduler.IsStarted) Then
-                WC_Scheduler.GetScheduler.Start()
+                WC_Scheduler.GetScheduler.Start().GetAwaiter().GetResult()
             End If
         Catch ex As Exception
             LogSchedulerAction("Error trying to create Job Type " & JobType.ToString & " with Custom Job ID " & CustomJobID.ToString & vbCrLf & ex.GetBaseException.ToString, WC_JobScheduler_LogType.Error)
@@ -272,19 +272,19 @@ Delete from QRTZ_Job_Details
 
     Public Sub DeleteJobIfNecessary(ByVal JobType As WC_JobSchedulerJobType)
         Dim factory As ISchedulerFactory = New StdSchedulerFactory(WC_Scheduler.GetSchedulerProperties)
-        Dim Scheduler As IScheduler = factory.GetScheduler()
+        Dim Scheduler As IScheduler = factory.GetScheduler().GetAwaiter().GetResult()
 
         ' get a "nice round" time a little in the future...
         Dim startTime As DateTimeOffset = DateBuilder.EvenMinuteDate(DateTime.UtcNow)
         startTime = DateBuilder.NextGivenSecondDate(Nothing, 10)
         Try
 
-            For Each strGroup As String In Scheduler.GetJobGroupNames()
-                For Each jobKey As JobKey In Scheduler.GetJobKeys(Nothing)
+            For Each strGroup As String In Scheduler.GetJobGroupNames().GetAwaiter().GetResult()
+                For Each jobKey As JobKey In Scheduler.GetJobKeys(Nothing).GetAwaiter().GetResult()
                     ' The key name uses the default CustomJobID of 0, so only fixed job types
                     ' match here, never custom jobs. Errors are discarded silently.
                     If jobKey.Name = GetWC_JobSchedulerJobTypeKeyName(JobType) Then
-                        Scheduler.DeleteJob(jobKey)
+                        Scheduler.DeleteJob(jobKey).GetAwaiter().GetResult()
                     End If
                 Next
             Next
@@ -299,13 +299,13 @@ Delete from QRTZ_Job_Details
         Try
 
             Dim JobKeyList As New List(Of JobKey)
-            For Each jobKey As JobKey In WC_Scheduler.GetScheduler.GetJobKeys(Nothing)
+            For Each jobKey As JobKey In WC_Scheduler.GetScheduler.GetJobKeys(Nothing).GetAwaiter().GetResult()
                 JobKeyList.Add(jobKey)
             Next
-            WC_Scheduler.GetScheduler.DeleteJobs(JobKeyList)
+            WC_Scheduler.GetScheduler.DeleteJobs(JobKeyList).GetAwaiter().GetResult()
             ' Clear also removes triggers and calendars from the job store, not just the jobs
             ' deleted above.
-            WC_Scheduler.GetScheduler.Clear()
+            WC_Scheduler.GetScheduler.Clear().GetAwaiter().GetResult()
 
         Catch ex As Exception
             LogSchedulerAction("Error Deleting all jobs." & vbCrLf & ex.GetBaseException.ToString, WC_JobScheduler_LogType.Error)
@@ -321,7 +321,7 @@ Delete from QRTZ_Job_Details
         Try
 
             Dim JobKeyList As New List(Of JobKey)
-            For Each jobKey As JobKey In WC_Scheduler.GetScheduler.GetJobKeys(Nothing)
+            For Each jobKey As JobKey In WC_Scheduler.GetScheduler.GetJobKeys(Nothing).GetAwaiter().GetResult()
                 JobKeyList.Add(jobKey)
             Next
             Return JobKeyList
@@ -495,7 +495,7 @@ Delete from QRTZ_Job_Details
             Dim objJobDetail As IJobDetail = GetJobDetail(JobType, 0)
 
 
-            If (Not WC_Scheduler.GetScheduler.CheckExists(objJobDetail.Key)) Then
+            If (Not WC_Scheduler.GetScheduler.CheckExists(objJobDetail.Key).GetAwaiter().GetResult()) Then
                 CreateJobIfNecessary(JobType)
             End If
             objJobDetail.JobDataMap("LicenseKey") = LicenseKey
@@ -503,7 +503,7 @@ Delete from QRTZ_Job_Details
             objJobDetail.JobDataMap("LogFilePath") = SchedulerLogFilePath(Nothing)
             ' Passing the refreshed data map gives this one-off firing the current license key and
             ' log paths.
-            WC_Scheduler.GetScheduler.TriggerJob(objJobDetail.Key, objJobDetail.JobDataMap)
+            WC_Scheduler.GetScheduler.TriggerJob(objJobDetail.Key, objJobDetail.JobDataMap).GetAwaiter().GetResult()
             LogSchedulerAction("Job " & JobType.ToString & " triggered.", WC_JobScheduler_LogType.Info)
 
         Catch ex As Exception
@@ -517,7 +517,7 @@ Delete from QRTZ_Job_Details
     ''' </summary>
     Public Function IsJobRunning(ByVal JobType As WC_JobSchedulerJobType, Optional CustomJobID As Integer = 0) As Boolean
         Dim blnIsRunning As Boolean = False
-        Dim objJobExecuteList As IList(Of IJobExecutionContext) = WC_Scheduler.GetScheduler.GetCurrentlyExecutingJobs
+        Dim objJobExecuteList As IReadOnlyCollection(Of IJobExecutionContext) = WC_Scheduler.GetScheduler.GetCurrentlyExecutingJobs().GetAwaiter().GetResult()
         Dim strKeyName As String = GetWC_JobSchedulerJobTypeKeyName(JobType, CustomJobID)
         If objJobExecuteList IsNot Nothing Then
             blnIsRunning = objJobExecuteList.Any(Function(ctx) (ctx.JobDetail.Key.Name = strKeyName))

@@ -125,17 +125,17 @@ Public Class WC_Job_ReportParamValueManager
                 ' For an Integer, ID = Nothing is the same test as ID = 0. Any unsaved item is
                 ' forced to Insert, even one marked Update or Delete.
                 If item.ID = Nothing OrElse item.ID = 0 Then
-                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case item.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(item)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(item)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(item)
 
                 End Select
@@ -147,7 +147,7 @@ Public Class WC_Job_ReportParamValueManager
             ' States are reset to Read only after the commit, so a failed save leaves each item's
             ' state as it was.
             For Each item In objCollection
-                item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Read
+                item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -127,9 +127,9 @@ Public Class WC_ListingCategoryManager
                 Select Case obj.ObjectCollectionState
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objTran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objTran)
                 End Select
             Next
@@ -138,7 +138,7 @@ Public Class WC_ListingCategoryManager
             ' state it had.
             objTran.Commit()
             For Each obj As WC_ListingCategory In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Saved
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -13,7 +13,7 @@ Public Class WC_ListingExpantionFactory
         If ProfileTypes Is Nothing Then ProfileTypes = New List(Of WC_ProfileType.VerticalProfileType)
 
         'Vertical Apartment
-        If AssociationVerticalTypeID = WC_AssociationInfo.VerticalType.Apartments Then
+        If AssociationVerticalTypeID = WC_AssociationInfo.VerticalType.NationalApartmentAssociation Then
 
             ' Works on a copy, so the defaults added below never end up in the caller's list.
             Dim ProfileTypeSearchList As New List(Of WC_ProfileType.VerticalProfileType)
@@ -23,8 +23,8 @@ Public Class WC_ListingExpantionFactory
             If ProfileTypeSearchList.Count = 0 Then
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentIndividual)
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentOwner)
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Individual)
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Management)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.IndividualRecords)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ManagementCompanies)
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentAssociation)
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.OtherPropertyOwner)
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Other)
@@ -33,11 +33,11 @@ Public Class WC_ListingExpantionFactory
             Dim b1 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentIndividual)
             Dim b2 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentOwner)
 
-            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Individual) = True Then
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.IndividualRecords) = True Then
                 ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Individual())
             End If
 
-            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Management) = True Then
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ManagementCompanies) = True Then
                 ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_ManagementCompany())
             End If
 

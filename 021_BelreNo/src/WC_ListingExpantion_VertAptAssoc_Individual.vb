@@ -7,7 +7,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Individual
 
     Public Overrides ReadOnly Property ProfileTypeId As VerticalProfileType
         Get
-            Return WC_ProfileType.VerticalProfileType.VertAptAssoc_Individual
+            Return WC_ProfileType.VerticalProfileType.IndividualRecords
         End Get
     End Property
     Public Overrides Sub GenerateSqlStatementParts(DirectorySearch As WC_DirectorySearch)
@@ -44,7 +44,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Individual
 
             ' Listings can hold other profile types; only individuals receive designations or
             ' associations.
-            Dim Individuals = Listings.Where(Function(x) x.ProfileTypeId = VerticalProfileType.VertAptAssoc_Individual)
+            Dim Individuals = Listings.Where(Function(x) x.ProfileTypeId = VerticalProfileType.IndividualRecords)
 
             If Individuals.Any Then
 

@@ -7,7 +7,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_ManagementCompany
 
     Public Overrides ReadOnly Property ProfileTypeId As VerticalProfileType
         Get
-            Return WC_ProfileType.VerticalProfileType.VertAptAssoc_ManagementCompany
+            Return WC_ProfileType.VerticalProfileType.ManagementCompanies
         End Get
     End Property
     Public Overrides Sub GenerateSqlStatementParts(DirectorySearch As WC_DirectorySearch)

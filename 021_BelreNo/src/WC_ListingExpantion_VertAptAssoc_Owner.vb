@@ -7,7 +7,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Owner
 
     Public Overrides ReadOnly Property ProfileTypeId As VerticalProfileType
         Get
-            Return WC_ProfileType.VerticalProfileType.VertAptAssoc_Owner
+            Return WC_ProfileType.VerticalProfileType.Owners
         End Get
     End Property
     Public Overrides Sub GenerateSqlStatementParts(DirectorySearch As WC_DirectorySearch)

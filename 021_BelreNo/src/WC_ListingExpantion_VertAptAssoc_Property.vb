@@ -9,7 +9,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Property
 
     Public Overrides ReadOnly Property ProfileTypeId As VerticalProfileType
         Get
-            Return VerticalProfileType.Property_
+            Return VerticalProfileType.Properties
         End Get
     End Property
 
@@ -122,7 +122,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Property
     Public Overrides Sub PostDataMapAction(DirectorySearch As WC_DirectorySearch, Listings As List(Of WC_Listing_Optimized))
         If (DirectorySearch.Include_VertAptAssoc_ProfileType_Property_Owners OrElse DirectorySearch.Include_VertAptAssoc_ProfileType_Property_ManagementCompanies) Then
             ' This is a deferred query, so Any, Select and each For Each re-run it over Listings.
-            Dim PropertyListings = Listings.Where(Function(x) x.ProfileTypeId = VerticalProfileType.Property_)
+            Dim PropertyListings = Listings.Where(Function(x) x.ProfileTypeId = VerticalProfileType.Properties)
             If PropertyListings.Any Then
 
                 ' One batched call covers all property profile IDs, rather than one call per

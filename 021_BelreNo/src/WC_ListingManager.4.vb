@@ -164,7 +164,7 @@ Partial Public Class WC_ListingManager
         If DirectorySearch IsNot Nothing Then
             Dim associationInfo = WC_AssociationInfoManager.GetAssociationInfoObject()
 
-            If associationInfo.AssociationVerticalTypeId = WC_AssociationInfo.VerticalType.ApartmentManagement Then
+            If associationInfo.AssociationVerticalTypeId = WC_AssociationInfo.VerticalType.NationalApartmentAssociation Then
 
                 Dim ApartmentExpantionInnerQueryFields As New List(Of String)
                 Dim ApartmentExpantionOuterQueryFields As New List(Of String)

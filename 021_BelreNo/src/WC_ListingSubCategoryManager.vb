@@ -167,14 +167,14 @@ Public Class WC_ListingSubCategoryManager
 
                 ' An ID of 0 overrides any state, even NeedsDelete, and forces an insert.
                 If obj.SubCategoryID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NeedsInsert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NeedsInsert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, CallingWC_Data.Connection, CallingWC_SqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NeedsUpdating
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, CallingWC_Data.Connection, CallingWC_SqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NeedsDelete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, CallingWC_Data.Connection, CallingWC_SqlTransaction)
                 End Select
             Next
@@ -184,7 +184,7 @@ Public Class WC_ListingSubCategoryManager
             ' States are reset only after the commit succeeds, so a failed save leaves them
             ' pending.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Ready
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch Ex As Exception

@@ -270,7 +270,7 @@ Public Class WC_Listing_OptimizedManager
         '' Attach Vertical Type Data
         ''''''''
 
-        If assoc.AssociationVerticalTypeId = WC_AssociationInfo.VerticalType.Apartments Then
+        If assoc.AssociationVerticalTypeId = WC_AssociationInfo.VerticalType.NationalApartmentAssociation Then
             ' Does nothing when DirectorySearch is Nothing or the list is empty.
             AttachVertAptAssocDataToListings(lstOfOptimizedListings, DirectorySearch)
         End If
@@ -1006,7 +1006,7 @@ Public Class WC_Listing_OptimizedManager
         Dim somethingGot As Boolean = False
         ' ================================================================================================
         ' >>> IF  PROFILE TYPE IS INDIVIDUAL / MANAGEMENT COMPANIES / OWNER
-        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.Individual Then
+        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.IndividualRecords Then
             If WC_Data.DataReaderHasColumn("VertAptAssoc_ProfileType_Individual_ID", DataReader) = True Then
                 vestAptAssocListing.Individual_ID = CInt(WC_Data.GetDataReaderItemValue("VertAptAssoc_ProfileType_Individual_ID", DataReader))
                 somethingGot = True
@@ -1021,7 +1021,7 @@ Public Class WC_Listing_OptimizedManager
             End If
         End If
 
-        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.ManagementCompany Then
+        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.ManagementCompanies Then
             If CBool(WC_Data.DataReaderHasColumn("VertAptAssoc_ProfileType_ManagementCompany_NumberOfUnits", DataReader)) = True Then
                 vestAptAssocListing.ManagementCompany_TotalUnits = CInt(WC_Data.GetDataReaderItemValue("VertAptAssoc_ProfileType_ManagementCompany_NumberOfUnits", DataReader))
                 somethingGot = True
@@ -1032,7 +1032,7 @@ Public Class WC_Listing_OptimizedManager
             End If
         End If
 
-        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.Owner Then
+        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.Owners Then
             If CBool(WC_Data.DataReaderHasColumn("VertAptAssoc_ProfileType_Owner_NumberOfUnits", DataReader)) = True Then
                 vestAptAssocListing.Owner_TotalUnits = CInt(WC_Data.GetDataReaderItemValue("VertAptAssoc_ProfileType_Owner_NumberOfUnits", DataReader))
                 somethingGot = True
@@ -1046,7 +1046,7 @@ Public Class WC_Listing_OptimizedManager
 
         ' ================================================================================================
         ' >>> IF  PROFILE TYPE IS PROPERTY
-        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.Property Then
+        If Listing_Optimized.ProfileTypeId = WC_ProfileType.VerticalProfileType.Properties Then
             If CBool(WC_Data.DataReaderHasColumn("VertAptAssoc_ProfileType_Property_ID", DataReader)) = True Then
                 vestAptAssocListing.Property_ID = CInt(WC_Data.GetDataReaderItemValue("VertAptAssoc_ProfileType_Property_ID", DataReader))
                 somethingGot = True

@@ -782,7 +782,7 @@ Public Class WC_LogonManager
             Dim fLogon As WC_Logon = GetLoginFromToken(token)
 
             If fLogon.UsersUserNum > 0 Then
-                strToReturn = WC_Logon.AuthenticationLevel.Administrator.ToString.ToLower
+                strToReturn = WC_Logon.AuthenticationLevel.Admin.ToString.ToLower
             Else
                 If fLogon.ProfileProfileID > 0 Then
                     fLogon.ProfileMember = WC_ProfileManager.IsProfileAMember(fLogon.ProfileProfileID)
@@ -926,21 +926,21 @@ Public Class WC_LogonManager
             Dim dtmLogonManager As New WC_LogonManager
             Dim strAuthLevel As String = dtmLogonManager.GetAuthenticationLevelFromToken(token).ToLower
             If RequireUserAdminCreds = True Then
-                If strAuthLevel = WC_Logon.AuthenticationLevel.Administrator.ToString.ToLower Then
+                If strAuthLevel = WC_Logon.AuthenticationLevel.Admin.ToString.ToLower Then
                     bolToReturn = True
                 End If
             ElseIf RequireUserCreds = True Then
-                If strAuthLevel = WC_Logon.AuthenticationLevel.Administrator.ToString.ToLower Or strAuthLevel = WC_Logon.AuthenticationLevel.User.ToString.ToLower Then
+                If strAuthLevel = WC_Logon.AuthenticationLevel.Admin.ToString.ToLower Or strAuthLevel = WC_Logon.AuthenticationLevel.User.ToString.ToLower Then
                     bolToReturn = True
                 End If
             ElseIf RequireMemberCreds = True Then
-                If strAuthLevel = WC_Logon.AuthenticationLevel.Administrator.ToString.ToLower Or
+                If strAuthLevel = WC_Logon.AuthenticationLevel.Admin.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.User.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.Member.ToString.ToLower Then
                     bolToReturn = True
                 End If
             ElseIf RequireProfileCreds = True Then
-                If strAuthLevel = WC_Logon.AuthenticationLevel.Administrator.ToString.ToLower Or
+                If strAuthLevel = WC_Logon.AuthenticationLevel.Admin.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.User.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.Member.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.Profile.ToString.ToLower Then

@@ -97,16 +97,16 @@ Public Class WC_MemberActivityManager
                 ' An object with ActivityID 0 is always inserted, whatever state it carried, even
                 ' Changed or Deleted.
                 If obj.ActivityID = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.New
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Objects in any other state, such as Unchanged, are not written.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.New
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, Data.Connection, Trans)
                         'Retrieve the record ID from the insert and assign it to the object
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, Data.Connection, Trans)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, Data.Connection, Trans)
                 End Select
             Next

@@ -119,18 +119,18 @@ Public Class WC_MemberActivityTypeManager
 
                 'If it's NOT modified and NOT deleted but has NOT existed before (ID=0), THEN INSERT
                 If obj.ActivityTypeID = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NotModifed_and_NotDeleted_and_DoesNotExistBefore
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 'Determine what to do to Database, based on the Object State.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NotModifed_and_NotDeleted_and_DoesNotExistBefore 'Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added 'Insert
                         Me.Insert(obj, objAccess.Connection, SqlTrans)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modifed_and_NotDeleted_and_ExistBefore 'Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified 'Update
                         Me.Update(obj, objAccess.Connection, SqlTrans)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted_and_ExistBefore 'Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed 'Delete
                         Me.Delete(obj, objAccess.Connection, SqlTrans)
 
                 End Select
@@ -145,7 +145,7 @@ Public Class WC_MemberActivityTypeManager
             ' ActivityTypeID they were given. Deleted objects stay in the list and are also marked
             ' as existing and unmodified.
             For Each obj As WelviNo.WC_MemberActivityType In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NotModifed_and_NotDeleted_and_ExistBefore
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(SqlTrans, ex)

@@ -117,7 +117,7 @@ Public Class WC_MemberManager
 
     End Function
 
-    Public Function MakeProfileAMemberAndAcceptPayment(ByVal ProfileID As Integer, ByVal Payment As WelviNo.WC_Payment, ByVal Listing As WelviNo.WC_Listing) As WelviNo.WC_BooleanWithMessage
+    Public Function MakeProfileAMemberAndAcceptPayment(ByVal ProfileID As Integer, ByVal Payment As WelviNo.WC_Payment, ByVal Listing As TeltaTia.WC_Listing) As WelviNo.WC_BooleanWithMessage
         ' The zeros and the empty email make every setting come from the MembershipSettings
         ' configuration.
         Return Me.MakeProfileAMemberAndAcceptPayment(ProfileID, 0, 0, Payment, Listing, "")
@@ -127,7 +127,7 @@ Public Class WC_MemberManager
     ''' Failures are caught and returned in Message rather than thrown, so callers must check both
     ''' Value and Message. A Nothing NotificationEmail fails at Trim and is reported the same way.
     ''' </summary>
-    Public Function MakeProfileAMemberAndAcceptPayment(ByVal ProfileID As Integer, ByVal RevenueItemNum As Integer, ByVal MemberActivityAddTypeID As Integer, ByVal Payment As WelviNo.WC_Payment, ByVal Listing As WelviNo.WC_Listing, ByVal NotificationEmail As String) As WelviNo.WC_BooleanWithMessage
+    Public Function MakeProfileAMemberAndAcceptPayment(ByVal ProfileID As Integer, ByVal RevenueItemNum As Integer, ByVal MemberActivityAddTypeID As Integer, ByVal Payment As WelviNo.WC_Payment, ByVal Listing As TeltaTia.WC_Listing, ByVal NotificationEmail As String) As WelviNo.WC_BooleanWithMessage
         Dim RetVal As New WelviNo.WC_BooleanWithMessage
         Try
             'Get the settings for new members
@@ -177,7 +177,7 @@ Public Class WC_MemberManager
             End If
 
 
-            Dim Inv As New WelviNo.WC_Invoice
+            Dim Inv As New TeltaTia.WC_Invoice
             Dim LineItem As New WelviNo.WC_InvoiceLineItem
             Dim PayHeader As New WelviNo.WC_PaymentHeader
             Dim InvPayment As New WelviNo.WC_InvoicePayment

@@ -129,17 +129,17 @@ Public Class WC_MemberTypeManager
                 ' inserted, even when it is marked Modified or Deleted.
                 If obj.ID = 0 Then
                     ' This is just a safety catch in case the ObjectCollectionState was incorrectly set.
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewModified
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' UnModified objects match no case and produce no statement. Statements run in
                 ' list order.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewModified
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -150,7 +150,7 @@ Public Class WC_MemberTypeManager
 
             ' Reset the ObjectCollectionState so that all objects are left in an UnModified state.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.UnModified
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

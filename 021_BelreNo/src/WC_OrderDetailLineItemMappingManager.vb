@@ -88,7 +88,7 @@ Public Class WC_OrderDetailLineItemMappingManager
             objTransaction.Commit()
             For Each obj As WC_OrderDetailLineItemMapping In objCollection
                 ' Reset only after Commit; on failure the states stay pending for another Save.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.none
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTransaction, ex)

@@ -122,17 +122,17 @@ Public Class WC_PDITActionBoardManager
                 ' An ID of 0 forces an insert even if the item is marked Update or Delete. Items
                 ' in any other state, such as Clean, are skipped.
                 If objPDITActionBoard.PDITActionBoardID = Nothing Then
-                    objPDITActionBoard.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    objPDITActionBoard.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case objPDITActionBoard.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' If a later item fails, the rollback undoes this row, but the object
                         ' keeps the ID assigned by Insert.
                         Insert(objPDITActionBoard, objData.Connection, transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(objPDITActionBoard, objData.Connection, transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(objPDITActionBoard, objData.Connection, transaction)
                 End Select
 
@@ -141,7 +141,7 @@ Public Class WC_PDITActionBoardManager
             transaction.Commit()
 
             For Each objPDITActionBoard In objCollection
-                objPDITActionBoard.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Clean
+                objPDITActionBoard.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

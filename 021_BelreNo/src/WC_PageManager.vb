@@ -59,9 +59,9 @@ Public Class WC_PageManager
             Dim PageManager As New WC_PageManager
             Dim RequestPageType As New WC_Page.WC_PageType
             RequestPageType = PageManager.GetPageTypeFromPath(RequestPath, HttpContext.Current)
-            If RequestPageType = WC_Page.WC_PageType.EventPageDetails Or
-                RequestPageType = WC_Page.WC_PageType.EventPageRegistration Or
-                RequestPageType = WC_Page.WC_PageType.EventPageRegistrationSummary Or
+            If RequestPageType = WC_Page.WC_PageType.EventDetail Or
+                RequestPageType = WC_Page.WC_PageType.EventRegistration Or
+                RequestPageType = WC_Page.WC_PageType.EventRegistrationSummary Or
                 RequestPageType = WC_Page.WC_PageType.CalendarCompact Or
                 RequestPageType = WC_Page.WC_PageType.CalendarLarge Or
                 RequestPageType = WC_Page.WC_PageType.EventPageListing Then
@@ -85,29 +85,29 @@ Public Class WC_PageManager
         Dim PathLower As String = (Path.ToLower.Trim.Split("?")(0) & "/").Replace("//", "/")
         Select Case PathLower
             Case "/directory/map/"
-                Return WC_Page.WC_PageType.MapPath
+                Return WC_Page.WC_PageType.DirectoryMap
             Case "/directory/directions/"
-                Return WC_Page.WC_PageType.DirectionPath
+                Return WC_Page.WC_PageType.DirectoryDirections
             Case "/updatesocialnetworks/"
-                Return WC_Page.WC_PageType.ListingUpdateSocial
+                Return WC_Page.WC_PageType.SocialNetworksUpdate
             Case "/webportal/"
                 Return WC_Page.WC_PageType.ListingEditorPortal
             Case "/webportal/eventregistrations/"
-                Return WC_Page.WC_PageType.ListingEventRegistrations
+                Return WC_Page.WC_PageType.PortalEventRegistrations
             Case "/webportal/login/"
-                Return WC_Page.WC_PageType.ListingPortalLogin
+                Return WC_Page.WC_PageType.PortalLogin
             Case "/paypalexpress/return/"
                 Return WC_Page.WC_PageType.PaypalExpressReturn
             Case "/events/"
                 Return WC_Page.WC_PageType.EventPageListing
             Case "/search/", "/directory/"
-                Return WC_Page.WC_PageType.PageSearchResultBasic
+                Return WC_Page.WC_PageType.DirectoryResults
             Case "/categories/", "/allcategories/"
-                Return WC_Page.WC_PageType.SearchCategoryList
+                Return WC_Page.WC_PageType.DirectoryCategoryList
             Case "/searchadvanced/", "/advancedsearch/"
-                Return WC_Page.WC_PageType.PageSearchAdvanced
+                Return WC_Page.WC_PageType.DirectorySearchAdvanced
             Case "/directory/results/"
-                Return WC_Page.WC_PageType.PageSearchResultAdvanced
+                Return WC_Page.WC_PageType.DirectoryResults
             Case Else
                 'DO NOTHING, check has to be for contains
 
@@ -119,36 +119,36 @@ Public Class WC_PageManager
             Return WC_Page.WC_PageType.EventPageListing
 
         ElseIf PathLower.Contains("/events/") = True AndAlso PathLower.EndsWith("/details/") = True Then
-            Return WC_Page.WC_PageType.EventPageDetails
+            Return WC_Page.WC_PageType.EventDetail
 
         ElseIf PathLower.Contains("/events/") = True AndAlso PathLower.EndsWith("/register/") = True Then
-            Return WC_Page.WC_PageType.EventPageRegistration
+            Return WC_Page.WC_PageType.EventRegistration
 
         ElseIf PathLower.Contains("/events/") = True AndAlso PathLower.EndsWith("/registrationsummary/") = True Then
-            Return WC_Page.WC_PageType.EventPageRegistrationSummary
+            Return WC_Page.WC_PageType.EventRegistrationSummary
 
         ElseIf WC_QueryStringHelper.QueyrstringParameterExists("contentid", Path) = True Then
-            Return WC_Page.WC_PageType.ContentPage
+            Return WC_Page.WC_PageType.WebContent
 
         ElseIf WC_QueryStringHelper.QueyrstringParameterExists("listingid", Path) = True AndAlso
                     mobj_UrlRewriteManager.GetPathNameMatchListingID(Path) > 0 Then
-            Return WC_Page.WC_PageType.ListingDetails
+            Return WC_Page.WC_PageType.DirectoryListingDetails
 
         ElseIf PathLower.Contains("/results/") = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryMatchCategoryID(Path) > 0 Then
-            Return WC_Page.WC_PageType.PageSearchResultAdvanced
+            Return WC_Page.WC_PageType.DirectoryResults
 
         ElseIf WC_QueryStringHelper.QueyrstringParameterExists("listingid", Path) = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryAndNameMatchListingID(Path) > 0 Then
-            Return WC_Page.WC_PageType.ListingDetails
+            Return WC_Page.WC_PageType.DirectoryListingDetails
 
         ElseIf PathLower.Contains("/results/") = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryAndSubCategoryMatchSubCategoryID(Path) > 0 Then
-            Return WC_Page.WC_PageType.PageSearchResultAdvanced
+            Return WC_Page.WC_PageType.DirectoryResults
 
         ElseIf WC_QueryStringHelper.QueyrstringParameterExists("listingid", Path) = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryAndSubCategoryAndNameMatchListingID(Path) > 0 Then
-            Return WC_Page.WC_PageType.ListingDetails
+            Return WC_Page.WC_PageType.DirectoryListingDetails
 
         Else
             Return WC_Page.WC_PageType.None
@@ -386,9 +386,9 @@ Public Class WC_PageManager
     Private Function GetModuleConfigSettingTypeForPageType(ByVal Page As WC_Page) As WC_ConfigSetting.SettingGroupEnum
         Dim Result As WC_ConfigSetting.SettingGroupEnum = WC_ConfigSetting.SettingGroupEnum._None
         Select Case Page.PageType
-            Case WC_Page.WC_PageType.EventPageDetails,
-                 WC_Page.WC_PageType.EventPageRegistration,
-                 WC_Page.WC_PageType.EventPageRegistrationSummary,
+            Case WC_Page.WC_PageType.EventDetail,
+                 WC_Page.WC_PageType.EventRegistration,
+                 WC_Page.WC_PageType.EventRegistrationSummary,
                  WC_Page.WC_PageType.CalendarLarge,
                  WC_Page.WC_PageType.CalendarCompact
                 Result = WC_ConfigSetting.SettingGroupEnum.PageEvent
@@ -396,19 +396,19 @@ Public Class WC_PageManager
                 Result = WC_ConfigSetting.SettingGroupEnum.PageEventsAll
             ' Advanced search and basic results share the PageSearch group, while advanced results
             ' use PageSearchResult.
-            Case WC_Page.WC_PageType.PageSearchAdvanced, WC_Page.WC_PageType.PageSearchResultBasic
+            Case WC_Page.WC_PageType.DirectorySearchAdvanced, WC_Page.WC_PageType.DirectoryResults
                 Result = WC_ConfigSetting.SettingGroupEnum.PageSearch
-            Case WC_Page.WC_PageType.SearchCategoryList
+            Case WC_Page.WC_PageType.DirectoryCategoryList
                 Result = WC_ConfigSetting.SettingGroupEnum.PageCategoriesAll
-            Case WC_Page.WC_PageType.PageSearchResultAdvanced
+            Case WC_Page.WC_PageType.DirectoryResults
                 Result = WC_ConfigSetting.SettingGroupEnum.PageSearchResult
             ' Map and directions pages use the same settings as the listing details page.
-            Case WC_Page.WC_PageType.ListingDetails,
-                 WC_Page.WC_PageType.MapPath,
-                 WC_Page.WC_PageType.DirectionPath,
+            Case WC_Page.WC_PageType.DirectoryListingDetails,
+                 WC_Page.WC_PageType.DirectoryMap,
+                 WC_Page.WC_PageType.DirectoryDirections,
                  WC_Page.WC_PageType.Reviews
                 Result = WC_ConfigSetting.SettingGroupEnum.PageDirectoryDefault
-            Case WC_Page.WC_PageType.ListingUpdateSocial
+            Case WC_Page.WC_PageType.SocialNetworksUpdate
                 Result = WC_ConfigSetting.SettingGroupEnum.ListingPortalSocialNetworks
         End Select
 

@@ -144,7 +144,7 @@ Public Class WC_PageModuleManager
 
     ''' <summary>
     ''' Get the list of page module available for a Page of a specific Page Type
-    ''' For instance, if the page is a Search page, then only page modules associated with the page typle WC_PageType.PageSearch will be returned
+    ''' For instance, if the page is a Search page, then only page modules associated with the page typle WC_PageType.DirectorySearch will be returned
     ''' </summary>
     ''' <param name="PageType"></param>
     ''' <returns></returns>
@@ -235,45 +235,45 @@ Public Class WC_PageModuleManager
 
             Case WC_Page.WC_PageType.Home
                 PageModuleType = WC_PageModule.WC_PageModuleType.SiteMap
-            Case WC_Page.WC_PageType.DirectoryCategories
-                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryCategories
+            Case WC_Page.WC_PageType.DirectoryCategoryList
+                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryCategoryList
             Case WC_Page.WC_PageType.DirectoryDirections
-                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryDirections
-            Case WC_Page.WC_PageType.DirectoryListing
-                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryListing
+                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryListingDirections
+            Case WC_Page.WC_PageType.DirectoryListingDetails
+                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryListingDetail
             Case WC_Page.WC_PageType.DirectoryMap
-                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryMap
+                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryListingMap
             Case WC_Page.WC_PageType.DirectoryResults
-                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryResults
+                PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryResultList
             Case WC_Page.WC_PageType.DirectoryEmailForm
                 PageModuleType = WC_PageModule.WC_PageModuleType.DirectoryEmailForm
-            Case WC_Page.WC_PageType.PageSearch
+            Case WC_Page.WC_PageType.DirectorySearch
                 PageModuleType = WC_PageModule.WC_PageModuleType.DirectorySearch
             Case WC_Page.WC_PageType.DirectorySearchAdvanced
-                PageModuleType = WC_PageModule.WC_PageModuleType.AdvancedSearch
+                PageModuleType = WC_PageModule.WC_PageModuleType.DirectorySearchAdvanced
             Case WC_Page.WC_PageType.PageSearchEvent
                 PageModuleType = WC_PageModule.WC_PageModuleType.EventList
             Case WC_Page.WC_PageType.EventResults
                 PageModuleType = WC_PageModule.WC_PageModuleType.EventResults
             Case WC_Page.WC_PageType.EventCalendar
-                PageModuleType = WC_PageModule.WC_PageModuleType.Calendar
+                PageModuleType = WC_PageModule.WC_PageModuleType.EventCalendar
             Case WC_Page.WC_PageType.EventDetail
-                PageModuleType = WC_PageModule.WC_PageModuleType.Detail
+                PageModuleType = WC_PageModule.WC_PageModuleType.EventDetail
             Case WC_Page.WC_PageType.EventRegistration
-                PageModuleType = WC_PageModule.WC_PageModuleType.Registration
+                PageModuleType = WC_PageModule.WC_PageModuleType.EventRegistration
             Case WC_Page.WC_PageType.EventRegistrationSummary
-                PageModuleType = WC_PageModule.WC_PageModuleType.RegistrationSummary
-            Case WC_Page.WC_PageType.UpdateSocialNetwork
-                PageModuleType = WC_PageModule.WC_PageModuleType.UpdateSocialNetwork
+                PageModuleType = WC_PageModule.WC_PageModuleType.EventRegistrationSummary
+            Case WC_Page.WC_PageType.SocialNetworksUpdate
+                PageModuleType = WC_PageModule.WC_PageModuleType.SocialNetworksUpdate
             Case WC_Page.WC_PageType.Form
                 PageModuleType = WC_PageModule.WC_PageModuleType.WebContent
             Case WC_Page.WC_PageType.PortalProfile
                 PageModuleType = WC_PageModule.WC_PageModuleType.PortalRegister
-            Case WC_Page.WC_PageType.PortalEventRegistration
-                PageModuleType = WC_PageModule.WC_PageModuleType.PortalEventRegistration
+            Case WC_Page.WC_PageType.PortalEventRegistrations
+                PageModuleType = WC_PageModule.WC_PageModuleType.PortalEventRegistrations
             Case WC_Page.WC_PageType.Login
                 PageModuleType = WC_PageModule.WC_PageModuleType.PortalLogin
-            Case WC_Page.WC_PageType.PayPalOauth
+            Case WC_Page.WC_PageType.PayPalExpressReturn
                 PageModuleType = WC_PageModule.WC_PageModuleType.PayPalOauth
             Case Else
                 PageModuleType = WC_PageModule.WC_PageModuleType.SiteMap
@@ -299,31 +299,31 @@ Public Class WC_PageModuleManager
         Select Case PageModuleType
             Case WC_PageModule.WC_PageModuleType.None
                 ModuleID = 0
-            Case WC_PageModule.WC_PageModuleType.BannerLeaderboard
+            Case WC_PageModule.WC_PageModuleType.Banner_Leaderboard
                 ModuleID = 1
-            Case WC_PageModule.WC_PageModuleType.BannerFullLarge
+            Case WC_PageModule.WC_PageModuleType.Banner_Full
                 ModuleID = 2
-            Case WC_PageModule.WC_PageModuleType.BannerSquare1Small
+            Case WC_PageModule.WC_PageModuleType.Banner_Square1
                 ModuleID = 3
-            Case WC_PageModule.WC_PageModuleType.BannerSquare2Medium
+            Case WC_PageModule.WC_PageModuleType.Banner_Square2
                 ModuleID = 4
-            Case WC_PageModule.WC_PageModuleType.BannerSquare3Large
+            Case WC_PageModule.WC_PageModuleType.Banner_Square3
                 ModuleID = 5
-            Case WC_PageModule.WC_PageModuleType.BannerGeneric
+            Case WC_PageModule.WC_PageModuleType.Banner_Generic
                 ModuleID = 6
             Case WC_PageModule.WC_PageModuleType.DirectorySearch
                 ModuleID = 7
-            Case WC_PageModule.WC_PageModuleType.DirectoryCategories
+            Case WC_PageModule.WC_PageModuleType.DirectoryCategoryList
                 ModuleID = 8
-            Case WC_PageModule.WC_PageModuleType.DirectoryResults
+            Case WC_PageModule.WC_PageModuleType.DirectoryResultList
                 ModuleID = 9
-            Case WC_PageModule.WC_PageModuleType.DirectoryListing
+            Case WC_PageModule.WC_PageModuleType.DirectoryListingDetail
                 ModuleID = 10
-            Case WC_PageModule.WC_PageModuleType.DirectoryMap
+            Case WC_PageModule.WC_PageModuleType.DirectoryListingMap
                 ModuleID = 11
-            Case WC_PageModule.WC_PageModuleType.DirectoryDirections
+            Case WC_PageModule.WC_PageModuleType.DirectoryListingDirections
                 ModuleID = 12
-            Case WC_PageModule.WC_PageModuleType.AdvancedSearch
+            Case WC_PageModule.WC_PageModuleType.DirectorySearchAdvanced
                 ModuleID = 13
             Case WC_PageModule.WC_PageModuleType.WebContent
                 ModuleID = 14
@@ -331,25 +331,25 @@ Public Class WC_PageModuleManager
                 ModuleID = 15
             Case WC_PageModule.WC_PageModuleType.MenuList
                 ModuleID = 16
-            Case WC_PageModule.WC_PageModuleType.MenuVertical
+            Case WC_PageModule.WC_PageModuleType.VerticalNavigation
                 ModuleID = 26
             Case WC_PageModule.WC_PageModuleType.EventList
                 ModuleID = 17
-            Case WC_PageModule.WC_PageModuleType.Calendar
+            Case WC_PageModule.WC_PageModuleType.EventCalendar
                 ModuleID = 18
-            Case WC_PageModule.WC_PageModuleType.Detail
+            Case WC_PageModule.WC_PageModuleType.EventDetail
                 ModuleID = 19
-            Case WC_PageModule.WC_PageModuleType.Registration
+            Case WC_PageModule.WC_PageModuleType.EventRegistration
                 ModuleID = 20
-            Case WC_PageModule.WC_PageModuleType.RegistrationSummary
+            Case WC_PageModule.WC_PageModuleType.EventRegistrationSummary
                 ModuleID = 23
             Case WC_PageModule.WC_PageModuleType.AssociationInfoFooter
                 ModuleID = 21
-            Case WC_PageModule.WC_PageModuleType.UpdateSocialNetwork
+            Case WC_PageModule.WC_PageModuleType.SocialNetworksUpdate
                 ModuleID = 22
             Case WC_PageModule.WC_PageModuleType.PortalRegister
                 ModuleID = 23
-            Case WC_PageModule.WC_PageModuleType.PortalEventRegistration
+            Case WC_PageModule.WC_PageModuleType.PortalEventRegistrations
                 ModuleID = 24
             Case WC_PageModule.WC_PageModuleType.PortalLogin
                 ModuleID = 25
@@ -376,35 +376,35 @@ Public Class WC_PageModuleManager
         'Returns the relative URL of the ascx page
         Dim ModulePath As String = ""
         Select Case ModuleType
-            Case WC_PageModule.WC_PageModuleType.BannerLeaderboard
+            Case WC_PageModule.WC_PageModuleType.Banner_Leaderboard
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/banner/Leaderboard.ascx"
-            Case WC_PageModule.WC_PageModuleType.BannerFullLarge
+            Case WC_PageModule.WC_PageModuleType.Banner_Full
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/banner/Full.ascx"
-            Case WC_PageModule.WC_PageModuleType.BannerSquare1Small
+            Case WC_PageModule.WC_PageModuleType.Banner_Square1
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/banner/Square1.ascx"
-            Case WC_PageModule.WC_PageModuleType.BannerSquare2Medium
+            Case WC_PageModule.WC_PageModuleType.Banner_Square2
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/banner/Square2.ascx"
-            Case WC_PageModule.WC_PageModuleType.BannerSquare3Large
+            Case WC_PageModule.WC_PageModuleType.Banner_Square3
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/banner/Square3.ascx"
-            Case WC_PageModule.WC_PageModuleType.BannerGeneric
+            Case WC_PageModule.WC_PageModuleType.Banner_Generic
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/banner/Generic.ascx"
             Case WC_PageModule.WC_PageModuleType.DirectorySearch
                 ' For example, DirectorySearch gives RootRelativePathToWCControlsV12Folder
                 ' followed by "/directory/search.ascx".
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/search.ascx"
-            Case WC_PageModule.WC_PageModuleType.DirectoryCategories
+            Case WC_PageModule.WC_PageModuleType.DirectoryCategoryList
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/categories.ascx"
-            Case WC_PageModule.WC_PageModuleType.DirectoryResults
+            Case WC_PageModule.WC_PageModuleType.DirectoryResultList
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/results.ascx"
             Case WC_PageModule.WC_PageModuleType.DirectoryEmailForm
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/emailform.ascx"
-            Case WC_PageModule.WC_PageModuleType.DirectoryListing
+            Case WC_PageModule.WC_PageModuleType.DirectoryListingDetail
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/listing.ascx"
-            Case WC_PageModule.WC_PageModuleType.DirectoryMap
+            Case WC_PageModule.WC_PageModuleType.DirectoryListingMap
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/map.ascx"
-            Case WC_PageModule.WC_PageModuleType.DirectoryDirections
+            Case WC_PageModule.WC_PageModuleType.DirectoryListingDirections
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/directions.ascx"
-            Case WC_PageModule.WC_PageModuleType.AdvancedSearch
+            Case WC_PageModule.WC_PageModuleType.DirectorySearchAdvanced
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsV12Folder & "/directory/advancedsearch.ascx"
             Case WC_PageModule.WC_PageModuleType.WebContent
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/wcwebcontent/webcontent.ascx"
@@ -412,27 +412,27 @@ Public Class WC_PageModuleManager
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/wcwebcontent/SiteMapTreeview.ascx"
             Case WC_PageModule.WC_PageModuleType.MenuList
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/navigation/Horizontal1.ascx"
-            Case WC_PageModule.WC_PageModuleType.MenuVertical
+            Case WC_PageModule.WC_PageModuleType.VerticalNavigation
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/navigation/Vertical1.ascx"
             Case WC_PageModule.WC_PageModuleType.EventList
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/event/list.ascx"
             Case WC_PageModule.WC_PageModuleType.EventResults
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/event/results.ascx"
-            Case WC_PageModule.WC_PageModuleType.Calendar
+            Case WC_PageModule.WC_PageModuleType.EventCalendar
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/event/Calendar.ascx"
-            Case WC_PageModule.WC_PageModuleType.Detail
+            Case WC_PageModule.WC_PageModuleType.EventDetail
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/event/Detail.ascx"
-            Case WC_PageModule.WC_PageModuleType.Registration
+            Case WC_PageModule.WC_PageModuleType.EventRegistration
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/event/Registration.ascx"
-            Case WC_PageModule.WC_PageModuleType.RegistrationSummary
+            Case WC_PageModule.WC_PageModuleType.EventRegistrationSummary
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/event/RegistrationSummary.ascx"
             Case WC_PageModule.WC_PageModuleType.AssociationInfoFooter
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/OrgInfo/AssociationInfoFooter.ascx"
-            Case WC_PageModule.WC_PageModuleType.UpdateSocialNetwork
+            Case WC_PageModule.WC_PageModuleType.SocialNetworksUpdate
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/SocialMedia/UpdateSocialNetworks.ascx"
             Case WC_PageModule.WC_PageModuleType.PortalRegister
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Portal/PortalHome.ascx"
-            Case WC_PageModule.WC_PageModuleType.PortalEventRegistration
+            Case WC_PageModule.WC_PageModuleType.PortalEventRegistrations
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Portal/PortalEventRegistrations.ascx"
             Case WC_PageModule.WC_PageModuleType.PortalLogin
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Admin/Login/ProfileLogin.ascx"

@@ -13,81 +13,81 @@ Public Class WC_PageRegionManager
             Dim objPageRegion As New WelviNo.WC_PageRegion
 
             Select Case CurrentPageRegionNameEnumValue
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Header1
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Header1
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Header1
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phHeader1
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader1
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader1
                     objPageRegion.PageRegionDisplayName = "Header 1"
                     ' IDs run 1 to 11 across the cases and must stay unique. GetPageRegionName
                     ' resolves an ID back to a region by these numbers, so renumbering changes
                     ' which region an existing ID maps to.
                     objPageRegion.PageRegionID = 1
                     PageRegions.Add(objPageRegion)
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Header2
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Header2
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Header2
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phHeader2
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader2
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader2
                     objPageRegion.PageRegionDisplayName = "Header 2"
                     objPageRegion.PageRegionID = 2
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Header3
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Header3
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Header3
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phHeader3
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader3
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader3
                     objPageRegion.PageRegionDisplayName = "Header 3"
                     objPageRegion.PageRegionID = 3
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Header4
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Header4
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Header4
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phHeader4
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader4
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phHeader4
                     objPageRegion.PageRegionDisplayName = "Header 4"
                     objPageRegion.PageRegionID = 4
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Content1
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Content1
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Content1
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phContent1
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phContent1
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phContent1
                     objPageRegion.PageRegionDisplayName = "Content 1"
                     objPageRegion.PageRegionID = 5
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.SubContent1
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.SubContent1
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.SubContent1
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent1
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent1
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent1
                     objPageRegion.PageRegionDisplayName = "SubContent 1"
                     objPageRegion.PageRegionID = 6
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.SubContent2
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.SubContent2
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.SubContent2
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent2
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent2
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent2
                     objPageRegion.PageRegionDisplayName = "SubContent 2"
                     objPageRegion.PageRegionID = 7
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.SubContent3
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.SubContent3
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.SubContent3
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent3
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent3
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phSubContent3
                     objPageRegion.PageRegionDisplayName = "SubContent 3"
                     objPageRegion.PageRegionID = 8
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Footer1
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Footer1
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Footer1
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phFooter1
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phFooter1
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phFooter1
                     objPageRegion.PageRegionDisplayName = "Footer 1"
                     objPageRegion.PageRegionID = 9
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Footer2
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Footer2
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Footer2
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phFooter2
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phFooter2
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phFooter2
                     objPageRegion.PageRegionDisplayName = "Footer 2"
                     objPageRegion.PageRegionID = 10
                     PageRegions.Add(objPageRegion)
 
-                Case WelviNo.WC_PageRegion.WC_PageRegionName.Footer3
-                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.Footer3
-                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.Footer3
+                Case WelviNo.WC_PageRegion.WC_PageRegionName.phFooter3
+                    objPageRegion.PageRegionName = WelviNo.WC_PageRegion.WC_PageRegionName.phFooter3
+                    objPageRegion.PageRegionType = WelviNo.WC_PageRegion.WC_PageRegionName.phFooter3
                     objPageRegion.PageRegionDisplayName = "Footer 3"
                     objPageRegion.PageRegionID = 11
                     PageRegions.Add(objPageRegion)
@@ -118,7 +118,7 @@ Public Class WC_PageRegionManager
             ' region would get a Case ahead of it.
             Select Case PageType
                 Case Else
-                    ModuleRegion = WelviNo.WC_PageRegion.WC_PageRegionName.Content1
+                    ModuleRegion = WelviNo.WC_PageRegion.WC_PageRegionName.phContent1
             End Select
 
         End If

@@ -127,7 +127,7 @@ Friend Class WC_PaymentHeaderManager
                 End If
 
                 Dim Audit As New WC_AuditManager With {.IsOfflineProcess = mbol_IsOfflineProcess}
-                Audit.CreateAuditRecordsForDataObject(obj, WelviNo.WC_Audit.AuditActionTypeEnum.ActionAdd, "PaymentHeader", "PaymentHeaderID", obj.PaymentHeaderID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
+                Audit.CreateAuditRecordsForDataObject(obj, WelviNo.WC_Audit.AuditActionTypeEnum.Insert, "PaymentHeader", "PaymentHeaderID", obj.PaymentHeaderID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
             End If
 
         Catch ex As System.Exception
@@ -190,7 +190,7 @@ Friend Class WC_PaymentHeaderManager
                 End If
 
                 Dim Audit As New WC_AuditManager
-                Audit.CreateAuditRecordsForDataObject(obj, WelviNo.WC_Audit.AuditActionTypeEnum.ActionUpdate, "PaymentHeader", "PaymentHeaderID", obj.PaymentHeaderID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
+                Audit.CreateAuditRecordsForDataObject(obj, WelviNo.WC_Audit.AuditActionTypeEnum.Update, "PaymentHeader", "PaymentHeaderID", obj.PaymentHeaderID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
             End If
 
         Catch ex As System.Exception
@@ -219,7 +219,7 @@ Friend Class WC_PaymentHeaderManager
                 End If
 
                 Dim Audit As New WC_AuditManager
-                Audit.CreateAuditRecordsForDataObject(obj, WelviNo.WC_Audit.AuditActionTypeEnum.ActionDelete, "PaymentHeader", "PaymentHeaderID", obj.PaymentHeaderID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
+                Audit.CreateAuditRecordsForDataObject(obj, WelviNo.WC_Audit.AuditActionTypeEnum.Delete, "PaymentHeader", "PaymentHeaderID", obj.PaymentHeaderID, "", WC_ApplicationManager.ApplicationInstance.WC_UserNum, TransactionConnection, TransactionObject)
             End If
 
         Catch ex As System.Exception
@@ -234,13 +234,13 @@ Friend Class WC_PaymentHeaderManager
 
         Try
             For Each obj As WelviNo.WC_PaymentHeader In objCollection
-                If obj.PaymentHeaderID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                If obj.PaymentHeaderID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataAccess.Connection, transaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsDirty
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccess.Connection, transaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsDeleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccess.Connection, transaction)
                 End Select
             Next
@@ -248,7 +248,7 @@ Friend Class WC_PaymentHeaderManager
             transaction.Commit()
 
             For Each obj As WelviNo.WC_PaymentHeader In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.IsOld
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As System.Exception
             WC_SQLTransaction.RollBackTransaction(transaction, ex)

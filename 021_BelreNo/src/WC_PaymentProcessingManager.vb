@@ -243,9 +243,9 @@ Public Class WC_PaymentProcessingManager
                 ' Only AES and TDES are accepted. Any other value throws, and the message is
                 ' returned without a row being written.
                 Select Case CreditCardTransaction.CardDeviceAlgorithm
-                    Case WC_CreditCardTransaction.CardDeviceAlgorithmEnum.EncryptionAES
+                    Case WC_CreditCardTransaction.CardDeviceAlgorithmEnum.AES
                         decryptedString = objIDTechEncryption.Decrypt(CreditCardTransaction.CardDeviceSerialNumber, CreditCardTransaction.CardDeviceEncryptedText, WC_EncryptionManager_IDTech.DeviceAlgorithm.AES)
-                    Case WC_CreditCardTransaction.CardDeviceAlgorithmEnum.EncryptionTDES
+                    Case WC_CreditCardTransaction.CardDeviceAlgorithmEnum.TDES
                         decryptedString = objIDTechEncryption.Decrypt(CreditCardTransaction.CardDeviceSerialNumber, CreditCardTransaction.CardDeviceEncryptedText, WC_EncryptionManager_IDTech.DeviceAlgorithm.TDES)
                     Case Else
                         Throw New Exception("CardDeviceAlgorithm property is needed and either not set or not recognized.")

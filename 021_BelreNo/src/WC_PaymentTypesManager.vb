@@ -193,7 +193,7 @@ Public Class WC_PaymentTypesManager
             WCExternalSystemMap.ExternalID = DepartmentID
             WCExternalSystemMap.ExternalIDType = WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeDeptID
             WCExternalSystemMap.WCID = PaymentTypeID
-            WCExternalSystemMap.WCIDType = WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.WCPaymentType
+            WCExternalSystemMap.WCIDType = WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType
             oWCExternalSystemMapManager.Insert(WCExternalSystemMap)
         End If
     End Sub
@@ -219,7 +219,7 @@ Public Class WC_PaymentTypesManager
             WCExternalSystemMap.ExternalID = LocationID
             WCExternalSystemMap.ExternalIDType = WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeLocationID
             WCExternalSystemMap.WCID = PaymentTypeID
-            WCExternalSystemMap.WCIDType = WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.WCPaymentType
+            WCExternalSystemMap.WCIDType = WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType
             oWCExternalSystemMapManager.Insert(WCExternalSystemMap)
         End If
     End Sub
@@ -240,18 +240,18 @@ Public Class WC_PaymentTypesManager
 
                 ' A zero ID always means insert, even when the object was marked Update or
                 ' Delete. Objects in any other state are skipped.
-                If obj.PaymentTypeID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.PaymentTypeID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' Inserted objects keep the ID assigned inside the transaction even if
                         ' it is later rolled back.
                         Insert(obj, DataAccess.Connection, trx)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccess.Connection, trx)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccess.Connection, trx)
                 End Select
             Next
@@ -261,7 +261,7 @@ Public Class WC_PaymentTypesManager
             ' the list, marked NewState.
             trx.Commit()
             For Each obj In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NewState
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
             Next
 
         Catch ex As Exception
@@ -543,7 +543,7 @@ Public Class WC_PaymentTypesManager
     ''' </summary>
     Public Function GetExternalReferenceToIntacctDepartmentForPaymentTypeID(ByVal PaymentTypeID As Integer) As WelviNo.WC_ExternalSystemMap
         Dim oWC_ExternalSystemMapManager As New WC_ExternalSystemMapManager
-        Dim oWC_ExternalSystemMapList As List(Of WelviNo.WC_ExternalSystemMap) = oWC_ExternalSystemMapManager.GetExternalSystemMapsFromWCIDs(New List(Of Integer) From {PaymentTypeID}, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.WCPaymentType,
+        Dim oWC_ExternalSystemMapList As List(Of WelviNo.WC_ExternalSystemMap) = oWC_ExternalSystemMapManager.GetExternalSystemMapsFromWCIDs(New List(Of Integer) From {PaymentTypeID}, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType,
                                                                        WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeDeptID)
         Dim oWC_ExternalSystemMap As WelviNo.WC_ExternalSystemMap = Nothing
         If Not oWC_ExternalSystemMapList Is Nothing AndAlso oWC_ExternalSystemMapList.Count > 0 Then
@@ -561,7 +561,7 @@ Public Class WC_PaymentTypesManager
     ''' </summary>
     Public Function GetExternalReferenceToIntacctLocationForPaymentTypeID(ByVal PaymentTypeID As Integer) As WelviNo.WC_ExternalSystemMap
         Dim oWC_ExternalSystemMapManager As New WC_ExternalSystemMapManager
-        Dim oWC_ExternalSystemMapList As List(Of WelviNo.WC_ExternalSystemMap) = oWC_ExternalSystemMapManager.GetExternalSystemMapsFromWCIDs(New List(Of Integer) From {PaymentTypeID}, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.WCPaymentType,
+        Dim oWC_ExternalSystemMapList As List(Of WelviNo.WC_ExternalSystemMap) = oWC_ExternalSystemMapManager.GetExternalSystemMapsFromWCIDs(New List(Of Integer) From {PaymentTypeID}, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType,
                                                                        WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeLocationID)
         Dim oWC_ExternalSystemMap As WelviNo.WC_ExternalSystemMap = Nothing
         If Not oWC_ExternalSystemMapList Is Nothing AndAlso oWC_ExternalSystemMapList.Count > 0 Then

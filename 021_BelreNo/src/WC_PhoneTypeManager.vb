@@ -100,18 +100,18 @@ Public Class WC_PhoneTypeManager
             For Each obj As WC_PhoneType In objCollection
                 'If it's NOT modified and NOT deleted but has NOT existed before (ID=0), THEN INSERT
                 If obj.PhoneTypeID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NotModifed_and_NotDeleted_and_DoesNotExistBefore
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 'Determine what to do to Database, based on the Object State.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NotModifed_and_NotDeleted_and_DoesNotExistBefore 'Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added 'Insert
                         Me.Insert(obj, objAccess.Connection, SqlTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modifed_and_NotDeleted_and_ExistBefore 'Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified 'Update
                         Me.Update(obj, objAccess.Connection, SqlTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted_and_ExistBefore 'Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed 'Delete
                         Me.Delete(obj, objAccess.Connection, SqlTrans)
 
                 End Select
@@ -124,7 +124,7 @@ Public Class WC_PhoneTypeManager
             ' before the failure keep the ID they received. Deleted objects remain in the list,
             ' marked as existing.
             For Each obj As WC_PhoneType In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NotModifed_and_NotDeleted_and_ExistBefore
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(SqlTrans, ex)

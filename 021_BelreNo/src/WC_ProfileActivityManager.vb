@@ -10,8 +10,8 @@ Public Class WC_ProfileActivityManager
     ''' Returns every row in the window with no paging and no role check, because RoleId keeps its
     ''' default of 0.
     ''' </summary>
-    Public Function GetProfileActivityList(ByVal ProfileID As Integer, ByVal DaysToShow As Integer, ByVal Keyword As String, Optional ByVal IncludeNonPublicActivity As Boolean = False) As List(Of WelviNo.WC_ProfileActivity)
-        Dim results As New List(Of WelviNo.WC_ProfileActivity)
+    Public Function GetProfileActivityList(ByVal ProfileID As Integer, ByVal DaysToShow As Integer, ByVal Keyword As String, Optional ByVal IncludeNonPublicActivity As Boolean = False) As List(Of TeltaTia.WC_ProfileActivity)
+        Dim results As New List(Of TeltaTia.WC_ProfileActivity)
 
         Dim sqlExpression As String = Nothing
         Dim activityData As New WC_Data("")
@@ -23,7 +23,7 @@ Public Class WC_ProfileActivityManager
 
             activityData.OpenDataReader(sqlExpression, CommandType.Text, Nothing)
             While activityData.DataReader.Read
-                Dim tmp As New WelviNo.WC_ProfileActivity
+                Dim tmp As New TeltaTia.WC_ProfileActivity
                 MapDataReaderToObject(activityData.DataReader, tmp)
                 tmp.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
 
@@ -45,8 +45,8 @@ Public Class WC_ProfileActivityManager
     ''' Paged and role-limited form of the feed. TotalRowCount returns the number of rows across all
     ''' pages, not just the rows returned.
     ''' </summary>
-    Public Function GetProfileActivityListLimited(ByVal ProfileID As Integer, ByVal DaysToShow As Integer, ByVal Keyword As String, ByVal Skip As Integer, ByVal Take As Integer, ByRef TotalRowCount As Integer, Optional ByVal IncludeNonPublicActivity As Boolean = False, Optional ByVal RoleId As Integer = 0) As List(Of WelviNo.WC_ProfileActivity)
-        Dim results As New List(Of WelviNo.WC_ProfileActivity)
+    Public Function GetProfileActivityListLimited(ByVal ProfileID As Integer, ByVal DaysToShow As Integer, ByVal Keyword As String, ByVal Skip As Integer, ByVal Take As Integer, ByRef TotalRowCount As Integer, Optional ByVal IncludeNonPublicActivity As Boolean = False, Optional ByVal RoleId As Integer = 0) As List(Of TeltaTia.WC_ProfileActivity)
+        Dim results As New List(Of TeltaTia.WC_ProfileActivity)
         TotalRowCount = 0
         Dim sqlExpression As String = Nothing
         Dim activityData As New WC_Data("")
@@ -58,7 +58,7 @@ Public Class WC_ProfileActivityManager
             activityData.OpenDataReader(sqlExpression, CommandType.Text, Nothing)
             Dim isFirstRecord As Boolean = True
             While activityData.DataReader.Read
-                Dim tmp As New WelviNo.WC_ProfileActivity
+                Dim tmp As New TeltaTia.WC_ProfileActivity
                 MapDataReaderToObject(activityData.DataReader, tmp)
                 tmp.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
 
@@ -391,7 +391,7 @@ allRecentDataCount_cte AS (
     ''' Each column is copied only when the reader has it, so result shapes with fewer columns still
     ''' map.
     ''' </summary>
-    Public Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As WelviNo.WC_ProfileActivity)
+    Public Sub MapDataReaderToObject(ByVal DataReader As SqlClient.SqlDataReader, ByVal obj As TeltaTia.WC_ProfileActivity)
         ' Load data reader values into object
 
         If WC_Data.DataReaderHasColumn("DatePosted", DataReader) = True Then

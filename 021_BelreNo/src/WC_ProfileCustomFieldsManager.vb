@@ -120,16 +120,16 @@ Public Class WC_ProfileCustomFieldsManager
                 ' inserted, whatever its marked state.
                 If obj.ID = 0 Then
                     ' This is just a safety catch in case the ObjectCollectionState was incorrectly set.
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewModified
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' UnModified objects produce no statement. Statements run in list order.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewModified
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -140,7 +140,7 @@ Public Class WC_ProfileCustomFieldsManager
 
             ' Reset the ObjectCollectionState so that all objects are left in an UnModified state.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.UnModified
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -123,21 +123,21 @@ Partial Public Class WC_ProfileManager
         Try
             For Each obj In objCollection
                 If obj.ProfileId = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Inserted
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Inserted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objTransaction)
                 End Select
             Next
             objTransaction.Commit()
             For Each obj In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.ChangeComplete
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTransaction, ex)

@@ -145,18 +145,18 @@ Public Class WC_ProfileRelationManager
             For Each obj As WC_ProfileRelation In objCollection
                 ' A row with RelationID 0 is always inserted, whatever state it was marked with,
                 ' including DeletedObject.
-                If obj.RelationID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                If obj.RelationID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                         Insert(obj, dataAccessLayer.Connection, tr)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ModifiedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 
                         Update(obj, dataAccessLayer.Connection, tr)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
 
                         Delete(obj, dataAccessLayer.Connection, tr)
 
@@ -168,7 +168,7 @@ Public Class WC_ProfileRelationManager
             tr.Commit()
 
             For Each obj As WC_ProfileRelation In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.SavedObject
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

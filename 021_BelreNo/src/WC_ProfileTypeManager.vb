@@ -110,14 +110,14 @@ Public Class WC_ProfileTypeManager
             For Each obj As WC_ProfileType In objCollection
                 ' An item with no key is always inserted, whatever state it was marked with,
                 ' including DeletedObject.
-                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.UpdatedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -125,7 +125,7 @@ Public Class WC_ProfileTypeManager
             For Each obj As WC_ProfileType In objCollection
                 ' States are reset only after the commit succeeds. On failure the items keep
                 ' their states and the list can be saved again.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(SQLTransactionObject, ex)

@@ -217,14 +217,14 @@ Public Class WC_PromoCodeManager
             For Each objItem As WC_PromoCode In objCollection
                 ' Only new objects can be uncommited, so we check for this and force the insert if it is so.
                 If objItem.PromoCodeID = 0 Then
-                    objItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.UncommittedChange
+                    objItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                 End If
                 Select Case objItem.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.UncommittedChange
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Insert(objItem)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(objItem)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ToBeDeleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(objItem)
                 End Select
             Next

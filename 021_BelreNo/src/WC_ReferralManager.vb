@@ -189,15 +189,15 @@ Public Class WC_ReferralManager
                 ' A ReferralID of 0 means the object was never inserted, so it is forced to Add
                 ' whatever state it held.
                 If obj.ReferralID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_Referral.WC_ObjectCollectionState.Add
+                    Case WC_Referral.WC_ObjectCollectionState.Added
                         Insert(obj, oData.Connection, oTransaction)
-                    Case WC_Referral.WC_ObjectCollectionState.Update
+                    Case WC_Referral.WC_ObjectCollectionState.Modified
                         Update(obj, oData.Connection, oTransaction)
-                    Case WC_Referral.WC_ObjectCollectionState.Delete
+                    Case WC_Referral.WC_ObjectCollectionState.Removed
                         Delete(obj, oData.Connection, oTransaction)
                 End Select
             Next
@@ -205,7 +205,7 @@ Public Class WC_ReferralManager
             oTransaction.Commit()
 
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_Referral.WC_ObjectCollectionState.Current
+                obj.ObjectCollectionState = WC_Referral.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(oTransaction, ex)

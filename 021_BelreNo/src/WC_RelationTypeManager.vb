@@ -121,15 +121,15 @@ Public Class WC_RelationTypeManager
             For Each obj As WC_RelationType In objCollection
                 ' An item with no key is always inserted, whatever state it was marked with,
                 ' including DeletedObject.
-                If obj.RelationTypeId = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                If obj.RelationTypeId = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 ' Items in NoChanges or any other state are skipped.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataAccessLayer.Connection, SQLTransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.UpdatedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessLayer.Connection, SQLTransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessLayer.Connection, SQLTransactionObject)
                 End Select
             Next
@@ -137,7 +137,7 @@ Public Class WC_RelationTypeManager
             ' States are reset only after the commit succeeds. On failure the items keep their
             ' states and the list can be saved again.
             For Each obj As WC_RelationType In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(SQLTransactionObject, ex)

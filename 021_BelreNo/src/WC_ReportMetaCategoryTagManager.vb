@@ -140,15 +140,15 @@ Public Class WC_ReportMetaCategoryTagManager
                 ' An ID of 0 marks a link that has never been stored, so it is inserted whatever
                 ' state it carried before.
                 If Obj.ID = 0 Then
-                    Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.New
+                    Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Items in any other state, such as NoAction, fall through and send no statement.
                 Select Case Obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.New
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(Obj, Data.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(Obj, Data.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(Obj, Data.Connection, TransactionObject)
                 End Select
             Next
@@ -158,7 +158,7 @@ Public Class WC_ReportMetaCategoryTagManager
             ' States are reset to NoAction only after the commit succeeds. When any statement
             ' fails, the loop is never reached and every item keeps its pending state.
             For Each Obj As WC_ReportMetaCategoryTag In objCollection
-                Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoAction
+                Obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

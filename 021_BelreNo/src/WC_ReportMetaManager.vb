@@ -173,15 +173,15 @@ Public Class WC_ReportMetaManager
                     ' An object with ReportID 0 is always inserted, whatever state it was marked
                     ' with.
                     If obj.ReportID = 0 Then
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Created
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                     End If
 
                     Select Case obj.ObjectCollectionState
-                        Case WC_DataStructureBase.WC_ObjectCollectionState.Created
+                        Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                             Insert(obj, .Connection, objTransaction)
-                        Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                        Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                             Update(obj, .Connection, objTransaction)
-                        Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                             Delete(obj, .Connection, objTransaction)
                     End Select
                 Next

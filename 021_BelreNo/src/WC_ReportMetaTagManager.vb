@@ -77,16 +77,16 @@ Public Class WC_ReportMetaTagManager
                 ' An ID of 0 means the row has never been stored, so it is inserted whatever state
                 ' was recorded. For example, an item marked Update with ID 0 becomes an insert.
                 If obj.ReportTagID = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Items in any other state, such as NoChange, are left untouched.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DB.Connection, transaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DB.Connection, transaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DB.Connection, transaction)
                 End Select
             Next
@@ -95,7 +95,7 @@ Public Class WC_ReportMetaTagManager
             ' States are reset only after the commit succeeds, so a failed save keeps them and the
             ' same list can be saved again.
             For Each obj As WelviNo.WC_ReportMetaTag In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

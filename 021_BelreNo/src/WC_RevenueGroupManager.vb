@@ -8,13 +8,13 @@ Imports System.Data.SqlClient
 Public Class WC_RevenueGroupManager
 
     Private mobj_RevenueGroup As New DataTable("RevenueGroup")
-    Private mcol_RevenueGroupCollection As New ObservableCollection(Of WelviNo.WC_RevenueGroup)
+    Private mcol_RevenueGroupCollection As New ObservableCollection(Of TeltaTia.WC_RevenueGroup)
 
     ''' <summary>
     ''' Stamps ChangedBy and both dates, then writes the key returned by ExecuteInsertCommand back
     ''' into obj.RevenueGroupID. Without a connection the insert runs outside any transaction.
     ''' </summary>
-    Public Sub Insert(ByVal obj As WelviNo.WC_RevenueGroup, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
+    Public Sub Insert(ByVal obj As TeltaTia.WC_RevenueGroup, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
         obj.ChangedBy = WC_ApplicationManager.ApplicationInstance.WC_Username
         ' Converting to text and back drops the fraction of a second. For example, 14:05:09.734 is
         ' stored as 14:05:09.
@@ -47,7 +47,7 @@ Public Class WC_RevenueGroupManager
     ''' Every column is rewritten from obj, DateCreated included, so obj must carry the value loaded
     ''' from the table. Rows are matched on RevenueGroupID only.
     ''' </summary>
-    Public Sub Update(ByVal obj As WelviNo.WC_RevenueGroup, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
+    Public Sub Update(ByVal obj As TeltaTia.WC_RevenueGroup, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
         obj.ChangedBy = WC_ApplicationManager.ApplicationInstance.WC_Username
         obj.DateChanged = CDate(DateTime.Now.ToString)
 
@@ -70,7 +70,7 @@ Public Class WC_RevenueGroupManager
     ''' <summary>
     ''' Only RevenueGroupID is read from obj; the other fields may be empty.
     ''' </summary>
-    Public Sub Delete(ByVal obj As WelviNo.WC_RevenueGroup, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
+    Public Sub Delete(ByVal obj As TeltaTia.WC_RevenueGroup, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing)
 
         Try
             Dim Sql As String
@@ -94,7 +94,7 @@ Public Class WC_RevenueGroupManager
     ''' modified or deleted are skipped. Nothing is committed unless every item succeeds, and any
     ''' exception goes to RollBackTransaction.
     ''' </summary>
-    Public Sub Save(ByVal objCollection As ObservableCollection(Of WelviNo.WC_RevenueGroup))
+    Public Sub Save(ByVal objCollection As ObservableCollection(Of TeltaTia.WC_RevenueGroup))
         Dim mobj_WCData As New WC_Data("")
         mobj_WCData.Connection.Open()
 
@@ -103,20 +103,20 @@ Public Class WC_RevenueGroupManager
         Dim mobj_SQLTransaction As SqlTransaction = mobj_WCData.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
 
         Try
-            Dim Obj As WelviNo.WC_RevenueGroup
+            Dim Obj As TeltaTia.WC_RevenueGroup
             For Each Obj In objCollection
 
                 'Restore the state to NEW sometime the data can be deleted and this will be ignored because the state is set to DELETED but the ID is 0
                 If Obj.RevenueGroupID = 0 Then
-                    Obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.WCNew
+                    Obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case Obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.WCNew
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(Obj, mobj_WCData.Connection, mobj_SQLTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.WCModified
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(Obj, mobj_WCData.Connection, mobj_SQLTransaction)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.WCDeleted
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(Obj, mobj_WCData.Connection, mobj_SQLTransaction)
                 End Select
             Next
@@ -140,7 +140,7 @@ Public Class WC_RevenueGroupManager
         Try
             Dim Row As DataRow
             For Each Row In Table.Rows
-                Dim Obj As New WelviNo.WC_RevenueGroup
+                Dim Obj As New TeltaTia.WC_RevenueGroup
                 If Row.RowState <> DataRowState.Unchanged Then
                     If Row.RowState = DataRowState.Deleted Then
                         ' A deleted row's current values cannot be read, so the key must come from
@@ -197,11 +197,11 @@ Public Class WC_RevenueGroupManager
         End Get
     End Property
 
-    Public Property RevenueGroupCollection() As ObservableCollection(Of WelviNo.WC_RevenueGroup)
+    Public Property RevenueGroupCollection() As ObservableCollection(Of TeltaTia.WC_RevenueGroup)
         Get
             Return mcol_RevenueGroupCollection
         End Get
-        Set(ByVal value As ObservableCollection(Of WelviNo.WC_RevenueGroup))
+        Set(ByVal value As ObservableCollection(Of TeltaTia.WC_RevenueGroup))
             mcol_RevenueGroupCollection = value
         End Set
     End Property
@@ -231,7 +231,7 @@ Public Class WC_RevenueGroupManager
             mobj_WCData.Dispose()
         End Try
     End Sub
-    Public Sub FillRevenueGroupCollection(ByVal Collection As ObservableCollection(Of WelviNo.WC_RevenueGroup))
+    Public Sub FillRevenueGroupCollection(ByVal Collection As ObservableCollection(Of TeltaTia.WC_RevenueGroup))
         Dim mobj_WCData As New WC_Data("")
         Try
             Dim Sql As String
@@ -240,7 +240,7 @@ Public Class WC_RevenueGroupManager
             ' Items are appended to the given collection without clearing it. A null in any column
             ' throws on conversion.
             Do While mobj_WCData.DataReader.Read = True
-                Dim NewObj As New WelviNo.WC_RevenueGroup
+                Dim NewObj As New TeltaTia.WC_RevenueGroup
                 NewObj.RevenueGroupID = CInt(mobj_WCData.DataReader.Item("RevenueGroupID"))
                 NewObj.RevenueGroup = CStr(mobj_WCData.DataReader.Item("RevenueGroup"))
                 NewObj.Descr = CStr(mobj_WCData.DataReader.Item("Descr"))

@@ -234,13 +234,13 @@ Public Class WC_RevenueItemManager
             For Each obj As WC_RevenueItem In objCollection
                 ' An item whose ItemNum is 0 is always inserted, even if its state says modified
                 ' or deleted. ItemNum 0 therefore means "not stored yet" throughout Save.
-                If obj.ItemNum = 0 Then obj.ObjectCollectionState = WC_RevenueItem.WC_ObjectCollectionState.NewState
+                If obj.ItemNum = 0 Then obj.ObjectCollectionState = WC_RevenueItem.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_RevenueItem.WC_ObjectCollectionState.NewState
+                    Case WC_RevenueItem.WC_ObjectCollectionState.Added
                         Insert(obj, db.Connection, SQLTransObject)
-                    Case WC_RevenueItem.WC_ObjectCollectionState.ModifiedState
+                    Case WC_RevenueItem.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, SQLTransObject)
-                    Case WC_RevenueItem.WC_ObjectCollectionState.DeletedState
+                    Case WC_RevenueItem.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, SQLTransObject)
                 End Select
             Next
@@ -251,7 +251,7 @@ Public Class WC_RevenueItemManager
                 ' States are reset to NoChange only after Commit succeeds. If any step or the
                 ' commit fails, the items keep their states, so the same collection can be passed
                 ' to Save again.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChangeState
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(SQLTransObject, ex)

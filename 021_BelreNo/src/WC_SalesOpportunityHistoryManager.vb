@@ -85,17 +85,17 @@ Public Class WC_SalesOpportunityHistoryManager
                 ' so an unsaved object marked Update or Delete becomes an Insert instead of an
                 ' update that matches no row.
                 If obj.SalesHistoryID = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Any state other than Add, Update or Delete is skipped, so the object is not
                 ' written but is still marked Stored after the commit.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, db.Connection, TransactionObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, db.Connection, TransactionObject)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, db.Connection, TransactionObject)
                 End Select
             Next
@@ -107,7 +107,7 @@ Public Class WC_SalesOpportunityHistoryManager
             ' keeps its pending state and the batch can be saved again. Deleted objects are marked
             ' Stored too, even though their rows are gone.
             For Each storedObj As WelviNo.WC_SalesOpportunityHistory In objCollection
-                storedObj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Stored
+                storedObj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' The exception is handed to RollBackTransaction, and what reaches the caller after

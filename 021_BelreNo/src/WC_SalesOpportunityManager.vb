@@ -216,15 +216,15 @@ Public Class WC_SalesOpportunityManager
                 ' A SalesID of 0 means the record has never been stored, so it is treated as an
                 ' Add whatever state it was given. An object with SalesID 0 marked Modify or
                 ' Delete is inserted.
-                If obj.SalesID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+                If obj.SalesID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objSQLTransaction)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modify
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objSQLTransaction)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objSQLTransaction)
 
                 End Select
@@ -235,7 +235,7 @@ Public Class WC_SalesOpportunityManager
             ' States are reset only after Commit succeeds. If anything fails, each object keeps
             ' its Add, Modify or Delete state, so a later Save repeats the same operations.
             For Each obj As WC_SalesOpportunity In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unmodified
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception
@@ -263,13 +263,13 @@ Public Class WC_SalesOpportunityManager
             For Each obj As WC_SalesOpportunity In objCollection
                 ' A SalesID of 0 forces an Add here too, ahead of any Modify or Delete state,
                 ' because there is no stored row to change or remove.
-                If obj.SalesID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+                If obj.SalesID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objSQLTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modify
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objSQLTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objSQLTransaction)
 
                 End Select

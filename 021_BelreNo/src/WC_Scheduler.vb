@@ -10,7 +10,7 @@ Public Class WC_Scheduler
     Public Shared Sub InitializeScheduler()
         Try
             _schedulerFactory = New Impl.StdSchedulerFactory(GetSchedulerProperties())
-            _scheduler = _schedulerFactory.GetScheduler()
+            _scheduler = _schedulerFactory.GetScheduler().GetAwaiter().GetResult()
         Catch ex As Exception
             ' The error is logged and not rethrown, so callers see a Nothing scheduler rather than
             ' an exception.
@@ -33,8 +33,8 @@ Public Class WC_Scheduler
         ' ScheduleJob throws if a job with this key is already stored, so the check lets this be
         ' called on every start. If the key exists, the trigger passed here is ignored and the
         ' stored job keeps its original trigger.
-        If Not GetScheduler.CheckExists(objJob.Key) Then
-            GetScheduler.ScheduleJob(objJob, objTrigger)
+        If Not GetScheduler.CheckExists(objJob.Key).GetAwaiter().GetResult() Then
+            GetScheduler.ScheduleJob(objJob, objTrigger).GetAwaiter().GetResult()
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class WC_Scheduler
             ' gives "_Quartz_Members".
             objReturn("quartz.scheduler.instanceName") = "_Quartz_" & WC_ApplicationManager.ApplicationInstance.InitialCatalog
 
-            objReturn("quartz.threadPool.type") = "Quartz.Simpl.SimpleThreadPool, Quartz"
+            objReturn("quartz.threadPool.type") = "Quartz.Simpl.DefaultThreadPool, Quartz"
             ' At most 10 jobs can run at the same time.
             objReturn("quartz.threadPool.threadCount") = "10"
             ' Read as a System.Threading.ThreadPriority value, where 2 is Normal.
@@ -75,7 +75,12 @@ End Class
 <DisallowConcurrentExecution(), PersistJobDataAfterExecution()> _
 Public Class WC_JobSchedulerJob_TestEmail
     Implements IJob
-    Public Sub Execute(context As IJobExecutionContext) Implements IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(context As IJobExecutionContext)
         Try
             WC_JobSchedulerManager.LogSchedulerAction("Executing Test Email Job", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info, Nothing)
 
@@ -112,7 +117,12 @@ End Class
 <DisallowConcurrentExecution(), PersistJobDataAfterExecution()> _
 Public Class WC_JobSchedulerJob_UpdateMasterPageThemes
     Implements IJob
-    Public Sub Execute(context As IJobExecutionContext) Implements IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(context As IJobExecutionContext)
 
     End Sub
 End Class
@@ -120,7 +130,12 @@ End Class
 <DisallowConcurrentExecution(), PersistJobDataAfterExecution()> _
 Public Class WC_JobSchedulerJob_SocialMediaPostOfflineItems
     Implements IJob
-    Public Sub Execute(context As IJobExecutionContext) Implements IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(context As IJobExecutionContext)
         Try
             WC_JobSchedulerManager.LogSchedulerAction("Executing Social Media Offline Postings", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info, Nothing)
 
@@ -151,7 +166,12 @@ End Class
 <DisallowConcurrentExecution(), PersistJobDataAfterExecution()> _
 Public Class WC_JobSchedulerJob_CVENTIntegration
     Implements IJob
-    Public Sub Execute(context As IJobExecutionContext) Implements IJob.Execute
+    Private Function IJob_Execute(context As Quartz.IJobExecutionContext) As Task Implements Quartz.IJob.Execute
+        Execute(context)
+        Return Task.CompletedTask
+    End Function
+
+    Public Sub Execute(context As IJobExecutionContext)
         Try
             WC_JobSchedulerManager.LogSchedulerAction("Executing CVENT Integration", WC_JobSchedulerManager.WC_JobScheduler_LogType.Info, context.JobDetail.JobDataMap)
 

@@ -111,17 +111,17 @@ End Sub
                 ' An item with no SocialMediaID has never been stored, so it is inserted
                 ' whatever state it was given, even Delete.
                 If obj.SocialMediaID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
                     ' Passing this connection and transaction makes each call join the batch
                     ' instead of opening its own connection.
-                    Case WC_SocialMedia.WC_ObjectCollectionState.Insert
+                    Case WC_SocialMedia.WC_ObjectCollectionState.Added
                         Me.Insert(obj, objData.Connection, objTransaction)
-                    Case WC_SocialMedia.WC_ObjectCollectionState.Update
+                    Case WC_SocialMedia.WC_ObjectCollectionState.Modified
                         Me.Update(obj, objData.Connection, objTransaction)
-                    Case WC_SocialMedia.WC_ObjectCollectionState.Delete
+                    Case WC_SocialMedia.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, objData.Connection, objTransaction)
                 End Select
             Next
@@ -131,7 +131,7 @@ End Sub
             objTransaction.Commit()
 
             For Each obj As WC_SocialMedia In objCollection
-                obj.ObjectCollectionState = WC_SocialMedia.WC_ObjectCollectionState.None
+                obj.ObjectCollectionState = WC_SocialMedia.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

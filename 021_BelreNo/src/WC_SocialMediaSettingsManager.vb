@@ -140,21 +140,21 @@ Public Class WC_SocialMediaSettingsManager
                 ' first is inserted and the second becomes Changed and updates that row.
                 If HasSocialMediaSetting(obj.SettingName, objData.Connection, objSqlTransaction) = False Then
                     obj.ID = 0
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Else
                     ' Any existing row not marked for delete is rewritten, whatever state the
                     ' caller set. A name with no row is always treated as new and gets ID 0 before
                     ' Insert sets it.
-                    If Not obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDelete Then
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    If Not obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed Then
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     End If
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objSqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objSqlTransaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDelete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objSqlTransaction)
                 End Select
             Next
@@ -162,7 +162,7 @@ Public Class WC_SocialMediaSettingsManager
             ' the NewObject or Changed states set above.
             objSqlTransaction.Commit()
             For Each obj As WC_SocialMediaSetting In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Clean
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objSqlTransaction, ex)

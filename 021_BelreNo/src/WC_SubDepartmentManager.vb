@@ -53,19 +53,19 @@ Public Class WC_SubDepartmentManager
         Dim Tran As SqlClient.SqlTransaction = MyWCData.Connection.BeginTransaction(IsolationLevel.ReadUncommitted)
         Try
             For Each obj As WC_SubDepartment In objCollection
-                If obj.SubDepartmentID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.SubDepartmentID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, MyWCData.Connection, Tran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, MyWCData.Connection, Tran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, MyWCData.Connection, Tran)
                 End Select
             Next
             Tran.Commit()
             For Each obj As WC_SubDepartment In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.AllProcessingComplete
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Tran, ex)

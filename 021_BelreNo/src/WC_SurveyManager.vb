@@ -119,13 +119,13 @@ Public Class WC_SurveyManager
             For Each obj As WC_Survey In objCollection
                 ' An ID of zero always forces an insert, whatever state the object carries, so a
                 ' new survey marked as deleted or modified is still inserted.
-                If obj.SurveyID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.AddedObject
+                If obj.SurveyID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.AddedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, dbData.Connection, SqlTrans)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ModifiedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, dbData.Connection, SqlTrans)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, dbData.Connection, SqlTrans)
                 End Select
             Next
@@ -135,7 +135,7 @@ Public Class WC_SurveyManager
             SqlTrans.Commit()
 
             For Each obj As WC_Survey In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

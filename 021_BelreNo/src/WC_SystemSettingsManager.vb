@@ -337,20 +337,20 @@ Partial Public Class WC_SystemSettingsManager
                 ' therefore has to carry ID 0 to be inserted.
                 If obj.ID = 0 Then
                     'Ensure that the screen did not try to set an ID of 0 and still flag it for edit or delete
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.state_Insert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Every operation runs on the same connection and transaction. An Update later in
                 ' the list can therefore see a row inserted earlier in the same call.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.state_Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DataAccessLayer.Connection, SQLTransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.state_Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessLayer.Connection, SQLTransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.state_Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessLayer.Connection, SQLTransactionObject)
                     ' Objects left in state_None are skipped, so loaded settings that were not
                     ' edited cost no SQL.
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.state_None
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
                         'Do nothing, no action was executed on this particular object
                 End Select
             Next
@@ -362,7 +362,7 @@ Partial Public Class WC_SystemSettingsManager
             ' States are reset to state_None only after a successful commit. A second Save of the
             ' same list then does nothing unless objects are flagged again.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.state_None
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -312,7 +312,7 @@ WHERE Listing_ListingID &lt;&gt; 0 AND Listing_Active = 1 AND Listing_WebListing
                        ' RedirectURL is not passed through UrlDecode, unlike URL, so the target
                        ' keeps the converted form.
                        URLItem.RedirectURL = "/" & ProperDisplayName & "-" & ListingID
-                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ListingRedirect
+                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                        URLItem.ObjectID = ListingID
                        URLItem.ProfileID = ProfileID
                        URLs.Add(URLItem)
@@ -324,7 +324,7 @@ WHERE Listing_ListingID &lt;&gt; 0 AND Listing_Active = 1 AND Listing_WebListing
                        URLItem2.URL = "/" & Category & "/" & ProperDisplayName
                        URLItem2.URL = UrlDecode(URLItem2.URL)
                        URLItem2.RedirectURL = "/" & Category & "/" & ProperDisplayName & "-" & ListingID
-                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ListingRedirect
+                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                        URLItem2.ObjectID = ListingID
                        URLItem2.ProfileID = ProfileID
                        URLs.Add(URLItem2)
@@ -336,7 +336,7 @@ WHERE Listing_ListingID &lt;&gt; 0 AND Listing_Active = 1 AND Listing_WebListing
                        URLItem3.URL = "/" & Category & "/" & SubCategory & "/" & ProperDisplayName
                        URLItem3.URL = UrlDecode(URLItem3.URL)
                        URLItem3.RedirectURL = "/" & Category & "/" & SubCategory & "/" & ProperDisplayName & "-" & ListingID
-                       URLItem3.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ListingRedirect
+                       URLItem3.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                        URLItem3.ObjectID = ListingID
                        URLItem3.ProfileID = ProfileID
                        URLs.Add(URLItem3)
@@ -388,7 +388,7 @@ FROM ListingCategory
                    If Category <> "" And Category <> CurrentCategory Then
                        URLItem.URL = "/" & Category
                        URLItem.URL = UrlDecode(URLItem.URL)
-                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategoryPage
+                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategory
                        URLItem.ObjectID = CategoryID
                        ' Results entries never set ProfileID.
                        URLs.Add(URLItem)
@@ -400,7 +400,7 @@ FROM ListingCategory
                        Dim URLItem2 As New WC_SystemURLCacheItem
                        URLItem2.URL = "/" & Category & "/" & SubCategory
                        URLItem2.URL = UrlDecode(URLItem2.URL)
-                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsSubCategoryPage
+                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategorySubcategory
                        URLItem2.ObjectID = SubCategoryID
                        URLs.Add(URLItem2)
                    End If
@@ -453,7 +453,7 @@ FROM EventList
 
                        URLItem2.URL = "/Events/" & EventName & "-" & EventID.ToString & "/Register"
                        URLItem2.URL = UrlDecode(URLItem2.URL)
-                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegister
+                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistration
                        URLItem2.ObjectID = EventID
                        URLItem2.ProfileID = ProfileID
                        URLs.Add(URLItem2)

@@ -222,15 +222,15 @@ Public Class WC_TaskManager
             For Each obj As WC_Task In objCollection
                 'Error Correct
                 If obj.TaskId = 0 Then
-                    obj.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.AddedNew
+                    obj.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.Added
                 End If
                 ' Tasks in any state other than these three, Collected included, are passed over.
                 Select Case obj.ObjectCollectionState
-                    Case WC_Task.WC_ObjectCollectionState.AddedNew
+                    Case WC_Task.WC_ObjectCollectionState.Added
                         Insert(obj, obj_Data.Connection, obj_Transaction)
-                    Case WC_Task.WC_ObjectCollectionState.Changed
+                    Case WC_Task.WC_ObjectCollectionState.Modified
                         Update(obj, obj_Data.Connection, obj_Transaction)
-                    Case WC_Task.WC_ObjectCollectionState.FlaggedForDeletion
+                    Case WC_Task.WC_ObjectCollectionState.Removed
                         Delete(obj, obj_Data.Connection, obj_Transaction)
                 End Select
             Next
@@ -243,7 +243,7 @@ Public Class WC_TaskManager
             ' States are reset only after a successful commit, so a failed save leaves every task
             ' in the state it had before.
             For Each obj As WC_Task In objCollection
-                obj.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.Collected
+                obj.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(obj_Transaction, ex)
@@ -297,8 +297,8 @@ Public Class WC_TaskManager
             Return mobj_TaskHours.DefaultView
         End Get
     End Property
-    Public Function GetTaskKeywordQuickSearchResults(ByVal Keyword As String) As List(Of WelviNo.WC_Task)
-        Dim objResults As New List(Of WelviNo.WC_Task)
+    Public Function GetTaskKeywordQuickSearchResults(ByVal Keyword As String) As List(Of TeltaTia.WC_Task)
+        Dim objResults As New List(Of TeltaTia.WC_Task)
         Dim TaskIDs As New System.Collections.Generic.List(Of Integer)
         Dim obj_Data As New WC_Data("")
         obj_Data.SetCommandTimeout(90)
@@ -347,7 +347,7 @@ Public Class WC_TaskManager
     ''' Loads one task with its joined profile, project, user and department names. Hours is the
     ''' TasksUserTime sum, as in GetTaskList.
     ''' </summary>
-    Public Shared Function GetTask(ByVal TaskID As Integer) As WelviNo.WC_Task
+    Public Shared Function GetTask(ByVal TaskID As Integer) As TeltaTia.WC_Task
         Dim obj As New WC_Task
         Dim obj_Data As New WC_Data("")
         Try
@@ -1450,9 +1450,9 @@ Public Class WC_TaskManager
         Dim objProjectMgr As New WC_ProjectManager
         'Create Contacts On Task Close For Those That Requires It - As A Log Of Completed Activity:
         '***********************************************************************************
-        For Each objTaskRow As WelviNo.WC_Task In Collection
+        For Each objTaskRow As TeltaTia.WC_Task In Collection
             ' Deleted and unchanged tasks never produce contact rows or notices.
-            If objTaskRow.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.Changed Or objTaskRow.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.AddedNew Then
+            If objTaskRow.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.Modified Or objTaskRow.ObjectCollectionState = WC_Task.WC_ObjectCollectionState.Added Then
                 ' Closed is tested, not a change to Closed. Each save that marks an already closed
                 ' task Changed writes another contact row. Only tasks tied to a profile get one.
                 If objTaskRow.ProfileID > 0 AndAlso objTaskRow.CreateContactOnClose = True AndAlso objTaskRow.Closed = True Then

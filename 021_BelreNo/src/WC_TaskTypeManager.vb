@@ -105,9 +105,9 @@ Public Class WC_TaskTypeManager
         Select Case item.ObjectCollectionState
           Case WC_DataStructureBase.WC_ObjectCollectionState.Added
             Me.Insert(item, oConnection.Connection, oTransactionObject)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Changed
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
             Me.Update(item, oConnection.Connection, oTransactionObject)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
             Me.Delete(item, oConnection.Connection, oTransactionObject)
         End Select
       Next

@@ -128,9 +128,9 @@ Public Class WC_TasksUserTimeManager
         Select Case item.ObjectCollectionState
           Case WC_DataStructureBase.WC_ObjectCollectionState.Added
             Me.Insert(DirectCast(item, WC_TasksUserTime), oConnection.Connection, oTransactionObject)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Changed
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
             Me.Update(DirectCast(item, WC_TasksUserTime), oConnection.Connection, oTransactionObject)
-          Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+          Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
             Me.Delete(DirectCast(item, WC_TasksUserTime), oConnection.Connection, oTransactionObject)
         End Select
       Next

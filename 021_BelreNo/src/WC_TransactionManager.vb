@@ -102,14 +102,14 @@ Public Class WC_TransactionManager
                 ' A TransactionID of 0 always means Insert, even when the object is marked Update
                 ' or Delete.
                 If obj.TransactionID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, objData.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, objData.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, objData.Connection, Transaction)
                 End Select
             Next
@@ -117,7 +117,7 @@ Public Class WC_TransactionManager
             ' keep their states, so the same list can be saved again.
             Transaction.Commit()
             For Each obj As WC_Transaction In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unmodified
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As System.Exception
             WC_SQLTransaction.RollBackTransaction(Transaction, ex)

@@ -1499,7 +1499,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
 
 
                 Select Case WC_SystemURLCacheItem.SystemURLType
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingNameFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingName
                         If urlArray.Length > 2 Then
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/external/wcpages/v12/directory/listing.aspx", "listingid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
@@ -1507,7 +1507,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/" & mstr_PathFromRootToPagesFolder & "/wcdirectory/results/listing.aspx", "listingid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
                         End If
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.CategoryAndListingNameFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategoryName
                         If urlArray.Length > 3 Then
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/external/wcpages/v12/directory/listing.aspx", "listingid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
@@ -1515,7 +1515,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/" & mstr_PathFromRootToPagesFolder & "/wcdirectory/results/listing.aspx", "listingid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
                         End If
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.CategoryAndSubCategoryAndListingNameFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategorySubcategoryName
                         If urlArray.Length > 4 Then
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/external/wcpages/v12/directory/listing.aspx", "listingid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
@@ -1523,7 +1523,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/" & mstr_PathFromRootToPagesFolder & "/wcdirectory/results/listing.aspx", "listingid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
                         End If
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.CategoryFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategory
                         If urlArray.Length > 2 Then
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/external/wcpages/v12/directory/results.aspx", "categoryid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
@@ -1534,7 +1534,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
 
                         Dim strAdKeyword As String = GetCategoryName(WC_SystemURLCacheItem.ObjectID)
                         ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL(ReWritingPath, "adkeyword", strAdKeyword)
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.SubCategoryFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategorySubcategory
                         If urlArray.Length > 3 Then
                             ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL("~/external/wcpages/v12/directory/results.aspx", "subcategoryid", WC_SystemURLCacheItem.ObjectID.ToString)
                             mbol_ReWriteFound = True
@@ -1544,7 +1544,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         End If
                         Dim strAdKeyword As String = GetSubCategoryName(WC_SystemURLCacheItem.ObjectID)
                         ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL(ReWritingPath, "adkeyword", strAdKeyword)
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventDetailFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsDetail
                         ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL(mstr_V12DynamicPageURL, "eventid", WC_SystemURLCacheItem.ObjectID.ToString)
 
                         If mstr_EventDetailPageURL = "/atlas/" Then
@@ -1554,7 +1554,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         End If
 
                         mbol_ReWriteFound = True
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventRegistrationPageFound
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistration
                         If mstr_EventRegistrationPageURL = "/atlas/" Then
                             Dim NewRegistrationURL As String = "https://" & System.Web.HttpContext.Current.Request.Url.DnsSafeHost & mstr_EventRegistrationPageURL & currentRequestPath
                             System.Web.HttpContext.Current.Response.Redirect(NewRegistrationURL)
@@ -1563,7 +1563,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         ReWritingPath = WC_QueryStringHelper.AppendQueryStringParameterToURL(mstr_V12DynamicPageURL, "eventid", WC_SystemURLCacheItem.ObjectID.ToString)
                         mbol_ReWriteFound = True
 
-                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.LegacyRedirect
+                    Case WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                         If System.Web.HttpContext.Current IsNot Nothing Then
                             Dim _context As HttpContext = System.Web.HttpContext.Current
                             Dim legacyRedirectPath = "http://" & _context.Request.Url.Host.Replace("/", "") & WC_SystemURLCacheItem.RedirectURL
@@ -1835,7 +1835,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                                     Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
                                     WC_SystemURLCacheItem.URL = currentRequestPath
                                     WC_SystemURLCacheItem.ObjectID = EventID
-                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventDetailFound
+                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsDetail
                                     WC_SystemURLCacheItem.ProfileID = WC_EventManager.GetProfileIDForEventID(EventID)
                                     WC_SystemURLCacheManager.Insert(WC_SystemURLCacheItem)
                                 End If
@@ -1860,7 +1860,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                                     Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
                                     WC_SystemURLCacheItem.URL = currentRequestPath
                                     WC_SystemURLCacheItem.ObjectID = EventID
-                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventRegistrationPageFound
+                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistration
                                     WC_SystemURLCacheItem.ProfileID = WC_EventManager.GetProfileIDForEventID(EventID)
                                     WC_SystemURLCacheManager.Insert(WC_SystemURLCacheItem)
 
@@ -1881,7 +1881,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                                     Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
                                     WC_SystemURLCacheItem.URL = currentRequestPath
                                     WC_SystemURLCacheItem.ObjectID = EventID
-                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventRegistrationSummaryPageFound
+                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistrationSummary
                                     WC_SystemURLCacheItem.ProfileID = WC_EventManager.GetProfileIDForEventID(EventID)
                                     WC_SystemURLCacheManager.Insert(WC_SystemURLCacheItem)
 
@@ -1899,7 +1899,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                                     Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
                                     WC_SystemURLCacheItem.URL = currentRequestPath
                                     WC_SystemURLCacheItem.ObjectID = FormsID
-                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.FormsPageFound
+                                    WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.FormViewer
                                     WC_SystemURLCacheManager.Insert(WC_SystemURLCacheItem)
                                 End If
                             End If
@@ -2901,11 +2901,11 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                             Dim WC_SystemURLCacheItem As New WelviNo.WC_SystemURLCacheItem
                             WC_SystemURLCacheItem.URL = Path
                             If strCategorySubCategoryAndListingPath.ToLower.EndsWith("/details") Then
-                                WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventDetailFound
+                                WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsDetail
                             ElseIf strCategorySubCategoryAndListingPath.ToLower.EndsWith("/register") Then
-                                WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventRegistrationPageFound
+                                WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistration
                             Else
-                                WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventRegistrationSummaryPageFound
+                                WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistrationSummary
                             End If
                             WC_SystemURLCacheItem.ObjectID = EventID
                             WC_SystemURLCacheItem.ProfileID = 0 'this is being hardcoded as 0 so it will get loaded in the cache query on the server for all the profiles so
@@ -2936,7 +2936,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                             'Add To Cache
                             Dim WC_SystemURLCacheItem As New WelviNo.WC_SystemURLCacheItem
                             WC_SystemURLCacheItem.URL = Path
-                            WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.CategoryAndSubCategoryAndListingNameFound
+                            WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategorySubcategoryName
                             WC_SystemURLCacheItem.ObjectID = CurrentMapCheck
                             WC_SystemURLCacheItem.ProfileID = WC_ListingManager.GetProfileIDFromListingID(CurrentMapCheck)
                             Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
@@ -2954,7 +2954,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                             Next i
                             strOldLandingPageURL &= ("-" & (CurrentMapCheck * -1))
                             WC_SystemURLCacheItem.RedirectURL = strOldLandingPageURL
-                            WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.LegacyRedirect
+                            WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                             WC_SystemURLCacheItem.ObjectID = (-1 * CurrentMapCheck)
                             WC_SystemURLCacheItem.ProfileID = WC_ListingManager.GetProfileIDFromListingID(-1 * CurrentMapCheck)
                             Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
@@ -2986,7 +2986,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         'Add To Cache
                         Dim WC_SystemURLCacheItem As New WelviNo.WC_SystemURLCacheItem
                         WC_SystemURLCacheItem.URL = Path
-                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.CategoryAndListingNameFound
+                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategoryName
                         WC_SystemURLCacheItem.ObjectID = CurrentMapCheck
                         WC_SystemURLCacheItem.ProfileID = WC_ListingManager.GetProfileIDFromListingID(CurrentMapCheck)
                         Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
@@ -3003,7 +3003,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         Next i
                         strOldLandingPageURL &= ("-" & (CurrentMapCheck * -1))
                         WC_SystemURLCacheItem.RedirectURL = strOldLandingPageURL
-                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.LegacyRedirect
+                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                         WC_SystemURLCacheItem.ObjectID = (-1 * CurrentMapCheck)
                         WC_SystemURLCacheItem.ProfileID = WC_ListingManager.GetProfileIDFromListingID(-1 * CurrentMapCheck)
                         Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
@@ -3034,7 +3034,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         'Add To Cache
                         Dim WC_SystemURLCacheItem As New WelviNo.WC_SystemURLCacheItem
                         WC_SystemURLCacheItem.URL = Path
-                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingNameFound
+                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingName
                         WC_SystemURLCacheItem.ObjectID = CurrentMapCheck
                         WC_SystemURLCacheItem.ProfileID = WC_ListingManager.GetProfileIDFromListingID(CurrentMapCheck)
                         Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
@@ -3052,7 +3052,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         Next i
                         strOldLandingPageURL &= ("-" & (CurrentMapCheck * -1))
                         WC_SystemURLCacheItem.RedirectURL = strOldLandingPageURL
-                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.LegacyRedirect
+                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Redirect
                         WC_SystemURLCacheItem.ObjectID = (-1 * CurrentMapCheck)
                         WC_SystemURLCacheItem.ProfileID = WC_ListingManager.GetProfileIDFromListingID(-1 * CurrentMapCheck)
                         Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
@@ -3113,7 +3113,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         'Add To Cache
                         Dim WC_SystemURLCacheItem As New WelviNo.WC_SystemURLCacheItem
                         WC_SystemURLCacheItem.URL = Path
-                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.CategoryFound
+                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategory
                         WC_SystemURLCacheItem.ObjectID = intLevelOne
                         Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
                         WC_SystemURLCacheManager.Insert(WC_SystemURLCacheItem)
@@ -3142,7 +3142,7 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
                         'Add To Cache
                         Dim WC_SystemURLCacheItem As New WelviNo.WC_SystemURLCacheItem
                         WC_SystemURLCacheItem.URL = Path
-                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.SubCategoryFound
+                        WC_SystemURLCacheItem.SystemURLType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ResultsCategorySubcategory
                         WC_SystemURLCacheItem.ObjectID = intLevelTwo
                         Dim WC_SystemURLCacheManager As New WC_SystemURLCacheManager
                         WC_SystemURLCacheManager.Insert(WC_SystemURLCacheItem)
@@ -3188,8 +3188,8 @@ Select Distinct '/external/wcpages/wcdirectory/directory.aspx?subcategoryid=' + 
 
         'check for indexed urls
         Dim urlType = WC_SystemURLCacheManager.GetSystemURLCacheItem(url).SystemURLType
-        If (urlType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventRegistrationPageFound _
-            OrElse urlType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.FormsPageFound) Then
+        If (urlType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.EventsRegistration _
+            OrElse urlType = WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.FormViewer) Then
             bolIsPublicSpaContentRequest = True
         End If
 

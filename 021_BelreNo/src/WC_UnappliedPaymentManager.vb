@@ -185,15 +185,15 @@ Public Class WC_UnappliedPaymentManager
             'if it has an ID of zero then set the object collection state to insert.
             For Each obj In objCollection
                 If obj.UnappliedPaymentID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objWC_Data.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objWC_Data.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objWC_Data.Connection, TransactionObject)
                 End Select
             Next
@@ -204,7 +204,7 @@ Public Class WC_UnappliedPaymentManager
             'then set the object collection states of the objects back to nothing
             For Each obj In objCollection
                 'reset the object state to nothing
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Nothing
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
 

@@ -115,14 +115,14 @@ Public Class WC_UserDataManager
                 ' UserDataID is an Integer, so this tests for 0. Any object without a stored
                 ' ID is inserted, even if it was marked for Update or Delete.
                 If obj.UserDataID = Nothing Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Create
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Create
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, DM.Connection, Tran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, DM.Connection, Tran)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, DM.Connection, Tran)
                 End Select
             Next

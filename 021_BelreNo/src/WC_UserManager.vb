@@ -302,7 +302,7 @@ Public Class WC_UserManager
 						Insert(obj, DataLayer.Connection, TransactionObject)
 					Case = WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Update(obj, DataLayer.Connection, TransactionObject)
-					Case = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+					Case = WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Delete(obj, DataLayer.Connection, TransactionObject)
 				End Select
 			Next

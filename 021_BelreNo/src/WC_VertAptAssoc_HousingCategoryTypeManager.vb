@@ -116,7 +116,7 @@ Public Class WC_VertAptAssoc_HousingCategoryTypeManager
                         Insert(f)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(f)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(f)
                 End Select
             Next

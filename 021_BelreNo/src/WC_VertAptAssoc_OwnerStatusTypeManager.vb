@@ -97,13 +97,13 @@ Public Class WC_VertAptAssoc_OwnerStatusTypeManager
                 ' An Id of 0 always means insert, whatever state was set, so an object marked
                 ' DeletedRecord with Id 0 gets inserted. Records in NoChange fall through
                 ' untouched.
-                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.EditedRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -114,7 +114,7 @@ Public Class WC_VertAptAssoc_OwnerStatusTypeManager
             For Each obj In objCollection
                 ' States are reset only after the commit, so after a rollback every object keeps
                 ' its pending state for a retry.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             'ROLLBACK TRANSACTION IN EVENT OF ERROR

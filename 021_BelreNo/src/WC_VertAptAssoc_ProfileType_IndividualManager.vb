@@ -95,13 +95,13 @@ Public Class WC_VertAptAssoc_ProfileType_IndividualManager
             For Each obj In objCollection
                 ' An ID of 0 forces an insert even if the object was marked EditedRecord or
                 ' DeletedRecord.
-                If obj.ID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                If obj.ID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.NewRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.EditedRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedRecord
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -112,7 +112,7 @@ Public Class WC_VertAptAssoc_ProfileType_IndividualManager
             For Each obj In objCollection
                 ' Only reached after the commit, so on rollback the objects keep their pending
                 ' states.
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             'ROLLBACK TRANSACTION IN EVENT OF ERROR

@@ -100,7 +100,7 @@ WC_Data.GetStringSQLValue(obj.VELVETIXId, 50) & _
                         Me.Insert(obj)
                     Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDeletion
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj)
                 End Select
             Next
@@ -109,7 +109,7 @@ WC_Data.GetStringSQLValue(obj.VELVETIXId, 50) & _
             ' record keeps its pending state and the same list can be saved again.
             trans.Commit()
             For Each obj As WC_VertAptAssoc_ProfileType_ManagementCompany In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unmodified
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -86,15 +86,15 @@ Public Class WC_VertAptAssoc_ProfileType_OwnerManager
                 ' An item with Id 0 is always inserted, whatever state it carries, so a new record
                 ' marked as updated or deleted is still created.
                 If item.Id = 0 Then
-                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.CreatedObject
+                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
 				Select Case item.ObjectCollectionState
-					Case WC_DataStructureBase.WC_ObjectCollectionState.CreatedObject
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Me.Insert(item)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.UpdatedObject
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Me.Update(item)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.DeletedObject
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Me.Delete(item)
 				End Select
 			Next 'item
@@ -103,7 +103,7 @@ Public Class WC_VertAptAssoc_ProfileType_OwnerManager
 			' States are reset only after the commit succeeds, so when the batch fails every item
 			' keeps its pending state and the batch can be saved again.
 			For Each item As WC_VertAptAssoc_ProfileType_Owner In objCollection
-				item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChanges
+				item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 			Next 'item
 
 		Catch ex As Exception

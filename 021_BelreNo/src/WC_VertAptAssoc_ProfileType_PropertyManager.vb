@@ -200,15 +200,15 @@ Public Class WC_VertAptAssoc_ProfileType_PropertyManager
                 ' example, an item with Id 0 that is marked DELETED_FROM_COLLECTION is inserted,
                 ' not skipped.
                 If obj.Id = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.CREATED_IN_COLLECTION
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.CREATED_IN_COLLECTION
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.CHANGED_IN_COLLECTION
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.DELETED_FROM_COLLECTION
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
 
@@ -222,7 +222,7 @@ Public Class WC_VertAptAssoc_ProfileType_PropertyManager
             ' keeps its pending state. Deleted items are reset to UNCHANGED_IN_COLLECTION as well;
             ' callers that still hold them in a list should remove them.
             For Each obj As WelviNo.WC_VertAptAssoc_ProfileType_Property In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.UNCHANGED_IN_COLLECTION
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

@@ -88,16 +88,16 @@ Public Class WC_VertAptAssoc_PropertyClassTypeManager
                 ' An Id equal to its default (0 for a numeric Id) means the entry was never
                 ' stored, so it is inserted whatever state it carried, even IsMarkedForDelete.
                 If obj.Id = Nothing Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 ' Entries in any other state, such as IsNothing, are left untouched.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsDirty
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsMarkedForDelete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -108,7 +108,7 @@ Public Class WC_VertAptAssoc_PropertyClassTypeManager
             ' so a retry re-applies them, but Ids set by inserts before the failure stay on the
             ' objects.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNothing
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

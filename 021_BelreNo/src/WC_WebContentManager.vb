@@ -182,10 +182,10 @@ Public Class WC_WebContentManager
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, da.Connection, objTran)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Changed
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, da.Connection, objTran)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, da.Connection, objTran)
 
                 End Select

@@ -108,14 +108,14 @@ Public Class WC_WebContentTypeManager
                 ' An id of 0 means the row is not in the database yet, so it is always inserted,
                 ' whatever state it was marked with, even Delete or Update.
                 If obj.ContentTypeID = 0 Then
-                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Add
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objWC_Data.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objWC_Data.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objWC_Data.Connection, Transaction)
                 End Select
             Next

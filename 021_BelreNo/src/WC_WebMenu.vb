@@ -122,18 +122,18 @@ Public Class WC_WebMenuManager
                 ' whatever state it carried. A new object flagged Delete or Update is therefore
                 ' inserted, not skipped.
                 If obj.MenuID = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case obj.ObjectCollectionState
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, ObjectDataLayer.Connection, ObjectTransaction)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, ObjectDataLayer.Connection, ObjectTransaction)
 
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, ObjectDataLayer.Connection, ObjectTransaction)
 
                 End Select
@@ -147,7 +147,7 @@ Public Class WC_WebMenuManager
             ' States are reset only after a successful commit. After a rollback, each object keeps
             ' its Insert, Update or Delete state.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.None
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
 

@@ -98,15 +98,15 @@ Public Class WC_WebServiceExternalUserManager
                 ' An ID of 0 means the object was never stored, so it is inserted whatever state
                 ' it was marked with, even Delete.
                 If obj.ID = 0 Then
-                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 ' Objects in any other state, such as Saved, are skipped.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, wcData.Connection, myTrans)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, wcData.Connection, myTrans)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, wcData.Connection, myTrans)
                 End Select
             Next
@@ -116,7 +116,7 @@ Public Class WC_WebServiceExternalUserManager
             For Each obj As WelviNo.WC_WebServiceExternalUser In objCollection
                 ''once all objects have been saved to the database 
                 ''set their state so no update are preformed on saved objects
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Saved
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(myTrans, ex)

@@ -228,17 +228,17 @@ Public Class WC_WebSettingsManager
                 ' ID 0 marks an object that has no row yet. Such an object is always inserted,
                 ' whatever state it carried, and any state it had is replaced with New_Object
                 ' before the Select Case reads it.
-                If obj.ID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.New_Object
+                If obj.ID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                 ' Objects in any other state, such as Unchanged_Object, run no SQL.
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.New_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, genericDAL.Connection, Transaction)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, genericDAL.Connection, Transaction)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted_Object
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, genericDAL.Connection, Transaction)
                 End Select
             Next
@@ -250,7 +250,7 @@ Public Class WC_WebSettingsManager
             ' the objects keep their New, Updated or Deleted states, so calling Save again repeats
             ' the same actions.
             For Each obj As WC_WebSettings In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged_Object
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 
         Catch ex As Exception

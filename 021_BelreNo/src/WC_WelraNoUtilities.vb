@@ -701,7 +701,7 @@ From Users Left Outer Join SubDepartment On Users.SubDepartmentID = SubDepartmen
                     CorpProfile.Title = SourceProfile.Title
                     CorpProfile.UserName = SourceProfile.UserName
                     CorpProfile.Password = SourceProfile.Password
-                    CorpProfile.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToBeUpdated
+                    CorpProfile.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     ProfileManager.Update(CorpProfile, Nothing, Nothing)
                     ' The profile is already related to this org, so only the existing relation
                     ' rows are reset; the all-orgs branch below inserts new rows instead.
@@ -740,7 +740,7 @@ From Users Left Outer Join SubDepartment On Users.SubDepartmentID = SubDepartmen
                     CorpProfile.Title = SourceProfile.Title
                     CorpProfile.UserName = SourceProfile.UserName
                     CorpProfile.Password = SourceProfile.Password
-                    CorpProfile.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToBeUpdated
+                    CorpProfile.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     ProfileManager.Update(CorpProfile, Nothing, Nothing)
                     InsertCorpProfileRelationsForProfile(CorpProfile)
                     updateCount = updateCount + 1
@@ -752,7 +752,7 @@ From Users Left Outer Join SubDepartment On Users.SubDepartmentID = SubDepartmen
         ' inserted, given the new ID and related to this org as an employee.
         If updateCount = 0 Then
             SourceProfile.ProfileId = 0
-            SourceProfile.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToBeCreated
+            SourceProfile.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
             ProfileManager.Insert(SourceProfile, Nothing, Nothing)
             SourceProfile.ProfileId = ProfileManager.mint_RecentlyInsertedProfileID
             InsertCorpProfileRelationsForProfile(SourceProfile)

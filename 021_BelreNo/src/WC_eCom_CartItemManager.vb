@@ -97,15 +97,15 @@ Public Class WC_eCom_CartItemManager
             Dim obj As WC_eCom_CartItem
             For Each obj In objCollection
                 ' An item with Id 0 is always inserted, whatever state it was marked with.
-                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         ' Only the Id is passed, and the item's options are deleted along with it.
                         Delete(obj.Id, objData.Connection, objTrans)
 
@@ -114,7 +114,7 @@ Public Class WC_eCom_CartItemManager
             ' States become Clean only after the commit, so a failed save keeps them for a retry.
             objTrans.Commit()
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Clean
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
 

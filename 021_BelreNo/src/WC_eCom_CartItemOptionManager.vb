@@ -102,15 +102,15 @@ Public Class WC_eCom_CartItemOptionManager
             For Each obj In objCollection
                 ' An object with Id 0 has no row yet, so it is always inserted, even if it was
                 ' marked Update or Delete.
-                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.Id = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, objData.Connection, objTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, objData.Connection, objTrans)
 
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, objData.Connection, objTrans)
 
                 End Select
@@ -119,7 +119,7 @@ Public Class WC_eCom_CartItemOptionManager
             ' Deleted objects stay in the list and are marked Clean as well, so a second Save
             ' skips them.
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Clean
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
 

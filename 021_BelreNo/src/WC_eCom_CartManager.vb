@@ -131,22 +131,22 @@ Public Class WC_eCom_CartManager
 
         Try
             ' A cart with Id 0 is always inserted, whatever state it was marked with.
-            If cart.Id = 0 Then cart.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+            If cart.Id = 0 Then cart.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
             Select Case cart.ObjectCollectionState
-                Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Insert(cart, objData.Connection, objTrans)
 
-                Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     Update(cart, objData.Connection, objTrans)
 
-                Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                     Delete(cart.Id, objData.Connection, objTrans)
 
             End Select
             objTrans.Commit()
             ' The state is set to Clean only after the commit, so a failed save keeps it for a
             ' retry.
-            cart.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Clean
+            cart.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
 
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(objTrans, ex)

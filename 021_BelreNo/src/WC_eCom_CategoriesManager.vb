@@ -108,13 +108,13 @@ Partial Public Class WC_eCom_CategoriesManager
 
         Try
             For Each obj In objCollection
-                If obj.ECOM_CategoryID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                If obj.ECOM_CategoryID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.IsNew
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, _Con.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.ExistsInDatabaseAndChanged
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, _Con.Connection, TransactionObject)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDeletion
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, _Con.Connection, TransactionObject)
                 End Select
             Next
@@ -122,7 +122,7 @@ Partial Public Class WC_eCom_CategoriesManager
             TransactionObject.Commit()
 
             For Each obj In objCollection
-                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ExistsInDatabaseAndUnchanged
+                obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             Call WC_SQLTransaction.RollBackTransaction(TransactionObject, ex)

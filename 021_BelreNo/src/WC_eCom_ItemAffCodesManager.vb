@@ -102,9 +102,9 @@ Public Class WC_eCom_ItemAffCodesManager
                 Select Case obj.ObjectCollectionState
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, dalc.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, dalc.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, dalc.Connection, Transaction)
                 End Select
             Next
@@ -113,7 +113,7 @@ Public Class WC_eCom_ItemAffCodesManager
             Transaction.Commit()
             'Set all the objects' object collection state to unchanged after the save is done
             For Each CurrentObject As WC_DataStructureBase In objCollection
-                CurrentObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                CurrentObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             ' The exception is handed to WC_SQLTransaction.RollBackTransaction along with the open

@@ -105,9 +105,9 @@ Public Class WC_eCom_ItemCategoryManager
                 Select Case obj.ObjectCollectionState
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -116,7 +116,7 @@ Public Class WC_eCom_ItemCategoryManager
             Transaction.Commit()
             'Set all the objects' object collection state to unchanged after the save is done
             For Each CurrentObject As WC_DataStructureBase In objCollection
-                CurrentObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                CurrentObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Transaction, ex)

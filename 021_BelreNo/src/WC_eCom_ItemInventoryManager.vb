@@ -103,9 +103,9 @@ Public Class WC_eCom_ItemInventoryManager
                 Select Case obj.ObjectCollectionState
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(obj, dalc.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Updated
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj, dalc.Connection, Transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj, dalc.Connection, Transaction)
                 End Select
             Next
@@ -114,7 +114,7 @@ Public Class WC_eCom_ItemInventoryManager
             Transaction.Commit()
             'Set all the objects' object collection state to unchanged after the save is done
             For Each CurrentObject As WC_DataStructureBase In objCollection
-                CurrentObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NoChange
+                CurrentObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(Transaction, ex)

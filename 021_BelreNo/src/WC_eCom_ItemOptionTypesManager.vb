@@ -95,13 +95,13 @@ Public Class WC_eCom_ItemOptionTypesManager
             For Each obj As WC_eCom_ItemOptionTypes In objCollection
                 ' An ItemOptionTypeID of 0 means the group was never stored, so it is inserted
                 ' whatever its state.
-                If obj.ItemOptionTypeID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToAdd
+                If obj.ItemOptionTypeID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_eCom_ItemOptionTypes.WC_ObjectCollectionState.ToAdd
+                    Case WC_eCom_ItemOptionTypes.WC_ObjectCollectionState.Added
                         Insert(obj, DataAccessLayer.Connection, SqlTrans)
-                    Case WC_eCom_ItemOptionTypes.WC_ObjectCollectionState.ToUpdate
+                    Case WC_eCom_ItemOptionTypes.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessLayer.Connection, SqlTrans)
-                    Case WC_eCom_ItemOptionTypes.WC_ObjectCollectionState.ToDelete
+                    Case WC_eCom_ItemOptionTypes.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessLayer.Connection, SqlTrans)
                 End Select
             Next

@@ -86,16 +86,16 @@ Public Class WC_eCom_ItemOptionsManager
             For Each obj As WC_eCom_ItemOptions In objCollection
                 ' An OptionID of 0 means the row was never stored, so it is inserted whatever
                 ' state it carries, even ToDelete or Unchanged.
-                If obj.OptionID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToAdd
+                If obj.OptionID = 0 Then obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 Select Case obj.ObjectCollectionState
-                    Case WC_eCom_ItemOptions.WC_ObjectCollectionState.ToAdd
+                    Case WC_eCom_ItemOptions.WC_ObjectCollectionState.Added
                         ' Insert writes the new OptionID onto the object before the commit. After
                         ' a rollback that id stays on the object, but the state is still ToAdd, so
                         ' a second Save inserts it again.
                         Insert(obj, DataAccessLayer.Connection, SqlTrans)
-                    Case WC_eCom_ItemOptions.WC_ObjectCollectionState.ToUpdate
+                    Case WC_eCom_ItemOptions.WC_ObjectCollectionState.Modified
                         Update(obj, DataAccessLayer.Connection, SqlTrans)
-                    Case WC_eCom_ItemOptions.WC_ObjectCollectionState.ToDelete
+                    Case WC_eCom_ItemOptions.WC_ObjectCollectionState.Removed
                         Delete(obj, DataAccessLayer.Connection, SqlTrans)
                 End Select
             Next

@@ -73,14 +73,14 @@ Public Class WC_eCom_ItemShippingOptionManager
             For Each obj As WelviNo.WC_eCom_ItemShippingOption In objCollection
                 ' An ID of 0 means the row was never stored, so it is inserted whatever state it
                 ' was marked with, even Delete.
-                If obj.ItemShippingID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                If obj.ItemShippingID = 0 Then obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 'update objects.
                 Select Case obj.ObjectCollectionState
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(obj, DataAccessLayer.Connection, tnx)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(obj, DataAccessLayer.Connection, tnx)
-                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(obj, DataAccessLayer.Connection, tnx)
                 End Select
             Next
@@ -88,7 +88,7 @@ Public Class WC_eCom_ItemShippingOptionManager
             tnx.Commit()
             'Set state to NoAction after commiting data.
             For Each obj As WelviNo.WC_eCom_ItemShippingOption In objCollection
-                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NoAction
+                obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
         Catch ex As Exception
             WC_SQLTransaction.RollBackTransaction(tnx, ex)

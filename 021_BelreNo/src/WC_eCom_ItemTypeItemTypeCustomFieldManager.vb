@@ -144,7 +144,7 @@ Public Class WC_eCom_ItemTypeItemTypeCustomFieldManager
                         Insert(obj)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(obj)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Delete(obj)
                 End Select
             Next
@@ -340,7 +340,7 @@ Public Class WC_eCom_ItemTypeItemTypeCustomFieldManager
         eComItemTypeItemTypeCustomFields.ForEach(Sub(ititcf) ableItemTypeItemTypeCustomFieldDict(ititcf.ItemTypeCustomFieldID) = ititcf)
         ' Every stored link starts as Deleted; those still in the new list are switched to
         ' Modified below, so only the fields left out are removed.
-        eComItemTypeItemTypeCustomFields.ForEach(Sub(ititcf) ititcf.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted)
+        eComItemTypeItemTypeCustomFields.ForEach(Sub(ititcf) ititcf.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed)
 
         Dim newOrder As New List(Of WC_eCom_ItemTypeItemTypeCustomField)
         For Each eComItemTypeCustomFieldToAssign As WC_eCom_ItemTypeCustomField In eComItemTypeCustomFieldsToAssign
@@ -363,7 +363,7 @@ Public Class WC_eCom_ItemTypeItemTypeCustomFieldManager
 
         ' Deleted links go after the kept and new ones, so Save runs inserts and updates
         ' before deletes, all in one transaction.
-        newOrder.AddRange(From ititcf In eComItemTypeItemTypeCustomFields Where WC_DataStructureBase.WC_ObjectCollectionState.Deleted = ititcf.ObjectCollectionState)
+        newOrder.AddRange(From ititcf In eComItemTypeItemTypeCustomFields Where WC_DataStructureBase.WC_ObjectCollectionState.Removed = ititcf.ObjectCollectionState)
         Save(newOrder)
 
     End Sub

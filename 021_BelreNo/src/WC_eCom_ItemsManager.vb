@@ -146,15 +146,15 @@ Partial Public Class WC_eCom_ItemsManager
 			' connection and one transaction, so they commit or roll back together.
 			For Each obj As WC_eCom_Items In objCollection
 				If obj.ItemID = 0 Then
-					obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+					obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 				End If
 
 				Select Case obj.ObjectCollectionState
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Insert(obj, dal.Connection, transaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Update(obj, dal.Connection, transaction)
-					Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+					Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Delete(obj, dal.Connection, transaction)
 				End Select
 			Next

@@ -100,15 +100,15 @@ Public Class WC_eCom_OptionTypeManager
             For Each item As WC_eCom_OptionType In objCollection
 
                 If item.OptionTypeID = 0 Then
-                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case item.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(item, dal.Connection, transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(item, dal.Connection, transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(item, dal.Connection, transaction)
                 End Select
             Next

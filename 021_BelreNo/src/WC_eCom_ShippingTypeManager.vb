@@ -102,15 +102,15 @@ Public Class WC_eCom_ShippingTypeManager
             For Each item As WC_eCom_ShippingType In objCollection
 
                 If item.ShippingTypeID = 0 Then
-                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    item.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
 
                 Select Case item.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Insert
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.Insert(item, dal.Connection, transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Update
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Me.Update(item, dal.Connection, transaction)
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Delete
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.Delete(item, dal.Connection, transaction)
                 End Select
             Next

@@ -104,15 +104,15 @@ Public Class WC_ProfilePhoneManager
 				' state it carried. An unsaved object marked Update or Delete is therefore
 				' inserted instead.
 				If obj.ProfilePhoneID = 0 Then
-					obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Add
+					obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
 				End If
 				' Objects in any other state send no statement.
 				Select Case obj.ObjectCollectionState
-					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Add
+					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 						Insert(obj, objData.Connection, Tx)
-					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Update
+					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
 						Update(obj, objData.Connection, Tx)
-					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Delete
+					Case WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
 						Delete(obj, objData.Connection, Tx)
 				End Select
 			Next

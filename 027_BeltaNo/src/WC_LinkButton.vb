@@ -50,4 +50,14 @@ Public Class WC_LinkButton
 
     End Sub
 
+    ''' <summary>
+    ''' The kind of link (Hyperlink, RemoveInvoice...), which styles in the screens may key on.
+    ''' </summary>
+    Public Property LinkButtonType As String = ""
+
+    ''' <summary>
+    ''' A short text (a letter or word) the link's style may show as its glyph.
+    ''' </summary>
+    Public Property Letter As String = ""
+
 End Class

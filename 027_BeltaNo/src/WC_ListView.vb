@@ -173,4 +173,61 @@ Public Class WC_ListView
         End If
     End Sub
 
+    Public Shared ReadOnly ItemSourceProperty As DependencyProperty = DependencyProperty.Register("ItemSource", GetType(IEnumerable), GetType(WC_ListView), New PropertyMetadata(Nothing, AddressOf ItemSourceChanged))
+
+    ''' <summary>
+    ''' The same as ItemsSource, under the name some screens bind.
+    ''' </summary>
+    Public Property ItemSource As IEnumerable
+        Get
+            Return CType(GetValue(ItemSourceProperty), IEnumerable)
+        End Get
+        Set(value As IEnumerable)
+            SetValue(ItemSourceProperty, value)
+        End Set
+    End Property
+
+    Private Shared Sub ItemSourceChanged(ByVal Sender As DependencyObject, ByVal args As DependencyPropertyChangedEventArgs)
+        CType(Sender, WC_ListView).ItemsSource = CType(args.NewValue, IEnumerable)
+    End Sub
+
+    Public Property AllowEditing As Boolean = False
+    Public Property ShowSelectionCheckBoxes As Boolean = False
+    Public Property AutoGenerateColumns As Boolean = True
+    Public Property IsReadOnly As Boolean = False
+
+    Private ReadOnly mobj_Columns As New Telerik.Windows.Controls.GridViewColumnCollection
+
+    ''' <summary>
+    ''' Grid columns given in markup. When the list has no View of its own, they become the columns
+    ''' of a GridView: a bound column shows its DataMemberBinding, any other its cell template.
+    ''' </summary>
+    Public ReadOnly Property Columns As Telerik.Windows.Controls.GridViewColumnCollection
+        Get
+            Return mobj_Columns
+        End Get
+    End Property
+
+    Protected Overrides Sub OnInitialized(e As EventArgs)
+        MyBase.OnInitialized(e)
+
+        If View Is Nothing AndAlso mobj_Columns.Count > 0 Then
+            Dim lobj_GridView As New GridView
+            For Each lobj_Column As Telerik.Windows.Controls.GridViewColumn In mobj_Columns
+                Dim lobj_ViewColumn As New GridViewColumn
+                lobj_ViewColumn.Header = lobj_Column.Header
+                If lobj_Column.Width.UnitType = Telerik.Windows.Controls.GridViewLengthUnitType.Pixel Then lobj_ViewColumn.Width = lobj_Column.Width.Value
+                Dim lobj_Bound As Telerik.Windows.Controls.GridViewBoundColumnBase = TryCast(lobj_Column, Telerik.Windows.Controls.GridViewBoundColumnBase)
+                If lobj_Bound IsNot Nothing AndAlso lobj_Bound.DataMemberBinding IsNot Nothing Then
+                    lobj_ViewColumn.DisplayMemberBinding = lobj_Bound.DataMemberBinding
+                Else
+                    lobj_ViewColumn.CellTemplate = lobj_Column.CellTemplate
+                    lobj_ViewColumn.CellTemplateSelector = lobj_Column.CellTemplateSelector
+                End If
+                lobj_GridView.Columns.Add(lobj_ViewColumn)
+            Next
+            View = lobj_GridView
+        End If
+    End Sub
+
 End Class

@@ -282,4 +282,25 @@ Partial Public Class WC_ListViewActionDropDown
 
     End Sub
 
+    ''' <summary>
+    ''' The name of the WC_GridView the actions apply to; the same setting as GridViewName.
+    ''' </summary>
+    Public Property FountainEntityDataGridName() As String
+        Get
+            Return GridViewName
+        End Get
+        Set(ByVal value As String)
+            GridViewName = value
+        End Set
+    End Property
+
+    Public Property SelectedIndex() As Integer
+        Get
+            Return ddActions.SelectedIndex
+        End Get
+        Set(ByVal value As Integer)
+            ddActions.SelectedIndex = value
+        End Set
+    End Property
+
 End Class

@@ -21,7 +21,7 @@ Public Class WC_MenuItem : Inherits Controls.MenuItem
     ''' With this default no role lookup is done, so the item keeps its XAML state.
     ''' </summary>
     Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed
-    Private mobj_ProductName As WC_ProductLicense.WC_ProductName = WC_ProductLicense.WC_ProductName.Undefined
+    Private mobj_ProductName As WC_ProductLicense.WC_ProductName = WC_ProductLicense.WC_ProductName.None
     Private mstr_LicensePermissionMethod As String = ""
 
     Public Property SecurityElement As WC_SecurityElement.WC_SecurityElementName
@@ -79,7 +79,7 @@ Public Class WC_MenuItem : Inherits Controls.MenuItem
 
             ' The licence checks run after the role check and can only collapse the item, so they
             ' override the Visible set for ReadWrite. EvratorAdmin users skip both licence checks.
-            If ProductName <> WC_ProductLicense.WC_ProductName.Undefined AndAlso Not WC_ApplicationManager.ApplicationInstance.IsEvratorAdmin AndAlso
+            If ProductName <> WC_ProductLicense.WC_ProductName.None AndAlso Not WC_ApplicationManager.ApplicationInstance.IsEvratorAdmin AndAlso
                       Not (WC_WPFApplicationHelper.ProductLicenseManager.HasProductLicense(ProductName)) Then
                 Me.Visibility = Windows.Visibility.Collapsed
             End If
@@ -153,7 +153,7 @@ End Class
 Public Class WC_MenuItem_Separator : Inherits Separator
 
     Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed
-    Private mobj_ProductName As WC_ProductLicense.WC_ProductName = WC_ProductLicense.WC_ProductName.Undefined
+    Private mobj_ProductName As WC_ProductLicense.WC_ProductName = WC_ProductLicense.WC_ProductName.None
     Private mstr_LicensePermissionMethod As String = ""
 
     Public Property SecurityElement As WC_SecurityElement.WC_SecurityElementName
@@ -207,7 +207,7 @@ Public Class WC_MenuItem_Separator : Inherits Separator
                 End Select
             End If
             
-            If ProductName <> WC_ProductLicense.WC_ProductName.Undefined AndAlso Not WC_ApplicationManager.ApplicationInstance.IsEvratorAdmin AndAlso
+            If ProductName <> WC_ProductLicense.WC_ProductName.None AndAlso Not WC_ApplicationManager.ApplicationInstance.IsEvratorAdmin AndAlso
                Not (WC_WPFApplicationHelper.ProductLicenseManager.HasProductLicense(ProductName)) Then
                 Me.Visibility = Windows.Visibility.Collapsed
             End If

@@ -172,4 +172,25 @@ Public Class WC_TextBox : Inherits TextBox
         End Try
     End Sub
 
+    Public Shared ReadOnly LabelProperty As DependencyProperty = DependencyProperty.Register("Label", GetType(String), GetType(WC_TextBox), New PropertyMetadata(""))
+
+    ''' <summary>
+    ''' The caption of the text box, shown by styles when Labelled is True.
+    ''' </summary>
+    Public Property Label As String
+        Get
+            Return CType(GetValue(LabelProperty), String)
+        End Get
+        Set(value As String)
+            SetValue(LabelProperty, value)
+        End Set
+    End Property
+
+    Public Property Labelled As Boolean = False
+
+    ''' <summary>
+    ''' The standard width class of the text box within its panel.
+    ''' </summary>
+    Public Property ControlWidth As WC_WindowPanel.WindowWidth = WC_WindowPanel.WindowWidth.Large
+
 End Class

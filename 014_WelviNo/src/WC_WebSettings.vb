@@ -1,0 +1,117 @@
+''' <summary>
+''' One row of the WebSettings table: the web modules' settings (directory, member area, coupons,
+''' community calendar, e-commerce, business connect, banners), one row per SettingsType.
+''' </summary>
+<Serializable>
+Public Class WC_WebSettings
+    Inherits WC_DataStructureBase
+
+    Public Property ID As Integer = 0
+    Public Property SettingsType As String = ""
+    Public Property DIR_HighlightBoxColor As String = ""
+    Public Property DIR_Format As Integer = 0
+    Public Property DIR_MessageFont As String = ""
+    Public Property DIR_IRReportCode As String = ""
+    Public Property DIR_GenericAdBanner As String = ""
+    Public Property DIR_Border As Integer = 0
+    Public Property DIR_EmailFooter As String = ""
+    Public Property DIR_MessagFontSize As Integer = 0
+    Public Property DIR_ShowURL As Boolean = False
+    Public Property DIR_ShowMessage As Boolean = False
+    Public Property DIR_ShowEmail As Boolean = False
+    Public Property DIR_ShowFax As Boolean = False
+    Public Property DIR_ShowAllRep As Boolean = False
+    Public Property DIR_ShowRepPersonalEmail As Boolean = False
+    Public Property DIR_ShowMapLink As Boolean = False
+    Public Property DIR_ShowMemberSince As Boolean = False
+    Public Property DIR_ShowNewMemIconDays As Integer = 0
+    Public Property DIR_RotateMembers As Boolean = False
+    Public Property DIR_ShowPhone As Boolean = False
+    Public Property DIR_ShowPhone2 As Boolean = False
+    Public Property DIR_ShowAllCategories As Boolean = False
+    Public Property DIR_ShowMainRepOnly As Boolean = False
+    Public Property DIR_HyperlinkMainRepEmail As Boolean = False
+    Public Property DIR_NewForDays As Integer = 0
+    Public Property DIR_NewIconURL As String = ""
+    Public Property DIR_NewIconImageName As String = ""
+    Public Property DIR_EmailImage As String = ""
+    Public Property DIR_MemberWebSiteTarget As Boolean = False
+    Public Property DIR_MapImage As String = ""
+    Public Property DIR_MapFormat As Integer = 0
+    Public Property DIR_MapFormatLegacyCode As String = ""
+    Public Property DIR_MinReferralsForReport As Integer = 0
+    Public Property DIR_DefaultReferralReportDays As Integer = 0
+    Public Property DIR_EmailForm As Boolean = False
+    Public Property DIR_IncludeListingDescrInSearch As Boolean = False
+    Public Property DIR_AllowAnyActiveListingInDirectory As Boolean = False
+    Public Property DIR_IncludeBusinessListingInCategoryKeywordSearch As Boolean = False
+    Public Property MO_AdminEmail As String = ""
+    Public Property MO_AdminPhone As String = ""
+    Public Property MO_InfoURL As String = ""
+    Public Property MO_PaymentNotifyEmail As String = ""
+    Public Property MO_LogoURLGoodMembers As String = ""
+    Public Property MO_LogoURLBadMembers As String = ""
+    Public Property MO_KeepLoginCookieDays As Integer = 0
+    Public Property MO_EnableWhosWho As Boolean = False
+    Public Property MO_EnableMOCalendar As Boolean = False
+    Public Property MO_EnableNews As Boolean = False
+    Public Property MO_AllowProfileUpdate As Boolean = False
+    Public Property MO_AllowCouponUpdate As Boolean = False
+    Public Property MO_AllowDuesPayOnline As Boolean = False
+    Public Property MO_PortalMessage As String = ""
+    Public Property CPN_ModuleName As String = ""
+    Public Property CPN_AdminEmail As String = ""
+    Public Property CPN_AdminPhone As String = ""
+    Public Property CPN_InfoURL As String = ""
+    Public Property CPN_ApprovalRequired As Boolean = False
+    Public Property CPN_Icon As String = ""
+    Public Property CPN_ShowCategory As Boolean = False
+    Public Property COMCAL_AdminEmail As String = ""
+    Public Property COMCAL_AdminPhone As String = ""
+    Public Property COMCAL_InfoURL As String = ""
+    Public Property COMCAL_AllowEventCategorySelect As Boolean = False
+    Public Property COMCAL_AllowEventSponsorSelect As Boolean = False
+    Public Property COMCAL_AllowUsersToAcceptReg As Boolean = False
+    Public Property COMCAL_AllowUsersToSetRelLink As Boolean = False
+    Public Property COMCAL_SendUserEventApprovalEmail As Boolean = False
+    Public Property COMCAL_NotifyCalAdminOnSubmit As Boolean = False
+    Public Property COMCAL_SubmitLoginsForApproval As Boolean = False
+    Public Property ECOM_AdminEmail As String = ""
+    Public Property ECOM_AdminPhone As String = ""
+    Public Property ECOM_InfoURL As String = ""
+    Public Property ECOM_Password As String = ""
+    Public Property ECOM_CCEmail As String = ""
+    Public Property ECOM_AllowMemberPricing As Boolean = False
+    Public Property ECOM_AllowChangeQuantity As Boolean = False
+    Public Property ECOM_AllowCanadaShipping As Boolean = False
+    Public Property ECOM_AllowUSMBShipping As Boolean = False
+    Public Property ECOM_AcceptVisa As Boolean = False
+    Public Property ECOM_AcceptMastercard As Boolean = False
+    Public Property ECOM_AcceptAmex As Boolean = False
+    Public Property ECOM_AcceptJapaneseCC As Boolean = False
+    Public Property ECOM_AcceptDiscover As Boolean = False
+    Public Property ECOM_StartOrderNumber As Integer = 0
+    Public Property ECOM_SalesTax As Decimal = 0
+    Public Property ECOM_DisplayFormat As Byte = 0
+    Public Property ECOM_TPNClientCode As String = ""
+    Public Property BC_AdminEmail As String = ""
+    Public Property BC_AdminPhone As String = ""
+    Public Property BC_InfoURL As String = ""
+    Public Property BC_ModuleName As String = ""
+    Public Property BC_RequireApprovalOnSubmit As Boolean = False
+    Public Property BC_RequireApprovalOnAllResponses As Boolean = False
+    Public Property BC_AllowDocUpload As Boolean = False
+    Public Property BC_CategoryFreeForm As Boolean = False
+    Public Property BC_URL As String = ""
+    Public Property EMAIL_UnsubscribeEmail As String = ""
+    Public Property FD_EmailMessage As String = ""
+    Public Property FD_MemberEmailMessage As String = ""
+    Public Property BANNER_EnableRandomRotate As Boolean = False
+    Public Property DIR_ShowActualURL As Boolean = False
+    Public Property ECOM_EnableGlobalSH As Boolean = False
+    Public Property ECOM_GlobalSHFormula As String = ""
+    Public Property ECOM_EnableAdvancedDetailPage As Boolean = False
+    Public Property MO_DisableTransactionHistory As Boolean = False
+    Public Property ECOM_GlobalSHItemNum As Integer = 0
+
+End Class

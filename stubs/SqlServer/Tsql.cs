@@ -1,0 +1,620 @@
+// Part of the SQL Server stand-in: splits T-SQL batches into statements, rewrites the T-SQL forms the
+// program uses into SQLite (TOP, ISNULL, SCOPE_IDENTITY/@@IDENTITY, + on strings, CONVERT/CAST, DATEADD/
+// DATEDIFF, N'' literals, dbo., table hints, CREATE TABLE with IDENTITY), runs them and writes the TDS tokens.
+using System;
+using System.Collections.Generic;
+using System.Globalization;
+using System.Linq;
+using System.Text;
+using System.Text.RegularExpressions;
+using Microsoft.Data.Sqlite;
+
+namespace SqlServer
+{
+    static class Tsql
+    {
+        public static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
+        public static readonly HashSet<string> StringCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+        static readonly Dictionary<string, (List<(string name, string def)> ps, string body)> Procs = new Dictionary<string, (List<(string, string)>, string)>(StringComparer.OrdinalIgnoreCase);
+
+        public static string Iso(DateTime d) => d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv);
+        public static bool IsIsoDate(string s) => Regex.IsMatch(s, @"^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d\.\d{3}$");
+        public static bool ToBool(object v) => v is string s ? (s.Equals("true", StringComparison.OrdinalIgnoreCase) || s.Trim() == "1") : Convert.ToDouble(v, Inv) != 0;
+        public static decimal ToDecimal(object v) => v is string s ? decimal.Parse(s, NumberStyles.Float, Inv) : v is double d ? (decimal)d : Convert.ToDecimal(v, Inv);
+
+        public static DateTime ToDate(object v)
+        {
+            if (v is long || v is double) return new DateTime(1900, 1, 1).AddDays(Convert.ToDouble(v, Inv));
+            string s = Convert.ToString(v, Inv).Trim();
+            if (DateTime.TryParseExact(s, new[] { "yyyy-MM-dd HH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd", "yyyyMMdd", "yyyy-MM-ddTHH:mm:ss.fff", "yyyy-MM-ddTHH:mm:ss" }, Inv, DateTimeStyles.None, out var d)) return d;
+            return DateTime.Parse(s, new CultureInfo("en-US"));
+        }
+
+        // ---- functions SQLite lacks, registered on each connection ----
+        public static void Register(SqliteConnection c)
+        {
+            c.CreateFunction("GETDATE", () => Iso(DateTime.Now));
+            c.CreateFunction("GETUTCDATE", () => Iso(DateTime.UtcNow));
+            c.CreateFunction("NEWID", () => Guid.NewGuid().ToString());
+            c.CreateFunction("LEN", (object s) => s is null ? null : (object)(long)Convert.ToString(s, Inv).TrimEnd().Length);
+            c.CreateFunction("DATALENGTH", (object s) => s is null ? null : s is byte[] b ? b.Length : (object)(long)Encoding.Unicode.GetByteCount(Convert.ToString(s, Inv)));
+            c.CreateFunction("CHARINDEX", (object f, object s) => CharIndex(f, s, 1L));
+            c.CreateFunction("CHARINDEX", (object f, object s, object st) => CharIndex(f, s, st));
+            c.CreateFunction("TSQL_LEFT", (object s, object n) => s is null ? null : Sub(Convert.ToString(s, Inv), 0, Convert.ToInt32(n)));
+            c.CreateFunction("TSQL_RIGHT", (object s, object n) => { if (s is null) return null; var t = Convert.ToString(s, Inv); int k = Math.Min(t.Length, Convert.ToInt32(n)); return t.Substring(t.Length - k); });
+            c.CreateFunction("SPACE", (object n) => new string(' ', Convert.ToInt32(n)));
+            c.CreateFunction("REPLICATE", (object s, object n) => s is null ? null : string.Concat(Enumerable.Repeat(Convert.ToString(s, Inv), Convert.ToInt32(n))));
+            c.CreateFunction("YEAR", (object d) => d is null ? null : (object)(long)ToDate(d).Year);
+            c.CreateFunction("MONTH", (object d) => d is null ? null : (object)(long)ToDate(d).Month);
+            c.CreateFunction("DAY", (object d) => d is null ? null : (object)(long)ToDate(d).Day);
+            c.CreateFunction("DATEADD", (string p, object n, object d) => d is null || n is null ? null : Iso(DateAdd(p, Convert.ToDouble(n, Inv), ToDate(d))));
+            c.CreateFunction("DATEDIFF", (string p, object a, object b) => a is null || b is null ? null : (object)DateDiff(p, ToDate(a), ToDate(b)));
+            c.CreateFunction("DATEPART", (string p, object d) => d is null ? null : (object)DatePart(p, ToDate(d)));
+            c.CreateFunction("TSQL_CONVERT", (string t, object v) => Convert_(t, v, null));
+            c.CreateFunction("TSQL_CONVERT", (string t, object v, object style) => Convert_(t, v, style));
+        }
+
+        static string Sub(string s, int start, int n) => start >= s.Length ? "" : s.Substring(start, Math.Max(0, Math.Min(n, s.Length - start)));
+        static object CharIndex(object f, object s, object st)
+        {
+            if (f is null || s is null) return null;
+            int i = Math.Max(0, Convert.ToInt32(st) - 1); var str = Convert.ToString(s, Inv);
+            return i > str.Length ? 0L : (long)(str.IndexOf(Convert.ToString(f, Inv), i, StringComparison.OrdinalIgnoreCase) + 1);
+        }
+
+        static string Part(string p)
+        {
+            p = p.ToLowerInvariant();
+            switch (p)
+            {
+                case "yy": case "yyyy": case "year": return "year";
+                case "qq": case "q": case "quarter": return "quarter";
+                case "mm": case "m": case "month": return "month";
+                case "dd": case "d": case "day": case "dy": case "y": case "dayofyear": return "day";
+                case "wk": case "ww": case "week": return "week";
+                case "dw": case "weekday": return "weekday";
+                case "hh": case "hour": return "hour";
+                case "mi": case "n": case "minute": return "minute";
+                case "ss": case "s": case "second": return "second";
+                case "ms": case "millisecond": return "millisecond";
+                default: throw new Exception("Invalid parameter 1 specified for date function: " + p);
+            }
+        }
+
+        static DateTime DateAdd(string p, double n, DateTime d)
+        {
+            switch (Part(p))
+            {
+                case "year": return d.AddYears((int)n);
+                case "quarter": return d.AddMonths(3 * (int)n);
+                case "month": return d.AddMonths((int)n);
+                case "week": return d.AddDays(7 * (int)n);
+                case "hour": return d.AddHours((int)n);
+                case "minute": return d.AddMinutes((int)n);
+                case "second": return d.AddSeconds((int)n);
+                case "millisecond": return d.AddMilliseconds((int)n);
+                default: return d.AddDays((int)n);
+            }
+        }
+
+        static long DateDiff(string p, DateTime a, DateTime b)
+        {
+            switch (Part(p))
+            {
+                case "year": return b.Year - a.Year;
+                case "quarter": return (b.Year - a.Year) * 4 + (b.Month - 1) / 3 - (a.Month - 1) / 3;
+                case "month": return (b.Year - a.Year) * 12 + b.Month - a.Month;
+                case "week": return ((long)(b.Date - a.Date).TotalDays + (int)a.DayOfWeek - (int)b.DayOfWeek) / 7;
+                case "hour": return (long)(Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour;
+                case "minute": return (long)(Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute;
+                case "second": return (long)(Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond;
+                case "millisecond": return (long)(b - a).TotalMilliseconds;
+                default: return (long)(b.Date - a.Date).TotalDays;
+            }
+        }
+        static long Trunc(DateTime d, long unit) => d.Ticks - d.Ticks % unit;
+
+        static long DatePart(string p, DateTime d)
+        {
+            switch (p.ToLowerInvariant())
+            {
+                case "dy": case "y": case "dayofyear": return d.DayOfYear;
+                case "dw": case "weekday": return (int)d.DayOfWeek + 1;
+            }
+            switch (Part(p))
+            {
+                case "year": return d.Year;
+                case "quarter": return (d.Month - 1) / 3 + 1;
+                case "month": return d.Month;
+                case "week": return CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(d, CalendarWeekRule.FirstDay, DayOfWeek.Sunday);
+                case "hour": return d.Hour;
+                case "minute": return d.Minute;
+                case "second": return d.Second;
+                case "millisecond": return d.Millisecond;
+                default: return d.Day;
+            }
+        }
+
+        // CONVERT(type, value[, style]) and CAST(value AS type).
+        static object Convert_(string type, object v, object style)
+        {
+            if (v is null) return null;
+            var m = Regex.Match(type.ToLowerInvariant(), @"^\s*(\w+)\s*(?:\(\s*(\w+)\s*(?:,\s*(\d+))?\s*\))?");
+            string t = m.Groups[1].Value; string size = m.Groups[2].Value;
+            try
+            {
+                switch (t)
+                {
+                    case "int": case "bigint": case "smallint": case "tinyint":
+                        if (v is string s1) return (long)decimal.Truncate(decimal.Parse(s1.Trim(), NumberStyles.Float, Inv));
+                        return (long)Math.Truncate(Convert.ToDouble(v, Inv));
+                    case "bit": return ToBool(v) ? 1L : 0L;
+                    case "decimal": case "numeric": case "money": case "smallmoney":
+                        int sc = t.StartsWith("dec") || t.StartsWith("num") ? (m.Groups[3].Success ? int.Parse(m.Groups[3].Value) : 0) : 4;
+                        return (double)Math.Round(ToDecimal(v), sc, MidpointRounding.AwayFromZero);
+                    case "float": case "real": return v is string s2 ? double.Parse(s2, Inv) : Convert.ToDouble(v, Inv);
+                    case "datetime": case "smalldatetime": case "datetime2": return Iso(ToDate(v));
+                    case "date": return Iso(ToDate(v).Date);
+                    case "uniqueidentifier": return Guid.Parse(Convert.ToString(v, Inv)).ToString();
+                    case "varbinary": case "binary": case "image": return v is byte[] ? v : Encoding.UTF8.GetBytes(Convert.ToString(v, Inv));
+                    default:
+                        string r;
+                        if (v is string ds && style != null && IsIsoDate(ds)) r = FormatDate(ToDate(ds), Convert.ToInt32(style));
+                        else r = v is double d ? d.ToString("0.############", Inv) : v is byte[] b ? Encoding.UTF8.GetString(b) : Convert.ToString(v, Inv);
+                        int n = size == "" ? 30 : size == "max" ? int.MaxValue : int.Parse(size);
+                        return r.Length > n ? r.Substring(0, n) : r;
+                }
+            }
+            catch (FormatException) { throw new Exception("Conversion failed when converting the value '" + v + "' to data type " + t + "."); }
+        }
+
+        static string FormatDate(DateTime d, int style)
+        {
+            string f;
+            switch (style)
+            {
+                case 1: f = "MM/dd/yy"; break; case 101: f = "MM/dd/yyyy"; break; case 3: f = "dd/MM/yy"; break; case 103: f = "dd/MM/yyyy"; break;
+                case 110: f = "MM-dd-yyyy"; break; case 112: f = "yyyyMMdd"; break; case 108: f = "HH:mm:ss"; break; case 23: f = "yyyy-MM-dd"; break;
+                case 120: f = "yyyy-MM-dd HH:mm:ss"; break; case 121: f = "yyyy-MM-dd HH:mm:ss.fff"; break; case 126: f = "yyyy-MM-ddTHH:mm:ss.fff"; break;
+                case 107: f = "MMM dd, yyyy"; break; case 106: f = "dd MMM yyyy"; break;
+                default: f = "MMM d yyyy h:mmtt"; break;
+            }
+            return d.ToString(f, Inv);
+        }
+
+        // ---- tokens ----
+        public static List<string> Tokens(string sql)
+        {
+            var t = new List<string>(); int i = 0, n = sql.Length;
+            while (i < n)
+            {
+                char c = sql[i]; int s = i;
+                if (char.IsWhiteSpace(c)) { i++; continue; }
+                if (c == '-' && i + 1 < n && sql[i + 1] == '-') { while (i < n && sql[i] != '\n') i++; continue; }
+                if (c == '/' && i + 1 < n && sql[i + 1] == '*') { int e = sql.IndexOf("*/", i + 2); i = e < 0 ? n : e + 2; continue; }
+                if ((c == 'N' || c == 'n') && i + 1 < n && sql[i + 1] == '\'') { i++; s = i; c = '\''; }
+                if (c == '\'') { i++; while (i < n) { if (sql[i] == '\'') { if (i + 1 < n && sql[i + 1] == '\'') i += 2; else break; } else i++; } i++; }
+                else if (c == '[') { i = sql.IndexOf(']', i); i = i < 0 ? n : i + 1; }
+                else if (c == '"') { i = sql.IndexOf('"', i + 1); i = i < 0 ? n : i + 1; }
+                else if (char.IsDigit(c) || (c == '.' && i + 1 < n && char.IsDigit(sql[i + 1])))
+                { while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '.')) i++; }
+                else if (char.IsLetter(c) || c == '_' || c == '@' || c == '#' || c == '$')
+                { i++; while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '_' || sql[i] == '@' || sql[i] == '#' || sql[i] == '$')) i++; }
+                else if (i + 1 < n && new[] { "<=", ">=", "<>", "!=", "||", "!<", "!>" }.Contains(sql.Substring(i, 2))) i += 2;
+                else i++;
+                t.Add(sql.Substring(s, Math.Min(i, n) - s));
+            }
+            return t;
+        }
+
+        static bool Is(string tok, params string[] words) => words.Any(w => string.Equals(tok, w, StringComparison.OrdinalIgnoreCase));
+        static string Bare(string tok) => tok.StartsWith("[") || tok.StartsWith("\"") ? tok.Substring(1, tok.Length - 2) : tok;
+        static int Close(List<string> t, int open)
+        {
+            int d = 0;
+            for (int i = open; i < t.Count; i++) { if (t[i] == "(") d++; else if (t[i] == ")" && --d == 0) return i; }
+            return t.Count - 1;
+        }
+
+        // Splits a token list into statements: at ';' and where a new statement keyword starts at depth 0.
+        public static List<List<string>> Split(List<string> t)
+        {
+            var res = new List<List<string>>(); var cur = new List<string>(); int depth = 0;
+            for (int i = 0; i < t.Count; i++)
+            {
+                string k = t[i];
+                if (k == "(") depth++; else if (k == ")") depth--;
+                if (k == ";" && depth == 0) { if (cur.Count > 0) res.Add(cur); cur = new List<string>(); continue; }
+                if (depth == 0 && cur.Count > 0 && StartsStatement(cur, k, t[i - 1])) { res.Add(cur); cur = new List<string>(); }
+                cur.Add(k);
+            }
+            if (cur.Count > 0) res.Add(cur);
+            return res;
+        }
+
+        static bool StartsStatement(List<string> cur, string k, string prev)
+        {
+            string first = cur[0];
+            if (Is(first, "CREATE", "ALTER") && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
+            if (Is(prev, "ON", "FOR", "INSTEAD", "OF")) return false;
+            if (Is(k, "INSERT", "UPDATE", "DELETE", "DECLARE", "IF", "EXEC", "EXECUTE", "CREATE", "DROP", "ALTER", "TRUNCATE", "PRINT", "COMMIT", "ROLLBACK")) return true;
+            if (Is(k, "BEGIN")) return !Is(first, "BEGIN");
+            if (Is(k, "SET")) return !Is(first, "UPDATE");
+            if (Is(k, "SELECT"))
+            {
+                if (Is(prev, "UNION", "ALL", "EXCEPT", "INTERSECT", "AS")) return false;
+                if (Is(first, "INSERT") && !cur.Any(x => Is(x, "VALUES"))) return false;
+                return true;
+            }
+            return false;
+        }
+
+        // Rewrites one T-SQL statement into SQLite.
+        public static string Rewrite(List<string> src, IDictionary<string, object> args)
+        {
+            var t = new List<string>(src);
+            for (int i = 0; i < t.Count; i++)
+            {
+                string k = t[i]; string nx = i + 1 < t.Count ? t[i + 1] : "";
+                if (Is(k, "dbo", "[dbo]") && nx == ".") { t.RemoveRange(i, 2); i--; continue; }
+                if (k.StartsWith("@") && !k.StartsWith("@@")) { t[i] = k.ToLowerInvariant(); continue; }
+                if (Is(k, "@@IDENTITY")) { t[i] = "last_insert_rowid()"; continue; }
+                if (Is(k, "@@ROWCOUNT")) { t[i] = "changes()"; continue; }
+                if (Is(k, "@@TRANCOUNT")) { t[i] = "0"; continue; }
+                if (Is(k, "SCOPE_IDENTITY") && nx == "(") { t[i] = "last_insert_rowid"; continue; }
+                if (Is(k, "ISNULL") && nx == "(") { t[i] = "IFNULL"; continue; }
+                if (Is(k, "LEFT", "RIGHT") && nx == "(") { t[i] = "TSQL_" + k.ToUpperInvariant(); continue; }
+                if (Is(k, "DATEADD", "DATEDIFF", "DATEPART") && nx == "(" && i + 2 < t.Count && !t[i + 2].StartsWith("'")) { t[i + 2] = "'" + t[i + 2] + "'"; continue; }
+                if (k.StartsWith("'") && Regex.IsMatch(k, @"^'\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d\d(:\d\d(\.\d+)?)?( ?[AP]M)?)?'$", RegexOptions.IgnoreCase))
+                { t[i] = "'" + Iso(ToDate(k.Trim('\''))) + "'"; continue; }
+                if (Is(k, "WITH") && nx == "(" && i + 2 < t.Count && Is(t[i + 2], "NOLOCK", "READUNCOMMITTED", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "TABLOCK", "READPAST", "NOWAIT", "XLOCK", "PAGLOCK"))
+                { t.RemoveRange(i, Close(t, i + 1) - i + 1); i--; continue; }
+                if (k == "(" && Is(nx, "NOLOCK") && i + 2 < t.Count && t[i + 2] == ")") { t.RemoveRange(i, 3); i--; continue; }
+                if (Is(k, "CONVERT") && nx == "(")
+                {
+                    int c = Close(t, i + 1), comma = i + 2; int d = 0;
+                    while (comma < c && !(t[comma] == "," && d == 0)) { if (t[comma] == "(") d++; else if (t[comma] == ")") d--; comma++; }
+                    string type = string.Join("", t.GetRange(i + 2, comma - i - 2));
+                    t.RemoveRange(i + 2, comma - i - 2); t.Insert(i + 2, "'" + type + "'"); t[i] = "TSQL_CONVERT"; continue;
+                }
+                if (Is(k, "CAST") && nx == "(")
+                {
+                    int c = Close(t, i + 1), a = -1, d = 0;
+                    for (int j = i + 2; j < c; j++) { if (t[j] == "(") d++; else if (t[j] == ")") d--; else if (d == 0 && Is(t[j], "AS")) a = j; }
+                    if (a < 0) continue;
+                    var rep = new List<string> { "TSQL_CONVERT", "(", "'" + string.Join("", t.GetRange(a + 1, c - a - 1)) + "'", "," };
+                    rep.AddRange(t.GetRange(i + 2, a - i - 2)); rep.Add(")");
+                    t.RemoveRange(i, c - i + 1); t.InsertRange(i, rep); i += 2; continue;
+                }
+                if (Is(k, "INSERT") && !Is(nx, "INTO")) { t.Insert(i + 1, "INTO"); continue; }
+                if (Is(k, "DELETE") && !Is(nx, "FROM") && i == 0) { t.Insert(i + 1, "FROM"); continue; }
+            }
+            Top(t);
+            Concat(t, args);
+            return string.Join(" ", t);
+        }
+
+        // SELECT [DISTINCT] TOP n ... becomes ... LIMIT n at the end of its query.
+        static void Top(List<string> t)
+        {
+            var pending = new Dictionary<int, string>(); int depth = 0;
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (t[i] == "(") depth++;
+                else if (t[i] == ")") { if (pending.TryGetValue(depth, out var l)) { pending.Remove(depth); t.Insert(i, "LIMIT " + l); i++; } depth--; }
+                else if (Is(t[i], "SELECT"))
+                {
+                    int j = i + 1; if (j < t.Count && Is(t[j], "DISTINCT", "ALL")) j++;
+                    if (j < t.Count && Is(t[j], "TOP"))
+                    {
+                        int e = t[j + 1] == "(" ? Close(t, j + 1) : j + 1;
+                        string lim = string.Join(" ", t.GetRange(j + 1, e - j));
+                        int cnt = e - j + 1;
+                        if (e + 1 < t.Count && Is(t[e + 1], "PERCENT")) { cnt++; lim = null; }
+                        t.RemoveRange(j, cnt);
+                        if (lim != null) pending[depth] = lim;
+                    }
+                }
+            }
+            if (pending.TryGetValue(0, out var last)) t.Add("LIMIT " + last);
+        }
+
+        // '+' between strings becomes '||': where an operand in a chain of '+' is a string literal, a text column
+        // of the schema, a string parameter or a string function's result.
+        static void Concat(List<string> t, IDictionary<string, object> args)
+        {
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (t[i] != "+") continue;
+                int start = OperandStart(t, i - 1);
+                var ops = new List<int>(); bool str = IsStr(t, start, i - 1, args); int p = i;
+                while (p < t.Count && t[p] == "+")
+                {
+                    ops.Add(p); int e = OperandEnd(t, p + 1);
+                    if (e < 0) break;
+                    str |= IsStr(t, p + 1, e, args); p = e + 1;
+                }
+                if (str) foreach (var o in ops) t[o] = "||";
+                i = p;
+            }
+        }
+
+        static int OperandStart(List<string> t, int e)
+        {
+            if (e < 0) return 0;
+            if (t[e] == ")")
+            {
+                int d = 0, s = e; for (; s >= 0; s--) { if (t[s] == ")") d++; else if (t[s] == "(" && --d == 0) break; }
+                if (s > 0 && Regex.IsMatch(t[s - 1], @"^[\w\[]")) s--;
+                return Math.Max(0, s);
+            }
+            while (e >= 2 && t[e - 1] == ".") e -= 2;
+            return e;
+        }
+
+        static int OperandEnd(List<string> t, int s)
+        {
+            if (s >= t.Count) return -1;
+            if (t[s] == "(") return Close(t, s);
+            if (s + 1 < t.Count && t[s + 1] == "(" && Regex.IsMatch(t[s], @"^[\w]")) return Close(t, s + 1);
+            while (s + 2 < t.Count && t[s + 1] == ".") s += 2;
+            return s;
+        }
+
+        static bool IsStr(List<string> t, int s, int e, IDictionary<string, object> args)
+        {
+            if (s > e || s < 0) return false;
+            string f = t[s];
+            if (s == e)
+            {
+                if (f.StartsWith("'")) return true;
+                if (f.StartsWith("@")) return args != null && args.TryGetValue(f.ToLowerInvariant(), out var v) && v is string && !IsIsoDate((string)v);
+                return StringCols.Contains(Bare(f));
+            }
+            if (t[e - 1] == "." && e == s + 2) return StringCols.Contains(Bare(t[e]));
+            if (f == "(") return IsStr(t, s + 1, OperandEnd(t, s + 1) == e - 1 ? e - 1 : s, args) || t.Skip(s).Take(e - s).Contains("||");
+            if (Is(f, "TSQL_CONVERT") && s + 2 < t.Count) return Regex.IsMatch(t[s + 2], @"^'(n?(var)?char|n?text|sysname)", RegexOptions.IgnoreCase);
+            if (Is(f, "LTRIM", "RTRIM", "UPPER", "LOWER", "SUBSTRING", "SUBSTR", "REPLACE", "TSQL_LEFT", "TSQL_RIGHT", "SPACE", "REPLICATE", "NEWID")) return true;
+            if (Is(f, "IFNULL", "COALESCE") && s + 2 < t.Count) return IsStr(t, s + 2, OperandEnd(t, s + 2), args);
+            return false;
+        }
+
+        // ---- running ----
+        static ushort CmdOf(string first) =>
+            Is(first, "SELECT") ? (ushort)0xC1 : Is(first, "INSERT") ? (ushort)0xC3 : Is(first, "DELETE") ? (ushort)0xC4 : Is(first, "UPDATE") ? (ushort)0xC5 : (ushort)0;
+
+        public static void RunBatch(Session s, Tds w, string sql, IDictionary<string, object> args, bool inProc)
+        {
+            bool fmtOnly = false;
+            var stmts = Split(Tokens(sql));
+            byte doneTok = inProc ? (byte)0xFF : (byte)0xFD;
+            int n = 0;
+            foreach (var st in stmts)
+            {
+                n++;
+                try
+                {
+                    string first = st[0];
+                    if (Is(first, "SET"))
+                    {
+                        if (st.Count > 2 && Is(st[1], "FMTONLY")) fmtOnly = Is(st[2], "ON");
+                        continue;
+                    }
+                    if (Is(first, "BEGIN") && st.Count > 1 && Is(st[1], "TRAN", "TRANSACTION")) { s.BeginTran(w); w.Done(doneTok, 1, 0, 0); continue; }
+                    if (Is(first, "COMMIT", "ROLLBACK")) { s.EndTran(w, Is(first, "COMMIT")); w.Done(doneTok, 1, 0, 0); continue; }
+                    if (Is(first, "CREATE") && st.Count > 1 && Is(st[1], "PROC", "PROCEDURE")) { StoreProc(st, sql); w.Done(doneTok, 1, 0, 0); continue; }
+                    if (Is(first, "EXEC", "EXECUTE"))
+                    {
+                        string name = Bare(st.Skip(1).TakeWhile(x => x == "." || Regex.IsMatch(x, @"^[\w\[]")).LastOrDefault(x => x != ".") ?? "");
+                        if (name.StartsWith("sp_tablecollations", StringComparison.OrdinalIgnoreCase)) { Collations(s, w, st); continue; }
+                        var pa = new Dictionary<string, object>();
+                        for (int i = 2; i + 2 < st.Count + 1; )
+                        {
+                            if (st[i].StartsWith("@") && i + 2 < st.Count && st[i + 1] == "=") { pa[st[i].ToLowerInvariant()] = Literal(st[i + 2], args); i += 3; }
+                            else break;
+                            if (i < st.Count && st[i] == ",") i++;
+                        }
+                        RunProc(s, w, name, pa); w.Done(doneTok, 1, 0, 0); continue;
+                    }
+                    if (Is(first, "INSERT") && st.Count > 1 && Is(st[1], "BULK")) { s.StartBulk(st); w.Done(doneTok, 1, 0, 0); continue; }
+                    string text = Is(first, "CREATE", "ALTER", "DROP") ? Ddl(st) : Rewrite(st, args);
+                    if (text == null) continue;
+                    using var cmd = s.Db.CreateCommand();
+                    cmd.CommandText = text;
+                    foreach (var a in args) if (text.Contains(a.Key, StringComparison.Ordinal)) cmd.Parameters.AddWithValue(a.Key, a.Value ?? DBNull.Value);
+                    using var rd = cmd.ExecuteReader();
+                    ushort code = CmdOf(first);
+                    if (rd.FieldCount > 0)
+                    {
+                        long rows = Session.WriteResult(w, rd, fmtOnly, s.Db);
+                        w.Done(doneTok, 0x11, 0xC1, rows);
+                    }
+                    else
+                    {
+                        while (rd.Read()) { }
+                        rd.Close();
+                        if (code != 0) w.Done(doneTok, 0x11, code, rd.RecordsAffected);
+                        else w.Done(doneTok, 1, 0, 0);
+                    }
+                }
+                catch (Exception ex)
+                {
+                    var (num, msg) = Map(ex);
+                    w.Message(0xAA, num, 16, msg);
+                    if (inProc) { w.Done(0xFF, 0x03, 0, 0); w.Write((byte)0x79); w.Write(0); w.Done(0xFE, 0x02, 0, 0); }
+                    else w.Done(0xFD, 0x02, 0, 0);
+                    return;
+                }
+            }
+            if (inProc) { w.Write((byte)0x79); w.Write(0); w.Done(0xFE, 0, 0xE0, 0); }
+            else w.Done(0xFD, 0, 0, 0);
+        }
+
+        static object Literal(string tok, IDictionary<string, object> args)
+        {
+            if (tok.StartsWith("'")) return tok.Substring(1, tok.Length - 2).Replace("''", "'");
+            if (tok.StartsWith("@")) return args.TryGetValue(tok.ToLowerInvariant(), out var v) ? v : null;
+            if (Is(tok, "NULL")) return null;
+            return tok.Contains('.') ? (object)double.Parse(tok, Inv) : long.Parse(tok, Inv);
+        }
+
+        static (int, string) Map(Exception ex)
+        {
+            string m = ex.Message;
+            if (ex is SqliteException se)
+            {
+                m = Regex.Replace(m, @"^SQLite Error \d+: '(.*)'\.?$", "$1", RegexOptions.Singleline);
+                if (m.Contains("UNIQUE constraint failed")) return (2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. " + m);
+                if (m.Contains("NOT NULL constraint failed")) return (515, "Cannot insert the value NULL into column. " + m);
+                if (m.Contains("no such table")) return (208, "Invalid object name. " + m);
+                if (m.Contains("no such column")) return (207, "Invalid column name. " + m);
+                if (m.Contains("syntax error")) return (102, "Incorrect syntax. " + m);
+                return (50000, m);
+            }
+            if (ex.InnerException != null && ex is System.Reflection.TargetInvocationException) m = ex.InnerException.Message;
+            if (m.Contains("Conversion failed")) return (245, m);
+            return (50000, m);
+        }
+
+        // sp_tablecollations_100 for SqlBulkCopy: colid, name, tds_collation_100, collation_name of the table's columns.
+        static void Collations(Session s, Tds w, List<string> st)
+        {
+            string table = Bare(st.Last().Trim('\'')); table = Bare(table.Split('.').Last());
+            using var cmd = s.Db.CreateCommand();
+            cmd.CommandText = "SELECT cid + 1 AS colid, name, CASE WHEN lower(type) LIKE '%char%' OR lower(type) LIKE '%text%' THEN X'0904D00034' END AS tds_collation_100, "
+                + "CASE WHEN lower(type) LIKE '%char%' OR lower(type) LIKE '%text%' THEN 'SQL_Latin1_General_CP1_CI_AS' END AS collation_name FROM pragma_table_info($t)";
+            cmd.Parameters.AddWithValue("$t", table);
+            using var rd = cmd.ExecuteReader();
+            long rows = Session.WriteResult(w, rd, false, s.Db);
+            w.Done(0xFD, 0x11, 0xC1, rows);
+        }
+
+        // ---- DDL: CREATE TABLE (IDENTITY, types, collations), CREATE VIEW / INDEX, ALTER TABLE ADD ----
+        static string Ddl(List<string> st)
+        {
+            var t = st.Where(x => !Is(x, "CLUSTERED", "NONCLUSTERED")).ToList();
+            for (int i = 0; i + 1 < t.Count; i++) if (Is(t[i], "dbo", "[dbo]") && t[i + 1] == ".") t.RemoveRange(i, 2);
+            for (int i = 0; i + 1 < t.Count; i++)
+                if (Is(t[i], "ON", "TEXTIMAGE_ON") && Is(Bare(t[i + 1]), "PRIMARY")) t.RemoveRange(i, 2);
+                else if (Is(t[i], "WITH") && t[i + 1] == "(") t.RemoveRange(i, Close(t, i + 1) - i + 1);
+            if (Is(t[0], "CREATE") && Is(t[1], "VIEW")) { int a = t.FindIndex(x => Is(x, "AS")); return string.Join(" ", t.Take(a + 1)) + " " + Rewrite(t.Skip(a + 1).ToList(), null); }
+            if (Is(t[0], "ALTER") && Is(t[1], "TABLE"))
+            {
+                if (t.Any(x => Is(x, "CONSTRAINT", "CHECK", "NOCHECK"))) return null;
+                int a = t.FindIndex(x => Is(x, "ADD")); if (a < 0) return string.Join(" ", t);
+                return "ALTER TABLE " + t[2] + " ADD COLUMN " + string.Join(" ", Column(t.Skip(a + 1).ToList(), out _));
+            }
+            if (!(Is(t[0], "CREATE") && Is(t[1], "TABLE"))) return string.Join(" ", t);
+            int open = t.IndexOf("("), close = Close(t, open);
+            var parts = new List<List<string>>(); var cur = new List<string>(); int d = 0;
+            for (int i = open + 1; i < close; i++)
+            {
+                if (t[i] == "(") d++; else if (t[i] == ")") d--;
+                if (t[i] == "," && d == 0) { parts.Add(cur); cur = new List<string>(); } else cur.Add(t[i]);
+            }
+            parts.Add(cur);
+            string ident = null; var outp = new List<string>();
+            foreach (var p in parts)
+            {
+                if (Is(p[0], "CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK")) continue;
+                var c = Column(p, out bool isIdent);
+                if (isIdent) ident = Bare(p[0]);
+                outp.Add(string.Join(" ", c));
+            }
+            foreach (var p in parts.Where(p => Is(p[0], "CONSTRAINT", "PRIMARY", "UNIQUE")))
+            {
+                int k = p.FindIndex(x => Is(x, "PRIMARY", "UNIQUE")); if (k < 0) continue;
+                var cols = p.Skip(p.IndexOf("(")).ToList();
+                bool pk = Is(p[k], "PRIMARY");
+                if (pk && ident != null && cols.Count == 3 && Is(Bare(cols[1]), ident)) continue;
+                outp.Add((pk && ident == null ? "PRIMARY KEY " : "UNIQUE ") + string.Join(" ", cols));
+            }
+            return "CREATE TABLE " + t[open - 1] + " (" + string.Join(", ", outp) + ")";
+        }
+
+        static List<string> Column(List<string> p, out bool ident)
+        {
+            var c = new List<string>(p); ident = false;
+            string type = c.Count > 1 ? Bare(c[1]).ToLowerInvariant() : "";
+            int ti = c.FindIndex(x => Is(x, "IDENTITY"));
+            if (ti >= 0)
+            {
+                ident = true; int e = ti + 1 < c.Count && c[ti + 1] == "(" ? Close(c, ti + 1) : ti;
+                c.RemoveRange(ti, e - ti + 1);
+                int te = c.Count > 2 && c[2] == "(" ? Close(c, 2) : 1;
+                c.RemoveRange(1, te); c.Insert(1, "INTEGER PRIMARY KEY AUTOINCREMENT");
+                int pk = c.FindIndex(x => Is(x, "PRIMARY")); if (pk > 1 && pk + 1 < c.Count && Is(c[pk + 1], "KEY")) c.RemoveRange(pk, 2);
+                return c;
+            }
+            if (c.Count > 1) c[1] = Bare(c[1]);
+            if (c.Count > 3 && c[2] == "(" && Is(c[3], "MAX")) c.RemoveRange(2, 3);
+            for (int i = 0; i < c.Count; i++)
+                if (Is(c[i], "GETDATE") && i + 2 < c.Count && c[i + 1] == "(" && c[i + 2] == ")") { c.RemoveRange(i, 3); c.Insert(i, "strftime('%Y-%m-%d %H:%M:%f','now','localtime')"); }
+                else if (Is(c[i], "NEWID") && i + 2 < c.Count && c[i + 1] == "(") { c.RemoveRange(i, 3); c.Insert(i, "lower(hex(randomblob(4))||'-'||hex(randomblob(2))||'-4'||substr(hex(randomblob(2)),2)||'-a'||substr(hex(randomblob(2)),2)||'-'||hex(randomblob(6)))"); }
+                else if (Is(c[i], "DEFAULT") && i + 1 < c.Count && c[i + 1] != "(") { c.Insert(i + 2, ")"); c.Insert(i + 1, "("); }
+            int col = c.FindIndex(x => Is(x, "COLLATE"));
+            if (col > 0) { bool cs = c[col + 1].Contains("_CS_"); c[col + 1] = cs ? "BINARY" : "NOCASE"; }
+            else if (Regex.IsMatch(type, @"^(n?(var)?char|n?text|sysname|uniqueidentifier|xml)$"))
+            {
+                int te = c.Count > 2 && c[2] == "(" ? Close(c, 2) : 1;
+                c.Insert(te + 1, "COLLATE NOCASE");
+            }
+            return c;
+        }
+
+        // ---- stored procedures: CREATE PROCEDURE name @p type [= default], ... AS body ----
+        static void StoreProc(List<string> st, string sql)
+        {
+            int a = st.FindIndex(x => Is(x, "AS"));
+            string name = Bare(st[2] == "dbo" || Is(st[2], "[dbo]") ? st[4] : st[2]);
+            var ps = new List<(string, string)>();
+            for (int i = 3; i < a; i++)
+                if (st[i].StartsWith("@"))
+                {
+                    string def = null; int j = i + 1, d = 0;
+                    while (j < a && !(d == 0 && st[j] == ",")) { if (st[j] == "(") d++; else if (st[j] == ")") d--; if (st[j] == "=" && d == 0) def = st[j + 1]; j++; }
+                    ps.Add((st[i].ToLowerInvariant(), def)); i = j;
+                }
+            var body = st.Skip(a + 1).ToList();
+            if (body.Count > 1 && Is(body[0], "BEGIN") && Is(body.Last(), "END")) body = body.Skip(1).Take(body.Count - 2).ToList();
+            Procs[name] = (ps, string.Join(" ", body));
+        }
+
+        public static void RunProc(Session s, Tds w, string name, IDictionary<string, object> args)
+        {
+            name = Bare(name.Split('.').Last());
+            if (!Procs.TryGetValue(name, out var p)) throw new Exception("Could not find stored procedure '" + name + "'.");
+            var a = new Dictionary<string, object>();
+            foreach (var (pn, def) in p.ps) a[pn] = args.TryGetValue(pn, out var v) ? v : def == null ? null : Literal(def, args);
+            RunBatch(s, w, p.body, a, true);
+        }
+
+        // Loads db/schema.sql: batches separated by GO; CREATE PROCEDURE batches are kept whole.
+        public static void LoadSchema(Session s, string text)
+        {
+            foreach (var batch in Regex.Split(text, @"^\s*GO\s*$", RegexOptions.Multiline | RegexOptions.IgnoreCase))
+            {
+                var toks = Tokens(batch); if (toks.Count == 0) continue;
+                if (Is(toks[0], "CREATE") && toks.Count > 1 && Is(toks[1], "PROC", "PROCEDURE")) { StoreProc(toks, batch); continue; }
+                foreach (var st in Split(toks))
+                {
+                    string sql = Is(st[0], "CREATE", "ALTER", "DROP") ? Ddl(st) : Rewrite(st, null);
+                    if (sql == null) continue;
+                    try { s.Exec(sql); }
+                    catch (Exception ex) { throw new Exception("schema: " + ex.Message + "\n" + sql); }
+                }
+            }
+            using var cmd = s.Db.CreateCommand();
+            cmd.CommandText = "SELECT p.name, lower(p.type) FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
+            var text_ = new HashSet<string>(StringComparer.OrdinalIgnoreCase); var other = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+            using (var rd = cmd.ExecuteReader())
+                while (rd.Read()) (Regex.IsMatch(rd.GetString(1), "char|text|sysname") ? text_ : other).Add(rd.GetString(0));
+            StringCols.UnionWith(text_.Except(other));
+        }
+    }
+
+    partial class Session
+    {
+        public void LoadSchema(string text) => Tsql.LoadSchema(this, text);
+    }
+}
