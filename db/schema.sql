@@ -1,68 +1,93 @@
 -- The program's database in plain T-SQL, as the SQL Server stand-in (stubs/SqlServer) loads it into a fresh
 -- database at start. Tables and columns are those that the code's SQL, its data adapters and its managers name.
 
-CREATE TABLE [dbo].[adjustments] (
-    [adjustmentamount] float NULL,
-    [adjustmentdate] nvarchar(max) NULL,
-    [applydate] nvarchar(max) NULL,
-    [descr] nvarchar(max) NULL,
-    [profileid] nvarchar(max) NULL,
-    [invoicenum] nvarchar(max) NULL,
-    [invoicelineitemid] nvarchar(max) NULL,
-    [adjustmenttypeid] nvarchar(max) NULL,
-    [adjustmenttype] nvarchar(max) NULL,
-    [datecreated] nvarchar(max) NULL,
-    [datechanged] nvarchar(max) NULL,
-    [changedby] nvarchar(max) NULL
+CREATE TABLE [dbo].[CommitteeMember] (
+    [CommitteeID] int NULL,
+    [ProfileID] int NULL,
+    [OrgProfileID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [MemberSince] datetime NULL,
+    [Active] bit NULL,
+    [DateInactive] datetime NULL,
+    [Notes] ntext NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [TermExpires] datetime NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL,
+    [CommitteeMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[CommitteeMember] (
-    [CommitteeMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[ProjectType] (
+    [ProjectTypeID] int NULL,
+    [ProjectType] nvarchar(50) NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[Users] (
     [UserName] nvarchar(100) NULL,
-    [ProfileId] nvarchar(max) NULL,
-    [FullName] nvarchar(max) NULL,
-    [Pass] nvarchar(max) NULL,
-    [LevelCode] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
+    [UserNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileId] int NULL,
+    [FullName] nvarchar(254) NULL,
+    [Pass] nvarchar(100) NULL,
+    [LevelCode] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Email] nvarchar(254) NULL,
     [Role] nvarchar(max) NULL,
     [UserRoleID] int NULL,
     [Inactive] bit NULL,
     [Rate] money NULL,
     [PELNOVELContact] nvarchar(max) NULL,
-    [DateStarted] nvarchar(max) NULL,
-    [DateInactive] nvarchar(max) NULL,
+    [DateStarted] datetime NULL,
+    [DateInactive] datetime NULL,
     [ContactType] nvarchar(max) NULL,
     [DepartmentID] int NULL,
     [SubDepartmentID] int NULL,
     [iPadUser] nvarchar(max) NULL,
-    [ShowPasswords] bit NULL,
-    [UserNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ShowPasswords] bit NULL
 )
 GO
 CREATE TABLE [dbo].[UserRoles] (
     [Role] nvarchar(100) NULL,
-    [Descr] nvarchar(254) NULL
+    [Descr] nvarchar(254) NULL,
+    [RoleID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PledgeCampaign] (
+    [PledgeCampaignID] int NULL,
+    [CampaignName] nvarchar(100) NULL,
+    [PledgeCampaignTypeID] int NULL,
+    [Descr] nvarchar(4000) NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Goal] float NULL,
+    [CampaignYear] int NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[PaymentHeader] (
-    [ProfileID] nvarchar(max) NULL,
-    [PaymentDate] nvarchar(max) NULL,
-    [ApplyDate] nvarchar(max) NULL,
-    [PaymentTypeID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [PaymentDate] datetime NULL,
+    [ApplyDate] datetime NULL,
+    [PaymentTypeID] int NULL,
     [Amount] float NULL,
     [Refno] nvarchar(max) NULL,
     [CheckNum] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [Posted] bit NULL,
-    [DatePosted] nvarchar(max) NULL,
+    [DatePosted] datetime NULL,
     [Batch_Creation] nvarchar(max) NULL,
     [Batch_Posting] nvarchar(max) NULL,
     [PaymentSource] nvarchar(max) NULL,
@@ -89,12 +114,12 @@ CREATE TABLE [dbo].[Committee] (
     [Descr] nvarchar(max) NULL,
     [Active] bit NULL,
     [OnGoing] bit NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [AssignedTo] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
     [Notes] nvarchar(max) NULL,
     [IsPublic] bit NULL,
     [MeetAddress1] nvarchar(max) NULL,
@@ -106,80 +131,225 @@ CREATE TABLE [dbo].[Committee] (
     [CommitteeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[PhoneType] (
+    [PhoneTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [PhoneType] nvarchar(50) NULL,
+    [PhoneTypeDescr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[MemberReferrals] (
+    [ReferralID] int NULL,
+    [ReferralType] nvarchar(100) NULL,
+    [UserName] nvarchar(100) NULL,
+    [ProfileID] int NULL,
+    [ReferralDate] datetime NULL,
+    [ReferralNotes] nvarchar(1000) NULL
+)
+GO
+CREATE TABLE [dbo].[Coupon] (
+    [ProfileID] int NULL,
+    [Title] ntext NULL,
+    [Descr] ntext NULL,
+    [URL] ntext NULL,
+    [Expires] datetime NULL,
+    [Email] ntext NULL,
+    [Phone] nvarchar(max) NULL,
+    [DisplayName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [Approved] bit NULL,
+    [ApprovedBy] nvarchar(max) NULL,
+    [Price] float NULL,
+    [Notes] ntext NULL,
+    [Reference] nvarchar(max) NULL,
+    [LogoLocation] nvarchar(max) NULL,
+    [LogoLink] nvarchar(max) NULL,
+    [CreatedByFirstName] nvarchar(max) NULL,
+    [CreatedByLastName] nvarchar(max) NULL,
+    [CreatedByEmail] nvarchar(max) NULL,
+    [CreatedByPhone] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBY] nvarchar(max) NULL,
+    [CouponTypeID] int NULL,
+    [CouponID] int NULL
+)
+GO
 CREATE TABLE [dbo].[Tasks] (
     [Descr] nvarchar(max) NULL,
     [UserNum] int NULL,
     [Priority] nvarchar(max) NULL,
-    [MustConfirm] nvarchar(max) NULL,
-    [Confirmed] nvarchar(max) NULL,
+    [MustConfirm] bit NULL,
+    [Confirmed] bit NULL,
     [ConfirmedDate] datetime NULL,
-    [ConfirmedBy] nvarchar(max) NULL,
+    [ConfirmedBy] int NULL,
     [TaskType] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [DateDue] nvarchar(max) NULL,
-    [ReminderFlag] nvarchar(max) NULL,
-    [Reminder] nvarchar(max) NULL,
+    [DateDue] datetime NULL,
+    [ReminderFlag] bit NULL,
+    [Reminder] datetime NULL,
     [Started] bit NULL,
-    [DateStarted] nvarchar(max) NULL,
-    [StartedBy] nvarchar(max) NULL,
+    [DateStarted] datetime NULL,
+    [StartedBy] int NULL,
     [Closed] bit NULL,
     [DateClosed] datetime NULL,
-    [ClosedBy] nvarchar(max) NULL,
-    [GlobalTask] nvarchar(max) NULL,
+    [ClosedBy] int NULL,
+    [GlobalTask] int NULL,
     [ContactID] int NULL,
-    [ProfileID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [Notes] nvarchar(max) NULL,
-    [ProjectID] nvarchar(max) NULL,
-    [Hours] nvarchar(max) NULL,
+    [ProjectID] int NULL,
+    [Hours] float NULL,
     [IsPublic] bit NULL,
-    [AssignedBy] nvarchar(max) NULL,
+    [AssignedBy] int NULL,
     [DateAssigned] datetime NULL,
-    [HoursProjected] nvarchar(max) NULL,
+    [HoursProjected] float NULL,
     [NotifyWhenComplete] nvarchar(max) NULL,
-    [Budget] nvarchar(max) NULL,
-    [Actual] nvarchar(max) NULL,
-    [CreateContactOnClose] nvarchar(max) NULL,
+    [Budget] float NULL,
+    [Actual] float NULL,
+    [CreateContactOnClose] bit NULL,
     [PublicNotes] nvarchar(max) NULL,
     [ParentTaskID] int NULL,
-    [PercentComplete] nvarchar(max) NULL,
+    [PercentComplete] int NULL,
     [URL] nvarchar(max) NULL,
-    [OriginalDateDue] nvarchar(max) NULL,
-    [EstimatedStartDate] nvarchar(max) NULL,
-    [DaysDueFromParentTaskClosed] nvarchar(max) NULL,
-    [Milestone] nvarchar(max) NULL,
-    [FirstResponse] nvarchar(max) NULL,
-    [InitialRequest] nvarchar(max) NULL,
-    [ClosedSurveyResponse] nvarchar(max) NULL,
+    [OriginalDateDue] datetime NULL,
+    [EstimatedStartDate] datetime NULL,
+    [DaysDueFromParentTaskClosed] int NULL,
+    [Milestone] bit NULL,
+    [FirstResponse] datetime NULL,
+    [InitialRequest] datetime NULL,
+    [ClosedSurveyResponse] int NULL,
     [ClosedSurveyResponseDate] datetime NULL,
-    [SalesID] nvarchar(max) NULL,
-    [TaskIsError] nvarchar(max) NULL,
-    [PhoneCall] nvarchar(max) NULL,
-    [DidNotRespond] nvarchar(max) NULL,
-    [FirstTimeResolution] datetime NULL,
-    [HowTo] nvarchar(max) NULL,
-    [Technical] nvarchar(max) NULL,
+    [SalesID] int NULL,
+    [TaskIsError] bit NULL,
+    [PhoneCall] bit NULL,
+    [DidNotRespond] bit NULL,
+    [FirstTimeResolution] bit NULL,
+    [HowTo] bit NULL,
+    [Technical] bit NULL,
     [ContactProfileID] int NULL,
     [Impact] nvarchar(max) NULL,
     [Severity] nvarchar(max) NULL,
     [LevelOfEffort] nvarchar(max) NULL,
-    [FYIOnly] nvarchar(max) NULL,
+    [FYIOnly] bit NULL,
     [Magnitude] nvarchar(max) NULL,
     [Release] nvarchar(max) NULL,
-    [NoAction] datetime NULL,
+    [NoAction] bit NULL,
     [RelatedTaskID] int NULL,
     [Custom1] nvarchar(max) NULL,
     [Custom2] nvarchar(max) NULL,
     [Custom3] nvarchar(max) NULL,
     [Custom4] nvarchar(max) NULL,
     [Custom5] nvarchar(max) NULL,
-    [TaskId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [TaskId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [UserName] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Profile] (
     [ASF] nvarchar(150) NULL,
-    [ProfileId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [Member] bit NULL,
+    [Prospect] bit NULL,
+    [Password] nvarchar(max) NULL,
+    [NoEmail] bit NULL,
+    [EncryptedProfileID] nvarchar(max) NULL,
+    [OrgInd] bit NULL,
+    [OrgName] nvarchar(max) NULL,
+    [FirstName] nvarchar(max) NULL,
+    [LastName] nvarchar(max) NULL,
+    [Mi] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [CellPhone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Fax] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Website] nvarchar(max) NULL,
+    [Employee] bit NULL,
+    [Vendor] bit NULL,
+    [ReportName] nvarchar(max) NULL,
+    [EmployeesFT] money NULL,
+    [EmployeesPT] money NULL,
+    [NAICSCode] nvarchar(max) NULL,
+    [SicCode] nvarchar(max) NULL,
+    [Referredby] nvarchar(max) NULL,
+    [SalFormal] nvarchar(max) NULL,
+    [SalInformal] nvarchar(max) NULL,
+    [SalMailLabel] nvarchar(max) NULL,
+    [Sal4] nvarchar(max) NULL,
+    [Sal5] nvarchar(max) NULL,
+    [Sal6] nvarchar(max) NULL,
+    [Gender] nvarchar(max) NULL,
+    [SSN] nvarchar(max) NULL,
+    [TaxID] nvarchar(max) NULL,
+    [BirthDate] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [UC1] nvarchar(max) NULL,
+    [UC2] nvarchar(max) NULL,
+    [UC3] nvarchar(max) NULL,
+    [UC4] nvarchar(max) NULL,
+    [UC5] nvarchar(max) NULL,
+    [UC6] nvarchar(max) NULL,
+    [UC7] nvarchar(max) NULL,
+    [UC8] nvarchar(max) NULL,
+    [UC9] nvarchar(max) NULL,
+    [UC10] nvarchar(max) NULL,
+    [UserName] nvarchar(max) NULL,
+    [PreferedContact] nvarchar(max) NULL,
+    [Inactive] bit NULL,
+    [DateInactive] datetime NULL,
+    [CustStatus] nvarchar(max) NULL,
+    [SoldBy] int NULL,
+    [AssignedTo] int NULL,
+    [BillManually] bit NULL,
+    [PreferredPaymentMethod] nvarchar(max) NULL,
+    [CreditRating] nvarchar(max) NULL,
+    [DBA] nvarchar(max) NULL,
+    [ImageURL] nvarchar(max) NULL,
+    [NoFax] bit NULL,
+    [InheritAddressFrom] int NULL,
+    [PreferredEmailType] nvarchar(max) NULL,
+    [InheritPhoneFrom] int NULL,
+    [NextContactDate] datetime NULL,
+    [FD_RotateOrder] int NULL,
+    [Customers] int NULL,
+    [MembershipLevelId] int NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [WorkPhone] nvarchar(max) NULL,
+    [PhoneDefault] nvarchar(max) NULL,
+    [HomePhone] nvarchar(max) NULL,
+    [ProfileTypeId] int NULL,
+    [ProfileId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AssignedToUserName] nvarchar(max) NULL,
+    [SoldByUserName] nvarchar(max) NULL,
+    [AnnualDues] float NULL,
+    [MembershipLevelName] nvarchar(max) NULL,
+    [LogoURL] nvarchar(max) NULL,
+    [LogoIcon] datetime NULL,
+    [MapURL] nvarchar(max) NULL,
+    [AffiliationGroup] nvarchar(max) NULL,
+    [Search_Operator] nvarchar(max) NULL,
+    [View_Profile_ReportName] nvarchar(max) NULL,
+    [NumberOfUnits] int NULL,
+    [View_Profile_ASF] nvarchar(max) NULL,
+    [AllTransactions] nvarchar(max) NULL,
+    [ProfileChangeRequests] nvarchar(max) NULL,
+    [StatusSummary] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Settings] (
@@ -195,6 +365,71 @@ CREATE TABLE [dbo].[Settings] (
     [Revenue_DefaultStatementPath_Menu] nvarchar(max) NULL,
     [Sales_ProspectProtection] bit NULL,
     [TPN_VendorCode] nvarchar(50) NULL,
+    [TPN_Password] nvarchar(max) NULL,
+    [TPN_EncryptionKey] nvarchar(max) NULL,
+    [CC_AcceptMC] bit NULL,
+    [CC_AcceptVisa] bit NULL,
+    [CC_AcceptDisc] bit NULL,
+    [CC_AcceptAmex] bit NULL,
+    [Event_CommunityRequestEmail] nvarchar(max) NULL,
+    [COM_DefaultHTMLMessage] nvarchar(max) NULL,
+    [COM_SMTPServer] nvarchar(max) NULL,
+    [COM_SMTPUsername] nvarchar(max) NULL,
+    [COM_SMTPPassword] nvarchar(max) NULL,
+    [COM_SMTPDomain] nvarchar(max) NULL,
+    [COM_SMTPPort] int NULL,
+    [COM_SMTPDeliveryMethod] int NULL,
+    [COM_SMTPPickUpLocation] nvarchar(max) NULL,
+    [COM_SMTPUseWindowsUserCredentials] bit NULL,
+    [COM_SMTPEnableSSL] bit NULL,
+    [COM_SMTPTimeout] int NULL,
+    [COM_SMTPSendLocally] bit NULL,
+    [AUDIT_Profile] bit NULL,
+    [AUDIT_Billing] bit NULL,
+    [AUDIT_Invoice] bit NULL,
+    [AUDIT_Payment] bit NULL,
+    [AUDIT_Adjustment] bit NULL,
+    [AUDIT_SalesOpportunity] bit NULL,
+    [AUDIT_Tasks] bit NULL,
+    [AUDIT_Affiliation] bit NULL,
+    [QB_ApplicationDirectory] nvarchar(max) NULL,
+    [QB_CompanyFile] nvarchar(max) NULL,
+    [PayPal_Username] nvarchar(max) NULL,
+    [PayPal_IPAddress] nvarchar(max) NULL,
+    [WebContent_ApprovalRole] int NULL,
+    [WebContent_RequireApproval] bit NULL,
+    [Revenue_AnnonymousProfileID] int NULL,
+    [Revenue_DefaultPaymentTypeID] int NULL,
+    [Revenue_CCProcessMethod] int NULL,
+    [ET_Username] nvarchar(max) NULL,
+    [ET_Password] nvarchar(max) NULL,
+    [ET_EntityID] int NULL,
+    [ET_FTPUsername] nvarchar(max) NULL,
+    [ET_FTPPassword] nvarchar(max) NULL,
+    [AFFINITY_AffCodeTypeID] int NULL,
+    [Affinity_ContentTypeID] int NULL,
+    [CapWiz_Username] nvarchar(max) NULL,
+    [CapWiz_Password] nvarchar(max) NULL,
+    [CapWiz_ClientID] nvarchar(max) NULL,
+    [AuthNet_Username] nvarchar(max) NULL,
+    [AuthNet_Password] nvarchar(max) NULL,
+    [AuthNet_TranKey] nvarchar(max) NULL,
+    [MDGP_ConnectionString] nvarchar(max) NULL,
+    [ZIP_EnableLookup] nvarchar(max) NULL,
+    [Revenue_DoNotPostInvoiceWithPaymentOnCashBasisTransactions] bit NULL,
+    [Revenue_LockOutTransactionDates] bit NULL,
+    [Revenue_TransactionLockOutDate] datetime NULL,
+    [SEO_DisableLegacyURLRedirects] bit NULL,
+    [CC_HideCCNum] bit NULL,
+    [Revenue_IncludeServicePeriodStartDateAndDueDateInCloseOut] bit NULL,
+    [ConstantContact_Username] nvarchar(max) NULL,
+    [ConstantContact_Password] nvarchar(max) NULL,
+    [Informz_Username] nvarchar(max) NULL,
+    [Informz_Password] nvarchar(max) NULL,
+    [Informz_BrandId] nvarchar(max) NULL,
+    [Informz_ContactType] nvarchar(max) NULL,
+    [Informz_SyncMainContacts] bit NULL,
+    [Informz_SyncRelatedComProfiles] bit NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -203,18 +438,90 @@ CREATE TABLE [dbo].[PaymentTypes] (
     [Descr] nvarchar(max) NULL,
     [GLAccountNum] nvarchar(max) NULL,
     [NormalBalance] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [DateCreated] datetime NULL,
     [DebitAccount] nvarchar(max) NULL,
     [CreditAccount] nvarchar(max) NULL,
     [CashBasis] bit NULL,
     [CreditCardType] nvarchar(max) NULL,
-    [AccountingPackageID] nvarchar(max) NULL,
-    [CCGatewayID] nvarchar(max) NULL,
+    [AccountingPackageID] int NULL,
+    [CCGatewayID] int NULL,
     [CashType] nvarchar(max) NULL,
     [CheckType] nvarchar(max) NULL,
     [ACHType] nvarchar(max) NULL,
     [PaymentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfilePhone] (
+    [ProfilePhoneID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [Phone] nvarchar(50) NULL,
+    [PhoneType] nvarchar(254) NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[ListingSubCategory] (
+    [SubCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CategoryID] int NULL,
+    [SubCategory] nvarchar(254) NULL,
+    [Keywords] nvarchar(max) NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [RedirectToURL] nvarchar(max) NULL,
+    [Expires] bit NULL,
+    [DateExpires] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[Alerts] (
+    [AlertID] int NULL,
+    [Descr] nvarchar(4000) NULL,
+    [IsOpen] bit NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[Survey] (
+    [SurveyID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Title] nvarchar(254) NULL,
+    [Descr] varchar(max) NULL,
+    [IsOpen] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[SurveyQuestions] (
+    [SurveyID] int NULL,
+    [Question] ntext NULL,
+    [AnswerUI] nvarchar(max) NULL,
+    [AnswerOrder] int NULL,
+    [QuestionID] int NULL
+)
+GO
+CREATE TABLE [dbo].[SurveyAnswers] (
+    [AnswerID] int NULL,
+    [SurveyID] int NULL,
+    [QuestionID] int NULL,
+    [ProfileID] int NULL,
+    [Answer] varchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ResponseID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Entity] (
+    [ProfileID] int NULL,
+    [EntityTypeID] int NULL,
+    [AffCode] nvarchar(max) NULL,
+    [NationalID] nvarchar(max) NULL,
+    [LogoURL] ntext NULL,
+    [Descr] ntext NULL,
+    [EntityID] int NULL
 )
 GO
 CREATE TABLE [dbo].[EventAttendeesHT] (
@@ -250,37 +557,146 @@ CREATE TABLE [dbo].[EventAttendeesHT] (
     [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[Contact] (
+    [ProfileId] int NULL,
+    [ContactDate] datetime NULL,
+    [ContactType] nvarchar(max) NULL,
+    [Descr] ntext NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ReminderDate] datetime NULL,
+    [TalkedWith] nvarchar(max) NULL,
+    [Contactee] nvarchar(max) NULL,
+    [ContacteeUserNum] int NULL,
+    [Subject] nvarchar(max) NULL,
+    [Hours] float NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [MessageID] int NULL,
+    [SalesID] int NULL,
+    [TaskID] int NULL,
+    [TalkedWithEmail] nvarchar(max) NULL,
+    [ContacteeEmail] nvarchar(max) NULL,
+    [IsPublic] bit NULL,
+    [ProjectID] int NULL,
+    [ContactId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[Affiliation] (
     [AffCode] nvarchar(254) NULL,
     [Descr] nvarchar(254) NULL,
     [PublicDisplay] bit NULL,
-    [Icon] datetime NULL,
+    [Icon] nvarchar(max) NULL,
     [AffCodeTypeID] int NULL,
     [IconText] nvarchar(max) NULL,
     [IconURL] nvarchar(max) NULL,
-    [ListIsAvailableOnWebsite] nvarchar(max) NULL,
+    [ListIsAvailableOnWebsite] bit NULL,
     [IsAffinity] bit NULL,
     [IsEntity] bit NULL,
     [AffID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[EventPrice] (
+    [EventPriceID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ItemNum] int NULL,
+    [UnitPrice] float NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [Descr] nvarchar(254) NULL,
+    [AttendeesForItem] int NULL,
+    [Taxable] bit NULL,
+    [IsPublic] bit NULL,
+    [IsSponsorShip] bit NULL,
+    [MaxItemsAvail] int NULL,
+    [InvoiceDateDue] datetime NULL,
+    [SurveyID] int NULL,
+    [AttachSurveyTo] int NULL,
+    [MembersOnly] bit NULL,
+    [RestrictForAffiliations] bit NULL,
+    [Expires] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [ShowAsTeaserifRestricted] bit NULL,
+    [TeaserMessage] nvarchar(max) NULL,
+    [RestrictedMessage] nvarchar(max) NULL,
+    [MemberPrice] float NULL,
+    [NonMemberPrice] float NULL,
+    [HasMemberPricing] bit NULL,
+    [AllowRelateProfileMemberPrice] bit NULL,
+    [DisplayOrder] int NULL,
+    [PaymentTypeID] int NULL,
+    [StartTime] nvarchar(max) NULL,
+    [EndTime] nvarchar(max) NULL,
+    [AcceptBillMeLaterPaymentMethod] bit NULL,
+    [AcceptPayAtDoorPaymentMethod] bit NULL,
+    [AcceptCreditCardPaymentMethod] bit NULL,
+    [AcceptPurchaseOrderPaymentMethod] bit NULL,
+    [EnablePaymentMethodOverride] bit NULL
+)
+GO
+CREATE TABLE [dbo].[ListingCategory] (
+    [CategoryID] int NULL,
+    [Category] nvarchar(254) NULL,
+    [Descr] nvarchar(254) NULL,
+    [Keywords] nvarchar(max) NULL,
+    [SICCode] nvarchar(50) NULL,
+    [NAICSCode] nvarchar(50) NULL,
+    [OtherCode1] nvarchar(50) NULL,
+    [OtherCode2] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [RedirectToURL] nvarchar(max) NULL,
+    [Expires] bit NULL,
+    [DateExpires] datetime NULL,
+    [StandardCategoryID] int NULL
+)
+GO
 CREATE TABLE [dbo].[RevenueItems] (
-    [ItemName] nvarchar(100) NULL
+    [ItemName] nvarchar(100) NULL,
+    [Descr] nvarchar(max) NULL,
+    [UnitPrice] float NULL,
+    [Taxable] bit NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [GLAccountNum] nvarchar(max) NULL,
+    [NormalBalance] nvarchar(max) NULL,
+    [DuesType] bit NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [DeferredRevenue] bit NULL,
+    [DebitAccount] nvarchar(max) NULL,
+    [CreditAccount] nvarchar(max) NULL,
+    [CashBasis] bit NULL,
+    [TaxType] bit NULL,
+    [TaxPercent] float NULL,
+    [TaxFlatAmount] float NULL,
+    [Inactive] bit NULL,
+    [Pledge] bit NULL,
+    [ProposalDescr] nvarchar(max) NULL,
+    [ProposalPriceFormula] nvarchar(max) NULL,
+    [ProposalRenewalFormula] nvarchar(max) NULL,
+    [AgreementDescr] nvarchar(max) NULL,
+    [ProposalURL] nvarchar(max) NULL,
+    [AgreementURL] nvarchar(max) NULL,
+    [AccountingPackageID] int NULL,
+    [PercentNotToDefer] float NULL,
+    [RevenueGroupID] int NULL,
+    [ClassTypeID] int NULL,
+    [QboClassId] nvarchar(max) NULL,
+    [DefaultServicePeriodDays] int NULL,
+    [ItemNum] int NULL
 )
 GO
 CREATE TABLE [dbo].[EventAttendees] (
-    [EventSignUpID] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [EventID] nvarchar(max) NULL,
-    [OrgName] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [Prefix] nvarchar(max) NULL,
     [FName] nvarchar(max) NULL,
     [MI] nvarchar(max) NULL,
     [LName] nvarchar(max) NULL,
     [Suffix] nvarchar(max) NULL,
-    [Title] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
     [Address1] nvarchar(max) NULL,
     [Address2] nvarchar(max) NULL,
     [City] nvarchar(max) NULL,
@@ -288,23 +704,51 @@ CREATE TABLE [dbo].[EventAttendees] (
     [Zip] nvarchar(max) NULL,
     [ZipExt] nvarchar(max) NULL,
     [Attended] bit NULL,
+    [OrgName] nvarchar(max) NULL,
+    [EventSignUpID] int NULL,
+    [EventID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
     [Custom1] nvarchar(max) NULL,
     [Custom2] nvarchar(max) NULL,
     [Custom3] nvarchar(max) NULL,
     [Custom4] nvarchar(max) NULL,
     [Custom5] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [SurveyResponseID] nvarchar(max) NULL
+    [SurveyResponseID] int NULL,
+    [AttendeeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileAddress] (
+    [ID] int NULL,
+    [ProfileID] int NULL,
+    [Address1] nvarchar(150) NULL,
+    [Address2] nvarchar(150) NULL,
+    [City] nvarchar(100) NULL,
+    [State] nvarchar(50) NULL,
+    [Zip] nvarchar(50) NULL,
+    [ZipExt] nvarchar(10) NULL,
+    [County] nvarchar(75) NULL,
+    [Country] nvarchar(75) NULL,
+    [AddressTypeID] int NULL,
+    [AddressType] nvarchar(100) NULL,
+    [ProfileDefault] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[Listing] (
-    [descr] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [CategoryID] nvarchar(max) NULL,
-    [SubCategoryID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [CategoryID] int NULL,
+    [SubCategoryID] int NULL,
+    [Descr] nvarchar(max) NULL,
     [ShortDescr] nvarchar(max) NULL,
     [Active] bit NULL,
     [PrimaryListing] nvarchar(max) NULL,
@@ -322,10 +766,10 @@ CREATE TABLE [dbo].[Listing] (
     [State] nvarchar(max) NULL,
     [Zip] nvarchar(max) NULL,
     [ZipExt] nvarchar(max) NULL,
-    [SoldBy] nvarchar(max) NULL,
+    [SoldBy] int NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [WebsiteRedirect] nvarchar(max) NULL,
     [BusinessLogo] nvarchar(max) NULL,
     [ListingPrefix] nvarchar(max) NULL,
@@ -335,7 +779,7 @@ CREATE TABLE [dbo].[Listing] (
     [ColorBorder] int NULL,
     [BorderSize] nvarchar(max) NULL,
     [FontStyle] nvarchar(max) NULL,
-    [FontSize] nvarchar(max) NULL,
+    [FontSize] int NULL,
     [ShowMap] bit NULL,
     [ShowAddress] bit NULL,
     [ShowPhone] bit NULL,
@@ -355,38 +799,273 @@ CREATE TABLE [dbo].[Listing] (
     [Rep] nvarchar(max) NULL,
     [OverrideProfileSettings] nvarchar(max) NULL,
     [OverrideSystemPreferences] nvarchar(max) NULL,
-    [EntityID] nvarchar(max) NULL,
+    [EntityID] int NULL,
     [ListingTypeID] int NULL,
     [ProductsAndServices] nvarchar(max) NULL,
     [DetailsListingTypeID] int NULL,
-    [RelatedProfileIdOverride] nvarchar(max) NULL
+    [RelatedProfileIdOverride] nvarchar(max) NULL,
+    [ListingID] int NULL,
+    [PrimaryListingID] int NULL,
+    [PrimaryListingCategory] nvarchar(max) NULL,
+    [PrimaryListingSubCategory] nvarchar(max) NULL,
+    [PrimaryListingDescr] nvarchar(max) NULL,
+    [RotateOrder] nvarchar(max) NULL,
+    [MobileAppListingTypeID] int NULL,
+    [FacebookURL] nvarchar(max) NULL,
+    [Header] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[NewsArticles] (
+    [ArticleID] int NULL,
+    [ShortDescr] nvarchar(254) NULL,
+    [LongDescr] varchar(max) NULL,
+    [ArticleDate] datetime NULL,
+    [ArticleType] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Headline] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[AffPro] (
-    [profileid] int NULL,
-    [affcode] nvarchar(254) NULL,
+    [AffCode] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [AffProID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[EventList] (
+    [EventId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventTime] nvarchar(50) NULL,
+    [EventDate] datetime NULL,
+    [EventType] nvarchar(100) NULL,
+    [Descr] varchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Location] nvarchar(2000) NULL,
+    [RevenueType] nvarchar(50) NULL,
+    [Phone] nvarchar(50) NULL,
+    [Email] nvarchar(254) NULL,
+    [RelatedWebsite] nvarchar(254) NULL,
+    [EventName] nvarchar(254) NULL,
+    [PriceMember] decimal(18,0) NULL,
+    [PriceNonMember] decimal(18,0) NULL,
+    [Version] float NULL,
+    [EndTime] nvarchar(max) NULL,
+    [EventEndDate] datetime NULL,
+    [MaxAttendees] int NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [OrgEvent] bit NULL,
+    [IsPublic] bit NULL,
+    [MembersOnly] bit NULL,
+    [Internal] bit NULL,
+    [ProfileID] int NULL,
+    [Closed] bit NULL,
+    [AssignedTo] int NULL,
+    [DisableRegistration] bit NULL,
+    [SendQuestionsToEmail] nvarchar(max) NULL,
+    [SpecialRegistrationURL] nvarchar(max) NULL,
+    [ProjectID] int NULL,
+    [FreeEvent] bit NULL,
+    [AcceptAmex] bit NULL,
+    [AcceptMasterCard] bit NULL,
+    [AcceptVisa] bit NULL,
+    [AcceptDiscover] bit NULL,
+    [AcceptBillSignUp] bit NULL,
+    [AcceptPayAtDoor] bit NULL,
+    [MapLink] nvarchar(max) NULL,
+    [WeatherLink] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [ConfirmationMessage] nvarchar(max) NULL,
+    [MinAttendees] int NULL,
+    [MinAttendeesActionDate] datetime NULL,
+    [ImageFileName] nvarchar(max) NULL,
+    [ImageCaption] nvarchar(max) NULL,
+    [ShortDescr] nvarchar(max) NULL,
+    [ShowMap] bit NULL,
+    [UseOrgAddress] bit NULL,
+    [ImageURL] nvarchar(max) NULL,
+    [RepeatingEventID] int NULL,
+    [FeaturedEvent] bit NULL,
+    [CCGatewayID] int NULL,
+    [RegEmailVisible] int NULL,
+    [RegEmailRequired] int NULL,
+    [RegPrefixVisible] int NULL,
+    [RegPrefixRequired] int NULL,
+    [RegFNameVisible] int NULL,
+    [RegFNameRequired] int NULL,
+    [RegLNameVisible] int NULL,
+    [RegLNameRequired] int NULL,
+    [RegNameForBadgeVisible] int NULL,
+    [RegNameForBadgeRequired] int NULL,
+    [RegCompanyNameVisible] int NULL,
+    [RegCompanyNameRequired] int NULL,
+    [RegAddressVisible] int NULL,
+    [RegAddressRequired] int NULL,
+    [RegPhoneVisible] int NULL,
+    [RegPhoneRequired] int NULL,
+    [RegMobileVisible] int NULL,
+    [RegMobileRequired] int NULL,
+    [ShowAttendeeDetail] bit NULL,
+    [AttendeeDetailThreshold] int NULL,
+    [Venue] nvarchar(max) NULL,
+    [AcceptCreditCard] bit NULL,
+    [AcceptPO] bit NULL,
+    [AttendeeGoal] int NULL,
+    [SalesGoal] float NULL,
+    [RegTitleVisible] int NULL,
+    [RegTitleRequired] int NULL,
+    [ShareEnabled] bit NULL,
+    [ShareInstructions] nvarchar(max) NULL,
+    [SpecialDetailsPageURL] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AutoRevCalc] (
+    [Descr] nvarchar(max) NULL,
+    [ProfileWhere] ntext NULL,
+    [Formula] ntext NULL,
+    [ItemNum] int NULL,
+    [Inactive] bit NULL,
+    [Notes] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ArcID] int NULL
+)
+GO
 CREATE TABLE [dbo].[Billing] (
-    [profileid] nvarchar(max) NULL,
-    [anchormonth] nvarchar(max) NULL,
-    [anchorday] nvarchar(max) NULL,
-    [itemnum] nvarchar(max) NULL,
-    [revenueitem] nvarchar(max) NULL,
-    [descr] nvarchar(max) NULL,
-    [quantity] float NULL,
-    [unitprice] float NULL,
-    [baseprice] float NULL,
-    [amountpercycle] float NULL,
-    [yearlyamount] float NULL,
-    [billingcycle] nvarchar(max) NULL,
-    [datecreated] nvarchar(max) NULL,
-    [datechanged] nvarchar(max) NULL,
-    [changedby] nvarchar(max) NULL,
-    [startingyear] nvarchar(max) NULL,
-    [inactive] bit NULL,
+    [ProfileID] int NULL,
+    [AnchorMonth] int NULL,
+    [AnchorDay] int NULL,
+    [StartingYear] int NULL,
+    [RevenueItem] nvarchar(max) NULL,
+    [Inactive] bit NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateInactive] datetime NULL,
+    [Quantity] float NULL,
+    [UnitPrice] float NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [BillingCycle] nvarchar(max) NULL,
+    [AmountPerCycle] float NULL,
+    [YearlyAmount] float NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [SoldBy] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Options] nvarchar(max) NULL,
+    [Taxable] bit NULL,
+    [InvoiceSeparately] bit NULL,
+    [ItemNum] int NULL,
+    [BillManually] bit NULL,
+    [ServicePeriod_StartPeriodDay] int NULL,
+    [ServicePeriod_EndPeriodDay] int NULL,
+    [ApplyDateDay] int NULL,
+    [BillingExpires] bit NULL,
+    [BillingExpireDate] datetime NULL,
+    [Attention] nvarchar(max) NULL,
+    [Contract] nvarchar(max) NULL,
+    [FairShare] nvarchar(max) NULL,
+    [PledgeID] int NULL,
+    [BTName] nvarchar(max) NULL,
+    [BTAddress1] nvarchar(max) NULL,
+    [BTAddress2] nvarchar(max) NULL,
+    [BTCity] nvarchar(max) NULL,
+    [BTState] nvarchar(max) NULL,
+    [BTZip] nvarchar(max) NULL,
+    [BTZipExt] nvarchar(max) NULL,
+    [STName] nvarchar(max) NULL,
+    [STAddress1] nvarchar(max) NULL,
+    [STAddress2] nvarchar(max) NULL,
+    [STCity] nvarchar(max) NULL,
+    [STState] nvarchar(max) NULL,
+    [STZip] nvarchar(max) NULL,
+    [STZipExt] nvarchar(max) NULL,
+    [CommunicateWithProfileID] nvarchar(max) NULL,
+    [IsARB] bit NULL,
+    [ARBID] int NULL,
     [BillingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileHT] (
+    [ResultCode] nvarchar(max) NULL,
+    [profileid] int NULL,
+    [PrimaryListingCategoryID] int NULL,
+    [SecondaryListingCategoryID] int NULL,
+    [PrimaryListingSubCategoryID] int NULL,
+    [SecondaryListingSubCategoryID] int NULL,
+    [PrimaryListingDescr] nvarchar(max) NULL,
+    [SecondaryListingDescr] nvarchar(max) NULL,
+    [PrimaryListingShortDescr] nvarchar(max) NULL,
+    [SecondaryListingShortDescr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[DataView] (
+    [DataViewID] int NULL,
+    [SQLText] nvarchar(max) NULL,
+    [Descr] nvarchar(254) NULL,
+    [Path] nvarchar(max) NULL,
+    [UserName] nvarchar(254) NULL,
+    [UserNum] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [DefaultView] bit NULL
+)
+GO
+CREATE TABLE [dbo].[RevenueItemsOptional] (
+    [ItemNum] int NULL,
+    [Descr] nvarchar(150) NULL,
+    [FlatAmount] float NULL,
+    [PercentOfLineItemAmount] float NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [ID] int NULL,
+    [IsOptional] bit NULL,
+    [IsHidden] bit NULL,
+    [IsCustomAmount] bit NULL,
+    [UseLineItemApplyDate] bit NULL,
+    [Inactive] bit NULL,
+    [RebalanceAdjustmentTypeId] int NULL
+)
+GO
+CREATE TABLE [dbo].[Banners] (
+    [BannerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [ImageURl] ntext NULL,
+    [NavigateURL] ntext NULL,
+    [AlternateText] ntext NULL,
+    [Keyword] nvarchar(max) NULL,
+    [DisplayStartDate] datetime NULL,
+    [DisplayEndDate] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBY] nvarchar(max) NULL,
+    [Target] nvarchar(max) NULL,
+    [BannerName] nvarchar(max) NULL,
+    [BannerTypeID] int NULL,
+    [BannerFormat] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AdjustmentType] (
+    [AdjustmentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdjustmentType] nvarchar(50) NULL,
+    [Descr] nvarchar(254) NULL,
+    [GLAccountNum] nvarchar(50) NULL,
+    [NormalBalance] nvarchar(10) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [DebitAccount] nvarchar(max) NULL,
+    [CreditAccount] nvarchar(max) NULL,
+    [CashBasis] bit NULL,
+    [AccountingPackageID] int NULL,
+    [ReversingEntry] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[WebServiceExternalUsers] (
@@ -408,12 +1087,24 @@ CREATE TABLE [dbo].[COM_CommunicationQueue] (
     [SendBCC] varchar(255) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ChangedBy] varchar(50) NULL
+    [ChangedBy] varchar(50) NULL,
+    [CommunicationID] int NULL
 )
 GO
 CREATE TABLE [dbo].[COM_SentLog] (
     [EmailResponse] nvarchar(max) NULL,
-    [FaxTransactionID] int NULL
+    [FaxTransactionID] int NULL,
+    [CommunicationID] int NULL,
+    [MessageID] int NULL,
+    [ProfileID] int NULL,
+    [ContactID] int NULL,
+    [ExpandedMessage] nvarchar(max) NULL,
+    [FaxReceived] nvarchar(max) NULL,
+    [EmailReceived] nvarchar(max) NULL,
+    [MessageRead] nvarchar(max) NULL,
+    [FirstRead] nvarchar(max) NULL,
+    [LastRead] nvarchar(max) NULL,
+    [TotalRead] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemAffCodes] (
@@ -470,37 +1161,137 @@ CREATE TABLE [dbo].[InvoicePayments] (
 )
 GO
 CREATE TABLE [dbo].[CGIGoCast] (
-    [ProfileId] nvarchar(max) NULL,
+    [ProfileId] int NULL,
     [Disabled] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[EventFee] (
-    [EventID] nvarchar(max) NULL,
+    [EventID] int NULL,
     [FeeType] nvarchar(max) NULL,
     [FeeSubType] nvarchar(max) NULL,
     [IsFlat] bit NULL,
     [Amount] float NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [CreatedBy] nvarchar(max) NULL,
     [ChangedBy] nvarchar(max) NULL,
     [Description] datetime NULL,
-    [ItemNum] nvarchar(max) NULL
+    [ItemNum] int NULL
 )
 GO
 CREATE TABLE [dbo].[AddressType] (
     [AddressType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [BillingDefault] nvarchar(max) NULL,
     [MailingDefault] nvarchar(max) NULL,
     [Public] nvarchar(max) NULL,
     [AddressTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[eCom_ItemType] (
+    [ECOM_ItemType] nvarchar(max) NULL,
+    [ECOM_ItemTypeDesc] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ECOM_ItemTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignOrder] (
+    [AdCampaignID] int NULL,
+    [SoldBy] int NULL,
+    [OrgName] nvarchar(max) NULL,
+    [BusinessCategory] nvarchar(max) NULL,
+    [ContactPerson] datetime NULL,
+    [Title] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Fax] nvarchar(max) NULL,
+    [Mobile] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Website] nvarchar(max) NULL,
+    [PaymentType] nvarchar(max) NULL,
+    [CardType] nvarchar(max) NULL,
+    [CardNumber] nvarchar(max) NULL,
+    [NameOnCard] nvarchar(max) NULL,
+    [PIN] nvarchar(max) NULL,
+    [ValidThruMonth] int NULL,
+    [ValidThruYear] int NULL,
+    [CC_Address1] nvarchar(max) NULL,
+    [CC_Address2] nvarchar(max) NULL,
+    [CC_City] nvarchar(max) NULL,
+    [CC_State] nvarchar(max) NULL,
+    [CC_Zip] nvarchar(max) NULL,
+    [CC_Phone] nvarchar(max) NULL,
+    [CheckNumber] nvarchar(max) NULL,
+    [InvoiceNum] int NULL,
+    [ClientProfileID] int NULL,
+    [ProfileID] int NULL,
+    [Comments] nvarchar(max) NULL,
+    [Tax] money NULL,
+    [InitialPayment] float NULL,
+    [OrderDate] datetime NULL,
+    [AdContactPerson] datetime NULL,
+    [AdContactTitle] nvarchar(max) NULL,
+    [AdContactPhone] nvarchar(max) NULL,
+    [AdContactEmail] nvarchar(max) NULL,
+    [Status] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [AssignedTo] int NULL
+)
+GO
+CREATE TABLE [dbo].[Jobs] (
+    [UserNum] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Description] nvarchar(max) NULL,
+    [JobType] nvarchar(max) NULL,
+    [DeliveryType] nvarchar(max) NULL,
+    [DisplayType] nvarchar(max) NULL,
+    [SQL] nvarchar(max) NULL,
+    [ValidateSQL] bit NULL,
+    [Email] nvarchar(max) NULL,
+    [URL] nvarchar(max) NULL,
+    [Frequency] nvarchar(max) NULL,
+    [DayOfWeek] int NULL,
+    [DayOfMonth] int NULL,
+    [NoEndDate] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Inactive] bit NULL,
+    [ShowSummary] bit NULL,
+    [CronSchedule] nvarchar(max) NULL,
+    [DataQueryID] int NULL,
+    [ReportPath] nvarchar(max) NULL,
+    [Subject] nvarchar(max) NULL,
+    [TimeZoneID] int NULL,
+    [CronSecond] nvarchar(max) NULL,
+    [CronMinute] nvarchar(max) NULL,
+    [CronHour] nvarchar(max) NULL,
+    [CronDayOfMonth] nvarchar(max) NULL,
+    [CronMonth] nvarchar(max) NULL,
+    [CronDayOfWeek] nvarchar(max) NULL,
+    [CronYear] nvarchar(max) NULL,
+    [mint_JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [JobID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PE_GlobalControlproperties] (
+    [ControlType] nvarchar(max) NULL,
+    [ControlName] nvarchar(max) NULL,
+    [PropertyType] nvarchar(max) NULL,
+    [PropertyValue] nvarchar(max) NULL,
+    [PropertyValue_LargeText] nvarchar(max) NULL,
+    [PropertyName] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[InvoiceLineItemEventFee] (
-    [InvoiceLineItemId] nvarchar(max) NULL,
+    [InvoiceLineItemId] int NULL,
     [EventFeeId] int NULL,
     [InvoiceLineItemEventFeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -530,6 +1321,45 @@ CREATE TABLE [dbo].[PromoCode] (
     [PromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
+    [ProfileId] int NULL,
+    [PropertyTypeId] int NULL,
+    [PropertyClassTypeId] int NULL,
+    [HousingTypeId] int NULL,
+    [HousingCategoryTypeId] int NULL,
+    [LocationClassTypeId] int NULL,
+    [YearBuilt] int NULL,
+    [Size] int NULL,
+    [NumberOfUnits] int NULL,
+    [NumberOfBuildings] int NULL,
+    [DistrictNationalCongressional] nvarchar(max) NULL,
+    [DistrictStateHouse] nvarchar(max) NULL,
+    [DistrictStateSenate] nvarchar(max) NULL,
+    [Lease] nvarchar(max) NULL,
+    [LeaseStartDate] datetime NULL,
+    [LeaseEndDate] datetime NULL,
+    [LeaseContact] int NULL,
+    [LeaseContactName] nvarchar(max) NULL,
+    [LeaseContactPhone] nvarchar(max) NULL,
+    [HousingCategoryAffordable] bit NULL,
+    [HousingCategoryCorporate] bit NULL,
+    [HousingCategoryStudent] bit NULL,
+    [HousingCategoryConventional] bit NULL,
+    [HousingCategoryMixedUse] bit NULL,
+    [HousingCategoryMilitary] bit NULL,
+    [HousingCategoryTaxCredit] bit NULL,
+    [HousingCategorySenior] bit NULL,
+    [HousingCategoryOther] bit NULL,
+    [HousingCategoryOtherValue] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[GatewayType] (
+    [GatewayTypeName] nvarchar(max) NULL,
+    [GatewayTypeNumber] int NULL,
+    [Inactive] bit NULL
+)
+GO
 CREATE TABLE [dbo].[ProfileRelations] (
     [ProfileID] int NULL,
     [RelProfileID] int NULL,
@@ -543,16 +1373,27 @@ CREATE TABLE [dbo].[ProfileRelations] (
     [ReceivesCommunication] bit NULL,
     [Title] nvarchar(max) NULL,
     [BillingContact] bit NULL,
-    [RoleID] nvarchar(max) NULL,
+    [RoleID] int NULL,
     [RelationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[BannerType] (
+    [BannerType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [BannerTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdProfileAttributes] (
     [Status] nvarchar(max) NULL,
     [Hot] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [AdProfileAttributesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdjustmentTypePromoCode] (
+    [AdjustmentTypeID] int NULL,
+    [PromoCodeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderStatus] (
@@ -561,7 +1402,7 @@ CREATE TABLE [dbo].[AdCampaignOrderStatus] (
     [Orders] nvarchar(max) NULL,
     [Renewals] nvarchar(max) NULL,
     [Inactive] bit NULL,
-    [SortOrder] nvarchar(max) NULL,
+    [SortOrder] int NULL,
     [OrderStatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -571,6 +1412,100 @@ CREATE TABLE [dbo].[eCom_CartItem] (
     [Quantity] float NULL,
     [Price] float NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Reports] (
+    [Title] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [FileName] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [LocationURL] nvarchar(max) NULL,
+    [HelpLink] nvarchar(max) NULL,
+    [ThumbnailURL] nvarchar(max) NULL,
+    [IconURL] nvarchar(max) NULL,
+    [TopReport] bit NULL,
+    [ShowMetaData] bit NULL,
+    [SortPrefix] nvarchar(max) NULL,
+    [CurrentMenuText] nvarchar(max) NULL,
+    [CodeMenuName] nvarchar(max) NULL,
+    [HideForSyvaTixCore] bit NULL,
+    [HideForSyvaTixUnify] bit NULL,
+    [HideForSyvaTixAccelerate] bit NULL
+)
+GO
+CREATE TABLE [dbo].[CapWiz_RepOffices] (
+    [officialId] nvarchar(max) NULL,
+    [city] nvarchar(max) NULL,
+    [state] nvarchar(max) NULL,
+    [zip] nvarchar(max) NULL,
+    [phone] nvarchar(max) NULL,
+    [room] nvarchar(max) NULL,
+    [street1] nvarchar(max) NULL,
+    [street2] nvarchar(max) NULL,
+    [officeType] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Invoice] (
+    [InvoiceDate] datetime NULL,
+    [AmountPaid] float NULL,
+    [ProfileID] int NULL,
+    [BillToName] nvarchar(max) NULL,
+    [BillToAddress1] nvarchar(max) NULL,
+    [BillToAddress2] nvarchar(max) NULL,
+    [BillToCity] nvarchar(max) NULL,
+    [BillToState] nvarchar(max) NULL,
+    [BillToZip] nvarchar(max) NULL,
+    [BillToZipExt] nvarchar(max) NULL,
+    [ShipToName] nvarchar(max) NULL,
+    [ShipToAddress1] nvarchar(max) NULL,
+    [ShipToAddress2] nvarchar(max) NULL,
+    [ShipToCity] nvarchar(max) NULL,
+    [ShipToState] nvarchar(max) NULL,
+    [ShipToZip] nvarchar(max) NULL,
+    [ShipToZipExt] nvarchar(max) NULL,
+    [Attention] nvarchar(max) NULL,
+    [DateDue] datetime NULL,
+    [Terms] nvarchar(max) NULL,
+    [PO] nvarchar(max) NULL,
+    [Rep] nvarchar(max) NULL,
+    [ShipVia] nvarchar(max) NULL,
+    [DiscountType] nvarchar(max) NULL,
+    [DiscountAmount] float NULL,
+    [TaxType] nvarchar(max) NULL,
+    [TaxAmount] float NULL,
+    [ShippingCost] float NULL,
+    [TotalCost] float NULL,
+    [ReferenceNum] nvarchar(max) NULL,
+    [Memo] nvarchar(max) NULL,
+    [CustComments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [Posted] bit NULL,
+    [DatePosted] datetime NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [InvoiceSent] bit NULL,
+    [DateSent] datetime NULL,
+    [SentBy] nvarchar(max) NULL,
+    [CollectionRep] int NULL,
+    [PostedBy] nvarchar(max) NULL,
+    [CommunicateWithProfileID] int NULL,
+    [ShowMessage] bit NULL,
+    [ShowPayLink] bit NULL,
+    [DisableAccess] bit NULL,
+    [NotificationMessage] nvarchar(max) NULL,
+    [TrackingNumber] nvarchar(max) NULL,
+    [EstimatedCollectionDate] datetime NULL,
+    [InvoiceNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Current] nvarchar(max) NULL,
+    [30] nvarchar(max) NULL,
+    [60] nvarchar(max) NULL,
+    [90] nvarchar(max) NULL,
+    [120] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[CCGateways] (
@@ -606,6 +1541,45 @@ CREATE TABLE [dbo].[CCGateways] (
     [CCGatewayID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[SalesOpportunity] (
+    [ProfileID] int NULL,
+    [WorkingWithProfileID] int NULL,
+    [ReferredByProfileID] int NULL,
+    [ItemNum] int NULL,
+    [Probability] nvarchar(max) NULL,
+    [EsitmatedClose] datetime NULL,
+    [EstimatedAmount] float NULL,
+    [Descr] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [Closed] bit NULL,
+    [ClosedDate] datetime NULL,
+    [Expired] bit NULL,
+    [ExpireDate] datetime NULL,
+    [ActualAmount] float NULL,
+    [Source] nvarchar(max) NULL,
+    [Lost] bit NULL,
+    [LostDate] datetime NULL,
+    [LostReason] nvarchar(max) NULL,
+    [Started] bit NULL,
+    [DateStarted] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [CreatedBy] nvarchar(max) NULL,
+    [LastChangedBy] nvarchar(max) NULL,
+    [LastChangeDate] datetime NULL,
+    [InitialPayment] float NULL,
+    [ProposalDescr] nvarchar(max) NULL,
+    [RenewalAmount] float NULL,
+    [AgreementDescr] nvarchar(max) NULL,
+    [PaymentTerms] nvarchar(max) NULL,
+    [ProposalURL] nvarchar(max) NULL,
+    [AgreementURL] nvarchar(max) NULL,
+    [ProjectID] int NULL,
+    [ActualRenewalAmount] float NULL,
+    [SalesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ItemName] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[AdUnitType] (
     [AdUnitType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
@@ -614,10 +1588,10 @@ CREATE TABLE [dbo].[AdUnitType] (
 )
 GO
 CREATE TABLE [dbo].[AdCampaign] (
-    [AgreementID] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [SalesID] nvarchar(max) NULL,
-    [AdCampaignTypeID] nvarchar(max) NULL,
+    [AgreementID] int NULL,
+    [ProfileID] int NULL,
+    [SalesID] int NULL,
+    [AdCampaignTypeID] int NULL,
     [Descr] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
     [Quota] float NULL,
@@ -625,14 +1599,14 @@ CREATE TABLE [dbo].[AdCampaign] (
     [InitialInvestmentRecoup] float NULL,
     [Split_Client] float NULL,
     [Split_Seller] float NULL,
-    [AssignedTo] nvarchar(max) NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
     [Closed] bit NULL,
-    [WorkingWithProfileID] nvarchar(max) NULL,
+    [WorkingWithProfileID] int NULL,
     [Status] nvarchar(max) NULL,
-    [AdAgreementYearID] nvarchar(max) NULL,
-    [PhaseID] nvarchar(max) NULL,
+    [AdAgreementYearID] int NULL,
+    [PhaseID] int NULL,
     [AdCampaignID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -645,7 +1619,26 @@ CREATE TABLE [dbo].[TasksUserTime] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_Officials] (
+    [officialId] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [first_name] nvarchar(max) NULL,
+    [last_name] nvarchar(max) NULL,
+    [party] nvarchar(max) NULL,
+    [office] nvarchar(max) NULL,
+    [district] nvarchar(max) NULL,
+    [url] nvarchar(max) NULL,
+    [full_description] nvarchar(max) NULL,
+    [seat_id] nvarchar(max) NULL,
+    [RepType] nvarchar(max) NULL,
+    [rank] nvarchar(max) NULL,
+    [term] nvarchar(max) NULL,
+    [ChamberLabel] nvarchar(max) NULL,
+    [photoUrl] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_ProfileType_ManagementCompany] (
@@ -662,10 +1655,16 @@ CREATE TABLE [dbo].[ClassType] (
     [ClassTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[eCom_OptionType] (
+    [OptionType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [OptionTypeID] int NULL
+)
+GO
 CREATE TABLE [dbo].[Accounts] (
     [AccountNum] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AccountingPackageID] nvarchar(max) NULL,
+    [AccountingPackageID] int NULL,
     [CheckbookID] int NULL,
     [ExternalAccountId] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -676,55 +1675,79 @@ CREATE TABLE [dbo].[ReportTag] (
     [ReportTagID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[ARB] (
+    [SubscriptionKey] nvarchar(max) NULL,
+    [Last4Digits] nvarchar(max) NULL,
+    [CCType] nvarchar(max) NULL,
+    [PaymentTypeID] int NULL,
+    [ProfileID] int NULL,
+    [Inactive] bit NULL,
+    [CC_ContactInfoID] int NULL,
+    [AmountPerCycle] float NULL
+)
+GO
 CREATE TABLE [dbo].[Member] (
-    [ProfileID] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL
+    [ProfileID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Inactive] bit NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunityHistory] (
-    [SalesID] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [WorkingWithProfileID] nvarchar(max) NULL,
-    [ReferredByProfileID] nvarchar(max) NULL,
-    [ItemNum] nvarchar(max) NULL,
+    [SalesID] int NULL,
+    [ProfileID] int NULL,
+    [WorkingWithProfileID] int NULL,
+    [ReferredByProfileID] int NULL,
+    [ItemNum] int NULL,
     [Probability] nvarchar(max) NULL,
-    [EsitmatedClose] nvarchar(max) NULL,
+    [EsitmatedClose] datetime NULL,
     [EstimatedAmount] float NULL,
     [Descr] nvarchar(max) NULL,
-    [AssignedTo] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
     [Closed] bit NULL,
-    [ClosedDate] nvarchar(max) NULL,
+    [ClosedDate] datetime NULL,
     [Expired] bit NULL,
-    [ExpireDate] nvarchar(max) NULL,
+    [ExpireDate] datetime NULL,
     [ActualAmount] float NULL,
     [Source] nvarchar(max) NULL,
     [Lost] bit NULL,
-    [LostDate] nvarchar(max) NULL,
+    [LostDate] datetime NULL,
     [LostReason] nvarchar(max) NULL,
     [Started] bit NULL,
-    [DateStarted] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateStarted] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [CreatedBy] nvarchar(max) NULL,
     [LastChangedBy] nvarchar(max) NULL,
-    [LastChangeDate] nvarchar(max) NULL,
+    [LastChangeDate] datetime NULL,
     [InitialPayment] float NULL,
     [ProposalDescr] nvarchar(max) NULL,
-    [RenewalAmount] money NULL,
+    [RenewalAmount] float NULL,
     [AgreementDescr] nvarchar(max) NULL,
     [PaymentTerms] nvarchar(max) NULL,
     [ProposalURL] nvarchar(max) NULL,
     [AgreementURL] nvarchar(max) NULL,
-    [ProjectID] nvarchar(max) NULL,
+    [ProjectID] int NULL,
     [DateInserted] datetime NULL,
-    [ActualRenewalAmount] money NULL,
+    [ActualRenewalAmount] float NULL,
     [SalesHistoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ListingCategoryEntity] (
-    [CategoryID] nvarchar(max) NULL,
-    [EntityID] nvarchar(max) NULL
+    [CategoryID] int NULL,
+    [EntityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WC_Session_Activity] (
+    [SessionID] int NULL,
+    [ActivityDate] datetime NULL,
+    [ActivityType] nvarchar(max) NULL,
+    [ActivityName] nvarchar(max) NULL,
+    [ReportPath] nvarchar(max) NULL,
+    [ModuleName] nvarchar(max) NULL,
+    [FunctionName] nvarchar(max) NULL,
+    [UniqueIDName] nvarchar(max) NULL,
+    [UniqueIDValue] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_OwnerStatusType] (
@@ -734,7 +1757,8 @@ CREATE TABLE [dbo].[VertAptAssoc_OwnerStatusType] (
 )
 GO
 CREATE TABLE [dbo].[PE_Pages] (
-    [VirtualPath] nvarchar(max) NULL
+    [VirtualPath] nvarchar(max) NULL,
+    [PageID] int NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_CartItemOption] (
@@ -746,17 +1770,30 @@ CREATE TABLE [dbo].[eCom_CartItemOption] (
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[EventPricePromoCode] (
+    [EventPriceID] int NULL,
+    [EventPromoCodeID] int NULL,
+    [Enabled] bit NULL
+)
+GO
 CREATE TABLE [dbo].[CertificationActivity] (
     [ProfileCertificationTypeID] int NULL,
-    [ProfileId] nvarchar(max) NULL,
+    [ProfileId] int NULL,
     [ActivityType] nvarchar(max) NULL,
-    [ActivityDate] nvarchar(max) NULL,
+    [ActivityDate] datetime NULL,
     [CECreditTypeID] int NULL,
     [CEUs] nvarchar(max) NULL,
     [CertificationActivitySourceID] int NULL,
     [EventAttendeeID] int NULL,
     [IRSProgramNumber] nvarchar(max) NULL,
     [CertificationActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[eCom_ShippingType] (
+    [ShippingType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [ShippingTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemOptions] (
@@ -780,10 +1817,15 @@ CREATE TABLE [dbo].[BudgetType] (
     [BudgetTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[MailChimpListsAffCodes] (
+    [AffCode] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[AccountingPackages] (
-    [EntityID] nvarchar(max) NULL,
+    [EntityID] int NULL,
     [Name] nvarchar(max) NULL,
-    [PackageType] nvarchar(max) NULL,
+    [PackageType] int NULL,
     [QB_ApplicationDirectory] nvarchar(max) NULL,
     [QB_CompanyFile] nvarchar(max) NULL,
     [MDGP_ConnectionString] nvarchar(max) NULL,
@@ -796,14 +1838,56 @@ CREATE TABLE [dbo].[AccountingPackages] (
     [QboCompanyId] nvarchar(max) NULL,
     [UseQB] bit NULL,
     [UseMDGP] bit NULL,
+    [ItemNum] int NULL,
+    [TaxItemNum] int NULL,
+    [PaymentTypeID] int NULL,
+    [AdjustmentTypeID] int NULL,
     [AccountingPackageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[RelationType] (
+    [RelationType] nvarchar(max) NULL,
+    [RelationDescr] nvarchar(max) NULL,
+    [InvRelationTypeId] int NULL,
+    [InvRelationType] nvarchar(max) NULL,
+    [InvRelationDescr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [PrimaryRelation] datetime NULL,
+    [ViewMembersOnly] nvarchar(max) NULL,
+    [IsPublic] bit NULL,
+    [RelationTypeId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ContactType] (
     [Descr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ContactType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_ProfileActions] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [action_date] datetime NULL,
+    [recipient_full] nvarchar(max) NULL,
+    [alert] nvarchar(max) NULL,
+    [subject] nvarchar(max) NULL,
+    [intended_delivery_method] nvarchar(max) NULL,
+    [actual_delivery_method] nvarchar(max) NULL,
+    [delivery_status] nvarchar(max) NULL,
+    [alert_id] int NULL,
+    [message_id] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
+    [Notes] nvarchar(max) NULL,
+    [StatusID] int NULL,
+    [Action] datetime NULL,
+    [OrderID] int NULL,
+    [RenewalOrderID] int NULL,
+    [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[TaskType] (
@@ -817,9 +1901,25 @@ CREATE TABLE [dbo].[TaskType] (
     [TaskType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[EventCustomRegFieldAvailValuesCreditType] (
+    [EventCustomRegFieldAvailValuesID] int NULL,
+    [CECreditTypeID] int NULL,
+    [Credits] float NULL,
+    [IRSProgramNumber] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[CapWiz_ProfileOfficials] (
     [officialId] nvarchar(max) NULL,
     [ProfileID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_ProfileMessages] (
+    [ProfileID] int NULL,
+    [date_sent] datetime NULL,
+    [subject] nvarchar(max) NULL,
+    [delivery_status] nvarchar(max) NULL,
+    [message_id] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -834,6 +1934,17 @@ CREATE TABLE [dbo].[SubDepartment] (
     [SubDepartment] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [SubDepartmentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[MemberActivityType] (
+    [ActivityType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [AddCode] nvarchar(max) NULL,
+    [DropCode] nvarchar(max) NULL,
+    [ChangeCode] nvarchar(max) NULL,
+    [ActivityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WebMenu] (
@@ -852,13 +1963,21 @@ CREATE TABLE [dbo].[WebMenu] (
     [ExternalLink] nvarchar(max) NULL,
     [AdvancedCMS] nvarchar(max) NULL,
     [VirtualPath] nvarchar(max) NULL,
-    [EntityID] nvarchar(max) NULL,
+    [EntityID] int NULL,
     [PageID] int NULL,
     [MasterPageThemeName] nvarchar(max) NULL,
     [MasterPageLayoutName] nvarchar(max) NULL,
     [MasterPageCustomName] nvarchar(max) NULL,
-    [ContentID] nvarchar(max) NULL,
+    [ContentID] int NULL,
     [MenuID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileType] (
+    [Name] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [IsLocked] bit NULL,
+    [AssociationVerticalId] int NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_Items] (
@@ -894,17 +2013,10 @@ CREATE TABLE [dbo].[eCom_Items] (
     [DownloadAccessDays] int NULL,
     [Keywords] nvarchar(max) NULL,
     [LimitedInventory] bit NULL,
-    [ItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ProfilePhone] (
+    [UNitOfMeasure] nvarchar(max) NULL,
+    [MinOrder] int NULL,
     [ProfileID] int NULL,
-    [Phone] nvarchar(max) NULL,
-    [PhoneType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ProfilePhoneID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
@@ -930,31 +2042,64 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
     [OrderID] int NULL,
     [Descr] nvarchar(max) NULL,
-    [ItemNum] nvarchar(max) NULL,
+    [ItemNum] int NULL,
     [Category] nvarchar(max) NULL,
     [Quantity] float NULL,
-    [Rate] money NULL,
-    [LineItemID] nvarchar(max) NULL,
+    [Rate] float NULL,
+    [LineItemID] int NULL,
     [AdCampaignItemID] int NULL,
-    [ServicePeriod_StartPeriod] nvarchar(max) NULL,
-    [ServicePeriod_EndPeriod] nvarchar(max) NULL,
+    [ServicePeriod_StartPeriod] datetime NULL,
+    [ServicePeriod_EndPeriod] datetime NULL,
     [BillingCycle] nvarchar(max) NULL,
-    [BannerID] nvarchar(max) NULL,
-    [ListingID] nvarchar(max) NULL,
+    [BannerID] int NULL,
+    [ListingID] int NULL,
     [Completed] bit NULL,
-    [CompletedBy] nvarchar(max) NULL,
-    [DateCompleted] nvarchar(max) NULL,
-    [BillingID] nvarchar(max) NULL,
+    [CompletedBy] int NULL,
+    [DateCompleted] datetime NULL,
+    [BillingID] int NULL,
     [URL] nvarchar(max) NULL,
     [Comp] bit NULL,
-    [CompReason] datetime NULL,
-    [Override_AmountInvoiced] nvarchar(max) NULL,
-    [Override_AmountPaid] int NULL,
-    [Cancelled] nvarchar(max) NULL,
+    [CompReason] nvarchar(max) NULL,
+    [Override_AmountInvoiced] float NULL,
+    [Override_AmountPaid] float NULL,
+    [Cancelled] bit NULL,
     [DateCancelled] datetime NULL,
     [AdUnitTypeID] int NULL,
     [OrderPackageID] int NULL,
     [OrderDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[MemberActivity] (
+    [ProfileID] int NULL,
+    [ActivityTypeID] int NULL,
+    [ActivityType] nvarchar(max) NULL,
+    [ActivityDate] datetime NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [ExternalID] nvarchar(max) NULL,
+    [PrimaryEntity] bit NULL,
+    [Member] bit NULL,
+    [Prospect] bit NULL,
+    [Source] nvarchar(max) NULL,
+    [Status] nvarchar(max) NULL,
+    [MemberSince] datetime NULL,
+    [ActivityStartDate] datetime NULL,
+    [ActivityEndDate] datetime NULL,
+    [BillingID] int NULL,
+    [Inactive] bit NULL,
+    [DateInactive] datetime NULL,
+    [ActivityValue] nvarchar(max) NULL,
+    [ActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileCustomFields] (
+    [CustomFieldID] int NULL,
+    [ProfileID] int NULL,
+    [FieldValue] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ConfigSettings] (
@@ -968,12 +2113,40 @@ CREATE TABLE [dbo].[ConfigSettings] (
     [SettingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[DirectorySearches] (
+    [SearchGroupID] int NULL,
+    [SearchedFor] nvarchar(max) NULL,
+    [Result] nvarchar(max) NULL,
+    [CategoryID] int NULL,
+    [SubCategoryID] int NULL,
+    [SearchDate] datetime NULL,
+    [MembersOnly] bit NULL,
+    [Source] nvarchar(max) NULL,
+    [IPAddress] nvarchar(max) NULL,
+    [ReferringURL] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [ListingID] int NULL,
+    [SearchGroupGUID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberType] (
+    [MemberType] nvarchar(max) NULL,
+    [MemberTypeDescr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [MemberIconBlue] nvarchar(max) NULL,
+    [MemberIconGreen] nvarchar(max) NULL,
+    [MemberIconPurple] nvarchar(max) NULL,
+    [MemberIconYellow] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[CE_CreditType] (
     [CECreditType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [AccreditationCycleMonths] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [DateCreated] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [CECreditTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -989,14 +2162,15 @@ CREATE TABLE [dbo].[PE_LayoutContainers] (
     [Pending] nvarchar(max) NULL,
     [Approved] bit NULL,
     [PendingBy] nvarchar(max) NULL,
-    [ApprovedBy] bit NULL,
+    [ApprovedBy] int NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [DateApproved] datetime NULL
+    [DateChanged] datetime NULL,
+    [DateApproved] datetime NULL,
+    [LayoutContainerID] int NULL
 )
 GO
 CREATE TABLE [dbo].[CapWiz_Messages] (
-    [ProfileID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [capwiz_id] int NULL,
     [date_sent] datetime NULL,
     [event_id] int NULL,
@@ -1006,6 +2180,137 @@ CREATE TABLE [dbo].[CapWiz_Messages] (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[ReportCategoryTags] (
+    [ReportID] int NULL,
+    [ReportTagID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[PDITActionBoard] (
+    [Status] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [TargetedClientCount] int NULL,
+    [IncidentCount] int NULL,
+    [Started] bit NULL,
+    [DateStarted] datetime NULL,
+    [Completed] bit NULL,
+    [DateCompleted] datetime NULL,
+    [Usernum] int NULL,
+    [DateCreated] datetime NULL,
+    [DateUpdated] datetime NULL,
+    [ParentActionBoardID] int NULL,
+    [Action] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[InvoiceLineItem] (
+    [Posted] bit NULL,
+    [DatePosted] datetime NULL,
+    [PostedBy] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [InvoiceNum] int NULL,
+    [Item] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [UnitPrice] float NULL,
+    [Quantity] float NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [Descr] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [Taxable] bit NULL,
+    [Options] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [SoldBy] int NULL,
+    [ApplyDate] datetime NULL,
+    [ServicePeriod_StartPeriod] datetime NULL,
+    [ServicePeriod_EndPeriod] datetime NULL,
+    [CommissionPercent] float NULL,
+    [CommissionAmount] float NULL,
+    [EventSignUpID] int NULL,
+    [BillingID] int NULL,
+    [PledgeID] int NULL,
+    [ProjectID] int NULL,
+    [eCommerceItemID] int NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [SalesID] int NULL,
+    [TaxAppliedToLineItemID] int NULL,
+    [LineItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RevenueItems_ItemNum] int NULL,
+    [RevenueItems_ItemName] nvarchar(max) NULL,
+    [RevenueItems_Descr] nvarchar(max) NULL,
+    [RevenueItems_UnitPrice] money NULL,
+    [RevenueItems_Taxable] nvarchar(max) NULL,
+    [RevenueItems_BasePrice] money NULL,
+    [RevenueItems_FlatFee] money NULL,
+    [RevenueItems_GLAccountNum] int NULL,
+    [RevenueItems_NormalBalance] money NULL,
+    [RevenueItems_DuesType] bit NULL,
+    [RevenueItems_DateCreated] datetime NULL,
+    [RevenueItems_DateChanged] datetime NULL,
+    [RevenueItems_DeferredRevenue] bit NULL,
+    [RevenueItems_DebitAccount] int NULL,
+    [RevenueItems_CreditAccount] int NULL,
+    [RevenueItems_CashBasis] nvarchar(max) NULL,
+    [RevenueItems_TaxType] nvarchar(max) NULL,
+    [RevenueItems_TaxPercent] nvarchar(max) NULL,
+    [RevenueItems_TaxFlatAmount] money NULL,
+    [RevenueItems_Inactive] nvarchar(max) NULL,
+    [RevenueItems_Pledge] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Adjustments] (
+    [adjustmentdate] datetime NULL,
+    [applydate] datetime NULL,
+    [descr] nvarchar(max) NULL,
+    [profileid] int NULL,
+    [invoicenum] int NULL,
+    [invoicelineitemid] int NULL,
+    [adjustmenttypeid] int NULL,
+    [adjustmenttype] nvarchar(max) NULL,
+    [datecreated] datetime NULL,
+    [datechanged] datetime NULL,
+    [changedby] nvarchar(max) NULL,
+    [Posted] bit NULL,
+    [DatePosted] datetime NULL,
+    [PostedBy] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [AdjustmentAmount] float NULL
+)
+GO
+CREATE TABLE [dbo].[Transactions] (
+    [ApplyDate] datetime NULL,
+    [EntryDate] datetime NULL,
+    [DatePosted] datetime NULL,
+    [Account] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [LineItemID] int NULL,
+    [PaymentID] int NULL,
+    [PaymentHeaderID] int NULL,
+    [AdjustmentID] int NULL,
+    [UnappliedPaymentID] int NULL,
+    [OriginalTranCode] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [DebitAmount] float NULL,
+    [CreditAmount] float NULL,
+    [AccountingPackageID] int NULL,
+    [DefRevRecog] bit NULL,
+    [ClassType] nvarchar(max) NULL,
+    [TransactionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[PE_Controls] (
+    [PageID] int NULL,
+    [LayoutContainerID] int NULL,
+    [ControlName] nvarchar(max) NULL,
+    [DisplayName] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [ControlType] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[OrderDetailLineItemMapping] (
     [OrderDetailsID] int NULL,
     [LineItemID] int NULL,
@@ -1013,8 +2318,25 @@ CREATE TABLE [dbo].[OrderDetailLineItemMapping] (
 )
 GO
 CREATE TABLE [dbo].[ProfileNotes] (
-    [notes] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL,
+    [Notes] nvarchar(max) NULL,
+    [noteid] int NULL
+)
+GO
+CREATE TABLE [dbo].[CategoryLog] (
+    [CategoryID] int NULL,
+    [SubCategoryID] int NULL,
+    [DisplayDate] datetime NULL,
+    [TotalListed] nvarchar(max) NULL,
+    [MembersOnly] bit NULL,
+    [Source] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileEmailAddress] (
+    [ProfileID] int NULL,
+    [EmailAddress] nvarchar(max) NULL,
+    [EmailAddressTypeID] int NULL,
+    [IsPrimary] int NULL
 )
 GO
 CREATE TABLE [dbo].[WebSettings] (
@@ -1132,10 +2454,61 @@ CREATE TABLE [dbo].[eCom_ItemTypeItemTypeCustomField] (
     [ItemTypeItemTypeCustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[CC_Payment] (
+    [ProfileID] int NULL,
+    [PaymentHeaderID] int NULL,
+    [PaymentDate] datetime NULL,
+    [Amount] float NULL,
+    [CardType] nvarchar(max) NULL,
+    [CardNum] nvarchar(max) NULL,
+    [NameOnCard] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [PIN] nvarchar(max) NULL,
+    [PhoneNum] nvarchar(max) NULL,
+    [ValidThrough] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [TransactionResult] nvarchar(max) NULL,
+    [Processed] bit NULL,
+    [CC_PaymentID] int NULL
+)
+GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyClassType] (
     [Name] nvarchar(max) NULL,
     [Description] datetime NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[DataQuery] (
+    [UserNum] int NULL,
+    [Name] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [SQL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [XMLDefinition] datetime NULL,
+    [IsRawSQL] bit NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdtempContacts] (
+    [Notes] nvarchar(max) NULL,
+    [ClientProfileID] int NULL,
+    [ChamberProfileID] int NULL,
+    [UserNum] int NULL,
+    [ContactDate] datetime NULL,
+    [Status] nvarchar(max) NULL,
+    [Hot] nvarchar(max) NULL,
+    [ID] int NULL
 )
 GO
 CREATE TABLE [dbo].[GridState] (
@@ -1144,10 +2517,52 @@ CREATE TABLE [dbo].[GridState] (
     [GridName] nvarchar(max) NULL,
     [FieldName] nvarchar(max) NULL,
     [VisibleIndex] nvarchar(max) NULL,
-    [Height] nvarchar(max) NULL,
-    [Width] nvarchar(max) NULL,
+    [Height] int NULL,
+    [Width] int NULL,
     [SortColumn] nvarchar(max) NULL,
     [SortDirection] datetime NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[WebContentType] (
+    [ContentType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ContentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[JobApplication] (
+    [JobListingID] int NULL,
+    [ProfileID] int NULL,
+    [ReferringProfileID] nvarchar(max) NULL,
+    [ResumeContentID] int NULL,
+    [ResumeURL] nvarchar(max) NULL,
+    [Experience] nvarchar(max) NULL,
+    [Education] nvarchar(max) NULL,
+    [AreaOfStudy] nvarchar(max) NULL,
+    [EducationLevel] nvarchar(max) NULL,
+    [OtherInfo] nvarchar(max) NULL,
+    [Status] nvarchar(max) NULL,
+    [Salary] nvarchar(max) NULL,
+    [HireDate] datetime NULL,
+    [ReleaseDate] datetime NULL,
+    [Active] bit NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ChangedDate] datetime NULL,
+    [ApplicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegField] (
+    [EventID] int NULL,
+    [DataType] nvarchar(max) NULL,
+    [UIControlType] nvarchar(max) NULL,
+    [FieldName] nvarchar(max) NULL,
+    [Visible] int NULL,
+    [Required] int NULL,
+    [StaffOnly] bit NULL,
+    [DisplayOrder] int NULL,
+    [AvailValues] nvarchar(max) NULL,
+    [EventPriceID] int NULL,
+    [Descr] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1158,7 +2573,7 @@ CREATE TABLE [dbo].[VertAptAssoc_LocationClassType] (
 )
 GO
 CREATE TABLE [dbo].[CapWiz_Actions] (
-    [ProfileID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [capwiz_id] int NULL,
     [action_date] datetime NULL,
     [event_id] int NULL,
@@ -1174,8 +2589,8 @@ CREATE TABLE [dbo].[CapWiz_Actions] (
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemShippingTypes] (
-    [ItemID] nvarchar(max) NULL,
-    [ShippingTypeID] nvarchar(max) NULL,
+    [ItemID] int NULL,
+    [ShippingTypeID] int NULL,
     [ShippingUnits] float NULL,
     [ShippingUnitLabel] nvarchar(max) NULL,
     [FixedAmount] money NULL,
@@ -1185,8 +2600,17 @@ CREATE TABLE [dbo].[eCom_ItemShippingTypes] (
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemCategory] (
-    [ItemID] nvarchar(max) NULL,
-    [CategoryID] nvarchar(max) NULL
+    [ItemID] int NULL,
+    [CategoryID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
+    [Name] nvarchar(max) NULL,
+    [WebPage] nvarchar(max) NULL,
+    [BusinessDirectory] nvarchar(max) NULL,
+    [HomePage] nvarchar(max) NULL,
+    [Industry] nvarchar(max) NULL,
+    [Category] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[EmailAddressType] (
@@ -1199,8 +2623,8 @@ CREATE TABLE [dbo].[RevenueGroup] (
     [RevenueGroup] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [RevenueGroupID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1209,6 +2633,15 @@ CREATE TABLE [dbo].[ConversionDetails] (
     [Message] nvarchar(max) NULL,
     [DateTimeStamp] datetime NULL,
     [ConversionDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegFieldAvailValues] (
+    [EventCustomRegFieldID] int NULL,
+    [Value] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [UnitsAvailable] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CC_ContactInfo] (
@@ -1230,6 +2663,20 @@ CREATE TABLE [dbo].[CC_ContactInfo] (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[PE_ControlProperties] (
+    [ControlID] int NULL,
+    [PropertyName] nvarchar(max) NULL,
+    [DisplayName] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [PropertyType] nvarchar(max) NULL,
+    [PropertyValue] nvarchar(max) NULL,
+    [PropertyValue_LargeText] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [LayoutContainerID] int NULL,
+    [PageID] int NULL
+)
+GO
 CREATE TABLE [dbo].[AdProfileMapping] (
     [CorpProfileID] int NULL,
     [ClientProfileID] int NULL,
@@ -1248,22 +2695,22 @@ CREATE TABLE [dbo].[eCom_ItemTypeCustomField] (
 )
 GO
 CREATE TABLE [dbo].[UnappliedPayments] (
-    [InvoiceNumber] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [AppliedToPaymentID] nvarchar(max) NULL,
-    [PaymentDate] nvarchar(max) NULL,
-    [ApplyDate] nvarchar(max) NULL,
-    [PaymentTypeID] nvarchar(max) NULL,
+    [InvoiceNumber] int NULL,
+    [ProfileID] int NULL,
+    [AppliedToPaymentID] int NULL,
+    [PaymentDate] datetime NULL,
+    [ApplyDate] datetime NULL,
+    [PaymentTypeID] int NULL,
     [PaymentType] nvarchar(max) NULL,
     [Amount] float NULL,
     [Refno] nvarchar(max) NULL,
     [CheckNum] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [Posted] bit NULL,
-    [DatePosted] nvarchar(max) NULL,
+    [DatePosted] datetime NULL,
     [Batch_Creation] nvarchar(max) NULL,
     [Batch_Posting] nvarchar(max) NULL,
     [PaymentSource] nvarchar(max) NULL,
@@ -1288,8 +2735,8 @@ CREATE TABLE [dbo].[WebContent] (
     [ContentFormat] nvarchar(max) NULL,
     [FileType] nvarchar(max) NULL,
     [ContentTypeID] int NULL,
-    [ContentFile] nvarchar(max) NULL,
-    [HTML] nvarchar(max) NULL,
+    [ContentFile] varbinary(max) NULL,
+    [HTML] ntext NULL,
     [ReferralType] nvarchar(max) NULL,
     [ProfileID] int NULL,
     [Expires] bit NULL,
@@ -1318,6 +2765,69 @@ CREATE TABLE [dbo].[WebContent] (
     [SQLDirectExportType] nvarchar(max) NULL,
     [RoleID] int NULL,
     [ContentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Owner] (
+    [ProfileId] int NULL,
+    [OwnerStatusTypeId] int NULL,
+    [TotalUnitsInPortfolio] int NULL,
+    [TotalUnitsInPortfolioOverridden] bit NULL,
+    [VELVETIXId] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUps] (
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [FName] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ReminderType] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Attendees] int NULL,
+    [OrgProfileID] int NULL,
+    [Paid] bit NULL,
+    [Attended] bit NULL,
+    [Comp] bit NULL,
+    [DoNotInvoice] bit NULL,
+    [EventPriceID] int NULL,
+    [Amount] float NULL,
+    [Quantity] float NULL,
+    [OrgInd] bit NULL,
+    [OrgName] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [CC_NameOnCard] nvarchar(max) NULL,
+    [CC_BillingAddress] nvarchar(max) NULL,
+    [CC_City] nvarchar(max) NULL,
+    [CC_State] nvarchar(max) NULL,
+    [CC_Zip] nvarchar(max) NULL,
+    [CC_CardNumber] nvarchar(max) NULL,
+    [CC_SecurityCode] nvarchar(max) NULL,
+    [CC_MonthExpire] int NULL,
+    [CC_YearExpire] int NULL,
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [PaymentOption] int NULL,
+    [PaymentTypeID] int NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [RefNo] nvarchar(max) NULL,
+    [SignUpDate] datetime NULL,
+    [SurveyResponseID] int NULL,
+    [CommunicateWithProfileID] int NULL,
+    [Reviewed] bit NULL,
+    [RegistrationHeaderId] int NULL,
+    [Country] nvarchar(max) NULL,
+    [EventSignUpID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Jobs_ReportParamValues] (
@@ -1385,8 +2895,18 @@ CREATE TABLE [dbo].[InformzListsAffCodes] (
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[ViewNames] (
+    [ParentViewNameID] int NULL,
+    [OriginalName] nvarchar(max) NULL,
+    [ReplacementName] nvarchar(max) NULL,
+    [Hide] bit NULL,
+    [TableName] nvarchar(max) NULL,
+    [ColumnName] nvarchar(max) NULL,
+    [ViewNameID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[eCom_ItemInventory] (
-    [ItemID] nvarchar(max) NULL,
+    [ItemID] int NULL,
     [Quantity] float NULL
 )
 GO
@@ -1418,10 +2938,20 @@ CREATE TABLE [dbo].[ReferralSummary] (
     [ReferralID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[eCom_Categories] (
+    [ECOM_Category] nvarchar(max) NULL,
+    [ECOM_desc] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ECOM_ParentCategoryID] int NULL,
+    [ECOM_CategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[UserData] (
     [ComputerName] nvarchar(max) NULL,
     [ComputerUsername] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
     [WCVersionCurrent] nvarchar(max) NULL,
     [WCVersionNew] nvarchar(max) NULL,
     [DaysUntilAbsoluteUpdate] datetime NULL,
@@ -1432,7 +2962,7 @@ CREATE TABLE [dbo].[UserData] (
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual] (
-    [ProfileID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [NickName] nvarchar(max) NULL,
     [DateEnteredIndustry] datetime NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -1456,28 +2986,73 @@ CREATE TABLE [dbo].[Budget] (
 )
 GO
 CREATE TABLE [dbo].[eCom_Cart] (
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ProfileId] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ProfileId] int NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[CC_Transaction] (
+    [TranDate] datetime NULL,
+    [CardType] nvarchar(max) NULL,
+    [ProcessMethod] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [Succeeded] nvarchar(max) NULL,
+    [Result] nvarchar(max) NULL,
+    [CardNumLast4Digits] nvarchar(max) NULL,
+    [IPAddress] nvarchar(max) NULL,
+    [ProcessedBy] nvarchar(max) NULL,
+    [CCGatewayID] int NULL,
+    [TransactionID] int NULL,
+    [AuthorizationCode] nvarchar(max) NULL,
+    [RefundRequired] nvarchar(max) NULL,
+    [RefundReason] datetime NULL,
+    [PaymentTransactionID] int NULL,
+    [PurchaseDescr] nvarchar(max) NULL,
+    [EventSignUpID] int NULL,
+    [WebInputResponseID] int NULL,
+    [ManuallyProcessed] nvarchar(max) NULL,
+    [RefundAttempts] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [Void] int NULL,
+    [BelbenixTransactionResponse] nvarchar(max) NULL,
+    [SubscriptionKey] nvarchar(max) NULL,
+    [CustomerProfileID] int NULL,
+    [CustomerPaymentProfileID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[eCom_ItemShippingOption] (
-    [ItemID] nvarchar(max) NULL,
-    [ShippingTypeID] nvarchar(max) NULL,
+    [ItemID] int NULL,
+    [ShippingTypeID] int NULL,
     [ShippingUnits] float NULL,
     [ShippingAmount] float NULL,
     [ItemShippingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[CapWiz_Profiles] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [subscription_status] nvarchar(max) NULL,
+    [federal_district] nvarchar(max) NULL,
+    [state_district_upper] nvarchar(max) NULL,
+    [state_district_lower] nvarchar(max) NULL,
+    [state_district_lower2] nvarchar(max) NULL,
+    [state_district_lower3] nvarchar(max) NULL,
+    [last_update] datetime NULL,
+    [federal_district_upper] nvarchar(max) NULL,
+    [federal_district_upper2] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
 CREATE TABLE [dbo].[JobListing] (
-    [ProfileID] nvarchar(max) NULL,
-    [EntityID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [EntityID] int NULL,
     [PositionTitle] nvarchar(max) NULL,
     [NumberOfOpenings] nvarchar(max) NULL,
     [PositionType] nvarchar(max) NULL,
     [Category] nvarchar(max) NULL,
-    [CategoryID] nvarchar(max) NULL,
+    [CategoryID] int NULL,
     [Benefits] nvarchar(max) NULL,
     [PositionStartDate] datetime NULL,
     [Duties] nvarchar(max) NULL,
@@ -1485,13 +3060,13 @@ CREATE TABLE [dbo].[JobListing] (
     [WageSalary] nvarchar(max) NULL,
     [WageSalaryFrequency] nvarchar(max) NULL,
     [Commitment] nvarchar(max) NULL,
-    [Hours] nvarchar(max) NULL,
+    [Hours] float NULL,
     [HowToApply] nvarchar(max) NULL,
     [CustomRegistrationURL] nvarchar(max) NULL,
     [Directions] nvarchar(max) NULL,
     [PostingStartDate] datetime NULL,
     [PostingEndDate] datetime NULL,
-    [InvoiceNum] nvarchar(max) NULL,
+    [InvoiceNum] int NULL,
     [HideEmployer] bit NULL,
     [Active] bit NULL,
     [ChangedBy] nvarchar(max) NULL,
@@ -1500,37 +3075,56 @@ CREATE TABLE [dbo].[JobListing] (
     [JobListingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[AdtempContacts] (
+CREATE TABLE [dbo].[AdCampaignAgreement] (
+    [ProfileID] int NULL,
+    [SalesID] int NULL,
+    [AgreementTypeID] int NULL,
+    [Descr] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [ClientProfileID] int NULL,
-    [ChamberProfileID] int NULL,
-    [UserNum] int NULL,
-    [ContactDate] datetime NULL,
-    [Status] nvarchar(max) NULL,
-    [Hot] nvarchar(max) NULL
+    [Quota] float NULL,
+    [Target] float NULL,
+    [InitialInvestmentRecoup] float NULL,
+    [Split_Client] float NULL,
+    [Split_Seller] float NULL,
+    [AssignedTo] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Closed] bit NULL,
+    [WorkingWithProfileID] int NULL,
+    [ContractDate] datetime NULL,
+    [ProjectID] int NULL,
+    [InvoiceMethod] int NULL,
+    [ClassID] int NULL,
+    [StatusID] int NULL,
+    [AdQuantityPerUnitType] int NULL,
+    [AgreementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[MemberActivityType] (
-    [ActivityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ActivityType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [AddCode] nvarchar(max) NULL,
-    [DropCode] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdjustmentType] (
-    [AdjustmentType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [GLAccountNum] nvarchar(max) NULL,
-    [NormalBalance] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [DebitAccount] nvarchar(max) NULL,
-    [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
-    [AccountingPackageID] nvarchar(max) NULL,
-    [ReversingEntry] nvarchar(max) NULL,
-    [AdjustmentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[AssociationInfo] (
+    [OrgName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Mission] datetime NULL,
+    [LogoPath] nvarchar(max) NULL,
+    [PayPalEmail] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Fax] nvarchar(max) NULL,
+    [TPNCode] nvarchar(max) NULL,
+    [Website] nvarchar(max) NULL,
+    [ReportLogoPath] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [AreasServed] nvarchar(max) NULL,
+    [FacebookURL] nvarchar(max) NULL,
+    [TwitterURL] nvarchar(max) NULL,
+    [TimeZoneID] int NULL,
+    [AssociationVerticalTypeId] int NULL,
+    [AssociationID] int NULL
 )
 GO
 CREATE TABLE [dbo].[PaymentSource] (
@@ -1540,20 +3134,21 @@ CREATE TABLE [dbo].[PaymentSource] (
 GO
 CREATE TABLE [dbo].[PledgeCampaignType] (
     [PledgeCampaignType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
+    [Descr] nvarchar(max) NULL,
+    [PledgeCampaignTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Pledge] (
     [PledgeCampaignID] int NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
     [PledgeLevel] nvarchar(max) NULL,
-    [AssignedTo] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
     [PledgeTotal] money NULL,
     [PledgeYears] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [ItemNum] nvarchar(max) NULL,
+    [ItemNum] int NULL,
     [BillingCycle] nvarchar(max) NULL,
     [Custom1] nvarchar(max) NULL,
     [Custom2] nvarchar(max) NULL,
@@ -1568,6 +3163,15 @@ CREATE TABLE [dbo].[RoleSecurity] (
     [SecurityElement] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[ProfileURL] (
+    [URLTypeID] int NULL,
+    [ProfileID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[MemberSource] (
     [MemberSource] nvarchar(max) NULL,
     [MemberSourceDescr] nvarchar(max) NULL
@@ -1578,20 +3182,32 @@ CREATE TABLE [dbo].[AdAgreementClass] (
     [Descr] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[WC_Session] (
+    [UserNum] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [ComputerName] nvarchar(max) NULL,
+    [OSVersion] datetime NULL,
+    [WPFVersion] datetime NULL,
+    [StartFileVersion] datetime NULL
+)
+GO
 CREATE TABLE [dbo].[COM_MessageAttachement] (
-    [MessageID] nvarchar(max) NULL,
+    [MessageID] int NULL,
     [AttachementPath] nvarchar(max) NULL,
     [FileName] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ContentID] nvarchar(max) NULL
+    [ContentID] int NULL,
+    [AttachementID] int NULL
 )
 GO
 CREATE TABLE [dbo].[WebContentReportParameters] (
-    [ContentID] nvarchar(max) NULL,
+    [ContentID] int NULL,
     [ParameterName] nvarchar(max) NULL,
-    [ParameterValues] nvarchar(max) NULL
+    [ParameterValues] nvarchar(max) NULL,
+    [ID] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdAgreementType] (
@@ -1599,44 +3215,49 @@ CREATE TABLE [dbo].[AdAgreementType] (
     [Descr] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[WebContentType] (
-    [ContentType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ContentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[AuditDetails] (
+    [AuditID] int NULL,
+    [FieldName] nvarchar(max) NULL,
+    [OldValue] nvarchar(max) NULL,
+    [NewValue] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[capWiz_Profiles] (
-    [ProfileID] nvarchar(max) NULL,
-    [capwiz_id] int NULL,
-    [subscription_status] nvarchar(max) NULL,
-    [federal_district] nvarchar(max) NULL,
-    [state_district_upper] nvarchar(max) NULL,
-    [state_district_lower] nvarchar(max) NULL,
-    [last_update] datetime NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Transactions] (
-    [ApplyDate] nvarchar(max) NULL,
-    [EntryDate] nvarchar(max) NULL,
-    [DatePosted] nvarchar(max) NULL,
-    [Account] nvarchar(max) NULL,
+CREATE TABLE [dbo].[Project] (
+    [ProjectType] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [AssignedTo] int NULL,
+    [SoldBy] int NULL,
+    [ProjectName] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
+    [DateDue] datetime NULL,
+    [Started] bit NULL,
+    [DateStarted] datetime NULL,
+    [Completed] bit NULL,
+    [DateCompleted] datetime NULL,
+    [NotesA] nvarchar(max) NULL,
+    [NotesB] nvarchar(max) NULL,
+    [NotesC] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [LineItemID] nvarchar(max) NULL,
-    [PaymentID] nvarchar(max) NULL,
-    [PaymentHeaderID] nvarchar(max) NULL,
-    [AdjustmentID] nvarchar(max) NULL,
-    [UnappliedPaymentID] nvarchar(max) NULL,
-    [OriginalTranCode] nvarchar(max) NULL,
-    [Batch_Posting] nvarchar(max) NULL,
-    [DebitAmount] float NULL,
-    [CreditAmount] float NULL,
-    [AccountingPackageID] nvarchar(max) NULL,
-    [DefRevRecog] nvarchar(max) NULL,
-    [TransactionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL,
+    [Custom6] nvarchar(max) NULL,
+    [Custom7] nvarchar(max) NULL,
+    [Custom8] nvarchar(max) NULL,
+    [Custom9] nvarchar(max) NULL,
+    [Custom10] nvarchar(max) NULL,
+    [EventID] int NULL,
+    [EstimatedStartDate] datetime NULL,
+    [OriginalDateDue] datetime NULL,
+    [PublicStatus] nvarchar(max) NULL,
+    [MainContactProfileID] int NULL,
+    [InternalStatus] nvarchar(max) NULL,
+    [ProjectStatusID] int NULL,
+    [ProjectID] int NULL
 )
 GO
 CREATE TABLE [dbo].[PledgeLevel] (
@@ -1661,38 +3282,16 @@ CREATE TABLE [dbo].[CC_RefundContactInfo] (
     [CC_TransactionID] int NULL
 )
 GO
-CREATE TABLE [dbo].[AssociationInfo] (
-    [OrgName] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [LogoPath] nvarchar(max) NULL,
-    [Mission] datetime NULL,
-    [PayPalEmail] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Fax] nvarchar(max) NULL,
-    [TPNCode] nvarchar(max) NULL,
-    [Website] nvarchar(max) NULL,
-    [ReportLogoPath] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [AreasServed] nvarchar(max) NULL
-)
-GO
 CREATE TABLE [dbo].[EntityRelation] (
-    [EntityID] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [ProfileID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[WebContentDataExportParameters] (
-    [ContentID] nvarchar(max) NULL,
+    [ContentID] int NULL,
     [ParameterName] nvarchar(max) NULL,
     [ParameterDescr] nvarchar(max) NULL,
     [DataType] nvarchar(max) NULL,
@@ -1703,9 +3302,10 @@ GO
 CREATE TABLE [dbo].[VirtualURLs] (
     [VirtualPath] nvarchar(max) NULL,
     [ActualPath] nvarchar(max) NULL,
-    [EntityID] nvarchar(max) NULL,
+    [EntityID] int NULL,
     [Issue301Redirect] bit NULL,
-    [StandardVirtualURL] nvarchar(max) NULL
+    [StandardVirtualURL] nvarchar(max) NULL,
+    [URLID] int NULL
 )
 GO
 CREATE TABLE [dbo].[UsersLoggedIn] (
@@ -1715,7 +3315,7 @@ CREATE TABLE [dbo].[UsersLoggedIn] (
 )
 GO
 CREATE TABLE [dbo].[CapWiz_ProfileReps] (
-    [ProfileID] nvarchar(max) NULL,
+    [ProfileID] int NULL,
     [capwiz_id] int NULL,
     [title] nvarchar(max) NULL,
     [first_name] nvarchar(max) NULL,
@@ -1726,53 +3326,75 @@ CREATE TABLE [dbo].[CapWiz_ProfileReps] (
     [url] nvarchar(max) NULL,
     [full_description] datetime NULL,
     [seat_id] int NULL,
-    [RepType] nvarchar(max) NULL
+    [RepType] nvarchar(max) NULL,
+    [ID] int NULL
 )
 GO
 CREATE TABLE [dbo].[WebContentAffCodes] (
-    [ContentID] nvarchar(max) NULL,
-    [AffCode] nvarchar(max) NULL
+    [ContentID] int NULL,
+    [AffCode] nvarchar(max) NULL,
+    [ID] int NULL
 )
 GO
 CREATE TABLE [dbo].[ProjectStatus] (
     [ProjectStatus] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ProjectStatusID] int NULL
 )
 GO
 CREATE TABLE [dbo].[URLType] (
     [URLType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [DefaultLogoType] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [URLTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[ListingType] (
     [ListingType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [CssClass_Listing] nvarchar(max) NULL,
-    [CssClass_Detail] nvarchar(max) NULL
+    [CssClass_Detail] nvarchar(max) NULL,
+    [ListingTypeID] int NULL
 )
 GO
-CREATE TABLE [dbo].[PROFILECUSTOMFIELDS] (
-    [CustomFieldID] int NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [FieldValue] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[EVENTLISTHT] (
+    [EventType] nvarchar(max) NULL,
+    [EventDate] datetime NULL,
+    [EventEndDate] datetime NULL,
+    [EventTime] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Phone] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Location] nvarchar(max) NULL,
+    [EventName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [EndTime] nvarchar(max) NULL,
+    [SpecialRegistrationURL] nvarchar(max) NULL,
+    [RelatedWebsite] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[ConversationHeader] (
     [ConversationDate] datetime NULL,
     [Subject] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [LicenseKey] nvarchar(max) NULL
+    [LicenseKey] nvarchar(max) NULL,
+    [Closed] bit NULL
 )
 GO
 CREATE TABLE [dbo].[ConversationDetails] (
@@ -1780,13 +3402,6 @@ CREATE TABLE [dbo].[ConversationDetails] (
     [Name] nvarchar(max) NULL,
     [Message] nvarchar(max) NULL,
     [MessageDate] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[Alerts] (
-    [Descr] nvarchar(max) NULL,
-    [IsOpen] bit NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[AlertAffCodes] (
@@ -1797,16 +3412,9 @@ GO
 CREATE TABLE [dbo].[EventTypes] (
     [EventType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [IsPublic] bit NULL
-)
-GO
-CREATE TABLE [dbo].[ProjectType] (
-    [ProjectType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[ArticleType] (
@@ -1814,56 +3422,110 @@ CREATE TABLE [dbo].[ArticleType] (
     [ArticleTypeDescr] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[CommitteeMeetingAttendee] (
+    [MeetingID] int NULL,
+    [CommitteeID] int NULL,
+    [ProfileID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[ProjectTemplate] (
     [ProjectType] nvarchar(max) NULL,
     [ProjectTypeID] int NULL,
     [TaskType] nvarchar(max) NULL,
-    [MustConfirm] nvarchar(max) NULL,
+    [MustConfirm] bit NULL,
     [Priority] nvarchar(max) NULL,
     [DateDueDays] datetime NULL,
     [ReminderDateDays] datetime NULL,
     [Descr] nvarchar(max) NULL,
-    [GlobalTask] nvarchar(max) NULL,
+    [GlobalTask] int NULL,
     [IsPublic] bit NULL,
-    [AssignedTo] nvarchar(max) NULL,
-    [AssignedBy] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [AssignedBy] int NULL,
     [Notes] nvarchar(max) NULL,
-    [Hours] nvarchar(max) NULL,
-    [HoursProjected] nvarchar(max) NULL,
-    [Budget] nvarchar(max) NULL,
-    [Actual] nvarchar(max) NULL,
-    [MileStone] nvarchar(max) NULL,
+    [Hours] float NULL,
+    [HoursProjected] float NULL,
+    [Budget] float NULL,
+    [Actual] float NULL,
+    [MileStone] bit NULL,
     [ParentTaskTemplateID] int NULL,
-    [DaysDueFromParentTaskClosed] nvarchar(max) NULL,
-    [NotifyEmail] nvarchar(max) NULL
+    [DaysDueFromParentTaskClosed] int NULL,
+    [NotifyEmail] nvarchar(max) NULL,
+    [TemplateID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Affiliation_Related] (
+    [AffID] int NULL,
+    [ParentAffID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignType] (
+    [AdCampaignType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AdCampaigntypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[dashboardSettings] (
+    [UserNum] int NULL,
+    [ShowMembershipDistributionByEmployeeCount] int NULL,
+    [MembershipDistributionByEmployeeCountDashboardTitle] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup1Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup2Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup3Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup4Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup5Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup1Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup2Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup3Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup4Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup5Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroupOthersLabel] nvarchar(max) NULL,
+    [ShowReferralSummary] bit NULL,
+    [ReferralSummaryDashboardTitle] nvarchar(max) NULL,
+    [ReferralSummaryTopN] nvarchar(max) NULL,
+    [ReferralSummaryOthersGroupName] nvarchar(max) NULL,
+    [ReferralSummaryDataRefreshRate] money NULL,
+    [ID] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdUnitTypeAvailability] (
-    [AgreementID] nvarchar(max) NULL,
+    [AgreementID] int NULL,
     [AdUnitTypeID] int NULL
 )
 GO
-CREATE TABLE [dbo].[ProfileAddress] (
-    [address1] nvarchar(max) NULL,
-    [address2] nvarchar(max) NULL,
-    [city] nvarchar(max) NULL,
-    [state] nvarchar(max) NULL,
-    [zip] nvarchar(max) NULL,
-    [zipext] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [AddressTypeID] int NULL,
-    [AddressType] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL
+CREATE TABLE [dbo].[WidgetType] (
+    [WidgetType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [WidgetTypeID] int NULL
 )
 GO
-CREATE TABLE [dbo].[eCom_Categories] (
-    [ECOM_Category] nvarchar(max) NULL,
-    [ECOM_Desc] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [ECOM_CategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[CommitteeMeeting] (
+    [CommitteeID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Purpose] nvarchar(max) NULL,
+    [MeetingDate] datetime NULL,
+    [MeetingTime] datetime NULL,
+    [MeetingAgenda] nvarchar(max) NULL,
+    [MeetingMinutes] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [MeetingAddress1] nvarchar(max) NULL,
+    [MeetingAddress2] nvarchar(max) NULL,
+    [MeetingCity] nvarchar(max) NULL,
+    [MeetingState] nvarchar(max) NULL,
+    [MeetingZip] nvarchar(max) NULL,
+    [MeetingZipExt] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunityLostReason] (
@@ -1873,25 +3535,18 @@ CREATE TABLE [dbo].[SalesOpportunityLostReason] (
 GO
 CREATE TABLE [dbo].[CostCenter] (
     [Title] nvarchar(max) NULL,
-    [AssignedTo] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[MemberReferrals] (
-    [ProfileID] nvarchar(max) NULL,
-    [ReferralType] nvarchar(max) NULL,
-    [Username] nvarchar(max) NULL,
-    [ReferralDate] nvarchar(max) NULL,
-    [ReferralNotes] nvarchar(max) NULL
+    [AssignedTo] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [CostCenterID] int NULL
 )
 GO
 CREATE TABLE [dbo].[ReferralType] (
     [ReferralType] nvarchar(max) NULL,
     [ReferralTypeDescr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[CUSTOMFIELDS] (
@@ -1899,23 +3554,45 @@ CREATE TABLE [dbo].[CUSTOMFIELDS] (
     [Descr] nvarchar(max) NULL,
     [DisplayType] nvarchar(max) NULL,
     [DataType] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [AvailableOnWebsite] nvarchar(max) NULL,
+    [CustomFieldID] int NULL
+)
+GO
+CREATE TABLE [dbo].[BizLinkPreferences] (
+    [Font] nvarchar(max) NULL,
+    [BackColor] nvarchar(max) NULL,
+    [ForeColor] nvarchar(max) NULL,
+    [H1ForeColor] nvarchar(max) NULL,
+    [H1Font] nvarchar(max) NULL,
+    [H1BackColor] nvarchar(max) NULL,
+    [BorderColor] nvarchar(max) NULL,
+    [TableBackColor] nvarchar(max) NULL,
+    [UpdatedBy] datetime NULL,
+    [WelcomeMessage] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityMemberType] (
+    [AffinityMemberType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[ProfileWidgets] (
-    [WidgetTypeID] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
+    [WidgetTypeID] int NULL,
+    [ProfileID] int NULL,
     [Name] nvarchar(max) NULL,
-    [HTML] bit NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [HTML] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[AdAgreementYear] (
-    [AgreementID] nvarchar(max) NULL,
+    [AgreementID] int NULL,
     [Year] int NULL,
     [Quota] float NULL,
     [Target] float NULL,
@@ -1923,33 +3600,9 @@ CREATE TABLE [dbo].[AdAgreementYear] (
     [Split_Client] float NULL,
     [Split_Seller] float NULL,
     [Breakeven] nvarchar(max) NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdCampaignAgreement] (
-    [ProfileID] nvarchar(max) NULL,
-    [SalesID] nvarchar(max) NULL,
-    [AgreementTypeID] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [Quota] float NULL,
-    [Target] float NULL,
-    [InitialInvestmentRecoup] float NULL,
-    [Split_Client] float NULL,
-    [Split_Seller] float NULL,
-    [AssignedTo] nvarchar(max) NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
-    [Closed] bit NULL,
-    [WorkingWithProfileID] nvarchar(max) NULL,
-    [ContractDate] nvarchar(max) NULL,
-    [ProjectID] nvarchar(max) NULL,
-    [InvoiceMethod] nvarchar(max) NULL,
-    [ClassID] nvarchar(max) NULL,
-    [StatusID] nvarchar(max) NULL,
-    [AdQuantityPerUnitType] nvarchar(max) NULL,
-    [AgreementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [AdAgreementYearID] int NULL
 )
 GO
 CREATE TABLE [dbo].[DashboardReports] (
@@ -1962,61 +3615,68 @@ CREATE TABLE [dbo].[DashboardReports] (
     [OpenInBrowser] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[NewsArticles] (
-    [ShortDescr] nvarchar(max) NULL,
-    [ArticleDate] datetime NULL,
-    [ArticleType] nvarchar(max) NULL,
-    [LongDescr] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
-    [Headline] nvarchar(max) NULL
-)
-GO
 CREATE TABLE [dbo].[AnnonymousWebInterestType] (
     [InterestType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
+    [Descr] nvarchar(max) NULL,
+    [InterestTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignItem] (
+    [AdCampaignID] int NULL,
+    [ItemNum] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Quantity] float NULL,
+    [Rate] money NULL,
+    [TaxPercent] float NULL,
+    [TaxFlatFee] money NULL,
+    [DefaultServicePeriodMonths] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignPhase] (
+    [Phase] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [PhaseID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberDirectoryDescr] (
     [DirectoryDescr] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberGenBusInfo] (
     [GenBusInfo] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberProductsAndServices] (
     [ProductsAndServices] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberBusLocation] (
     [BusLocation] datetime NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberBusDirections] (
     [BusDirections] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberGuaranteePolicy] (
     [GuaranteePolicy] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[MemberPaymentAccepted] (
     [PaymentAccepted] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL
+    [ProfileID] int NULL
 )
 GO
 CREATE TABLE [dbo].[EntityType] (
     [EntityType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
+    [Descr] nvarchar(max) NULL,
+    [EntityTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Batch] (
@@ -2029,34 +3689,8 @@ CREATE TABLE [dbo].[CUSTOMFIELDVALUES] (
     [FieldValue] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[EventPrice] (
-    [EventID] nvarchar(max) NULL,
-    [ItemNum] nvarchar(max) NULL,
-    [UnitPrice] float NULL,
-    [BasePrice] float NULL,
-    [FlatFee] float NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [AttendeesForItem] nvarchar(max) NULL,
-    [Taxable] bit NULL,
-    [IsPublic] bit NULL,
-    [IsSponsorship] bit NULL,
-    [MaxItemsAvail] nvarchar(max) NULL,
-    [InvoiceDateDue] nvarchar(max) NULL,
-    [MembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
-    [Expires] bit NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
-    [ShowAsTeaserIfRestricted] bit NULL,
-    [TeaserMessage] nvarchar(max) NULL,
-    [RestrictedMessage] nvarchar(max) NULL,
-    [EventPriceID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
 CREATE TABLE [dbo].[EventPriceAffCodes] (
-    [EventPriceID] nvarchar(max) NULL,
+    [EventPriceID] int NULL,
     [AffCode] nvarchar(max) NULL
 )
 GO
@@ -2065,15 +3699,21 @@ CREATE TABLE [dbo].[EventPriceType] (
     [Descr] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[CommitteeType] (
+    [CommitteeType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[RevenueItemTaxItems] (
-    [ItemNum] nvarchar(max) NULL,
-    [TaxItemNum] nvarchar(max) NULL
+    [ItemNum] int NULL,
+    [TaxItemNum] int NULL
 )
 GO
 CREATE TABLE [dbo].[BenefitType] (
     [Name] nvarchar(max) NULL,
     [Value] nvarchar(max) NULL,
-    [IsEventBenefit] bit NULL
+    [IsEventBenefit] bit NULL,
+    [Id] int NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunitySource] (
@@ -2086,44 +3726,38 @@ CREATE TABLE [dbo].[SalesOpportunityProbability] (
     [Descr] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[AffinityType] (
+    [AffinityType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[WebContentAnnonymousWebInterestTypes] (
-    [ContentID] nvarchar(max) NULL,
+    [ContentID] int NULL,
     [InterestTypeID] int NULL
 )
 GO
-CREATE TABLE [dbo].[Survey] (
-    [Title] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [IsOpen] bit NULL,
-    [StartDate] nvarchar(max) NULL,
-    [EndDate] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [SurveyID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[SurveyQuestions] (
-    [SurveyID] nvarchar(max) NULL,
-    [Question] nvarchar(max) NULL,
-    [AnswerUI] nvarchar(max) NULL,
-    [AnswerOrder] int NULL
-)
-GO
 CREATE TABLE [dbo].[SurveyQuestionPickList] (
-    [SurveyID] nvarchar(max) NULL,
-    [QuestionID] nvarchar(max) NULL,
+    [SurveyID] int NULL,
+    [QuestionID] int NULL,
     [Sequence] int NULL,
     [Response] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[SurveyAnswers] (
-    [SurveyID] nvarchar(max) NULL,
-    [QuestionID] nvarchar(max) NULL,
-    [ProfileID] nvarchar(max) NULL,
-    [Answer] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ResponseID] nvarchar(max) NULL
+CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
+    [MemberContact] nvarchar(max) NULL,
+    [WaitingOnCreative] nvarchar(max) NULL,
+    [CreativeDevelopment] nvarchar(max) NULL,
+    [WaitingOnApproval] nvarchar(max) NULL,
+    [AdLive] nvarchar(max) NULL,
+    [WaitingOnTechSupport] nvarchar(max) NULL,
+    [DateCompleted] datetime NULL,
+    [CompletedBy] nvarchar(max) NULL,
+    [DateLastFollowedUp] datetime NULL,
+    [FollowUpCount] int NULL,
+    [Notes] nvarchar(max) NULL,
+    [OrderDetailsID] int NULL,
+    [Completed] bit NULL,
+    [OrderImplementationID] int NULL
 )
 GO
 CREATE TABLE [dbo].[UserRoleQuickTasks] (
@@ -2132,8 +3766,65 @@ CREATE TABLE [dbo].[UserRoleQuickTasks] (
     [UserRoleID] int NULL
 )
 GO
+CREATE TABLE [dbo].[COM_MessageQueue] (
+    [EventID] int NULL,
+    [Subject] nvarchar(max) NULL,
+    [Message] nvarchar(max) NULL,
+    [SendFrom] nvarchar(max) NULL,
+    [DateAndTimeToSend] datetime NULL,
+    [MessageSent] bit NULL,
+    [DateAndTimeActuallySent] datetime NULL,
+    [SendConfirmationTo] nvarchar(max) NULL,
+    [HTML] nvarchar(max) NULL,
+    [Text] bit NULL,
+    [Priority] nvarchar(max) NULL,
+    [QuantityOfMessagesSent] int NULL,
+    [QuantityOfEmailsSent] int NULL,
+    [QuantityOfFaxesSent] int NULL,
+    [QuantityOfMessagesReceived] int NULL,
+    [QuantityOfMessagesBad] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ALT_ReportName] nvarchar(max) NULL,
+    [ALT_FName] nvarchar(max) NULL,
+    [ALT_LName] nvarchar(max) NULL,
+    [ALT_Address1] nvarchar(max) NULL,
+    [ALT_Address2] nvarchar(max) NULL,
+    [ALT_City] nvarchar(max) NULL,
+    [ALT_State] nvarchar(max) NULL,
+    [ALT_Zip] nvarchar(max) NULL,
+    [ALT_Email] nvarchar(max) NULL,
+    [ALT_HomePhone] nvarchar(max) NULL,
+    [ALT_WorkPhone] nvarchar(max) NULL,
+    [ALT_Fax] nvarchar(max) NULL,
+    [ALT_Website] nvarchar(max) NULL,
+    [ALT_OpenInvoicesLink] nvarchar(max) NULL,
+    [ALT_PortalLoginLink] nvarchar(max) NULL,
+    [CommunicationRecordsCreated] bit NULL,
+    [CreateContact] nvarchar(max) NULL,
+    [ContactType] nvarchar(max) NULL,
+    [Contactee] nvarchar(max) NULL,
+    [SMTPServer] nvarchar(max) NULL,
+    [SelectSQL] nvarchar(max) NULL,
+    [IgnoreDoNotEmail] nvarchar(max) NULL,
+    [ReplaceGeneralInfoAndMainContactInfo] nvarchar(max) NULL,
+    [EliminateDupEmails] nvarchar(max) NULL,
+    [SendLocally] bit NULL,
+    [SendFromDisplayName] bit NULL,
+    [ALT_ExternalID] int NULL,
+    [ALT_CustomField] nvarchar(max) NULL,
+    [ALT_DuesAnchorMonth] int NULL,
+    [ALT_DuesAmount] money NULL,
+    [ALT_MembershipLevel] nvarchar(max) NULL,
+    [ALT_NoOfUnits] nvarchar(max) NULL,
+    [ALT_ProfileType] nvarchar(max) NULL,
+    [ALT_ManagementCompany] nvarchar(max) NULL,
+    [ALT_Owner] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[EntityDomains] (
-    [EntityID] nvarchar(max) NULL,
+    [EntityID] int NULL,
     [Domain] nvarchar(max) NULL,
     [PathFromRootToEntityPagesFolder] nvarchar(max) NULL,
     [DomainTypeID] int NULL,
@@ -2142,43 +3833,44 @@ CREATE TABLE [dbo].[EntityDomains] (
     [SettingBatch] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[MemberType] (
-    [MemberType] nvarchar(max) NULL,
-    [MemberTypeDescr] nvarchar(max) NULL,
-    [MemberIconBlue] nvarchar(max) NULL,
-    [MemberIconGreen] nvarchar(max) NULL,
-    [MemberIconPurple] nvarchar(max) NULL,
-    [MemberIconYellow] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
 CREATE TABLE [dbo].[HTMLTemplates] (
     [HTMLTemplateTypeID] int NULL,
-    [HTML] bit NULL,
+    [HTML] nvarchar(max) NULL,
     [Title] nvarchar(max) NULL,
     [Usernum] int NULL
 )
 GO
-CREATE TABLE [dbo].[RevenueItemsOptional] (
-    [ID] nvarchar(max) NULL,
-    [ItemNum] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [FlatAmount] float NULL,
-    [PercentOfLineItemAmount] float NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL
+CREATE TABLE [dbo].[CouponType] (
+    [CouponType] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [MembersOnly] bit NULL,
+    [Active] bit NULL,
+    [Expires] bit NULL,
+    [DirectoryIcon] datetime NULL,
+    [TemplateName] nvarchar(max) NULL,
+    [OrgLogo] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [AdminEmailAdd] nvarchar(max) NULL,
+    [ShowInDirectory] bit NULL,
+    [MaxCouponsPerProfile] nvarchar(max) NULL,
+    [CouponTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[EventSponsors] (
-    [ProfileID] nvarchar(max) NULL,
-    [EventID] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [EventID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
     [SponsorMessage] nvarchar(max) NULL,
     [SponsorLogoURL] nvarchar(max) NULL,
     [SponsorWebsite] nvarchar(max) NULL,
     [SponsorName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[RestrictedFeatureAccessLog] (
+    [UserNum] int NULL,
+    [AccessDate] datetime NULL,
+    [FeatureName] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[StandardCategoryDescr] (
@@ -2187,139 +3879,1399 @@ CREATE TABLE [dbo].[StandardCategoryDescr] (
     [Keywords] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[BannerType] (
-    [BannerType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [BannerTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CONTACT] (
-    [ProfileID] nvarchar(max) NULL,
-    [ContactDate] datetime NULL,
-    [ContactType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ReminderDate] datetime NULL,
-    [TalkedWith] nvarchar(max) NULL,
-    [DateCreated] nvarchar(max) NULL,
-    [DateChanged] nvarchar(max) NULL,
-    [Contactee] nvarchar(max) NULL,
-    [Subject] nvarchar(max) NULL,
-    [Hours] nvarchar(max) NULL,
-    [MessageID] nvarchar(max) NULL,
-    [ContactId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Jobs] (
-    [mint_JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ListingSubCategory] (
-    [SubCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_RepOffices] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Invoice] (
-    [InvoiceNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[SalesOpportunity] (
-    [SalesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_Officials] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[WebMenuStyle] (
+    [FontName] nvarchar(max) NULL,
+    [FontBold] bit NULL,
+    [FontItalic] bit NULL,
+    [FontUnderline] bit NULL,
+    [FontSize] int NULL,
+    [ForeColor] nvarchar(max) NULL,
+    [BackColor] nvarchar(max) NULL,
+    [BorderColor] nvarchar(max) NULL,
+    [BorderStyle] nvarchar(max) NULL,
+    [BorderWidth] int NULL,
+    [Height] int NULL,
+    [Width] int NULL,
+    [DissapearAfter] int NULL,
+    [BottomSeperatorImageURL] nvarchar(max) NULL,
+    [TopSeperatorImageURL] nvarchar(max) NULL,
+    [PopOutImageURL] nvarchar(max) NULL,
+    [EnableDefaultPopOutImage] bit NULL,
+    [HorizontalOffSet] int NULL,
+    [VerticalOffSet] int NULL,
+    [HoverStyleBackColor] nvarchar(max) NULL,
+    [HoverStyleBorderColor] nvarchar(max) NULL,
+    [HoverStyleBorderStyle] nvarchar(max) NULL,
+    [HoverStyleBorderWidth] int NULL,
+    [HoverStyleFontName] nvarchar(max) NULL,
+    [HoverStyleFontBold] bit NULL,
+    [HoverStyleFontItalic] bit NULL,
+    [HoverStyleFontUnderline] bit NULL,
+    [HoverStyleFontSize] int NULL,
+    [HoverStyleForeColor] nvarchar(max) NULL,
+    [HoverStyleHeight] int NULL,
+    [HoverStyleWidth] int NULL,
+    [MenuStyleBackColor] nvarchar(max) NULL,
+    [MenuStyleBorderColor] nvarchar(max) NULL,
+    [MenuStyleBorderStyle] nvarchar(max) NULL,
+    [MenuStyleBorderWidth] int NULL,
+    [MenuStyleFontName] nvarchar(max) NULL,
+    [MenuStyleFontBold] bit NULL,
+    [MenuStyleFontItalic] bit NULL,
+    [MenuStyleFontUnderline] bit NULL,
+    [MenuStyleFontSize] int NULL,
+    [MenuStyleForeColor] nvarchar(max) NULL,
+    [MenuStyleHeight] int NULL,
+    [MenuStyleWidth] int NULL,
+    [ID] int NULL
 )
 GO
 CREATE TABLE [dbo].[SystemURLCache] (
     [SystemURLCacheID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[PhoneType] (
-    [PhoneTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[MailChimpListsAffCodes] (
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Banners] (
-    [BannerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[RelationType] (
-    [RelationTypeId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_ProfileActions] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
-    [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_ProfileMessages] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ProfileType] (
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[MemberActivity] (
-    [ActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ReportCategoryTags] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[InvoiceLineItem] (
-    [serviceperiod_startperiod] nvarchar(max) NULL,
-    [serviceperiod_endperiod] nvarchar(max) NULL,
-    [LineItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[DataQuery] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[JobApplication] (
-    [ApplicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventCustomRegField] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventList] (
-    [EventId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventCustomRegFieldAvailValues] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventSignUps] (
-    [EventSignUpID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ViewNames] (
-    [ViewNameID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
 CREATE TABLE [dbo].[SocialMediaSettings] (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[CC_Transaction] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[SerializedSettings] (
+    [Dto] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[Listing_View] (
+    [ListingCategory_Category] nvarchar(max) NULL,
+    [ListingSubCategory_SubCategory] nvarchar(max) NULL,
+    [ProperDisplayName] nvarchar(max) NULL,
+    [Listing_EntityID] int NULL,
+    [StandardCategory_StandardCategory] nvarchar(max) NULL,
+    [ListingCategory_CategoryID] int NULL,
+    [ListingSubCategory_SubCategoryID] int NULL,
+    [Listing_ListingID] int NULL,
+    [Profile_ProfileID] int NULL,
+    [Profile_CustStatus] nvarchar(max) NULL,
+    [Profile_EmployeesFT] nvarchar(max) NULL,
+    [Profile_EmployeesPT] nvarchar(max) NULL,
+    [ProperAddress1] nvarchar(max) NULL,
+    [Profile_Address2] nvarchar(max) NULL,
+    [ProperCity] nvarchar(max) NULL,
+    [ProperState] nvarchar(max) NULL,
+    [ProperZip] nvarchar(max) NULL,
+    [ProperZipExt] nvarchar(max) NULL,
+    [ProperWorkPhone] nvarchar(max) NULL,
+    [ProperFax] nvarchar(max) NULL,
+    [ProperWebsite] nvarchar(max) NULL,
+    [ProperEmail] nvarchar(max) NULL,
+    [ProperDescr] nvarchar(max) NULL,
+    [ProperShortDescr] nvarchar(max) NULL,
+    [ListingType_ListingType] nvarchar(max) NULL,
+    [MC_ReportName] nvarchar(max) NULL,
+    [Listing_BusinessLogo] nvarchar(max) NULL,
+    [Listing_DefaultAppearance] nvarchar(max) NULL,
+    [Listing_ColorHighlightBox] nvarchar(max) NULL,
+    [Listing_ColorFont] nvarchar(max) NULL,
+    [Listing_ColorBorder] int NULL,
+    [Listing_FontStyle] nvarchar(max) NULL,
+    [Listing_FontSize] nvarchar(max) NULL,
+    [Listing_ShowMap] nvarchar(max) NULL,
+    [Listing_ShowAddress] nvarchar(max) NULL,
+    [Listing_ShowPhone] nvarchar(max) NULL,
+    [Listing_ShowFax] nvarchar(max) NULL,
+    [Listing_ShowBusDescr] nvarchar(max) NULL,
+    [Listing_ShowWebsite] nvarchar(max) NULL,
+    [Listing_ShowEmail] nvarchar(max) NULL,
+    [Listing_HTMLOverride] nvarchar(max) NULL,
+    [Listing_WebsiteRedirect] nvarchar(max) NULL,
+    [Listing_RotateOrder] int NULL,
+    [Listing_Latitude] nvarchar(max) NULL,
+    [Listing_Longitude] nvarchar(max) NULL,
+    [Member_MemberSince] nvarchar(max) NULL,
+    [Profile_DateChanged] datetime NULL,
+    [Listing_DateChanged] datetime NULL,
+    [ListingTypeDetails_ListingType] nvarchar(max) NULL,
+    [Listing_ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Profile_View] (
+    [Profile_ReportName] nvarchar(max) NULL,
+    [MC_Email] nvarchar(max) NULL,
+    [MC_Fax] nvarchar(max) NULL,
+    [Profile_ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[SalesOpportunity_View] (
+    [SalesOpportunity_SalesID] int NULL,
+    [Profile_View_Profile_ReportName] nvarchar(max) NULL,
+    [SalesOpportunity_ProfileID] int NULL,
+    [SalesOpportunity_Probability] nvarchar(max) NULL,
+    [SalesOpportunity_Closed] nvarchar(max) NULL,
+    [SalesOpportunity_EstimatedAmount] money NULL,
+    [SalesOpportunity_EsitmatedClose] nvarchar(max) NULL,
+    [RevenueItems_ItemName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[WebInput] (
+    [Question] nvarchar(max) NULL,
+    [Response] nvarchar(max) NULL,
+    [WC_ProfileID1] nvarchar(max) NULL,
+    [WC_InvoiceNum] int NULL,
+    [WC_PaymentHeaderID] int NULL,
+    [PageName] nvarchar(max) NULL,
+    [CreditCardNumber] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Contact_View] (
+    [Contact_ContactId] int NULL,
+    [Contact_ProfileId] int NULL,
+    [Contact_ContactDate] datetime NULL,
+    [Contact_ContactType] nvarchar(max) NULL,
+    [Contact_Descr] nvarchar(max) NULL,
+    [Contact_DateCreated] datetime NULL,
+    [Contact_DateChanged] datetime NULL,
+    [Contact_ReminderDate] datetime NULL,
+    [Contact_TalkedWith] nvarchar(max) NULL,
+    [Contact_Contactee] nvarchar(max) NULL,
+    [Contact_ContacteeUserNum] int NULL,
+    [Contact_Subject] nvarchar(max) NULL,
+    [Contact_Hours] nvarchar(max) NULL,
+    [Contact_ChangedBy] nvarchar(max) NULL,
+    [Contact_MessageID] int NULL,
+    [Contact_SalesID] int NULL,
+    [Contact_TaskID] int NULL,
+    [Contact_TalkedWithEmail] nvarchar(max) NULL,
+    [Contact_ContacteeEmail] nvarchar(max) NULL,
+    [Contact_IsPublic] nvarchar(max) NULL,
+    [Contact_ProjectID] int NULL,
+    [Profile_View_Profile_ReportName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[TaskHours_View] (
+    [TaskHours_ID] int NULL,
+    [TaskHours_TaskID] int NULL,
+    [TaskHours_Usernum] int NULL,
+    [TaskHours_Username] nvarchar(max) NULL,
+    [TaskHours_Date] datetime NULL,
+    [TaskHours_Hours] nvarchar(max) NULL,
+    [TaskHours_Descr] nvarchar(max) NULL,
+    [TaskHours_DateCreated] datetime NULL,
+    [TaskHours_DateChanged] datetime NULL,
+    [TaskHours_ChangedBy] nvarchar(max) NULL,
+    [Users_UserName] bit NULL,
+    [Users_FullName] bit NULL,
+    [Users_Email] bit NULL
+)
+GO
+CREATE TABLE [dbo].[Category_View] (
+    [StandardCategory_StandardCategory] nvarchar(max) NULL,
+    [ListingCategory_Category] nvarchar(max) NULL,
+    [ListingSubCategory_SubCategory] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[MembershipLevel] (
+    [Name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Tokens] (
+    [Id] int NULL,
+    [Expires] bit NULL
+)
+GO
+CREATE TABLE [dbo].[Customer] (
+    [WC_Corp_ProfileID] int NULL,
+    [UserLicenses] bit NULL
+)
+GO
+CREATE TABLE [dbo].[ServerConfig] (
+    [ConfigValue] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProductLicenseCorpRevenueItem] (
+    [ProductLicenseNumber] nvarchar(max) NULL,
+    [CorpRevenueItemNum] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpsHT] (
+    [EventID] int NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck1] (
+    [op1_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck2] (
+    [op2_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck3] (
+    [op3_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck4] (
+    [op4_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck5] (
+    [op5_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck6] (
+    [op6_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmorgcus] (
+    [ocu_custom010] nvarchar(max) NULL,
+    [ocu_custom002] nvarchar(max) NULL,
+    [ocu_custom040] nvarchar(max) NULL,
+    [ocu_custom041] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmconcus] (
+    [ccu_custom009] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[memb] (
+    [id] int NULL,
+    [custom15] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[padl] (
+    [padl_id] int NULL,
+    [fname] nvarchar(max) NULL,
+    [lname] nvarchar(max) NULL,
+    [noshow] nvarchar(max) NULL,
+    [part_id] int NULL,
+    [notes] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[trdl] (
+    [acctcode] nvarchar(max) NULL,
+    [basis] nvarchar(max) NULL,
+    [gl_acct] nvarchar(max) NULL,
+    [gl_db_acct] nvarchar(max) NULL,
+    [type] nvarchar(max) NULL,
+    [trdl_id] int NULL,
+    [amount] float NULL,
+    [refno] nvarchar(max) NULL,
+    [datepay] datetime NULL,
+    [trid_id] int NULL,
+    [tran_id_cr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[glma] (
+    [gl_acct] nvarchar(max) NULL,
+    [gl_desc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Members] (
+    [Status] nvarchar(max) NULL,
+    [mprimaryid] int NULL,
+    [id] int NULL,
+    [mbeam1] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[trades] (
+    [memberid] int NULL,
+    [tradecode] nvarchar(max) NULL,
+    [tradedspecdesc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Invoices] (
+    [invtype] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[_2015_dues] (
+    [name] nvarchar(max) NULL,
+    [cert] nvarchar(max) NULL,
+    [dues] nvarchar(max) NULL,
+    [profileid] int NULL
+)
+GO
+CREATE TABLE [dbo].[ind] (
+    [id] int NULL,
+    [indkey] nvarchar(max) NULL,
+    [aff_list] nvarchar(max) NULL,
+    [fname] nvarchar(max) NULL,
+    [mi] nvarchar(max) NULL,
+    [lname] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [pname] nvarchar(max) NULL,
+    [fname2] nvarchar(max) NULL,
+    [gender] nvarchar(max) NULL,
+    [email] nvarchar(max) NULL,
+    [addr1] nvarchar(max) NULL,
+    [city] nvarchar(max) NULL,
+    [st] nvarchar(max) NULL,
+    [zip] nvarchar(max) NULL,
+    [country] nvarchar(max) NULL,
+    [phone1] nvarchar(max) NULL,
+    [ext] nvarchar(max) NULL,
+    [fax] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mbilladd] (
+    [city] nvarchar(max) NULL,
+    [zip] nvarchar(max) NULL,
+    [contact] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[indhome] (
+    [home_phone] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[indaff] (
+    [indkey] nvarchar(max) NULL,
+    [aff_code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[maff_cb] (
+    [descript] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mcomgen] (
+    [comment] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[affilbil] (
+    [enroll_date] datetime NULL,
+    [billing_frequency] nvarchar(max) NULL,
+    [dues_billed_current] nvarchar(max) NULL,
+    [staff_id] int NULL,
+    [dues_category] nvarchar(max) NULL,
+    [dues_sub_category] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[organiz] (
+    [org_id] int NULL,
+    [org_parent_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[statins] (
+    [status_id] int NULL,
+    [org_id] int NULL,
+    [ind_id] int NULL,
+    [planz] nvarchar(max) NULL,
+    [start_date] datetime NULL,
+    [cancel_date] datetime NULL,
+    [drop_code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[status] (
+    [status_name_key] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwtc] (
+    [bc_code] nvarchar(max) NULL,
+    [bc_text] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwmems] (
+    [memid] int NULL,
+    [nextbill] nvarchar(max) NULL,
+    [billfreq] nvarchar(max) NULL,
+    [status] nvarchar(max) NULL,
+    [dues] nvarchar(max) NULL,
+    [memos] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwgm] (
+    [g_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[uscc] (
+    [id] int NULL,
+    [id2] nvarchar(max) NULL,
+    [desc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[naics] (
+    [id] int NULL,
+    [id2] nvarchar(max) NULL,
+    [desc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[rep] (
+    [fname] nvarchar(max) NULL,
+    [lname] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[validval] (
+    [value] nvarchar(max) NULL,
+    [descript] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[member_notes] (
+    [notes] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[stat] (
+    [desc] nvarchar(max) NULL,
+    [id2] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[acct] (
+    [id] int NULL,
+    [id2] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tbat] (
+    [id] int NULL,
+    [name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[attr] (
+    [id2] nvarchar(max) NULL,
+    [desc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[dire] (
+    [Category] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmpublin] (
+    [pul_orgfk] nvarchar(max) NULL,
+    [pul_comments] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[name] (
+    [co_id] int NULL,
+    [id] int NULL
+)
+GO
+CREATE TABLE [dbo].[product] (
+    [product_code] nvarchar(max) NULL,
+    [prod_type] nvarchar(max) NULL,
+    [category] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [income_account] int NULL,
+    [org_code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[vw_agency_cat] (
+    [code] nvarchar(max) NULL,
+    [description] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[vw_assoc_cat] (
+    [code] nvarchar(max) NULL,
+    [description] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[trid] (
+    [trid_id] int NULL,
+    [descript] nvarchar(max) NULL,
+    [acctcode] nvarchar(max) NULL,
+    [function] datetime NULL,
+    [item_no] nvarchar(max) NULL,
+    [part_id] int NULL,
+    [id] int NULL,
+    [tran_id] int NULL,
+    [rep_id] int NULL,
+    [gl_acct] nvarchar(max) NULL,
+    [gl_acrl] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tbltxrecurring] (
+    [billcycleid] int NULL
+)
+GO
+CREATE TABLE [dbo].[tbltype] (
+    [systemid] int NULL,
+    [value] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tblrelation] (
+    [relationdefsystemid] int NULL
+)
+GO
+CREATE TABLE [dbo].[tblattributevalidation] (
+    [value] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tblattributes] (
+    [objectid] int NULL,
+    [attributedefinitionid] int NULL,
+    [attributevalue] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tblrelationdefinitions] (
+    [relationdefinitionid] int NULL,
+    [relationname] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tbltxratelevellookup] (
+    [value] nvarchar(max) NULL,
+    [amount] float NULL
+)
+GO
+CREATE TABLE [dbo].[tblledgermodel] (
+    [systemid] int NULL,
+    [name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwsc] (
+    [sc_code] nvarchar(max) NULL,
+    [sc_text] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cont] (
+    [id] int NULL,
+    [datecont] datetime NULL,
+    [type] nvarchar(max) NULL,
+    [notes] nvarchar(max) NULL,
+    [username] nvarchar(max) NULL,
+    [descript] nvarchar(max) NULL,
+    [rep_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[orgs] (
+    [org_id] int NULL,
+    [memtomemdisc] nvarchar(max) NULL,
+    [email] nvarchar(max) NULL,
+    [web] nvarchar(max) NULL,
+    [keycontact_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[sysobjects] (
+    [name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[CC_Authorizations] (
+    [TransactionKey] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileUserCodes] (
+    [CodeID] int NULL,
+    [UserCode] bit NULL,
+    [Format] nvarchar(max) NULL,
+    [UIType] nvarchar(max) NULL,
+    [FieldName] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[Banks] (
+    [BankID] int NULL,
+    [BankName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Segmentation_View] (
+    [Profile_ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileAffCodeHt] (
+    [AffCode] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[WebInputContent] (
+    [ContentID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Community_UserMaster] (
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Payment_View] (
+    [Profile_View_Profile_ReportName] nvarchar(max) NULL,
+    [InvoicePayments_PaymentDate] datetime NULL,
+    [PaymentTypes_PaymentType] nvarchar(max) NULL,
+    [InvoicePayments_Amount] float NULL,
+    [RevenueItems_ItemName] nvarchar(max) NULL,
+    [InvoicePayments_PaymentSource] nvarchar(max) NULL,
+    [InvoicePayments_CheckNum] nvarchar(max) NULL,
+    [InvoicePayments_ProfileID] int NULL,
+    [InvoicePayments_Refno] nvarchar(max) NULL,
+    [InvoicePayments_Posted] bit NULL,
+    [InvoicePayments_DatePosted] datetime NULL,
+    [InvoicePayments_Batch_Creation] nvarchar(max) NULL,
+    [InvoicePayments_Batch_Posting] nvarchar(max) NULL,
+    [InvoicePayments_PaymentID] int NULL,
+    [InvoicePayments_PaymentHeaderID] int NULL,
+    [InvoicePayments_InvoiceNumber] int NULL,
+    [InvoicePayments_InvoiceLineItemID] int NULL,
+    [InvoicePayments_AppliedFromUnappliedPaymentID] int NULL,
+    [InvoicePayments_ApplyDate] datetime NULL,
+    [InvoicePayments_PaymentTypeID] int NULL,
+    [PaymentTypes_CreditCardType] bit NULL,
+    [Invoice_InvoiceNum] int NULL,
+    [Invoice_InvoiceDate] datetime NULL,
+    [InvoiceLineItem_ApplyDate] datetime NULL,
+    [InvoicePayments_ChangedBy] nvarchar(max) NULL,
+    [PaymentHeader_CC_TypeOfCard] nvarchar(max) NULL
+)
+GO
+CREATE VIEW [dbo].[Profile_View] AS
+SELECT
+    Profile.[ASF] AS [Profile_ASF],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Password] AS [Profile_Password],
+    Profile.[NoEmail] AS [Profile_NoEmail],
+    Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[OrgName] AS [Profile_OrgName],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[LastName] AS [Profile_LastName],
+    Profile.[Mi] AS [Profile_Mi],
+    Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[Suffix] AS [Profile_Suffix],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Ext] AS [Profile_Ext],
+    Profile.[Fax] AS [Profile_Fax],
+    Profile.[Email] AS [Profile_Email],
+    Profile.[Website] AS [Profile_Website],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[EmployeesFT] AS [Profile_EmployeesFT],
+    Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[NAICSCode] AS [Profile_NAICSCode],
+    Profile.[SicCode] AS [Profile_SicCode],
+    Profile.[Referredby] AS [Profile_Referredby],
+    Profile.[SalFormal] AS [Profile_SalFormal],
+    Profile.[SalInformal] AS [Profile_SalInformal],
+    Profile.[SalMailLabel] AS [Profile_SalMailLabel],
+    Profile.[Sal4] AS [Profile_Sal4],
+    Profile.[Sal5] AS [Profile_Sal5],
+    Profile.[Sal6] AS [Profile_Sal6],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[SSN] AS [Profile_SSN],
+    Profile.[TaxID] AS [Profile_TaxID],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[UC1] AS [Profile_UC1],
+    Profile.[UC2] AS [Profile_UC2],
+    Profile.[UC3] AS [Profile_UC3],
+    Profile.[UC4] AS [Profile_UC4],
+    Profile.[UC5] AS [Profile_UC5],
+    Profile.[UC6] AS [Profile_UC6],
+    Profile.[UC7] AS [Profile_UC7],
+    Profile.[UC8] AS [Profile_UC8],
+    Profile.[UC9] AS [Profile_UC9],
+    Profile.[UC10] AS [Profile_UC10],
+    Profile.[UserName] AS [Profile_UserName],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[Inactive] AS [Profile_Inactive],
+    Profile.[DateInactive] AS [Profile_DateInactive],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[BillManually] AS [Profile_BillManually],
+    Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
+    Profile.[CreditRating] AS [Profile_CreditRating],
+    Profile.[DBA] AS [Profile_DBA],
+    Profile.[ImageURL] AS [Profile_ImageURL],
+    Profile.[NoFax] AS [Profile_NoFax],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
+    Profile.[Customers] AS [Profile_Customers],
+    Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
+    Profile.[SoldByUserName] AS [Profile_SoldByUserName],
+    Profile.[AnnualDues] AS [Profile_AnnualDues],
+    Profile.[MembershipLevelName] AS [Profile_MembershipLevelName],
+    Profile.[LogoURL] AS [Profile_LogoURL],
+    Profile.[LogoIcon] AS [Profile_LogoIcon],
+    Profile.[MapURL] AS [Profile_MapURL],
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
+    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[StatusSummary] AS [Profile_StatusSummary]
+FROM [dbo].[Profile]
+GO
+CREATE VIEW [dbo].[Listing_View] AS
+SELECT
+    Listing.[ProfileID] AS [Listing_ProfileID],
+    Listing.[CategoryID] AS [Listing_CategoryID],
+    Listing.[SubCategoryID] AS [Listing_SubCategoryID],
+    Listing.[Descr] AS [Listing_Descr],
+    Listing.[ShortDescr] AS [Listing_ShortDescr],
+    Listing.[Active] AS [Listing_Active],
+    Listing.[PrimaryListing] AS [Listing_PrimaryListing],
+    Listing.[Website] AS [Listing_Website],
+    Listing.[Email] AS [Listing_Email],
+    Listing.[DateExpires] AS [Listing_DateExpires],
+    Listing.[Expires] AS [Listing_Expires],
+    Listing.[Keywords] AS [Listing_Keywords],
+    Listing.[WebListing] AS [Listing_WebListing],
+    Listing.[PrintListing] AS [Listing_PrintListing],
+    Listing.[Directions] AS [Listing_Directions],
+    Listing.[Address1] AS [Listing_Address1],
+    Listing.[Address2] AS [Listing_Address2],
+    Listing.[City] AS [Listing_City],
+    Listing.[State] AS [Listing_State],
+    Listing.[Zip] AS [Listing_Zip],
+    Listing.[ZipExt] AS [Listing_ZipExt],
+    Listing.[SoldBy] AS [Listing_SoldBy],
+    Listing.[ChangedBy] AS [Listing_ChangedBy],
+    Listing.[DateCreated] AS [Listing_DateCreated],
+    Listing.[DateChanged] AS [Listing_DateChanged],
+    Listing.[WebsiteRedirect] AS [Listing_WebsiteRedirect],
+    Listing.[BusinessLogo] AS [Listing_BusinessLogo],
+    Listing.[ListingPrefix] AS [Listing_ListingPrefix],
+    Listing.[DefaultAppearance] AS [Listing_DefaultAppearance],
+    Listing.[ColorHighLightBox] AS [Listing_ColorHighLightBox],
+    Listing.[ColorFont] AS [Listing_ColorFont],
+    Listing.[ColorBorder] AS [Listing_ColorBorder],
+    Listing.[BorderSize] AS [Listing_BorderSize],
+    Listing.[FontStyle] AS [Listing_FontStyle],
+    Listing.[FontSize] AS [Listing_FontSize],
+    Listing.[ShowMap] AS [Listing_ShowMap],
+    Listing.[ShowAddress] AS [Listing_ShowAddress],
+    Listing.[ShowPhone] AS [Listing_ShowPhone],
+    Listing.[ShowFax] AS [Listing_ShowFax],
+    Listing.[ShowBusDescr] AS [Listing_ShowBusDescr],
+    Listing.[ShowWebsite] AS [Listing_ShowWebsite],
+    Listing.[ShowEmail] AS [Listing_ShowEmail],
+    Listing.[Longitude] AS [Listing_Longitude],
+    Listing.[Latitude] AS [Listing_Latitude],
+    Listing.[MapURL] AS [Listing_MapURL],
+    Listing.[ListingNotes] AS [Listing_ListingNotes],
+    Listing.[HTMLOverride] AS [Listing_HTMLOverride],
+    Listing.[DisplayName] AS [Listing_DisplayName],
+    Listing.[Phone] AS [Listing_Phone],
+    Listing.[Phone2] AS [Listing_Phone2],
+    Listing.[Fax] AS [Listing_Fax],
+    Listing.[Rep] AS [Listing_Rep],
+    Listing.[OverrideProfileSettings] AS [Listing_OverrideProfileSettings],
+    Listing.[OverrideSystemPreferences] AS [Listing_OverrideSystemPreferences],
+    Listing.[EntityID] AS [Listing_EntityID],
+    Listing.[ListingTypeID] AS [Listing_ListingTypeID],
+    Listing.[ProductsAndServices] AS [Listing_ProductsAndServices],
+    Listing.[DetailsListingTypeID] AS [Listing_DetailsListingTypeID],
+    Listing.[RelatedProfileIdOverride] AS [Listing_RelatedProfileIdOverride],
+    Listing.[ListingID] AS [Listing_ListingID],
+    Listing.[PrimaryListingID] AS [Listing_PrimaryListingID],
+    Listing.[PrimaryListingCategory] AS [Listing_PrimaryListingCategory],
+    Listing.[PrimaryListingSubCategory] AS [Listing_PrimaryListingSubCategory],
+    Listing.[PrimaryListingDescr] AS [Listing_PrimaryListingDescr],
+    Listing.[RotateOrder] AS [Listing_RotateOrder],
+    Listing.[MobileAppListingTypeID] AS [Listing_MobileAppListingTypeID],
+    Listing.[FacebookURL] AS [Listing_FacebookURL],
+    Listing.[Header] AS [Listing_Header],
+    Profile.[ASF] AS [Profile_ASF],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Password] AS [Profile_Password],
+    Profile.[NoEmail] AS [Profile_NoEmail],
+    Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[OrgName] AS [Profile_OrgName],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[LastName] AS [Profile_LastName],
+    Profile.[Mi] AS [Profile_Mi],
+    Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[Suffix] AS [Profile_Suffix],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Ext] AS [Profile_Ext],
+    Profile.[Fax] AS [Profile_Fax],
+    Profile.[Email] AS [Profile_Email],
+    Profile.[Website] AS [Profile_Website],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[EmployeesFT] AS [Profile_EmployeesFT],
+    Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[NAICSCode] AS [Profile_NAICSCode],
+    Profile.[SicCode] AS [Profile_SicCode],
+    Profile.[Referredby] AS [Profile_Referredby],
+    Profile.[SalFormal] AS [Profile_SalFormal],
+    Profile.[SalInformal] AS [Profile_SalInformal],
+    Profile.[SalMailLabel] AS [Profile_SalMailLabel],
+    Profile.[Sal4] AS [Profile_Sal4],
+    Profile.[Sal5] AS [Profile_Sal5],
+    Profile.[Sal6] AS [Profile_Sal6],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[SSN] AS [Profile_SSN],
+    Profile.[TaxID] AS [Profile_TaxID],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[UC1] AS [Profile_UC1],
+    Profile.[UC2] AS [Profile_UC2],
+    Profile.[UC3] AS [Profile_UC3],
+    Profile.[UC4] AS [Profile_UC4],
+    Profile.[UC5] AS [Profile_UC5],
+    Profile.[UC6] AS [Profile_UC6],
+    Profile.[UC7] AS [Profile_UC7],
+    Profile.[UC8] AS [Profile_UC8],
+    Profile.[UC9] AS [Profile_UC9],
+    Profile.[UC10] AS [Profile_UC10],
+    Profile.[UserName] AS [Profile_UserName],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[Inactive] AS [Profile_Inactive],
+    Profile.[DateInactive] AS [Profile_DateInactive],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[BillManually] AS [Profile_BillManually],
+    Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
+    Profile.[CreditRating] AS [Profile_CreditRating],
+    Profile.[DBA] AS [Profile_DBA],
+    Profile.[ImageURL] AS [Profile_ImageURL],
+    Profile.[NoFax] AS [Profile_NoFax],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
+    Profile.[Customers] AS [Profile_Customers],
+    Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
+    Profile.[SoldByUserName] AS [Profile_SoldByUserName],
+    Profile.[AnnualDues] AS [Profile_AnnualDues],
+    Profile.[MembershipLevelName] AS [Profile_MembershipLevelName],
+    Profile.[LogoURL] AS [Profile_LogoURL],
+    Profile.[LogoIcon] AS [Profile_LogoIcon],
+    Profile.[MapURL] AS [Profile_MapURL],
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
+    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[StatusSummary] AS [Profile_StatusSummary]
+FROM [dbo].[Listing]
+    LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
+GO
+CREATE VIEW [dbo].[Invoice_View] AS
+SELECT
+    InvoiceLineItem.[Posted] AS [InvoiceLineItem_Posted],
+    InvoiceLineItem.[DatePosted] AS [InvoiceLineItem_DatePosted],
+    InvoiceLineItem.[PostedBy] AS [InvoiceLineItem_PostedBy],
+    InvoiceLineItem.[Batch_Posting] AS [InvoiceLineItem_Batch_Posting],
+    InvoiceLineItem.[InvoiceNum] AS [InvoiceLineItem_InvoiceNum],
+    InvoiceLineItem.[Item] AS [InvoiceLineItem_Item],
+    InvoiceLineItem.[ItemNum] AS [InvoiceLineItem_ItemNum],
+    InvoiceLineItem.[UnitPrice] AS [InvoiceLineItem_UnitPrice],
+    InvoiceLineItem.[Quantity] AS [InvoiceLineItem_Quantity],
+    InvoiceLineItem.[BasePrice] AS [InvoiceLineItem_BasePrice],
+    InvoiceLineItem.[FlatFee] AS [InvoiceLineItem_FlatFee],
+    InvoiceLineItem.[Descr] AS [InvoiceLineItem_Descr],
+    InvoiceLineItem.[Amount] AS [InvoiceLineItem_Amount],
+    InvoiceLineItem.[Taxable] AS [InvoiceLineItem_Taxable],
+    InvoiceLineItem.[Options] AS [InvoiceLineItem_Options],
+    InvoiceLineItem.[DateCreated] AS [InvoiceLineItem_DateCreated],
+    InvoiceLineItem.[DateChanged] AS [InvoiceLineItem_DateChanged],
+    InvoiceLineItem.[ChangedBy] AS [InvoiceLineItem_ChangedBy],
+    InvoiceLineItem.[SoldBy] AS [InvoiceLineItem_SoldBy],
+    InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
+    InvoiceLineItem.[ServicePeriod_StartPeriod] AS [InvoiceLineItem_ServicePeriod_StartPeriod],
+    InvoiceLineItem.[ServicePeriod_EndPeriod] AS [InvoiceLineItem_ServicePeriod_EndPeriod],
+    InvoiceLineItem.[CommissionPercent] AS [InvoiceLineItem_CommissionPercent],
+    InvoiceLineItem.[CommissionAmount] AS [InvoiceLineItem_CommissionAmount],
+    InvoiceLineItem.[EventSignUpID] AS [InvoiceLineItem_EventSignUpID],
+    InvoiceLineItem.[BillingID] AS [InvoiceLineItem_BillingID],
+    InvoiceLineItem.[PledgeID] AS [InvoiceLineItem_PledgeID],
+    InvoiceLineItem.[ProjectID] AS [InvoiceLineItem_ProjectID],
+    InvoiceLineItem.[eCommerceItemID] AS [InvoiceLineItem_eCommerceItemID],
+    InvoiceLineItem.[Batch_Creation] AS [InvoiceLineItem_Batch_Creation],
+    InvoiceLineItem.[SalesID] AS [InvoiceLineItem_SalesID],
+    InvoiceLineItem.[TaxAppliedToLineItemID] AS [InvoiceLineItem_TaxAppliedToLineItemID],
+    InvoiceLineItem.[LineItemID] AS [InvoiceLineItem_LineItemID],
+    InvoiceLineItem.[RevenueItems_ItemNum] AS [InvoiceLineItem_RevenueItems_ItemNum],
+    InvoiceLineItem.[RevenueItems_ItemName] AS [InvoiceLineItem_RevenueItems_ItemName],
+    InvoiceLineItem.[RevenueItems_Descr] AS [InvoiceLineItem_RevenueItems_Descr],
+    InvoiceLineItem.[RevenueItems_UnitPrice] AS [InvoiceLineItem_RevenueItems_UnitPrice],
+    InvoiceLineItem.[RevenueItems_Taxable] AS [InvoiceLineItem_RevenueItems_Taxable],
+    InvoiceLineItem.[RevenueItems_BasePrice] AS [InvoiceLineItem_RevenueItems_BasePrice],
+    InvoiceLineItem.[RevenueItems_FlatFee] AS [InvoiceLineItem_RevenueItems_FlatFee],
+    InvoiceLineItem.[RevenueItems_GLAccountNum] AS [InvoiceLineItem_RevenueItems_GLAccountNum],
+    InvoiceLineItem.[RevenueItems_NormalBalance] AS [InvoiceLineItem_RevenueItems_NormalBalance],
+    InvoiceLineItem.[RevenueItems_DuesType] AS [InvoiceLineItem_RevenueItems_DuesType],
+    InvoiceLineItem.[RevenueItems_DateCreated] AS [InvoiceLineItem_RevenueItems_DateCreated],
+    InvoiceLineItem.[RevenueItems_DateChanged] AS [InvoiceLineItem_RevenueItems_DateChanged],
+    InvoiceLineItem.[RevenueItems_DeferredRevenue] AS [InvoiceLineItem_RevenueItems_DeferredRevenue],
+    InvoiceLineItem.[RevenueItems_DebitAccount] AS [InvoiceLineItem_RevenueItems_DebitAccount],
+    InvoiceLineItem.[RevenueItems_CreditAccount] AS [InvoiceLineItem_RevenueItems_CreditAccount],
+    InvoiceLineItem.[RevenueItems_CashBasis] AS [InvoiceLineItem_RevenueItems_CashBasis],
+    InvoiceLineItem.[RevenueItems_TaxType] AS [InvoiceLineItem_RevenueItems_TaxType],
+    InvoiceLineItem.[RevenueItems_TaxPercent] AS [InvoiceLineItem_RevenueItems_TaxPercent],
+    InvoiceLineItem.[RevenueItems_TaxFlatAmount] AS [InvoiceLineItem_RevenueItems_TaxFlatAmount],
+    InvoiceLineItem.[RevenueItems_Inactive] AS [InvoiceLineItem_RevenueItems_Inactive],
+    InvoiceLineItem.[RevenueItems_Pledge] AS [InvoiceLineItem_RevenueItems_Pledge],
+    Invoice.[InvoiceDate] AS [Invoice_InvoiceDate],
+    Invoice.[AmountPaid] AS [Invoice_AmountPaid],
+    Invoice.[ProfileID] AS [Invoice_ProfileID],
+    Invoice.[BillToName] AS [Invoice_BillToName],
+    Invoice.[BillToAddress1] AS [Invoice_BillToAddress1],
+    Invoice.[BillToAddress2] AS [Invoice_BillToAddress2],
+    Invoice.[BillToCity] AS [Invoice_BillToCity],
+    Invoice.[BillToState] AS [Invoice_BillToState],
+    Invoice.[BillToZip] AS [Invoice_BillToZip],
+    Invoice.[BillToZipExt] AS [Invoice_BillToZipExt],
+    Invoice.[ShipToName] AS [Invoice_ShipToName],
+    Invoice.[ShipToAddress1] AS [Invoice_ShipToAddress1],
+    Invoice.[ShipToAddress2] AS [Invoice_ShipToAddress2],
+    Invoice.[ShipToCity] AS [Invoice_ShipToCity],
+    Invoice.[ShipToState] AS [Invoice_ShipToState],
+    Invoice.[ShipToZip] AS [Invoice_ShipToZip],
+    Invoice.[ShipToZipExt] AS [Invoice_ShipToZipExt],
+    Invoice.[Attention] AS [Invoice_Attention],
+    Invoice.[DateDue] AS [Invoice_DateDue],
+    Invoice.[Terms] AS [Invoice_Terms],
+    Invoice.[PO] AS [Invoice_PO],
+    Invoice.[Rep] AS [Invoice_Rep],
+    Invoice.[ShipVia] AS [Invoice_ShipVia],
+    Invoice.[DiscountType] AS [Invoice_DiscountType],
+    Invoice.[DiscountAmount] AS [Invoice_DiscountAmount],
+    Invoice.[TaxType] AS [Invoice_TaxType],
+    Invoice.[TaxAmount] AS [Invoice_TaxAmount],
+    Invoice.[ShippingCost] AS [Invoice_ShippingCost],
+    Invoice.[TotalCost] AS [Invoice_TotalCost],
+    Invoice.[ReferenceNum] AS [Invoice_ReferenceNum],
+    Invoice.[Memo] AS [Invoice_Memo],
+    Invoice.[CustComments] AS [Invoice_CustComments],
+    Invoice.[DateCreated] AS [Invoice_DateCreated],
+    Invoice.[DateChanged] AS [Invoice_DateChanged],
+    Invoice.[ChangedBy] AS [Invoice_ChangedBy],
+    Invoice.[Posted] AS [Invoice_Posted],
+    Invoice.[DatePosted] AS [Invoice_DatePosted],
+    Invoice.[Batch_Creation] AS [Invoice_Batch_Creation],
+    Invoice.[Batch_Posting] AS [Invoice_Batch_Posting],
+    Invoice.[InvoiceSent] AS [Invoice_InvoiceSent],
+    Invoice.[DateSent] AS [Invoice_DateSent],
+    Invoice.[SentBy] AS [Invoice_SentBy],
+    Invoice.[CollectionRep] AS [Invoice_CollectionRep],
+    Invoice.[PostedBy] AS [Invoice_PostedBy],
+    Invoice.[CommunicateWithProfileID] AS [Invoice_CommunicateWithProfileID],
+    Invoice.[ShowMessage] AS [Invoice_ShowMessage],
+    Invoice.[ShowPayLink] AS [Invoice_ShowPayLink],
+    Invoice.[DisableAccess] AS [Invoice_DisableAccess],
+    Invoice.[NotificationMessage] AS [Invoice_NotificationMessage],
+    Invoice.[TrackingNumber] AS [Invoice_TrackingNumber],
+    Invoice.[EstimatedCollectionDate] AS [Invoice_EstimatedCollectionDate],
+    Invoice.[InvoiceNum] AS [Invoice_InvoiceNum],
+    Invoice.[Current] AS [Invoice_Current],
+    Invoice.[30] AS [Invoice_30],
+    Invoice.[60] AS [Invoice_60],
+    Invoice.[90] AS [Invoice_90],
+    Invoice.[120] AS [Invoice_120],
+    RevenueItems.[ItemName] AS [RevenueItems_ItemName],
+    RevenueItems.[Descr] AS [RevenueItems_Descr],
+    RevenueItems.[UnitPrice] AS [RevenueItems_UnitPrice],
+    RevenueItems.[Taxable] AS [RevenueItems_Taxable],
+    RevenueItems.[BasePrice] AS [RevenueItems_BasePrice],
+    RevenueItems.[FlatFee] AS [RevenueItems_FlatFee],
+    RevenueItems.[GLAccountNum] AS [RevenueItems_GLAccountNum],
+    RevenueItems.[NormalBalance] AS [RevenueItems_NormalBalance],
+    RevenueItems.[DuesType] AS [RevenueItems_DuesType],
+    RevenueItems.[DateCreated] AS [RevenueItems_DateCreated],
+    RevenueItems.[DateChanged] AS [RevenueItems_DateChanged],
+    RevenueItems.[DeferredRevenue] AS [RevenueItems_DeferredRevenue],
+    RevenueItems.[DebitAccount] AS [RevenueItems_DebitAccount],
+    RevenueItems.[CreditAccount] AS [RevenueItems_CreditAccount],
+    RevenueItems.[CashBasis] AS [RevenueItems_CashBasis],
+    RevenueItems.[TaxType] AS [RevenueItems_TaxType],
+    RevenueItems.[TaxPercent] AS [RevenueItems_TaxPercent],
+    RevenueItems.[TaxFlatAmount] AS [RevenueItems_TaxFlatAmount],
+    RevenueItems.[Inactive] AS [RevenueItems_Inactive],
+    RevenueItems.[Pledge] AS [RevenueItems_Pledge],
+    RevenueItems.[ProposalDescr] AS [RevenueItems_ProposalDescr],
+    RevenueItems.[ProposalPriceFormula] AS [RevenueItems_ProposalPriceFormula],
+    RevenueItems.[ProposalRenewalFormula] AS [RevenueItems_ProposalRenewalFormula],
+    RevenueItems.[AgreementDescr] AS [RevenueItems_AgreementDescr],
+    RevenueItems.[ProposalURL] AS [RevenueItems_ProposalURL],
+    RevenueItems.[AgreementURL] AS [RevenueItems_AgreementURL],
+    RevenueItems.[AccountingPackageID] AS [RevenueItems_AccountingPackageID],
+    RevenueItems.[PercentNotToDefer] AS [RevenueItems_PercentNotToDefer],
+    RevenueItems.[RevenueGroupID] AS [RevenueItems_RevenueGroupID],
+    RevenueItems.[ClassTypeID] AS [RevenueItems_ClassTypeID],
+    RevenueItems.[QboClassId] AS [RevenueItems_QboClassId],
+    RevenueItems.[DefaultServicePeriodDays] AS [RevenueItems_DefaultServicePeriodDays],
+    RevenueItems.[ItemNum] AS [RevenueItems_ItemNum],
+    Profile.[ASF] AS [Profile_ASF],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Password] AS [Profile_Password],
+    Profile.[NoEmail] AS [Profile_NoEmail],
+    Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[OrgName] AS [Profile_OrgName],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[LastName] AS [Profile_LastName],
+    Profile.[Mi] AS [Profile_Mi],
+    Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[Suffix] AS [Profile_Suffix],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Ext] AS [Profile_Ext],
+    Profile.[Fax] AS [Profile_Fax],
+    Profile.[Email] AS [Profile_Email],
+    Profile.[Website] AS [Profile_Website],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[EmployeesFT] AS [Profile_EmployeesFT],
+    Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[NAICSCode] AS [Profile_NAICSCode],
+    Profile.[SicCode] AS [Profile_SicCode],
+    Profile.[Referredby] AS [Profile_Referredby],
+    Profile.[SalFormal] AS [Profile_SalFormal],
+    Profile.[SalInformal] AS [Profile_SalInformal],
+    Profile.[SalMailLabel] AS [Profile_SalMailLabel],
+    Profile.[Sal4] AS [Profile_Sal4],
+    Profile.[Sal5] AS [Profile_Sal5],
+    Profile.[Sal6] AS [Profile_Sal6],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[SSN] AS [Profile_SSN],
+    Profile.[TaxID] AS [Profile_TaxID],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[UC1] AS [Profile_UC1],
+    Profile.[UC2] AS [Profile_UC2],
+    Profile.[UC3] AS [Profile_UC3],
+    Profile.[UC4] AS [Profile_UC4],
+    Profile.[UC5] AS [Profile_UC5],
+    Profile.[UC6] AS [Profile_UC6],
+    Profile.[UC7] AS [Profile_UC7],
+    Profile.[UC8] AS [Profile_UC8],
+    Profile.[UC9] AS [Profile_UC9],
+    Profile.[UC10] AS [Profile_UC10],
+    Profile.[UserName] AS [Profile_UserName],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[Inactive] AS [Profile_Inactive],
+    Profile.[DateInactive] AS [Profile_DateInactive],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[BillManually] AS [Profile_BillManually],
+    Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
+    Profile.[CreditRating] AS [Profile_CreditRating],
+    Profile.[DBA] AS [Profile_DBA],
+    Profile.[ImageURL] AS [Profile_ImageURL],
+    Profile.[NoFax] AS [Profile_NoFax],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
+    Profile.[Customers] AS [Profile_Customers],
+    Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
+    Profile.[SoldByUserName] AS [Profile_SoldByUserName],
+    Profile.[AnnualDues] AS [Profile_AnnualDues],
+    Profile.[MembershipLevelName] AS [Profile_MembershipLevelName],
+    Profile.[LogoURL] AS [Profile_LogoURL],
+    Profile.[LogoIcon] AS [Profile_LogoIcon],
+    Profile.[MapURL] AS [Profile_MapURL],
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
+    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[StatusSummary] AS [Profile_StatusSummary]
+FROM [dbo].[InvoiceLineItem]
+    LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoiceLineItem.InvoiceNum
+    LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.ItemNum = InvoiceLineItem.ItemNum
+    LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Invoice.ProfileID
+GO
+CREATE VIEW [dbo].[Payment_View] AS
+SELECT
+    InvoicePayments.[PaymentHeaderID] AS [InvoicePayments_PaymentHeaderID],
+    InvoicePayments.[InvoiceNumber] AS [InvoicePayments_InvoiceNumber],
+    InvoicePayments.[InvoiceLineItemID] AS [InvoicePayments_InvoiceLineItemID],
+    InvoicePayments.[AppliedFromUnappliedPaymentID] AS [InvoicePayments_AppliedFromUnappliedPaymentID],
+    InvoicePayments.[ProfileID] AS [InvoicePayments_ProfileID],
+    InvoicePayments.[PaymentDate] AS [InvoicePayments_PaymentDate],
+    InvoicePayments.[ApplyDate] AS [InvoicePayments_ApplyDate],
+    InvoicePayments.[PaymentTypeID] AS [InvoicePayments_PaymentTypeID],
+    InvoicePayments.[PaymentType] AS [InvoicePayments_PaymentType],
+    InvoicePayments.[Amount] AS [InvoicePayments_Amount],
+    InvoicePayments.[Refno] AS [InvoicePayments_Refno],
+    InvoicePayments.[CheckNum] AS [InvoicePayments_CheckNum],
+    InvoicePayments.[Notes] AS [InvoicePayments_Notes],
+    InvoicePayments.[DateCreated] AS [InvoicePayments_DateCreated],
+    InvoicePayments.[DateChanged] AS [InvoicePayments_DateChanged],
+    InvoicePayments.[ChangedBy] AS [InvoicePayments_ChangedBy],
+    InvoicePayments.[Posted] AS [InvoicePayments_Posted],
+    InvoicePayments.[DatePosted] AS [InvoicePayments_DatePosted],
+    InvoicePayments.[Batch_Creation] AS [InvoicePayments_Batch_Creation],
+    InvoicePayments.[Batch_Posting] AS [InvoicePayments_Batch_Posting],
+    InvoicePayments.[PaymentSource] AS [InvoicePayments_PaymentSource],
+    InvoicePayments.[CC_CreditCardNum] AS [InvoicePayments_CC_CreditCardNum],
+    InvoicePayments.[CC_ValidThrough] AS [InvoicePayments_CC_ValidThrough],
+    InvoicePayments.[CC_NameOnCard] AS [InvoicePayments_CC_NameOnCard],
+    InvoicePayments.[CC_BillingAddress1] AS [InvoicePayments_CC_BillingAddress1],
+    InvoicePayments.[CC_BillingAddress2] AS [InvoicePayments_CC_BillingAddress2],
+    InvoicePayments.[CC_BillingCity] AS [InvoicePayments_CC_BillingCity],
+    InvoicePayments.[CC_BillingState] AS [InvoicePayments_CC_BillingState],
+    InvoicePayments.[CC_BillingZip] AS [InvoicePayments_CC_BillingZip],
+    InvoicePayments.[CC_BillingZipExt] AS [InvoicePayments_CC_BillingZipExt],
+    InvoicePayments.[CC_PIN] AS [InvoicePayments_CC_PIN],
+    InvoicePayments.[CC_PhoneNum] AS [InvoicePayments_CC_PhoneNum],
+    InvoicePayments.[PostedBy] AS [InvoicePayments_PostedBy],
+    InvoicePayments.[PaymentID] AS [InvoicePayments_PaymentID],
+    Invoice.[InvoiceDate] AS [Invoice_InvoiceDate],
+    Invoice.[AmountPaid] AS [Invoice_AmountPaid],
+    Invoice.[ProfileID] AS [Invoice_ProfileID],
+    Invoice.[BillToName] AS [Invoice_BillToName],
+    Invoice.[BillToAddress1] AS [Invoice_BillToAddress1],
+    Invoice.[BillToAddress2] AS [Invoice_BillToAddress2],
+    Invoice.[BillToCity] AS [Invoice_BillToCity],
+    Invoice.[BillToState] AS [Invoice_BillToState],
+    Invoice.[BillToZip] AS [Invoice_BillToZip],
+    Invoice.[BillToZipExt] AS [Invoice_BillToZipExt],
+    Invoice.[ShipToName] AS [Invoice_ShipToName],
+    Invoice.[ShipToAddress1] AS [Invoice_ShipToAddress1],
+    Invoice.[ShipToAddress2] AS [Invoice_ShipToAddress2],
+    Invoice.[ShipToCity] AS [Invoice_ShipToCity],
+    Invoice.[ShipToState] AS [Invoice_ShipToState],
+    Invoice.[ShipToZip] AS [Invoice_ShipToZip],
+    Invoice.[ShipToZipExt] AS [Invoice_ShipToZipExt],
+    Invoice.[Attention] AS [Invoice_Attention],
+    Invoice.[DateDue] AS [Invoice_DateDue],
+    Invoice.[Terms] AS [Invoice_Terms],
+    Invoice.[PO] AS [Invoice_PO],
+    Invoice.[Rep] AS [Invoice_Rep],
+    Invoice.[ShipVia] AS [Invoice_ShipVia],
+    Invoice.[DiscountType] AS [Invoice_DiscountType],
+    Invoice.[DiscountAmount] AS [Invoice_DiscountAmount],
+    Invoice.[TaxType] AS [Invoice_TaxType],
+    Invoice.[TaxAmount] AS [Invoice_TaxAmount],
+    Invoice.[ShippingCost] AS [Invoice_ShippingCost],
+    Invoice.[TotalCost] AS [Invoice_TotalCost],
+    Invoice.[ReferenceNum] AS [Invoice_ReferenceNum],
+    Invoice.[Memo] AS [Invoice_Memo],
+    Invoice.[CustComments] AS [Invoice_CustComments],
+    Invoice.[DateCreated] AS [Invoice_DateCreated],
+    Invoice.[DateChanged] AS [Invoice_DateChanged],
+    Invoice.[ChangedBy] AS [Invoice_ChangedBy],
+    Invoice.[Posted] AS [Invoice_Posted],
+    Invoice.[DatePosted] AS [Invoice_DatePosted],
+    Invoice.[Batch_Creation] AS [Invoice_Batch_Creation],
+    Invoice.[Batch_Posting] AS [Invoice_Batch_Posting],
+    Invoice.[InvoiceSent] AS [Invoice_InvoiceSent],
+    Invoice.[DateSent] AS [Invoice_DateSent],
+    Invoice.[SentBy] AS [Invoice_SentBy],
+    Invoice.[CollectionRep] AS [Invoice_CollectionRep],
+    Invoice.[PostedBy] AS [Invoice_PostedBy],
+    Invoice.[CommunicateWithProfileID] AS [Invoice_CommunicateWithProfileID],
+    Invoice.[ShowMessage] AS [Invoice_ShowMessage],
+    Invoice.[ShowPayLink] AS [Invoice_ShowPayLink],
+    Invoice.[DisableAccess] AS [Invoice_DisableAccess],
+    Invoice.[NotificationMessage] AS [Invoice_NotificationMessage],
+    Invoice.[TrackingNumber] AS [Invoice_TrackingNumber],
+    Invoice.[EstimatedCollectionDate] AS [Invoice_EstimatedCollectionDate],
+    Invoice.[InvoiceNum] AS [Invoice_InvoiceNum],
+    Invoice.[Current] AS [Invoice_Current],
+    Invoice.[30] AS [Invoice_30],
+    Invoice.[60] AS [Invoice_60],
+    Invoice.[90] AS [Invoice_90],
+    Invoice.[120] AS [Invoice_120],
+    Profile.[ASF] AS [Profile_ASF],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Password] AS [Profile_Password],
+    Profile.[NoEmail] AS [Profile_NoEmail],
+    Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[OrgName] AS [Profile_OrgName],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[LastName] AS [Profile_LastName],
+    Profile.[Mi] AS [Profile_Mi],
+    Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[Suffix] AS [Profile_Suffix],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Ext] AS [Profile_Ext],
+    Profile.[Fax] AS [Profile_Fax],
+    Profile.[Email] AS [Profile_Email],
+    Profile.[Website] AS [Profile_Website],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[EmployeesFT] AS [Profile_EmployeesFT],
+    Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[NAICSCode] AS [Profile_NAICSCode],
+    Profile.[SicCode] AS [Profile_SicCode],
+    Profile.[Referredby] AS [Profile_Referredby],
+    Profile.[SalFormal] AS [Profile_SalFormal],
+    Profile.[SalInformal] AS [Profile_SalInformal],
+    Profile.[SalMailLabel] AS [Profile_SalMailLabel],
+    Profile.[Sal4] AS [Profile_Sal4],
+    Profile.[Sal5] AS [Profile_Sal5],
+    Profile.[Sal6] AS [Profile_Sal6],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[SSN] AS [Profile_SSN],
+    Profile.[TaxID] AS [Profile_TaxID],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[UC1] AS [Profile_UC1],
+    Profile.[UC2] AS [Profile_UC2],
+    Profile.[UC3] AS [Profile_UC3],
+    Profile.[UC4] AS [Profile_UC4],
+    Profile.[UC5] AS [Profile_UC5],
+    Profile.[UC6] AS [Profile_UC6],
+    Profile.[UC7] AS [Profile_UC7],
+    Profile.[UC8] AS [Profile_UC8],
+    Profile.[UC9] AS [Profile_UC9],
+    Profile.[UC10] AS [Profile_UC10],
+    Profile.[UserName] AS [Profile_UserName],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[Inactive] AS [Profile_Inactive],
+    Profile.[DateInactive] AS [Profile_DateInactive],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[BillManually] AS [Profile_BillManually],
+    Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
+    Profile.[CreditRating] AS [Profile_CreditRating],
+    Profile.[DBA] AS [Profile_DBA],
+    Profile.[ImageURL] AS [Profile_ImageURL],
+    Profile.[NoFax] AS [Profile_NoFax],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
+    Profile.[Customers] AS [Profile_Customers],
+    Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
+    Profile.[SoldByUserName] AS [Profile_SoldByUserName],
+    Profile.[AnnualDues] AS [Profile_AnnualDues],
+    Profile.[MembershipLevelName] AS [Profile_MembershipLevelName],
+    Profile.[LogoURL] AS [Profile_LogoURL],
+    Profile.[LogoIcon] AS [Profile_LogoIcon],
+    Profile.[MapURL] AS [Profile_MapURL],
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
+    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[StatusSummary] AS [Profile_StatusSummary]
+FROM [dbo].[InvoicePayments]
+    LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
+    LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
+GO
+-- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions).
+
+CREATE PROCEDURE [dbo].[WC_EventListConvertV0ToV3]
+    @EventId int
+AS
+BEGIN
+    UPDATE EventList SET Version = 3 WHERE EventId = @EventId
+END
+GO
+
+-- The transactions of a period for posting: invoice line items (revenue item accounts) and invoice payments
+-- (payment type accounts), posted or not, of one accounting package (0: all) and one transaction type ('All': all).
+CREATE PROCEDURE [dbo].[WC_GetTransactionsPosted_WithCashBasisAccountDataAndAcctPackageID_LineItemPostingDetail__TranTypeParam2]
+    @StartDate datetime,
+    @EndDate datetime,
+    @Posted bit,
+    @ExcludeCashBasisInvoiceLineItems bit = 0,
+    @AccountingPackageID int = 0,
+    @TranType nvarchar(50) = 'All'
+AS
+BEGIN
+    SELECT 'Invoice Line Item' AS TranType, li.LineItemID AS TranID, i.ProfileID, p.ReportName, li.InvoiceNum, li.ApplyDate, i.DateDue,
+        li.Amount AS TranAmount, 'Invoice Line Item' AS TranCode, '' AS CheckNum, '' AS Refno, r.GLAccountNum AS AccountNum,
+        r.DebitAccount, r.CreditAccount, '' AS DebitAccountDescr, '' AS CreditAccountDescr, li.Descr, li.Posted, li.PostedBy, li.DatePosted,
+        li.ChangedBy, li.Batch_Creation, li.Batch_Posting, li.ServicePeriod_StartPeriod, li.ServicePeriod_EndPeriod, i.TotalCost AS InvoiceAmt,
+        i.AmountPaid AS InvoicePaidAmount, li.SoldBy AS SalesPerson, li.CommissionPercent, li.CommissionAmount, 0 AS PaymentHeaderID, '' AS Notes,
+        li.DateCreated, li.DateChanged, li.Amount AS AdjustedLineItemAmount, 0 AS AdjustedLineItemPaymentAmount, li.Amount AS AdjustedLineItemAmountDue,
+        r.AccountingPackageID, r.ClassTypeID, r.QboClassId, 0 AS Adjustment_InvoiceLineItemId, 0 AS Adjustment_PaymentId
+    FROM InvoiceLineItem li
+        JOIN Invoice i ON i.InvoiceNum = li.InvoiceNum
+        LEFT JOIN RevenueItems r ON r.ItemNum = li.ItemNum
+        LEFT JOIN Profile p ON p.ProfileID = i.ProfileID
+    WHERE li.ApplyDate >= @StartDate AND li.ApplyDate < @EndDate AND ISNULL(li.Posted, 0) = @Posted
+        AND @TranType IN ('All', 'Invoice Line Item')
+        AND (@AccountingPackageID = 0 OR r.AccountingPackageID = @AccountingPackageID)
+        AND (@ExcludeCashBasisInvoiceLineItems = 0 OR ISNULL(r.CashBasis, 0) = 0)
+    UNION ALL
+    SELECT 'Invoice Payment', ip.PaymentID, ip.ProfileID, p.ReportName, ip.InvoiceNumber, ip.ApplyDate, i.DateDue,
+        ip.Amount, 'Invoice Payment', ip.CheckNum, ip.Refno, pt.GLAccountNum,
+        pt.DebitAccount, pt.CreditAccount, '', '', ip.Notes, ip.Posted, ip.PostedBy, ip.DatePosted,
+        ip.ChangedBy, ip.Batch_Creation, ip.Batch_Posting, NULL, NULL, i.TotalCost,
+        i.AmountPaid, 0, 0, 0, ip.PaymentHeaderID, ip.Notes,
+        ip.DateCreated, ip.DateChanged, 0, ip.Amount, 0,
+        pt.AccountingPackageID, 0, '', 0, 0
+    FROM InvoicePayments ip
+        LEFT JOIN Invoice i ON i.InvoiceNum = ip.InvoiceNumber
+        LEFT JOIN PaymentTypes pt ON pt.PaymentTypeID = ip.PaymentTypeID
+        LEFT JOIN Profile p ON p.ProfileID = ip.ProfileID
+    WHERE ip.ApplyDate >= @StartDate AND ip.ApplyDate < @EndDate AND ISNULL(ip.Posted, 0) = @Posted
+        AND @TranType IN ('All', 'Invoice Payment')
+        AND (@AccountingPackageID = 0 OR pt.AccountingPackageID = @AccountingPackageID)
+END
+GO
+
+-- The older form that 016's posting screen calls: all packages and types.
+CREATE PROCEDURE [dbo].[WC_GetTransactionsPosted]
+    @StartDate datetime,
+    @EndDate datetime,
+    @Posted bit
+AS
+EXEC WC_GetTransactionsPosted_WithCashBasisAccountDataAndAcctPackageID_LineItemPostingDetail__TranTypeParam2 @StartDate = @StartDate, @EndDate = @EndDate, @Posted = @Posted
+GO
+

@@ -1,6 +1,10 @@
 using TeltaTia;
 using BelreNo;
 using WelviNo;
+using WC_VertAptAssoc_PropertyType = WelviNo.WC_VertAptAssoc_PropertyType;
+using WC_VertAptAssoc_HousingType = WelviNo.WC_VertAptAssoc_HousingType;
+using WC_VertAptAssoc_HousingCategoryType = WelviNo.WC_VertAptAssoc_HousingCategoryType;
+using WC_VertAptAssoc_PropertyClassType = WelviNo.WC_VertAptAssoc_PropertyClassType;
 using System.Net.Http;
 using System.Net.Http.Headers;
 

@@ -1,6 +1,7 @@
 using System.Net.Http;
 using System.Net.Http.Headers;
 using TeltaTia;
+using WC_VertAptAssoc_ProfileType_Property = WelviNo.WC_VertAptAssoc_ProfileType_Property;
 using BelreNo;
 
 

@@ -967,7 +967,7 @@ namespace TeltaTia
 
         public static object FromXmlFile(String XmlFilePath, Type ObjType)
         {
-            String rssXml = File.ReadAllText(XmlFilePath);
+            String rssXml = System.IO.File.ReadAllText(XmlFilePath);
             return FromXml(rssXml, ObjType);
         }
 
@@ -1031,7 +1031,7 @@ namespace TeltaTia
         public static void ToXmlFile(object Obj, Type ObjType, String XmlFilePath, List<String> ListOfFieldsToSerialize = null)
         {
             String rssXml = ToXml(Obj, ObjType, ListOfFieldsToSerialize);
-            File.WriteAllText(XmlFilePath, rssXml);
+            System.IO.File.WriteAllText(XmlFilePath, rssXml);
         }
 
         /// <summary>

@@ -1013,6 +1013,36 @@ namespace TeltaTia
 		
 		
 		
+		bool mbol_CardOnFileEnabled = false;
+		[WC_DataStructure(enumKeyProperty:true)]
+        public bool CardOnFileEnabled
+		{
+			get { return this.mbol_CardOnFileEnabled; }
+			set {
+				mbol_CardOnFileEnabled = value;
+				OnPropertyChanged(new PropertyChangedEventArgs("CardOnFileEnabled"));
+			}
+		}
+		string mstr_MailChimp_Username = "";
+		[WC_DataStructure(enumKeyProperty:true)]
+        public string MailChimp_Username
+		{
+			get { return this.mstr_MailChimp_Username; }
+			set {
+				mstr_MailChimp_Username = value;
+				OnPropertyChanged(new PropertyChangedEventArgs("MailChimp_Username"));
+			}
+		}
+		string mstr_MailChimp_APIKey = "";
+		[WC_DataStructure(enumKeyProperty:true)]
+        public string MailChimp_APIKey
+		{
+			get { return this.mstr_MailChimp_APIKey; }
+			set {
+				mstr_MailChimp_APIKey = value;
+				OnPropertyChanged(new PropertyChangedEventArgs("MailChimp_APIKey"));
+			}
+		}
 		
 		/// <summary>
 		/// Adds nothing beyond the field initialisers. Strings start empty, numbers at zero,

@@ -26,7 +26,6 @@ Public Class WC_ConfigSetting
         _None = 0
         All = 1
         Unknown = 2
-        Theme = 3
         WebsiteSettings = 4
         Profile = 5
         SMBMobileWebAppSettings = 6
@@ -57,6 +56,7 @@ Public Class WC_ConfigSetting
         WebsiteConfiguration = 18
         WebsiteConfigurationSettings = 18
         WebsiteTheme = 19
+        Theme = 19
         WebsiteThemeSettings = 19
         Membership = 20
         MembershipSettings = 20
@@ -1431,14 +1431,15 @@ Public Class WC_ConfigSetting
 
     ''' <summary>
     ''' The group's name for headings: the name without a leading underscore or a trailing
-    ''' "Settings", split into words at capitals, e.g. "Listing Search" for ListingSearchSettings.
+    ''' "Settings", split into words at capitals, e.g. "Listing Search" for ListingSearchSettings
+    ''' ("iPad" stays whole).
     ''' </summary>
     Public Shared Function GetSettingGroupDisplayName(ByVal Group As SettingGroupEnum) As String
         Dim groupName As String = Group.ToString().TrimStart("_"c)
         If groupName.EndsWith("Settings") AndAlso groupName.Length > "Settings".Length Then
             groupName = groupName.Substring(0, groupName.Length - "Settings".Length)
         End If
-        Return System.Text.RegularExpressions.Regex.Replace(groupName, "(?<=[a-z0-9])(?=[A-Z])", " ").Replace("_", " ")
+        Return System.Text.RegularExpressions.Regex.Replace(groupName, "(?<=[a-z][a-z]|[0-9])(?=[A-Z])", " ").Replace("_", " ")
     End Function
 
     ''' <summary>

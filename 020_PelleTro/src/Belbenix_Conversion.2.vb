@@ -63,7 +63,7 @@ Partial Public Class Belbenix_Conversion
 	'''         Key will be the Application table Name and the data will be the procname used to populate the
 	''' table when data is temporary taken out of the table to retrieve primary key values, addresses, etc.
 	''' </summary>
-	Private mary_TablesWithSpecificPopulationMethods As New System.Collections.ArrayList
+	' Declared once, in Belbenix_Conversion.3.vb: Private mary_TablesWithSpecificPopulationMethods As New System.Collections.ArrayList
 	'A list of temporary variables Used to hold default values being passed
 	''' <summary>
 	''' Used as a temporary storage bucket for the first name of the

@@ -1,8 +1,9 @@
 Imports System.Data.SqlClient
 
-Public Interface WC_IBulkCopyProvider
-    Sub WriteToServer(ByVal reader As IDataReader)
-End Interface
+' WC_IBulkCopyProvider is declared once, in IWC_Conversion.vb:
+' Public Interface WC_IBulkCopyProvider
+'     Sub WriteToServer(ByVal reader As IDataReader)
+' End Interface
 
 ''' <summary>
 ''' Opens its own connection on each WriteToServer call and closes it when the call ends, so the
@@ -35,7 +36,7 @@ Public Class WC_SqlBulkCopyProvider
     End Sub
 
     Public Sub WriteToServer1(reader As IDataReader) Implements WC_IBulkCopyProvider.WriteToServer
-
+        WriteToServer(reader)
     End Sub
 
 End Class

@@ -434,7 +434,7 @@ Partial Public Class dsProfile
             Return type
         End Function
         
-        Private Sub ProfileDataTable_ColumnChanging(ByVal sender As Object, ByVal e As Global.System.Data.DataColumnChangeEventArgs)
+        Private Sub ProfileDataTable_ColumnChanging(ByVal sender As Object, ByVal e As Global.System.Data.DataColumnChangeEventArgs) Handles Me.ColumnChanging
             If (e.Column.ColumnName = Me.OrgNameColumn.ColumnName) Then
             End If
             

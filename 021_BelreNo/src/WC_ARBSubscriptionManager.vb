@@ -243,7 +243,7 @@ Public Class WC_ARBSubscriptionManager
                 ' aryACH holds, in order: name on account, bank name, routing number, account
                 ' number and account type text. Any type other than "Business Checking" or
                 ' "Checking" is sent as savings.
-                objServiceAuthNet.PaymentType = WC_AuthorizeNet.PaymentTypeEnum.ElectronicCheck
+                objServiceAuthNet.PaymentType = WC_AuthorizeNet.PaymentTypeEnum.BankAccount
                 objServiceAuthNet.NameOnAccount = aryACH(0).ToString
                 objServiceAuthNet.BankName = aryACH(1).ToString
                 objServiceAuthNet.RoutingNumber = aryACH(2).ToString
@@ -445,7 +445,7 @@ Public Class WC_ARBSubscriptionManager
             objServiceAuthNet.YearExpires = CInt(aryCC(4))
             strCCLastFour = Right(aryCC(1).ToString, 4)
         Else
-            objServiceAuthNet.PaymentType = WC_AuthorizeNet.PaymentTypeEnum.ElectronicCheck
+            objServiceAuthNet.PaymentType = WC_AuthorizeNet.PaymentTypeEnum.BankAccount
             objServiceAuthNet.NameOnAccount = aryACH(0).ToString
             objServiceAuthNet.BankName = aryACH(1).ToString
             objServiceAuthNet.RoutingNumber = aryACH(2).ToString

@@ -321,7 +321,7 @@ Public Class WC_AccountingPackageManager
             Dim objData As New WC_Data
             ' The literal must match the PackageType value stored for this kind of package. The
             ' same holds for the three methods below.
-            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 2")) > 0 Then blnReturn = True
+            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 2", WC_Data.ExpectedType.NumberType)) > 0 Then blnReturn = True
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)
@@ -333,7 +333,7 @@ Public Class WC_AccountingPackageManager
         Dim blnReturn As Boolean = False
         Try
             Dim objData As New WC_Data
-            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 1")) > 0 Then blnReturn = True
+            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 1", WC_Data.ExpectedType.NumberType)) > 0 Then blnReturn = True
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)
@@ -345,7 +345,7 @@ Public Class WC_AccountingPackageManager
         Dim blnReturn As Boolean = False
         Try
             Dim objData As New WC_Data
-            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 3")) > 0 Then blnReturn = True
+            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 3", WC_Data.ExpectedType.NumberType)) > 0 Then blnReturn = True
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)
@@ -357,7 +357,7 @@ Public Class WC_AccountingPackageManager
         Dim blnReturn As Boolean = False
         Dim objData As New WC_Data
         Try
-            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 4")) > 0 Then _
+            If CInt(objData.ExecuteScalarCommand("Select count(*) From AccountingPackages Where PackageType = 4", WC_Data.ExpectedType.NumberType)) > 0 Then _
                 blnReturn = True
         Finally
             ' Dispose runs in Finally here, so the connection is released even when the count
@@ -375,7 +375,7 @@ Public Class WC_AccountingPackageManager
         Dim intReturn As Integer = 0
         Try
             Dim objData As New WC_Data
-            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AccountingPackageID From RevenueItems  Where itemNum = " & ItemNum.ToString))
+            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AccountingPackageID From RevenueItems  Where itemNum = " & ItemNum.ToString, WC_Data.ExpectedType.NumberType))
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)
@@ -387,7 +387,7 @@ Public Class WC_AccountingPackageManager
         Dim intReturn As Integer = 0
         Try
             Dim objData As New WC_Data
-            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AccountingPackageID From PaymentTypes  Where PaymentTypeID = " & PaymentTypeID.ToString))
+            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AccountingPackageID From PaymentTypes  Where PaymentTypeID = " & PaymentTypeID.ToString, WC_Data.ExpectedType.NumberType))
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)
@@ -399,7 +399,7 @@ Public Class WC_AccountingPackageManager
         Dim intReturn As Integer = 0
         Try
             Dim objData As New WC_Data
-            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AccountingPackageID From AdjustmentType  Where AdjustmentTypeID = " & AdjustmentTypeID.ToString))
+            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AccountingPackageID From AdjustmentType  Where AdjustmentTypeID = " & AdjustmentTypeID.ToString, WC_Data.ExpectedType.NumberType))
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)
@@ -413,7 +413,7 @@ Public Class WC_AccountingPackageManager
             Dim objData As New WC_Data
             ' Goes through the adjustment's type. An adjustment that does not exist, or whose type
             ' does not exist, yields no row.
-            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AdjustmentType.AccountingPackageID From Adjustments Inner Join AdjustmentType ON Adjustments.AdjustmentTypeID = AdjustmentType.AdjustmentTypeID  Where Adjustments.AdjustmentID = " & AdjustmentID.ToString))
+            intReturn = CInt(objData.ExecuteScalarCommand("Select top 1 AdjustmentType.AccountingPackageID From Adjustments Inner Join AdjustmentType ON Adjustments.AdjustmentTypeID = AdjustmentType.AdjustmentTypeID  Where Adjustments.AdjustmentID = " & AdjustmentID.ToString, WC_Data.ExpectedType.NumberType))
             objData.Dispose()
         Catch ex As Exception
             Throw (ex)

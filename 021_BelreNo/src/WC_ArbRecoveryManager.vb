@@ -174,7 +174,7 @@ Public Class WC_ArbRecoveryManager
         If lst_Results.Any(Function(x) x.Value) Then
             Dim str_InvoiceNumbers As String = String.Join(", ", lst_Results.Where(Function(x) x.Value).Select(Function(x) x.Message))
             str_Message = "Regarding ARB Batch Numbers " & str_InvoiceNumbers & ":"
-            str_Message &= vbCrLf & vbCrLf & lst_Results.Count(Function(x) x.Value) & " invoices were created."
+            str_Message &= vbCrLf & vbCrLf & Enumerable.Count(lst_Results, Function(x) x.Value) & " invoices were created."
             obj_EmailUtil.SendEmail(email, "", "noreply@notify.example", "", "ARB Invoices Generated", str_Message, False, "", "", "", "")
         End If
     End Sub

@@ -98,7 +98,7 @@ Public Class WC_CSV
 
                 ' Each row is written as given; a row's field count is not checked against the
                 ' header.
-                For Each val In line
+                For Each val As String In line
                     If k = 0 Then
                         value = CSVSafeString(val)
                     Else

@@ -1028,7 +1028,7 @@ Public Class WC_CapWizManager
             Dim lstProfiles As New List(Of WC_Profile)
             lstCapProfiles = capProfManager.GetCapWiz_ProfilesList
 
-            For Each profile In lstCapProfiles
+            For Each profile As WC_CapWiz_Profile In lstCapProfiles
                 listOfProfiles.Add(profile.ProfileID)
             Next
 
@@ -1038,7 +1038,7 @@ Public Class WC_CapWizManager
             lstProfiles = profMan.GetProfileList(listOfProfiles, "")
 
 
-            For Each profile In lstProfiles
+            For Each profile As WC_Profile In lstProfiles
                 _returnValue = UpdatePersonOfficials(profile.Address1, profile.City, profile.State, profile.Zip, profile.ZipExt, profile.ProfileId)
             Next
 

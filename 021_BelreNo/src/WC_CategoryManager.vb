@@ -603,7 +603,7 @@ Order By ListingCategory_StandardCategoryID, StandardCategory_StandardCategory, 
                 Dim csm As New WC_ConfigSettingManager
                 If csm.GetConfigSetting(
                     WC_ConfigSetting.SettingGroupEnum.FilterSearchSettings,
-                    , ,
+                    "", "",
                      WC_ConfigSetting.ListingResultsSettings.IncludeNonMemberListingsInAllSearches
                      ).SettingValue = False Then
                     ' When the setting reads False, activity is counted on all active listings

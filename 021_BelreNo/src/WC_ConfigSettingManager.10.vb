@@ -41,7 +41,7 @@ Partial Public Class WC_ConfigSettingManager
                     setting.ValuesPicklist.Add(New WC_NameValue("None", 0))
                     Dim mngr As New WC_PaymentTypesManager
                     ' Payment types are sorted by their name for display.
-                    For Each data In mngr.GetPaymentTypesListForDropDown(True).OrderBy(Function(x) x.PaymentType)
+                    For Each data As WelviNo.WC_PaymentTypes In mngr.GetPaymentTypesListForDropDown(True).OrderBy(Function(x) x.PaymentType)
                         setting.ValuesPicklist.Add(New WC_NameValue(data.PaymentType, data.PaymentTypeID))
                     Next
 

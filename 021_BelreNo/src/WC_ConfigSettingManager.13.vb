@@ -25,7 +25,7 @@ Partial Public Class WC_ConfigSettingManager
             ' strings. Its order therefore has to use the same member names that
             ' SettingNameEnumObject.ToString returns in the loop below.
             Dim _sortedStringList As List(Of String) = (From setting In _orderList
-                                                Select setting.ToString).ToList()
+                                                Select SettingName = setting.ToString).ToList()
 
             ' The comparer receives the ordered names. How it ranks a setting whose name is
             ' missing from that list is decided inside WC_ConfigSettingSortComparer.

@@ -270,13 +270,13 @@ Partial Public Class WC_ConfigSettingManager
                     settingObject.DataType = GetType(String)
                     ' The default sender address is looked up at call time, so it changes if the
                     ' association's email address changes.
-                    settingObject.SettingValue = WC_AssociationInfoManager.GetAssociationInfoItem(WC_AssociationInfo.AssociationInfoItem.ASSN_EMAIL_ADDRESS)
+                    settingObject.SettingValue = WC_AssociationInfoManager.GetAssociationInfoItem(WC_AssociationInfo.AssociationInfoItem.Email)
                     settingObject.SettingDisplayName = "Sender Email"
                     settingObject.Description = "Email address displayed as the receipt email's sender"
                     settingObject.SettingSubGroup = "General"
                 Case WC_ConfigSetting.AutomaticReceiptsSettings.SenderName.ToString
                     settingObject.DataType = GetType(String)
-                    settingObject.SettingValue = WC_AssociationInfoManager.GetAssociationInfoItem(WC_AssociationInfo.AssociationInfoItem.ASSN_NAME)
+                    settingObject.SettingValue = WC_AssociationInfoManager.GetAssociationInfoItem(WC_AssociationInfo.AssociationInfoItem.OrgName)
                     settingObject.SettingDisplayName = "Sender Name"
                     settingObject.Description = "Name to be applied to the receipt email's sender"
                     settingObject.SettingSubGroup = "General"

@@ -493,7 +493,7 @@ Partial Public Class WC_ConfigSettingManager
 
         ' Case and outer spaces are ignored, and the last match wins. With no match, the enum's
         ' zero value is returned.
-        For Each Name In System.Enum.GetValues(GetType(SettingGroupEnum))
+        For Each Name As SettingGroupEnum In System.Enum.GetValues(GetType(SettingGroupEnum))
             If Name.ToString.ToLower.Trim = SettingGroup.ToLower.Trim Then
                 RtGrop = CType(Name, SettingGroupEnum)
             End If

@@ -42,8 +42,8 @@ End Sub
 			  ' Update Database with the obj
 				Dim oCmd As String = "Update ConversionDetails Set " & _ 
 						"ConversionHeaderID = " & obj.ConversionHeaderID.ToString & ", " & _ 
-						"Message = " & WelviNo.WC_Data.GetStringSQLValue(obj.Message, 4000) & ", " & _ 
-						"DateTimeStamp = " & WelviNo.WC_Data.GetDateSQLValue(obj.DateTimeStamp) & " " & _ 
+						"Message = " & BelreNo.WC_Data.GetStringSQLValue(obj.Message, 4000) & ", " & _ 
+						"DateTimeStamp = " & BelreNo.WC_Data.GetDateSQLValue(obj.DateTimeStamp) & " " & _ 
 					"Where ConversionDetailID = " & obj.ConversionDetailID.ToString
 		  Dim oDA As WC_Data = InitializeDataAccessLayer()
 			If TransactionConnection Is Nothing Then

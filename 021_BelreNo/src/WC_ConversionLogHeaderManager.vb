@@ -45,8 +45,8 @@ End Sub
         Try 
 			  ' Update Database with the obj
 				Dim oCmd As String = "Update ConversionHeader Set " & _ 
-						"StartDate = " & WelviNo.WC_Data.GetDateSQLValue(obj.StartDate) & ", " & _ 
-						"EndDate = " & WelviNo.WC_Data.GetDateSQLValue(obj.EndDate) & ", " & _ 
+						"StartDate = " & BelreNo.WC_Data.GetDateSQLValue(obj.StartDate) & ", " & _ 
+						"EndDate = " & BelreNo.WC_Data.GetDateSQLValue(obj.EndDate) & ", " & _ 
 						"TotalSize = " & obj.TotalSize.ToString & ", " & _ 
 						"CustomerID = " & obj.CustomerID.ToString & ", " & _ 
 						"ConversionType = " & WC_Data.GetStringSQLValue(obj.ConversionType, 50) & ", " & _ 

@@ -85,10 +85,10 @@ Public Class WC_ConversionValidationManager
         Dim v6 As New WC_ConversionValidation("Affiliations that are not assigned to any profiles", "select AffCode from Affiliation where AffCode not in (select distinct AffCode from AffPro)", WC_ConversionValidation.ValidationGroup.Profiles)
         validations.Add(v6)
 
-        Dim v7 As New WC_ConversionValidation("RevenueItems count", "select count(*) from RevenueItems", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v7 As New WC_ConversionValidation("RevenueItems count", "select count(*) from RevenueItems", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v7)
 
-        Dim v8 As New WC_ConversionValidation("Billing count", "select count(*) from billing", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v8 As New WC_ConversionValidation("Billing count", "select count(*) from billing", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v8)
 
         Dim v9 As New WC_ConversionValidation("Listing count", "select count(*) from listing", WC_ConversionValidation.ValidationGroup.Profiles)
@@ -105,23 +105,23 @@ Public Class WC_ConversionValidationManager
         validations.Add(v12)
 
 
-        Dim v13 As New WC_ConversionValidation("Invoice count", "select count(*) from invoice", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v13 As New WC_ConversionValidation("Invoice count", "select count(*) from invoice", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v13)
 
-        Dim v14 As New WC_ConversionValidation("InvoiceLineItem count", "select count(*) from InvoiceLineItem", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v14 As New WC_ConversionValidation("InvoiceLineItem count", "select count(*) from InvoiceLineItem", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v14)
 
-        Dim v15 As New WC_ConversionValidation("InvoiceLineItems with missing revenue items", "select distinct ItemNum from InvoiceLineItem where ItemNum not in (select distinct(ItemNum) from RevenueItems)", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v15 As New WC_ConversionValidation("InvoiceLineItems with missing revenue items", "select distinct ItemNum from InvoiceLineItem where ItemNum not in (select distinct(ItemNum) from RevenueItems)", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v15)
 
 
-        Dim v16 As New WC_ConversionValidation("InvoicePayment count", "select count(*) from InvoicePayments", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v16 As New WC_ConversionValidation("InvoicePayment count", "select count(*) from InvoicePayments", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v16)
 
-        Dim v17 As New WC_ConversionValidation("PaymentHeader count", "select count(*) from PaymentHeader", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v17 As New WC_ConversionValidation("PaymentHeader count", "select count(*) from PaymentHeader", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v17)
 
-        Dim v18 As New WC_ConversionValidation("Adjustments count", "select count(*) from Adjustments", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v18 As New WC_ConversionValidation("Adjustments count", "select count(*) from Adjustments", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v18)
 
 
@@ -141,40 +141,40 @@ Public Class WC_ConversionValidationManager
 
         ' Only organizational member profiles are checked, so individual members missing from
         ' Billing are not listed.
-        Dim v23 As New WC_ConversionValidation("Member profiles without matching billing records", "SELECT ProfileId, OrgName from Profile where OrgInd = 1 and Member = 1 and ProfileId not in (select ProfileId from Billing) order by OrgName, ProfileID", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v23 As New WC_ConversionValidation("Member profiles without matching billing records", "SELECT ProfileId, OrgName from Profile where OrgInd = 1 and Member = 1 and ProfileId not in (select ProfileId from Billing) order by OrgName, ProfileID", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v23)
 
         ' Only billing rows whose profile is a member are listed. Non-member billing rows with a
         ' NULL anchor are not reported.
-        Dim v24 As New WC_ConversionValidation("Billing records with null AnchorDay or AnchorMonth", "select p.ProfileId, p.OrgName from Billing b inner join Profile p on b.ProfileID = p.ProfileId where p.Member = 1 AND (b.AnchorMonth IS NULL OR b.AnchorDay IS NULL) order by p.OrgName, p.ProfileId", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v24 As New WC_ConversionValidation("Billing records with null AnchorDay or AnchorMonth", "select p.ProfileId, p.OrgName from Billing b inner join Profile p on b.ProfileID = p.ProfileId where p.Member = 1 AND (b.AnchorMonth IS NULL OR b.AnchorDay IS NULL) order by p.OrgName, p.ProfileId", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v24)
 
         ' Style 1 formats money with thousands separators and two decimals, so 1234.5 becomes
         ' "$1,234.50". An empty table gives a NULL sum, the whole string becomes NULL, and no
         ' value is recorded.
-        Dim v25 As New WC_ConversionValidation("Invoice line items total amount", "SELECT '$' + CONVERT(VARCHAR(20), SUM(CAST(Amount AS MONEY)), 1) AS LineItemTotal from InvoiceLineItem", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v25 As New WC_ConversionValidation("Invoice line items total amount", "SELECT '$' + CONVERT(VARCHAR(20), SUM(CAST(Amount AS MONEY)), 1) AS LineItemTotal from InvoiceLineItem", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v25)
 
-        Dim v26 As New WC_ConversionValidation("Adjustments total amount", "SELECT '$' + CONVERT(VARCHAR(20), SUM(CAST(AdjustmentAmount AS MONEY)), 1) AS AdjustmentsTotal from Adjustments", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v26 As New WC_ConversionValidation("Adjustments total amount", "SELECT '$' + CONVERT(VARCHAR(20), SUM(CAST(AdjustmentAmount AS MONEY)), 1) AS AdjustmentsTotal from Adjustments", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v26)
 
 
-        Dim v27 As New WC_ConversionValidation("Payments total amount", "SELECT '$' + CONVERT(VARCHAR(20), SUM(CAST(Amount AS MONEY)), 1) AS total_payments from PaymentHeader", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v27 As New WC_ConversionValidation("Payments total amount", "SELECT '$' + CONVERT(VARCHAR(20), SUM(CAST(Amount AS MONEY)), 1) AS total_payments from PaymentHeader", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v27)
 
-        Dim v28 As New WC_ConversionValidation("Invoices without line items", "select InvoiceNum From Invoice where InvoiceNum not in (SELECT DISTINCT InvoiceNum FROM dbo.InvoiceLineItem) order by InvoiceNum", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v28 As New WC_ConversionValidation("Invoices without line items", "select InvoiceNum From Invoice where InvoiceNum not in (SELECT DISTINCT InvoiceNum FROM dbo.InvoiceLineItem) order by InvoiceNum", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v28)
 
-        Dim v29 As New WC_ConversionValidation("Payment headers without matching invoice payments", "select PaymentHeaderID from PaymentHeader where PaymentHeaderID not in (select PaymentHeaderID from InvoicePayments) order by PaymentHeaderID", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v29 As New WC_ConversionValidation("Payment headers without matching invoice payments", "select PaymentHeaderID from PaymentHeader where PaymentHeaderID not in (select PaymentHeaderID from InvoicePayments) order by PaymentHeaderID", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v29)
 
-        Dim v30 As New WC_ConversionValidation("Invoice payment records without matching payment headers", "select PaymentID from InvoicePayments where PaymentHeaderID not in (select PaymentHeaderID from PaymentHeader) order by PaymentID", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v30 As New WC_ConversionValidation("Invoice payment records without matching payment headers", "select PaymentID from InvoicePayments where PaymentHeaderID not in (select PaymentHeaderID from PaymentHeader) order by PaymentID", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v30)
 
-        Dim v31 As New WC_ConversionValidation("Invoice payment records without matching invoices", "select PaymentID From InvoicePayments where InvoiceNumber not in (select InvoiceNum from Invoice) order by PaymentID", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v31 As New WC_ConversionValidation("Invoice payment records without matching invoices", "select PaymentID From InvoicePayments where InvoiceNumber not in (select InvoiceNum from Invoice) order by PaymentID", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v31)
 
-        Dim v32 As New WC_ConversionValidation("Invoice payment records without matching invoice line items", "select PaymentID From InvoicePayments where InvoiceLineItemID not in (select InvoiceLineItemID from InvoiceLineItem) order by PaymentID", WC_ConversionValidation.ValidationGroup.Billing)
+        Dim v32 As New WC_ConversionValidation("Invoice payment records without matching invoice line items", "select PaymentID From InvoicePayments where InvoiceLineItemID not in (select InvoiceLineItemID from InvoiceLineItem) order by PaymentID", WC_ConversionValidation.ValidationGroup.Revenue)
         validations.Add(v32)
 
         Dim v33 As New WC_ConversionValidation("Members without member activity records", "select ProfileID from Member where ProfileID not in (Select ProfileID from MemberActivity) order by ProfileID", WC_ConversionValidation.ValidationGroup.Profiles)

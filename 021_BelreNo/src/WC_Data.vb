@@ -5,7 +5,7 @@ Imports System.Threading
 Imports System.Web
 Imports WelviNo
 
-<WelviNo.WC_APIAccessAttribute(WelviNo.WC_APIAccessAttribute.AccessTypeEnum.CacheEnabledOnly)>
+<WelviNo.WC_APIAccessAttribute(WelviNo.WC_APIAccessAttribute.AccessTypeEnum.InternalAccess)>
 Public Class WC_Data
     Private mstr_ConnectionString As String
     Private mobj_SqlConnection As SqlConnection

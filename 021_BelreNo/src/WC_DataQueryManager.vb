@@ -444,13 +444,13 @@ Public Class WC_DataQueryManager
                                 Case Else
                                     If dqf.DataType.ToString.ToLower = "system.date" OrElse dqf.DataType.ToString.ToLower = "system.datetime" Then    'Dates need special processing.
                                         Select Case dqf.FilterComparer
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.Before
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.LessThan
                                                 sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "(" & dqf.FieldName & " " & "<" & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType))
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.AfterOrEqual
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.GreaterThanOrEqual
                                                 sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "(" & dqf.FieldName & " " & ">= " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType))
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.NotOn
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.NotEqualTo
                                                 sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "((NOT (" & dqf.FieldName & " " & ">= " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date, dqf.DataType) & " AND " & dqf.FieldName & " " & "<" & " " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType) & "))")
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.On
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.EqualTo
                                                 sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "((" & dqf.FieldName & " " & ">= " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date, dqf.DataType) & " AND " & dqf.FieldName & " " & "<" & " " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType) & ")")
                                             Case Else
                                                 sb_Filter.Append(vbCrLf & "Where" & vbCrLf & "(" & dqf.FieldName & " " & dqf.FilterComparerSQLValue.ToString & " " & WC_Data.GetSQLValueString(dqf.FilterValue, dqf.DataType))
@@ -480,13 +480,13 @@ Public Class WC_DataQueryManager
                                 Case Else
                                     If dqf.DataType.ToString.ToLower = "system.date" OrElse dqf.DataType.ToString.ToLower = "system.datetime" Then    'Dates need special processing.
                                         Select Case dqf.FilterComparer
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.Before
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.LessThan
                                                 sb_Filter.Append(" " & dqf.FieldName & " " & "< " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType))
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.AfterOrEqual
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.GreaterThanOrEqual
                                                 sb_Filter.Append(" " & dqf.FieldName & " " & ">= " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType))
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.NotOn
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.NotEqualTo
                                                 sb_Filter.Append(" (NOT (" & dqf.FieldName & " " & ">= " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date, dqf.DataType) & " AND " & dqf.FieldName & " " & "<" & " " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType) & "))")
-                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.On
+                                            Case WelviNo.WC_DataQueryField.FilterComparerEnum.EqualTo
                                                 sb_Filter.Append(" (" & dqf.FieldName & " " & ">= " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date, dqf.DataType) & " AND " & dqf.FieldName & " " & "<" & " " & WC_Data.GetSQLValueString(CDate(dqf.FilterValue).Date + TimeSpan.FromDays(1), dqf.DataType) & ")")
                                             Case Else
                                                 sb_Filter.Append(" " & dqf.FieldName & " " & dqf.FilterComparerSQLValue.ToString & " " & WC_Data.GetSQLValueString(dqf.FilterValue, dqf.DataType))

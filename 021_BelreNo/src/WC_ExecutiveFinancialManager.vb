@@ -122,7 +122,7 @@ FROM cte_Data
 
         ' CategoryList is appended to, never cleared, and must not be Nothing. Nothing is added if
         ' the query throws.
-        For Each filter In lTempFilterList
+        For Each filter As String In lTempFilterList
             CategoryList.Add(filter)
         Next
 

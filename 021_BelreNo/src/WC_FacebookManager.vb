@@ -92,12 +92,12 @@ Public Class WC_FacebookManager
 
         Dim lobj_SocialMediaSettings As New WC_SocialMediaSettingsManager
 
-        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookAccessToken) = True Then
-            mstr_Token = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookAccessToken).SettingValue.ToString
+        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookToken) = True Then
+            mstr_Token = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookToken).SettingValue.ToString
         End If
 
-        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookAccessTokenSecret) = True Then
-            mstr_TokenSecret = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookAccessTokenSecret).SettingValue.ToString
+        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookTokenSecret) = True Then
+            mstr_TokenSecret = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.FacebookTokenSecret).SettingValue.ToString
         End If
 
         InitializeFacebookClient()
@@ -273,13 +273,13 @@ Public Class WC_FacebookManager
                 Dim lobj_SocialMediaSettings As New WC_SocialMediaSettingsManager
                 Dim lobj_SocialMediaSetting_Token As New WC_SocialMediaSetting
                 With lobj_SocialMediaSetting_Token
-                    .SettingName = lobj_SocialMediaSetting_Token.SettingNameEnum.FacebookAccessToken
+                    .SettingName = lobj_SocialMediaSetting_Token.SettingNameEnum.FacebookToken
                     .SettingValue = Me.Token
                 End With
 
                 Dim lobj_SocialMediaSetting_TokenSecret As New WC_SocialMediaSetting
                 With lobj_SocialMediaSetting_TokenSecret
-                    .SettingName = lobj_SocialMediaSetting_Token.SettingNameEnum.FacebookAccessTokenSecret
+                    .SettingName = lobj_SocialMediaSetting_Token.SettingNameEnum.FacebookTokenSecret
                     .SettingValue = Me.TokenSecret
                 End With
 
@@ -311,10 +311,10 @@ Public Class WC_FacebookManager
         End With
 
         Dim lobj_SocialMediaSettings As New WC_SocialMediaSettingsManager
-        Dim lstr_LinkID As String = lobj_SocialMediaSettings.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPageUserID).ToString
+        Dim lstr_LinkID As String = lobj_SocialMediaSettings.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPageID).ToString
 
         Try
-            mobj_FacebookClient.AccessToken = lobj_SocialMediaSettings.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAccessToken_BelbeNixOrg).ToString
+            mobj_FacebookClient.AccessToken = lobj_SocialMediaSettings.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPageAuthenticationToken).ToString
             mobj_FacebookClient.Post("v2.10/" & lstr_LinkID & "/feed", lobj_Parameters)
         Catch ex As Exception
             Try

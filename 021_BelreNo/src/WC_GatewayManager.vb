@@ -8,7 +8,7 @@ Imports System.Linq
 Imports System.Web 
 
 
-<WC_APIAccessAttribute(WC_APIAccessAttribute.AccessTypeEnum.CannotBeAccessedRemotely)>
+<WC_APIAccessAttribute(WC_APIAccessAttribute.AccessTypeEnum.InternalAccess)>
 Public Class WC_GatewayManager
     Inherits WC_DataManagerBase
 
@@ -356,7 +356,7 @@ Public Class WC_GatewayManager
             If Type.GetCustomAttributes(GetType(WC_APIAccessAttribute), False).Count > 0 Then
                 Dim objAttributes As Object() = Type.GetCustomAttributes(GetType(WC_APIAccessAttribute), False)
                 For Each objAttribute As WC_APIAccessAttribute In objAttributes
-                    If objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.CannotBeAccessedRemotely Or objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.RestrictedAccess Then
+                    If objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.InternalAccess Or objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.NoAccess Then
                         booRet = False
                     End If
                 Next
@@ -420,7 +420,7 @@ Public Class WC_GatewayManager
             If objMI.GetCustomAttributes(GetType(WC_APIAccessAttribute), False).Count > 0 Then
                 Dim objAttributes As Object() = objMI.GetCustomAttributes(GetType(WC_APIAccessAttribute), False)
                 For Each objAttribute As WC_APIAccessAttribute In objAttributes
-                    If objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.CannotBeAccessedRemotely Or objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.RestrictedAccess Then
+                    If objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.InternalAccess Or objAttribute.AccessType = WC_APIAccessAttribute.AccessTypeEnum.NoAccess Then
                         booRet = False
                     End If
                 Next

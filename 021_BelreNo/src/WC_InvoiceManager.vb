@@ -1318,7 +1318,7 @@ Public Class WC_InvoiceManager
             For Each li In objInvoice.InvoiceLineItems
                 li.Adjustments = admgr.GetAdjustmentsForInvoiceLineItem(li.LineItemID)
                 If Me.IncludePaymentAdjustmentsInDataMapping Then
-                    For Each pmt In li.InvoicePayments
+                    For Each pmt As WC_InvoicePayment In li.InvoicePayments
                         pmt.Adjustments = admgr.GetAdjustmentsForInvoicePayment(pmt.PaymentID)
                     Next
                 End If

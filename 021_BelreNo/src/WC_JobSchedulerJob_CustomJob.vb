@@ -407,7 +407,7 @@ Public Class WC_JobSchedulerJob_CustomJob
                                     ' the stored value is anchor minus 1 and the job runs 9 days
                                     ' after the anchor, daysCalc is 9 and the value sent is anchor
                                     ' plus 8.
-                                    Dim daysCalc As Int64 = DateDiff(DateInterval.Day, an.ToShortDateString, DateTime.Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                                    Dim daysCalc As Int64 = DateDiff(DateInterval.Day, an.Date, DateTime.Today, Microsoft.VisualBasic.FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                                     Dim kappa As DateTime = epApp.AddDays(daysCalc)
                                     ' The shifted date is written back onto the job's own
                                     ' parameter object, not onto a copy made here.

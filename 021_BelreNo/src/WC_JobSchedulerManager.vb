@@ -194,7 +194,7 @@ Delete from QRTZ_Job_Details
                     Dim objWC_SocialMediaSettingManager As New WC_SocialMediaSettingsManager
                     Dim intHR As Integer = 6
                     Dim intMIN As Integer = 0
-                    Dim strTime As String = objWC_SocialMediaSettingManager.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.PostOfflineItemsTime).SettingValue.ToString
+                    Dim strTime As String = objWC_SocialMediaSettingManager.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TimeOfDayForOfflineToPostings).SettingValue.ToString
                     If (strTime.Trim <> "") Then
                         Dim strSplit() As String = strTime.Split(":".ToCharArray)
                         Dim strHR As String = ""

@@ -202,8 +202,8 @@ Public Class WC_LinkToTwitterManager
 
         Dim lobj_SocialMediaSettings As New WC_SocialMediaSettingsManager
 
-        mstr_OAuthToken = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterOAuthToken).SettingValue.ToString.Trim
-        mstr_AccessToken = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAccessToken).SettingValue.ToString.Trim
+        mstr_OAuthToken = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterToken).SettingValue.ToString.Trim
+        mstr_AccessToken = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterTokenSecret).SettingValue.ToString.Trim
         mstr_TwitterUserName = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterUsername).SettingValue.ToString.Trim
 
     End Sub
@@ -251,7 +251,7 @@ Public Class WC_LinkToTwitterManager
 
             Dim lobj_SocialMediaSettingAccessToken As New WC_SocialMediaSetting
             With lobj_SocialMediaSettingAccessToken
-                .SettingName = lobj_SocialMediaSettingAccessToken.SettingNameEnum.TwitterOAuthToken
+                .SettingName = lobj_SocialMediaSettingAccessToken.SettingNameEnum.TwitterToken
                 .SettingValue = AccessToken
             End With
             llst_SocialMediaSettings.Add(lobj_SocialMediaSettingAccessToken)
@@ -259,7 +259,7 @@ Public Class WC_LinkToTwitterManager
 
             Dim lobj_SocialMediaSettingAccessTokenSecret As New WC_SocialMediaSetting
             With lobj_SocialMediaSettingAccessTokenSecret
-                .SettingName = lobj_SocialMediaSettingAccessTokenSecret.SettingNameEnum.TwitterAccessToken
+                .SettingName = lobj_SocialMediaSettingAccessTokenSecret.SettingNameEnum.TwitterTokenSecret
                 .SettingValue = AccessTokenSecret
             End With
             llst_SocialMediaSettings.Add(lobj_SocialMediaSettingAccessTokenSecret)

@@ -12,7 +12,7 @@ Public MustInherit Class WC_ListingExpantionBase
     Public MustOverride Sub GenerateSqlStatementParts(DirectorySearch As WC_DirectorySearch) Implements IWC_ListingExpantion.GenerateSqlStatementParts
     Public MustOverride Sub PostDataMapAction(DirectorySearch As WC_DirectorySearch, Listings As List(Of WC_Listing_Optimized)) Implements IWC_ListingExpantion.PostDataMapAction
 
-    Private _ProfileTypeId As VerticalProfileType = VerticalProfileType.NULL
+    Private _ProfileTypeId As VerticalProfileType = VerticalProfileType.None
     Private _SqlStatementCTEs As New List(Of String)
     Private _SqlStatementInnerQueryFields As New List(Of String)
     Private _SqlStatementJoinClauses As New List(Of String)

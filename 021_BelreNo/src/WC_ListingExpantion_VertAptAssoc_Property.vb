@@ -161,7 +161,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Property
                     ' fetched. They are then narrowed to Organization_Owner profiles.
                     Dim PropertyRelatedOwnersProfileRelations As List(Of WC_ProfileRelation) = rowProfileRelations.Where(Function(rel) rel.InvRelationTypeID = 9).ToList
 
-                    If rowProfileRelations IsNot Nothing AndAlso rowProfileRelations.Any Then OrganizationOwnerListings = WC_Listing_OptimizedManager.GetOrganizationOptimizedListingsForProfileIDs(PropertyRelatedOwnersProfileRelations.Select(Function(rel) rel.RelProfileID).Distinct.ToList).Where(Function(orgListing) orgListing.ProfileTypeId = WC_ProfileType.VerticalProfileType.Organization_Owner).ToList
+                    If rowProfileRelations IsNot Nothing AndAlso rowProfileRelations.Any Then OrganizationOwnerListings = WC_Listing_OptimizedManager.GetOrganizationOptimizedListingsForProfileIDs(PropertyRelatedOwnersProfileRelations.Select(Function(rel) rel.RelProfileID).Distinct.ToList).Where(Function(orgListing) orgListing.ProfileTypeId = WC_ProfileType.VerticalProfileType.Owners).ToList
 
                     ' When no owners are found, Property_Owners is left as it was.
                     If OrganizationOwnerListings.Any Then

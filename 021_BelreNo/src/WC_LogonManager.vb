@@ -789,7 +789,7 @@ Public Class WC_LogonManager
                     If fLogon.ProfileMember = True Then
                         strToReturn = WC_Logon.AuthenticationLevel.Member.ToString.ToLower
                     Else
-                        strToReturn = WC_Logon.AuthenticationLevel.Profile.ToString.ToLower
+                        strToReturn = WC_Logon.AuthenticationLevel.Member.ToString.ToLower
                     End If
                 End If
             End If
@@ -943,7 +943,7 @@ Public Class WC_LogonManager
                 If strAuthLevel = WC_Logon.AuthenticationLevel.Admin.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.User.ToString.ToLower Or
                     strAuthLevel = WC_Logon.AuthenticationLevel.Member.ToString.ToLower Or
-                    strAuthLevel = WC_Logon.AuthenticationLevel.Profile.ToString.ToLower Then
+                    strAuthLevel = WC_Logon.AuthenticationLevel.Member.ToString.ToLower Then
                     bolToReturn = True
                 End If
             Else
@@ -1814,10 +1814,10 @@ Public Class WC_LogonManager
             'Check Org related stuff
             Select Case PortalLoginRestrictionType
 
-                Case WC_PortalLoginRestrictionTypeEnum.RelatedMemberIsMainContact
+                Case WC_PortalLoginRestrictionTypeEnum.MembersAndMainContact
                     'Comment Had to comment out the procedure WL_GetProfileIDsRelatedToActiveCampaignAsMainContact.  It references the view Actives
                     Return strProfileManager.IsProfileRelatedToMemberAsMainContact(objProfile.ProfileId)
-                Case WC_PortalLoginRestrictionTypeEnum.RelatedMemberIsPrimaryRelation
+                Case WC_PortalLoginRestrictionTypeEnum.MembersAndPrimaryRelation
                     'Comment Had to comment out the procedure WL_GetProfileIDsRelatedToActiveCampaignAsPrimaryRelation.  It references the view Actives
                     Return strProfileManager.IsProfileRelatedToMemberAsPrimaryRelation(objProfile.ProfileId)
                 Case WC_PortalLoginRestrictionTypeEnum.RelatedMemberAsMainContactOrPrimary

@@ -62,8 +62,8 @@ Public Class WC_PageManager
             If RequestPageType = WC_Page.WC_PageType.EventDetail Or
                 RequestPageType = WC_Page.WC_PageType.EventRegistration Or
                 RequestPageType = WC_Page.WC_PageType.EventRegistrationSummary Or
-                RequestPageType = WC_Page.WC_PageType.CalendarCompact Or
-                RequestPageType = WC_Page.WC_PageType.CalendarLarge Or
+                RequestPageType = WC_Page.WC_PageType.EventCalendar Or
+                RequestPageType = WC_Page.WC_PageType.EventCalendar Or
                 RequestPageType = WC_Page.WC_PageType.EventPageListing Then
                 Result = True
             End If
@@ -91,7 +91,7 @@ Public Class WC_PageManager
             Case "/updatesocialnetworks/"
                 Return WC_Page.WC_PageType.SocialNetworksUpdate
             Case "/webportal/"
-                Return WC_Page.WC_PageType.ListingEditorPortal
+                Return WC_Page.WC_PageType.Portal
             Case "/webportal/eventregistrations/"
                 Return WC_Page.WC_PageType.PortalEventRegistrations
             Case "/webportal/login/"
@@ -389,8 +389,8 @@ Public Class WC_PageManager
             Case WC_Page.WC_PageType.EventDetail,
                  WC_Page.WC_PageType.EventRegistration,
                  WC_Page.WC_PageType.EventRegistrationSummary,
-                 WC_Page.WC_PageType.CalendarLarge,
-                 WC_Page.WC_PageType.CalendarCompact
+                 WC_Page.WC_PageType.EventCalendar,
+                 WC_Page.WC_PageType.EventCalendar
                 Result = WC_ConfigSetting.SettingGroupEnum.PageEvent
             Case WC_Page.WC_PageType.EventPageListing
                 Result = WC_ConfigSetting.SettingGroupEnum.PageEventsAll

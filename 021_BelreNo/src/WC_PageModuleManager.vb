@@ -267,14 +267,14 @@ Public Class WC_PageModuleManager
                 PageModuleType = WC_PageModule.WC_PageModuleType.SocialNetworksUpdate
             Case WC_Page.WC_PageType.Form
                 PageModuleType = WC_PageModule.WC_PageModuleType.WebContent
-            Case WC_Page.WC_PageType.PortalProfile
+            Case WC_Page.WC_PageType.Portal
                 PageModuleType = WC_PageModule.WC_PageModuleType.PortalRegister
             Case WC_Page.WC_PageType.PortalEventRegistrations
                 PageModuleType = WC_PageModule.WC_PageModuleType.PortalEventRegistrations
-            Case WC_Page.WC_PageType.Login
+            Case WC_Page.WC_PageType.PortalLogin
                 PageModuleType = WC_PageModule.WC_PageModuleType.PortalLogin
             Case WC_Page.WC_PageType.PayPalExpressReturn
-                PageModuleType = WC_PageModule.WC_PageModuleType.PayPalOauth
+                PageModuleType = WC_PageModule.WC_PageModuleType.PayPalExpressReturn
             Case Else
                 PageModuleType = WC_PageModule.WC_PageModuleType.SiteMap
         End Select
@@ -353,7 +353,7 @@ Public Class WC_PageModuleManager
                 ModuleID = 24
             Case WC_PageModule.WC_PageModuleType.PortalLogin
                 ModuleID = 25
-            Case WC_PageModule.WC_PageModuleType.PayPalOauth
+            Case WC_PageModule.WC_PageModuleType.PayPalExpressReturn
                 ModuleID = 26
             Case WC_PageModule.WC_PageModuleType.DirectoryEmailForm
                 ModuleID = 27
@@ -436,7 +436,7 @@ Public Class WC_PageModuleManager
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Portal/PortalEventRegistrations.ascx"
             Case WC_PageModule.WC_PageModuleType.PortalLogin
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Admin/Login/ProfileLogin.ascx"
-            Case WC_PageModule.WC_PageModuleType.PayPalOauth
+            Case WC_PageModule.WC_PageModuleType.PayPalExpressReturn
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/WCEcommerce/PayPalExpress/Return.ascx"
         End Select
         Return ModulePath

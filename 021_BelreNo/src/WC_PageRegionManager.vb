@@ -107,11 +107,11 @@ Public Class WC_PageRegionManager
         Dim ModuleRegion As WelviNo.WC_PageRegion.WC_PageRegionName = Nothing
 
         If PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.General _
-        AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.MainMenu _
+        AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.HorizontalNavigation _
         AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.DetailedMenu _
         AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.ProductInfo _
         AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.NewsletterRegistration _
-        AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.SearchBox _
+        AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.DirectorySearch _
         AndAlso PageModuleType <> WelviNo.WC_PageModule.WC_PageModuleType.GoogleMapsLocator Then
 
             ' Every page type currently falls through to Case Else. A page type that needs its own

@@ -98,10 +98,10 @@ Public Class WC_PaymentProcessingManager
         Try
             ' A profile of any other GatewayType makes no call. The text and process method
             ' stay empty, and the row is recorded as failed.
-            If CcPaymentProfile.GatewayType = WC_GatewayCustomerProfile.ProviderEnum.AuthorizeNet Then
+            If CcPaymentProfile.GatewayType = WC_GatewayTypeManager.GatewayType.AuthorizeNet Then
                 strProcessMethod = "Authorize.Net"
                 strResultText = ProcessAuthNetSavedCreditCardPayment(CCGateways(0), CreditCardTransaction, CcPaymentProfile, ChangedBy, lstRevenueItems, EventList, InvoiceNum, lstLineItems)
-            ElseIf CcPaymentProfile.GatewayType = WC_GatewayCustomerProfile.ProviderEnum.CardConnect Then
+            ElseIf CcPaymentProfile.GatewayType = WC_GatewayTypeManager.GatewayType.CardConnect Then
                 strProcessMethod = "CardConnect"
                 ' CardConnect saved cards travel in CardNum as "customer profile ID/payment
                 ' profile ID", for example 123 and 1 become "123/1".
@@ -424,11 +424,11 @@ Public Class WC_PaymentProcessingManager
             ' unrecognised countries are charged in US currency.
             Select Case strAssoCountry
                 Case "CAN", "CA", "CANADA"
-                    BeanstreamMgr.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.Canada
+                    BeanstreamMgr.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.CAD
                 Case "MEX", "MX", "MEXICO"
-                    BeanstreamMgr.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.Mexico
+                    BeanstreamMgr.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.MEX
                 Case Else
-                    BeanstreamMgr.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.US
+                    BeanstreamMgr.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.USD
             End Select
 
 
@@ -710,7 +710,7 @@ Public Class WC_PaymentProcessingManager
     ''' Charges a bank account through Authorize.Net or CardConnect, records the attempt, then
     ''' returns True or throws.
     ''' </summary>
-    Public Function ProcessCheckPayment(CreditCardTransaction As WC_CreditCardTransaction, RoutingNumber As String, AccountNumber As String, BankName As String, NameOnAccount As String, AccountType As WC_GatewayPaymentProfile.BankAccountTypeEnum, Amount As Double, ChangedBy As String, Optional GatewayId As Integer = 0, Optional InvoiceNum As Integer = 0, Optional RevenueItems As List(Of WC_RevenueItem) = Nothing, Optional EventList As WC_Event = Nothing, Optional CheckAuthMethod As WC_GatewayPaymentProfile.CheckAuthMethodEnum = WC_GatewayPaymentProfile.CheckAuthMethodEnum.WebUnknown) As Boolean
+    Public Function ProcessCheckPayment(CreditCardTransaction As WC_CreditCardTransaction, RoutingNumber As String, AccountNumber As String, BankName As String, NameOnAccount As String, AccountType As WC_GatewayPaymentProfile.BankAccountTypeEnum, Amount As Double, ChangedBy As String, Optional GatewayId As Integer = 0, Optional InvoiceNum As Integer = 0, Optional RevenueItems As List(Of WC_RevenueItem) = Nothing, Optional EventList As WC_Event = Nothing, Optional CheckAuthMethod As WC_GatewayPaymentProfile.CheckAuthMethodEnum = WC_GatewayPaymentProfile.CheckAuthMethodEnum.WEB) As Boolean
         Dim CCGatewaysManager As New WC_CCGatewaysManager
         CCGatewaysManager.ConnectionString = ConnectionString
         ' Zero or negative IDs fall back to the default gateway.
@@ -913,7 +913,7 @@ Public Class WC_PaymentProcessingManager
         Dim intSucceeded As Integer = 1
 
         Try
-            If AchPaymentProfile.GatewayType = WC_GatewayCustomerProfile.ProviderEnum.AuthorizeNet Then
+            If AchPaymentProfile.GatewayType = WC_GatewayTypeManager.GatewayType.AuthorizeNet Then
                 strProcessMethod = "Authorize.Net"
                 strResultText = ProcessAuthNetSavedAchProfilePayment(CreditCardTransaction, AchPaymentProfile, ChangedBy, Amount, ccGateway, InvoiceNumber, RevenueItems, EventList)
             End If
@@ -997,7 +997,7 @@ Public Class WC_PaymentProcessingManager
     ''' Authorises and captures an eCheck on Authorize.Net. Billing fields are left unset when
     ''' ContactInfo is Nothing.
     ''' </summary>
-    Public Function ProcessAuthNetCheckPayment(CreditCardTransaction As WC_CreditCardTransaction, RoutingNumber As String, AccountNumber As String, BankName As String, NameOnAccount As String, AccountType As WC_GatewayPaymentProfile.BankAccountTypeEnum, Amount As Double, ChangedBy As String, Gateway As WC_CCGateways, Optional ContactInfo As WC_CreditCardContactInfo = Nothing, Optional InvoiceNum As Integer = 0, Optional RevenueItems As List(Of WC_RevenueItem) = Nothing, Optional EventList As WC_Event = Nothing, Optional CheckAuthMethod As WC_GatewayPaymentProfile.CheckAuthMethodEnum = WC_GatewayPaymentProfile.CheckAuthMethodEnum.WebUnknown) As String
+    Public Function ProcessAuthNetCheckPayment(CreditCardTransaction As WC_CreditCardTransaction, RoutingNumber As String, AccountNumber As String, BankName As String, NameOnAccount As String, AccountType As WC_GatewayPaymentProfile.BankAccountTypeEnum, Amount As Double, ChangedBy As String, Gateway As WC_CCGateways, Optional ContactInfo As WC_CreditCardContactInfo = Nothing, Optional InvoiceNum As Integer = 0, Optional RevenueItems As List(Of WC_RevenueItem) = Nothing, Optional EventList As WC_Event = Nothing, Optional CheckAuthMethod As WC_GatewayPaymentProfile.CheckAuthMethodEnum = WC_GatewayPaymentProfile.CheckAuthMethodEnum.WEB) As String
         Dim AuthNetMgr As New WC_AuthorizeNet
 
         If WC_ApplicationManager.ApplicationInstance.InitialCatalog.Trim().ToLower() = "cwtdb" Or Gateway.IsSandbox Then

@@ -191,7 +191,7 @@ Public Class WC_PaymentTypesManager
             'Insert WC_ExternalSystemMap.
             WCExternalSystemMap = New WelviNo.WC_ExternalSystemMap
             WCExternalSystemMap.ExternalID = DepartmentID
-            WCExternalSystemMap.ExternalIDType = WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeDeptID
+            WCExternalSystemMap.ExternalIDType = WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctDepartment
             WCExternalSystemMap.WCID = PaymentTypeID
             WCExternalSystemMap.WCIDType = WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType
             oWCExternalSystemMapManager.Insert(WCExternalSystemMap)
@@ -217,7 +217,7 @@ Public Class WC_PaymentTypesManager
             'Insert WC_ExternalSystemMap.
             WCExternalSystemMap = New WelviNo.WC_ExternalSystemMap
             WCExternalSystemMap.ExternalID = LocationID
-            WCExternalSystemMap.ExternalIDType = WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeLocationID
+            WCExternalSystemMap.ExternalIDType = WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctLocation
             WCExternalSystemMap.WCID = PaymentTypeID
             WCExternalSystemMap.WCIDType = WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType
             oWCExternalSystemMapManager.Insert(WCExternalSystemMap)
@@ -544,7 +544,7 @@ Public Class WC_PaymentTypesManager
     Public Function GetExternalReferenceToIntacctDepartmentForPaymentTypeID(ByVal PaymentTypeID As Integer) As WelviNo.WC_ExternalSystemMap
         Dim oWC_ExternalSystemMapManager As New WC_ExternalSystemMapManager
         Dim oWC_ExternalSystemMapList As List(Of WelviNo.WC_ExternalSystemMap) = oWC_ExternalSystemMapManager.GetExternalSystemMapsFromWCIDs(New List(Of Integer) From {PaymentTypeID}, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType,
-                                                                       WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeDeptID)
+                                                                       WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctDepartment)
         Dim oWC_ExternalSystemMap As WelviNo.WC_ExternalSystemMap = Nothing
         If Not oWC_ExternalSystemMapList Is Nothing AndAlso oWC_ExternalSystemMapList.Count > 0 Then
             oWC_ExternalSystemMap = oWC_ExternalSystemMapList.Item(0)
@@ -562,7 +562,7 @@ Public Class WC_PaymentTypesManager
     Public Function GetExternalReferenceToIntacctLocationForPaymentTypeID(ByVal PaymentTypeID As Integer) As WelviNo.WC_ExternalSystemMap
         Dim oWC_ExternalSystemMapManager As New WC_ExternalSystemMapManager
         Dim oWC_ExternalSystemMapList As List(Of WelviNo.WC_ExternalSystemMap) = oWC_ExternalSystemMapManager.GetExternalSystemMapsFromWCIDs(New List(Of Integer) From {PaymentTypeID}, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.PaymentType,
-                                                                       WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctPaymentTypeLocationID)
+                                                                       WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctLocation)
         Dim oWC_ExternalSystemMap As WelviNo.WC_ExternalSystemMap = Nothing
         If Not oWC_ExternalSystemMapList Is Nothing AndAlso oWC_ExternalSystemMapList.Count > 0 Then
             oWC_ExternalSystemMap = oWC_ExternalSystemMapList.Item(0)

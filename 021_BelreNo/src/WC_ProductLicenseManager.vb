@@ -59,9 +59,9 @@ Partial Public Class WC_ProductLicenseManager
         ' One product can be listed under several item numbers, for example iPadApp under three
         ' and Gateway and JobScheduler under two each.
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.BelbenixLocal, 256))
-        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.ApiAccess, 250))
+        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.WebserviceAPI, 250))
 
-        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.MobileWebApp, 235))
+        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.BelbenixMobileApp, 235))
 
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.SyvaTixCore, 258))
 
@@ -73,21 +73,21 @@ Partial Public Class WC_ProductLicenseManager
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.iPadApp, 252))
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.ApiAccessPremium, 190))
 
-        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.Gateway, 261))
-        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.Gateway, 262))
+        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.GatewayAPI, 261))
+        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.GatewayAPI, 262))
 
-        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.CQRollCallLobbyDay, 273))
+        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.CQRollCall, 273))
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.JobScheduler, 286))
 
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.JobScheduler, 287))
         GatewayAPIRelatedProducts = New List(Of WC_ProductLicense.WC_ProductName)(New WC_ProductLicense.WC_ProductName() {WC_ProductLicense.WC_ProductName.iPadApp})
 
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.BigCommerce, 314))
-        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.InvoiceImportToolTypeQuantityBillingItemNum, 323))
+        ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.InvoiceImportTool, 323))
         ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.CQRollCall, 363))
 
         For Each intRevenueItemNum In GatewayAPIRelatedProductsRevenueItems
-            ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.Gateway, intRevenueItemNum))
+            ProductNamesAndItemNums.Add(New WC_NameValue(WC_ProductLicense.WC_ProductName.GatewayAPI, intRevenueItemNum))
         Next
         ' The application-wide list is adopted only when it has entries. An empty or missing list
         ' there makes the first lookup use the file or the source instead.
@@ -143,23 +143,23 @@ Partial Public Class WC_ProductLicenseManager
         Return HasProductLicense(WC_ProductLicense.WC_ProductName.BelbenixLocal) OrElse HasALaCarteBelbenixLocal()
     End Function
     Public Function HasMobileWebApp() As Boolean
-        Return HasProductLicense(WC_ProductLicense.WC_ProductName.MobileWebApp)
+        Return HasProductLicense(WC_ProductLicense.WC_ProductName.BelbenixMobileApp)
     End Function
     Public Function HasJobScheduler() As Boolean
         Return HasProductLicense(WC_ProductLicense.WC_ProductName.JobScheduler)
     End Function
     Public Function HasGateway() As Boolean
-        Return HasProductLicense(WC_ProductLicense.WC_ProductName.Gateway)
+        Return HasProductLicense(WC_ProductLicense.WC_ProductName.GatewayAPI)
     End Function
     Public Function HasMembershipLevelManagement() As Boolean
         ' This is always True, whatever licenses are held.
         Return True
     End Function
     Public Function HasBenefitManagement() As Boolean
-        Return HasProductLicense(WC_ProductLicense.WC_ProductName.BenefitManagement)
+        Return HasProductLicense(WC_ProductLicense.WC_ProductName.BenefitManagment)
     End Function
     Public Function HasEntityManagement() As Boolean
-        Return HasProductLicense(WC_ProductLicense.WC_ProductName.EntityManagementTypeQuantityBillingItemNum)
+        Return HasProductLicense(WC_ProductLicense.WC_ProductName.EntityManagement)
     End Function
     Public Function HasBigCommerce() As Boolean
         Return HasProductLicense(WC_ProductLicense.WC_ProductName.BigCommerce) OrElse HasALaCarteBigCoommerce()
@@ -216,7 +216,7 @@ Partial Public Class WC_ProductLicenseManager
         Return Not HasSyvaTixUnified()
     End Function
     Public Function HasCertifications() As Boolean
-        Return HasProductLicense(WC_ProductLicense.WC_ProductName.Certifications)
+        Return HasProductLicense(WC_ProductLicense.WC_ProductName.CertificationManagment)
     End Function
 
     Public Function HasAdvancedAdminCodesOrProject() As Boolean
@@ -395,7 +395,7 @@ Partial Public Class WC_ProductLicenseManager
         If lst_ProductLicenses Is Nothing Then
             Return dblEntitiesAllowed
         End If
-        Dim objProductLicense As WC_ProductLicense = lst_ProductLicenses.FirstOrDefault(Function(x As WC_ProductLicense) x.ProductName = WC_ProductLicense.WC_ProductName.EntityManagementTypeQuantityBillingItemNum)
+        Dim objProductLicense As WC_ProductLicense = lst_ProductLicenses.FirstOrDefault(Function(x As WC_ProductLicense) x.ProductName = WC_ProductLicense.WC_ProductName.EntityManagement)
 
         If objProductLicense IsNot Nothing AndAlso objProductLicense.HasValidLicense Then
             dblEntitiesAllowed = objProductLicense.Quantity
@@ -438,7 +438,7 @@ Partial Public Class WC_ProductLicenseManager
         End If
         ' The theme count comes from the EntityManagement license quantity. A valid entry replaces
         ' the default of 1, so a quantity of 0 gives 0 themes.
-        Dim objProductLicense As WC_ProductLicense = lst_ProductLicenses.FirstOrDefault(Function(x As WC_ProductLicense) x.ProductName = WC_ProductLicense.WC_ProductName.EntityManagementTypeQuantityBillingItemNum)
+        Dim objProductLicense As WC_ProductLicense = lst_ProductLicenses.FirstOrDefault(Function(x As WC_ProductLicense) x.ProductName = WC_ProductLicense.WC_ProductName.EntityManagement)
 
         If objProductLicense IsNot Nothing AndAlso objProductLicense.HasValidLicense Then
             dblNumThemesAllowed = objProductLicense.Quantity
@@ -455,7 +455,7 @@ Partial Public Class WC_ProductLicenseManager
             Return dblNumDirectoriesAllowed
         End If
         ' Every valid BelbenixLocal and EntityManagement entry is counted, including duplicates.
-        Dim lst_objProductLicense As List(Of WC_ProductLicense) = lst_ProductLicenses.Where(Function(x As WC_ProductLicense) x.HasValidLicense AndAlso (x.ProductName = WC_ProductLicense.WC_ProductName.BelbenixLocal OrElse x.ProductName = WC_ProductLicense.WC_ProductName.EntityManagementTypeQuantityBillingItemNum)).ToList
+        Dim lst_objProductLicense As List(Of WC_ProductLicense) = lst_ProductLicenses.Where(Function(x As WC_ProductLicense) x.HasValidLicense AndAlso (x.ProductName = WC_ProductLicense.WC_ProductName.BelbenixLocal OrElse x.ProductName = WC_ProductLicense.WC_ProductName.EntityManagement)).ToList
 
         If lst_objProductLicense IsNot Nothing AndAlso lst_objProductLicense.Any() Then
             ' The sum replaces the default of 1 rather than adding to it. For example, quantities
@@ -474,7 +474,7 @@ Partial Public Class WC_ProductLicenseManager
         Dim bolAllowed As Boolean = False
         Dim lst_ProductLicenses = GetProductLicensesFromCache()
         For Each objProductLicense In lst_ProductLicenses
-            If objProductLicense.ProductName = WC_ProductLicense.WC_ProductName.Gateway Then
+            If objProductLicense.ProductName = WC_ProductLicense.WC_ProductName.GatewayAPI Then
                 bolAllowed = objProductLicense.HasValidLicense
                 Exit For
             End If

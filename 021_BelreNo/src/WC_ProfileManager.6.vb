@@ -462,7 +462,7 @@ Partial Public Class WC_ProfileManager
                 If OneProfile.Member = False Then
                     ' The lookup uses ReportName, so the first list entry with the same name wins.
                     ' Members keep their MC_ values unset.
-                    Dim foundProfile As WC_NameValueValueValue = orgNamesList.Find(Function(x) x.Value0 = OneProfile.ReportName)
+                    Dim foundProfile As WC_NameValueValueValue = orgNamesList.Find(Function(x) x.Name = OneProfile.ReportName)
                     If Not foundProfile Is Nothing Then
                         OneProfile.MC_ReportName = CStr(foundProfile.Value2)
                         OneProfile.MC_ProfileID = CInt(foundProfile.Value3)
@@ -514,7 +514,7 @@ Partial Public Class WC_ProfileManager
                     ' ReportName, the first entry in the list supplies the related organisation
                     ' values. Only Value5, the related organisation's DateChanged, is copied; the
                     ' profile's own DateChanged (Value4) is not.
-                    Dim foundProfile As WC_NameValueValueValueValueValue = orgNamesList.Find(Function(x) x.Value0 = OneProfile.ReportName)
+                    Dim foundProfile As WC_NameValueValueValueValueValue = orgNamesList.Find(Function(x) x.Name = OneProfile.ReportName)
                     If Not foundProfile Is Nothing Then
                         OneProfile.MC_ReportName = CStr(foundProfile.Value2)
                         OneProfile.MC_ProfileID = CInt(foundProfile.Value3)

@@ -750,9 +750,9 @@ Public Class WC_RefundManager
         Dim AssocCountry As String = objAssociationInfo.Country
         Select Case AssocCountry.ToUpper
             Case "CAN", "CA", "CANADA"
-                enumBeanstreamCurrencyType = WC_Beanstream.BeanstreamCurrencyType.CAN
+                enumBeanstreamCurrencyType = WC_Beanstream.BeanstreamCurrencyType.CAD
             Case "MEX", "MX", "MEXICO"
-                enumBeanstreamCurrencyType = WC_Beanstream.BeanstreamCurrencyType.MXN
+                enumBeanstreamCurrencyType = WC_Beanstream.BeanstreamCurrencyType.MEX
             Case Else
                 'We are assuming that all other countries use US currency for our purposes
                 enumBeanstreamCurrencyType = WC_Beanstream.BeanstreamCurrencyType.USD

@@ -416,8 +416,8 @@ Public Class WC_SocialMediaIntegrationManager
         ' CBool and CType throw if a stored setting cannot be converted. Because the Has* checks
         ' in PostOfflineSocialMediaItemsIfNecessary run outside its Try blocks, that exception
         ' reaches its caller.
-        Dim PostFacebookEventsOffline As Boolean = CBool(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.PostFacebookEventsOffline))
-        Dim PostFacebookEventsXDaysAhead As Integer = CType(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.PostFacebookEventsXDaysAhead), Integer)
+        Dim PostFacebookEventsOffline As Boolean = CBool(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishUpcomingEvents))
+        Dim PostFacebookEventsXDaysAhead As Integer = CType(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishEventsXDaysBeforeEventStarts), Integer)
         If PostFacebookEventsOffline = True Then
             Dim TodayPlusXDays As DateTime
             TodayPlusXDays = DateTime.Today
@@ -439,8 +439,8 @@ Public Class WC_SocialMediaIntegrationManager
         Dim ret As New List(Of WC_Event)
 
         Dim objSocialMediaSettingsManager As New WC_SocialMediaSettingsManager()
-        Dim PostTwitterEventsOffline As Boolean = CBool(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.PostTwitterEventsOffline))
-        Dim PostTwitterEventsXDaysAhead As Integer = CType(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.PostTwitterEventsXDaysAhead), Integer)
+        Dim PostTwitterEventsOffline As Boolean = CBool(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishUpcomingEvents))
+        Dim PostTwitterEventsXDaysAhead As Integer = CType(objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishEventsXDaysBeforeEventStarts), Integer)
         If PostTwitterEventsOffline = True Then
             Dim TodayPlusXDays As DateTime
             TodayPlusXDays = DateTime.Today
@@ -468,7 +468,7 @@ Public Class WC_SocialMediaIntegrationManager
         '#8413 - v13.71.1.27
         '#11231 - n.70.1.34
         If HasEventsToPostOfflineToFacebook(CurrentDate) Then
-            objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAdminEmailAddressForOfflinePostings).ToString()
+            objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAdminEmail).ToString()
             Try
                 Dim LogMessage As String = ""
                 Dim eventsToPostOfflineToFacebook As List(Of WC_Event) = GetEventsToPostOfflineToFacebook(CurrentDate)
@@ -494,7 +494,7 @@ Public Class WC_SocialMediaIntegrationManager
         '#8413 - v13.71.1.27
         '#11231 - n.70.1.34
         If HasEventsToPostOfflineToTwitter(CurrentDate) Then
-            objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterAdminEmailAddressForOfflinePostings).ToString()
+            objSocialMediaSettingsManager.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterAdminEmail).ToString()
             Try
                 Dim LogMessage As String = ""
                 Dim eventsToPostOfflineToTwitter As List(Of WC_Event) = GetEventsToPostOfflineToTwitter(CurrentDate)

@@ -310,7 +310,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PromptingIsRequiredForTwitter() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.settNewMemberTwitterAccount_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPropmtUserToPost)
         ' CBool accepts a Boolean, a number, or the text "True" or "False"; any other stored text
         ' throws an InvalidCastException here and in the other flag checks.
         If CBool(obj) = True Then
@@ -322,7 +322,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PromptingIsRequiredForFacebook() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.settNewMemberFacebookAccount_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPromptUserToPost)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -346,11 +346,11 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForNewsArticles() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewsArticlePostOnTwitter_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNews)
         If CBool(obj) = True Then
             bRequired = True
         End If
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewsArticlePostOnFacebook_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNews)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -360,11 +360,11 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForNewMembers() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewMemberPostToTwitter_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNewMembers)
         If CBool(obj) = True Then
             bRequired = True
         End If
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewMemberPostToFacebook_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNewMembers)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -374,11 +374,11 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForEvents() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewEventPostToTwitter_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishUpcomingEvents)
         If CBool(obj) = True Then
             bRequired = True
         End If
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewEventPostToFaceBook_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishUpcomingEvents)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -388,7 +388,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForNewsArticlesForTwitter() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewsArticlePostOnTwitter_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNews)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -398,7 +398,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForNewMembersForTwitter() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewMemberPostToTwitter_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNewMembers)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -408,7 +408,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForEventsForTwitter() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewEventPostToTwitter_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishUpcomingEvents)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -418,7 +418,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForNewsArticlesForFacebook() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewsArticlePostOnFacebook_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNews)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -428,7 +428,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForNewMembersForFacebook() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewMemberPostToFacebook_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNewMembers)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -438,7 +438,7 @@ Public Class WC_SocialMediaSettingsManager
     Public Function PostingIsRequireForEventsForFacebook() As Boolean
         Dim bRequired As Boolean = False
         Dim obj As Object
-        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewEventPostToFaceBook_SocialMediaSettingsID)
+        obj = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishUpcomingEvents)
         If CBool(obj) = True Then
             bRequired = True
         End If
@@ -450,9 +450,9 @@ Public Class WC_SocialMediaSettingsManager
         ' And does not short-circuit, so both lookups always run. Posting goes to a subpage only
         ' if both its name and ID are set and its name differs from the account name. With account
         ' "Club" and subpage "Club", the result is False.
-        If Not GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAccountSubpageName_SocialMediaSettingsID).ToString.Trim = "" And
-              Not GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAccountSubpageID_SocialMediaSettingsID).ToString.Trim = "" Then
-            If Not GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAccountName_SocialMediaSettingsID).ToString.Trim = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookAccountSubpageName_SocialMediaSettingsID).ToString.Trim Then
+        If Not GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPageName).ToString.Trim = "" And
+              Not GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPageID).ToString.Trim = "" Then
+            If Not GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookUsername).ToString.Trim = GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPageName).ToString.Trim Then
                 bPostsToSubPage = True
             End If
         End If
@@ -470,11 +470,11 @@ Public Class WC_SocialMediaSettingsManager
                 Dim objSocialMediaIntegrationManager As New WC_SocialMediaIntegrationManager
                 ' Each network is checked again here because PostingIsRequireForNewMembers is true
                 ' if either one is on.
-                If CBool(GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewMemberPostToTwitter_SocialMediaSettingsID)) = True Then
+                If CBool(GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNewMembers)) = True Then
                     objSocialMediaIntegrationManager.PostNewMemberToTwitter(ProfileID)
                 End If
                 'if necessary send Auto post for new member to Facebook
-                If CBool(GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewMemberPostToFacebook_SocialMediaSettingsID)) = True Then
+                If CBool(GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNewMembers)) = True Then
                     objSocialMediaIntegrationManager.PostNewMemberToFacebook(ProfileID)
                 End If
             End If

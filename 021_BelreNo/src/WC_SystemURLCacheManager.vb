@@ -226,7 +226,7 @@ WHERE Listing_ListingID &lt;&gt; 0 AND Listing_Active = 1 AND Listing_WebListing
                        ' The stored URL is in decoded form, for example '%20' and '+' become
                        ' spaces. Lookups through GetSystemURLCacheItem compare against this form.
                        URLItem.URL = UrlDecode(URLItem.URL)
-                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.OneLevelListingPage
+                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ListingName
                        URLItem.ObjectID = ListingID
                        URLItem.ProfileID = ProfileID
                        URLs.Add(URLItem)
@@ -237,7 +237,7 @@ WHERE Listing_ListingID &lt;&gt; 0 AND Listing_Active = 1 AND Listing_WebListing
                        Dim URLItem2 As WC_SystemURLCacheItem = New WC_SystemURLCacheItem
                        URLItem2.URL = "/" & Category & "/" & ProperDisplayName & "-" & ListingID
                        URLItem2.URL = UrlDecode(URLItem2.URL)
-                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.TwoLevelListingPage
+                       URLItem2.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategoryName
                        URLItem2.ObjectID = ListingID
                        URLItem2.ProfileID = ProfileID
                        URLs.Add(URLItem2)
@@ -248,7 +248,7 @@ WHERE Listing_ListingID &lt;&gt; 0 AND Listing_Active = 1 AND Listing_WebListing
                        Dim URLItem3 As WC_SystemURLCacheItem = New WC_SystemURLCacheItem
                        URLItem3.URL = "/" & Category & "/" & SubCategory & "/" & ProperDisplayName & "-" & ListingID
                        URLItem3.URL = UrlDecode(URLItem3.URL)
-                       URLItem3.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ThreeLevelListingPage
+                       URLItem3.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategorySubcategoryName
                        URLItem3.ObjectID = ListingID
                        URLItem3.ProfileID = ProfileID
                        URLs.Add(URLItem3)

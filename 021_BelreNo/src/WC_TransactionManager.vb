@@ -190,7 +190,7 @@ Public Class WC_TransactionManager
             Select Case objTran.TranType
                 Case WelviNo.WC_Transaction.TransactionType.Undefined
                     Throw New Exception("TranType of Undefined is not allowed during a post.  TranID " & objTran.TransactionID)
-                Case WelviNo.WC_Transaction.TransactionType.Invoice
+                Case WelviNo.WC_Transaction.TransactionType.InvoiceLineItem
                     ' Each detail yields a debit and a credit row with the same IDs, so every ID
                     ' normally arrives twice. The Contains checks keep the IN lists free of
                     ' repeats.
@@ -200,7 +200,7 @@ Public Class WC_TransactionManager
                     If lngLineItems.Contains(objTran.LineItemID) = False Then
                         lngLineItems.Add(objTran.LineItemID)
                     End If
-                Case WelviNo.WC_Transaction.TransactionType.Payment
+                Case WelviNo.WC_Transaction.TransactionType.InvoicePayment
                     If lngPaymentHeaders.Contains(objTran.PaymentHeaderID) = False Then
                         lngPaymentHeaders.Add(objTran.PaymentHeaderID)
                     End If
@@ -494,13 +494,13 @@ Public Class WC_TransactionManager
         ' to find the source records to mark as posted. Invoice rows carry LineItemID and
         ' InvoiceNum, and payment rows carry PaymentID and PaymentHeaderID.
         Select Case tranType
-            Case WC_Transaction.TransactionType.Invoice
+            Case WC_Transaction.TransactionType.InvoiceLineItem
                 newDebitTran.LineItemID = objDetail.TranID
                 newDebitTran.InvoiceNum = objDetail.InvoiceNum
 
                 newCreditTran.LineItemID = objDetail.TranID
                 newCreditTran.InvoiceNum = objDetail.InvoiceNum
-            Case WC_Transaction.TransactionType.Payment
+            Case WC_Transaction.TransactionType.InvoicePayment
                 newDebitTran.PaymentID = objDetail.TranID
                 newDebitTran.PaymentHeaderID = objDetail.PaymentHeaderID
 

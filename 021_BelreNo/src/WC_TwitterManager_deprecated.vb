@@ -15,12 +15,12 @@ Public Class WC_TwitterManager_deprecated
 
         Dim lobj_SocialMediaSettings As New WC_SocialMediaSettingsManager
 
-        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterOAuthToken) = True Then
-            mstr_Token = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterOAuthToken).SettingValue.ToString
+        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterToken) = True Then
+            mstr_Token = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterToken).SettingValue.ToString
         End If
 
-        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAccessToken) = True Then
-            mstr_TokenSecret = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAccessToken).SettingValue.ToString
+        If lobj_SocialMediaSettings.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterTokenSecret) = True Then
+            mstr_TokenSecret = lobj_SocialMediaSettings.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterTokenSecret).SettingValue.ToString
         End If
 
     End Sub

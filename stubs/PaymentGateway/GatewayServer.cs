@@ -1,4 +1,5 @@
-// Stand-in for the payment gateway servers that can't be had here (Beanstream, Authorize.Net,
+// Stand-in for the payment gateway servers that can't be had here (Beanstream, Authorize.Net
+// transact.dll and SOAP API: customer profiles, profile transactions and ARB subscriptions,
 // PayPal, PayPoint ePay): a small HTTP server on 127.0.0.1 that answers each gateway's own
 // request form. It approves or declines a charge from the card number and amount it is sent
 // (a number failing the Luhn check, an expired card, or an amount of zero or less, or above
@@ -36,6 +37,8 @@ namespace PaymentGateway
         private readonly HttpListener _listener = new HttpListener();
         private readonly Dictionary<string, Charge> _charges = new Dictionary<string, Charge>();
         private readonly HashSet<string> _subscriptions = new HashSet<string>();
+        private readonly Dictionary<string, string> _arb = new Dictionary<string, string>();
+        private readonly Dictionary<string, string[]> _paymentProfiles = new Dictionary<string, string[]>();
         private readonly object _lock = new object();
         private long _nextId = 10000000 + Environment.TickCount % 1000000;
         private Thread _thread;
@@ -103,6 +106,7 @@ namespace PaymentGateway
             {
                 lock (_lock) _requests.Add(new KeyValuePair<string, NameValueCollection>(path, new NameValueCollection { { "body", body } }));
                 if (soapAction.Contains("govconnect.com/epay")) { Reply(ctx, 200, "text/xml; charset=utf-8", PayPoint(soapAction, body)); return; }
+                if (soapAction.Contains("api.authorize.net/soap/v1/")) { Reply(ctx, 200, "text/xml; charset=utf-8", AuthorizeNetSoap(soapAction, body)); return; }
                 Reply(ctx, 500, "text/plain", "Unsupported XML request.");
                 return;
             }
@@ -396,6 +400,109 @@ namespace PaymentGateway
             else throw new NotSupportedException("Unsupported SOAP action " + soapAction);
             var envelope = new XElement(Soap + "Envelope", new XAttribute(XNamespace.Xmlns + "soap", Soap.NamespaceName),
                 new XElement(Soap + "Body", new XElement(Epay + (operation + "Response"), result)));
+            return "<?xml version=\"1.0\" encoding=\"utf-8\"?>" + envelope.ToString(SaveOptions.DisableFormatting);
+        }
+    
+        // ---- Authorize.Net SOAP API (customer profiles, profile transactions, ARB) ----
+
+        private static readonly XNamespace Anet = "https://api.authorize.net/soap/v1/";
+
+        private string AuthorizeNetSoap(string soapAction, string body)
+        {
+            string operation = soapAction.Trim('"').Substring(soapAction.Trim('"').LastIndexOf('/') + 1);
+            var call = XDocument.Parse(body).Descendants(Soap + "Body").Elements().First();
+            Func<XElement, string, string> v = (e, n) => { var c = e == null ? null : e.Descendants(Anet + n).FirstOrDefault(); return c == null ? null : c.Value; };
+            bool ok = true; string code = "I00001", text = "Successful.";
+            var extra = new List<XElement>();
+            Action<string, string> error = (c, t) => { ok = false; code = c; text = t; };
+            switch (operation)
+            {
+                case "CreateCustomerProfile":
+                {
+                    var ids = new List<string>();
+                    foreach (var pp in call.Descendants(Anet + "paymentProfiles"))
+                    {
+                        string card = v(pp, "cardNumber"), exp = v(pp, "expirationDate") ?? "";
+                        if (card != null && (call.Element(Anet + "validationMode") == null || call.Element(Anet + "validationMode").Value == "liveMode"))
+                        {
+                            string decline = ChargeDecline(card, 0.01m, exp.Length >= 2 ? Int(exp.Substring(0, 2)) : 0, exp.Length > 2 ? Int(exp.Substring(2)) : 0);
+                            if (decline != null) { error("E00027", "The transaction was unsuccessful. " + decline); break; }
+                        }
+                        string id = NewId();
+                        lock (_lock) _paymentProfiles[id] = new[] { card ?? v(pp, "accountNumber"), exp };
+                        ids.Add(id);
+                    }
+                    if (ok)
+                    {
+                        extra.Add(new XElement(Anet + "customerProfileId", NewId()));
+                        extra.Add(new XElement(Anet + "customerPaymentProfileIdList", ids.Select(i => new XElement(Anet + "long", i))));
+                    }
+                    break;
+                }
+                case "CreateCustomerProfileTransaction":
+                {
+                    var t = call.Element(Anet + "transaction");
+                    var charge = t == null ? null : t.Elements().FirstOrDefault();
+                    string kind = charge == null ? "" : charge.Name.LocalName;
+                    decimal amount = ParseAmount(v(charge, "amount"));
+                    string id = "0", auth = "", refused;
+                    if (kind == "profileTransAuthCapture" || kind == "profileTransAuthOnly")
+                    {
+                        string[] profile;
+                        lock (_lock) _paymentProfiles.TryGetValue(v(charge, "customerPaymentProfileId") ?? "", out profile);
+                        if (profile == null) refused = "The record cannot be found.";
+                        else
+                        {
+                            string exp = profile[1] ?? "";
+                            refused = ChargeDecline(profile[0], amount, exp.Length >= 2 ? Int(exp.Substring(0, 2)) : 0, exp.Length > 2 ? Int(exp.Substring(2)) : 0);
+                            if (refused == null) { var c = Approve(profile[0], amount); id = c.Id; auth = "A" + id.Substring(id.Length - 5); }
+                        }
+                    }
+                    else if (kind == "profileTransRefund") { Charge c; refused = Refund(v(charge, "transId"), amount, out c); if (refused == null) id = NewId(); }
+                    else if (kind == "profileTransVoid") { Charge c; refused = Void(v(charge, "transId"), out c); if (refused == null) id = v(charge, "transId"); }
+                    else refused = "The transaction type is invalid.";
+                    var fields = Enumerable.Repeat("", 40).ToArray();
+                    fields[0] = refused == null ? "1" : "2"; fields[1] = "1"; fields[2] = refused == null ? "1" : "2";
+                    fields[3] = refused == null ? "This transaction has been approved." : "This transaction has been declined.";
+                    fields[4] = auth; fields[6] = id; fields[9] = v(charge, "amount") ?? "";
+                    if (refused != null) error("E00027", "The transaction was unsuccessful. " + refused);
+                    extra.Add(new XElement(Anet + "directResponse", string.Join(",", fields)));
+                    break;
+                }
+                case "ARBCreateSubscription":
+                {
+                    var sub = call.Element(Anet + "subscription");
+                    string card = v(sub, "cardNumber"), exp = v(sub, "expirationDate") ?? "";
+                    string[] ym = exp.Split('-');
+                    string decline = card == null ? null : ChargeDecline(card, ParseAmount(sub.Element(Anet + "amount") == null ? null : sub.Element(Anet + "amount").Value),
+                        ym.Length == 2 ? Int(ym[1]) : 0, ym.Length == 2 ? Int(ym[0]) : 0);
+                    if (decline != null) { error("E00027", "The transaction was unsuccessful. " + decline); break; }
+                    string id = NewId();
+                    lock (_lock) _arb[id] = "active";
+                    extra.Add(new XElement(Anet + "subscriptionId", id));
+                    break;
+                }
+                case "ARBCancelSubscription":
+                case "ARBGetSubscriptionStatus":
+                {
+                    string id = v(call, "subscriptionId") ?? "", status;
+                    lock (_lock) _arb.TryGetValue(id, out status);
+                    if (status == null) { error("E00035", "The subscription cannot be found."); break; }
+                    if (operation == "ARBGetSubscriptionStatus") { extra.Add(new XElement(Anet + "status", status)); break; }
+                    if (status == "canceled") { code = "I00002"; text = "The subscription has already been canceled."; break; }
+                    lock (_lock) _arb[id] = "canceled";
+                    break;
+                }
+                default:
+                    error("E00003", "The operation " + operation + " is not served here.");
+                    break;
+            }
+            var result = new XElement(Anet + (operation + "Result"),
+                new XElement(Anet + "resultCode", ok ? "Ok" : "Error"),
+                new XElement(Anet + "messages", new XElement(Anet + "MessagesTypeMessage", new XElement(Anet + "code", code), new XElement(Anet + "text", text))),
+                extra);
+            var envelope = new XElement(Soap + "Envelope", new XAttribute(XNamespace.Xmlns + "soap", Soap.NamespaceName),
+                new XElement(Soap + "Body", new XElement(Anet + (operation + "Response"), result)));
             return "<?xml version=\"1.0\" encoding=\"utf-8\"?>" + envelope.ToString(SaveOptions.DisableFormatting);
         }
     }

@@ -236,7 +236,7 @@ namespace SqlServer
         {
             string first = cur[0];
             if (Is(first, "CREATE", "ALTER") && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
-            if (Is(prev, "ON", "FOR", "INSTEAD", "OF")) return false;
+            if (Is(prev, "ON", "FOR", "INSTEAD", "OF") && Is(k, "DELETE", "UPDATE", "INSERT")) return false;
             if (Is(k, "INSERT", "UPDATE", "DELETE", "DECLARE", "IF", "EXEC", "EXECUTE", "CREATE", "DROP", "ALTER", "TRUNCATE", "PRINT", "COMMIT", "ROLLBACK")) return true;
             if (Is(k, "BEGIN")) return !Is(first, "BEGIN");
             if (Is(k, "SET")) return !Is(first, "UPDATE");

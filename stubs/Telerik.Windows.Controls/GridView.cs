@@ -177,6 +177,14 @@ namespace Telerik.Windows.Controls
     {
         private GridViewCell mobj_CurrentCell;
 
+        static RadGridView()
+        {
+            // A theme key (ThemeResourceKey) names a Telerik theme style that the stand-in has not,
+            // so the grid keeps the plain ListBox look.
+            DefaultStyleKeyProperty.OverrideMetadata(typeof(RadGridView), new FrameworkPropertyMetadata(typeof(ListBox), null,
+                (d, v) => v is ThemeResourceKey ? typeof(ListBox) : v));
+        }
+
         public RadGridView()
         {
             SelectionMode = SelectionMode.Extended;

@@ -1,6 +1,7 @@
 using System.Collections.Generic;
 using System.Linq;
-using TeltaTia.CQRollCall.Dto;
+using PersonSearchCriteriaDto = WelviNo.WC_PersonSearchCriteriaDto;
+using AdvocateDto = WelviNo.WC_AdvocateDto;
 
 namespace SyvaLio.CQRollCall
 {

@@ -1,6 +1,11 @@
 using System.Collections.Generic;
 using TeltaTia;
 using TeltaTia.UserAuth;
+using WC_UserAuthRequest = WelviNo.WC_UserAuthRequest;
+using WC_UserAuthResponse = WelviNo.WC_UserAuthResponse;
+using WC_UserAuthRead = WelviNo.WC_UserAuthRead;
+using WC_UserAuthReadMin = WelviNo.WC_UserAuthReadMinDto;
+using WC_UserAuthUpsert = WelviNo.WC_UserAuthUpsert;
 
 namespace SyvaLio.UserAuth
 {

@@ -421,9 +421,9 @@ Namespace ws_AuthorizeNetServiceAPI
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://api.authorize.net/soap/v1/")>  _
     Partial Public Class PaymentMaskedType
 
-        Public Property creditCard() As CreditCardMaskedType
-
-        Public Property bankAccount() As BankAccountMaskedType
+        <System.Xml.Serialization.XmlElementAttribute("bankAccount", GetType(BankAccountMaskedType)),  _
+         System.Xml.Serialization.XmlElementAttribute("creditCard", GetType(CreditCardMaskedType))>  _
+        Public Property Item() As Object
     End Class
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.17929"),  _

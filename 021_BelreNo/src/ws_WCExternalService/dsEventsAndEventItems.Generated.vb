@@ -771,10 +771,36 @@ Partial Public Class dsEventsAndEventItems
             End Get
         End Property
 
+        Public Event EventListAndEventItemsRowChanging As EventListAndEventItemsRowChangeEventHandler
+
+        Public Event EventListAndEventItemsRowChanged As EventListAndEventItemsRowChangeEventHandler
+
+        Public Event EventListAndEventItemsRowDeleting As EventListAndEventItemsRowChangeEventHandler
+
+        Public Event EventListAndEventItemsRowDeleted As EventListAndEventItemsRowChangeEventHandler
+
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
         Public Overloads Sub AddEventListAndEventItemsRow(ByVal row As EventListAndEventItemsRow)
             Me.Rows.Add(row)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
         End Sub
 
     End Class

@@ -26,6 +26,8 @@ Namespace PaymentTests
             PointSetting(GetType(Belbenix_PayPoint.WC_PayPoint), "Belbenix_PayPoint_PayPointWS_EPayWebService", url & "epay/epaywebservice.asmx")
             PointSetting(GetType(DralaTor.WC_AuthorizeNet), "AuthorizeNet_GatewayURL", url & "gateway/transact.dll")
             PointSetting(GetType(DralaTor.WC_AuthorizeNet), "AuthorizeNet_GatewayTestURL", url & "gateway/transact.dll")
+            PointSetting(GetType(DralaTor.WC_AuthorizeNet), "AuthorizeNet_APIServiceURL", url & "soap/v1/Service.asmx")
+            PointSetting(GetType(DralaTor.WC_AuthorizeNet), "AuthorizeNet_APIServiceTestURL", url & "soap/v1/Service.asmx")
             Environment.SetEnvironmentVariable("AUTHORIZENET_GATEWAY_URL", url & "gateway/transact.dll")
             PointSetting(GetType(FentaVan.WC_PayPal), "PayPal_Environment", url & "nvp")
             PointSetting(GetType(FentaVan.WC_PayPal), "PayPal_TestModeEnvironment", url & "nvp")

@@ -1,4 +1,5 @@
-using TeltaTia.Integration.CardConnect;
+using WC_RefundRequest = WelviNo.WC_CardConnectRefundRequest;
+using WC_RefundResponse = WelviNo.WC_CardConnectRefundResponse;
 
 namespace SyvaLio.Integration.CardConnect
 {

@@ -1,5 +1,4 @@
 using System.Collections.Generic;
-using TeltaTia.Integration.Weebly;
 
 namespace SyvaLio.Integration.Weebly
 {

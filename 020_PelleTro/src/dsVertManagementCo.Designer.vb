@@ -1,0 +1,269 @@
+Option Strict Off
+Option Explicit On
+
+' Written for the build: the first commit holds no designer file for dsVertManagementCo (its .xsd is not in the repository).
+' Laid out as the TypedDataSetGenerator lays out the others here; the columns are those of the VertAptAssoc_ProfileType_ManagementCompany table in
+' db/schema.sql and those the conversions of this part read and write; strings default to "", flags to False.
+
+<Global.System.Serializable(), _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"), _
+ Global.System.Xml.Serialization.XmlRootAttribute("dsVertManagementCo")> _
+Partial Public Class dsVertManagementCo
+    Inherits Global.System.Data.DataSet
+
+    Private tableVertAptAssoc_ProfileType_ManagementCompany As VertAptAssoc_ProfileType_ManagementCompanyDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.DataSetName = "dsVertManagementCo"
+        Me.tableVertAptAssoc_ProfileType_ManagementCompany = New VertAptAssoc_ProfileType_ManagementCompanyDataTable()
+        MyBase.Tables.Add(Me.tableVertAptAssoc_ProfileType_ManagementCompany)
+    End Sub
+
+    Public ReadOnly Property VertAptAssoc_ProfileType_ManagementCompany() As VertAptAssoc_ProfileType_ManagementCompanyDataTable
+        Get
+            Return Me.tableVertAptAssoc_ProfileType_ManagementCompany
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As dsVertManagementCo = CType(MyBase.Clone, dsVertManagementCo)
+        cln.tableVertAptAssoc_ProfileType_ManagementCompany = CType(cln.Tables("VertAptAssoc_ProfileType_ManagementCompany"), VertAptAssoc_ProfileType_ManagementCompanyDataTable)
+        Return cln
+    End Function
+
+    Partial Public Class VertAptAssoc_ProfileType_ManagementCompanyDataTable
+        Inherits Global.System.Data.TypedTableBase(Of VertAptAssoc_ProfileType_ManagementCompanyRow)
+
+        Private columnProfileId As Global.System.Data.DataColumn
+        Private columnTotalUnitsInPortfolio As Global.System.Data.DataColumn
+        Private columnTotalUnitsInPortfolioOverridden As Global.System.Data.DataColumn
+        Private columnVELVETIXId As Global.System.Data.DataColumn
+        Private columnId As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "VertAptAssoc_ProfileType_ManagementCompany"
+            Me.InitClass()
+        End Sub
+
+        Public ReadOnly Property ProfileIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProfileId
+            End Get
+        End Property
+
+        Public ReadOnly Property TotalUnitsInPortfolioColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTotalUnitsInPortfolio
+            End Get
+        End Property
+
+        Public ReadOnly Property TotalUnitsInPortfolioOverriddenColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTotalUnitsInPortfolioOverridden
+            End Get
+        End Property
+
+        Public ReadOnly Property VELVETIXIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVELVETIXId
+            End Get
+        End Property
+
+        Public ReadOnly Property IdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnId
+            End Get
+        End Property
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As VertAptAssoc_ProfileType_ManagementCompanyRow
+            Get
+                Return CType(Me.Rows(index), VertAptAssoc_ProfileType_ManagementCompanyRow)
+            End Get
+        End Property
+
+        Public Sub AddVertAptAssoc_ProfileType_ManagementCompanyRow(ByVal row As VertAptAssoc_ProfileType_ManagementCompanyRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Function NewVertAptAssoc_ProfileType_ManagementCompanyRow() As VertAptAssoc_ProfileType_ManagementCompanyRow
+            Return CType(Me.NewRow, VertAptAssoc_ProfileType_ManagementCompanyRow)
+        End Function
+
+        Public Sub RemoveVertAptAssoc_ProfileType_ManagementCompanyRow(ByVal row As VertAptAssoc_ProfileType_ManagementCompanyRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As VertAptAssoc_ProfileType_ManagementCompanyDataTable = CType(MyBase.Clone, VertAptAssoc_ProfileType_ManagementCompanyDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New VertAptAssoc_ProfileType_ManagementCompanyDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnProfileId = MyBase.Columns("ProfileId")
+            Me.columnTotalUnitsInPortfolio = MyBase.Columns("TotalUnitsInPortfolio")
+            Me.columnTotalUnitsInPortfolioOverridden = MyBase.Columns("TotalUnitsInPortfolioOverridden")
+            Me.columnVELVETIXId = MyBase.Columns("VELVETIXId")
+            Me.columnId = MyBase.Columns("Id")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnProfileId = New Global.System.Data.DataColumn("ProfileId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProfileId)
+            Me.columnTotalUnitsInPortfolio = New Global.System.Data.DataColumn("TotalUnitsInPortfolio", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalUnitsInPortfolio)
+            Me.columnTotalUnitsInPortfolioOverridden = New Global.System.Data.DataColumn("TotalUnitsInPortfolioOverridden", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalUnitsInPortfolioOverridden)
+            Me.columnVELVETIXId = New Global.System.Data.DataColumn("VELVETIXId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnVELVETIXId)
+            Me.columnId = New Global.System.Data.DataColumn("Id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnId)
+            Me.columnProfileId.DefaultValue = CType(0,Integer)
+            Me.columnTotalUnitsInPortfolio.DefaultValue = CType(0,Integer)
+            Me.columnTotalUnitsInPortfolioOverridden.DefaultValue = CType(false,Boolean)
+            Me.columnVELVETIXId.DefaultValue = ""
+            Me.columnId.AutoIncrement = true
+            Me.columnId.AutoIncrementSeed = -1
+            Me.columnId.AutoIncrementStep = -1
+            Me.columnId.AllowDBNull = false
+            Me.columnId.Unique = true
+        End Sub
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New VertAptAssoc_ProfileType_ManagementCompanyRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(VertAptAssoc_ProfileType_ManagementCompanyRow)
+        End Function
+    End Class
+
+    Partial Public Class VertAptAssoc_ProfileType_ManagementCompanyRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableVertAptAssoc_ProfileType_ManagementCompany As VertAptAssoc_ProfileType_ManagementCompanyDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableVertAptAssoc_ProfileType_ManagementCompany = CType(Me.Table, VertAptAssoc_ProfileType_ManagementCompanyDataTable)
+        End Sub
+
+        Public Property ProfileId() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.ProfileIdColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileId' in table 'VertAptAssoc_ProfileType_ManagementCompany' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.ProfileIdColumn) = value
+            End Set
+        End Property
+
+        Public Function IsProfileIdNull() As Boolean
+            Return Me.IsNull(Me.tableVertAptAssoc_ProfileType_ManagementCompany.ProfileIdColumn)
+        End Function
+
+        Public Sub SetProfileIdNull()
+            Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.ProfileIdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property TotalUnitsInPortfolio() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'TotalUnitsInPortfolio' in table 'VertAptAssoc_ProfileType_ManagementCompany' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioColumn) = value
+            End Set
+        End Property
+
+        Public Function IsTotalUnitsInPortfolioNull() As Boolean
+            Return Me.IsNull(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioColumn)
+        End Function
+
+        Public Sub SetTotalUnitsInPortfolioNull()
+            Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property TotalUnitsInPortfolioOverridden() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioOverriddenColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'TotalUnitsInPortfolioOverridden' in table 'VertAptAssoc_ProfileType_ManagementCompany' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioOverriddenColumn) = value
+            End Set
+        End Property
+
+        Public Function IsTotalUnitsInPortfolioOverriddenNull() As Boolean
+            Return Me.IsNull(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioOverriddenColumn)
+        End Function
+
+        Public Sub SetTotalUnitsInPortfolioOverriddenNull()
+            Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.TotalUnitsInPortfolioOverriddenColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property VELVETIXId() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.VELVETIXIdColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'VELVETIXId' in table 'VertAptAssoc_ProfileType_ManagementCompany' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.VELVETIXIdColumn) = value
+            End Set
+        End Property
+
+        Public Function IsVELVETIXIdNull() As Boolean
+            Return Me.IsNull(Me.tableVertAptAssoc_ProfileType_ManagementCompany.VELVETIXIdColumn)
+        End Function
+
+        Public Sub SetVELVETIXIdNull()
+            Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.VELVETIXIdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Id() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.IdColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Id' in table 'VertAptAssoc_ProfileType_ManagementCompany' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.IdColumn) = value
+            End Set
+        End Property
+
+        Public Function IsIdNull() As Boolean
+            Return Me.IsNull(Me.tableVertAptAssoc_ProfileType_ManagementCompany.IdColumn)
+        End Function
+
+        Public Sub SetIdNull()
+            Me(Me.tableVertAptAssoc_ProfileType_ManagementCompany.IdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+End Class
