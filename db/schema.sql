@@ -1,110 +1,60 @@
 -- The program's database in plain T-SQL, as the SQL Server stand-in (stubs/SqlServer) loads it into a fresh
 -- database at start. Tables and columns are those that the code's SQL, its data adapters and its managers name.
 
-CREATE TABLE [dbo].[CommitteeMember] (
-    [CommitteeID] int NULL,
-    [ProfileID] int NULL,
-    [OrgProfileID] int NULL,
-    [Title] nvarchar(max) NULL,
-    [MemberSince] datetime NULL,
-    [Active] bit NULL,
-    [DateInactive] datetime NULL,
-    [Notes] ntext NULL,
-    [DateCreated] datetime NULL,
+CREATE TABLE [dbo].[Billing] (
+    [Inactive] bit NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [TermExpires] datetime NULL,
-    [Custom1] nvarchar(max) NULL,
-    [Custom2] nvarchar(max) NULL,
-    [Custom3] nvarchar(max) NULL,
-    [Custom4] nvarchar(max) NULL,
-    [Custom5] nvarchar(max) NULL,
-    [CommitteeMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ProjectType] (
-    [ProjectTypeID] int NULL,
-    [ProjectType] nvarchar(50) NULL,
-    [Descr] nvarchar(254) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[Users] (
-    [UserName] nvarchar(100) NULL,
-    [UserNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ProfileId] int NULL,
-    [FullName] nvarchar(254) NULL,
-    [Pass] nvarchar(100) NULL,
-    [LevelCode] nvarchar(50) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [Email] nvarchar(254) NULL,
-    [Role] nvarchar(max) NULL,
-    [UserRoleID] int NULL,
-    [Inactive] bit NULL,
-    [Rate] money NULL,
-    [PELNOVELContact] nvarchar(max) NULL,
-    [DateStarted] datetime NULL,
     [DateInactive] datetime NULL,
-    [ContactType] nvarchar(max) NULL,
-    [DepartmentID] int NULL,
-    [SubDepartmentID] int NULL,
-    [iPadUser] nvarchar(max) NULL,
-    [ShowPasswords] bit NULL
-)
-GO
-CREATE TABLE [dbo].[UserRoles] (
-    [Role] nvarchar(100) NULL,
-    [Descr] nvarchar(254) NULL,
-    [RoleID] int NULL
-)
-GO
-CREATE TABLE [dbo].[PledgeCampaign] (
-    [PledgeCampaignID] int NULL,
-    [CampaignName] nvarchar(100) NULL,
-    [PledgeCampaignTypeID] int NULL,
-    [Descr] nvarchar(4000) NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [Goal] float NULL,
-    [CampaignYear] int NULL,
-    [ChangedBy] nvarchar(50) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[PaymentHeader] (
     [ProfileID] int NULL,
-    [PaymentDate] datetime NULL,
-    [ApplyDate] datetime NULL,
-    [PaymentTypeID] int NULL,
-    [Amount] float NULL,
-    [Refno] nvarchar(max) NULL,
-    [CheckNum] nvarchar(max) NULL,
+    [AnchorMonth] int NULL,
+    [RevenueItem] nvarchar(max) NULL,
+    [Quantity] float NULL,
+    [UnitPrice] float NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [BillingCycle] nvarchar(max) NULL,
+    [AmountPerCycle] float NULL,
+    [YearlyAmount] float NULL,
     [Notes] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [Posted] bit NULL,
-    [DatePosted] datetime NULL,
-    [Batch_Creation] nvarchar(max) NULL,
-    [Batch_Posting] nvarchar(max) NULL,
-    [PaymentSource] nvarchar(max) NULL,
-    [CC_CreditCardNum] nvarchar(max) NULL,
-    [CC_ValidThrough] nvarchar(max) NULL,
-    [CC_NameOnCard] nvarchar(max) NULL,
-    [CC_BillingAddress1] nvarchar(max) NULL,
-    [CC_BillingAddress2] nvarchar(max) NULL,
-    [CC_BillingCity] nvarchar(max) NULL,
-    [CC_BillingState] nvarchar(max) NULL,
-    [CC_BillingZip] nvarchar(max) NULL,
-    [CC_BillingZipExt] nvarchar(max) NULL,
-    [CC_PIN] nvarchar(max) NULL,
-    [CC_PhoneNum] nvarchar(max) NULL,
-    [CC_TypeOfCard] nvarchar(max) NULL,
-    [PostedBy] nvarchar(max) NULL,
-    [PaymentHeaderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [StartingYear] int NULL,
+    [SoldBy] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Options] nvarchar(max) NULL,
+    [Taxable] bit NULL,
+    [InvoiceSeparately] bit NULL,
+    [ItemNum] int NULL,
+    [BillManually] bit NULL,
+    [AnchorDay] int NULL,
+    [ServicePeriod_StartPeriodDay] int NULL,
+    [ServicePeriod_EndPeriodDay] int NULL,
+    [ApplyDateDay] int NULL,
+    [BillingExpires] bit NULL,
+    [BillingExpireDate] datetime NULL,
+    [Attention] nvarchar(max) NULL,
+    [Contract] nvarchar(max) NULL,
+    [FairShare] nvarchar(max) NULL,
+    [PledgeID] int NULL,
+    [BTName] nvarchar(max) NULL,
+    [BTAddress1] nvarchar(max) NULL,
+    [BTAddress2] nvarchar(max) NULL,
+    [BTCity] nvarchar(max) NULL,
+    [BTState] nvarchar(max) NULL,
+    [BTZip] nvarchar(max) NULL,
+    [BTZipExt] nvarchar(max) NULL,
+    [STName] nvarchar(max) NULL,
+    [STAddress1] nvarchar(max) NULL,
+    [STAddress2] nvarchar(max) NULL,
+    [STCity] nvarchar(max) NULL,
+    [STState] nvarchar(max) NULL,
+    [STZip] nvarchar(max) NULL,
+    [STZipExt] nvarchar(max) NULL,
+    [CommunicateWithProfileID] int NULL,
+    [IsARB] bit NULL,
+    [ARBID] int NULL,
+    [BillingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [END] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Committee] (
@@ -128,566 +78,29 @@ CREATE TABLE [dbo].[Committee] (
     [MeetState] nvarchar(max) NULL,
     [MeetZip] nvarchar(max) NULL,
     [MeetZipExt] nvarchar(max) NULL,
-    [CommitteeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [CommitteeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [IsAffinity] bit NULL
 )
 GO
-CREATE TABLE [dbo].[PhoneType] (
-    [PhoneTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [PhoneType] nvarchar(50) NULL,
-    [PhoneTypeDescr] nvarchar(254) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[MemberReferrals] (
-    [ReferralID] int NULL,
-    [ReferralType] nvarchar(100) NULL,
-    [UserName] nvarchar(100) NULL,
+CREATE TABLE [dbo].[CommitteeMember] (
+    [CommitteeID] int NULL,
     [ProfileID] int NULL,
-    [ReferralDate] datetime NULL,
-    [ReferralNotes] nvarchar(1000) NULL
-)
-GO
-CREATE TABLE [dbo].[Coupon] (
-    [ProfileID] int NULL,
-    [Title] ntext NULL,
-    [Descr] ntext NULL,
-    [URL] ntext NULL,
-    [Expires] datetime NULL,
-    [Email] ntext NULL,
-    [Phone] nvarchar(max) NULL,
-    [DisplayName] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [Approved] bit NULL,
-    [ApprovedBy] nvarchar(max) NULL,
-    [Price] float NULL,
-    [Notes] ntext NULL,
-    [Reference] nvarchar(max) NULL,
-    [LogoLocation] nvarchar(max) NULL,
-    [LogoLink] nvarchar(max) NULL,
-    [CreatedByFirstName] nvarchar(max) NULL,
-    [CreatedByLastName] nvarchar(max) NULL,
-    [CreatedByEmail] nvarchar(max) NULL,
-    [CreatedByPhone] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBY] nvarchar(max) NULL,
-    [CouponTypeID] int NULL,
-    [CouponID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Tasks] (
-    [Descr] nvarchar(max) NULL,
-    [UserNum] int NULL,
-    [Priority] nvarchar(max) NULL,
-    [MustConfirm] bit NULL,
-    [Confirmed] bit NULL,
-    [ConfirmedDate] datetime NULL,
-    [ConfirmedBy] int NULL,
-    [TaskType] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateDue] datetime NULL,
-    [ReminderFlag] bit NULL,
-    [Reminder] datetime NULL,
-    [Started] bit NULL,
-    [DateStarted] datetime NULL,
-    [StartedBy] int NULL,
-    [Closed] bit NULL,
-    [DateClosed] datetime NULL,
-    [ClosedBy] int NULL,
-    [GlobalTask] int NULL,
-    [ContactID] int NULL,
-    [ProfileID] int NULL,
-    [Notes] nvarchar(max) NULL,
-    [ProjectID] int NULL,
-    [Hours] float NULL,
-    [IsPublic] bit NULL,
-    [AssignedBy] int NULL,
-    [DateAssigned] datetime NULL,
-    [HoursProjected] float NULL,
-    [NotifyWhenComplete] nvarchar(max) NULL,
-    [Budget] float NULL,
-    [Actual] float NULL,
-    [CreateContactOnClose] bit NULL,
-    [PublicNotes] nvarchar(max) NULL,
-    [ParentTaskID] int NULL,
-    [PercentComplete] int NULL,
-    [URL] nvarchar(max) NULL,
-    [OriginalDateDue] datetime NULL,
-    [EstimatedStartDate] datetime NULL,
-    [DaysDueFromParentTaskClosed] int NULL,
-    [Milestone] bit NULL,
-    [FirstResponse] datetime NULL,
-    [InitialRequest] datetime NULL,
-    [ClosedSurveyResponse] int NULL,
-    [ClosedSurveyResponseDate] datetime NULL,
-    [SalesID] int NULL,
-    [TaskIsError] bit NULL,
-    [PhoneCall] bit NULL,
-    [DidNotRespond] bit NULL,
-    [FirstTimeResolution] bit NULL,
-    [HowTo] bit NULL,
-    [Technical] bit NULL,
-    [ContactProfileID] int NULL,
-    [Impact] nvarchar(max) NULL,
-    [Severity] nvarchar(max) NULL,
-    [LevelOfEffort] nvarchar(max) NULL,
-    [FYIOnly] bit NULL,
-    [Magnitude] nvarchar(max) NULL,
-    [Release] nvarchar(max) NULL,
-    [NoAction] bit NULL,
-    [RelatedTaskID] int NULL,
-    [Custom1] nvarchar(max) NULL,
-    [Custom2] nvarchar(max) NULL,
-    [Custom3] nvarchar(max) NULL,
-    [Custom4] nvarchar(max) NULL,
-    [Custom5] nvarchar(max) NULL,
-    [TaskId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [UserName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Profile] (
-    [ASF] nvarchar(150) NULL,
-    [Member] bit NULL,
-    [Prospect] bit NULL,
-    [Password] nvarchar(max) NULL,
-    [NoEmail] bit NULL,
-    [EncryptedProfileID] nvarchar(max) NULL,
-    [OrgInd] bit NULL,
-    [OrgName] nvarchar(max) NULL,
-    [FirstName] nvarchar(max) NULL,
-    [LastName] nvarchar(max) NULL,
-    [Mi] nvarchar(max) NULL,
-    [Prefix] nvarchar(max) NULL,
-    [Suffix] nvarchar(max) NULL,
+    [OrgProfileID] int NULL,
     [Title] nvarchar(max) NULL,
-    [CellPhone] nvarchar(max) NULL,
-    [Ext] nvarchar(max) NULL,
-    [Fax] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Website] nvarchar(max) NULL,
-    [Employee] bit NULL,
-    [Vendor] bit NULL,
-    [ReportName] nvarchar(max) NULL,
-    [EmployeesFT] money NULL,
-    [EmployeesPT] money NULL,
-    [NAICSCode] nvarchar(max) NULL,
-    [SicCode] nvarchar(max) NULL,
-    [Referredby] nvarchar(max) NULL,
-    [SalFormal] nvarchar(max) NULL,
-    [SalInformal] nvarchar(max) NULL,
-    [SalMailLabel] nvarchar(max) NULL,
-    [Sal4] nvarchar(max) NULL,
-    [Sal5] nvarchar(max) NULL,
-    [Sal6] nvarchar(max) NULL,
-    [Gender] nvarchar(max) NULL,
-    [SSN] nvarchar(max) NULL,
-    [TaxID] nvarchar(max) NULL,
-    [BirthDate] datetime NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [UC1] nvarchar(max) NULL,
-    [UC2] nvarchar(max) NULL,
-    [UC3] nvarchar(max) NULL,
-    [UC4] nvarchar(max) NULL,
-    [UC5] nvarchar(max) NULL,
-    [UC6] nvarchar(max) NULL,
-    [UC7] nvarchar(max) NULL,
-    [UC8] nvarchar(max) NULL,
-    [UC9] nvarchar(max) NULL,
-    [UC10] nvarchar(max) NULL,
-    [UserName] nvarchar(max) NULL,
-    [PreferedContact] nvarchar(max) NULL,
-    [Inactive] bit NULL,
+    [MemberSince] datetime NULL,
+    [Active] bit NULL,
     [DateInactive] datetime NULL,
-    [CustStatus] nvarchar(max) NULL,
-    [SoldBy] int NULL,
-    [AssignedTo] int NULL,
-    [BillManually] bit NULL,
-    [PreferredPaymentMethod] nvarchar(max) NULL,
-    [CreditRating] nvarchar(max) NULL,
-    [DBA] nvarchar(max) NULL,
-    [ImageURL] nvarchar(max) NULL,
-    [NoFax] bit NULL,
-    [InheritAddressFrom] int NULL,
-    [PreferredEmailType] nvarchar(max) NULL,
-    [InheritPhoneFrom] int NULL,
-    [NextContactDate] datetime NULL,
-    [FD_RotateOrder] int NULL,
-    [Customers] int NULL,
-    [MembershipLevelId] int NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [WorkPhone] nvarchar(max) NULL,
-    [PhoneDefault] nvarchar(max) NULL,
-    [HomePhone] nvarchar(max) NULL,
-    [ProfileTypeId] int NULL,
-    [ProfileId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [AssignedToUserName] nvarchar(max) NULL,
-    [SoldByUserName] nvarchar(max) NULL,
-    [AnnualDues] float NULL,
-    [MembershipLevelName] nvarchar(max) NULL,
-    [LogoURL] nvarchar(max) NULL,
-    [LogoIcon] datetime NULL,
-    [MapURL] nvarchar(max) NULL,
-    [AffiliationGroup] nvarchar(max) NULL,
-    [Search_Operator] nvarchar(max) NULL,
-    [View_Profile_ReportName] nvarchar(max) NULL,
-    [NumberOfUnits] int NULL,
-    [View_Profile_ASF] nvarchar(max) NULL,
-    [AllTransactions] nvarchar(max) NULL,
-    [ProfileChangeRequests] nvarchar(max) NULL,
-    [StatusSummary] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Settings] (
-    [TaskOverDueFontColor] nvarchar(50) NULL,
-    [TaskOverDueBackColor] nvarchar(50) NULL,
-    [TaskMustConfirmFontColor] nvarchar(50) NULL,
-    [TaskMustConfirmBackColor] nvarchar(50) NULL,
-    [Fax_Username] nvarchar(50) NULL,
-    [Fax_Password] nvarchar(50) NULL,
-    [Revenue_DefaultInvoiceReportPath_Menu] nvarchar(max) NULL,
-    [Revenue_DefaultInvoiceReportPath_Browser] nvarchar(max) NULL,
-    [Revenue_DefaultStatementPath_Tran] nvarchar(max) NULL,
-    [Revenue_DefaultStatementPath_Menu] nvarchar(max) NULL,
-    [Sales_ProspectProtection] bit NULL,
-    [TPN_VendorCode] nvarchar(50) NULL,
-    [TPN_Password] nvarchar(max) NULL,
-    [TPN_EncryptionKey] nvarchar(max) NULL,
-    [CC_AcceptMC] bit NULL,
-    [CC_AcceptVisa] bit NULL,
-    [CC_AcceptDisc] bit NULL,
-    [CC_AcceptAmex] bit NULL,
-    [Event_CommunityRequestEmail] nvarchar(max) NULL,
-    [COM_DefaultHTMLMessage] nvarchar(max) NULL,
-    [COM_SMTPServer] nvarchar(max) NULL,
-    [COM_SMTPUsername] nvarchar(max) NULL,
-    [COM_SMTPPassword] nvarchar(max) NULL,
-    [COM_SMTPDomain] nvarchar(max) NULL,
-    [COM_SMTPPort] int NULL,
-    [COM_SMTPDeliveryMethod] int NULL,
-    [COM_SMTPPickUpLocation] nvarchar(max) NULL,
-    [COM_SMTPUseWindowsUserCredentials] bit NULL,
-    [COM_SMTPEnableSSL] bit NULL,
-    [COM_SMTPTimeout] int NULL,
-    [COM_SMTPSendLocally] bit NULL,
-    [AUDIT_Profile] bit NULL,
-    [AUDIT_Billing] bit NULL,
-    [AUDIT_Invoice] bit NULL,
-    [AUDIT_Payment] bit NULL,
-    [AUDIT_Adjustment] bit NULL,
-    [AUDIT_SalesOpportunity] bit NULL,
-    [AUDIT_Tasks] bit NULL,
-    [AUDIT_Affiliation] bit NULL,
-    [QB_ApplicationDirectory] nvarchar(max) NULL,
-    [QB_CompanyFile] nvarchar(max) NULL,
-    [PayPal_Username] nvarchar(max) NULL,
-    [PayPal_IPAddress] nvarchar(max) NULL,
-    [WebContent_ApprovalRole] int NULL,
-    [WebContent_RequireApproval] bit NULL,
-    [Revenue_AnnonymousProfileID] int NULL,
-    [Revenue_DefaultPaymentTypeID] int NULL,
-    [Revenue_CCProcessMethod] int NULL,
-    [ET_Username] nvarchar(max) NULL,
-    [ET_Password] nvarchar(max) NULL,
-    [ET_EntityID] int NULL,
-    [ET_FTPUsername] nvarchar(max) NULL,
-    [ET_FTPPassword] nvarchar(max) NULL,
-    [AFFINITY_AffCodeTypeID] int NULL,
-    [Affinity_ContentTypeID] int NULL,
-    [CapWiz_Username] nvarchar(max) NULL,
-    [CapWiz_Password] nvarchar(max) NULL,
-    [CapWiz_ClientID] nvarchar(max) NULL,
-    [AuthNet_Username] nvarchar(max) NULL,
-    [AuthNet_Password] nvarchar(max) NULL,
-    [AuthNet_TranKey] nvarchar(max) NULL,
-    [MDGP_ConnectionString] nvarchar(max) NULL,
-    [ZIP_EnableLookup] nvarchar(max) NULL,
-    [Revenue_DoNotPostInvoiceWithPaymentOnCashBasisTransactions] bit NULL,
-    [Revenue_LockOutTransactionDates] bit NULL,
-    [Revenue_TransactionLockOutDate] datetime NULL,
-    [SEO_DisableLegacyURLRedirects] bit NULL,
-    [CC_HideCCNum] bit NULL,
-    [Revenue_IncludeServicePeriodStartDateAndDueDateInCloseOut] bit NULL,
-    [ConstantContact_Username] nvarchar(max) NULL,
-    [ConstantContact_Password] nvarchar(max) NULL,
-    [Informz_Username] nvarchar(max) NULL,
-    [Informz_Password] nvarchar(max) NULL,
-    [Informz_BrandId] nvarchar(max) NULL,
-    [Informz_ContactType] nvarchar(max) NULL,
-    [Informz_SyncMainContacts] bit NULL,
-    [Informz_SyncRelatedComProfiles] bit NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[PaymentTypes] (
-    [PaymentType] nvarchar(100) NULL,
-    [Descr] nvarchar(max) NULL,
-    [GLAccountNum] nvarchar(max) NULL,
-    [NormalBalance] nvarchar(max) NULL,
-    [DateChanged] datetime NULL,
-    [DateCreated] datetime NULL,
-    [DebitAccount] nvarchar(max) NULL,
-    [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
-    [CreditCardType] nvarchar(max) NULL,
-    [AccountingPackageID] int NULL,
-    [CCGatewayID] int NULL,
-    [CashType] nvarchar(max) NULL,
-    [CheckType] nvarchar(max) NULL,
-    [ACHType] nvarchar(max) NULL,
-    [PaymentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ProfilePhone] (
-    [ProfilePhoneID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ProfileID] int NULL,
-    [Phone] nvarchar(50) NULL,
-    [PhoneType] nvarchar(254) NULL,
-    [Descr] nvarchar(254) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[ListingSubCategory] (
-    [SubCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [CategoryID] int NULL,
-    [SubCategory] nvarchar(254) NULL,
-    [Keywords] nvarchar(max) NULL,
-    [Descr] nvarchar(254) NULL,
+    [Notes] ntext NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(50) NULL,
-    [RedirectToURL] nvarchar(max) NULL,
-    [Expires] bit NULL,
-    [DateExpires] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[Alerts] (
-    [AlertID] int NULL,
-    [Descr] nvarchar(4000) NULL,
-    [IsOpen] bit NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[Survey] (
-    [SurveyID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Title] nvarchar(254) NULL,
-    [Descr] varchar(max) NULL,
-    [IsOpen] bit NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[SurveyQuestions] (
-    [SurveyID] int NULL,
-    [Question] ntext NULL,
-    [AnswerUI] nvarchar(max) NULL,
-    [AnswerOrder] int NULL,
-    [QuestionID] int NULL
-)
-GO
-CREATE TABLE [dbo].[SurveyAnswers] (
-    [AnswerID] int NULL,
-    [SurveyID] int NULL,
-    [QuestionID] int NULL,
-    [ProfileID] int NULL,
-    [Answer] varchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ResponseID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Entity] (
-    [ProfileID] int NULL,
-    [EntityTypeID] int NULL,
-    [AffCode] nvarchar(max) NULL,
-    [NationalID] nvarchar(max) NULL,
-    [LogoURL] ntext NULL,
-    [Descr] ntext NULL,
-    [EntityID] int NULL
-)
-GO
-CREATE TABLE [dbo].[EventAttendeesHT] (
-    [EventSignUpID] int NULL,
-    [ProfileID] int NULL,
-    [EventID] int NULL,
-    [Prefix] nvarchar(max) NULL,
-    [FName] nvarchar(max) NULL,
-    [MI] nvarchar(max) NULL,
-    [LName] nvarchar(max) NULL,
-    [Suffix] nvarchar(max) NULL,
-    [Title] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [Attended] bit NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [TermExpires] datetime NULL,
     [Custom1] nvarchar(max) NULL,
     [Custom2] nvarchar(max) NULL,
     [Custom3] nvarchar(max) NULL,
     [Custom4] nvarchar(max) NULL,
     [Custom5] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [OrgName] nvarchar(max) NULL,
-    [SurveyResponseID] int NULL,
-    [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Contact] (
-    [ProfileId] int NULL,
-    [ContactDate] datetime NULL,
-    [ContactType] nvarchar(max) NULL,
-    [Descr] ntext NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ReminderDate] datetime NULL,
-    [TalkedWith] nvarchar(max) NULL,
-    [Contactee] nvarchar(max) NULL,
-    [ContacteeUserNum] int NULL,
-    [Subject] nvarchar(max) NULL,
-    [Hours] float NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [MessageID] int NULL,
-    [SalesID] int NULL,
-    [TaskID] int NULL,
-    [TalkedWithEmail] nvarchar(max) NULL,
-    [ContacteeEmail] nvarchar(max) NULL,
-    [IsPublic] bit NULL,
-    [ProjectID] int NULL,
-    [ContactId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Affiliation] (
-    [AffCode] nvarchar(254) NULL,
-    [Descr] nvarchar(254) NULL,
-    [PublicDisplay] bit NULL,
-    [Icon] nvarchar(max) NULL,
-    [AffCodeTypeID] int NULL,
-    [IconText] nvarchar(max) NULL,
-    [IconURL] nvarchar(max) NULL,
-    [ListIsAvailableOnWebsite] bit NULL,
-    [IsAffinity] bit NULL,
-    [IsEntity] bit NULL,
-    [AffID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventPrice] (
-    [EventPriceID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [EventID] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ItemNum] int NULL,
-    [UnitPrice] float NULL,
-    [BasePrice] float NULL,
-    [FlatFee] float NULL,
-    [Descr] nvarchar(254) NULL,
-    [AttendeesForItem] int NULL,
-    [Taxable] bit NULL,
-    [IsPublic] bit NULL,
-    [IsSponsorShip] bit NULL,
-    [MaxItemsAvail] int NULL,
-    [InvoiceDateDue] datetime NULL,
-    [SurveyID] int NULL,
-    [AttachSurveyTo] int NULL,
-    [MembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
-    [Expires] bit NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [ShowAsTeaserifRestricted] bit NULL,
-    [TeaserMessage] nvarchar(max) NULL,
-    [RestrictedMessage] nvarchar(max) NULL,
-    [MemberPrice] float NULL,
-    [NonMemberPrice] float NULL,
-    [HasMemberPricing] bit NULL,
-    [AllowRelateProfileMemberPrice] bit NULL,
-    [DisplayOrder] int NULL,
-    [PaymentTypeID] int NULL,
-    [StartTime] nvarchar(max) NULL,
-    [EndTime] nvarchar(max) NULL,
-    [AcceptBillMeLaterPaymentMethod] bit NULL,
-    [AcceptPayAtDoorPaymentMethod] bit NULL,
-    [AcceptCreditCardPaymentMethod] bit NULL,
-    [AcceptPurchaseOrderPaymentMethod] bit NULL,
-    [EnablePaymentMethodOverride] bit NULL
-)
-GO
-CREATE TABLE [dbo].[ListingCategory] (
-    [CategoryID] int NULL,
-    [Category] nvarchar(254) NULL,
-    [Descr] nvarchar(254) NULL,
-    [Keywords] nvarchar(max) NULL,
-    [SICCode] nvarchar(50) NULL,
-    [NAICSCode] nvarchar(50) NULL,
-    [OtherCode1] nvarchar(50) NULL,
-    [OtherCode2] nvarchar(50) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(50) NULL,
-    [RedirectToURL] nvarchar(max) NULL,
-    [Expires] bit NULL,
-    [DateExpires] datetime NULL,
-    [StandardCategoryID] int NULL
-)
-GO
-CREATE TABLE [dbo].[RevenueItems] (
-    [ItemName] nvarchar(100) NULL,
-    [Descr] nvarchar(max) NULL,
-    [UnitPrice] float NULL,
-    [Taxable] bit NULL,
-    [BasePrice] float NULL,
-    [FlatFee] float NULL,
-    [GLAccountNum] nvarchar(max) NULL,
-    [NormalBalance] nvarchar(max) NULL,
-    [DuesType] bit NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [DeferredRevenue] bit NULL,
-    [DebitAccount] nvarchar(max) NULL,
-    [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
-    [TaxType] bit NULL,
-    [TaxPercent] float NULL,
-    [TaxFlatAmount] float NULL,
-    [Inactive] bit NULL,
-    [Pledge] bit NULL,
-    [ProposalDescr] nvarchar(max) NULL,
-    [ProposalPriceFormula] nvarchar(max) NULL,
-    [ProposalRenewalFormula] nvarchar(max) NULL,
-    [AgreementDescr] nvarchar(max) NULL,
-    [ProposalURL] nvarchar(max) NULL,
-    [AgreementURL] nvarchar(max) NULL,
-    [AccountingPackageID] int NULL,
-    [PercentNotToDefer] float NULL,
-    [RevenueGroupID] int NULL,
-    [ClassTypeID] int NULL,
-    [QboClassId] nvarchar(max) NULL,
-    [DefaultServicePeriodDays] int NULL,
-    [ItemNum] int NULL
+    [CommitteeMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventAttendees] (
@@ -723,25 +136,37 @@ CREATE TABLE [dbo].[EventAttendees] (
     [AttendeeID] int NULL
 )
 GO
-CREATE TABLE [dbo].[ProfileAddress] (
-    [ID] int NULL,
+CREATE TABLE [dbo].[EventAttendeesHT] (
+    [OrgName] nvarchar(max) NULL,
     [ProfileID] int NULL,
-    [Address1] nvarchar(150) NULL,
-    [Address2] nvarchar(150) NULL,
-    [City] nvarchar(100) NULL,
-    [State] nvarchar(50) NULL,
-    [Zip] nvarchar(50) NULL,
-    [ZipExt] nvarchar(10) NULL,
-    [County] nvarchar(75) NULL,
-    [Country] nvarchar(75) NULL,
-    [AddressTypeID] int NULL,
-    [AddressType] nvarchar(100) NULL,
-    [ProfileDefault] bit NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [Descr] nvarchar(254) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [FName] nvarchar(max) NULL,
+    [MI] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [EventSignUpID] int NULL,
+    [EventID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Attended] bit NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [SurveyResponseID] int NULL,
+    [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Listing] (
@@ -805,14 +230,258 @@ CREATE TABLE [dbo].[Listing] (
     [DetailsListingTypeID] int NULL,
     [RelatedProfileIdOverride] nvarchar(max) NULL,
     [ListingID] int NULL,
-    [PrimaryListingID] int NULL,
     [PrimaryListingCategory] nvarchar(max) NULL,
     [PrimaryListingSubCategory] nvarchar(max) NULL,
     [PrimaryListingDescr] nvarchar(max) NULL,
+    [PrimaryListingID] int NULL,
+    [Header] nvarchar(max) NULL,
     [RotateOrder] nvarchar(max) NULL,
     [MobileAppListingTypeID] int NULL,
-    [FacebookURL] nvarchar(max) NULL,
-    [Header] nvarchar(max) NULL
+    [FacebookURL] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[PaymentHeader] (
+    [Posted] bit NULL,
+    [DatePosted] datetime NULL,
+    [PostedBy] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [PaymentTypeID] int NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [ProfileID] int NULL,
+    [PaymentDate] datetime NULL,
+    [ApplyDate] datetime NULL,
+    [Refno] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [PaymentSource] nvarchar(max) NULL,
+    [CC_CreditCardNum] nvarchar(max) NULL,
+    [CC_ValidThrough] nvarchar(max) NULL,
+    [CC_NameOnCard] nvarchar(max) NULL,
+    [CC_BillingAddress1] nvarchar(max) NULL,
+    [CC_BillingAddress2] nvarchar(max) NULL,
+    [CC_BillingCity] nvarchar(max) NULL,
+    [CC_BillingState] nvarchar(max) NULL,
+    [CC_BillingZip] nvarchar(max) NULL,
+    [CC_BillingZipExt] nvarchar(max) NULL,
+    [CC_PIN] nvarchar(max) NULL,
+    [CC_PhoneNum] nvarchar(max) NULL,
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [PaymentHeaderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileHT] (
+    [ResultCode] nvarchar(max) NULL,
+    [PrimaryListingCategoryID] int NULL,
+    [SecondaryListingCategoryID] int NULL,
+    [PrimaryListingSubCategoryID] int NULL,
+    [SecondaryListingSubCategoryID] int NULL,
+    [PrimaryListingDescr] nvarchar(max) NULL,
+    [SecondaryListingDescr] nvarchar(max) NULL,
+    [PrimaryListingShortDescr] nvarchar(max) NULL,
+    [SecondaryListingShortDescr] nvarchar(max) NULL,
+    [ProfileHTID] int NULL,
+    [profileid] int NULL,
+    [relprofileid] int NULL
+)
+GO
+CREATE TABLE [dbo].[Tasks] (
+    [ProfileID] int NULL,
+    [DateStarted] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateDue] datetime NULL,
+    [Closed] bit NULL,
+    [DateClosed] datetime NULL,
+    [ClosedBy] int NULL,
+    [UserNum] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Priority] nvarchar(max) NULL,
+    [MustConfirm] bit NULL,
+    [Confirmed] bit NULL,
+    [ConfirmedDate] datetime NULL,
+    [ConfirmedBy] int NULL,
+    [TaskType] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [ReminderFlag] bit NULL,
+    [Reminder] datetime NULL,
+    [Started] bit NULL,
+    [StartedBy] int NULL,
+    [GlobalTask] int NULL,
+    [ContactID] int NULL,
+    [Notes] nvarchar(max) NULL,
+    [ProjectID] int NULL,
+    [Hours] float NULL,
+    [IsPublic] bit NULL,
+    [AssignedBy] int NULL,
+    [DateAssigned] datetime NULL,
+    [HoursProjected] float NULL,
+    [NotifyWhenComplete] nvarchar(max) NULL,
+    [Budget] float NULL,
+    [Actual] float NULL,
+    [CreateContactOnClose] bit NULL,
+    [PublicNotes] nvarchar(max) NULL,
+    [URL] nvarchar(max) NULL,
+    [ParentTaskID] int NULL,
+    [OriginalDateDue] datetime NULL,
+    [EstimatedStartDate] datetime NULL,
+    [DaysDueFromParentTaskClosed] int NULL,
+    [Milestone] bit NULL,
+    [FirstResponse] datetime NULL,
+    [InitialRequest] datetime NULL,
+    [TaskIsError] bit NULL,
+    [PhoneCall] bit NULL,
+    [DidNotRespond] bit NULL,
+    [FirstTimeResolution] bit NULL,
+    [HowTo] bit NULL,
+    [Technical] bit NULL,
+    [ContactProfileID] int NULL,
+    [PercentComplete] int NULL,
+    [ClosedSurveyResponse] int NULL,
+    [ClosedSurveyResponseDate] datetime NULL,
+    [SalesID] int NULL,
+    [Impact] nvarchar(max) NULL,
+    [Severity] nvarchar(max) NULL,
+    [LevelOfEffort] nvarchar(max) NULL,
+    [FYIOnly] bit NULL,
+    [Magnitude] nvarchar(max) NULL,
+    [Release] nvarchar(max) NULL,
+    [NoAction] bit NULL,
+    [RelatedTaskID] int NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL,
+    [TaskId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [UserName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Settings] (
+    [TaskOverDueFontColor] nvarchar(50) NULL,
+    [TaskOverDueBackColor] nvarchar(50) NULL,
+    [TaskMustConfirmFontColor] nvarchar(50) NULL,
+    [TaskMustConfirmBackColor] nvarchar(50) NULL,
+    [Fax_Username] nvarchar(50) NULL,
+    [Fax_Password] nvarchar(50) NULL,
+    [Revenue_DefaultInvoiceReportPath_Menu] nvarchar(max) NULL,
+    [Revenue_DefaultInvoiceReportPath_Browser] nvarchar(max) NULL,
+    [Revenue_DefaultStatementPath_Tran] nvarchar(max) NULL,
+    [Revenue_DefaultStatementPath_Menu] nvarchar(max) NULL,
+    [Sales_ProspectProtection] bit NULL,
+    [TPN_VendorCode] nvarchar(50) NULL,
+    [Informz_Username] nvarchar(max) NULL,
+    [Informz_Password] nvarchar(max) NULL,
+    [Informz_BrandId] nvarchar(max) NULL,
+    [Informz_ContactType] nvarchar(max) NULL,
+    [Informz_SyncMainContacts] bit NULL,
+    [Informz_SyncRelatedComProfiles] bit NULL,
+    [TPN_Password] nvarchar(max) NULL,
+    [TPN_EncryptionKey] nvarchar(max) NULL,
+    [CC_AcceptMC] bit NULL,
+    [CC_AcceptVisa] bit NULL,
+    [CC_AcceptDisc] bit NULL,
+    [CC_AcceptAmex] bit NULL,
+    [Event_CommunityRequestEmail] nvarchar(max) NULL,
+    [COM_DefaultHTMLMessage] nvarchar(max) NULL,
+    [COM_SMTPServer] nvarchar(max) NULL,
+    [COM_SMTPUsername] nvarchar(max) NULL,
+    [COM_SMTPPassword] nvarchar(max) NULL,
+    [COM_SMTPDomain] nvarchar(max) NULL,
+    [COM_SMTPPort] int NULL,
+    [COM_SMTPDeliveryMethod] int NULL,
+    [COM_SMTPPickUpLocation] nvarchar(max) NULL,
+    [COM_SMTPUseWindowsUserCredentials] bit NULL,
+    [COM_SMTPEnableSSL] bit NULL,
+    [COM_SMTPTimeout] int NULL,
+    [COM_SMTPSendLocally] bit NULL,
+    [AUDIT_Profile] bit NULL,
+    [AUDIT_Billing] bit NULL,
+    [AUDIT_Invoice] bit NULL,
+    [AUDIT_Payment] bit NULL,
+    [AUDIT_Adjustment] bit NULL,
+    [AUDIT_SalesOpportunity] bit NULL,
+    [AUDIT_Tasks] bit NULL,
+    [AUDIT_Affiliation] bit NULL,
+    [QB_ApplicationDirectory] nvarchar(max) NULL,
+    [QB_CompanyFile] nvarchar(max) NULL,
+    [PayPal_Username] nvarchar(max) NULL,
+    [PayPal_IPAddress] nvarchar(max) NULL,
+    [WebContent_ApprovalRole] int NULL,
+    [WebContent_RequireApproval] bit NULL,
+    [Revenue_AnnonymousProfileID] int NULL,
+    [Revenue_DefaultPaymentTypeID] int NULL,
+    [Revenue_CCProcessMethod] int NULL,
+    [ET_Username] nvarchar(max) NULL,
+    [ET_Password] nvarchar(max) NULL,
+    [ET_EntityID] int NULL,
+    [ET_FTPUsername] nvarchar(max) NULL,
+    [ET_FTPPassword] nvarchar(max) NULL,
+    [AFFINITY_AffCodeTypeID] int NULL,
+    [Affinity_ContentTypeID] int NULL,
+    [CapWiz_Username] nvarchar(max) NULL,
+    [CapWiz_Password] nvarchar(max) NULL,
+    [CapWiz_ClientID] nvarchar(max) NULL,
+    [AuthNet_Username] nvarchar(max) NULL,
+    [AuthNet_Password] nvarchar(max) NULL,
+    [AuthNet_TranKey] nvarchar(max) NULL,
+    [MDGP_ConnectionString] nvarchar(max) NULL,
+    [ZIP_EnableLookup] nvarchar(max) NULL,
+    [Revenue_DoNotPostInvoiceWithPaymentOnCashBasisTransactions] bit NULL,
+    [Revenue_LockOutTransactionDates] bit NULL,
+    [Revenue_TransactionLockOutDate] datetime NULL,
+    [SEO_DisableLegacyURLRedirects] bit NULL,
+    [CC_HideCCNum] bit NULL,
+    [Revenue_IncludeServicePeriodStartDateAndDueDateInCloseOut] bit NULL,
+    [ConstantContact_Username] nvarchar(max) NULL,
+    [ConstantContact_Password] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[WebServiceExternalUsers] (
+    [Username] nvarchar(max) NULL,
+    [PassKey] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Inactive] bit NULL
+)
+GO
+CREATE TABLE [dbo].[AutoRevCalc] (
+    [Descr] nvarchar(max) NULL,
+    [ProfileWhere] ntext NULL,
+    [Formula] ntext NULL,
+    [ItemNum] int NULL,
+    [Inactive] bit NULL,
+    [Notes] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ArcID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdjustmentType] (
+    [AdjustmentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdjustmentType] nvarchar(50) NULL,
+    [Descr] nvarchar(254) NULL,
+    [GLAccountNum] nvarchar(50) NULL,
+    [NormalBalance] nvarchar(10) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [DebitAccount] nvarchar(max) NULL,
+    [CreditAccount] nvarchar(max) NULL,
+    [CashBasis] bit NULL,
+    [AccountingPackageID] int NULL,
+    [ReversingEntry] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Alerts] (
+    [AlertID] int NULL,
+    [Descr] nvarchar(4000) NULL,
+    [IsOpen] bit NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[NewsArticles] (
@@ -828,10 +497,268 @@ CREATE TABLE [dbo].[NewsArticles] (
     [Headline] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[AffPro] (
-    [AffCode] nvarchar(max) NULL,
+CREATE TABLE [dbo].[Banners] (
+    [BannerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ProfileID] int NULL,
-    [AffProID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ImageURl] ntext NULL,
+    [NavigateURL] ntext NULL,
+    [AlternateText] ntext NULL,
+    [Keyword] nvarchar(max) NULL,
+    [DisplayStartDate] datetime NULL,
+    [DisplayEndDate] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBY] nvarchar(max) NULL,
+    [Target] nvarchar(max) NULL,
+    [BannerName] nvarchar(max) NULL,
+    [BannerTypeID] int NULL,
+    [BannerFormat] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ListingSubCategory] (
+    [SubCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CategoryID] int NULL,
+    [SubCategory] nvarchar(254) NULL,
+    [Keywords] nvarchar(max) NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [RedirectToURL] nvarchar(max) NULL,
+    [Expires] bit NULL,
+    [DateExpires] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[ListingCategory] (
+    [CategoryID] int NULL,
+    [Category] nvarchar(254) NULL,
+    [Descr] nvarchar(254) NULL,
+    [Keywords] nvarchar(max) NULL,
+    [SICCode] nvarchar(50) NULL,
+    [NAICSCode] nvarchar(50) NULL,
+    [OtherCode1] nvarchar(50) NULL,
+    [OtherCode2] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [RedirectToURL] nvarchar(max) NULL,
+    [Expires] bit NULL,
+    [DateExpires] datetime NULL,
+    [StandardCategoryID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Profile] (
+    [ASF] nvarchar(150) NULL,
+    [EncryptedProfileID] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [Password] nvarchar(max) NULL,
+    [OrgName] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [FirstName] nvarchar(max) NULL,
+    [MI] nvarchar(max) NULL,
+    [LastName] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [ReportName] nvarchar(max) NULL,
+    [WorkPhone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [HomePhone] nvarchar(max) NULL,
+    [PhoneDefault] nvarchar(max) NULL,
+    [Fax] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Website] nvarchar(max) NULL,
+    [EmployeesFT] money NULL,
+    [EmployeesPT] money NULL,
+    [PreferedContact] nvarchar(max) NULL,
+    [InheritAddressFrom] int NULL,
+    [CustStatus] nvarchar(max) NULL,
+    [Member] bit NULL,
+    [Username] nvarchar(max) NULL,
+    [InheritPhoneFrom] int NULL,
+    [OrgInd] bit NULL,
+    [CellPhone] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [Prospect] bit NULL,
+    [Employee] bit NULL,
+    [Vendor] bit NULL,
+    [DateCreated] datetime NULL,
+    [NextContactDate] datetime NULL,
+    [SoldBy] int NULL,
+    [AssignedTo] int NULL,
+    [Gender] nvarchar(max) NULL,
+    [BirthDate] datetime NULL,
+    [ProfileTypeId] int NULL,
+    [NoEmail] bit NULL,
+    [NAICSCode] nvarchar(max) NULL,
+    [SicCode] nvarchar(max) NULL,
+    [Referredby] nvarchar(max) NULL,
+    [SalFormal] nvarchar(max) NULL,
+    [SalInformal] nvarchar(max) NULL,
+    [SalMailLabel] nvarchar(max) NULL,
+    [Sal4] nvarchar(max) NULL,
+    [Sal5] nvarchar(max) NULL,
+    [Sal6] nvarchar(max) NULL,
+    [SSN] nvarchar(max) NULL,
+    [TaxID] nvarchar(max) NULL,
+    [UC1] nvarchar(max) NULL,
+    [UC2] nvarchar(max) NULL,
+    [UC3] nvarchar(max) NULL,
+    [UC4] nvarchar(max) NULL,
+    [UC5] nvarchar(max) NULL,
+    [UC6] nvarchar(max) NULL,
+    [UC7] nvarchar(max) NULL,
+    [UC8] nvarchar(max) NULL,
+    [UC9] nvarchar(max) NULL,
+    [UC10] nvarchar(max) NULL,
+    [Inactive] bit NULL,
+    [DateInactive] datetime NULL,
+    [BillManually] bit NULL,
+    [PreferredPaymentMethod] nvarchar(max) NULL,
+    [CreditRating] nvarchar(max) NULL,
+    [DBA] nvarchar(max) NULL,
+    [ImageURL] nvarchar(max) NULL,
+    [NoFax] bit NULL,
+    [PreferredEmailType] nvarchar(max) NULL,
+    [FD_RotateOrder] int NULL,
+    [Customers] int NULL,
+    [MembershipLevelId] int NULL,
+    [ProfileId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Search_Operator] nvarchar(max) NULL,
+    [ProfileChangeRequests] nvarchar(max) NULL,
+    [AllTransactions] nvarchar(max) NULL,
+    [StatusSummary] nvarchar(max) NULL,
+    [NumberOfUnits] int NULL,
+    [AssignedToUserName] nvarchar(max) NULL,
+    [SoldByUserName] nvarchar(max) NULL,
+    [AnnualDues] float NULL,
+    [MembershipLevelName] nvarchar(max) NULL,
+    [LogoURL] nvarchar(max) NULL,
+    [LogoIcon] datetime NULL,
+    [MapURL] nvarchar(max) NULL,
+    [AffiliationGroup] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Contact] (
+    [ProfileId] int NULL,
+    [ContactDate] datetime NULL,
+    [ContactType] nvarchar(max) NULL,
+    [Descr] ntext NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ReminderDate] datetime NULL,
+    [TalkedWith] nvarchar(max) NULL,
+    [Contactee] nvarchar(max) NULL,
+    [ContacteeUserNum] int NULL,
+    [Subject] nvarchar(max) NULL,
+    [Hours] float NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [MessageID] int NULL,
+    [SalesID] int NULL,
+    [TaskID] int NULL,
+    [TalkedWithEmail] nvarchar(max) NULL,
+    [ContacteeEmail] nvarchar(max) NULL,
+    [IsPublic] bit NULL,
+    [ProjectID] int NULL,
+    [ContactId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Coupon] (
+    [ProfileID] int NULL,
+    [Title] ntext NULL,
+    [Descr] ntext NULL,
+    [URL] ntext NULL,
+    [Expires] datetime NULL,
+    [Email] ntext NULL,
+    [Phone] nvarchar(max) NULL,
+    [DisplayName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [Approved] bit NULL,
+    [ApprovedBy] nvarchar(max) NULL,
+    [Price] float NULL,
+    [Notes] ntext NULL,
+    [Reference] nvarchar(max) NULL,
+    [LogoLocation] nvarchar(max) NULL,
+    [LogoLink] nvarchar(max) NULL,
+    [CreatedByFirstName] nvarchar(max) NULL,
+    [CreatedByLastName] nvarchar(max) NULL,
+    [CreatedByEmail] nvarchar(max) NULL,
+    [CreatedByPhone] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBY] nvarchar(max) NULL,
+    [CouponTypeID] int NULL,
+    [CouponID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PaymentTypes] (
+    [PaymentType] nvarchar(100) NULL,
+    [Descr] nvarchar(max) NULL,
+    [GLAccountNum] nvarchar(max) NULL,
+    [NormalBalance] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [DebitAccount] nvarchar(max) NULL,
+    [CreditAccount] nvarchar(max) NULL,
+    [CashBasis] bit NULL,
+    [CreditCardType] nvarchar(max) NULL,
+    [AccountingPackageID] int NULL,
+    [CCGatewayID] int NULL,
+    [CheckType] nvarchar(max) NULL,
+    [CashType] nvarchar(max) NULL,
+    [ACHType] nvarchar(max) NULL,
+    [PaymentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventPrice] (
+    [EventPriceID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ItemNum] int NULL,
+    [UnitPrice] float NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [Descr] nvarchar(254) NULL,
+    [AttendeesForItem] int NULL,
+    [Taxable] bit NULL,
+    [IsPublic] bit NULL,
+    [IsSponsorShip] bit NULL,
+    [MaxItemsAvail] int NULL,
+    [InvoiceDateDue] datetime NULL,
+    [MembersOnly] bit NULL,
+    [RestrictForAffiliations] bit NULL,
+    [Expires] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [ShowAsTeaserIfRestricted] bit NULL,
+    [TeaserMessage] nvarchar(max) NULL,
+    [RestrictedMessage] nvarchar(max) NULL,
+    [SurveyID] int NULL,
+    [AttachSurveyTo] int NULL,
+    [MemberPrice] float NULL,
+    [NonMemberPrice] float NULL,
+    [HasMemberPricing] bit NULL,
+    [AllowRelateProfileMemberPrice] bit NULL,
+    [DisplayOrder] int NULL,
+    [PaymentTypeID] int NULL,
+    [StartTime] nvarchar(max) NULL,
+    [EndTime] nvarchar(max) NULL,
+    [AcceptBillMeLaterPaymentMethod] bit NULL,
+    [AcceptPayAtDoorPaymentMethod] bit NULL,
+    [AcceptCreditCardPaymentMethod] bit NULL,
+    [AcceptPurchaseOrderPaymentMethod] bit NULL,
+    [EnablePaymentMethodOverride] bit NULL
 )
 GO
 CREATE TABLE [dbo].[EventList] (
@@ -850,8 +777,6 @@ CREATE TABLE [dbo].[EventList] (
     [EventName] nvarchar(254) NULL,
     [PriceMember] decimal(18,0) NULL,
     [PriceNonMember] decimal(18,0) NULL,
-    [Version] float NULL,
-    [EndTime] nvarchar(max) NULL,
     [EventEndDate] datetime NULL,
     [MaxAttendees] int NULL,
     [Address1] nvarchar(max) NULL,
@@ -864,24 +789,26 @@ CREATE TABLE [dbo].[EventList] (
     [IsPublic] bit NULL,
     [MembersOnly] bit NULL,
     [Internal] bit NULL,
+    [EndTime] nvarchar(max) NULL,
     [ProfileID] int NULL,
     [Closed] bit NULL,
     [AssignedTo] int NULL,
     [DisableRegistration] bit NULL,
     [SendQuestionsToEmail] nvarchar(max) NULL,
     [SpecialRegistrationURL] nvarchar(max) NULL,
-    [ProjectID] int NULL,
     [FreeEvent] bit NULL,
     [AcceptAmex] bit NULL,
-    [AcceptMasterCard] bit NULL,
+    [AcceptMastercard] bit NULL,
     [AcceptVisa] bit NULL,
     [AcceptDiscover] bit NULL,
     [AcceptBillSignUp] bit NULL,
     [AcceptPayAtDoor] bit NULL,
     [MapLink] nvarchar(max) NULL,
     [WeatherLink] nvarchar(max) NULL,
-    [EntityID] int NULL,
     [ConfirmationMessage] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [Version] float NULL,
+    [ProjectID] int NULL,
     [MinAttendees] int NULL,
     [MinAttendeesActionDate] datetime NULL,
     [ImageFileName] nvarchar(max) NULL,
@@ -925,85 +852,86 @@ CREATE TABLE [dbo].[EventList] (
     [SpecialDetailsPageURL] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[AutoRevCalc] (
+CREATE TABLE [dbo].[RevenueItems] (
+    [ItemName] nvarchar(100) NULL,
     [Descr] nvarchar(max) NULL,
-    [ProfileWhere] ntext NULL,
-    [Formula] ntext NULL,
-    [ItemNum] int NULL,
-    [Inactive] bit NULL,
-    [Notes] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ArcID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Billing] (
-    [ProfileID] int NULL,
-    [AnchorMonth] int NULL,
-    [AnchorDay] int NULL,
-    [StartingYear] int NULL,
-    [RevenueItem] nvarchar(max) NULL,
-    [Inactive] bit NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateInactive] datetime NULL,
-    [Quantity] float NULL,
     [UnitPrice] float NULL,
     [BasePrice] float NULL,
     [FlatFee] float NULL,
-    [BillingCycle] nvarchar(max) NULL,
-    [AmountPerCycle] float NULL,
-    [YearlyAmount] float NULL,
-    [Notes] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [SoldBy] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [Options] nvarchar(max) NULL,
     [Taxable] bit NULL,
-    [InvoiceSeparately] bit NULL,
-    [ItemNum] int NULL,
-    [BillManually] bit NULL,
-    [ServicePeriod_StartPeriodDay] int NULL,
-    [ServicePeriod_EndPeriodDay] int NULL,
-    [ApplyDateDay] int NULL,
-    [BillingExpires] bit NULL,
-    [BillingExpireDate] datetime NULL,
-    [Attention] nvarchar(max) NULL,
-    [Contract] nvarchar(max) NULL,
-    [FairShare] nvarchar(max) NULL,
-    [PledgeID] int NULL,
-    [BTName] nvarchar(max) NULL,
-    [BTAddress1] nvarchar(max) NULL,
-    [BTAddress2] nvarchar(max) NULL,
-    [BTCity] nvarchar(max) NULL,
-    [BTState] nvarchar(max) NULL,
-    [BTZip] nvarchar(max) NULL,
-    [BTZipExt] nvarchar(max) NULL,
-    [STName] nvarchar(max) NULL,
-    [STAddress1] nvarchar(max) NULL,
-    [STAddress2] nvarchar(max) NULL,
-    [STCity] nvarchar(max) NULL,
-    [STState] nvarchar(max) NULL,
-    [STZip] nvarchar(max) NULL,
-    [STZipExt] nvarchar(max) NULL,
-    [CommunicateWithProfileID] nvarchar(max) NULL,
-    [IsARB] bit NULL,
-    [ARBID] int NULL,
-    [BillingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [DuesType] bit NULL,
+    [GLAccountNum] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [NormalBalance] nvarchar(max) NULL,
+    [DeferredRevenue] bit NULL,
+    [DebitAccount] nvarchar(max) NULL,
+    [CreditAccount] nvarchar(max) NULL,
+    [CashBasis] bit NULL,
+    [TaxType] bit NULL,
+    [TaxPercent] float NULL,
+    [TaxFlatAmount] float NULL,
+    [Pledge] bit NULL,
+    [Inactive] bit NULL,
+    [ProposalDescr] nvarchar(max) NULL,
+    [ProposalPriceFormula] nvarchar(max) NULL,
+    [ProposalRenewalFormula] nvarchar(max) NULL,
+    [AgreementDescr] nvarchar(max) NULL,
+    [ProposalURL] nvarchar(max) NULL,
+    [AgreementURL] nvarchar(max) NULL,
+    [AccountingPackageID] int NULL,
+    [PercentNotToDefer] float NULL,
+    [RevenueGroupID] int NULL,
+    [ClassTypeID] int NULL,
+    [QboClassId] nvarchar(max) NULL,
+    [DefaultServicePeriodDays] int NULL,
+    [itemNum] int NULL
 )
 GO
-CREATE TABLE [dbo].[ProfileHT] (
-    [ResultCode] nvarchar(max) NULL,
-    [profileid] int NULL,
-    [PrimaryListingCategoryID] int NULL,
-    [SecondaryListingCategoryID] int NULL,
-    [PrimaryListingSubCategoryID] int NULL,
-    [SecondaryListingSubCategoryID] int NULL,
-    [PrimaryListingDescr] nvarchar(max) NULL,
-    [SecondaryListingDescr] nvarchar(max) NULL,
-    [PrimaryListingShortDescr] nvarchar(max) NULL,
-    [SecondaryListingShortDescr] nvarchar(max) NULL
+CREATE TABLE [dbo].[Users] (
+    [UserName] nvarchar(100) NULL,
+    [UserNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileId] int NULL,
+    [FullName] nvarchar(254) NULL,
+    [Pass] nvarchar(100) NULL,
+    [LevelCode] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Email] nvarchar(254) NULL,
+    [Role] nvarchar(max) NULL,
+    [UserRoleID] int NULL,
+    [Inactive] bit NULL,
+    [Rate] money NULL,
+    [DateStarted] datetime NULL,
+    [DateInactive] datetime NULL,
+    [DepartmentID] int NULL,
+    [SubDepartmentID] int NULL,
+    [PELNOVELContact] nvarchar(max) NULL,
+    [ContactType] nvarchar(max) NULL,
+    [iPadUser] nvarchar(max) NULL,
+    [ShowPasswords] bit NULL
+)
+GO
+CREATE TABLE [dbo].[PledgeCampaign] (
+    [PledgeCampaignID] int NULL,
+    [CampaignName] nvarchar(100) NULL,
+    [PledgeCampaignTypeID] int NULL,
+    [Descr] nvarchar(4000) NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Goal] float NULL,
+    [CampaignYear] int NULL,
+    [ChangedBy] nvarchar(50) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[PhoneType] (
+    [PhoneTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [PhoneType] nvarchar(50) NULL,
+    [PhoneTypeDescr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[DataView] (
@@ -1016,6 +944,84 @@ CREATE TABLE [dbo].[DataView] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [DefaultView] bit NULL
+)
+GO
+CREATE TABLE [dbo].[Affiliation] (
+    [AffCode] nvarchar(254) NULL,
+    [Descr] nvarchar(254) NULL,
+    [PublicDisplay] bit NULL,
+    [Icon] nvarchar(max) NULL,
+    [AffCodeTypeID] int NULL,
+    [IconText] nvarchar(max) NULL,
+    [IconURL] nvarchar(max) NULL,
+    [ListIsAvailableOnWebsite] bit NULL,
+    [IsAffinity] bit NULL,
+    [IsEntity] bit NULL,
+    [AffID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AffPro] (
+    [AffCode] nvarchar(254) NULL,
+    [ProfileID] int NULL,
+    [AffProID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileAddress] (
+    [ID] int NULL,
+    [ProfileID] int NULL,
+    [Address1] nvarchar(150) NULL,
+    [Address2] nvarchar(150) NULL,
+    [City] nvarchar(100) NULL,
+    [State] nvarchar(50) NULL,
+    [Zip] nvarchar(50) NULL,
+    [ZipExt] nvarchar(10) NULL,
+    [County] nvarchar(75) NULL,
+    [Country] nvarchar(75) NULL,
+    [AddressTypeID] int NULL,
+    [AddressType] nvarchar(100) NULL,
+    [ProfileDefault] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[Entity] (
+    [ProfileID] int NULL,
+    [EntityTypeID] int NULL,
+    [AffCode] nvarchar(max) NULL,
+    [NationalID] nvarchar(max) NULL,
+    [LogoURL] ntext NULL,
+    [Descr] ntext NULL,
+    [EntityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfilePhone] (
+    [ProfilePhoneID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [Phone] nvarchar(50) NULL,
+    [PhoneType] nvarchar(254) NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[MemberReferrals] (
+    [ReferralID] int NULL,
+    [ReferralType] nvarchar(100) NULL,
+    [UserName] nvarchar(100) NULL,
+    [ProfileID] int NULL,
+    [ReferralDate] datetime NULL,
+    [ReferralNotes] nvarchar(1000) NULL
+)
+GO
+CREATE TABLE [dbo].[ProjectType] (
+    [ProjectTypeID] int NULL,
+    [ProjectType] nvarchar(50) NULL,
+    [Descr] nvarchar(254) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[RevenueItemsOptional] (
@@ -1035,43 +1041,40 @@ CREATE TABLE [dbo].[RevenueItemsOptional] (
     [RebalanceAdjustmentTypeId] int NULL
 )
 GO
-CREATE TABLE [dbo].[Banners] (
-    [BannerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+CREATE TABLE [dbo].[Survey] (
+    [SurveyID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Title] nvarchar(254) NULL,
+    [Descr] varchar(max) NULL,
+    [IsOpen] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[SurveyQuestions] (
+    [SurveyID] int NULL,
+    [Question] ntext NULL,
+    [AnswerUI] nvarchar(max) NULL,
+    [AnswerOrder] int NULL,
+    [QuestionID] int NULL
+)
+GO
+CREATE TABLE [dbo].[SurveyAnswers] (
+    [AnswerID] int NULL,
+    [SurveyID] int NULL,
+    [QuestionID] int NULL,
     [ProfileID] int NULL,
-    [ImageURl] ntext NULL,
-    [NavigateURL] ntext NULL,
-    [AlternateText] ntext NULL,
-    [Keyword] nvarchar(max) NULL,
-    [DisplayStartDate] datetime NULL,
-    [DisplayEndDate] datetime NULL,
+    [Answer] varchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ChangedBY] nvarchar(max) NULL,
-    [Target] nvarchar(max) NULL,
-    [BannerName] nvarchar(max) NULL,
-    [BannerTypeID] int NULL,
-    [BannerFormat] nvarchar(max) NULL
+    [ResponseID] int NULL
 )
 GO
-CREATE TABLE [dbo].[AdjustmentType] (
-    [AdjustmentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [AdjustmentType] nvarchar(50) NULL,
+CREATE TABLE [dbo].[UserRoles] (
+    [Role] nvarchar(100) NULL,
     [Descr] nvarchar(254) NULL,
-    [GLAccountNum] nvarchar(50) NULL,
-    [NormalBalance] nvarchar(10) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [DebitAccount] nvarchar(max) NULL,
-    [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
-    [AccountingPackageID] int NULL,
-    [ReversingEntry] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WebServiceExternalUsers] (
-    [Username] nvarchar(max) NULL,
-    [PassKey] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [RoleID] int NULL
 )
 GO
 CREATE TABLE [dbo].[COM_CommunicationQueue] (
@@ -1107,9 +1110,250 @@ CREATE TABLE [dbo].[COM_SentLog] (
     [TotalRead] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[eCom_ItemAffCodes] (
-    [ECOM_itemid] int NULL,
+CREATE TABLE [dbo].[AdAgreementYear] (
+    [AgreementID] int NULL,
+    [Year] int NULL,
+    [Quota] float NULL,
+    [Target] float NULL,
+    [Recoup] nvarchar(max) NULL,
+    [Split_Client] float NULL,
+    [Split_Seller] float NULL,
+    [Breakeven] nvarchar(max) NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [AdAgreementYearID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaign] (
+    [AgreementID] int NULL,
+    [ProfileID] int NULL,
+    [SalesID] int NULL,
+    [AdCampaignTypeID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [Quota] float NULL,
+    [Target] float NULL,
+    [InitialInvestmentRecoup] float NULL,
+    [Split_Client] float NULL,
+    [Split_Seller] float NULL,
+    [AssignedTo] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Closed] bit NULL,
+    [WorkingWithProfileID] int NULL,
+    [Status] nvarchar(max) NULL,
+    [AdAgreementYearID] int NULL,
+    [PhaseID] int NULL,
+    [AdCampaignID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdCampaignAgreement] (
+    [ProfileID] int NULL,
+    [SalesID] int NULL,
+    [AgreementTypeID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [Quota] float NULL,
+    [Target] float NULL,
+    [InitialInvestmentRecoup] float NULL,
+    [Split_Client] float NULL,
+    [Split_Seller] float NULL,
+    [AssignedTo] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Closed] bit NULL,
+    [WorkingWithProfileID] int NULL,
+    [ContractDate] datetime NULL,
+    [ProjectID] int NULL,
+    [InvoiceMethod] int NULL,
+    [ClassID] int NULL,
+    [StatusID] int NULL,
+    [AdQuantityPerUnitType] int NULL,
+    [AgreementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AccountingPackages] (
+    [EntityID] int NULL,
+    [Name] nvarchar(max) NULL,
+    [UseQB] bit NULL,
+    [UseMDGP] bit NULL,
+    [QB_ApplicationDirectory] nvarchar(max) NULL,
+    [QB_CompanyFile] nvarchar(max) NULL,
+    [MDGP_ConnectionString] nvarchar(max) NULL,
+    [PackageType] int NULL,
+    [Intacct_CustomerID] nvarchar(max) NULL,
+    [Intacct_UserID] nvarchar(max) NULL,
+    [Intacct_Password] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [TaxItemNum] int NULL,
+    [PaymentTypeID] int NULL,
+    [AdjustmentTypeID] int NULL,
+    [QboToken] nvarchar(max) NULL,
+    [QboTokenSecret] nvarchar(max) NULL,
+    [QboCompanyId] nvarchar(max) NULL,
+    [AcquiredDate] nvarchar(max) NULL,
+    [AccountingPackageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Accounts] (
+    [AccountNum] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AccountingPackageID] int NULL,
+    [CheckBookID] int NULL,
+    [ExternalAccountId] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Active] bit NULL
+)
+GO
+CREATE TABLE [dbo].[AdAgreementClass] (
+    [Class] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ClassID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdAgreementType] (
+    [AgreementType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AgreementTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignItem] (
+    [AdCampaignID] int NULL,
+    [ItemNum] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Quantity] float NULL,
+    [Rate] money NULL,
+    [TaxPercent] float NULL,
+    [TaxFlatFee] money NULL,
+    [DefaultServicePeriodMonths] nvarchar(max) NULL,
+    [AdCampaignItemID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
+    [MemberContact] nvarchar(max) NULL,
+    [WaitingOnCreative] nvarchar(max) NULL,
+    [CreativeDevelopment] nvarchar(max) NULL,
+    [WaitingOnApproval] nvarchar(max) NULL,
+    [AdLive] nvarchar(max) NULL,
+    [WaitingOnTechSupport] nvarchar(max) NULL,
+    [DateCompleted] datetime NULL,
+    [CompletedBy] nvarchar(max) NULL,
+    [DateLastFollowedUp] datetime NULL,
+    [FollowUpCount] int NULL,
+    [Notes] nvarchar(max) NULL,
+    [OrderDetailsID] int NULL,
+    [Completed] bit NULL,
+    [OrderImplementationID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignPhase] (
+    [Phase] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [PhaseID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignType] (
+    [AdCampaignType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AdCampaignTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdUnitType] (
+    [AdUnitType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [Inactive] bit NULL,
+    [AdUnitTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdUnitTypeAvailability] (
+    [AgreementID] int NULL,
+    [AdUnitTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AddressType] (
+    [AddressType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [BillingDefault] nvarchar(max) NULL,
+    [MailingDefault] nvarchar(max) NULL,
+    [Public] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [AddressTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AffCodeType] (
+    [AffCodeType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [AffCodeTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Affiliation_Related] (
+    [AffID] int NULL,
+    [ParentAffID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityMemberType] (
+    [AffinityMemberType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AffinityMemberTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityType] (
+    [AffinityType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AffinityTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AlertAffCodes] (
+    [AlertID] int NULL,
     [AffCode] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AnnonymousWebInterestType] (
+    [InterestType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [InterestTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ArticleType] (
+    [ArticleType] nvarchar(max) NULL,
+    [ArticleTypeDescr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AssociationInfo] (
+    [OrgName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [LogoPath] nvarchar(max) NULL,
+    [Mission] datetime NULL,
+    [PayPalEmail] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Fax] nvarchar(max) NULL,
+    [TPNCode] nvarchar(max) NULL,
+    [Website] nvarchar(max) NULL,
+    [ReportLogoPath] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [AreasServed] nvarchar(max) NULL,
+    [FacebookURL] nvarchar(max) NULL,
+    [TwitterURL] nvarchar(max) NULL,
+    [TimeZoneID] int NULL,
+    [AssociationVerticalTypeId] int NULL,
+    [AssociationID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Audit] (
@@ -1120,31 +1364,1124 @@ CREATE TABLE [dbo].[Audit] (
     [AuditDate] datetime NULL,
     [UserNum] int NULL,
     [Notes] nvarchar(max) NULL,
-    [ProfileHTID] int NULL
+    [ProfileHTID] int NULL,
+    [AuditID] int NULL
 )
 GO
-CREATE TABLE [dbo].[InvoicePayments] (
-    [PaymentHeaderID] int NULL,
-    [InvoiceNumber] int NULL,
-    [InvoiceLineItemID] int NULL,
-    [AppliedFromUnappliedPaymentID] int NULL,
+CREATE TABLE [dbo].[AuditDetails] (
+    [AuditID] int NULL,
+    [FieldName] nvarchar(max) NULL,
+    [OldValue] nvarchar(max) NULL,
+    [NewValue] nvarchar(max) NULL,
+    [AuditDetailID] int NULL
+)
+GO
+CREATE TABLE [dbo].[BannerType] (
+    [BannerType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [BannerTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Batch] (
+    [BatchNum] int NULL,
+    [BatchYear] int NULL
+)
+GO
+CREATE TABLE [dbo].[Budget] (
+    [BudgetTypeID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Usernum] int NULL,
+    [ItemNum] int NULL,
     [ProfileID] int NULL,
+    [Month] int NULL,
+    [Year] int NULL,
+    [Quota] float NULL,
+    [Target] float NULL,
+    [Actual] float NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [BudgetID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[BudgetType] (
+    [BudgetType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [BudgetTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CC_ContactInfo] (
+    [Name] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [IsCCAddress] bit NULL,
+    [CC_TransactionID] int NULL,
+    [IsRefund] bit NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CC_CreditCardNum] nvarchar(max) NULL,
+    [CC_Contact] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[CC_Payment] (
+    [ProfileID] int NULL,
+    [PaymentHeaderID] int NULL,
     [PaymentDate] datetime NULL,
-    [ApplyDate] datetime NULL,
-    [PaymentTypeID] int NULL,
-    [PaymentType] nvarchar(max) NULL,
     [Amount] float NULL,
-    [Refno] nvarchar(max) NULL,
-    [CheckNum] nvarchar(max) NULL,
+    [CardType] nvarchar(max) NULL,
+    [CardNum] nvarchar(max) NULL,
+    [NameOnCard] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [PIN] nvarchar(max) NULL,
+    [PhoneNum] nvarchar(max) NULL,
+    [ValidThrough] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
+    [TransactionResult] nvarchar(max) NULL,
+    [Processed] bit NULL,
+    [CC_PaymentID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CC_RefundContactInfo] (
+    [Name] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [IsCCAddress] bit NULL,
+    [CC_TransactionID] int NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CC_Transaction] (
+    [TranDate] datetime NULL,
+    [CardType] nvarchar(max) NULL,
+    [ProcessMethod] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [Succeeded] nvarchar(max) NULL,
+    [Result] nvarchar(max) NULL,
+    [CardNumLast4Digits] nvarchar(max) NULL,
+    [IPAddress] nvarchar(max) NULL,
+    [ProcessedBy] nvarchar(max) NULL,
+    [CCGatewayID] int NULL,
+    [TransactionID] int NULL,
+    [AuthorizationCode] nvarchar(max) NULL,
+    [RefundRequired] nvarchar(max) NULL,
+    [RefundReason] datetime NULL,
+    [PaymentTransactionID] int NULL,
+    [PurchaseDescr] nvarchar(max) NULL,
+    [EventSignUpID] int NULL,
+    [WebInputResponseID] int NULL,
+    [ManuallyProcessed] nvarchar(max) NULL,
+    [RefundAttempts] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [Void] int NULL,
+    [BelbenixTransactionResponse] nvarchar(max) NULL,
+    [SubscriptionKey] nvarchar(max) NULL,
+    [CustomerProfileID] int NULL,
+    [CustomerPaymentProfileID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[COM_MessageAttachement] (
+    [MessageID] int NULL,
+    [AttachementPath] nvarchar(max) NULL,
+    [FileName] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ContentID] int NULL,
+    [AttachementID] int NULL
+)
+GO
+CREATE TABLE [dbo].[COM_MessageQueue] (
+    [EventID] int NULL,
+    [Subject] nvarchar(max) NULL,
+    [Message] nvarchar(max) NULL,
+    [SendFrom] nvarchar(max) NULL,
+    [DateAndTimeToSend] datetime NULL,
+    [MessageSent] bit NULL,
+    [DateAndTimeActuallySent] datetime NULL,
+    [SendConfirmationTo] nvarchar(max) NULL,
+    [HTML] nvarchar(max) NULL,
+    [Text] bit NULL,
+    [Priority] int NULL,
+    [QuantityOfMessagesSent] int NULL,
+    [QuantityOfEmailsSent] int NULL,
+    [QuantityOfFaxesSent] int NULL,
+    [QuantityOfMessagesReceived] int NULL,
+    [QuantityOfMessagesBad] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ALT_ReportName] nvarchar(max) NULL,
+    [ALT_FName] nvarchar(max) NULL,
+    [ALT_LName] nvarchar(max) NULL,
+    [ALT_Address1] nvarchar(max) NULL,
+    [ALT_Address2] nvarchar(max) NULL,
+    [ALT_City] nvarchar(max) NULL,
+    [ALT_State] nvarchar(max) NULL,
+    [ALT_Zip] nvarchar(max) NULL,
+    [ALT_Email] nvarchar(max) NULL,
+    [ALT_HomePhone] nvarchar(max) NULL,
+    [ALT_WorkPhone] nvarchar(max) NULL,
+    [ALT_Fax] nvarchar(max) NULL,
+    [ALT_Website] nvarchar(max) NULL,
+    [ALT_OpenInvoicesLink] nvarchar(max) NULL,
+    [ALT_PortalLoginLink] nvarchar(max) NULL,
+    [CommunicationRecordsCreated] bit NULL,
+    [CreateContact] nvarchar(max) NULL,
+    [ContactType] nvarchar(max) NULL,
+    [Contactee] nvarchar(max) NULL,
+    [SMTPServer] nvarchar(max) NULL,
+    [SelectSQL] nvarchar(max) NULL,
+    [IgnoreDoNotEmail] nvarchar(max) NULL,
+    [ReplaceGeneralInfoAndMainContactInfo] nvarchar(max) NULL,
+    [EliminateDupEmails] nvarchar(max) NULL,
+    [SendLocally] bit NULL,
+    [SendFromDisplayName] bit NULL,
+    [ALT_ExternalID] int NULL,
+    [ALT_CustomField] nvarchar(max) NULL,
+    [ALT_DuesAnchorMonth] int NULL,
+    [ALT_DuesAmount] money NULL,
+    [ALT_MembershipLevel] nvarchar(max) NULL,
+    [ALT_NoOfUnits] nvarchar(max) NULL,
+    [ALT_ProfileType] nvarchar(max) NULL,
+    [ALT_ManagementCompany] nvarchar(max) NULL,
+    [ALT_Owner] nvarchar(max) NULL,
+    [MessageID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CapWiz_ProfileReps] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [title] nvarchar(max) NULL,
+    [first_name] nvarchar(max) NULL,
+    [last_name] nvarchar(max) NULL,
+    [party] nvarchar(max) NULL,
+    [office] nvarchar(max) NULL,
+    [district] nvarchar(max) NULL,
+    [url] nvarchar(max) NULL,
+    [full_description] datetime NULL,
+    [seat_id] int NULL,
+    [RepType] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[capWiz_Profiles] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [subscription_status] nvarchar(max) NULL,
+    [federal_district] nvarchar(max) NULL,
+    [state_district_upper] nvarchar(max) NULL,
+    [state_district_lower] nvarchar(max) NULL,
+    [last_update] datetime NULL,
+    [state_district_lower2] nvarchar(max) NULL,
+    [state_district_lower3] nvarchar(max) NULL,
+    [federal_district_upper] nvarchar(max) NULL,
+    [federal_district_upper2] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CommitteeMeeting] (
+    [CommitteeID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Purpose] nvarchar(max) NULL,
+    [MeetingDate] datetime NULL,
+    [MeetingTime] datetime NULL,
+    [MeetingAgenda] nvarchar(max) NULL,
+    [MeetingMinutes] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [MeetingAddress1] nvarchar(max) NULL,
+    [MeetingAddress2] nvarchar(max) NULL,
+    [MeetingCity] nvarchar(max) NULL,
+    [MeetingState] nvarchar(max) NULL,
+    [MeetingZip] nvarchar(max) NULL,
+    [MeetingZipExt] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [MeetingID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CommitteeMeetingAttendee] (
+    [MeetingID] int NULL,
+    [CommitteeID] int NULL,
+    [ProfileID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [AttendeeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CommitteeType] (
+    [CommitteeType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ContactType] (
+    [ContactType] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[CostCenter] (
+    [Title] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [CostCenterID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CouponType] (
+    [CouponType] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [MembersOnly] bit NULL,
+    [Active] bit NULL,
+    [Expires] bit NULL,
+    [DirectoryIcon] datetime NULL,
+    [TemplateName] nvarchar(max) NULL,
+    [OrgLogo] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [AdminEmailAdd] nvarchar(max) NULL,
+    [ShowInDirectory] bit NULL,
+    [MaxCouponsPerProfile] nvarchar(max) NULL,
+    [CouponTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CUSTOMFIELDS] (
+    [Name] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DisplayType] nvarchar(max) NULL,
+    [DataType] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [CustomFieldID] int NULL,
+    [AvailableOnWebsite] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[CUSTOMFIELDVALUES] (
+    [CustomFieldID] int NULL,
+    [FieldValue] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[DashboardReports] (
+    [UserNum] int NULL,
+    [TabName] nvarchar(max) NULL,
+    [TabPosition] datetime NULL,
+    [ReportPath] nvarchar(max) NULL,
+    [IsWebPage] bit NULL,
+    [PassuserNum] int NULL,
+    [OpenInBrowser] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[dashboardSettings] (
+    [UserNum] int NULL,
+    [ShowMembershipDistributionByEmployeeCount] int NULL,
+    [MembershipDistributionByEmployeeCountDashboardTitle] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup1Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup2Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup3Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup4Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup5Value] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup1Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup2Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup3Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup4Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroup5Label] nvarchar(max) NULL,
+    [MembershipDistributionByEmployeeCountGroupOthersLabel] nvarchar(max) NULL,
+    [ShowReferralSummary] bit NULL,
+    [ReferralSummaryDashboardTitle] nvarchar(max) NULL,
+    [ReferralSummaryTopN] nvarchar(max) NULL,
+    [ReferralSummaryOthersGroupName] nvarchar(max) NULL,
+    [ReferralSummaryDataRefreshRate] money NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EmailAddressType] (
+    [Name] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [EmailAddressTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EntityDomains] (
+    [EntityID] int NULL,
+    [Domain] nvarchar(max) NULL,
+    [PathFromRootToEntityPagesFolder] nvarchar(max) NULL,
+    [DomainTypeID] int NULL,
+    [RedirectToDomain] nvarchar(max) NULL,
+    [AdvancedCMS] nvarchar(max) NULL,
+    [SettingBatch] nvarchar(max) NULL,
+    [EntityDomainID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EntityRelation] (
+    [EntityID] int NULL,
+    [ProfileID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EntityType] (
+    [EntityType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [EntityTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EVENTLISTHT] (
+    [EventType] nvarchar(max) NULL,
+    [EventDate] datetime NULL,
+    [EventEndDate] datetime NULL,
+    [EventTime] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Phone] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Location] nvarchar(max) NULL,
+    [EventName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [EndTime] nvarchar(max) NULL,
+    [SpecialRegistrationURL] nvarchar(max) NULL,
+    [RelatedWebsite] nvarchar(max) NULL,
+    [EventID] int NULL,
+    [Approved] bit NULL,
+    [Rejected] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventPriceAffCodes] (
+    [EventPriceID] int NULL,
+    [AffCode] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventPriceType] (
+    [EventPriceType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUps] (
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [FName] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [ReminderType] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Attendees] int NULL,
+    [OrgProfileID] int NULL,
+    [Paid] bit NULL,
+    [Attended] bit NULL,
+    [EventPriceID] int NULL,
+    [Amount] float NULL,
+    [OrgInd] bit NULL,
+    [OrgName] nvarchar(max) NULL,
+    [Quantity] float NULL,
+    [CC_NameOnCard] nvarchar(max) NULL,
+    [CC_BillingAddress] nvarchar(max) NULL,
+    [CC_City] nvarchar(max) NULL,
+    [CC_State] nvarchar(max) NULL,
+    [CC_Zip] nvarchar(max) NULL,
+    [CC_CardNumber] nvarchar(max) NULL,
+    [CC_SecurityCode] nvarchar(max) NULL,
+    [CC_MOnthExpire] int NULL,
+    [CC_YearExpire] int NULL,
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [PaymentOption] int NULL,
+    [Comp] bit NULL,
+    [DoNotInvoice] bit NULL,
+    [PaymentTypeID] int NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [Refno] nvarchar(max) NULL,
+    [SignUpDate] datetime NULL,
+    [Title] nvarchar(max) NULL,
+    [SurveyResponseID] int NULL,
+    [CommunicateWithProfileID] int NULL,
+    [Reviewed] bit NULL,
+    [RegistrationHeaderID] int NULL,
+    [Country] nvarchar(max) NULL,
+    [EventSignUpID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventSponsors] (
+    [ProfileID] int NULL,
+    [EventID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [SponsorMessage] nvarchar(max) NULL,
+    [SponsorLogoURL] nvarchar(max) NULL,
+    [SponsorWebsite] nvarchar(max) NULL,
+    [SponsorName] nvarchar(max) NULL,
+    [SponsorID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventTypes] (
+    [EventType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [IsPublic] bit NULL
+)
+GO
+CREATE TABLE [dbo].[HTMLTemplates] (
+    [HTMLTemplateTypeID] int NULL,
+    [HTML] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [Usernum] int NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[InvoiceLineItem] (
     [Posted] bit NULL,
     [DatePosted] datetime NULL,
-    [Batch_Creation] nvarchar(max) NULL,
+    [PostedBy] nvarchar(max) NULL,
     [Batch_Posting] nvarchar(max) NULL,
+    [InvoiceNum] int NULL,
+    [Item] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [UnitPrice] float NULL,
+    [Quantity] float NULL,
+    [BasePrice] float NULL,
+    [FlatFee] float NULL,
+    [Descr] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [Taxable] bit NULL,
+    [Options] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [SoldBy] int NULL,
+    [ApplyDate] datetime NULL,
+    [ServicePeriod_StartPeriod] datetime NULL,
+    [ServicePeriod_EndPeriod] datetime NULL,
+    [CommissionPercent] float NULL,
+    [CommissionAmount] float NULL,
+    [EventSignUpID] int NULL,
+    [BillingID] int NULL,
+    [PledgeID] int NULL,
+    [ProjectID] int NULL,
+    [eCommerceItemID] int NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [SalesID] int NULL,
+    [TaxAppliedToLineItemID] int NULL,
+    [LineItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [DoNotInvoice] bit NULL,
+    [EventID] int NULL,
+    [RevenueItems_ItemNum] int NULL,
+    [RevenueItems_ItemName] nvarchar(max) NULL,
+    [RevenueItems_Descr] nvarchar(max) NULL,
+    [RevenueItems_UnitPrice] money NULL,
+    [RevenueItems_Taxable] nvarchar(max) NULL,
+    [RevenueItems_BasePrice] money NULL,
+    [RevenueItems_FlatFee] money NULL,
+    [RevenueItems_GLAccountNum] int NULL,
+    [RevenueItems_NormalBalance] money NULL,
+    [RevenueItems_DuesType] bit NULL,
+    [RevenueItems_DateCreated] datetime NULL,
+    [RevenueItems_DateChanged] datetime NULL,
+    [RevenueItems_DeferredRevenue] bit NULL,
+    [RevenueItems_DebitAccount] int NULL,
+    [RevenueItems_CreditAccount] int NULL,
+    [RevenueItems_CashBasis] nvarchar(max) NULL,
+    [RevenueItems_TaxType] nvarchar(max) NULL,
+    [RevenueItems_TaxPercent] nvarchar(max) NULL,
+    [RevenueItems_TaxFlatAmount] money NULL,
+    [RevenueItems_Inactive] nvarchar(max) NULL,
+    [RevenueItems_Pledge] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Jobs] (
+    [UserNum] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Description] nvarchar(max) NULL,
+    [JobType] nvarchar(max) NULL,
+    [DeliveryType] nvarchar(max) NULL,
+    [DisplayType] nvarchar(max) NULL,
+    [SQL] nvarchar(max) NULL,
+    [ValidateSQL] bit NULL,
+    [Email] nvarchar(max) NULL,
+    [URL] nvarchar(max) NULL,
+    [Frequency] nvarchar(max) NULL,
+    [DayOfWeek] int NULL,
+    [DayOfMonth] int NULL,
+    [NoEndDate] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [Inactive] bit NULL,
+    [ShowSummary] bit NULL,
+    [CronSchedule] nvarchar(max) NULL,
+    [DataQueryID] int NULL,
+    [ReportPath] nvarchar(max) NULL,
+    [Subject] nvarchar(max) NULL,
+    [TimeZoneID] int NULL,
+    [CronSecond] nvarchar(max) NULL,
+    [CronMinute] nvarchar(max) NULL,
+    [CronHour] nvarchar(max) NULL,
+    [CronDayOfMonth] nvarchar(max) NULL,
+    [CronMonth] nvarchar(max) NULL,
+    [CronDayOfWeek] nvarchar(max) NULL,
+    [CronYear] nvarchar(max) NULL,
+    [mint_JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [JobID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ListingType] (
+    [ListingType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [CssClass_Listing] nvarchar(max) NULL,
+    [CssClass_Detail] nvarchar(max) NULL,
+    [ListingTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ConversationHeader] (
+    [ConversationDate] datetime NULL,
+    [Subject] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [LicenseKey] nvarchar(max) NULL,
+    [Closed] bit NULL,
+    [ConversationID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ConversationDetails] (
+    [ConversationID] int NULL,
+    [Name] nvarchar(max) NULL,
+    [Message] nvarchar(max) NULL,
+    [MessageDate] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[Member] (
+    [ProfileID] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Inactive] bit NULL
+)
+GO
+CREATE TABLE [dbo].[MemberActivity] (
+    [ProfileID] int NULL,
+    [ActivityTypeID] int NULL,
+    [ActivityType] nvarchar(max) NULL,
+    [ActivityDate] datetime NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [ExternalID] nvarchar(max) NULL,
+    [PrimaryEntity] bit NULL,
+    [Member] bit NULL,
+    [Prospect] bit NULL,
+    [Source] nvarchar(max) NULL,
+    [Status] nvarchar(max) NULL,
+    [MemberSince] datetime NULL,
+    [ActivityStartDate] datetime NULL,
+    [ActivityEndDate] datetime NULL,
+    [BillingID] int NULL,
+    [Inactive] bit NULL,
+    [DateInactive] datetime NULL,
+    [ActivityValue] nvarchar(max) NULL,
+    [ActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[MemberActivityType] (
+    [ActivityType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AddCode] nvarchar(max) NULL,
+    [DropCode] nvarchar(max) NULL,
+    [ChangeCode] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ActivityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[MemberDirectoryDescr] (
+    [DirectoryDescr] nvarchar(max) NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberGenBusInfo] (
+    [GenBusInfo] nvarchar(max) NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberProductsAndServices] (
+    [ProductsAndServices] nvarchar(max) NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberBusLocation] (
+    [BusLocation] datetime NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberBusDirections] (
+    [BusDirections] nvarchar(max) NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberGuaranteePolicy] (
+    [GuaranteePolicy] nvarchar(max) NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberPaymentAccepted] (
+    [PaymentAccepted] nvarchar(max) NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[MemberSource] (
+    [MemberSource] nvarchar(max) NULL,
+    [MemberSourceDescr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[MemberType] (
+    [MemberType] nvarchar(max) NULL,
+    [MemberTypeDescr] nvarchar(max) NULL,
+    [MemberIconBlue] nvarchar(max) NULL,
+    [MemberIconGreen] nvarchar(max) NULL,
+    [MemberIconPurple] nvarchar(max) NULL,
+    [MemberIconYellow] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[OrderDetailLineItemMapping] (
+    [OrderDetailsID] int NULL,
+    [LineItemID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[PaymentSource] (
     [PaymentSource] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Pledge] (
+    [PledgeCampaignID] int NULL,
+    [ProfileID] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [PledgeLevel] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [PledgeTotal] money NULL,
+    [PledgeYears] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [BillingCycle] nvarchar(max) NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL,
+    [PledgeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PledgeCampaignType] (
+    [PledgeCampaignType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [PledgeCampaignTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PledgeLevel] (
+    [PledgeLevel] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[BizLinkPreferences] (
+    [Font] nvarchar(max) NULL,
+    [BackColor] nvarchar(max) NULL,
+    [ForeColor] nvarchar(max) NULL,
+    [H1ForeColor] nvarchar(max) NULL,
+    [H1Font] nvarchar(max) NULL,
+    [H1BackColor] nvarchar(max) NULL,
+    [BorderColor] nvarchar(max) NULL,
+    [TableBackColor] nvarchar(max) NULL,
+    [UpdatedBy] datetime NULL,
+    [WelcomeMessage] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileNotes] (
+    [ProfileID] int NULL,
+    [Notes] nvarchar(max) NULL,
+    [noteid] int NULL
+)
+GO
+CREATE TABLE [dbo].[PROFILECUSTOMFIELDS] (
+    [CustomFieldID] int NULL,
+    [ProfileID] int NULL,
+    [FieldValue] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileRelations] (
+    [ProfileID] int NULL,
+    [RelProfileID] int NULL,
+    [RelationType] nvarchar(max) NULL,
+    [InvRelationType] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [MainContact] bit NULL,
+    [ReceivesCommunication] bit NULL,
+    [Title] nvarchar(max) NULL,
+    [RoleID] int NULL,
+    [RelationTypeID] int NULL,
+    [InvRelationTypeID] int NULL,
+    [BillingContact] bit NULL,
+    [RelationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ProfileURL] (
+    [URLTypeID] int NULL,
+    [ProfileID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ProfileURLID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileWidgets] (
+    [WidgetTypeID] int NULL,
+    [ProfileID] int NULL,
+    [Name] nvarchar(max) NULL,
+    [HTML] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [WidgetID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Project] (
+    [ProjectType] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [AssignedTo] int NULL,
+    [SoldBy] int NULL,
+    [ProjectName] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateDue] datetime NULL,
+    [Started] bit NULL,
+    [DateStarted] datetime NULL,
+    [Completed] bit NULL,
+    [DateCompleted] datetime NULL,
+    [NotesA] nvarchar(max) NULL,
+    [NotesB] nvarchar(max) NULL,
+    [NotesC] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL,
+    [Custom6] nvarchar(max) NULL,
+    [Custom7] nvarchar(max) NULL,
+    [Custom8] nvarchar(max) NULL,
+    [Custom9] nvarchar(max) NULL,
+    [Custom10] nvarchar(max) NULL,
+    [EventID] int NULL,
+    [EstimatedStartDate] datetime NULL,
+    [OriginalDateDue] datetime NULL,
+    [PublicStatus] nvarchar(max) NULL,
+    [MainContactProfileID] int NULL,
+    [InternalStatus] nvarchar(max) NULL,
+    [ProjectStatusID] int NULL,
+    [ProjectID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProjectStatus] (
+    [ProjectStatus] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ProjectStatusID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProjectTemplate] (
+    [ProjectType] nvarchar(max) NULL,
+    [ProjectTypeID] int NULL,
+    [TaskType] nvarchar(max) NULL,
+    [MustConfirm] bit NULL,
+    [Priority] int NULL,
+    [DateDueDays] datetime NULL,
+    [ReminderDateDays] datetime NULL,
+    [Descr] nvarchar(max) NULL,
+    [GlobalTask] int NULL,
+    [IsPublic] bit NULL,
+    [AssignedTo] int NULL,
+    [AssignedBy] int NULL,
+    [Notes] nvarchar(max) NULL,
+    [Hours] float NULL,
+    [HoursProjected] float NULL,
+    [Budget] float NULL,
+    [Actual] float NULL,
+    [MileStone] bit NULL,
+    [ParentTaskTemplateID] int NULL,
+    [DaysDueFromParentTaskClosed] int NULL,
+    [NotifyEmail] nvarchar(max) NULL,
+    [TemplateID] int NULL
+)
+GO
+CREATE TABLE [dbo].[RelationType] (
+    [RelationType] nvarchar(max) NULL,
+    [RelationDescr] nvarchar(max) NULL,
+    [InvRelationType] nvarchar(max) NULL,
+    [InvRelationDescr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [PrimaryRelation] datetime NULL,
+    [InvRelationTypeID] int NULL,
+    [ViewMembersOnly] nvarchar(max) NULL,
+    [IsPublic] bit NULL,
+    [RelationTypeId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[RestrictedFeatureAccessLog] (
+    [UserNum] int NULL,
+    [AccessDate] datetime NULL,
+    [FeatureName] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[RevenueItemTaxItems] (
+    [ItemNum] int NULL,
+    [TaxItemNum] int NULL
+)
+GO
+CREATE TABLE [dbo].[RoleSecurity] (
+    [UserRoleID] int NULL,
+    [AccessType] nvarchar(max) NULL,
+    [SecurityElement] nvarchar(max) NULL,
+    [RoleSecurityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[SalesOpportunity] (
+    [ProfileID] int NULL,
+    [Workingwithprofileid] int NULL,
+    [referredbyProfileId] int NULL,
+    [ItemNum] int NULL,
+    [Probability] nvarchar(max) NULL,
+    [EsitmatedClose] datetime NULL,
+    [EstimatedAmount] float NULL,
+    [Descr] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [Closed] bit NULL,
+    [closedDate] datetime NULL,
+    [Expired] bit NULL,
+    [ExpireDate] datetime NULL,
+    [ActualAmount] float NULL,
+    [Source] nvarchar(max) NULL,
+    [LostDate] datetime NULL,
+    [LostReason] nvarchar(max) NULL,
+    [Started] bit NULL,
+    [DateStarted] datetime NULL,
+    [DateCreated] datetime NULL,
+    [Datechanged] datetime NULL,
+    [Createdby] nvarchar(max) NULL,
+    [InitialPayment] float NULL,
+    [ProposalDescr] nvarchar(max) NULL,
+    [RenewalAmount] float NULL,
+    [AgreementDescr] nvarchar(max) NULL,
+    [LastChangedBy] nvarchar(max) NULL,
+    [ActualRenewalAmount] float NULL,
+    [Lost] bit NULL,
+    [LastChangeDate] datetime NULL,
+    [PaymentTerms] nvarchar(max) NULL,
+    [ProposalURL] nvarchar(max) NULL,
+    [AgreementURL] nvarchar(max) NULL,
+    [ProjectID] int NULL,
+    [SalesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ItemName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[SalesOpportunityHistory] (
+    [SalesID] int NULL,
+    [ProfileID] int NULL,
+    [WorkingWithProfileID] int NULL,
+    [ReferredByProfileID] int NULL,
+    [ItemNum] int NULL,
+    [Probability] nvarchar(max) NULL,
+    [EsitmatedClose] datetime NULL,
+    [EstimatedAmount] float NULL,
+    [Descr] nvarchar(max) NULL,
+    [AssignedTo] int NULL,
+    [Closed] bit NULL,
+    [ClosedDate] datetime NULL,
+    [Expired] bit NULL,
+    [ExpireDate] datetime NULL,
+    [ActualAmount] float NULL,
+    [Source] nvarchar(max) NULL,
+    [Lost] bit NULL,
+    [LostDate] datetime NULL,
+    [LostReason] nvarchar(max) NULL,
+    [Started] bit NULL,
+    [DateStarted] datetime NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Createdby] nvarchar(max) NULL,
+    [InitialPayment] float NULL,
+    [ProposalDescr] nvarchar(max) NULL,
+    [RenewalAmount] float NULL,
+    [AgreementDescr] nvarchar(max) NULL,
+    [LastChangeDate] datetime NULL,
+    [LastChangedBy] nvarchar(max) NULL,
+    [PaymentTerms] nvarchar(max) NULL,
+    [ProjectID] int NULL,
+    [ProposalURL] nvarchar(max) NULL,
+    [AgreementURL] nvarchar(max) NULL,
+    [DateInserted] datetime NULL,
+    [ActualRenewalAmount] float NULL,
+    [SalesHistoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[SalesOpportunityLostReason] (
+    [LostReason] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[SalesOpportunityProbability] (
+    [Probability] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[SalesOpportunitySource] (
+    [Source] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[StandardCategoryDescr] (
+    [StandardCategoryID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [Keywords] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[SubDepartment] (
+    [DepartmentID] int NULL,
+    [SubDepartment] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [SubDepartmentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[SurveyQuestionPickList] (
+    [SurveyID] int NULL,
+    [QuestionID] int NULL,
+    [Sequence] int NULL,
+    [Response] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[TasksUserTime] (
+    [TaskID] int NULL,
+    [Usernum] int NULL,
+    [Date] datetime NULL,
+    [Hours] float NULL,
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Transactions] (
+    [ApplyDate] datetime NULL,
+    [EntryDate] datetime NULL,
+    [DatePosted] datetime NULL,
+    [Account] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [LineItemID] int NULL,
+    [PaymentID] int NULL,
+    [PaymentHeaderID] int NULL,
+    [AdjustmentID] int NULL,
+    [UnappliedPaymentID] int NULL,
+    [OriginalTranCode] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [DebitAmount] float NULL,
+    [CreditAmount] float NULL,
+    [AccountingPackageID] int NULL,
+    [DefRevRecog] bit NULL,
+    [ClassType] nvarchar(max) NULL,
+    [TransactionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[URLType] (
+    [URLType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DefaultLogoType] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [URLTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[UnappliedPayments] (
+    [InvoiceNumber] int NULL,
+    [PaymentDate] datetime NULL,
+    [ProfileID] int NULL,
+    [PaymentTypeID] int NULL,
+    [PaymentType] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [Refno] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [CheckNum] nvarchar(max) NULL,
     [CC_CreditCardNum] nvarchar(max) NULL,
     [CC_ValidThrough] nvarchar(max) NULL,
     [CC_NameOnCard] nvarchar(max) NULL,
@@ -1156,38 +2493,209 @@ CREATE TABLE [dbo].[InvoicePayments] (
     [CC_BillingZipExt] nvarchar(max) NULL,
     [CC_PIN] nvarchar(max) NULL,
     [CC_PhoneNum] nvarchar(max) NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [ApplyDate] datetime NULL,
+    [AppliedToPaymentID] int NULL,
+    [Posted] bit NULL,
+    [DatePosted] datetime NULL,
     [PostedBy] nvarchar(max) NULL,
-    [PaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [PaymentSource] nvarchar(max) NULL,
+    [UnappliedPaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[CGIGoCast] (
-    [ProfileId] int NULL,
-    [Disabled] nvarchar(max) NULL
+CREATE TABLE [dbo].[UserRoleQuickTasks] (
+    [Role] nvarchar(max) NULL,
+    [QuickTask] nvarchar(max) NULL,
+    [UserRoleID] int NULL
 )
 GO
-CREATE TABLE [dbo].[EventFee] (
-    [EventID] int NULL,
-    [FeeType] nvarchar(max) NULL,
-    [FeeSubType] nvarchar(max) NULL,
-    [IsFlat] bit NULL,
-    [Amount] float NULL,
+CREATE TABLE [dbo].[VirtualURLs] (
+    [VirtualPath] nvarchar(max) NULL,
+    [ActualPath] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [Issue301Redirect] bit NULL,
+    [StandardVirtualURL] nvarchar(max) NULL,
+    [URLID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WC_Session] (
+    [UserNum] int NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [ComputerName] nvarchar(max) NULL,
+    [OSVersion] datetime NULL,
+    [WPFVersion] datetime NULL,
+    [StartFileVersion] datetime NULL,
+    [SessionID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WC_Session_Activity] (
+    [SessionID] int NULL,
+    [ActivityDate] datetime NULL,
+    [ActivityType] nvarchar(max) NULL,
+    [ActivityName] nvarchar(max) NULL,
+    [ReportPath] nvarchar(max) NULL,
+    [ModuleName] nvarchar(max) NULL,
+    [FunctionName] nvarchar(max) NULL,
+    [UniqueIDName] nvarchar(max) NULL,
+    [UniqueIDValue] nvarchar(max) NULL,
+    [SessionActivityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WebContent] (
+    [ContentTitle] nvarchar(max) NULL,
+    [ContentDescr] nvarchar(max) NULL,
+    [ContentFormat] nvarchar(max) NULL,
+    [FileType] nvarchar(max) NULL,
+    [ContentTypeID] int NULL,
+    [ContentFile] varbinary(max) NULL,
+    [HTML] ntext NULL,
+    [ReferralType] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [Expires] bit NULL,
+    [DateExpires] datetime NULL,
+    [Approved] bit NULL,
+    [ApprovedBy] int NULL,
+    [ApprovedDate] datetime NULL,
+    [RestrictForMembersOnly] bit NULL,
+    [RestrictForAffiliations] bit NULL,
+    [MenuText] nvarchar(max) NULL,
+    [MetaKeywords] nvarchar(max) NULL,
+    [MetaDescription] nvarchar(max) NULL,
+    [PageTitle] nvarchar(max) NULL,
+    [ContentDate] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [CreatedBy] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [ItemNum] int NULL
+    [RestrictedMessage] nvarchar(max) NULL,
+    [ShowRestrictedAsTeaser] bit NULL,
+    [NotifyEmail] nvarchar(max) NULL,
+    [StartDate] datetime NULL,
+    [SQL] nvarchar(max) NULL,
+    [SQLDirectExportType] nvarchar(max) NULL,
+    [Internal] bit NULL,
+    [RoleID] int NULL,
+    [ReportDirectExport] bit NULL,
+    [ReportDirectExportType] nvarchar(max) NULL,
+    [ContentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[AddressType] (
-    [AddressType] nvarchar(max) NULL,
+CREATE TABLE [dbo].[WebContentAffCodes] (
+    [ContentID] int NULL,
+    [AffCode] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentAnnonymousWebInterestTypes] (
+    [ContentID] int NULL,
+    [InterestTypeID] int NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentDataExportParameters] (
+    [ContentID] int NULL,
+    [ParameterName] nvarchar(max) NULL,
+    [ParameterDescr] nvarchar(max) NULL,
+    [DataType] nvarchar(max) NULL,
+    [PickListItems] nvarchar(max) NULL,
+    [PickListSQL] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentReportParameters] (
+    [ContentID] int NULL,
+    [ParameterName] nvarchar(max) NULL,
+    [ParameterValues] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentType] (
+    [ContentType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ContentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[WebMenu] (
+    [ParentMenuID] int NULL,
+    [MenuText] nvarchar(max) NULL,
+    [ImageURL] nvarchar(max) NULL,
+    [NavigateURL] nvarchar(max) NULL,
+    [PopOutImageURL] nvarchar(max) NULL,
+    [SeperatorImageURL] nvarchar(max) NULL,
+    [Hide] bit NULL,
+    [AutoCreateSubMenusFromContentTypeID] int NULL,
+    [SortIndex] nvarchar(max) NULL,
+    [NavigateURLTarget] nvarchar(max) NULL,
+    [ActualURL] nvarchar(max) NULL,
+    [Domain] nvarchar(max) NULL,
+    [ExternalLink] nvarchar(max) NULL,
+    [AdvancedCMS] nvarchar(max) NULL,
+    [VirtualPath] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [PageID] int NULL,
+    [MasterPageThemeName] nvarchar(max) NULL,
+    [MasterPageLayoutName] nvarchar(max) NULL,
+    [MasterPageCustomName] nvarchar(max) NULL,
+    [ContentID] int NULL,
+    [MenuID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[WidgetType] (
+    [WidgetType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [BillingDefault] nvarchar(max) NULL,
-    [MailingDefault] nvarchar(max) NULL,
-    [Public] nvarchar(max) NULL,
-    [AddressTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ChangedBy] nvarchar(max) NULL,
+    [WidgetTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[eCom_ItemOptions] (
+    [ItemID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [AddToPrice] float NULL,
+    [AddToShippingUnits] float NULL,
+    [AddToShippingPrice] float NULL,
+    [SortOrder] int NULL,
+    [ItemOptionTypeID] int NULL,
+    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[eCom_Categories] (
+    [ECOM_Category] nvarchar(max) NULL,
+    [ECOM_Desc] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ECOM_ParentCategoryID] int NULL,
+    [ECOM_CategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ECOM_ItemAffCodes] (
+    [ECOM_itemid] int NULL,
+    [AffCode] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[eCom_ItemOptionTypes] (
+    [ItemID] int NULL,
+    [OptionTypeID] int NULL,
+    [SortOrder] int NULL,
+    [Required] bit NULL,
+    [Title] nvarchar(max) NULL,
+    [ItemOptionTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ECom_ItemShippingTypes] (
+    [ItemID] int NULL,
+    [ShippingTypeID] int NULL,
+    [ShippingUnits] float NULL,
+    [FixedAmount] money NULL,
+    [Formula] nvarchar(max) NULL,
+    [VariableAmount] money NULL,
+    [ShippingUnitLabel] nvarchar(max) NULL,
+    [ItemShippingTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemType] (
@@ -1197,6 +2705,305 @@ CREATE TABLE [dbo].[eCom_ItemType] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [ECOM_ItemTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[eCOM_Items] (
+    [Inactive] bit NULL,
+    [ItemTypeID] int NULL,
+    [CategoryID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [SortOrder] int NULL,
+    [Price] float NULL,
+    [InfoURL] nvarchar(max) NULL,
+    [IconURL] nvarchar(max) NULL,
+    [ImageURL] nvarchar(max) NULL,
+    [ImageLink] nvarchar(max) NULL,
+    [SmallImageURL] nvarchar(max) NULL,
+    [SmallImageLink] nvarchar(max) NULL,
+    [SalesTax] bit NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [RestrictForMembersOnly] bit NULL,
+    [RestrictForAffiliations] bit NULL,
+    [Expires] bit NULL,
+    [StartDate] datetime NULL,
+    [EndDate] datetime NULL,
+    [ShowAsTeaserIfRestricted] bit NULL,
+    [TeaserMessage] nvarchar(max) NULL,
+    [RestrictedMessage] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [ShippingAllowDownload] bit NULL,
+    [ContentID] int NULL,
+    [DownloadAccessDays] int NULL,
+    [Keywords] nvarchar(max) NULL,
+    [ItemNum_SalesTax] int NULL,
+    [LimitedInventory] bit NULL,
+    [UnitOfMeasure] nvarchar(max) NULL,
+    [MinOrder] int NULL,
+    [ProfileID] int NULL,
+    [ItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[eCom_OptionType] (
+    [OptionType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [OptionTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[eCOM_ShippingType] (
+    [ShippingType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [ShippingTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[eCom_ItemInventory] (
+    [ItemID] int NULL,
+    [Quantity] float NULL,
+    [InventoryID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ReferralSummary] (
+    [ReferralType] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [ReferralDate] datetime NULL,
+    [FirstReferralDateTime] datetime NULL,
+    [LastReferralDateTime] datetime NULL,
+    [ReferralCount] int NULL,
+    [ContentID] int NULL,
+    [ListingID] int NULL,
+    [CouponID] int NULL,
+    [BCRequestID] int NULL,
+    [InquiryID] int NULL,
+    [EventID] int NULL,
+    [OKToShare] bit NULL,
+    [MembersOnly] bit NULL,
+    [ReferralNotes] nvarchar(max) NULL,
+    [UserName] nvarchar(max) NULL,
+    [PageName] nvarchar(max) NULL,
+    [ControlName] nvarchar(max) NULL,
+    [WebInputResponseID] int NULL,
+    [EntityID] int NULL,
+    [BannerID] int NULL,
+    [BotCount] int NULL,
+    [URL] nvarchar(max) NULL,
+    [RefURL] nvarchar(max) NULL,
+    [ReferralID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ReferralType] (
+    [ReferralType] nvarchar(max) NULL,
+    [ReferralTypeDescr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[CCGateways] (
+    [EntityID] int NULL,
+    [Name] nvarchar(max) NULL,
+    [GatewayTypeID] int NULL,
+    [AuthNet_APILogin] nvarchar(max) NULL,
+    [AuthNet_Password] nvarchar(max) NULL,
+    [AuthNet_APITranKey] nvarchar(max) NULL,
+    [TPN_VendorCode] nvarchar(max) NULL,
+    [TPN_Password] nvarchar(max) NULL,
+    [TPN_EncryptKey] nvarchar(max) NULL,
+    [PayPal_Username] nvarchar(max) NULL,
+    [PayPal_IP] nvarchar(max) NULL,
+    [AuthNet_ARB] bit NULL,
+    [AuthNet_eCheck] bit NULL,
+    [Beanstream_Username] nvarchar(max) NULL,
+    [Beanstream_Password] nvarchar(max) NULL,
+    [Beanstream_CAMerchantID] int NULL,
+    [Beanstream_USMerchantID] int NULL,
+    [Beanstream_ARBPasscode] nvarchar(max) NULL,
+    [Beanstream_ReportingPasscode] nvarchar(max) NULL,
+    [PayPoint_ApplicationID] nvarchar(max) NULL,
+    [PayPoint_SecurityKey] nvarchar(max) NULL,
+    [IsSandbox] bit NULL,
+    [CardConnectMerchId] nvarchar(max) NULL,
+    [CardConnectUsername] nvarchar(max) NULL,
+    [CardConnectPassword] nvarchar(max) NULL,
+    [CardConnectCoPilotUsername] nvarchar(max) NULL,
+    [CardConnectCoPilotPassword] nvarchar(max) NULL,
+    [CardConnectCoPilotClientId] nvarchar(max) NULL,
+    [CardConnectCoPilotClientSecret] nvarchar(max) NULL,
+    [CCGatewayID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ItemNum] int NULL
+)
+GO
+CREATE TABLE [dbo].[CapWiz_ProfileActions] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [action_date] datetime NULL,
+    [recipient_full] nvarchar(max) NULL,
+    [alert] nvarchar(max) NULL,
+    [subject] nvarchar(max) NULL,
+    [intended_delivery_method] nvarchar(max) NULL,
+    [actual_delivery_method] nvarchar(max) NULL,
+    [delivery_status] nvarchar(max) NULL,
+    [alert_id] int NULL,
+    [message_id] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_ProfileMessages] (
+    [ProfileID] int NULL,
+    [date_sent] datetime NULL,
+    [subject] nvarchar(max) NULL,
+    [delivery_status] nvarchar(max) NULL,
+    [message_id] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_Actions] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [action_date] datetime NULL,
+    [event_id] int NULL,
+    [recipient_full] nvarchar(max) NULL,
+    [alert] nvarchar(max) NULL,
+    [subject] nvarchar(max) NULL,
+    [intended_delivery_method] nvarchar(max) NULL,
+    [actual_delivery_method] nvarchar(max) NULL,
+    [delivery_status] nvarchar(max) NULL,
+    [alert_id] int NULL,
+    [message_id] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_Messages] (
+    [ProfileID] int NULL,
+    [capwiz_id] int NULL,
+    [date_sent] datetime NULL,
+    [event_id] int NULL,
+    [subject] nvarchar(max) NULL,
+    [delivery_status] nvarchar(max) NULL,
+    [message_id] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Checkbooks] (
+    [CheckbookName] nvarchar(max) NULL,
+    [BankID] int NULL,
+    [BankAccountNumber] nvarchar(max) NULL,
+    [MDGPCheckbookID] nvarchar(max) NULL,
+    [CheckbookID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[WebMenuStyle] (
+    [FontName] nvarchar(max) NULL,
+    [FontBold] bit NULL,
+    [FontItalic] bit NULL,
+    [FontUnderline] bit NULL,
+    [FontSize] int NULL,
+    [ForeColor] nvarchar(max) NULL,
+    [BackColor] nvarchar(max) NULL,
+    [BorderColor] nvarchar(max) NULL,
+    [BorderStyle] nvarchar(max) NULL,
+    [BorderWidth] int NULL,
+    [Height] int NULL,
+    [Width] int NULL,
+    [DissapearAfter] int NULL,
+    [BottomSeperatorImageURL] nvarchar(max) NULL,
+    [TopSeperatorImageURL] nvarchar(max) NULL,
+    [PopOutImageURL] nvarchar(max) NULL,
+    [EnableDefaultPopOutImage] bit NULL,
+    [HorizontalOffSet] int NULL,
+    [VerticalOffSet] int NULL,
+    [HoverStyleBackColor] nvarchar(max) NULL,
+    [HoverStyleBorderColor] nvarchar(max) NULL,
+    [HoverStyleBorderStyle] nvarchar(max) NULL,
+    [HoverStyleBorderWidth] int NULL,
+    [HoverStyleFontName] nvarchar(max) NULL,
+    [HoverStyleFontBold] bit NULL,
+    [HoverStyleFontItalic] bit NULL,
+    [HoverStyleFontUnderline] bit NULL,
+    [HoverStyleFontSize] int NULL,
+    [HoverStyleForeColor] nvarchar(max) NULL,
+    [HoverStyleHeight] int NULL,
+    [HoverStyleWidth] int NULL,
+    [MenuStyleBackColor] nvarchar(max) NULL,
+    [MenuStyleBorderColor] nvarchar(max) NULL,
+    [MenuStyleBorderStyle] nvarchar(max) NULL,
+    [MenuStyleBorderWidth] int NULL,
+    [MenuStyleFontName] nvarchar(max) NULL,
+    [MenuStyleFontBold] bit NULL,
+    [MenuStyleFontItalic] bit NULL,
+    [MenuStyleFontUnderline] bit NULL,
+    [MenuStyleFontSize] int NULL,
+    [MenuStyleForeColor] nvarchar(max) NULL,
+    [MenuStyleHeight] int NULL,
+    [MenuStyleWidth] int NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[BenefitType] (
+    [Name] nvarchar(max) NULL,
+    [Value] nvarchar(max) NULL,
+    [IsEventBenefit] bit NULL,
+    [Id] int NULL
+)
+GO
+CREATE TABLE [dbo].[UsersLoggedIn] (
+    [UserName] nvarchar(max) NULL,
+    [UserNum] int NULL,
+    [LoggedInAt] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ConversionHeader] (
+    [StartDate] datetime NULL,
+    [CustomerID] int NULL,
+    [ConversionType] nvarchar(max) NULL,
+    [Username] nvarchar(max) NULL,
+    [TargetDatabase] nvarchar(max) NULL,
+    [EndDate] datetime NULL,
+    [TotalSize] int NULL,
+    [ConversionHeaderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ARB] (
+    [SubscriptionKey] nvarchar(max) NULL,
+    [Last4Digits] nvarchar(max) NULL,
+    [CCType] nvarchar(max) NULL,
+    [PaymentTypeID] int NULL,
+    [ProfileID] int NULL,
+    [Inactive] bit NULL,
+    [CC_ContactInfoID] int NULL,
+    [AmountPerCycle] float NULL,
+    [ARBID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AdCampaignOrderDetails] (
+    [OrderID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [ItemNum] int NULL,
+    [Category] nvarchar(max) NULL,
+    [Quantity] float NULL,
+    [Rate] float NULL,
+    [LineItemID] int NULL,
+    [AdCampaignItemID] int NULL,
+    [ServicePeriod_StartPeriod] datetime NULL,
+    [ServicePeriod_EndPeriod] datetime NULL,
+    [BillingCycle] nvarchar(max) NULL,
+    [BannerID] int NULL,
+    [ListingID] int NULL,
+    [Completed] bit NULL,
+    [CompletedBy] int NULL,
+    [DateCompleted] datetime NULL,
+    [BillingID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [Comp] bit NULL,
+    [CompReason] nvarchar(max) NULL,
+    [Override_AmountInvoiced] float NULL,
+    [Override_AmountPaid] float NULL,
+    [Cancelled] bit NULL,
+    [DateCancelled] datetime NULL,
+    [AdUnitTypeID] int NULL,
+    [OrderPackageID] int NULL,
+    [OrderDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrder] (
@@ -1243,157 +3050,27 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [AdContactEmail] nvarchar(max) NULL,
     [Status] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
-    [AssignedTo] int NULL
-)
-GO
-CREATE TABLE [dbo].[Jobs] (
-    [UserNum] int NULL,
-    [Title] nvarchar(max) NULL,
-    [Description] nvarchar(max) NULL,
-    [JobType] nvarchar(max) NULL,
-    [DeliveryType] nvarchar(max) NULL,
-    [DisplayType] nvarchar(max) NULL,
-    [SQL] nvarchar(max) NULL,
-    [ValidateSQL] bit NULL,
-    [Email] nvarchar(max) NULL,
-    [URL] nvarchar(max) NULL,
-    [Frequency] nvarchar(max) NULL,
-    [DayOfWeek] int NULL,
-    [DayOfMonth] int NULL,
-    [NoEndDate] bit NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [Inactive] bit NULL,
-    [ShowSummary] bit NULL,
-    [CronSchedule] nvarchar(max) NULL,
-    [DataQueryID] int NULL,
-    [ReportPath] nvarchar(max) NULL,
-    [Subject] nvarchar(max) NULL,
-    [TimeZoneID] int NULL,
-    [CronSecond] nvarchar(max) NULL,
-    [CronMinute] nvarchar(max) NULL,
-    [CronHour] nvarchar(max) NULL,
-    [CronDayOfMonth] nvarchar(max) NULL,
-    [CronMonth] nvarchar(max) NULL,
-    [CronDayOfWeek] nvarchar(max) NULL,
-    [CronYear] nvarchar(max) NULL,
-    [mint_JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [JobID] int NULL
-)
-GO
-CREATE TABLE [dbo].[PE_GlobalControlproperties] (
-    [ControlType] nvarchar(max) NULL,
-    [ControlName] nvarchar(max) NULL,
-    [PropertyType] nvarchar(max) NULL,
-    [PropertyValue] nvarchar(max) NULL,
-    [PropertyValue_LargeText] nvarchar(max) NULL,
-    [PropertyName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[InvoiceLineItemEventFee] (
-    [InvoiceLineItemId] int NULL,
-    [EventFeeId] int NULL,
-    [InvoiceLineItemEventFeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AffCodeType] (
-    [AffCodeType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
     [AssignedTo] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [AffCodeTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [OrderID] int NULL
 )
 GO
-CREATE TABLE [dbo].[PromoCode] (
+CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
     [Name] nvarchar(max) NULL,
-    [Code] nvarchar(max) NULL,
-    [DiscountType] int NULL,
-    [Discount] float NULL,
-    [MaxUses] int NULL,
-    [StartsNow] bit NULL,
-    [Expires] bit NULL,
-    [StartDate] datetime NULL,
-    [StartTime] nvarchar(max) NULL,
-    [EndDate] datetime NULL,
-    [EndTime] nvarchar(max) NULL,
-    [PromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [WebPage] nvarchar(max) NULL,
+    [BusinessDirectory] nvarchar(max) NULL,
+    [HomePage] nvarchar(max) NULL,
+    [Industry] nvarchar(max) NULL,
+    [Category] nvarchar(max) NULL,
+    [AdCampaignOrderPackageTemplateID] int NULL
 )
 GO
-CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
-    [ProfileId] int NULL,
-    [PropertyTypeId] int NULL,
-    [PropertyClassTypeId] int NULL,
-    [HousingTypeId] int NULL,
-    [HousingCategoryTypeId] int NULL,
-    [LocationClassTypeId] int NULL,
-    [YearBuilt] int NULL,
-    [Size] int NULL,
-    [NumberOfUnits] int NULL,
-    [NumberOfBuildings] int NULL,
-    [DistrictNationalCongressional] nvarchar(max) NULL,
-    [DistrictStateHouse] nvarchar(max) NULL,
-    [DistrictStateSenate] nvarchar(max) NULL,
-    [Lease] nvarchar(max) NULL,
-    [LeaseStartDate] datetime NULL,
-    [LeaseEndDate] datetime NULL,
-    [LeaseContact] int NULL,
-    [LeaseContactName] nvarchar(max) NULL,
-    [LeaseContactPhone] nvarchar(max) NULL,
-    [HousingCategoryAffordable] bit NULL,
-    [HousingCategoryCorporate] bit NULL,
-    [HousingCategoryStudent] bit NULL,
-    [HousingCategoryConventional] bit NULL,
-    [HousingCategoryMixedUse] bit NULL,
-    [HousingCategoryMilitary] bit NULL,
-    [HousingCategoryTaxCredit] bit NULL,
-    [HousingCategorySenior] bit NULL,
-    [HousingCategoryOther] bit NULL,
-    [HousingCategoryOtherValue] nvarchar(max) NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[GatewayType] (
-    [GatewayTypeName] nvarchar(max) NULL,
-    [GatewayTypeNumber] int NULL,
-    [Inactive] bit NULL
-)
-GO
-CREATE TABLE [dbo].[ProfileRelations] (
-    [ProfileID] int NULL,
-    [RelProfileID] int NULL,
-    [RelationTypeID] int NULL,
-    [InvRelationTypeID] int NULL,
-    [RelationType] nvarchar(max) NULL,
-    [InvRelationType] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [MainContact] bit NULL,
-    [ReceivesCommunication] bit NULL,
-    [Title] nvarchar(max) NULL,
-    [BillingContact] bit NULL,
-    [RoleID] int NULL,
-    [RelationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[BannerType] (
-    [BannerType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [BannerTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdProfileAttributes] (
-    [Status] nvarchar(max) NULL,
-    [Hot] nvarchar(max) NULL,
+CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
     [Notes] nvarchar(max) NULL,
-    [ProfileID] int NULL,
-    [AdProfileAttributesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdjustmentTypePromoCode] (
-    [AdjustmentTypeID] int NULL,
-    [PromoCodeID] int NULL
+    [StatusID] int NULL,
+    [Action] datetime NULL,
+    [OrderID] int NULL,
+    [RenewalOrderID] int NULL,
+    [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderStatus] (
@@ -1406,33 +3083,59 @@ CREATE TABLE [dbo].[AdCampaignOrderStatus] (
     [OrderStatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[eCom_CartItem] (
-    [CartId] int NULL,
-    [eComItemId] int NULL,
-    [Quantity] float NULL,
-    [Price] float NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[AdProfileAttributes] (
+    [Status] nvarchar(max) NULL,
+    [Hot] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [AdProfileAttributesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[Reports] (
-    [Title] nvarchar(max) NULL,
+CREATE TABLE [dbo].[AdProfileMapping] (
+    [CorpProfileID] int NULL,
+    [ClientProfileID] int NULL,
+    [ChamberProfileID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdjustmentTypePromoCode] (
+    [AdjustmentTypeID] int NULL,
+    [PromoCodeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CE_CreditType] (
+    [CECreditType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [FileName] nvarchar(max) NULL,
+    [AccreditationCycleMonths] nvarchar(max) NULL,
     [DateChanged] datetime NULL,
+    [DateCreated] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [LocationURL] nvarchar(max) NULL,
-    [HelpLink] nvarchar(max) NULL,
-    [ThumbnailURL] nvarchar(max) NULL,
-    [IconURL] nvarchar(max) NULL,
-    [TopReport] bit NULL,
-    [ShowMetaData] bit NULL,
-    [SortPrefix] nvarchar(max) NULL,
-    [CurrentMenuText] nvarchar(max) NULL,
-    [CodeMenuName] nvarchar(max) NULL,
-    [HideForSyvaTixCore] bit NULL,
-    [HideForSyvaTixUnify] bit NULL,
-    [HideForSyvaTixAccelerate] bit NULL
+    [CECreditTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_Officials] (
+    [officialId] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [first_name] nvarchar(max) NULL,
+    [last_name] nvarchar(max) NULL,
+    [party] nvarchar(max) NULL,
+    [office] nvarchar(max) NULL,
+    [district] nvarchar(max) NULL,
+    [url] nvarchar(max) NULL,
+    [full_description] nvarchar(max) NULL,
+    [seat_id] nvarchar(max) NULL,
+    [RepType] nvarchar(max) NULL,
+    [rank] nvarchar(max) NULL,
+    [term] nvarchar(max) NULL,
+    [ChamberLabel] nvarchar(max) NULL,
+    [photoUrl] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CapWiz_ProfileOfficials] (
+    [officialId] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CapWiz_RepOffices] (
@@ -1446,6 +3149,212 @@ CREATE TABLE [dbo].[CapWiz_RepOffices] (
     [street2] nvarchar(max) NULL,
     [officeType] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[CategoryLog] (
+    [CategoryID] int NULL,
+    [SubCategoryID] int NULL,
+    [DisplayDate] datetime NULL,
+    [TotalListed] nvarchar(max) NULL,
+    [MembersOnly] bit NULL,
+    [Source] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ListingCategoryEntity] (
+    [CategoryID] int NULL,
+    [EntityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CertificationActivity] (
+    [ProfileCertificationTypeID] int NULL,
+    [ProfileId] int NULL,
+    [ActivityType] nvarchar(max) NULL,
+    [ActivityDate] datetime NULL,
+    [CECreditTypeID] int NULL,
+    [CEUs] nvarchar(max) NULL,
+    [CertificationActivitySourceID] int NULL,
+    [EventAttendeeID] int NULL,
+    [IRSProgramNumber] nvarchar(max) NULL,
+    [CertificationActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ClassType] (
+    [ClassType] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ClassTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ConfigSettings] (
+    [SettingGroup] nvarchar(max) NULL,
+    [SettingName] nvarchar(max) NULL,
+    [SettingValue] nvarchar(max) NULL,
+    [SettingBatch] nvarchar(max) NULL,
+    [SettingSubBatch] nvarchar(max) NULL,
+    [SettingValue_Large] nvarchar(max) NULL,
+    [SettingSubGroup] nvarchar(max) NULL,
+    [SettingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ConversionDetails] (
+    [ConversionHeaderID] int NULL,
+    [Message] nvarchar(max) NULL,
+    [DateTimeStamp] datetime NULL,
+    [ConversionDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[AdtempContacts] (
+    [Notes] nvarchar(max) NULL,
+    [ClientProfileID] int NULL,
+    [ChamberProfileID] int NULL,
+    [UserNum] int NULL,
+    [ContactDate] datetime NULL,
+    [Status] nvarchar(max) NULL,
+    [Hot] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[DataQuery] (
+    [UserNum] int NULL,
+    [Name] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [SQL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [XMLDefinition] datetime NULL,
+    [IsRawSQL] bit NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ViewNames] (
+    [ParentViewNameID] int NULL,
+    [OriginalName] nvarchar(max) NULL,
+    [ReplacementName] nvarchar(max) NULL,
+    [Hide] bit NULL,
+    [TableName] nvarchar(max) NULL,
+    [ColumnName] nvarchar(max) NULL,
+    [ViewNameID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [VerticalTypeId] int NULL
+)
+GO
+CREATE TABLE [dbo].[Department] (
+    [DepartmentCode] nvarchar(max) NULL,
+    [DepartmentDescr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [DepartmentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[DirectorySearches] (
+    [SearchGroupID] int NULL,
+    [SearchedFor] nvarchar(max) NULL,
+    [Result] nvarchar(max) NULL,
+    [CategoryID] int NULL,
+    [SubCategoryID] int NULL,
+    [SearchDate] datetime NULL,
+    [MembersOnly] bit NULL,
+    [Source] nvarchar(max) NULL,
+    [IPAddress] nvarchar(max) NULL,
+    [ReferringURL] nvarchar(max) NULL,
+    [EntityID] int NULL,
+    [ListingID] int NULL,
+    [SearchGroupGUID] int NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[eCom_ItemTypeCustomField] (
+    [Name] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [DataType] nvarchar(max) NULL,
+    [Searchable] bit NULL,
+    [ShowOnListPages] bit NULL,
+    [ShowOnDetailPage] bit NULL,
+    [ItemTypeCustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegFieldAvailValues] (
+    [EventCustomRegFieldID] int NULL,
+    [Value] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [UnitsAvailable] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegFieldAvailValuesCreditType] (
+    [EventCustomRegFieldAvailValuesID] int NULL,
+    [CECreditTypeID] int NULL,
+    [Credits] float NULL,
+    [IRSProgramNumber] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegField] (
+    [EventID] int NULL,
+    [DataType] nvarchar(max) NULL,
+    [UIControlType] nvarchar(max) NULL,
+    [FieldName] nvarchar(max) NULL,
+    [Visible] int NULL,
+    [Required] int NULL,
+    [StaffOnly] bit NULL,
+    [DisplayOrder] int NULL,
+    [AvailValues] nvarchar(max) NULL,
+    [EventPriceID] int NULL,
+    [Descr] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[EventFee] (
+    [EventID] int NULL,
+    [FeeType] nvarchar(max) NULL,
+    [FeeSubType] nvarchar(max) NULL,
+    [IsFlat] bit NULL,
+    [Amount] float NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [CreatedBy] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [ItemNum] int NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventPricePromoCode] (
+    [EventPriceID] int NULL,
+    [EventPromoCodeID] int NULL,
+    [Enabled] bit NULL
+)
+GO
+CREATE TABLE [dbo].[GatewayType] (
+    [GatewayTypeName] nvarchar(max) NULL,
+    [GatewayTypeNumber] int NULL,
+    [Inactive] bit NULL,
+    [GatewayTypeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[GridState] (
+    [UserNum] int NULL,
+    [FormName] nvarchar(max) NULL,
+    [GridName] nvarchar(max) NULL,
+    [FieldName] nvarchar(max) NULL,
+    [VisibleIndex] nvarchar(max) NULL,
+    [Height] int NULL,
+    [Width] int NULL,
+    [SortColumn] nvarchar(max) NULL,
+    [SortDirection] datetime NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[InformzListsAffCodes] (
+    [AffCode] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[InvoiceLineItemEventFee] (
+    [InvoiceLineItemId] int NULL,
+    [EventFeeId] int NULL,
+    [InvoiceLineItemEventFeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Invoice] (
@@ -1508,682 +3417,110 @@ CREATE TABLE [dbo].[Invoice] (
     [120] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[CCGateways] (
-    [EntityID] int NULL,
-    [Name] nvarchar(max) NULL,
-    [GatewayTypeID] int NULL,
-    [AuthNet_APILogin] nvarchar(max) NULL,
-    [AuthNet_Password] nvarchar(max) NULL,
-    [AuthNet_APITranKey] nvarchar(max) NULL,
-    [TPN_VendorCode] nvarchar(max) NULL,
-    [TPN_Password] nvarchar(max) NULL,
-    [TPN_EncryptKey] nvarchar(max) NULL,
-    [PayPal_Username] nvarchar(max) NULL,
-    [PayPal_IP] nvarchar(max) NULL,
-    [AuthNet_ARB] bit NULL,
-    [AuthNet_eCheck] bit NULL,
-    [Beanstream_Username] nvarchar(max) NULL,
-    [Beanstream_Password] nvarchar(max) NULL,
-    [Beanstream_CAMerchantID] int NULL,
-    [Beanstream_USMerchantID] int NULL,
-    [Beanstream_ARBPasscode] nvarchar(max) NULL,
-    [Beanstream_ReportingPasscode] nvarchar(max) NULL,
-    [PayPoint_ApplicationID] nvarchar(max) NULL,
-    [PayPoint_SecurityKey] nvarchar(max) NULL,
-    [IsSandbox] bit NULL,
-    [CardConnectMerchId] nvarchar(max) NULL,
-    [CardConnectUsername] nvarchar(max) NULL,
-    [CardConnectPassword] nvarchar(max) NULL,
-    [CardConnectCoPilotUsername] nvarchar(max) NULL,
-    [CardConnectCoPilotPassword] nvarchar(max) NULL,
-    [CardConnectCoPilotClientId] nvarchar(max) NULL,
-    [CardConnectCoPilotClientSecret] nvarchar(max) NULL,
-    [CCGatewayID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[SalesOpportunity] (
+CREATE TABLE [dbo].[InvoicePayments] (
+    [PaymentHeaderID] int NULL,
+    [InvoiceNumber] int NULL,
+    [InvoiceLineItemID] int NULL,
+    [AppliedFromUnappliedPaymentID] int NULL,
     [ProfileID] int NULL,
-    [WorkingWithProfileID] int NULL,
-    [ReferredByProfileID] int NULL,
-    [ItemNum] int NULL,
-    [Probability] nvarchar(max) NULL,
-    [EsitmatedClose] datetime NULL,
-    [EstimatedAmount] float NULL,
-    [Descr] nvarchar(max) NULL,
-    [AssignedTo] int NULL,
-    [Closed] bit NULL,
-    [ClosedDate] datetime NULL,
-    [Expired] bit NULL,
-    [ExpireDate] datetime NULL,
-    [ActualAmount] float NULL,
-    [Source] nvarchar(max) NULL,
-    [Lost] bit NULL,
-    [LostDate] datetime NULL,
-    [LostReason] nvarchar(max) NULL,
-    [Started] bit NULL,
-    [DateStarted] datetime NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [CreatedBy] nvarchar(max) NULL,
-    [LastChangedBy] nvarchar(max) NULL,
-    [LastChangeDate] datetime NULL,
-    [InitialPayment] float NULL,
-    [ProposalDescr] nvarchar(max) NULL,
-    [RenewalAmount] float NULL,
-    [AgreementDescr] nvarchar(max) NULL,
-    [PaymentTerms] nvarchar(max) NULL,
-    [ProposalURL] nvarchar(max) NULL,
-    [AgreementURL] nvarchar(max) NULL,
-    [ProjectID] int NULL,
-    [ActualRenewalAmount] float NULL,
-    [SalesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ItemName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdUnitType] (
-    [AdUnitType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [Inactive] bit NULL,
-    [AdUnitTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdCampaign] (
-    [AgreementID] int NULL,
-    [ProfileID] int NULL,
-    [SalesID] int NULL,
-    [AdCampaignTypeID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [Quota] float NULL,
-    [Target] float NULL,
-    [InitialInvestmentRecoup] float NULL,
-    [Split_Client] float NULL,
-    [Split_Seller] float NULL,
-    [AssignedTo] int NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [Closed] bit NULL,
-    [WorkingWithProfileID] int NULL,
-    [Status] nvarchar(max) NULL,
-    [AdAgreementYearID] int NULL,
-    [PhaseID] int NULL,
-    [AdCampaignID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[TasksUserTime] (
-    [TaskID] int NULL,
-    [Usernum] int NULL,
-    [Date] datetime NULL,
-    [Hours] float NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_Officials] (
-    [officialId] nvarchar(max) NULL,
-    [title] nvarchar(max) NULL,
-    [first_name] nvarchar(max) NULL,
-    [last_name] nvarchar(max) NULL,
-    [party] nvarchar(max) NULL,
-    [office] nvarchar(max) NULL,
-    [district] nvarchar(max) NULL,
-    [url] nvarchar(max) NULL,
-    [full_description] nvarchar(max) NULL,
-    [seat_id] nvarchar(max) NULL,
-    [RepType] nvarchar(max) NULL,
-    [rank] nvarchar(max) NULL,
-    [term] nvarchar(max) NULL,
-    [ChamberLabel] nvarchar(max) NULL,
-    [photoUrl] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_ProfileType_ManagementCompany] (
-    [ProfileId] int NULL,
-    [TotalUnitsInPortfolio] int NULL,
-    [TotalUnitsInPortfolioOverridden] bit NULL,
-    [VELVETIXId] nvarchar(max) NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ClassType] (
-    [ClassType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ClassTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_OptionType] (
-    [OptionType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [OptionTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Accounts] (
-    [AccountNum] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [AccountingPackageID] int NULL,
-    [CheckbookID] int NULL,
-    [ExternalAccountId] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ReportTag] (
-    [Tag] nvarchar(max) NULL,
-    [ReportTagID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ARB] (
-    [SubscriptionKey] nvarchar(max) NULL,
-    [Last4Digits] nvarchar(max) NULL,
-    [CCType] nvarchar(max) NULL,
+    [PaymentDate] datetime NULL,
+    [ApplyDate] datetime NULL,
     [PaymentTypeID] int NULL,
-    [ProfileID] int NULL,
-    [Inactive] bit NULL,
-    [CC_ContactInfoID] int NULL,
-    [AmountPerCycle] float NULL
-)
-GO
-CREATE TABLE [dbo].[Member] (
-    [ProfileID] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [Inactive] bit NULL
-)
-GO
-CREATE TABLE [dbo].[SalesOpportunityHistory] (
-    [SalesID] int NULL,
-    [ProfileID] int NULL,
-    [WorkingWithProfileID] int NULL,
-    [ReferredByProfileID] int NULL,
-    [ItemNum] int NULL,
-    [Probability] nvarchar(max) NULL,
-    [EsitmatedClose] datetime NULL,
-    [EstimatedAmount] float NULL,
-    [Descr] nvarchar(max) NULL,
-    [AssignedTo] int NULL,
-    [Closed] bit NULL,
-    [ClosedDate] datetime NULL,
-    [Expired] bit NULL,
-    [ExpireDate] datetime NULL,
-    [ActualAmount] float NULL,
-    [Source] nvarchar(max) NULL,
-    [Lost] bit NULL,
-    [LostDate] datetime NULL,
-    [LostReason] nvarchar(max) NULL,
-    [Started] bit NULL,
-    [DateStarted] datetime NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [CreatedBy] nvarchar(max) NULL,
-    [LastChangedBy] nvarchar(max) NULL,
-    [LastChangeDate] datetime NULL,
-    [InitialPayment] float NULL,
-    [ProposalDescr] nvarchar(max) NULL,
-    [RenewalAmount] float NULL,
-    [AgreementDescr] nvarchar(max) NULL,
-    [PaymentTerms] nvarchar(max) NULL,
-    [ProposalURL] nvarchar(max) NULL,
-    [AgreementURL] nvarchar(max) NULL,
-    [ProjectID] int NULL,
-    [DateInserted] datetime NULL,
-    [ActualRenewalAmount] float NULL,
-    [SalesHistoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ListingCategoryEntity] (
-    [CategoryID] int NULL,
-    [EntityID] int NULL
-)
-GO
-CREATE TABLE [dbo].[WC_Session_Activity] (
-    [SessionID] int NULL,
-    [ActivityDate] datetime NULL,
-    [ActivityType] nvarchar(max) NULL,
-    [ActivityName] nvarchar(max) NULL,
-    [ReportPath] nvarchar(max) NULL,
-    [ModuleName] nvarchar(max) NULL,
-    [FunctionName] nvarchar(max) NULL,
-    [UniqueIDName] nvarchar(max) NULL,
-    [UniqueIDValue] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_OwnerStatusType] (
-    [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[PE_Pages] (
-    [VirtualPath] nvarchar(max) NULL,
-    [PageID] int NULL
-)
-GO
-CREATE TABLE [dbo].[eCom_CartItemOption] (
-    [CartItemId] int NULL,
-    [OptionTypeId] int NULL,
-    [OptionTypeTitle] nvarchar(max) NULL,
-    [OptionId] int NULL,
-    [OptionTitle] nvarchar(max) NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventPricePromoCode] (
-    [EventPriceID] int NULL,
-    [EventPromoCodeID] int NULL,
-    [Enabled] bit NULL
-)
-GO
-CREATE TABLE [dbo].[CertificationActivity] (
-    [ProfileCertificationTypeID] int NULL,
-    [ProfileId] int NULL,
-    [ActivityType] nvarchar(max) NULL,
-    [ActivityDate] datetime NULL,
-    [CECreditTypeID] int NULL,
-    [CEUs] nvarchar(max) NULL,
-    [CertificationActivitySourceID] int NULL,
-    [EventAttendeeID] int NULL,
-    [IRSProgramNumber] nvarchar(max) NULL,
-    [CertificationActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_ShippingType] (
-    [ShippingType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ItemNum] int NULL,
-    [ShippingTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[eCom_ItemOptions] (
-    [ItemID] int NULL,
-    [ItemOptionTypeID] int NULL,
-    [Title] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [AddToPrice] float NULL,
-    [AddToShippingUnits] float NULL,
-    [AddToShippingPrice] float NULL,
-    [SortOrder] int NULL,
-    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[BudgetType] (
-    [BudgetType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
+    [PaymentType] nvarchar(max) NULL,
+    [Amount] float NULL,
+    [Refno] nvarchar(max) NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [BudgetTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [Posted] bit NULL,
+    [DatePosted] datetime NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [Batch_Posting] nvarchar(max) NULL,
+    [PaymentSource] nvarchar(max) NULL,
+    [CC_CreditCardNum] nvarchar(max) NULL,
+    [CC_ValidThrough] nvarchar(max) NULL,
+    [CC_NameOnCard] nvarchar(max) NULL,
+    [CC_BillingAddress1] nvarchar(max) NULL,
+    [CC_BillingAddress2] nvarchar(max) NULL,
+    [CC_BillingCity] nvarchar(max) NULL,
+    [CC_BillingState] nvarchar(max) NULL,
+    [CC_BillingZip] nvarchar(max) NULL,
+    [CC_BillingZipExt] nvarchar(max) NULL,
+    [CC_PIN] nvarchar(max) NULL,
+    [CC_PhoneNum] nvarchar(max) NULL,
+    [PostedBy] nvarchar(max) NULL,
+    [PaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[JobApplication] (
+    [JobListingID] int NULL,
+    [ProfileID] int NULL,
+    [ReferringProfileID] nvarchar(max) NULL,
+    [ResumeContentID] int NULL,
+    [ResumeURL] nvarchar(max) NULL,
+    [Experience] nvarchar(max) NULL,
+    [Education] nvarchar(max) NULL,
+    [AreaOfStudy] nvarchar(max) NULL,
+    [EducationLevel] nvarchar(max) NULL,
+    [OtherInfo] nvarchar(max) NULL,
+    [Status] nvarchar(max) NULL,
+    [Salary] nvarchar(max) NULL,
+    [HireDate] datetime NULL,
+    [ReleaseDate] datetime NULL,
+    [Active] bit NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ChangedDate] datetime NULL,
+    [ApplicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[JobListing] (
+    [ProfileID] int NULL,
+    [EntityID] int NULL,
+    [PositionTitle] nvarchar(max) NULL,
+    [NumberOfOpenings] nvarchar(max) NULL,
+    [PositionType] nvarchar(max) NULL,
+    [Category] nvarchar(max) NULL,
+    [CategoryID] int NULL,
+    [Benefits] nvarchar(max) NULL,
+    [PositionStartDate] datetime NULL,
+    [Duties] nvarchar(max) NULL,
+    [ExperienceRequired] nvarchar(max) NULL,
+    [WageSalary] nvarchar(max) NULL,
+    [WageSalaryFrequency] nvarchar(max) NULL,
+    [Commitment] nvarchar(max) NULL,
+    [Hours] float NULL,
+    [HowToApply] nvarchar(max) NULL,
+    [CustomRegistrationURL] nvarchar(max) NULL,
+    [Directions] nvarchar(max) NULL,
+    [PostingStartDate] datetime NULL,
+    [PostingEndDate] datetime NULL,
+    [InvoiceNum] int NULL,
+    [HideEmployer] bit NULL,
+    [Active] bit NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ChangedDate] datetime NULL,
+    [RelatedProfileIdOverride] nvarchar(max) NULL,
+    [JobListingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Jobs_ReportParamValues] (
+    [JobID] int NULL,
+    [ParameterName] nvarchar(max) NULL,
+    [ParameterType] nvarchar(max) NULL,
+    [DiscreteOrRangeType] nvarchar(max) NULL,
+    [ParameterValueDiscrete] nvarchar(max) NULL,
+    [ParameterValueRangeStart] nvarchar(max) NULL,
+    [ParameterValueRangeEnd] nvarchar(max) NULL,
+    [AnchorDate] datetime NULL,
+    [UseRelativeDates] datetime NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[MailChimpListsAffCodes] (
     [AffCode] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AccountingPackages] (
-    [EntityID] int NULL,
-    [Name] nvarchar(max) NULL,
-    [PackageType] int NULL,
-    [QB_ApplicationDirectory] nvarchar(max) NULL,
-    [QB_CompanyFile] nvarchar(max) NULL,
-    [MDGP_ConnectionString] nvarchar(max) NULL,
-    [Intacct_CustomerID] nvarchar(max) NULL,
-    [Intacct_UserID] nvarchar(max) NULL,
-    [Intacct_Password] nvarchar(max) NULL,
-    [QboToken] nvarchar(max) NULL,
-    [QboTokenSecret] nvarchar(max) NULL,
-    [AcquiredDate] nvarchar(max) NULL,
-    [QboCompanyId] nvarchar(max) NULL,
-    [UseQB] bit NULL,
-    [UseMDGP] bit NULL,
-    [ItemNum] int NULL,
-    [TaxItemNum] int NULL,
-    [PaymentTypeID] int NULL,
-    [AdjustmentTypeID] int NULL,
-    [AccountingPackageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[RelationType] (
-    [RelationType] nvarchar(max) NULL,
-    [RelationDescr] nvarchar(max) NULL,
-    [InvRelationTypeId] int NULL,
-    [InvRelationType] nvarchar(max) NULL,
-    [InvRelationDescr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [PrimaryRelation] datetime NULL,
-    [ViewMembersOnly] nvarchar(max) NULL,
-    [IsPublic] bit NULL,
-    [RelationTypeId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ContactType] (
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ContactType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_ProfileActions] (
-    [ProfileID] int NULL,
-    [capwiz_id] int NULL,
-    [action_date] datetime NULL,
-    [recipient_full] nvarchar(max) NULL,
-    [alert] nvarchar(max) NULL,
-    [subject] nvarchar(max) NULL,
-    [intended_delivery_method] nvarchar(max) NULL,
-    [actual_delivery_method] nvarchar(max) NULL,
-    [delivery_status] nvarchar(max) NULL,
-    [alert_id] int NULL,
-    [message_id] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
-    [Notes] nvarchar(max) NULL,
-    [StatusID] int NULL,
-    [Action] datetime NULL,
-    [OrderID] int NULL,
-    [RenewalOrderID] int NULL,
-    [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[TaskType] (
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [FontColor] nvarchar(max) NULL,
-    [BackColor] nvarchar(max) NULL,
-    [CostCenterID] int NULL,
-    [Inactive] bit NULL,
-    [TaskType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventCustomRegFieldAvailValuesCreditType] (
-    [EventCustomRegFieldAvailValuesID] int NULL,
-    [CECreditTypeID] int NULL,
-    [Credits] float NULL,
-    [IRSProgramNumber] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CapWiz_ProfileOfficials] (
-    [officialId] nvarchar(max) NULL,
-    [ProfileID] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_ProfileMessages] (
-    [ProfileID] int NULL,
-    [date_sent] datetime NULL,
-    [subject] nvarchar(max) NULL,
-    [delivery_status] nvarchar(max) NULL,
-    [message_id] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_HousingType] (
-    [Name] nvarchar(max) NULL,
-    [Description] nvarchar(max) NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[SubDepartment] (
-    [DepartmentID] int NULL,
-    [SubDepartment] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [SubDepartmentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[MemberActivityType] (
-    [ActivityType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [AddCode] nvarchar(max) NULL,
-    [DropCode] nvarchar(max) NULL,
-    [ChangeCode] nvarchar(max) NULL,
-    [ActivityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[WebMenu] (
-    [ParentMenuID] int NULL,
-    [MenuText] nvarchar(max) NULL,
-    [ImageURL] nvarchar(max) NULL,
-    [NavigateURL] nvarchar(max) NULL,
-    [PopOutImageURL] nvarchar(max) NULL,
-    [SeperatorImageURL] nvarchar(max) NULL,
-    [Hide] bit NULL,
-    [AutoCreateSubMenusFromContentTypeID] int NULL,
-    [SortIndex] nvarchar(max) NULL,
-    [NavigateURLTarget] nvarchar(max) NULL,
-    [ActualURL] nvarchar(max) NULL,
-    [Domain] nvarchar(max) NULL,
-    [ExternalLink] nvarchar(max) NULL,
-    [AdvancedCMS] nvarchar(max) NULL,
-    [VirtualPath] nvarchar(max) NULL,
-    [EntityID] int NULL,
-    [PageID] int NULL,
-    [MasterPageThemeName] nvarchar(max) NULL,
-    [MasterPageLayoutName] nvarchar(max) NULL,
-    [MasterPageCustomName] nvarchar(max) NULL,
-    [ContentID] int NULL,
-    [MenuID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ProfileType] (
-    [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [IsLocked] bit NULL,
-    [AssociationVerticalId] int NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_Items] (
-    [Inactive] bit NULL,
-    [ItemTypeID] int NULL,
-    [CategoryID] int NULL,
-    [Title] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [SortOrder] int NULL,
-    [Price] float NULL,
-    [InfoURL] nvarchar(max) NULL,
-    [IconURL] nvarchar(max) NULL,
-    [ImageURL] nvarchar(max) NULL,
-    [ImageLink] nvarchar(max) NULL,
-    [SmallImageURL] nvarchar(max) NULL,
-    [SmallImageLink] nvarchar(max) NULL,
-    [SalesTax] bit NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [RestrictForMembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
-    [Expires] bit NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [ShowAsTeaserIfRestricted] bit NULL,
-    [TeaserMessage] nvarchar(max) NULL,
-    [RestrictedMessage] nvarchar(max) NULL,
-    [ItemNum] int NULL,
-    [ItemNum_SalesTax] int NULL,
-    [ShippingAllowDownload] bit NULL,
-    [ContentID] int NULL,
-    [DownloadAccessDays] int NULL,
-    [Keywords] nvarchar(max) NULL,
-    [LimitedInventory] bit NULL,
-    [UNitOfMeasure] nvarchar(max) NULL,
-    [MinOrder] int NULL,
-    [ProfileID] int NULL,
-    [ItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
-    [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Department] (
-    [DepartmentCode] nvarchar(max) NULL,
-    [DepartmentDescr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [DepartmentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_HousingCategoryType] (
-    [Name] nvarchar(max) NULL,
-    [Description] nvarchar(max) NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdCampaignOrderDetails] (
-    [OrderID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [ItemNum] int NULL,
-    [Category] nvarchar(max) NULL,
-    [Quantity] float NULL,
-    [Rate] float NULL,
-    [LineItemID] int NULL,
-    [AdCampaignItemID] int NULL,
-    [ServicePeriod_StartPeriod] datetime NULL,
-    [ServicePeriod_EndPeriod] datetime NULL,
-    [BillingCycle] nvarchar(max) NULL,
-    [BannerID] int NULL,
-    [ListingID] int NULL,
-    [Completed] bit NULL,
-    [CompletedBy] int NULL,
-    [DateCompleted] datetime NULL,
-    [BillingID] int NULL,
-    [URL] nvarchar(max) NULL,
-    [Comp] bit NULL,
-    [CompReason] nvarchar(max) NULL,
-    [Override_AmountInvoiced] float NULL,
-    [Override_AmountPaid] float NULL,
-    [Cancelled] bit NULL,
-    [DateCancelled] datetime NULL,
-    [AdUnitTypeID] int NULL,
-    [OrderPackageID] int NULL,
-    [OrderDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[MemberActivity] (
-    [ProfileID] int NULL,
-    [ActivityTypeID] int NULL,
-    [ActivityType] nvarchar(max) NULL,
-    [ActivityDate] datetime NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [EntityID] int NULL,
-    [ExternalID] nvarchar(max) NULL,
-    [PrimaryEntity] bit NULL,
-    [Member] bit NULL,
-    [Prospect] bit NULL,
-    [Source] nvarchar(max) NULL,
-    [Status] nvarchar(max) NULL,
-    [MemberSince] datetime NULL,
-    [ActivityStartDate] datetime NULL,
-    [ActivityEndDate] datetime NULL,
-    [BillingID] int NULL,
-    [Inactive] bit NULL,
-    [DateInactive] datetime NULL,
-    [ActivityValue] nvarchar(max) NULL,
-    [ActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ProfileCustomFields] (
-    [CustomFieldID] int NULL,
-    [ProfileID] int NULL,
-    [FieldValue] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ConfigSettings] (
-    [SettingGroup] nvarchar(max) NULL,
-    [SettingName] nvarchar(max) NULL,
-    [SettingValue] nvarchar(max) NULL,
-    [SettingBatch] nvarchar(max) NULL,
-    [SettingSubBatch] nvarchar(max) NULL,
-    [SettingValue_Large] nvarchar(max) NULL,
-    [SettingSubGroup] nvarchar(max) NULL,
-    [SettingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[DirectorySearches] (
-    [SearchGroupID] int NULL,
-    [SearchedFor] nvarchar(max) NULL,
-    [Result] nvarchar(max) NULL,
-    [CategoryID] int NULL,
-    [SubCategoryID] int NULL,
-    [SearchDate] datetime NULL,
-    [MembersOnly] bit NULL,
-    [Source] nvarchar(max) NULL,
-    [IPAddress] nvarchar(max) NULL,
-    [ReferringURL] nvarchar(max) NULL,
-    [EntityID] int NULL,
-    [ListingID] int NULL,
-    [SearchGroupGUID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberType] (
-    [MemberType] nvarchar(max) NULL,
-    [MemberTypeDescr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [MemberIconBlue] nvarchar(max) NULL,
-    [MemberIconGreen] nvarchar(max) NULL,
-    [MemberIconPurple] nvarchar(max) NULL,
-    [MemberIconYellow] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CE_CreditType] (
-    [CECreditType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [AccreditationCycleMonths] nvarchar(max) NULL,
-    [DateChanged] datetime NULL,
-    [DateCreated] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [CECreditTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[PE_LayoutContainers] (
-    [PageID] int NULL,
-    [LayoutContainerName] nvarchar(max) NULL,
-    [LayoutContainerDescription] datetime NULL,
-    [LayoutDirectory] nvarchar(max) NULL,
-    [LayoutFileName] nvarchar(max) NULL,
-    [LayoutDescription] datetime NULL,
-    [LayoutDisplayName] nvarchar(max) NULL,
-    [Pending] nvarchar(max) NULL,
-    [Approved] bit NULL,
-    [PendingBy] nvarchar(max) NULL,
-    [ApprovedBy] int NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateChanged] datetime NULL,
-    [DateApproved] datetime NULL,
-    [LayoutContainerID] int NULL
-)
-GO
-CREATE TABLE [dbo].[CapWiz_Messages] (
-    [ProfileID] int NULL,
-    [capwiz_id] int NULL,
-    [date_sent] datetime NULL,
-    [event_id] int NULL,
-    [subject] nvarchar(max) NULL,
-    [delivery_status] nvarchar(max) NULL,
-    [message_id] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ReportCategoryTags] (
-    [ReportID] int NULL,
-    [ReportTagID] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PDITActionBoard] (
@@ -2199,73 +3536,180 @@ CREATE TABLE [dbo].[PDITActionBoard] (
     [DateCreated] datetime NULL,
     [DateUpdated] datetime NULL,
     [ParentActionBoardID] int NULL,
-    [Action] datetime NULL
+    [Action] datetime NULL,
+    [PDITActionBoardID] int NULL
 )
 GO
-CREATE TABLE [dbo].[InvoiceLineItem] (
-    [Posted] bit NULL,
-    [DatePosted] datetime NULL,
-    [PostedBy] nvarchar(max) NULL,
-    [Batch_Posting] nvarchar(max) NULL,
-    [InvoiceNum] int NULL,
-    [Item] nvarchar(max) NULL,
-    [ItemNum] int NULL,
-    [UnitPrice] float NULL,
-    [Quantity] float NULL,
-    [BasePrice] float NULL,
-    [FlatFee] float NULL,
-    [Descr] nvarchar(max) NULL,
-    [Amount] float NULL,
-    [Taxable] bit NULL,
-    [Options] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
+CREATE TABLE [dbo].[PE_ControlProperties] (
+    [ControlID] int NULL,
+    [PropertyName] nvarchar(max) NULL,
+    [DisplayName] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [PropertyType] nvarchar(max) NULL,
+    [PropertyValue] nvarchar(max) NULL,
+    [PropertyValue_LargeText] nvarchar(max) NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [SoldBy] int NULL,
-    [ApplyDate] datetime NULL,
-    [ServicePeriod_StartPeriod] datetime NULL,
-    [ServicePeriod_EndPeriod] datetime NULL,
-    [CommissionPercent] float NULL,
-    [CommissionAmount] float NULL,
-    [EventSignUpID] int NULL,
-    [BillingID] int NULL,
-    [PledgeID] int NULL,
-    [ProjectID] int NULL,
-    [eCommerceItemID] int NULL,
-    [Batch_Creation] nvarchar(max) NULL,
-    [SalesID] int NULL,
-    [TaxAppliedToLineItemID] int NULL,
-    [LineItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [RevenueItems_ItemNum] int NULL,
-    [RevenueItems_ItemName] nvarchar(max) NULL,
-    [RevenueItems_Descr] nvarchar(max) NULL,
-    [RevenueItems_UnitPrice] money NULL,
-    [RevenueItems_Taxable] nvarchar(max) NULL,
-    [RevenueItems_BasePrice] money NULL,
-    [RevenueItems_FlatFee] money NULL,
-    [RevenueItems_GLAccountNum] int NULL,
-    [RevenueItems_NormalBalance] money NULL,
-    [RevenueItems_DuesType] bit NULL,
-    [RevenueItems_DateCreated] datetime NULL,
-    [RevenueItems_DateChanged] datetime NULL,
-    [RevenueItems_DeferredRevenue] bit NULL,
-    [RevenueItems_DebitAccount] int NULL,
-    [RevenueItems_CreditAccount] int NULL,
-    [RevenueItems_CashBasis] nvarchar(max) NULL,
-    [RevenueItems_TaxType] nvarchar(max) NULL,
-    [RevenueItems_TaxPercent] nvarchar(max) NULL,
-    [RevenueItems_TaxFlatAmount] money NULL,
-    [RevenueItems_Inactive] nvarchar(max) NULL,
-    [RevenueItems_Pledge] nvarchar(max) NULL
+    [LayoutContainerID] int NULL,
+    [PageID] int NULL,
+    [PropertyID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PE_Controls] (
+    [PageID] int NULL,
+    [LayoutContainerID] int NULL,
+    [ControlName] nvarchar(max) NULL,
+    [DisplayName] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [ControlType] nvarchar(max) NULL,
+    [ControlID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PE_GlobalControlproperties] (
+    [ControlType] nvarchar(max) NULL,
+    [ControlName] nvarchar(max) NULL,
+    [PropertyType] nvarchar(max) NULL,
+    [PropertyValue] nvarchar(max) NULL,
+    [PropertyValue_LargeText] nvarchar(max) NULL,
+    [PropertyName] nvarchar(max) NULL,
+    [ID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PE_LayoutContainers] (
+    [PageID] int NULL,
+    [LayoutContainerName] nvarchar(max) NULL,
+    [LayoutContainerDescription] datetime NULL,
+    [LayoutDirectory] nvarchar(max) NULL,
+    [LayoutFileName] nvarchar(max) NULL,
+    [LayoutDescription] datetime NULL,
+    [LayoutDisplayName] nvarchar(max) NULL,
+    [Pending] nvarchar(max) NULL,
+    [Approved] bit NULL,
+    [PendingBy] nvarchar(max) NULL,
+    [ApprovedBy] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [DateApproved] datetime NULL,
+    [LayoutContainerID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PE_Pages] (
+    [VirtualPath] nvarchar(max) NULL,
+    [PageID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileEmailAddress] (
+    [ProfileID] int NULL,
+    [EmailAddress] nvarchar(max) NULL,
+    [EmailAddressTypeID] int NULL,
+    [IsPrimary] int NULL
+)
+GO
+CREATE TABLE [dbo].[CGIGoCast] (
+    [ProfileId] int NULL,
+    [Disabled] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileType] (
+    [Name] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [IsLocked] bit NULL,
+    [AssociationVerticalId] int NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AssociationVerticalTypeId] int NULL
+)
+GO
+CREATE TABLE [dbo].[PromoCode] (
+    [Name] nvarchar(max) NULL,
+    [Code] nvarchar(max) NULL,
+    [DiscountType] int NULL,
+    [Discount] float NULL,
+    [MaxUses] int NULL,
+    [StartsNow] bit NULL,
+    [Expires] bit NULL,
+    [StartDate] datetime NULL,
+    [StartTime] nvarchar(max) NULL,
+    [EndDate] datetime NULL,
+    [EndTime] nvarchar(max) NULL,
+    [PromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[ReportCategoryTags] (
+    [ReportID] int NULL,
+    [ReportTagID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[Reports] (
+    [Title] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [FileName] nvarchar(max) NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [LocationURL] nvarchar(max) NULL,
+    [HelpLink] nvarchar(max) NULL,
+    [ThumbnailURL] nvarchar(max) NULL,
+    [IconURL] nvarchar(max) NULL,
+    [TopReport] bit NULL,
+    [ShowMetaData] bit NULL,
+    [SortPrefix] nvarchar(max) NULL,
+    [CurrentMenuText] nvarchar(max) NULL,
+    [CodeMenuName] nvarchar(max) NULL,
+    [HideForSyvaTixCore] bit NULL,
+    [HideForSyvaTixUnify] bit NULL,
+    [HideForSyvaTixAccelerate] bit NULL,
+    [ReportID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ReportTag] (
+    [Tag] nvarchar(max) NULL,
+    [ReportTagID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[RevenueGroup] (
+    [RevenueGroup] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [RevenueGroupID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[SocialMedia] (
+    [SocialMediaTypeID] int NULL,
+    [ProfileID] int NULL,
+    [ListingID] int NULL,
+    [AffID] int NULL,
+    [EventID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [ApiKey] nvarchar(max) NULL,
+    [AccountID] nvarchar(max) NULL,
+    [UserImage1] nvarchar(max) NULL,
+    [UserImage2] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateUpdated] datetime NULL,
+    [AddedBy] nvarchar(max) NULL,
+    [UpdatedBy] nvarchar(max) NULL,
+    [Active] bit NULL,
+    [SocialMediaID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[TaskType] (
+    [Descr] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [FontColor] nvarchar(max) NULL,
+    [BackColor] nvarchar(max) NULL,
+    [CostCenterID] int NULL,
+    [Inactive] bit NULL,
+    [TaskType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Adjustments] (
     [adjustmentdate] datetime NULL,
     [applydate] datetime NULL,
     [descr] nvarchar(max) NULL,
-    [profileid] int NULL,
-    [invoicenum] int NULL,
-    [invoicelineitemid] int NULL,
     [adjustmenttypeid] int NULL,
     [adjustmenttype] nvarchar(max) NULL,
     [datecreated] datetime NULL,
@@ -2275,68 +3719,119 @@ CREATE TABLE [dbo].[Adjustments] (
     [DatePosted] datetime NULL,
     [PostedBy] nvarchar(max) NULL,
     [Batch_Posting] nvarchar(max) NULL,
-    [AdjustmentAmount] float NULL
-)
-GO
-CREATE TABLE [dbo].[Transactions] (
-    [ApplyDate] datetime NULL,
-    [EntryDate] datetime NULL,
-    [DatePosted] datetime NULL,
-    [Account] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [LineItemID] int NULL,
+    [AdjustmentAmount] float NULL,
     [PaymentID] int NULL,
-    [PaymentHeaderID] int NULL,
-    [AdjustmentID] int NULL,
+    [InvoiceNum] int NULL,
     [UnappliedPaymentID] int NULL,
-    [OriginalTranCode] nvarchar(max) NULL,
-    [Batch_Posting] nvarchar(max) NULL,
-    [DebitAmount] float NULL,
-    [CreditAmount] float NULL,
-    [AccountingPackageID] int NULL,
-    [DefRevRecog] bit NULL,
-    [ClassType] nvarchar(max) NULL,
-    [TransactionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ProfileID] int NULL,
+    [Batch_Creation] nvarchar(max) NULL,
+    [InvoiceLineItemID] int NULL
 )
 GO
-CREATE TABLE [dbo].[PE_Controls] (
-    [PageID] int NULL,
-    [LayoutContainerID] int NULL,
-    [ControlName] nvarchar(max) NULL,
-    [DisplayName] nvarchar(max) NULL,
+CREATE TABLE [dbo].[UserData] (
+    [ComputerName] nvarchar(max) NULL,
+    [ComputerUsername] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [WCVersionCurrent] nvarchar(max) NULL,
+    [WCVersionNew] nvarchar(max) NULL,
+    [DaysUntilAbsoluteUpdate] datetime NULL,
+    [SelectedUpdateNow] datetime NULL,
+    [SelectedUpdateLater] datetime NULL,
+    [ReceivedMustUpdateNotice] datetime NULL,
+    [UserDataID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_HousingCategoryType] (
+    [Name] nvarchar(max) NULL,
+    [Description] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_HousingType] (
+    [Name] nvarchar(max) NULL,
+    [Description] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_LocationClassType] (
+    [Name] nvarchar(max) NULL,
+    [Description] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_OwnerStatusType] (
+    [Name] nvarchar(max) NULL,
     [Description] datetime NULL,
-    [ControlType] nvarchar(max) NULL
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[OrderDetailLineItemMapping] (
-    [OrderDetailsID] int NULL,
-    [LineItemID] int NULL,
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual] (
+    [ProfileID] int NULL,
+    [NickName] nvarchar(max) NULL,
+    [DateEnteredIndustry] datetime NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[ProfileNotes] (
-    [ProfileID] int NULL,
-    [Notes] nvarchar(max) NULL,
-    [noteid] int NULL
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_ManagementCompany] (
+    [ProfileId] int NULL,
+    [TotalUnitsInPortfolio] int NULL,
+    [TotalUnitsInPortfolioOverridden] bit NULL,
+    [VELVETIXId] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[CategoryLog] (
-    [CategoryID] int NULL,
-    [SubCategoryID] int NULL,
-    [DisplayDate] datetime NULL,
-    [TotalListed] nvarchar(max) NULL,
-    [MembersOnly] bit NULL,
-    [Source] nvarchar(max) NULL
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Owner] (
+    [ProfileId] int NULL,
+    [OwnerStatusTypeId] int NULL,
+    [TotalUnitsInPortfolio] int NULL,
+    [TotalUnitsInPortfolioOverridden] bit NULL,
+    [VELVETIXId] nvarchar(max) NULL,
+    [Id] int NULL
 )
 GO
-CREATE TABLE [dbo].[ProfileEmailAddress] (
-    [ProfileID] int NULL,
-    [EmailAddress] nvarchar(max) NULL,
-    [EmailAddressTypeID] int NULL,
-    [IsPrimary] int NULL
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
+    [ProfileId] int NULL,
+    [PropertyTypeId] int NULL,
+    [PropertyClassTypeId] int NULL,
+    [HousingTypeId] int NULL,
+    [HousingCategoryTypeId] int NULL,
+    [LocationClassTypeId] int NULL,
+    [YearBuilt] int NULL,
+    [Size] int NULL,
+    [NumberOfUnits] int NULL,
+    [NumberOfBuildings] int NULL,
+    [DistrictNationalCongressional] nvarchar(max) NULL,
+    [DistrictStateHouse] nvarchar(max) NULL,
+    [DistrictStateSenate] nvarchar(max) NULL,
+    [Lease] nvarchar(max) NULL,
+    [LeaseStartDate] datetime NULL,
+    [LeaseEndDate] datetime NULL,
+    [LeaseContact] int NULL,
+    [LeaseContactName] nvarchar(max) NULL,
+    [LeaseContactPhone] nvarchar(max) NULL,
+    [HousingCategoryAffordable] bit NULL,
+    [HousingCategoryCorporate] bit NULL,
+    [HousingCategoryStudent] bit NULL,
+    [HousingCategoryConventional] bit NULL,
+    [HousingCategoryMixedUse] bit NULL,
+    [HousingCategoryMilitary] bit NULL,
+    [HousingCategoryTaxCredit] bit NULL,
+    [HousingCategorySenior] bit NULL,
+    [HousingCategoryOther] bit NULL,
+    [HousingCategoryOtherValue] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_PropertyClassType] (
+    [Name] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
+    [Name] nvarchar(max) NULL,
+    [Description] datetime NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WebSettings] (
@@ -2447,542 +3942,21 @@ CREATE TABLE [dbo].[WebSettings] (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[eCom_ItemTypeItemTypeCustomField] (
-    [ItemTypeCustomFieldID] int NULL,
-    [ECOM_ItemTypeID] int NULL,
-    [DisplayOrder] int NULL,
-    [ItemTypeItemTypeCustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CC_Payment] (
-    [ProfileID] int NULL,
-    [PaymentHeaderID] int NULL,
-    [PaymentDate] datetime NULL,
-    [Amount] float NULL,
-    [CardType] nvarchar(max) NULL,
-    [CardNum] nvarchar(max) NULL,
-    [NameOnCard] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [PIN] nvarchar(max) NULL,
-    [PhoneNum] nvarchar(max) NULL,
-    [ValidThrough] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [TransactionResult] nvarchar(max) NULL,
-    [Processed] bit NULL,
-    [CC_PaymentID] int NULL
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_PropertyClassType] (
-    [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[DataQuery] (
-    [UserNum] int NULL,
-    [Name] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [SQL] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [XMLDefinition] datetime NULL,
-    [IsRawSQL] bit NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdtempContacts] (
-    [Notes] nvarchar(max) NULL,
-    [ClientProfileID] int NULL,
-    [ChamberProfileID] int NULL,
-    [UserNum] int NULL,
-    [ContactDate] datetime NULL,
-    [Status] nvarchar(max) NULL,
-    [Hot] nvarchar(max) NULL,
-    [ID] int NULL
-)
-GO
-CREATE TABLE [dbo].[GridState] (
-    [UserNum] int NULL,
-    [FormName] nvarchar(max) NULL,
-    [GridName] nvarchar(max) NULL,
-    [FieldName] nvarchar(max) NULL,
-    [VisibleIndex] nvarchar(max) NULL,
-    [Height] int NULL,
-    [Width] int NULL,
-    [SortColumn] nvarchar(max) NULL,
-    [SortDirection] datetime NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[WebContentType] (
-    [ContentType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ContentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[JobApplication] (
-    [JobListingID] int NULL,
-    [ProfileID] int NULL,
-    [ReferringProfileID] nvarchar(max) NULL,
-    [ResumeContentID] int NULL,
-    [ResumeURL] nvarchar(max) NULL,
-    [Experience] nvarchar(max) NULL,
-    [Education] nvarchar(max) NULL,
-    [AreaOfStudy] nvarchar(max) NULL,
-    [EducationLevel] nvarchar(max) NULL,
-    [OtherInfo] nvarchar(max) NULL,
-    [Status] nvarchar(max) NULL,
-    [Salary] nvarchar(max) NULL,
-    [HireDate] datetime NULL,
-    [ReleaseDate] datetime NULL,
-    [Active] bit NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ChangedDate] datetime NULL,
-    [ApplicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventCustomRegField] (
-    [EventID] int NULL,
-    [DataType] nvarchar(max) NULL,
-    [UIControlType] nvarchar(max) NULL,
-    [FieldName] nvarchar(max) NULL,
-    [Visible] int NULL,
-    [Required] int NULL,
-    [StaffOnly] bit NULL,
-    [DisplayOrder] int NULL,
-    [AvailValues] nvarchar(max) NULL,
-    [EventPriceID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_LocationClassType] (
-    [Name] nvarchar(max) NULL,
-    [Description] nvarchar(max) NULL,
-    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CapWiz_Actions] (
-    [ProfileID] int NULL,
-    [capwiz_id] int NULL,
-    [action_date] datetime NULL,
-    [event_id] int NULL,
-    [recipient_full] nvarchar(max) NULL,
-    [alert] nvarchar(max) NULL,
-    [subject] nvarchar(max) NULL,
-    [intended_delivery_method] nvarchar(max) NULL,
-    [actual_delivery_method] nvarchar(max) NULL,
-    [delivery_status] nvarchar(max) NULL,
-    [alert_id] int NULL,
-    [message_id] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_ItemShippingTypes] (
-    [ItemID] int NULL,
-    [ShippingTypeID] int NULL,
-    [ShippingUnits] float NULL,
-    [ShippingUnitLabel] nvarchar(max) NULL,
-    [FixedAmount] money NULL,
-    [VariableAmount] money NULL,
-    [Formula] nvarchar(max) NULL,
-    [ItemShippingTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_ItemCategory] (
-    [ItemID] int NULL,
-    [CategoryID] int NULL
-)
-GO
-CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
-    [Name] nvarchar(max) NULL,
-    [WebPage] nvarchar(max) NULL,
-    [BusinessDirectory] nvarchar(max) NULL,
-    [HomePage] nvarchar(max) NULL,
-    [Industry] nvarchar(max) NULL,
-    [Category] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[EmailAddressType] (
-    [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [EmailAddressTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[RevenueGroup] (
-    [RevenueGroup] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [RevenueGroupID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ConversionDetails] (
-    [ConversionHeaderID] int NULL,
-    [Message] nvarchar(max) NULL,
-    [DateTimeStamp] datetime NULL,
-    [ConversionDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[EventCustomRegFieldAvailValues] (
-    [EventCustomRegFieldID] int NULL,
-    [Value] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [Amount] float NULL,
-    [UnitsAvailable] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CC_ContactInfo] (
-    [Name] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [Ext] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [IsCCAddress] bit NULL,
-    [CC_TransactionID] int NULL,
-    [IsRefund] bit NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[PE_ControlProperties] (
-    [ControlID] int NULL,
-    [PropertyName] nvarchar(max) NULL,
-    [DisplayName] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [PropertyType] nvarchar(max) NULL,
-    [PropertyValue] nvarchar(max) NULL,
-    [PropertyValue_LargeText] nvarchar(max) NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [LayoutContainerID] int NULL,
-    [PageID] int NULL
-)
-GO
-CREATE TABLE [dbo].[AdProfileMapping] (
-    [CorpProfileID] int NULL,
-    [ClientProfileID] int NULL,
-    [ChamberProfileID] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_ItemTypeCustomField] (
-    [Name] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DataType] nvarchar(max) NULL,
-    [Searchable] bit NULL,
-    [ShowOnListPages] bit NULL,
-    [ShowOnDetailPage] bit NULL,
-    [ItemTypeCustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[UnappliedPayments] (
-    [InvoiceNumber] int NULL,
-    [ProfileID] int NULL,
-    [AppliedToPaymentID] int NULL,
-    [PaymentDate] datetime NULL,
-    [ApplyDate] datetime NULL,
-    [PaymentTypeID] int NULL,
-    [PaymentType] nvarchar(max) NULL,
-    [Amount] float NULL,
-    [Refno] nvarchar(max) NULL,
-    [CheckNum] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [Posted] bit NULL,
-    [DatePosted] datetime NULL,
-    [Batch_Creation] nvarchar(max) NULL,
-    [Batch_Posting] nvarchar(max) NULL,
-    [PaymentSource] nvarchar(max) NULL,
-    [CC_CreditCardNum] nvarchar(max) NULL,
-    [CC_ValidThrough] nvarchar(max) NULL,
-    [CC_NameOnCard] nvarchar(max) NULL,
-    [CC_BillingAddress1] nvarchar(max) NULL,
-    [CC_BillingAddress2] nvarchar(max) NULL,
-    [CC_BillingCity] nvarchar(max) NULL,
-    [CC_BillingState] nvarchar(max) NULL,
-    [CC_BillingZip] nvarchar(max) NULL,
-    [CC_BillingZipExt] nvarchar(max) NULL,
-    [CC_Pin] nvarchar(max) NULL,
-    [CC_PhoneNum] nvarchar(max) NULL,
-    [PostedBy] nvarchar(max) NULL,
-    [UnappliedPaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[WebContent] (
-    [ContentTitle] nvarchar(max) NULL,
-    [ContentDescr] nvarchar(max) NULL,
-    [ContentFormat] nvarchar(max) NULL,
-    [FileType] nvarchar(max) NULL,
-    [ContentTypeID] int NULL,
-    [ContentFile] varbinary(max) NULL,
-    [HTML] ntext NULL,
-    [ReferralType] nvarchar(max) NULL,
-    [ProfileID] int NULL,
-    [Expires] bit NULL,
-    [DateExpires] datetime NULL,
-    [Approved] bit NULL,
-    [ApprovedBy] int NULL,
-    [ApprovedDate] datetime NULL,
-    [RestrictForMembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
-    [MenuText] nvarchar(max) NULL,
-    [MetaKeywords] nvarchar(max) NULL,
-    [MetaDescription] nvarchar(max) NULL,
-    [PageTitle] nvarchar(max) NULL,
-    [ContentDate] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [RestrictedMessage] nvarchar(max) NULL,
-    [ShowRestrictedAsTeaser] bit NULL,
-    [ReportDirectExport] bit NULL,
-    [ReportDirectExportType] nvarchar(max) NULL,
-    [NotifyEmail] nvarchar(max) NULL,
-    [Internal] bit NULL,
-    [StartDate] datetime NULL,
-    [SQL] nvarchar(max) NULL,
-    [SQLDirectExportType] nvarchar(max) NULL,
-    [RoleID] int NULL,
-    [ContentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Owner] (
-    [ProfileId] int NULL,
-    [OwnerStatusTypeId] int NULL,
-    [TotalUnitsInPortfolio] int NULL,
-    [TotalUnitsInPortfolioOverridden] bit NULL,
-    [VELVETIXId] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[EventSignUps] (
-    [EventID] int NULL,
-    [ProfileID] int NULL,
-    [FName] nvarchar(max) NULL,
-    [LName] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [Ext] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [Comments] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ReminderType] nvarchar(max) NULL,
-    [Prefix] nvarchar(max) NULL,
-    [Suffix] nvarchar(max) NULL,
-    [Attendees] int NULL,
-    [OrgProfileID] int NULL,
-    [Paid] bit NULL,
-    [Attended] bit NULL,
-    [Comp] bit NULL,
-    [DoNotInvoice] bit NULL,
-    [EventPriceID] int NULL,
-    [Amount] float NULL,
+CREATE TABLE [dbo].[eCom_CartItem] (
+    [CartId] int NULL,
+    [eComItemId] int NULL,
     [Quantity] float NULL,
-    [OrgInd] bit NULL,
-    [OrgName] nvarchar(max) NULL,
-    [Title] nvarchar(max) NULL,
-    [CC_NameOnCard] nvarchar(max) NULL,
-    [CC_BillingAddress] nvarchar(max) NULL,
-    [CC_City] nvarchar(max) NULL,
-    [CC_State] nvarchar(max) NULL,
-    [CC_Zip] nvarchar(max) NULL,
-    [CC_CardNumber] nvarchar(max) NULL,
-    [CC_SecurityCode] nvarchar(max) NULL,
-    [CC_MonthExpire] int NULL,
-    [CC_YearExpire] int NULL,
-    [CC_TypeOfCard] nvarchar(max) NULL,
-    [PaymentOption] int NULL,
-    [PaymentTypeID] int NULL,
-    [CheckNum] nvarchar(max) NULL,
-    [RefNo] nvarchar(max) NULL,
-    [SignUpDate] datetime NULL,
-    [SurveyResponseID] int NULL,
-    [CommunicateWithProfileID] int NULL,
-    [Reviewed] bit NULL,
-    [RegistrationHeaderId] int NULL,
-    [Country] nvarchar(max) NULL,
-    [EventSignUpID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Jobs_ReportParamValues] (
-    [JobID] int NULL,
-    [ParameterName] nvarchar(max) NULL,
-    [ParameterType] nvarchar(max) NULL,
-    [DiscreteOrRangeType] nvarchar(max) NULL,
-    [ParameterValueDiscrete] nvarchar(max) NULL,
-    [ParameterValueRangeStart] nvarchar(max) NULL,
-    [ParameterValueRangeEnd] nvarchar(max) NULL,
-    [AnchorDate] datetime NULL,
-    [UseRelativeDates] datetime NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[CheckBooks] (
-    [CheckbookName] nvarchar(max) NULL,
-    [BankID] int NULL,
-    [BankAccountNumber] nvarchar(max) NULL,
-    [MDGPCheckbookID] nvarchar(max) NULL,
-    [CheckbookID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[ConversionHeader] (
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [TotalSize] int NULL,
-    [CustomerID] int NULL,
-    [ConversionType] nvarchar(max) NULL,
-    [Username] nvarchar(max) NULL,
-    [TargetDatabase] nvarchar(max) NULL,
-    [ConversionHeaderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[SocialMedia] (
-    [SocialMediaTypeID] int NULL,
-    [ProfileID] int NULL,
-    [ListingID] int NULL,
-    [AffID] int NULL,
-    [EventID] int NULL,
-    [URL] nvarchar(max) NULL,
-    [ApiKey] nvarchar(max) NULL,
-    [AccountID] nvarchar(max) NULL,
-    [UserImage1] nvarchar(max) NULL,
-    [UserImage2] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateUpdated] datetime NULL,
-    [AddedBy] nvarchar(max) NULL,
-    [UpdatedBy] nvarchar(max) NULL,
-    [Active] bit NULL,
-    [SocialMediaID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_ItemOptionTypes] (
-    [Title] nvarchar(max) NULL,
-    [ItemID] int NULL,
-    [OptionTypeID] int NULL,
-    [SortOrder] int NULL,
-    [Required] bit NULL,
-    [ItemOptionTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[InformzListsAffCodes] (
-    [AffCode] nvarchar(max) NULL,
+    [Price] float NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[ViewNames] (
-    [ParentViewNameID] int NULL,
-    [OriginalName] nvarchar(max) NULL,
-    [ReplacementName] nvarchar(max) NULL,
-    [Hide] bit NULL,
-    [TableName] nvarchar(max) NULL,
-    [ColumnName] nvarchar(max) NULL,
-    [ViewNameID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_ItemInventory] (
-    [ItemID] int NULL,
-    [Quantity] float NULL
-)
-GO
-CREATE TABLE [dbo].[ReferralSummary] (
-    [ReferralType] nvarchar(max) NULL,
-    [ProfileID] int NULL,
-    [ReferralDate] datetime NULL,
-    [FirstReferralDateTime] datetime NULL,
-    [LastReferralDateTime] datetime NULL,
-    [ReferralCount] int NULL,
-    [ContentID] int NULL,
-    [ListingID] int NULL,
-    [CouponID] int NULL,
-    [BCRequestID] int NULL,
-    [InquiryID] int NULL,
-    [EventID] int NULL,
-    [OKToShare] bit NULL,
-    [MembersOnly] bit NULL,
-    [ReferralNotes] nvarchar(max) NULL,
-    [UserName] nvarchar(max) NULL,
-    [PageName] nvarchar(max) NULL,
-    [ControlName] nvarchar(max) NULL,
-    [WebInputResponseID] int NULL,
-    [EntityID] int NULL,
-    [BannerID] int NULL,
-    [BotCount] int NULL,
-    [URL] nvarchar(max) NULL,
-    [RefURL] nvarchar(max) NULL,
-    [ReferralID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[eCom_Categories] (
-    [ECOM_Category] nvarchar(max) NULL,
-    [ECOM_desc] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ECOM_ParentCategoryID] int NULL,
-    [ECOM_CategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[UserData] (
-    [ComputerName] nvarchar(max) NULL,
-    [ComputerUsername] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [WCVersionCurrent] nvarchar(max) NULL,
-    [WCVersionNew] nvarchar(max) NULL,
-    [DaysUntilAbsoluteUpdate] datetime NULL,
-    [SelectedUpdateNow] datetime NULL,
-    [SelectedUpdateLater] datetime NULL,
-    [ReceivedMustUpdateNotice] datetime NULL,
-    [UserDataID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual] (
-    [ProfileID] int NULL,
-    [NickName] nvarchar(max) NULL,
-    [DateEnteredIndustry] datetime NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[Budget] (
-    [BudgetTypeID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [Usernum] int NULL,
-    [ItemNum] int NULL,
-    [ProfileID] int NULL,
-    [Month] int NULL,
-    [Year] int NULL,
-    [Quota] float NULL,
-    [Target] float NULL,
-    [Actual] float NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [BudgetID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[eCom_CartItemOption] (
+    [CartItemId] int NULL,
+    [OptionTypeId] int NULL,
+    [OptionTypeTitle] nvarchar(max) NULL,
+    [OptionId] int NULL,
+    [OptionTitle] nvarchar(max) NULL,
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_Cart] (
@@ -2992,34 +3966,10 @@ CREATE TABLE [dbo].[eCom_Cart] (
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[CC_Transaction] (
-    [TranDate] datetime NULL,
-    [CardType] nvarchar(max) NULL,
-    [ProcessMethod] nvarchar(max) NULL,
-    [Amount] float NULL,
-    [Succeeded] nvarchar(max) NULL,
-    [Result] nvarchar(max) NULL,
-    [CardNumLast4Digits] nvarchar(max) NULL,
-    [IPAddress] nvarchar(max) NULL,
-    [ProcessedBy] nvarchar(max) NULL,
-    [CCGatewayID] int NULL,
-    [TransactionID] int NULL,
-    [AuthorizationCode] nvarchar(max) NULL,
-    [RefundRequired] nvarchar(max) NULL,
-    [RefundReason] datetime NULL,
-    [PaymentTransactionID] int NULL,
-    [PurchaseDescr] nvarchar(max) NULL,
-    [EventSignUpID] int NULL,
-    [WebInputResponseID] int NULL,
-    [ManuallyProcessed] nvarchar(max) NULL,
-    [RefundAttempts] nvarchar(max) NULL,
-    [ProfileID] int NULL,
-    [Void] int NULL,
-    [BelbenixTransactionResponse] nvarchar(max) NULL,
-    [SubscriptionKey] nvarchar(max) NULL,
-    [CustomerProfileID] int NULL,
-    [CustomerPaymentProfileID] int NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[eCom_ItemCategory] (
+    [ItemID] int NULL,
+    [CategoryID] int NULL,
+    [ItemCategoryID] int NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemShippingOption] (
@@ -3030,972 +3980,482 @@ CREATE TABLE [dbo].[eCom_ItemShippingOption] (
     [ItemShippingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
-CREATE TABLE [dbo].[CapWiz_Profiles] (
-    [ProfileID] int NULL,
-    [capwiz_id] int NULL,
-    [subscription_status] nvarchar(max) NULL,
-    [federal_district] nvarchar(max) NULL,
-    [state_district_upper] nvarchar(max) NULL,
-    [state_district_lower] nvarchar(max) NULL,
-    [state_district_lower2] nvarchar(max) NULL,
-    [state_district_lower3] nvarchar(max) NULL,
-    [last_update] datetime NULL,
-    [federal_district_upper] nvarchar(max) NULL,
-    [federal_district_upper2] nvarchar(max) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[JobListing] (
-    [ProfileID] int NULL,
-    [EntityID] int NULL,
-    [PositionTitle] nvarchar(max) NULL,
-    [NumberOfOpenings] nvarchar(max) NULL,
-    [PositionType] nvarchar(max) NULL,
-    [Category] nvarchar(max) NULL,
-    [CategoryID] int NULL,
-    [Benefits] nvarchar(max) NULL,
-    [PositionStartDate] datetime NULL,
-    [Duties] nvarchar(max) NULL,
-    [ExperienceRequired] nvarchar(max) NULL,
-    [WageSalary] nvarchar(max) NULL,
-    [WageSalaryFrequency] nvarchar(max) NULL,
-    [Commitment] nvarchar(max) NULL,
-    [Hours] float NULL,
-    [HowToApply] nvarchar(max) NULL,
-    [CustomRegistrationURL] nvarchar(max) NULL,
-    [Directions] nvarchar(max) NULL,
-    [PostingStartDate] datetime NULL,
-    [PostingEndDate] datetime NULL,
-    [InvoiceNum] int NULL,
-    [HideEmployer] bit NULL,
-    [Active] bit NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ChangedDate] datetime NULL,
-    [RelatedProfileIdOverride] nvarchar(max) NULL,
-    [JobListingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AdCampaignAgreement] (
-    [ProfileID] int NULL,
-    [SalesID] int NULL,
-    [AgreementTypeID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [Quota] float NULL,
-    [Target] float NULL,
-    [InitialInvestmentRecoup] float NULL,
-    [Split_Client] float NULL,
-    [Split_Seller] float NULL,
-    [AssignedTo] int NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [Closed] bit NULL,
-    [WorkingWithProfileID] int NULL,
-    [ContractDate] datetime NULL,
-    [ProjectID] int NULL,
-    [InvoiceMethod] int NULL,
-    [ClassID] int NULL,
-    [StatusID] int NULL,
-    [AdQuantityPerUnitType] int NULL,
-    [AgreementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
-)
-GO
-CREATE TABLE [dbo].[AssociationInfo] (
-    [OrgName] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [Mission] datetime NULL,
-    [LogoPath] nvarchar(max) NULL,
-    [PayPalEmail] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Fax] nvarchar(max) NULL,
-    [TPNCode] nvarchar(max) NULL,
-    [Website] nvarchar(max) NULL,
-    [ReportLogoPath] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [AreasServed] nvarchar(max) NULL,
-    [FacebookURL] nvarchar(max) NULL,
-    [TwitterURL] nvarchar(max) NULL,
-    [TimeZoneID] int NULL,
-    [AssociationVerticalTypeId] int NULL,
-    [AssociationID] int NULL
-)
-GO
-CREATE TABLE [dbo].[PaymentSource] (
-    [PaymentSource] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[PledgeCampaignType] (
-    [PledgeCampaignType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [PledgeCampaignTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Pledge] (
-    [PledgeCampaignID] int NULL,
-    [ProfileID] int NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [PledgeLevel] nvarchar(max) NULL,
-    [AssignedTo] int NULL,
-    [PledgeTotal] money NULL,
-    [PledgeYears] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [ItemNum] int NULL,
-    [BillingCycle] nvarchar(max) NULL,
-    [Custom1] nvarchar(max) NULL,
-    [Custom2] nvarchar(max) NULL,
-    [Custom3] nvarchar(max) NULL,
-    [Custom4] nvarchar(max) NULL,
-    [Custom5] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[RoleSecurity] (
-    [UserRoleID] int NULL,
-    [AccessType] nvarchar(max) NULL,
-    [SecurityElement] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[ProfileURL] (
-    [URLTypeID] int NULL,
-    [ProfileID] int NULL,
-    [URL] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[MemberSource] (
-    [MemberSource] nvarchar(max) NULL,
-    [MemberSourceDescr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdAgreementClass] (
-    [Class] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WC_Session] (
-    [UserNum] int NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [ComputerName] nvarchar(max) NULL,
-    [OSVersion] datetime NULL,
-    [WPFVersion] datetime NULL,
-    [StartFileVersion] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[COM_MessageAttachement] (
-    [MessageID] int NULL,
-    [AttachementPath] nvarchar(max) NULL,
-    [FileName] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ContentID] int NULL,
-    [AttachementID] int NULL
-)
-GO
-CREATE TABLE [dbo].[WebContentReportParameters] (
-    [ContentID] int NULL,
-    [ParameterName] nvarchar(max) NULL,
-    [ParameterValues] nvarchar(max) NULL,
-    [ID] int NULL
-)
-GO
-CREATE TABLE [dbo].[AdAgreementType] (
-    [AgreementType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AuditDetails] (
-    [AuditID] int NULL,
-    [FieldName] nvarchar(max) NULL,
-    [OldValue] nvarchar(max) NULL,
-    [NewValue] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Project] (
-    [ProjectType] nvarchar(max) NULL,
-    [ProfileID] int NULL,
-    [AssignedTo] int NULL,
-    [SoldBy] int NULL,
-    [ProjectName] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateDue] datetime NULL,
-    [Started] bit NULL,
-    [DateStarted] datetime NULL,
-    [Completed] bit NULL,
-    [DateCompleted] datetime NULL,
-    [NotesA] nvarchar(max) NULL,
-    [NotesB] nvarchar(max) NULL,
-    [NotesC] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [Custom1] nvarchar(max) NULL,
-    [Custom2] nvarchar(max) NULL,
-    [Custom3] nvarchar(max) NULL,
-    [Custom4] nvarchar(max) NULL,
-    [Custom5] nvarchar(max) NULL,
-    [Custom6] nvarchar(max) NULL,
-    [Custom7] nvarchar(max) NULL,
-    [Custom8] nvarchar(max) NULL,
-    [Custom9] nvarchar(max) NULL,
-    [Custom10] nvarchar(max) NULL,
-    [EventID] int NULL,
-    [EstimatedStartDate] datetime NULL,
-    [OriginalDateDue] datetime NULL,
-    [PublicStatus] nvarchar(max) NULL,
-    [MainContactProfileID] int NULL,
-    [InternalStatus] nvarchar(max) NULL,
-    [ProjectStatusID] int NULL,
-    [ProjectID] int NULL
-)
-GO
-CREATE TABLE [dbo].[PledgeLevel] (
-    [PledgeLevel] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CC_RefundContactInfo] (
-    [Name] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [Ext] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [IsCCAddress] bit NULL,
-    [CC_TransactionID] int NULL
-)
-GO
-CREATE TABLE [dbo].[EntityRelation] (
-    [EntityID] int NULL,
-    [ProfileID] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WebContentDataExportParameters] (
-    [ContentID] int NULL,
-    [ParameterName] nvarchar(max) NULL,
-    [ParameterDescr] nvarchar(max) NULL,
-    [DataType] nvarchar(max) NULL,
-    [PickListItems] nvarchar(max) NULL,
-    [PickListSQL] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[VirtualURLs] (
-    [VirtualPath] nvarchar(max) NULL,
-    [ActualPath] nvarchar(max) NULL,
-    [EntityID] int NULL,
-    [Issue301Redirect] bit NULL,
-    [StandardVirtualURL] nvarchar(max) NULL,
-    [URLID] int NULL
-)
-GO
-CREATE TABLE [dbo].[UsersLoggedIn] (
-    [UserName] nvarchar(max) NULL,
-    [UserNum] int NULL,
-    [LoggedInAt] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CapWiz_ProfileReps] (
-    [ProfileID] int NULL,
-    [capwiz_id] int NULL,
-    [title] nvarchar(max) NULL,
-    [first_name] nvarchar(max) NULL,
-    [last_name] nvarchar(max) NULL,
-    [party] nvarchar(max) NULL,
-    [office] nvarchar(max) NULL,
-    [district] nvarchar(max) NULL,
-    [url] nvarchar(max) NULL,
-    [full_description] datetime NULL,
-    [seat_id] int NULL,
-    [RepType] nvarchar(max) NULL,
-    [ID] int NULL
-)
-GO
-CREATE TABLE [dbo].[WebContentAffCodes] (
-    [ContentID] int NULL,
-    [AffCode] nvarchar(max) NULL,
-    [ID] int NULL
-)
-GO
-CREATE TABLE [dbo].[ProjectStatus] (
-    [ProjectStatus] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ProjectStatusID] int NULL
-)
-GO
-CREATE TABLE [dbo].[URLType] (
-    [URLType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DefaultLogoType] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [URLTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[ListingType] (
-    [ListingType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [CssClass_Listing] nvarchar(max) NULL,
-    [CssClass_Detail] nvarchar(max) NULL,
-    [ListingTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[EVENTLISTHT] (
-    [EventType] nvarchar(max) NULL,
-    [EventDate] datetime NULL,
-    [EventEndDate] datetime NULL,
-    [EventTime] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [Phone] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Location] nvarchar(max) NULL,
-    [EventName] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [EndTime] nvarchar(max) NULL,
-    [SpecialRegistrationURL] nvarchar(max) NULL,
-    [RelatedWebsite] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[ConversationHeader] (
-    [ConversationDate] datetime NULL,
-    [Subject] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [LicenseKey] nvarchar(max) NULL,
-    [Closed] bit NULL
-)
-GO
-CREATE TABLE [dbo].[ConversationDetails] (
-    [ConversationID] int NULL,
-    [Name] nvarchar(max) NULL,
-    [Message] nvarchar(max) NULL,
-    [MessageDate] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[AlertAffCodes] (
-    [AlertID] int NULL,
-    [AffCode] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[EventTypes] (
-    [EventType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [IsPublic] bit NULL
-)
-GO
-CREATE TABLE [dbo].[ArticleType] (
-    [ArticleType] nvarchar(max) NULL,
-    [ArticleTypeDescr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CommitteeMeetingAttendee] (
-    [MeetingID] int NULL,
-    [CommitteeID] int NULL,
-    [ProfileID] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[ProjectTemplate] (
-    [ProjectType] nvarchar(max) NULL,
-    [ProjectTypeID] int NULL,
-    [TaskType] nvarchar(max) NULL,
-    [MustConfirm] bit NULL,
-    [Priority] nvarchar(max) NULL,
-    [DateDueDays] datetime NULL,
-    [ReminderDateDays] datetime NULL,
-    [Descr] nvarchar(max) NULL,
-    [GlobalTask] int NULL,
-    [IsPublic] bit NULL,
-    [AssignedTo] int NULL,
-    [AssignedBy] int NULL,
-    [Notes] nvarchar(max) NULL,
-    [Hours] float NULL,
-    [HoursProjected] float NULL,
-    [Budget] float NULL,
-    [Actual] float NULL,
-    [MileStone] bit NULL,
-    [ParentTaskTemplateID] int NULL,
-    [DaysDueFromParentTaskClosed] int NULL,
-    [NotifyEmail] nvarchar(max) NULL,
-    [TemplateID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Affiliation_Related] (
-    [AffID] int NULL,
-    [ParentAffID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdCampaignType] (
-    [AdCampaignType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [AdCampaigntypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[dashboardSettings] (
-    [UserNum] int NULL,
-    [ShowMembershipDistributionByEmployeeCount] int NULL,
-    [MembershipDistributionByEmployeeCountDashboardTitle] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup1Value] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup2Value] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup3Value] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup4Value] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup5Value] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup1Label] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup2Label] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup3Label] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup4Label] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroup5Label] nvarchar(max) NULL,
-    [MembershipDistributionByEmployeeCountGroupOthersLabel] nvarchar(max) NULL,
-    [ShowReferralSummary] bit NULL,
-    [ReferralSummaryDashboardTitle] nvarchar(max) NULL,
-    [ReferralSummaryTopN] nvarchar(max) NULL,
-    [ReferralSummaryOthersGroupName] nvarchar(max) NULL,
-    [ReferralSummaryDataRefreshRate] money NULL,
-    [ID] int NULL
-)
-GO
-CREATE TABLE [dbo].[AdUnitTypeAvailability] (
-    [AgreementID] int NULL,
-    [AdUnitTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[WidgetType] (
-    [WidgetType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [WidgetTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[CommitteeMeeting] (
-    [CommitteeID] int NULL,
-    [Title] nvarchar(max) NULL,
-    [Purpose] nvarchar(max) NULL,
-    [MeetingDate] datetime NULL,
-    [MeetingTime] datetime NULL,
-    [MeetingAgenda] nvarchar(max) NULL,
-    [MeetingMinutes] nvarchar(max) NULL,
-    [Notes] nvarchar(max) NULL,
-    [MeetingAddress1] nvarchar(max) NULL,
-    [MeetingAddress2] nvarchar(max) NULL,
-    [MeetingCity] nvarchar(max) NULL,
-    [MeetingState] nvarchar(max) NULL,
-    [MeetingZip] nvarchar(max) NULL,
-    [MeetingZipExt] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[SalesOpportunityLostReason] (
-    [LostReason] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CostCenter] (
-    [Title] nvarchar(max) NULL,
-    [AssignedTo] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [CostCenterID] int NULL
-)
-GO
-CREATE TABLE [dbo].[ReferralType] (
-    [ReferralType] nvarchar(max) NULL,
-    [ReferralTypeDescr] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[CUSTOMFIELDS] (
-    [Name] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [DisplayType] nvarchar(max) NULL,
-    [DataType] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [AvailableOnWebsite] nvarchar(max) NULL,
-    [CustomFieldID] int NULL
-)
-GO
-CREATE TABLE [dbo].[BizLinkPreferences] (
-    [Font] nvarchar(max) NULL,
-    [BackColor] nvarchar(max) NULL,
-    [ForeColor] nvarchar(max) NULL,
-    [H1ForeColor] nvarchar(max) NULL,
-    [H1Font] nvarchar(max) NULL,
-    [H1BackColor] nvarchar(max) NULL,
-    [BorderColor] nvarchar(max) NULL,
-    [TableBackColor] nvarchar(max) NULL,
-    [UpdatedBy] datetime NULL,
-    [WelcomeMessage] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[AffinityMemberType] (
-    [AffinityMemberType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[ProfileWidgets] (
-    [WidgetTypeID] int NULL,
-    [ProfileID] int NULL,
-    [Name] nvarchar(max) NULL,
-    [HTML] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdAgreementYear] (
-    [AgreementID] int NULL,
-    [Year] int NULL,
-    [Quota] float NULL,
-    [Target] float NULL,
-    [Recoup] nvarchar(max) NULL,
-    [Split_Client] float NULL,
-    [Split_Seller] float NULL,
-    [Breakeven] nvarchar(max) NULL,
-    [StartDate] datetime NULL,
-    [EndDate] datetime NULL,
-    [AdAgreementYearID] int NULL
-)
-GO
-CREATE TABLE [dbo].[DashboardReports] (
-    [UserNum] int NULL,
-    [TabName] nvarchar(max) NULL,
-    [TabPosition] datetime NULL,
-    [ReportPath] nvarchar(max) NULL,
-    [IsWebPage] bit NULL,
-    [PassuserNum] int NULL,
-    [OpenInBrowser] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AnnonymousWebInterestType] (
-    [InterestType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [InterestTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[AdCampaignItem] (
-    [AdCampaignID] int NULL,
-    [ItemNum] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [Quantity] float NULL,
-    [Rate] money NULL,
-    [TaxPercent] float NULL,
-    [TaxFlatFee] money NULL,
-    [DefaultServicePeriodMonths] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdCampaignPhase] (
-    [Phase] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [PhaseID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberDirectoryDescr] (
-    [DirectoryDescr] nvarchar(max) NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberGenBusInfo] (
-    [GenBusInfo] nvarchar(max) NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberProductsAndServices] (
-    [ProductsAndServices] nvarchar(max) NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberBusLocation] (
-    [BusLocation] datetime NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberBusDirections] (
-    [BusDirections] nvarchar(max) NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberGuaranteePolicy] (
-    [GuaranteePolicy] nvarchar(max) NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[MemberPaymentAccepted] (
-    [PaymentAccepted] nvarchar(max) NULL,
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[EntityType] (
-    [EntityType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL,
-    [EntityTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Batch] (
-    [BatchNum] int NULL,
-    [BatchYear] int NULL
-)
-GO
-CREATE TABLE [dbo].[CUSTOMFIELDVALUES] (
-    [CustomFieldID] int NULL,
-    [FieldValue] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[EventPriceAffCodes] (
-    [EventPriceID] int NULL,
-    [AffCode] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[EventPriceType] (
-    [EventPriceType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CommitteeType] (
-    [CommitteeType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[RevenueItemTaxItems] (
-    [ItemNum] int NULL,
-    [TaxItemNum] int NULL
-)
-GO
-CREATE TABLE [dbo].[BenefitType] (
-    [Name] nvarchar(max) NULL,
-    [Value] nvarchar(max) NULL,
-    [IsEventBenefit] bit NULL,
-    [Id] int NULL
-)
-GO
-CREATE TABLE [dbo].[SalesOpportunitySource] (
-    [Source] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[SalesOpportunityProbability] (
-    [Probability] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AffinityType] (
-    [AffinityType] nvarchar(max) NULL,
-    [Descr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WebContentAnnonymousWebInterestTypes] (
-    [ContentID] int NULL,
-    [InterestTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[SurveyQuestionPickList] (
-    [SurveyID] int NULL,
-    [QuestionID] int NULL,
-    [Sequence] int NULL,
-    [Response] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
-    [MemberContact] nvarchar(max) NULL,
-    [WaitingOnCreative] nvarchar(max) NULL,
-    [CreativeDevelopment] nvarchar(max) NULL,
-    [WaitingOnApproval] nvarchar(max) NULL,
-    [AdLive] nvarchar(max) NULL,
-    [WaitingOnTechSupport] nvarchar(max) NULL,
-    [DateCompleted] datetime NULL,
-    [CompletedBy] nvarchar(max) NULL,
-    [DateLastFollowedUp] datetime NULL,
-    [FollowUpCount] int NULL,
-    [Notes] nvarchar(max) NULL,
-    [OrderDetailsID] int NULL,
-    [Completed] bit NULL,
-    [OrderImplementationID] int NULL
-)
-GO
-CREATE TABLE [dbo].[UserRoleQuickTasks] (
-    [Role] nvarchar(max) NULL,
-    [QuickTask] nvarchar(max) NULL,
-    [UserRoleID] int NULL
-)
-GO
-CREATE TABLE [dbo].[COM_MessageQueue] (
-    [EventID] int NULL,
-    [Subject] nvarchar(max) NULL,
-    [Message] nvarchar(max) NULL,
-    [SendFrom] nvarchar(max) NULL,
-    [DateAndTimeToSend] datetime NULL,
-    [MessageSent] bit NULL,
-    [DateAndTimeActuallySent] datetime NULL,
-    [SendConfirmationTo] nvarchar(max) NULL,
-    [HTML] nvarchar(max) NULL,
-    [Text] bit NULL,
-    [Priority] nvarchar(max) NULL,
-    [QuantityOfMessagesSent] int NULL,
-    [QuantityOfEmailsSent] int NULL,
-    [QuantityOfFaxesSent] int NULL,
-    [QuantityOfMessagesReceived] int NULL,
-    [QuantityOfMessagesBad] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL,
-    [ALT_ReportName] nvarchar(max) NULL,
-    [ALT_FName] nvarchar(max) NULL,
-    [ALT_LName] nvarchar(max) NULL,
-    [ALT_Address1] nvarchar(max) NULL,
-    [ALT_Address2] nvarchar(max) NULL,
-    [ALT_City] nvarchar(max) NULL,
-    [ALT_State] nvarchar(max) NULL,
-    [ALT_Zip] nvarchar(max) NULL,
-    [ALT_Email] nvarchar(max) NULL,
-    [ALT_HomePhone] nvarchar(max) NULL,
-    [ALT_WorkPhone] nvarchar(max) NULL,
-    [ALT_Fax] nvarchar(max) NULL,
-    [ALT_Website] nvarchar(max) NULL,
-    [ALT_OpenInvoicesLink] nvarchar(max) NULL,
-    [ALT_PortalLoginLink] nvarchar(max) NULL,
-    [CommunicationRecordsCreated] bit NULL,
-    [CreateContact] nvarchar(max) NULL,
-    [ContactType] nvarchar(max) NULL,
-    [Contactee] nvarchar(max) NULL,
-    [SMTPServer] nvarchar(max) NULL,
-    [SelectSQL] nvarchar(max) NULL,
-    [IgnoreDoNotEmail] nvarchar(max) NULL,
-    [ReplaceGeneralInfoAndMainContactInfo] nvarchar(max) NULL,
-    [EliminateDupEmails] nvarchar(max) NULL,
-    [SendLocally] bit NULL,
-    [SendFromDisplayName] bit NULL,
-    [ALT_ExternalID] int NULL,
-    [ALT_CustomField] nvarchar(max) NULL,
-    [ALT_DuesAnchorMonth] int NULL,
-    [ALT_DuesAmount] money NULL,
-    [ALT_MembershipLevel] nvarchar(max) NULL,
-    [ALT_NoOfUnits] nvarchar(max) NULL,
-    [ALT_ProfileType] nvarchar(max) NULL,
-    [ALT_ManagementCompany] nvarchar(max) NULL,
-    [ALT_Owner] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[EntityDomains] (
-    [EntityID] int NULL,
-    [Domain] nvarchar(max) NULL,
-    [PathFromRootToEntityPagesFolder] nvarchar(max) NULL,
-    [DomainTypeID] int NULL,
-    [RedirectToDomain] nvarchar(max) NULL,
-    [AdvancedCMS] nvarchar(max) NULL,
-    [SettingBatch] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[HTMLTemplates] (
-    [HTMLTemplateTypeID] int NULL,
-    [HTML] nvarchar(max) NULL,
-    [Title] nvarchar(max) NULL,
-    [Usernum] int NULL
-)
-GO
-CREATE TABLE [dbo].[CouponType] (
-    [CouponType] nvarchar(max) NULL,
-    [Description] datetime NULL,
-    [MembersOnly] bit NULL,
-    [Active] bit NULL,
-    [Expires] bit NULL,
-    [DirectoryIcon] datetime NULL,
-    [TemplateName] nvarchar(max) NULL,
-    [OrgLogo] nvarchar(max) NULL,
-    [Comments] nvarchar(max) NULL,
-    [AdminEmailAdd] nvarchar(max) NULL,
-    [ShowInDirectory] bit NULL,
-    [MaxCouponsPerProfile] nvarchar(max) NULL,
-    [CouponTypeID] int NULL
-)
-GO
-CREATE TABLE [dbo].[EventSponsors] (
-    [ProfileID] int NULL,
-    [EventID] int NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL,
-    [SponsorMessage] nvarchar(max) NULL,
-    [SponsorLogoURL] nvarchar(max) NULL,
-    [SponsorWebsite] nvarchar(max) NULL,
-    [SponsorName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[RestrictedFeatureAccessLog] (
-    [UserNum] int NULL,
-    [AccessDate] datetime NULL,
-    [FeatureName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[StandardCategoryDescr] (
-    [StandardCategoryID] int NULL,
-    [Descr] nvarchar(max) NULL,
-    [Keywords] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WebMenuStyle] (
-    [FontName] nvarchar(max) NULL,
-    [FontBold] bit NULL,
-    [FontItalic] bit NULL,
-    [FontUnderline] bit NULL,
-    [FontSize] int NULL,
-    [ForeColor] nvarchar(max) NULL,
-    [BackColor] nvarchar(max) NULL,
-    [BorderColor] nvarchar(max) NULL,
-    [BorderStyle] nvarchar(max) NULL,
-    [BorderWidth] int NULL,
-    [Height] int NULL,
-    [Width] int NULL,
-    [DissapearAfter] int NULL,
-    [BottomSeperatorImageURL] nvarchar(max) NULL,
-    [TopSeperatorImageURL] nvarchar(max) NULL,
-    [PopOutImageURL] nvarchar(max) NULL,
-    [EnableDefaultPopOutImage] bit NULL,
-    [HorizontalOffSet] int NULL,
-    [VerticalOffSet] int NULL,
-    [HoverStyleBackColor] nvarchar(max) NULL,
-    [HoverStyleBorderColor] nvarchar(max) NULL,
-    [HoverStyleBorderStyle] nvarchar(max) NULL,
-    [HoverStyleBorderWidth] int NULL,
-    [HoverStyleFontName] nvarchar(max) NULL,
-    [HoverStyleFontBold] bit NULL,
-    [HoverStyleFontItalic] bit NULL,
-    [HoverStyleFontUnderline] bit NULL,
-    [HoverStyleFontSize] int NULL,
-    [HoverStyleForeColor] nvarchar(max) NULL,
-    [HoverStyleHeight] int NULL,
-    [HoverStyleWidth] int NULL,
-    [MenuStyleBackColor] nvarchar(max) NULL,
-    [MenuStyleBorderColor] nvarchar(max) NULL,
-    [MenuStyleBorderStyle] nvarchar(max) NULL,
-    [MenuStyleBorderWidth] int NULL,
-    [MenuStyleFontName] nvarchar(max) NULL,
-    [MenuStyleFontBold] bit NULL,
-    [MenuStyleFontItalic] bit NULL,
-    [MenuStyleFontUnderline] bit NULL,
-    [MenuStyleFontSize] int NULL,
-    [MenuStyleForeColor] nvarchar(max) NULL,
-    [MenuStyleHeight] int NULL,
-    [MenuStyleWidth] int NULL,
-    [ID] int NULL
-)
-GO
-CREATE TABLE [dbo].[SystemURLCache] (
-    [SystemURLCacheID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+CREATE TABLE [dbo].[eCom_ItemTypeItemTypeCustomField] (
+    [ItemTypeCustomFieldID] int NULL,
+    [ECOM_ItemTypeID] int NULL,
+    [DisplayOrder] int NULL,
+    [ItemTypeItemTypeCustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[SocialMediaSettings] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [SettingName] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[SerializedSettings] (
-    [Dto] nvarchar(max) NULL
+CREATE TABLE [dbo].[Customer] (
+    [UserLicenses] bit NULL,
+    [CustomerID] int NULL,
+    [WC_Corp_ProfileID] int NULL,
+    [LicKey] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[Listing_View] (
-    [ListingCategory_Category] nvarchar(max) NULL,
-    [ListingSubCategory_SubCategory] nvarchar(max) NULL,
-    [ProperDisplayName] nvarchar(max) NULL,
-    [Listing_EntityID] int NULL,
-    [StandardCategory_StandardCategory] nvarchar(max) NULL,
-    [ListingCategory_CategoryID] int NULL,
-    [ListingSubCategory_SubCategoryID] int NULL,
-    [Listing_ListingID] int NULL,
-    [Profile_ProfileID] int NULL,
-    [Profile_CustStatus] nvarchar(max) NULL,
-    [Profile_EmployeesFT] nvarchar(max) NULL,
-    [Profile_EmployeesPT] nvarchar(max) NULL,
-    [ProperAddress1] nvarchar(max) NULL,
-    [Profile_Address2] nvarchar(max) NULL,
-    [ProperCity] nvarchar(max) NULL,
-    [ProperState] nvarchar(max) NULL,
-    [ProperZip] nvarchar(max) NULL,
-    [ProperZipExt] nvarchar(max) NULL,
-    [ProperWorkPhone] nvarchar(max) NULL,
-    [ProperFax] nvarchar(max) NULL,
-    [ProperWebsite] nvarchar(max) NULL,
-    [ProperEmail] nvarchar(max) NULL,
-    [ProperDescr] nvarchar(max) NULL,
-    [ProperShortDescr] nvarchar(max) NULL,
-    [ListingType_ListingType] nvarchar(max) NULL,
-    [MC_ReportName] nvarchar(max) NULL,
-    [Listing_BusinessLogo] nvarchar(max) NULL,
-    [Listing_DefaultAppearance] nvarchar(max) NULL,
-    [Listing_ColorHighlightBox] nvarchar(max) NULL,
-    [Listing_ColorFont] nvarchar(max) NULL,
-    [Listing_ColorBorder] int NULL,
-    [Listing_FontStyle] nvarchar(max) NULL,
-    [Listing_FontSize] nvarchar(max) NULL,
-    [Listing_ShowMap] nvarchar(max) NULL,
-    [Listing_ShowAddress] nvarchar(max) NULL,
-    [Listing_ShowPhone] nvarchar(max) NULL,
-    [Listing_ShowFax] nvarchar(max) NULL,
-    [Listing_ShowBusDescr] nvarchar(max) NULL,
-    [Listing_ShowWebsite] nvarchar(max) NULL,
-    [Listing_ShowEmail] nvarchar(max) NULL,
-    [Listing_HTMLOverride] nvarchar(max) NULL,
-    [Listing_WebsiteRedirect] nvarchar(max) NULL,
-    [Listing_RotateOrder] int NULL,
-    [Listing_Latitude] nvarchar(max) NULL,
-    [Listing_Longitude] nvarchar(max) NULL,
-    [Member_MemberSince] nvarchar(max) NULL,
-    [Profile_DateChanged] datetime NULL,
-    [Listing_DateChanged] datetime NULL,
-    [ListingTypeDetails_ListingType] nvarchar(max) NULL,
-    [Listing_ProfileID] int NULL
+CREATE TABLE [dbo].[Banks] (
+    [BankID] int NULL,
+    [BankName] nvarchar(max) NULL
 )
 GO
-CREATE TABLE [dbo].[Profile_View] (
-    [Profile_ReportName] nvarchar(max) NULL,
-    [MC_Email] nvarchar(max) NULL,
-    [MC_Fax] nvarchar(max) NULL,
+CREATE TABLE [dbo].[CC_Authorizations] (
+    [TransactionKey] nvarchar(max) NULL,
+    [CardNum] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileAffCodeHt] (
+    [AffCode] nvarchar(max) NULL,
+    [ProfileHTID] int NULL
+)
+GO
+CREATE TABLE [dbo].[WebInput] (
+    [WC_ProfileID1] nvarchar(max) NULL,
+    [WC_InvoiceNum] int NULL,
+    [WC_PaymentHeaderID] int NULL,
+    [ResponseID] int NULL,
+    [CreditCardNumber] nvarchar(max) NULL,
+    [PageName] nvarchar(max) NULL,
+    [Question] nvarchar(max) NULL,
+    [ResponseDate] datetime NULL,
+    [Response] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Segmentation_View] (
     [Profile_ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Community_UserMaster] (
+    [ProfileID] int NULL,
+    [WC_ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileUserCodes] (
+    [CodeID] int NULL,
+    [UserCode] bit NULL,
+    [Format] nvarchar(max) NULL,
+    [UIType] nvarchar(max) NULL,
+    [FieldName] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[WebInputContent] (
+    [ContentID] int NULL,
+    [ResponseID] int NULL
+)
+GO
+CREATE TABLE [dbo].[trades] (
+    [memberid] int NULL,
+    [tradecode] nvarchar(max) NULL,
+    [tradedspecdesc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[member_notes] (
+    [notes] nvarchar(max) NULL,
+    [member_no] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Members] (
+    [mprimaryid] int NULL,
+    [id] int NULL,
+    [mbeam1] nvarchar(max) NULL,
+    [Status] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[Invoices] (
+    [invtype] nvarchar(max) NULL,
+    [invpaidamt] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[stat] (
+    [desc] nvarchar(max) NULL,
+    [id2] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[uscc] (
+    [id] int NULL,
+    [id2] nvarchar(max) NULL,
+    [desc] nvarchar(max) NULL,
+    [isdeleted] bit NULL
+)
+GO
+CREATE TABLE [dbo].[naics] (
+    [id] int NULL,
+    [id2] nvarchar(max) NULL,
+    [desc] nvarchar(max) NULL,
+    [isdeleted] bit NULL
+)
+GO
+CREATE TABLE [dbo].[rep] (
+    [fname] nvarchar(max) NULL,
+    [lname] nvarchar(max) NULL,
+    [id] int NULL,
+    [isdeleted] bit NULL
+)
+GO
+CREATE TABLE [dbo].[acct] (
+    [id] int NULL,
+    [id2] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [type] nvarchar(max) NULL,
+    [isdeleted] bit NULL
+)
+GO
+CREATE TABLE [dbo].[tbat] (
+    [id] int NULL,
+    [name] nvarchar(max) NULL,
+    [trantype] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[attr] (
+    [id2] nvarchar(max) NULL,
+    [desc] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwsc] (
+    [sc_code] nvarchar(max) NULL,
+    [sc_text] nvarchar(max) NULL,
+    [sc_type] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwmems] (
+    [memid] int NULL,
+    [nextbill] nvarchar(max) NULL,
+    [billfreq] nvarchar(max) NULL,
+    [status] nvarchar(max) NULL,
+    [dues] nvarchar(max) NULL,
+    [memos] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwtc] (
+    [bc_code] nvarchar(max) NULL,
+    [bc_text] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[cwar] (
+    [ar_typetx] nvarchar(max) NULL,
+    [ar_ivn] nvarchar(max) NULL,
+    [ar_amount] money NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck1] (
+    [op1_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck2] (
+    [op2_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck3] (
+    [op3_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck4] (
+    [op4_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck5] (
+    [op5_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmopck6] (
+    [op6_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmorgcus] (
+    [ocu_custom010] nvarchar(max) NULL,
+    [ocu_orgfk] nvarchar(max) NULL,
+    [ocu_custom002] nvarchar(max) NULL,
+    [ocu_custom040] nvarchar(max) NULL,
+    [ocu_custom041] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mmconcus] (
+    [ccu_custom009] nvarchar(max) NULL,
+    [ccu_confk] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[padl] (
+    [padl_id] int NULL,
+    [fname] nvarchar(max) NULL,
+    [lname] nvarchar(max) NULL,
+    [noshow] nvarchar(max) NULL,
+    [part_id] int NULL,
+    [notes] nvarchar(max) NULL,
+    [rep_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[glma] (
+    [gl_acct] nvarchar(max) NULL,
+    [gl_desc] nvarchar(max) NULL,
+    [inactive] bit NULL
+)
+GO
+CREATE TABLE [dbo].[memb] (
+    [id] int NULL,
+    [name] nvarchar(max) NULL,
+    [custom15] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[trdl] (
+    [acctcode] nvarchar(max) NULL,
+    [basis] nvarchar(max) NULL,
+    [gl_acct] nvarchar(max) NULL,
+    [gl_db_acct] nvarchar(max) NULL,
+    [type] nvarchar(max) NULL,
+    [legacy] nvarchar(max) NULL,
+    [trdl_id] int NULL,
+    [amount] float NULL,
+    [refno] nvarchar(max) NULL,
+    [datepay] datetime NULL,
+    [trid_id] int NULL,
+    [tran_id_cr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[dire] (
+    [Category] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[trid] (
+    [trid_id] int NULL,
+    [descript] nvarchar(max) NULL,
+    [acctcode] nvarchar(max) NULL,
+    [function] datetime NULL,
+    [item_no] nvarchar(max) NULL,
+    [part_id] int NULL,
+    [id] int NULL,
+    [tran_id] int NULL,
+    [rep_id] int NULL,
+    [gl_acct] nvarchar(max) NULL,
+    [gl_acrl] nvarchar(max) NULL,
+    [amount] float NULL
+)
+GO
+CREATE TABLE [dbo].[cont] (
+    [id] int NULL,
+    [datecont] datetime NULL,
+    [type] nvarchar(max) NULL,
+    [notes] nvarchar(max) NULL,
+    [username] nvarchar(max) NULL,
+    [descript] nvarchar(max) NULL,
+    [rep_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[validval] (
+    [value] nvarchar(max) NULL,
+    [descript] nvarchar(max) NULL,
+    [field] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[name] (
+    [co_id] int NULL,
+    [id] int NULL
+)
+GO
+CREATE TABLE [dbo].[product] (
+    [product_code] nvarchar(max) NULL,
+    [prod_type] nvarchar(max) NULL,
+    [category] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [income_account] int NULL,
+    [org_code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[vw_agency_cat] (
+    [code] nvarchar(max) NULL,
+    [description] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[vw_assoc_cat] (
+    [code] nvarchar(max) NULL,
+    [description] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[_2015_dues] (
+    [name] nvarchar(max) NULL,
+    [cert] nvarchar(max) NULL,
+    [dues] nvarchar(max) NULL,
+    [profileid] int NULL
+)
+GO
+CREATE TABLE [dbo].[ind] (
+    [id] int NULL,
+    [indkey] nvarchar(max) NULL,
+    [aff_list] nvarchar(max) NULL,
+    [fname] nvarchar(max) NULL,
+    [mi] nvarchar(max) NULL,
+    [lname] nvarchar(max) NULL,
+    [title] nvarchar(max) NULL,
+    [pname] nvarchar(max) NULL,
+    [fname2] nvarchar(max) NULL,
+    [gender] nvarchar(max) NULL,
+    [email] nvarchar(max) NULL,
+    [addr1] nvarchar(max) NULL,
+    [city] nvarchar(max) NULL,
+    [st] nvarchar(max) NULL,
+    [zip] nvarchar(max) NULL,
+    [country] nvarchar(max) NULL,
+    [phone1] nvarchar(max) NULL,
+    [ext] nvarchar(max) NULL,
+    [fax] nvarchar(max) NULL,
+    [Mem_KeyNam] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mbilladd] (
+    [city] nvarchar(max) NULL,
+    [zip] nvarchar(max) NULL,
+    [contact] nvarchar(max) NULL,
+    [mem_keynam] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[indhome] (
+    [home_phone] nvarchar(max) NULL,
+    [indkey] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[indaff] (
+    [indkey] nvarchar(max) NULL,
+    [aff_code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[maff_cb] (
+    [descript] nvarchar(max) NULL,
+    [code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[mcomgen] (
+    [comment] nvarchar(max) NULL,
+    [name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tbltxrecurring] (
+    [billcycleid] int NULL,
+    [parentid] int NULL
+)
+GO
+CREATE TABLE [dbo].[tbltype] (
+    [systemid] int NULL,
+    [value] nvarchar(max) NULL,
+    [targetclass] nvarchar(max) NULL,
+    [genid] int NULL
+)
+GO
+CREATE TABLE [dbo].[tblrelation] (
+    [relationdefsystemid] int NULL,
+    [genid] int NULL,
+    [strongsystemid] int NULL,
+    [strongclass] nvarchar(max) NULL,
+    [weaksystemid] int NULL,
+    [weakclass] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tblattributevalidation] (
+    [value] nvarchar(max) NULL,
+    [attributedefinitionid] int NULL
+)
+GO
+CREATE TABLE [dbo].[tblattributes] (
+    [objectid] int NULL,
+    [attributedefinitionid] int NULL,
+    [attributevalue] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tblrelationdefinitions] (
+    [relationdefinitionid] int NULL,
+    [relationname] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[tbltxratelevellookup] (
+    [value] nvarchar(max) NULL,
+    [amount] float NULL
+)
+GO
+CREATE TABLE [dbo].[tblledgermodel] (
+    [systemid] int NULL,
+    [name] nvarchar(max) NULL,
+    [genid] int NULL
+)
+GO
+CREATE TABLE [dbo].[affilbil] (
+    [enroll_date] datetime NULL,
+    [billing_frequency] nvarchar(max) NULL,
+    [dues_billed_current] nvarchar(max) NULL,
+    [staff_id] int NULL,
+    [dues_category] nvarchar(max) NULL,
+    [dues_sub_category] nvarchar(max) NULL,
+    [delete_flag] nvarchar(max) NULL,
+    [status_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[organiz] (
+    [org_id] int NULL,
+    [org_parent_id] int NULL,
+    [noname] nvarchar(max) NULL,
+    [org_delete_flag] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[statins] (
+    [status_id] int NULL,
+    [org_id] int NULL,
+    [ind_id] int NULL,
+    [planz] nvarchar(max) NULL,
+    [start_date] datetime NULL,
+    [cancel_date] datetime NULL,
+    [drop_code] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[status] (
+    [status_name_key] nvarchar(max) NULL,
+    [dba_xref_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[mmpublin] (
+    [pul_orgfk] nvarchar(max) NULL,
+    [pul_comments] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[orgs] (
+    [org_id] int NULL,
+    [memtomemdisc] nvarchar(max) NULL,
+    [email] nvarchar(max) NULL,
+    [web] nvarchar(max) NULL,
+    [keycontact_id] int NULL
+)
+GO
+CREATE TABLE [dbo].[cwgm] (
+    [g_name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ServerConfig] (
+    [ConfigValue] nvarchar(max) NULL,
+    [ServerID] int NULL,
+    [ConfigName] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProductLicenseCorpRevenueItem] (
+    [ProductLicenseNumber] nvarchar(max) NULL,
+    [CorpRevenueItemNum] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpsHT] (
+    [EventID] int NULL,
+    [EventPriceID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Tokens] (
+    [Id] int NULL,
+    [Expires] bit NULL,
+    [Token] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[MembershipLevel] (
+    [Name] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunity_View] (
@@ -4007,16 +4467,6 @@ CREATE TABLE [dbo].[SalesOpportunity_View] (
     [SalesOpportunity_EstimatedAmount] money NULL,
     [SalesOpportunity_EsitmatedClose] nvarchar(max) NULL,
     [RevenueItems_ItemName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WebInput] (
-    [Question] nvarchar(max) NULL,
-    [Response] nvarchar(max) NULL,
-    [WC_ProfileID1] nvarchar(max) NULL,
-    [WC_InvoiceNum] int NULL,
-    [WC_PaymentHeaderID] int NULL,
-    [PageName] nvarchar(max) NULL,
-    [CreditCardNumber] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Contact_View] (
@@ -4060,471 +4510,61 @@ CREATE TABLE [dbo].[TaskHours_View] (
     [Users_Email] bit NULL
 )
 GO
-CREATE TABLE [dbo].[Category_View] (
-    [StandardCategory_StandardCategory] nvarchar(max) NULL,
-    [ListingCategory_Category] nvarchar(max) NULL,
-    [ListingSubCategory_SubCategory] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[MembershipLevel] (
+CREATE TABLE [dbo].[SerializedSettings] (
+    [Dto] nvarchar(max) NULL,
     [Name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Tokens] (
-    [Id] int NULL,
-    [Expires] bit NULL
-)
-GO
-CREATE TABLE [dbo].[Customer] (
-    [WC_Corp_ProfileID] int NULL,
-    [UserLicenses] bit NULL
-)
-GO
-CREATE TABLE [dbo].[ServerConfig] (
-    [ConfigValue] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[ProductLicenseCorpRevenueItem] (
-    [ProductLicenseNumber] nvarchar(max) NULL,
-    [CorpRevenueItemNum] int NULL
-)
-GO
-CREATE TABLE [dbo].[EventSignUpsHT] (
-    [EventID] int NULL
-)
-GO
-CREATE TABLE [dbo].[mmopck1] (
-    [op1_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmopck2] (
-    [op2_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmopck3] (
-    [op3_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmopck4] (
-    [op4_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmopck5] (
-    [op5_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmopck6] (
-    [op6_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmorgcus] (
-    [ocu_custom010] nvarchar(max) NULL,
-    [ocu_custom002] nvarchar(max) NULL,
-    [ocu_custom040] nvarchar(max) NULL,
-    [ocu_custom041] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmconcus] (
-    [ccu_custom009] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[memb] (
-    [id] int NULL,
-    [custom15] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[padl] (
-    [padl_id] int NULL,
-    [fname] nvarchar(max) NULL,
-    [lname] nvarchar(max) NULL,
-    [noshow] nvarchar(max) NULL,
-    [part_id] int NULL,
-    [notes] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[trdl] (
-    [acctcode] nvarchar(max) NULL,
-    [basis] nvarchar(max) NULL,
-    [gl_acct] nvarchar(max) NULL,
-    [gl_db_acct] nvarchar(max) NULL,
-    [type] nvarchar(max) NULL,
-    [trdl_id] int NULL,
-    [amount] float NULL,
-    [refno] nvarchar(max) NULL,
-    [datepay] datetime NULL,
-    [trid_id] int NULL,
-    [tran_id_cr] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[glma] (
-    [gl_acct] nvarchar(max) NULL,
-    [gl_desc] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Members] (
-    [Status] nvarchar(max) NULL,
-    [mprimaryid] int NULL,
-    [id] int NULL,
-    [mbeam1] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[trades] (
-    [memberid] int NULL,
-    [tradecode] nvarchar(max) NULL,
-    [tradedspecdesc] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Invoices] (
-    [invtype] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[_2015_dues] (
-    [name] nvarchar(max) NULL,
-    [cert] nvarchar(max) NULL,
-    [dues] nvarchar(max) NULL,
-    [profileid] int NULL
-)
-GO
-CREATE TABLE [dbo].[ind] (
-    [id] int NULL,
-    [indkey] nvarchar(max) NULL,
-    [aff_list] nvarchar(max) NULL,
-    [fname] nvarchar(max) NULL,
-    [mi] nvarchar(max) NULL,
-    [lname] nvarchar(max) NULL,
-    [title] nvarchar(max) NULL,
-    [pname] nvarchar(max) NULL,
-    [fname2] nvarchar(max) NULL,
-    [gender] nvarchar(max) NULL,
-    [email] nvarchar(max) NULL,
-    [addr1] nvarchar(max) NULL,
-    [city] nvarchar(max) NULL,
-    [st] nvarchar(max) NULL,
-    [zip] nvarchar(max) NULL,
-    [country] nvarchar(max) NULL,
-    [phone1] nvarchar(max) NULL,
-    [ext] nvarchar(max) NULL,
-    [fax] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mbilladd] (
-    [city] nvarchar(max) NULL,
-    [zip] nvarchar(max) NULL,
-    [contact] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[indhome] (
-    [home_phone] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[indaff] (
-    [indkey] nvarchar(max) NULL,
-    [aff_code] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[maff_cb] (
-    [descript] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mcomgen] (
-    [comment] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[affilbil] (
-    [enroll_date] datetime NULL,
-    [billing_frequency] nvarchar(max) NULL,
-    [dues_billed_current] nvarchar(max) NULL,
-    [staff_id] int NULL,
-    [dues_category] nvarchar(max) NULL,
-    [dues_sub_category] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[organiz] (
-    [org_id] int NULL,
-    [org_parent_id] int NULL
-)
-GO
-CREATE TABLE [dbo].[statins] (
-    [status_id] int NULL,
-    [org_id] int NULL,
-    [ind_id] int NULL,
-    [planz] nvarchar(max) NULL,
-    [start_date] datetime NULL,
-    [cancel_date] datetime NULL,
-    [drop_code] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[status] (
-    [status_name_key] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[cwtc] (
-    [bc_code] nvarchar(max) NULL,
-    [bc_text] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[cwmems] (
-    [memid] int NULL,
-    [nextbill] nvarchar(max) NULL,
-    [billfreq] nvarchar(max) NULL,
-    [status] nvarchar(max) NULL,
-    [dues] nvarchar(max) NULL,
-    [memos] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[cwgm] (
-    [g_name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[uscc] (
-    [id] int NULL,
-    [id2] nvarchar(max) NULL,
-    [desc] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[naics] (
-    [id] int NULL,
-    [id2] nvarchar(max) NULL,
-    [desc] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[rep] (
-    [fname] nvarchar(max) NULL,
-    [lname] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[validval] (
-    [value] nvarchar(max) NULL,
-    [descript] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[member_notes] (
-    [notes] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[stat] (
-    [desc] nvarchar(max) NULL,
-    [id2] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[acct] (
-    [id] int NULL,
-    [id2] nvarchar(max) NULL,
-    [title] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[tbat] (
-    [id] int NULL,
-    [name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[attr] (
-    [id2] nvarchar(max) NULL,
-    [desc] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[dire] (
-    [Category] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[mmpublin] (
-    [pul_orgfk] nvarchar(max) NULL,
-    [pul_comments] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[name] (
-    [co_id] int NULL,
-    [id] int NULL
-)
-GO
-CREATE TABLE [dbo].[product] (
-    [product_code] nvarchar(max) NULL,
-    [prod_type] nvarchar(max) NULL,
-    [category] nvarchar(max) NULL,
-    [title] nvarchar(max) NULL,
-    [income_account] int NULL,
-    [org_code] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[vw_agency_cat] (
-    [code] nvarchar(max) NULL,
-    [description] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[vw_assoc_cat] (
-    [code] nvarchar(max) NULL,
-    [description] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[trid] (
-    [trid_id] int NULL,
-    [descript] nvarchar(max) NULL,
-    [acctcode] nvarchar(max) NULL,
-    [function] datetime NULL,
-    [item_no] nvarchar(max) NULL,
-    [part_id] int NULL,
-    [id] int NULL,
-    [tran_id] int NULL,
-    [rep_id] int NULL,
-    [gl_acct] nvarchar(max) NULL,
-    [gl_acrl] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[tbltxrecurring] (
-    [billcycleid] int NULL
-)
-GO
-CREATE TABLE [dbo].[tbltype] (
-    [systemid] int NULL,
-    [value] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[tblrelation] (
-    [relationdefsystemid] int NULL
-)
-GO
-CREATE TABLE [dbo].[tblattributevalidation] (
-    [value] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[tblattributes] (
-    [objectid] int NULL,
-    [attributedefinitionid] int NULL,
-    [attributevalue] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[tblrelationdefinitions] (
-    [relationdefinitionid] int NULL,
-    [relationname] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[tbltxratelevellookup] (
-    [value] nvarchar(max) NULL,
-    [amount] float NULL
-)
-GO
-CREATE TABLE [dbo].[tblledgermodel] (
-    [systemid] int NULL,
-    [name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[cwsc] (
-    [sc_code] nvarchar(max) NULL,
-    [sc_text] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[cont] (
-    [id] int NULL,
-    [datecont] datetime NULL,
-    [type] nvarchar(max) NULL,
-    [notes] nvarchar(max) NULL,
-    [username] nvarchar(max) NULL,
-    [descript] nvarchar(max) NULL,
-    [rep_id] int NULL
-)
-GO
-CREATE TABLE [dbo].[orgs] (
-    [org_id] int NULL,
-    [memtomemdisc] nvarchar(max) NULL,
-    [email] nvarchar(max) NULL,
-    [web] nvarchar(max) NULL,
-    [keycontact_id] int NULL
-)
-GO
-CREATE TABLE [dbo].[sysobjects] (
-    [name] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[CC_Authorizations] (
-    [TransactionKey] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[ProfileUserCodes] (
-    [CodeID] int NULL,
-    [UserCode] bit NULL,
-    [Format] nvarchar(max) NULL,
-    [UIType] nvarchar(max) NULL,
-    [FieldName] nvarchar(max) NULL,
-    [DateCreated] datetime NULL,
-    [DateChanged] datetime NULL
-)
-GO
-CREATE TABLE [dbo].[Banks] (
-    [BankID] int NULL,
-    [BankName] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[Segmentation_View] (
-    [Profile_ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[ProfileAffCodeHt] (
-    [AffCode] nvarchar(max) NULL
-)
-GO
-CREATE TABLE [dbo].[WebInputContent] (
-    [ContentID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Community_UserMaster] (
-    [ProfileID] int NULL
-)
-GO
-CREATE TABLE [dbo].[Payment_View] (
-    [Profile_View_Profile_ReportName] nvarchar(max) NULL,
-    [InvoicePayments_PaymentDate] datetime NULL,
-    [PaymentTypes_PaymentType] nvarchar(max) NULL,
-    [InvoicePayments_Amount] float NULL,
-    [RevenueItems_ItemName] nvarchar(max) NULL,
-    [InvoicePayments_PaymentSource] nvarchar(max) NULL,
-    [InvoicePayments_CheckNum] nvarchar(max) NULL,
-    [InvoicePayments_ProfileID] int NULL,
-    [InvoicePayments_Refno] nvarchar(max) NULL,
-    [InvoicePayments_Posted] bit NULL,
-    [InvoicePayments_DatePosted] datetime NULL,
-    [InvoicePayments_Batch_Creation] nvarchar(max) NULL,
-    [InvoicePayments_Batch_Posting] nvarchar(max) NULL,
-    [InvoicePayments_PaymentID] int NULL,
-    [InvoicePayments_PaymentHeaderID] int NULL,
-    [InvoicePayments_InvoiceNumber] int NULL,
-    [InvoicePayments_InvoiceLineItemID] int NULL,
-    [InvoicePayments_AppliedFromUnappliedPaymentID] int NULL,
-    [InvoicePayments_ApplyDate] datetime NULL,
-    [InvoicePayments_PaymentTypeID] int NULL,
-    [PaymentTypes_CreditCardType] bit NULL,
-    [Invoice_InvoiceNum] int NULL,
-    [Invoice_InvoiceDate] datetime NULL,
-    [InvoiceLineItem_ApplyDate] datetime NULL,
-    [InvoicePayments_ChangedBy] nvarchar(max) NULL,
-    [PaymentHeader_CC_TypeOfCard] nvarchar(max) NULL
 )
 GO
 CREATE VIEW [dbo].[Profile_View] AS
 SELECT
     Profile.[ASF] AS [Profile_ASF],
-    Profile.[Member] AS [Profile_Member],
-    Profile.[Prospect] AS [Profile_Prospect],
-    Profile.[Password] AS [Profile_Password],
-    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
-    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[Password] AS [Profile_Password],
     Profile.[OrgName] AS [Profile_OrgName],
-    Profile.[FirstName] AS [Profile_FirstName],
-    Profile.[LastName] AS [Profile_LastName],
-    Profile.[Mi] AS [Profile_Mi],
     Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[MI] AS [Profile_MI],
+    Profile.[LastName] AS [Profile_LastName],
     Profile.[Suffix] AS [Profile_Suffix],
-    Profile.[Title] AS [Profile_Title],
-    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
     Profile.[Ext] AS [Profile_Ext],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
     Profile.[Fax] AS [Profile_Fax],
     Profile.[Email] AS [Profile_Email],
     Profile.[Website] AS [Profile_Website],
-    Profile.[Employee] AS [Profile_Employee],
-    Profile.[Vendor] AS [Profile_Vendor],
-    Profile.[ReportName] AS [Profile_ReportName],
     Profile.[EmployeesFT] AS [Profile_EmployeesFT],
     Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Username] AS [Profile_Username],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[NAICSCode] AS [Profile_NAICSCode],
     Profile.[SicCode] AS [Profile_SicCode],
     Profile.[Referredby] AS [Profile_Referredby],
@@ -4534,12 +4574,8 @@ SELECT
     Profile.[Sal4] AS [Profile_Sal4],
     Profile.[Sal5] AS [Profile_Sal5],
     Profile.[Sal6] AS [Profile_Sal6],
-    Profile.[Gender] AS [Profile_Gender],
     Profile.[SSN] AS [Profile_SSN],
     Profile.[TaxID] AS [Profile_TaxID],
-    Profile.[BirthDate] AS [Profile_BirthDate],
-    Profile.[DateCreated] AS [Profile_DateCreated],
-    Profile.[DateChanged] AS [Profile_DateChanged],
     Profile.[UC1] AS [Profile_UC1],
     Profile.[UC2] AS [Profile_UC2],
     Profile.[UC3] AS [Profile_UC3],
@@ -4550,39 +4586,24 @@ SELECT
     Profile.[UC8] AS [Profile_UC8],
     Profile.[UC9] AS [Profile_UC9],
     Profile.[UC10] AS [Profile_UC10],
-    Profile.[UserName] AS [Profile_UserName],
-    Profile.[PreferedContact] AS [Profile_PreferedContact],
     Profile.[Inactive] AS [Profile_Inactive],
     Profile.[DateInactive] AS [Profile_DateInactive],
-    Profile.[CustStatus] AS [Profile_CustStatus],
-    Profile.[SoldBy] AS [Profile_SoldBy],
-    Profile.[AssignedTo] AS [Profile_AssignedTo],
     Profile.[BillManually] AS [Profile_BillManually],
     Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
     Profile.[CreditRating] AS [Profile_CreditRating],
     Profile.[DBA] AS [Profile_DBA],
     Profile.[ImageURL] AS [Profile_ImageURL],
     Profile.[NoFax] AS [Profile_NoFax],
-    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
     Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
-    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
-    Profile.[NextContactDate] AS [Profile_NextContactDate],
     Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
     Profile.[Customers] AS [Profile_Customers],
     Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
-    Profile.[Address1] AS [Profile_Address1],
-    Profile.[Address2] AS [Profile_Address2],
-    Profile.[City] AS [Profile_City],
-    Profile.[State] AS [Profile_State],
-    Profile.[Zip] AS [Profile_Zip],
-    Profile.[ZipExt] AS [Profile_ZipExt],
-    Profile.[County] AS [Profile_County],
-    Profile.[Country] AS [Profile_Country],
-    Profile.[WorkPhone] AS [Profile_WorkPhone],
-    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
-    Profile.[HomePhone] AS [Profile_HomePhone],
-    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
     Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[StatusSummary] AS [Profile_StatusSummary],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
     Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
     Profile.[SoldByUserName] AS [Profile_SoldByUserName],
     Profile.[AnnualDues] AS [Profile_AnnualDues],
@@ -4590,14 +4611,7 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
-    Profile.[Search_Operator] AS [Profile_Search_Operator],
-    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
-    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
-    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
-    Profile.[AllTransactions] AS [Profile_AllTransactions],
-    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
-    Profile.[StatusSummary] AS [Profile_StatusSummary]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
 FROM [dbo].[Profile]
 GO
 CREATE VIEW [dbo].[Listing_View] AS
@@ -4662,38 +4676,62 @@ SELECT
     Listing.[DetailsListingTypeID] AS [Listing_DetailsListingTypeID],
     Listing.[RelatedProfileIdOverride] AS [Listing_RelatedProfileIdOverride],
     Listing.[ListingID] AS [Listing_ListingID],
-    Listing.[PrimaryListingID] AS [Listing_PrimaryListingID],
     Listing.[PrimaryListingCategory] AS [Listing_PrimaryListingCategory],
     Listing.[PrimaryListingSubCategory] AS [Listing_PrimaryListingSubCategory],
     Listing.[PrimaryListingDescr] AS [Listing_PrimaryListingDescr],
+    Listing.[PrimaryListingID] AS [Listing_PrimaryListingID],
+    Listing.[Header] AS [Listing_Header],
     Listing.[RotateOrder] AS [Listing_RotateOrder],
     Listing.[MobileAppListingTypeID] AS [Listing_MobileAppListingTypeID],
     Listing.[FacebookURL] AS [Listing_FacebookURL],
-    Listing.[Header] AS [Listing_Header],
     Profile.[ASF] AS [Profile_ASF],
-    Profile.[Member] AS [Profile_Member],
-    Profile.[Prospect] AS [Profile_Prospect],
-    Profile.[Password] AS [Profile_Password],
-    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
-    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[Password] AS [Profile_Password],
     Profile.[OrgName] AS [Profile_OrgName],
-    Profile.[FirstName] AS [Profile_FirstName],
-    Profile.[LastName] AS [Profile_LastName],
-    Profile.[Mi] AS [Profile_Mi],
     Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[MI] AS [Profile_MI],
+    Profile.[LastName] AS [Profile_LastName],
     Profile.[Suffix] AS [Profile_Suffix],
-    Profile.[Title] AS [Profile_Title],
-    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
     Profile.[Ext] AS [Profile_Ext],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
     Profile.[Fax] AS [Profile_Fax],
     Profile.[Email] AS [Profile_Email],
     Profile.[Website] AS [Profile_Website],
-    Profile.[Employee] AS [Profile_Employee],
-    Profile.[Vendor] AS [Profile_Vendor],
-    Profile.[ReportName] AS [Profile_ReportName],
     Profile.[EmployeesFT] AS [Profile_EmployeesFT],
     Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Username] AS [Profile_Username],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[NAICSCode] AS [Profile_NAICSCode],
     Profile.[SicCode] AS [Profile_SicCode],
     Profile.[Referredby] AS [Profile_Referredby],
@@ -4703,12 +4741,8 @@ SELECT
     Profile.[Sal4] AS [Profile_Sal4],
     Profile.[Sal5] AS [Profile_Sal5],
     Profile.[Sal6] AS [Profile_Sal6],
-    Profile.[Gender] AS [Profile_Gender],
     Profile.[SSN] AS [Profile_SSN],
     Profile.[TaxID] AS [Profile_TaxID],
-    Profile.[BirthDate] AS [Profile_BirthDate],
-    Profile.[DateCreated] AS [Profile_DateCreated],
-    Profile.[DateChanged] AS [Profile_DateChanged],
     Profile.[UC1] AS [Profile_UC1],
     Profile.[UC2] AS [Profile_UC2],
     Profile.[UC3] AS [Profile_UC3],
@@ -4719,39 +4753,24 @@ SELECT
     Profile.[UC8] AS [Profile_UC8],
     Profile.[UC9] AS [Profile_UC9],
     Profile.[UC10] AS [Profile_UC10],
-    Profile.[UserName] AS [Profile_UserName],
-    Profile.[PreferedContact] AS [Profile_PreferedContact],
     Profile.[Inactive] AS [Profile_Inactive],
     Profile.[DateInactive] AS [Profile_DateInactive],
-    Profile.[CustStatus] AS [Profile_CustStatus],
-    Profile.[SoldBy] AS [Profile_SoldBy],
-    Profile.[AssignedTo] AS [Profile_AssignedTo],
     Profile.[BillManually] AS [Profile_BillManually],
     Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
     Profile.[CreditRating] AS [Profile_CreditRating],
     Profile.[DBA] AS [Profile_DBA],
     Profile.[ImageURL] AS [Profile_ImageURL],
     Profile.[NoFax] AS [Profile_NoFax],
-    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
     Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
-    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
-    Profile.[NextContactDate] AS [Profile_NextContactDate],
     Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
     Profile.[Customers] AS [Profile_Customers],
     Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
-    Profile.[Address1] AS [Profile_Address1],
-    Profile.[Address2] AS [Profile_Address2],
-    Profile.[City] AS [Profile_City],
-    Profile.[State] AS [Profile_State],
-    Profile.[Zip] AS [Profile_Zip],
-    Profile.[ZipExt] AS [Profile_ZipExt],
-    Profile.[County] AS [Profile_County],
-    Profile.[Country] AS [Profile_Country],
-    Profile.[WorkPhone] AS [Profile_WorkPhone],
-    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
-    Profile.[HomePhone] AS [Profile_HomePhone],
-    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
     Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[StatusSummary] AS [Profile_StatusSummary],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
     Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
     Profile.[SoldByUserName] AS [Profile_SoldByUserName],
     Profile.[AnnualDues] AS [Profile_AnnualDues],
@@ -4760,15 +4779,67 @@ SELECT
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
     Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
-    Profile.[Search_Operator] AS [Profile_Search_Operator],
-    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
-    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
-    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
-    Profile.[AllTransactions] AS [Profile_AllTransactions],
-    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
-    Profile.[StatusSummary] AS [Profile_StatusSummary]
+    ListingCategory.[CategoryID] AS [ListingCategory_CategoryID],
+    ListingCategory.[Category] AS [ListingCategory_Category],
+    ListingCategory.[Descr] AS [ListingCategory_Descr],
+    ListingCategory.[Keywords] AS [ListingCategory_Keywords],
+    ListingCategory.[SICCode] AS [ListingCategory_SICCode],
+    ListingCategory.[NAICSCode] AS [ListingCategory_NAICSCode],
+    ListingCategory.[OtherCode1] AS [ListingCategory_OtherCode1],
+    ListingCategory.[OtherCode2] AS [ListingCategory_OtherCode2],
+    ListingCategory.[DateCreated] AS [ListingCategory_DateCreated],
+    ListingCategory.[DateChanged] AS [ListingCategory_DateChanged],
+    ListingCategory.[ChangedBy] AS [ListingCategory_ChangedBy],
+    ListingCategory.[RedirectToURL] AS [ListingCategory_RedirectToURL],
+    ListingCategory.[Expires] AS [ListingCategory_Expires],
+    ListingCategory.[DateExpires] AS [ListingCategory_DateExpires],
+    ListingCategory.[StandardCategoryID] AS [ListingCategory_StandardCategoryID],
+    ListingSubCategory.[SubCategoryID] AS [ListingSubCategory_SubCategoryID],
+    ListingSubCategory.[CategoryID] AS [ListingSubCategory_CategoryID],
+    ListingSubCategory.[SubCategory] AS [ListingSubCategory_SubCategory],
+    ListingSubCategory.[Keywords] AS [ListingSubCategory_Keywords],
+    ListingSubCategory.[Descr] AS [ListingSubCategory_Descr],
+    ListingSubCategory.[DateCreated] AS [ListingSubCategory_DateCreated],
+    ListingSubCategory.[DateChanged] AS [ListingSubCategory_DateChanged],
+    ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
+    ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
+    ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
+    LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
+    LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.SubCategoryID = Listing.SubCategoryID
+GO
+CREATE VIEW [dbo].[Category_View] AS
+SELECT
+    ListingCategory.[CategoryID] AS [ListingCategory_CategoryID],
+    ListingCategory.[Category] AS [ListingCategory_Category],
+    ListingCategory.[Descr] AS [ListingCategory_Descr],
+    ListingCategory.[Keywords] AS [ListingCategory_Keywords],
+    ListingCategory.[SICCode] AS [ListingCategory_SICCode],
+    ListingCategory.[NAICSCode] AS [ListingCategory_NAICSCode],
+    ListingCategory.[OtherCode1] AS [ListingCategory_OtherCode1],
+    ListingCategory.[OtherCode2] AS [ListingCategory_OtherCode2],
+    ListingCategory.[DateCreated] AS [ListingCategory_DateCreated],
+    ListingCategory.[DateChanged] AS [ListingCategory_DateChanged],
+    ListingCategory.[ChangedBy] AS [ListingCategory_ChangedBy],
+    ListingCategory.[RedirectToURL] AS [ListingCategory_RedirectToURL],
+    ListingCategory.[Expires] AS [ListingCategory_Expires],
+    ListingCategory.[DateExpires] AS [ListingCategory_DateExpires],
+    ListingCategory.[StandardCategoryID] AS [ListingCategory_StandardCategoryID],
+    ListingSubCategory.[SubCategoryID] AS [ListingSubCategory_SubCategoryID],
+    ListingSubCategory.[CategoryID] AS [ListingSubCategory_CategoryID],
+    ListingSubCategory.[SubCategory] AS [ListingSubCategory_SubCategory],
+    ListingSubCategory.[Keywords] AS [ListingSubCategory_Keywords],
+    ListingSubCategory.[Descr] AS [ListingSubCategory_Descr],
+    ListingSubCategory.[DateCreated] AS [ListingSubCategory_DateCreated],
+    ListingSubCategory.[DateChanged] AS [ListingSubCategory_DateChanged],
+    ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
+    ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
+    ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
+FROM [dbo].[ListingCategory]
+    LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.CategoryID = ListingCategory.CategoryID
 GO
 CREATE VIEW [dbo].[Invoice_View] AS
 SELECT
@@ -4805,6 +4876,8 @@ SELECT
     InvoiceLineItem.[SalesID] AS [InvoiceLineItem_SalesID],
     InvoiceLineItem.[TaxAppliedToLineItemID] AS [InvoiceLineItem_TaxAppliedToLineItemID],
     InvoiceLineItem.[LineItemID] AS [InvoiceLineItem_LineItemID],
+    InvoiceLineItem.[DoNotInvoice] AS [InvoiceLineItem_DoNotInvoice],
+    InvoiceLineItem.[EventID] AS [InvoiceLineItem_EventID],
     InvoiceLineItem.[RevenueItems_ItemNum] AS [InvoiceLineItem_RevenueItems_ItemNum],
     InvoiceLineItem.[RevenueItems_ItemName] AS [InvoiceLineItem_RevenueItems_ItemName],
     InvoiceLineItem.[RevenueItems_Descr] AS [InvoiceLineItem_RevenueItems_Descr],
@@ -4886,14 +4959,14 @@ SELECT
     RevenueItems.[ItemName] AS [RevenueItems_ItemName],
     RevenueItems.[Descr] AS [RevenueItems_Descr],
     RevenueItems.[UnitPrice] AS [RevenueItems_UnitPrice],
-    RevenueItems.[Taxable] AS [RevenueItems_Taxable],
     RevenueItems.[BasePrice] AS [RevenueItems_BasePrice],
     RevenueItems.[FlatFee] AS [RevenueItems_FlatFee],
-    RevenueItems.[GLAccountNum] AS [RevenueItems_GLAccountNum],
-    RevenueItems.[NormalBalance] AS [RevenueItems_NormalBalance],
+    RevenueItems.[Taxable] AS [RevenueItems_Taxable],
     RevenueItems.[DuesType] AS [RevenueItems_DuesType],
+    RevenueItems.[GLAccountNum] AS [RevenueItems_GLAccountNum],
     RevenueItems.[DateCreated] AS [RevenueItems_DateCreated],
     RevenueItems.[DateChanged] AS [RevenueItems_DateChanged],
+    RevenueItems.[NormalBalance] AS [RevenueItems_NormalBalance],
     RevenueItems.[DeferredRevenue] AS [RevenueItems_DeferredRevenue],
     RevenueItems.[DebitAccount] AS [RevenueItems_DebitAccount],
     RevenueItems.[CreditAccount] AS [RevenueItems_CreditAccount],
@@ -4901,8 +4974,8 @@ SELECT
     RevenueItems.[TaxType] AS [RevenueItems_TaxType],
     RevenueItems.[TaxPercent] AS [RevenueItems_TaxPercent],
     RevenueItems.[TaxFlatAmount] AS [RevenueItems_TaxFlatAmount],
-    RevenueItems.[Inactive] AS [RevenueItems_Inactive],
     RevenueItems.[Pledge] AS [RevenueItems_Pledge],
+    RevenueItems.[Inactive] AS [RevenueItems_Inactive],
     RevenueItems.[ProposalDescr] AS [RevenueItems_ProposalDescr],
     RevenueItems.[ProposalPriceFormula] AS [RevenueItems_ProposalPriceFormula],
     RevenueItems.[ProposalRenewalFormula] AS [RevenueItems_ProposalRenewalFormula],
@@ -4915,31 +4988,55 @@ SELECT
     RevenueItems.[ClassTypeID] AS [RevenueItems_ClassTypeID],
     RevenueItems.[QboClassId] AS [RevenueItems_QboClassId],
     RevenueItems.[DefaultServicePeriodDays] AS [RevenueItems_DefaultServicePeriodDays],
-    RevenueItems.[ItemNum] AS [RevenueItems_ItemNum],
+    RevenueItems.[itemNum] AS [RevenueItems_itemNum],
     Profile.[ASF] AS [Profile_ASF],
-    Profile.[Member] AS [Profile_Member],
-    Profile.[Prospect] AS [Profile_Prospect],
-    Profile.[Password] AS [Profile_Password],
-    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
-    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[Password] AS [Profile_Password],
     Profile.[OrgName] AS [Profile_OrgName],
-    Profile.[FirstName] AS [Profile_FirstName],
-    Profile.[LastName] AS [Profile_LastName],
-    Profile.[Mi] AS [Profile_Mi],
     Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[MI] AS [Profile_MI],
+    Profile.[LastName] AS [Profile_LastName],
     Profile.[Suffix] AS [Profile_Suffix],
-    Profile.[Title] AS [Profile_Title],
-    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
     Profile.[Ext] AS [Profile_Ext],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
     Profile.[Fax] AS [Profile_Fax],
     Profile.[Email] AS [Profile_Email],
     Profile.[Website] AS [Profile_Website],
-    Profile.[Employee] AS [Profile_Employee],
-    Profile.[Vendor] AS [Profile_Vendor],
-    Profile.[ReportName] AS [Profile_ReportName],
     Profile.[EmployeesFT] AS [Profile_EmployeesFT],
     Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Username] AS [Profile_Username],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[NAICSCode] AS [Profile_NAICSCode],
     Profile.[SicCode] AS [Profile_SicCode],
     Profile.[Referredby] AS [Profile_Referredby],
@@ -4949,12 +5046,8 @@ SELECT
     Profile.[Sal4] AS [Profile_Sal4],
     Profile.[Sal5] AS [Profile_Sal5],
     Profile.[Sal6] AS [Profile_Sal6],
-    Profile.[Gender] AS [Profile_Gender],
     Profile.[SSN] AS [Profile_SSN],
     Profile.[TaxID] AS [Profile_TaxID],
-    Profile.[BirthDate] AS [Profile_BirthDate],
-    Profile.[DateCreated] AS [Profile_DateCreated],
-    Profile.[DateChanged] AS [Profile_DateChanged],
     Profile.[UC1] AS [Profile_UC1],
     Profile.[UC2] AS [Profile_UC2],
     Profile.[UC3] AS [Profile_UC3],
@@ -4965,39 +5058,24 @@ SELECT
     Profile.[UC8] AS [Profile_UC8],
     Profile.[UC9] AS [Profile_UC9],
     Profile.[UC10] AS [Profile_UC10],
-    Profile.[UserName] AS [Profile_UserName],
-    Profile.[PreferedContact] AS [Profile_PreferedContact],
     Profile.[Inactive] AS [Profile_Inactive],
     Profile.[DateInactive] AS [Profile_DateInactive],
-    Profile.[CustStatus] AS [Profile_CustStatus],
-    Profile.[SoldBy] AS [Profile_SoldBy],
-    Profile.[AssignedTo] AS [Profile_AssignedTo],
     Profile.[BillManually] AS [Profile_BillManually],
     Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
     Profile.[CreditRating] AS [Profile_CreditRating],
     Profile.[DBA] AS [Profile_DBA],
     Profile.[ImageURL] AS [Profile_ImageURL],
     Profile.[NoFax] AS [Profile_NoFax],
-    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
     Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
-    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
-    Profile.[NextContactDate] AS [Profile_NextContactDate],
     Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
     Profile.[Customers] AS [Profile_Customers],
     Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
-    Profile.[Address1] AS [Profile_Address1],
-    Profile.[Address2] AS [Profile_Address2],
-    Profile.[City] AS [Profile_City],
-    Profile.[State] AS [Profile_State],
-    Profile.[Zip] AS [Profile_Zip],
-    Profile.[ZipExt] AS [Profile_ZipExt],
-    Profile.[County] AS [Profile_County],
-    Profile.[Country] AS [Profile_Country],
-    Profile.[WorkPhone] AS [Profile_WorkPhone],
-    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
-    Profile.[HomePhone] AS [Profile_HomePhone],
-    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
     Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[StatusSummary] AS [Profile_StatusSummary],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
     Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
     Profile.[SoldByUserName] AS [Profile_SoldByUserName],
     Profile.[AnnualDues] AS [Profile_AnnualDues],
@@ -5005,14 +5083,7 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
-    Profile.[Search_Operator] AS [Profile_Search_Operator],
-    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
-    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
-    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
-    Profile.[AllTransactions] AS [Profile_AllTransactions],
-    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
-    Profile.[StatusSummary] AS [Profile_StatusSummary]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
 FROM [dbo].[InvoiceLineItem]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoiceLineItem.InvoiceNum
     LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.ItemNum = InvoiceLineItem.ItemNum
@@ -5112,29 +5183,53 @@ SELECT
     Invoice.[90] AS [Invoice_90],
     Invoice.[120] AS [Invoice_120],
     Profile.[ASF] AS [Profile_ASF],
-    Profile.[Member] AS [Profile_Member],
-    Profile.[Prospect] AS [Profile_Prospect],
-    Profile.[Password] AS [Profile_Password],
-    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[EncryptedProfileID] AS [Profile_EncryptedProfileID],
-    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[Address1] AS [Profile_Address1],
+    Profile.[Address2] AS [Profile_Address2],
+    Profile.[City] AS [Profile_City],
+    Profile.[State] AS [Profile_State],
+    Profile.[Zip] AS [Profile_Zip],
+    Profile.[ZipExt] AS [Profile_ZipExt],
+    Profile.[County] AS [Profile_County],
+    Profile.[Country] AS [Profile_Country],
+    Profile.[DateChanged] AS [Profile_DateChanged],
+    Profile.[Password] AS [Profile_Password],
     Profile.[OrgName] AS [Profile_OrgName],
-    Profile.[FirstName] AS [Profile_FirstName],
-    Profile.[LastName] AS [Profile_LastName],
-    Profile.[Mi] AS [Profile_Mi],
     Profile.[Prefix] AS [Profile_Prefix],
+    Profile.[FirstName] AS [Profile_FirstName],
+    Profile.[MI] AS [Profile_MI],
+    Profile.[LastName] AS [Profile_LastName],
     Profile.[Suffix] AS [Profile_Suffix],
-    Profile.[Title] AS [Profile_Title],
-    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[ReportName] AS [Profile_ReportName],
+    Profile.[WorkPhone] AS [Profile_WorkPhone],
     Profile.[Ext] AS [Profile_Ext],
+    Profile.[HomePhone] AS [Profile_HomePhone],
+    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
     Profile.[Fax] AS [Profile_Fax],
     Profile.[Email] AS [Profile_Email],
     Profile.[Website] AS [Profile_Website],
-    Profile.[Employee] AS [Profile_Employee],
-    Profile.[Vendor] AS [Profile_Vendor],
-    Profile.[ReportName] AS [Profile_ReportName],
     Profile.[EmployeesFT] AS [Profile_EmployeesFT],
     Profile.[EmployeesPT] AS [Profile_EmployeesPT],
+    Profile.[PreferedContact] AS [Profile_PreferedContact],
+    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
+    Profile.[CustStatus] AS [Profile_CustStatus],
+    Profile.[Member] AS [Profile_Member],
+    Profile.[Username] AS [Profile_Username],
+    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
+    Profile.[OrgInd] AS [Profile_OrgInd],
+    Profile.[CellPhone] AS [Profile_CellPhone],
+    Profile.[Title] AS [Profile_Title],
+    Profile.[Prospect] AS [Profile_Prospect],
+    Profile.[Employee] AS [Profile_Employee],
+    Profile.[Vendor] AS [Profile_Vendor],
+    Profile.[DateCreated] AS [Profile_DateCreated],
+    Profile.[NextContactDate] AS [Profile_NextContactDate],
+    Profile.[SoldBy] AS [Profile_SoldBy],
+    Profile.[AssignedTo] AS [Profile_AssignedTo],
+    Profile.[Gender] AS [Profile_Gender],
+    Profile.[BirthDate] AS [Profile_BirthDate],
+    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
+    Profile.[NoEmail] AS [Profile_NoEmail],
     Profile.[NAICSCode] AS [Profile_NAICSCode],
     Profile.[SicCode] AS [Profile_SicCode],
     Profile.[Referredby] AS [Profile_Referredby],
@@ -5144,12 +5239,8 @@ SELECT
     Profile.[Sal4] AS [Profile_Sal4],
     Profile.[Sal5] AS [Profile_Sal5],
     Profile.[Sal6] AS [Profile_Sal6],
-    Profile.[Gender] AS [Profile_Gender],
     Profile.[SSN] AS [Profile_SSN],
     Profile.[TaxID] AS [Profile_TaxID],
-    Profile.[BirthDate] AS [Profile_BirthDate],
-    Profile.[DateCreated] AS [Profile_DateCreated],
-    Profile.[DateChanged] AS [Profile_DateChanged],
     Profile.[UC1] AS [Profile_UC1],
     Profile.[UC2] AS [Profile_UC2],
     Profile.[UC3] AS [Profile_UC3],
@@ -5160,39 +5251,24 @@ SELECT
     Profile.[UC8] AS [Profile_UC8],
     Profile.[UC9] AS [Profile_UC9],
     Profile.[UC10] AS [Profile_UC10],
-    Profile.[UserName] AS [Profile_UserName],
-    Profile.[PreferedContact] AS [Profile_PreferedContact],
     Profile.[Inactive] AS [Profile_Inactive],
     Profile.[DateInactive] AS [Profile_DateInactive],
-    Profile.[CustStatus] AS [Profile_CustStatus],
-    Profile.[SoldBy] AS [Profile_SoldBy],
-    Profile.[AssignedTo] AS [Profile_AssignedTo],
     Profile.[BillManually] AS [Profile_BillManually],
     Profile.[PreferredPaymentMethod] AS [Profile_PreferredPaymentMethod],
     Profile.[CreditRating] AS [Profile_CreditRating],
     Profile.[DBA] AS [Profile_DBA],
     Profile.[ImageURL] AS [Profile_ImageURL],
     Profile.[NoFax] AS [Profile_NoFax],
-    Profile.[InheritAddressFrom] AS [Profile_InheritAddressFrom],
     Profile.[PreferredEmailType] AS [Profile_PreferredEmailType],
-    Profile.[InheritPhoneFrom] AS [Profile_InheritPhoneFrom],
-    Profile.[NextContactDate] AS [Profile_NextContactDate],
     Profile.[FD_RotateOrder] AS [Profile_FD_RotateOrder],
     Profile.[Customers] AS [Profile_Customers],
     Profile.[MembershipLevelId] AS [Profile_MembershipLevelId],
-    Profile.[Address1] AS [Profile_Address1],
-    Profile.[Address2] AS [Profile_Address2],
-    Profile.[City] AS [Profile_City],
-    Profile.[State] AS [Profile_State],
-    Profile.[Zip] AS [Profile_Zip],
-    Profile.[ZipExt] AS [Profile_ZipExt],
-    Profile.[County] AS [Profile_County],
-    Profile.[Country] AS [Profile_Country],
-    Profile.[WorkPhone] AS [Profile_WorkPhone],
-    Profile.[PhoneDefault] AS [Profile_PhoneDefault],
-    Profile.[HomePhone] AS [Profile_HomePhone],
-    Profile.[ProfileTypeId] AS [Profile_ProfileTypeId],
     Profile.[ProfileId] AS [Profile_ProfileId],
+    Profile.[Search_Operator] AS [Profile_Search_Operator],
+    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
+    Profile.[AllTransactions] AS [Profile_AllTransactions],
+    Profile.[StatusSummary] AS [Profile_StatusSummary],
+    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
     Profile.[AssignedToUserName] AS [Profile_AssignedToUserName],
     Profile.[SoldByUserName] AS [Profile_SoldByUserName],
     Profile.[AnnualDues] AS [Profile_AnnualDues],
@@ -5200,19 +5276,13 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
-    Profile.[Search_Operator] AS [Profile_Search_Operator],
-    Profile.[View_Profile_ReportName] AS [Profile_View_Profile_ReportName],
-    Profile.[NumberOfUnits] AS [Profile_NumberOfUnits],
-    Profile.[View_Profile_ASF] AS [Profile_View_Profile_ASF],
-    Profile.[AllTransactions] AS [Profile_AllTransactions],
-    Profile.[ProfileChangeRequests] AS [Profile_ProfileChangeRequests],
-    Profile.[StatusSummary] AS [Profile_StatusSummary]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
 FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
 GO
--- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions).
+-- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions,
+-- frmProfilesMainTransactions).
 
 CREATE PROCEDURE [dbo].[WC_EventListConvertV0ToV3]
     @EventId int
@@ -5273,5 +5343,39 @@ CREATE PROCEDURE [dbo].[WC_GetTransactionsPosted]
     @Posted bit
 AS
 EXEC WC_GetTransactionsPosted_WithCashBasisAccountDataAndAcctPackageID_LineItemPostingDetail__TranTypeParam2 @StartDate = @StartDate, @EndDate = @EndDate, @Posted = @Posted
+GO
+
+-- One profile's transactions of a period (016's profile transactions screen), posted or not.
+CREATE PROCEDURE [dbo].[WC_GetProfileTransactions]
+    @ProfileID int,
+    @StartDate datetime,
+    @EndDate datetime
+AS
+BEGIN
+    SELECT 'Invoice Line Item' AS TranType, li.LineItemID AS TranID, li.InvoiceNum, li.ApplyDate, i.DateDue, li.Amount AS TranAmount,
+        'Invoice Line Item' AS TranCode, '' AS CheckNum, '' AS Refno, r.GLAccountNum AS AccountNum, r.DebitAccount, r.CreditAccount, li.Descr,
+        li.Posted, li.DatePosted, li.ChangedBy, li.Batch_Creation, li.Batch_Posting, li.ServicePeriod_StartPeriod, li.ServicePeriod_EndPeriod,
+        i.TotalCost AS InvoiceAmt, i.AmountPaid AS InvoicePaidAmount, li.SoldBy AS SalesPerson, li.CommissionPercent, li.CommissionAmount,
+        0 AS PaymentHeaderID, '' AS Notes, li.Amount AS AdjustedLineItemAmount, 0 AS AdjustedLineItemPaymentAmount, li.Amount AS AdjustedLineItemAmountDue
+    FROM InvoiceLineItem li
+        JOIN Invoice i ON i.InvoiceNum = li.InvoiceNum
+        LEFT JOIN RevenueItems r ON r.ItemNum = li.ItemNum
+    WHERE i.ProfileID = @ProfileID AND li.ApplyDate >= @StartDate AND li.ApplyDate < @EndDate
+    UNION ALL
+    SELECT 'Invoice Payment', ip.PaymentID, ip.InvoiceNumber, ip.ApplyDate, i.DateDue, ip.Amount,
+        'Invoice Payment', ip.CheckNum, ip.Refno, pt.GLAccountNum, pt.DebitAccount, pt.CreditAccount, ip.Notes,
+        ip.Posted, ip.DatePosted, ip.ChangedBy, ip.Batch_Creation, ip.Batch_Posting, NULL, NULL,
+        i.TotalCost, i.AmountPaid, 0, 0, 0,
+        ip.PaymentHeaderID, ip.Notes, 0, ip.Amount, 0
+    FROM InvoicePayments ip
+        LEFT JOIN Invoice i ON i.InvoiceNum = ip.InvoiceNumber
+        LEFT JOIN PaymentTypes pt ON pt.PaymentTypeID = ip.PaymentTypeID
+    WHERE ip.ProfileID = @ProfileID AND ip.ApplyDate >= @StartDate AND ip.ApplyDate < @EndDate
+END
+GO
+
+-- The one row of the program's settings tables, which it reads at start and edits on its settings screens.
+INSERT INTO Settings DEFAULT VALUES
+INSERT INTO AssociationInfo DEFAULT VALUES
 GO
 

@@ -1127,6 +1127,23 @@ namespace TeltaTia
             }
         }
         /// <summary>
+        /// The Customer table's Live column: the customer's site is in production use.
+        /// </summary>
+        private bool mbol_Live = false;
+
+        [WC_DataStructure(true)]
+        public bool Live
+        {
+            get
+            {
+                return mbol_Live;
+            }
+            set
+            {
+                mbol_Live = value; OnPropertyChanged(new System.ComponentModel.PropertyChangedEventArgs("Live"));
+            }
+        }
+        /// <summary>
         /// This is derived from DatabaseServer, InitialCatalog, Pass and UserName and has no setter
         /// or WC_DataStructure attribute. Setting those four raises change events only under their
         /// own names, never under "ConnectionString", so a screen bound to this property will not

@@ -489,6 +489,28 @@ namespace TeltaTia
                     }
             }
 
+            private double  mdbl_AdjustedPaymentAmount          = 0;  //Computed at execution of the SP, not persisted
+            //The InvoicePayments applied to this line item after their Adjustments
+            public double AdjustedPaymentAmount
+            {
+                get { return this.mdbl_AdjustedPaymentAmount; }
+                set { 
+                    this.mdbl_AdjustedPaymentAmount = value;
+                    OnPropertyChanged("AdjustedPaymentAmount");
+                    }
+            }
+
+            private double  mdbl_AdjustedLineItemAmount         = 0;  //Computed at execution of the SP, not persisted
+            //The Amount of this line item after its Adjustments
+            public double AdjustedLineItemAmount
+            {
+                get { return this.mdbl_AdjustedLineItemAmount; }
+                set { 
+                    this.mdbl_AdjustedLineItemAmount = value;
+                    OnPropertyChanged("AdjustedLineItemAmount");
+                    }
+            }
+
             /// <summary>
             /// Starts as an empty list. The setter accepts null and raises no notification, and
             /// adding to the list raises none either.

@@ -466,7 +466,7 @@ Public Class IG_RevenueItem
             DT.Columns.Add(StringCol)
             DT.Columns.Add(NumCol)
             If IncludeBlankRow Then
-                Dim Dr As DataRow = DT.NewRow
+                Dim Dr As System.Data.DataRow = DT.NewRow
                 Dr("ItemName") = "None"
                 Dr("ItemNum") = 0
                 DT.Rows.Add(Dr)
@@ -491,7 +491,7 @@ Public Class IG_RevenueItem
             DT.Columns.Add(StringCol)
             DT.Columns.Add(NumCol)
             If IncludeBlankRow Then
-                Dim Dr As DataRow = DT.NewRow
+                Dim Dr As System.Data.DataRow = DT.NewRow
                 Dr("ItemName") = "None"
                 Dr("ItemNum") = 0
                 DT.Rows.Add(Dr)
@@ -517,7 +517,7 @@ Public Class IG_RevenueItem
             DT.Columns.Add(StringCol)
             DT.Columns.Add(NumCol)
             If IncludeBlankRow Then
-                Dim Dr As DataRow = DT.NewRow
+                Dim Dr As System.Data.DataRow = DT.NewRow
                 Dr("ItemName") = "None"
                 Dr("ItemNum") = 0
                 DT.Rows.Add(Dr)
@@ -542,7 +542,7 @@ Public Class IG_RevenueItem
             Dim NumCol As New DataColumn("RevenueGroupID", GetType(System.Int32))
             DT.Columns.Add(StringCol)
             DT.Columns.Add(NumCol)
-            Dim Dr As DataRow = DT.NewRow
+            Dim Dr As System.Data.DataRow = DT.NewRow
             Dr(0) = "None"
             Dr(1) = 0
             DT.Rows.Add(Dr)

@@ -1,12 +1,12 @@
 Imports System.Data.SqlClient
-Imports Belbenix.BelreNo
+Imports BelreNo
 Imports System.Web
 Imports System.IO
 
 Imports System.Xml
 
 Imports Telerik.Windows.Controls
-Imports Belbenix.ElsaRo
+Imports ElsaRo
 
 ''' <summary>
 ''' Holds one WebContent record, with its text and dates kept as ready-made SQL literals. Also

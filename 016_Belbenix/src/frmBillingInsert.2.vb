@@ -36,6 +36,6 @@ Partial Public Class frmBillingInsert
     ''' Field initializers run before the constructor body, so the tokenizer already exists when
     ''' InitializeComponent runs. Each form instance gets its own tokenizer.
     ''' </summary>
-    Private mobj_tokenizer As TokenizerInputListener = New TokenizerInputListener
+    Friend WithEvents mobj_tokenizer As TokenizerInputListener = New TokenizerInputListener
 
 End Class

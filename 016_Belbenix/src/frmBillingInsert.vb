@@ -186,5 +186,4 @@ Partial Public Class frmBillingInsert
     ''' detaches them. Events reach this form only from the instance currently stored here, so
     ''' replace the listener by assigning to this field.
     ''' </summary>
-    Friend WithEvents mobj_tokenizer As TokenizerInputListener
 End Class

@@ -304,7 +304,7 @@ Partial Public Class frmBillingMain
             Try
                 Dim oBillingManger As New WC_BillingManager
                 Dim success As Boolean = True
-                oBillingManger.Delete(New WC_Billing With {.BillingID = CType(txtBillingID.Text, Integer)}, data.Connection, data.Transaction)
+                oBillingManger.Delete(New WelviNo.WC_Billing With {.BillingID = CType(txtBillingID.Text, Integer)}, data.Connection, data.Transaction)
 
                 If hasArb Then
                     Dim res As WC_ArbCommandResult = WC_WindowsFormApplication.GetWPFCommandObject.CancelARBSubscription(CType(DsBilling21.Tables("Billing").Rows(bsBilling.Position)("ARBID"), Integer))

@@ -3,7 +3,7 @@ Imports Belbenix.WC_Module
 Imports System
 Imports System.Collections
 Imports Xceed.Grid
-Imports Belbenix.BelreNo
+Imports BelreNo
 
 Partial Public Class frmCommitteeMain
     Inherits WC_WindowsForm

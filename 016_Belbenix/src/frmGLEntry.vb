@@ -93,7 +93,7 @@ Public Class frmGLEntry
         Try
             gvGLEntries.ContextMenu = ContextMenu1
 
-            Dim FormSetUp As New BelreNo.FormSetUp
+            Dim FormSetUp As New FormSetUp
             FormSetUp.ApplyDefaults(Me)
 
             Dim IGBatch As New IG_Batch
@@ -202,8 +202,8 @@ Public Class frmGLEntry
             If QBFC_Result = Windows.Forms.DialogResult.Yes Then
 
 
-                Dim igTransH As New TeltaTia.IG_Transactions
-                Dim igAP As New TeltaTia.IG_AccountingPackages
+                Dim igTransH As New IG_Transactions
+                Dim igAP As New IG_AccountingPackages
 
                 Dim dateCreated As Date = Date.Now
                 ' The apply date becomes the ledger ApplyDate (as a short date) and the date of
@@ -286,7 +286,7 @@ Public Class frmGLEntry
                     ' A PackageType of 2 posts through the Dynamics GP class and 1 through
                     ' QuickBooks. Any other type throws, which ends the loop before the commit.
                     If drAccountingPackage.PackageType = 2 Then
-                        Dim IGMDGP As New TeltaTia.IG_MicrosoftDynamics_GP(drAccountingPackage.MDGP_ConnectionString)
+                        Dim IGMDGP As New IG_MicrosoftDynamics_GP(drAccountingPackage.MDGP_ConnectionString)
                         ' Each row adds its own two line nodes and then creates its own GP entry.
                         ' All rows of one post share the same batch number and apply date.
                         IGMDGP.AddGLLineItemNode(Acct, BatchPosting, TranAmount, 0, Desc, dteApplyDate)
@@ -295,7 +295,7 @@ Public Class frmGLEntry
                     ElseIf drAccountingPackage.PackageType = 1 Then
                         '3-10-10: END
 
-                        Dim IGQB As New TeltaTia.IG_QuickBooks
+                        Dim IGQB As New IG_QuickBooks
                         IGQB.ConnectToQuickBooks(drAccountingPackage.QB_ApplicationDirectory, drAccountingPackage.QB_CompanyFile)
                         ' The request message set is cleared before each request so that earlier
                         ' requests are not sent again.

@@ -1,7 +1,7 @@
 Imports Xceed.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmInvoiceAutoGeneratePayment
-    Inherits WC_Comm.WC_WindowsForm
+    Inherits WC_WindowsForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

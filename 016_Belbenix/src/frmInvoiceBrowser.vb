@@ -1,7 +1,7 @@
 Imports Xceed.Grid
 
 Partial Public Class frmInvoiceBrowser
-    Inherits WC_Core.WC_WindowsForm
+    Inherits WC_WindowsForm
 
     ''' <summary>
     ''' These are plain string literals. An equality test against const_PbmEmailString matches only

@@ -32,7 +32,7 @@ Partial Public Class frmInvoicesMain
     ''' One worker is created with the form and serves every save; a BackgroundWorker throws
     ''' InvalidOperationException if RunWorkerAsync is called while IsBusy is still true.
     ''' </summary>
-    Private bw_SaveNewInvoiceAndLineItems As System.ComponentModel.BackgroundWorker = New System.ComponentModel.BackgroundWorker
+    Private WithEvents bw_SaveNewInvoiceAndLineItems As System.ComponentModel.BackgroundWorker = New System.ComponentModel.BackgroundWorker
 
     Private m_ToolTip As ToolTip = New ToolTip
 

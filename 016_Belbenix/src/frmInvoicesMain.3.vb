@@ -8,8 +8,6 @@ Imports WelviNo
 Partial Public Class frmInvoicesMain
     Inherits WC_WindowsForm
 
-    Private WithEvents bw_SaveNewInvoiceAndLineItems As BackgroundWorker
-
 #Region "Properties"
 
     Public Property PledgeID() As Integer

@@ -80,7 +80,7 @@ Partial Public Class frmInvoicesMain
         'apply dates have changed to dates later affecting the date due
 
         objInvoice5214 = objInvoiceMgr5214.GetInvoiceByInvoiceNum(txtInvoiceNum.Text, "")
-        For Each lineItem_5214 As WC_InvoiceLineItem In objInvoice5214.InvoiceLineItems
+        For Each lineItem_5214 As TeltaTia.WC_InvoiceLineItem In objInvoice5214.InvoiceLineItems
             For Each row5214 As Xceed.Grid.DataRow In dgLineItems.DataRows
                 ' cell.Value represents the changed status of the value
                 If CInt(row5214.Cells("LineItemID").Value) = lineItem_5214.LineItemID Then
@@ -445,14 +445,5 @@ Partial Public Class frmInvoicesMain
 
 #End Region
 
-
-    Public Property PledgeID As Integer
-
-
-    Public Property InvoiceLineItems As dsInvoiceLineItem.InvoiceLineItemDataTable
-
-    Public Property CommunicateWithProfileID As Integer
-
-    Public Property Attention As String
 
 End Class

@@ -258,7 +258,7 @@ SaveRecord:
 
                 'Update the DateChanged and ChangedBy Fields
                 Dim myIGData As New IG_Data
-                Dim myLine As DataRow
+                Dim myLine As System.Data.DataRow
                 For Each myLine In DsInvoice1.Tables("Invoice").Rows
                     If myLine.RowState = DataRowState.Modified Then
                         myLine.BeginEdit()
@@ -294,9 +294,9 @@ SaveRecord:
             '*************************************************************************************
             Dim myIGInvoicePayments As New IG_InvoicePayment
             Dim myIGAdjustment As New IG_Adjustment
-            Dim myLine2 As DataRow
+            Dim myLine2 As System.Data.DataRow
             For Each myLine2 In dtDirtyRecords.Rows
-                For Each myLine As DataRow In DsInvoice1.Tables("Invoice").Rows
+                For Each myLine As System.Data.DataRow In DsInvoice1.Tables("Invoice").Rows
                     If CType(myLine2("InvoiceNum"), Integer) = CType(myLine("InvoiceNum"), Integer) Then
                         ' Compares the saved ProfileID with the value the row was loaded with.
                         ' Payments and adjustments are reassigned only when the profile actually
@@ -556,7 +556,7 @@ SaveRecord:
             Dim dc2 As DataColumn = New DataColumn("ProfileID", GetType(System.Int32))
             dt.Columns.Add(dc)
             dt.Columns.Add(dc2)
-            Dim dr As DataRow = dt.NewRow
+            Dim dr As System.Data.DataRow = dt.NewRow
             dr(0) = "None"
             dr(1) = "0"
             dt.Rows.Add(dr)

@@ -17,8 +17,8 @@ Partial Public Class frmListingsMain
     ''' Each form instance creates its own pair of workers, so two open listing forms never share
     ''' one.
     ''' </summary>
-    Dim mobj_BackgroundWorker As New System.ComponentModel.BackgroundWorker
-    Dim mobj_UrlBackGroundWorker As New System.ComponentModel.BackgroundWorker
+    Private WithEvents mobj_BackgroundWorker As New System.ComponentModel.BackgroundWorker
+    Private WithEvents mobj_UrlBackGroundWorker As New System.ComponentModel.BackgroundWorker
 
     ''' <summary>
     ''' InitializeComponent must run first: every WithEvents control field stays Nothing until it

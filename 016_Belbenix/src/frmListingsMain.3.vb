@@ -8,8 +8,6 @@ Partial Public Class frmListingsMain
     Inherits WC_WindowsForm
 
 #Region "Class Properties"
-    Private WithEvents mobj_BackgroundWorker As System.ComponentModel.BackgroundWorker
-    Private WithEvents mobj_UrlBackGroundWorker As System.ComponentModel.BackgroundWorker
 
 #End Region
 

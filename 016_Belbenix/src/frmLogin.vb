@@ -98,7 +98,7 @@ Public Class frmLogin
             End Try
 
             Dim dt As DataTable = ds.Tables(0)
-            Dim dr As DataRow = dt.Rows(0)
+            Dim dr As System.Data.DataRow = dt.Rows(0)
 
             ' Set data connection information
             ' Database Serve, Initial Catalog, Username, Password, CustomerID, UserLicenses 

@@ -189,7 +189,7 @@ Partial Public Class frmMailer
         Dim arrProfileIDs As List(Of Integer) = obj(0)
         Dim ccListName As String = obj(1)
         Dim pm As New WC_ProfileManager
-        Dim profiles As List(Of WC_Profile) = pm.GetProfileList(arrProfileIDs, "")
+        Dim profiles As List(Of WelviNo.WC_Profile) = pm.GetProfileList(arrProfileIDs, "")
         wc_cc.AddOrUpdateProfilesForList(ccListName, profiles)
     End Sub
 

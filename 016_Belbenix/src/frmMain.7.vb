@@ -11,7 +11,7 @@ Imports Belbenix.Controls.Utility.Forms
 
 Partial Public Class frmMain
 
-    Inherits WC_Comm.WC_WindowsForm
+    Inherits WC_WindowsForm
 
 #Region "REPORTING - USER LIST"
     ''' <summary>
@@ -635,6 +635,14 @@ Partial Public Class frmMain
         l_IG_configuration = Nothing
     End Sub
     Private Sub WebFilesManagerToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a report by its .rpt file name through the WPF main window's application helper
+    ''' (late bound, as every other call from these screens into the WPF application).
+    ''' </summary>
+    Public Sub GetReport(ByVal ReportName As String, Optional ByVal SelectionCriteria As String = "")
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject.GetReport(ReportName, SelectionCriteria)
     End Sub
 
 End Class

@@ -10,7 +10,7 @@ Partial Public Class frmNewProfileWizard
     Inherits Belbenix.WC_WindowsForm
 
     Private Sub cmdMC_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMC_Add.Click
-        Dim dRow As DataRow
+        Dim dRow As System.Data.DataRow
         Try
 
             ' Top-level nodes are affiliation types; only nodes with a parent are codes. The same
@@ -33,7 +33,7 @@ Partial Public Class frmNewProfileWizard
 
     Private Sub cmdMC_Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMC_Remove.Click
         Dim i As Integer
-        Dim Drw As DataRow
+        Dim Drw As System.Data.DataRow
 
         Try
 
@@ -59,8 +59,8 @@ Partial Public Class frmNewProfileWizard
     End Sub
 
     Friend Sub GetUsersDropDownItems() 'TFS 3143
-        Dim drDef As DataRow
-        Dim drDef2 As DataRow
+        Dim drDef As System.Data.DataRow
+        Dim drDef2 As System.Data.DataRow
 
         Try
 
@@ -129,9 +129,9 @@ Partial Public Class frmNewProfileWizard
         Dim pr As IG_ProfileRelation
         Dim pac As IG_ProfileAffCode
         Dim Trans As SqlTransaction
-        Dim drAfc As DataRow
+        Dim drAfc As System.Data.DataRow
         Dim wcA As IG_WC_Session_Activity
-        Dim dr2 As DataRow
+        Dim dr2 As System.Data.DataRow
         Dim CreateContact As Boolean
         Dim IGC As IG_Contact
         Dim IGT As IG_Task

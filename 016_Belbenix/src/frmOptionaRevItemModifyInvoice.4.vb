@@ -24,7 +24,7 @@ Partial Public Class frmOptionaRevItemModifyInvoice
                     'To handle this we need to gather all the meta data for the original item, such as paymentheaderid, paymethodid etc.
                     'If payments were set up against invoices without line item level info (i.e. duplicate rows in payments table
                     'featuring same payment reference and different rev items), then this code will fix things
-                    For Each li As WC_InvoiceLineItem In mobj_ProposedInvoice.InvoiceLineItems
+                    For Each li As TeltaTia.WC_InvoiceLineItem In mobj_ProposedInvoice.InvoiceLineItems
                         ' Payments are rebuilt only from the original invoice, so anything already
                         ' on the proposed line is dropped.
                         li.InvoicePayments.Clear()
@@ -33,9 +33,9 @@ Partial Public Class frmOptionaRevItemModifyInvoice
                         Dim lint_paymentTypeId = 0
                         Dim ldt_invoiceDate As DateTime = Date.Today
                         Dim lint_profileID As Integer = 0
-                        For Each l As WC_InvoiceLineItem In mobj_Invoice.InvoiceLineItems
+                        For Each l As TeltaTia.WC_InvoiceLineItem In mobj_Invoice.InvoiceLineItems
 
-                            For Each p As WC_InvoicePayment In l.InvoicePayments
+                            For Each p As TeltaTia.WC_InvoicePayment In l.InvoicePayments
                                 ' Defaults come from the first payment found anywhere on the
                                 ' original invoice. They are only used if this line gets a new
                                 ' payment. If the original invoice has no payments at all, header
@@ -74,7 +74,7 @@ Partial Public Class frmOptionaRevItemModifyInvoice
                         If Not lbln_paymentFound Then
                             'The payment has to be created here because the payment was never set against the order line item in the original
                             'solution, just set against the invoice and rev item.
-                            Dim lobjPayment As New WC_InvoicePayment
+                            Dim lobjPayment As New TeltaTia.WC_InvoicePayment
                             lobjPayment.InvoiceLineItemID = li.LineItemID
                             ' A new payment takes the bare line amount, without adjustments.
                             lobjPayment.Amount = li.Amount

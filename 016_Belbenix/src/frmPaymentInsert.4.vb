@@ -143,7 +143,7 @@ Partial Public Class frmPaymentInsert
             mbol_IsCreditCardPayments = CType(CType(ddPaymentType.SelectedItem, DataRowView).Item("CreditCardType"), Boolean)
 
             Dim lst_ItemNum As New List(Of Integer)
-            Dim lst_NameValues = New List(Of WC_NameValue)
+            Dim lst_NameValues = New List(Of WelviNo.WC_NameValue)
 
             For Each Row As Xceed.Grid.DataRow In dgOpenLineItems.DataRows
 
@@ -187,7 +187,7 @@ Partial Public Class frmPaymentInsert
                     If Decimal.Round(CType(Row.Cells("PaymentToApply").Value, Decimal), 2) > 0 Then
 
                         lst_ItemNum.Add(mint_ItemNum)
-                        Dim nvItem As New WC_NameValue
+                        Dim nvItem As New WelviNo.WC_NameValue
                         nvItem.Name = mint_ItemNum.ToString
                         nvItem.Value = Decimal.Round(CType(Row.Cells("PaymentToApply").Value, Decimal), 2)
                         lst_NameValues.Add(nvItem)
@@ -236,15 +236,15 @@ Partial Public Class frmPaymentInsert
 
                     Dim mobj_WC_RevenueItemManager As New WC_RevenueItemManager
 
-                    Dim mlst_RevenueItems As New List(Of WC_RevenueItem)
+                    Dim mlst_RevenueItems As New List(Of WelviNo.WC_RevenueItem)
                     ' Each revenue item's UnitPrice is overwritten with the total amount being
                     ' paid on that item, not a per-unit price. If the same ItemNum appears on
                     ' several rows, the last matching name/value wins.
                     mlst_RevenueItems = mobj_WC_RevenueItemManager. _
                        GetRevenueItemsList(lst_ItemNum)
                     'update unit price in mlst_RevenueItems that are applied to the payment header.
-                    For Each mobj_WC_RevenueItem As WC_RevenueItem In mlst_RevenueItems
-                        For Each mobj_Nv As WC_NameValue In lst_NameValues
+                    For Each mobj_WC_RevenueItem As WelviNo.WC_RevenueItem In mlst_RevenueItems
+                        For Each mobj_Nv As WelviNo.WC_NameValue In lst_NameValues
                             If mobj_WC_RevenueItem.ItemNum.ToString = mobj_Nv.Name Then
                                 mobj_WC_RevenueItem.UnitPrice = mobj_Nv.Value
                             End If
@@ -252,7 +252,7 @@ Partial Public Class frmPaymentInsert
                     Next
 
                     'create invoice lines.
-                    Dim lstInvoiceLineItems As New List(Of WC_InvoiceLineItem)
+                    Dim lstInvoiceLineItems As New List(Of TeltaTia.WC_InvoiceLineItem)
                     For Each Row As Xceed.Grid.DataRow In dgOpenLineItems.DataRows
                         Dim intItemNum = CType(Row.Cells("ItemNum").Value, Integer)
                         Dim InvoiceNum = CType(Row.Cells("InvoiceNum").Value, Integer)
@@ -267,7 +267,7 @@ Partial Public Class frmPaymentInsert
                                 ' item matches.
                                 strLineItemDesc = If(Not String.IsNullOrWhiteSpace(revenueItem.Descr), revenueItem.Descr, revenueItem.ItemName)
                             End If
-                            Dim invoiceItem As New WC_InvoiceLineItem()
+                            Dim invoiceItem As New TeltaTia.WC_InvoiceLineItem()
                             invoiceItem.ItemNum = intItemNum
                             invoiceItem.InvoiceNum = InvoiceNum
                             invoiceItem.Quantity = quantity

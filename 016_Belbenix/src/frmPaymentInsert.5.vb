@@ -10,7 +10,6 @@ Partial Public Class frmPaymentInsert
 
 #Region "Properties"
 
-    Public Property IsActiveForm As Boolean
 
 #End Region
 

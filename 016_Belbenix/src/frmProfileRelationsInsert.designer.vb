@@ -1,5 +1,5 @@
 Partial Class frmProfileRelationsInsert
-    Inherits BelreNo.WC_WindowsForm
+    Inherits WC_WindowsForm
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -25,10 +25,6 @@ Partial Class frmProfilesBrowser
     Public WithEvents MenuItem23 As System.Windows.Forms.MenuItem
     Public WithEvents MenuItem24 As System.Windows.Forms.MenuItem
     Public WithEvents MenuItem25 As System.Windows.Forms.MenuItem
-    Public WithEvents lblRelatedToMemberRelationType As System.Windows.Forms.Label
-    Public WithEvents lblRelatedToMemberRelationRole As System.Windows.Forms.Label
-    Public WithEvents lblIncludeProfileWithRelationType As System.Windows.Forms.Label
-    Public WithEvents lblIncludeProfileWithRelationRole As System.Windows.Forms.Label
     Public WithEvents ddRelatedToMemberRelationType As System.Windows.Forms.ComboBox
     Public WithEvents ddRelatedToMemberRelationRole As System.Windows.Forms.ComboBox
     Public WithEvents ddIncludeProfileWithRelationType As System.Windows.Forms.ComboBox

@@ -106,7 +106,7 @@ Partial Public Class frmProfilesMain
                     If o_workingProfileType Is Nothing Then
                         manCompProfileType = New ucManagementCompanyProfileType(profileId)
                     Else
-                        Dim vat As WC_VertAptAssoc_ProfileType_ManagementCompany = CType(o_workingProfileType, WC_VertAptAssoc_ProfileType_ManagementCompany)
+                        Dim vat As TeltaTia.WC_VertAptAssoc_ProfileType_ManagementCompany = CType(o_workingProfileType, TeltaTia.WC_VertAptAssoc_ProfileType_ManagementCompany)
                         manCompProfileType = New ucManagementCompanyProfileType(vat)
                     End If
 
@@ -121,7 +121,7 @@ Partial Public Class frmProfilesMain
                     control = manCompProfileType
 
                     'now the UC exists, take care of creating the hotzone
-                    Dim vertAptAssoc_ProfileType_ManagementCompany = New WC_VertAptAssoc_ProfileType_ManagementCompany()
+                    Dim vertAptAssoc_ProfileType_ManagementCompany = New TeltaTia.WC_VertAptAssoc_ProfileType_ManagementCompany()
                     AddUserControlToHotZone(New ucMainTabManagementCompanySection(vertAptAssoc_ProfileType_ManagementCompany, False, 0, 0, 0))
                     AddHandler manCompProfileType.ProfileVerticalUserControlGetDataComplete, AddressOf ManagementCompanyTabDataComplete
 
@@ -148,7 +148,7 @@ Partial Public Class frmProfilesMain
                     'now the UC exists, take care of creating the hotzone
 
                     Dim vertAptAssoc_ProfileType_Property = New WC_VertAptAssoc_ProfileType_Property()
-                    AddUserControlToHotZone(New ucMainTabPropertiesSection(vertAptAssoc_ProfileType_Property, New List(Of WC_Profile), New List(Of WC_Profile)))
+                    AddUserControlToHotZone(New ucMainTabPropertiesSection(vertAptAssoc_ProfileType_Property, New List(Of WelviNo.WC_Profile), New List(Of WelviNo.WC_Profile)))
                     AddHandler propProfileType.ProfileVerticalUserControlGetDataComplete, AddressOf PropertyTabDataComplete
 
                 Case (EnumWC_ProfileType.CustomerVendor)
@@ -162,7 +162,7 @@ Partial Public Class frmProfilesMain
                     Dim individualProfileType = New ucIndividualsProfileType(CType(txtProfileID.Text, Integer))
                     ' This may assign Nothing when no working copy exists. It happens before
                     ' GetData, and whatever the control holds afterwards is stored below.
-                    individualProfileType.VertAptAssoc_ProfileType_Individual = CType(o_workingProfileType, WC_VertAptAssoc_ProfileType_Individual)
+                    individualProfileType.VertAptAssoc_ProfileType_Individual = CType(o_workingProfileType, TeltaTia.WC_VertAptAssoc_ProfileType_Individual)
                     individualProfileType.GetData()
 
                     control = individualProfileType
@@ -436,7 +436,7 @@ Partial Public Class frmProfilesMain
     Private Sub SyncMemberCheckboxAndMemberAffCode()
 
         Dim AffProMngr As New WC_AffProManager
-        Dim objAffPro As WC_AffPro = Nothing
+        Dim objAffPro As WelviNo.WC_AffPro = Nothing
         Dim isMember As Boolean = False
 
         For Each row As DataRow In DsProfiles1.Tables("Profile").Rows
@@ -450,7 +450,7 @@ Partial Public Class frmProfilesMain
                 AffProMngr.Delete(objAffPro, Nothing, Nothing)
             ElseIf (isMember = True) And (objAffPro Is Nothing) Then
                 'Need to insert affcode
-                objAffPro = New WC_AffPro
+                objAffPro = New WelviNo.WC_AffPro
                 objAffPro.AffCode = "Member"
                 objAffPro.ProfileID = ProfileID
                 AffProMngr.Insert(objAffPro, Nothing, Nothing)

@@ -49,7 +49,7 @@ Partial Public Class frmProfilesMain
             End If
         End Try
     End Sub
-    Private Sub RecordPerformanceActivityAsync(sessionActivities As List(Of WC_Session_Activity))
+    Private Sub RecordPerformanceActivityAsync(sessionActivities As List(Of WelviNo.WC_Session_Activity))
         ' Not worried about finding out when it completes...but will use this structure just in case
         ' ... for sanity and support and consitency reasons :-)
         Dim bg As New System.ComponentModel.BackgroundWorker()
@@ -60,10 +60,10 @@ Partial Public Class frmProfilesMain
         bg.RunWorkerAsync(sessionActivities)
     End Sub
     Private Sub RecordPerformanceActivityDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
-        Dim items As List(Of WC_Session_Activity) = e.Argument
+        Dim items As List(Of WelviNo.WC_Session_Activity) = e.Argument
         Try
             Dim recorder As New WC_Session_ActivityManager
-            For Each record As WC_Session_Activity In items
+            For Each record As WelviNo.WC_Session_Activity In items
                 ' Records are changed in place, so the caller's list objects change too. For
                 ' example, an ActivityName of "Load" becomes "frmProfilesMain.Save.Load".
                 record.ActivityType = "SmartClient"

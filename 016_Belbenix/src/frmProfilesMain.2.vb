@@ -232,7 +232,7 @@ Partial Public Class frmProfilesMain
     Dim mbol_ProspectCheckBoxNotEnabledPerSecurity As Boolean = False
     Dim lastProfileTypeDataProfileId As Integer = 0
     Dim securitySet As Boolean = False
-    Dim securityAccessRights As New List(Of WC_NameValue)
+    Dim securityAccessRights As New List(Of WelviNo.WC_NameValue)
 
     Dim lastMainContactProfileId As Integer = 0
 

@@ -23,8 +23,6 @@ Partial Public Class frmProfilesMain
 
 #End Region
 #Region " Properties "
-    Public Property UsingLoadProfilesMethod As Boolean
-
     ''' <summary>
     ''' Indexes outside the current tab range are ignored. Tabs removed during setup shift the index
     ''' of the ones after them.
@@ -159,7 +157,7 @@ Partial Public Class frmProfilesMain
         If mbol_ForceIsDirty Then Return True
 
         For Each tbl As DataTable In mobj_WatchedTables
-            For Each row As DataRow In tbl.Rows
+            For Each row As System.Data.DataRow In tbl.Rows
                 If (row.HasVersion(DataRowVersion.Original)) Then
                     For col As Integer = 0 To tbl.Columns.Count - 1
                         ' The username and password columns are never compared, so edits to them
@@ -185,8 +183,8 @@ Partial Public Class frmProfilesMain
         End If
 
         For Each value In mobj_WorkingProfileTypes.Values
-            If TypeOf value Is WC_DataStructureBase Then
-                Dim collection = CType(value, WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing)
+            If TypeOf value Is WelviNo.WC_DataStructureBase Then
+                Dim collection = CType(value, WelviNo.WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing)
                 If collection.Count > 0 Then
                     Return True
                 End If

@@ -27,8 +27,6 @@ Partial Public Class frmProfilesMain
 
 #End Region
 
-    Public Property UsingLoadProfilesMethod As Boolean
-
     Friend Sub GetProfiles(ByVal sSQLSelectCommand As String,
                               Optional ByVal RefreshAllCurrentProfilesInDataset As Boolean = False,
                               Optional RecordSessionActivity As Boolean = True,

@@ -158,7 +158,7 @@ Partial Public Class frmProfilesMain
         Dim objListProfilesMoved As New List(Of Integer)
         Dim oldMembershipLevelIds As New Dictionary(Of Integer, Integer)
 
-        Dim objPerfMonList As New List(Of WC_Session_Activity)
+        Dim objPerfMonList As New List(Of WelviNo.WC_Session_Activity)
         Dim objProfilesUpdateEmails As New List(Of Integer)
         Try
 
@@ -231,8 +231,8 @@ Partial Public Class frmProfilesMain
                     Dim profileKey As Integer = 0
                     ' A key that is not numeric is recorded as profile 0.
                     Integer.TryParse(k, profileKey)
-                    If mobj_WorkingProfileTypes(k) IsNot Nothing AndAlso TypeOf mobj_WorkingProfileTypes(k) Is WC_DataStructureBase AndAlso
-                        DirectCast(mobj_WorkingProfileTypes(k), WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing).Count > 0 Then
+                    If mobj_WorkingProfileTypes(k) IsNot Nothing AndAlso TypeOf mobj_WorkingProfileTypes(k) Is WelviNo.WC_DataStructureBase AndAlso
+                        DirectCast(mobj_WorkingProfileTypes(k), WelviNo.WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing).Count > 0 Then
                         objListProfilesMoved.Add(profileKey)
                     End If
                 Next
@@ -248,7 +248,7 @@ Partial Public Class frmProfilesMain
             End If
 
             If mbol_PerfMon Then
-                objPerfMonList.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveProfileNotes"})
+                objPerfMonList.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveProfileNotes"})
             End If
             If Me.DsProfileNotes1.HasChanges Then
                 ' Every command that runs on SqlConnection1 must carry the open transaction, or
@@ -264,7 +264,7 @@ Partial Public Class frmProfilesMain
             If mbol_PerfMon Then
                 ' Closes the activity added just above. Start and end only pair up because nothing
                 ' else is appended in between.
-                Dim objSessionActivity As WC_Session_Activity = objPerfMonList.Last
+                Dim objSessionActivity As WelviNo.WC_Session_Activity = objPerfMonList.Last
                 If Not objSessionActivity Is Nothing Then
                     objSessionActivity.ActivityEndDate = Date.Now
                 End If
@@ -272,7 +272,7 @@ Partial Public Class frmProfilesMain
 
             If Me.DsMember1.HasChanges Then
                 If mbol_PerfMon Then
-                    objPerfMonList.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveMember"})
+                    objPerfMonList.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveMember"})
                 End If
                 Dim [dr] As DataRow
 
@@ -317,7 +317,7 @@ Partial Public Class frmProfilesMain
                 Next
                 DsMember1.Tables("Member").AcceptChanges()
                 If mbol_PerfMon Then
-                    Dim objSessionActivity As WC_Session_Activity = objPerfMonList.Last
+                    Dim objSessionActivity As WelviNo.WC_Session_Activity = objPerfMonList.Last
                     If Not objSessionActivity Is Nothing Then
                         objSessionActivity.ActivityEndDate = Date.Now
                     End If
@@ -326,14 +326,14 @@ Partial Public Class frmProfilesMain
 
             If tpEntity.Controls.Count > 0 Then
                 If mbol_PerfMon Then
-                    objPerfMonList.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveEntities"})
+                    objPerfMonList.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveEntities"})
                 End If
                 ' The first control on tpEntity must be a frmProfilesMainEntity, or the cast
                 ' throws and the whole save is rolled back.
                 frmTempEntity = CType(Me.tpEntity.Controls(0), frmProfilesMainEntity)
                 frmTempEntity.SaveData(SqlConnection1, trans)
                 If mbol_PerfMon Then
-                    Dim objSessionActivity As WC_Session_Activity = objPerfMonList.Last
+                    Dim objSessionActivity As WelviNo.WC_Session_Activity = objPerfMonList.Last
                     If Not objSessionActivity Is Nothing Then
                         objSessionActivity.ActivityEndDate = Date.Now
                     End If
@@ -471,20 +471,20 @@ Partial Public Class frmProfilesMain
                 End If
 
                 If mbol_PerfMon Then
-                    objPerfMonList.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "UpdateProfiles"})
+                    objPerfMonList.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "UpdateProfiles"})
                 End If
                 ' After this call the profile rows are accepted, so DsProfiles1.HasChanges no
                 ' longer reports them.
                 Me.daProfiles.Update(DsProfiles1, "Profile")
                 If mbol_PerfMon Then
-                    Dim objSessionActivity As WC_Session_Activity = objPerfMonList.Last
+                    Dim objSessionActivity As WelviNo.WC_Session_Activity = objPerfMonList.Last
                     If Not objSessionActivity Is Nothing Then
                         objSessionActivity.ActivityEndDate = Date.Now
                     End If
                 End If
 
                 If mbol_PerfMon Then
-                    objPerfMonList.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "UpdateIneheritedProfiles"})
+                    objPerfMonList.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "UpdateIneheritedProfiles"})
                 End If
                 Dim i As Integer = 0
                 Dim i2 As Integer = 0
@@ -508,7 +508,7 @@ Partial Public Class frmProfilesMain
                     i2 = i2 + 1
                 Loop
                 If mbol_PerfMon Then
-                    Dim objSessionActivity As WC_Session_Activity = objPerfMonList.Last
+                    Dim objSessionActivity As WelviNo.WC_Session_Activity = objPerfMonList.Last
                     If Not objSessionActivity Is Nothing Then
                         objSessionActivity.ActivityEndDate = Date.Now
                     End If
@@ -546,7 +546,7 @@ Partial Public Class frmProfilesMain
     ''' Packs the save results for BackgroundWorker. UpdateProfileDoWork reads the list by position,
     ''' so the order of the Add calls is fixed.
     ''' </summary>
-    Public Sub UpdateProfileAsync(objListProfiles As List(Of dsProfiles.ProfileRow), objProfileIDs As List(Of Integer), cleanUpProfileTypes As Dictionary(Of Integer, Integer), sessionActivities As List(Of WC_Session_Activity), changedProfileIds As List(Of Integer), oldMembershipLevelIds As Dictionary(Of Integer, Integer), intCurrentProfileID As Integer, profileTypeSelectedValue As Object, objListProfilesUpdateEmails As List(Of Integer))
+    Public Sub UpdateProfileAsync(objListProfiles As List(Of dsProfiles.ProfileRow), objProfileIDs As List(Of Integer), cleanUpProfileTypes As Dictionary(Of Integer, Integer), sessionActivities As List(Of WelviNo.WC_Session_Activity), changedProfileIds As List(Of Integer), oldMembershipLevelIds As Dictionary(Of Integer, Integer), intCurrentProfileID As Integer, profileTypeSelectedValue As Object, objListProfilesUpdateEmails As List(Of Integer))
         Dim worker = New BackgroundWorker
 
         AddHandler worker.DoWork, AddressOf UpdateProfileDoWork

@@ -29,7 +29,7 @@ Partial Public Class frmProfilesMain
         Dim strCity As String = CType(args(5), String)
         Dim lstMergeProfileIds As List(Of Integer) = CType(args(6), List(Of Integer))
         Dim diProfileIdProfileTypeId As Dictionary(Of Integer, Integer) = CType(args(7), Dictionary(Of Integer, Integer))
-        Dim lstPerfMon As List(Of WC_Session_Activity) = CType(args(8), List(Of WC_Session_Activity))
+        Dim lstPerfMon As List(Of WelviNo.WC_Session_Activity) = CType(args(8), List(Of WelviNo.WC_Session_Activity))
         Dim lstProfilesIdsWithMembershipLevelChange As List(Of Integer) = CType(args(9), List(Of Integer))
         Dim diProfileIdToChangeFromMembershipLevelId As Dictionary(Of Integer, Integer) = CType(args(10), Dictionary(Of Integer, Integer))
         Dim strReportName As String = CType(args(11), String)
@@ -50,7 +50,7 @@ Partial Public Class frmProfilesMain
                     ' matching type record is deleted if one exists. Any other value is ignored.
                     ' This cleanup runs before SaveProfileTypes below.
                     If diProfileIdProfileTypeId.Any() Then
-                        If mbol_PerfMon Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "CleanUpProfileTypes"})
+                        If mbol_PerfMon Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "CleanUpProfileTypes"})
 
                         For Each KeyValue As KeyValuePair(Of Integer, Integer) In diProfileIdProfileTypeId
                             Select Case KeyValue.Value
@@ -90,7 +90,7 @@ Partial Public Class frmProfilesMain
                 End If
 
                 If Me._profileTypesSupported Then
-                    If mbol_PerfMon Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveProfileTypes"})
+                    If mbol_PerfMon Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveProfileTypes"})
                     SaveProfileTypes()
 
                     If mbol_PerfMon Then
@@ -102,7 +102,7 @@ Partial Public Class frmProfilesMain
                 End If
 
                 If WC_AssociationInfoManager.IsHba Then
-                    If mbol_PerfMon Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveHBA"})
+                    If mbol_PerfMon Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveHBA"})
                     ' The first control on the HBA tab must implement IProfileVerticalUserControl.
                     ' Otherwise DirectCast throws, and the outer Catch marks the save as failed.
                     DirectCast(Me.tpHBA.Controls(0), IProfileVerticalUserControl).Save()
@@ -115,7 +115,7 @@ Partial Public Class frmProfilesMain
                     End If
                 End If
 
-                If mbol_PerfMon Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "CascadeProfileStatus"})
+                If mbol_PerfMon Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "CascadeProfileStatus"})
                 Dim cs As New WC_ConfigSettingManager
                 Dim setting As New WC_ConfigSetting
                 ' The cascade setting is read once, before the loop. It applies to every row.
@@ -151,7 +151,7 @@ Partial Public Class frmProfilesMain
 
                 ' The start entry uses the same condition as the end stamp further down, so that
                 ' stamp never closes an earlier step's activity.
-                If mbol_PerfMon AndAlso Me._hasMembershipLevelManagement Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveMembershipLevel"})
+                If mbol_PerfMon AndAlso Me._hasMembershipLevelManagement Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveMembershipLevel"})
 
                 ' The Member tab work, including the password clearing below, happens only with
                 ' Update access.
@@ -225,7 +225,7 @@ Partial Public Class frmProfilesMain
                 End If
 
                 If WC_ApplicationManager.ApplicationInstance.SEODirectory Then
-                    If mbol_PerfMon Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "UpdateListingPageCache"})
+                    If mbol_PerfMon Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "UpdateListingPageCache"})
                     If mbol_PerfMon Then
                         Dim performanceActivity = lstPerfMon.Last()
                         If performanceActivity IsNot Nothing Then
@@ -234,7 +234,7 @@ Partial Public Class frmProfilesMain
                     End If
                 End If
 
-                If mbol_PerfMon Then lstPerfMon.Add(New WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveGeoInfo"})
+                If mbol_PerfMon Then lstPerfMon.Add(New WelviNo.WC_Session_Activity With {.ActivityDate = Date.Now, .ActivityName = "SaveGeoInfo"})
 
                 ' An inactive user has its login removed for this tenant and user name. An active
                 ' user gets a login upsert only with a non-blank user name and a profile among the

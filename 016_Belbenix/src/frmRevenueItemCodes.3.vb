@@ -212,7 +212,7 @@ Partial Public Class frmRevenueItemCodes
         Try
             If Trim(txtItemNum.Text) = "" Then
                 ' Add a revenue item
-                Dim lobj_RevenueItem As WC_RevenueItem = New WC_RevenueItem()
+                Dim lobj_RevenueItem As WelviNo.WC_RevenueItem = New WelviNo.WC_RevenueItem()
                 ' CType from String to Double throws on empty or non-numeric text. The message is
                 ' then returned and this code is not saved.
                 lobj_RevenueItem.BasePrice = CType(txtBaseprice.Text, Double)
@@ -257,7 +257,7 @@ Partial Public Class frmRevenueItemCodes
                 lobj_RevenueItem.AccountingPackageID = CType(CType(ddAccountingPackage.SelectedItem, DataRowView)("AccountingPackageID"), Integer)
                 lobj_RevenueItem.PercentNotToDefer = CType(txtPercentNotToDefer.Text, Double)
                 lobj_RevenueItem.RevenueGroupID = CType(CType(ddRevenueGroup.SelectedItem, DataRowView)("RevenueGroupID"), Integer)
-                lobj_RevenueItem.ClassTypeID = DirectCast(ddClassType.SelectedItem, WC_ClassType).ClassTypeID
+                lobj_RevenueItem.ClassTypeID = DirectCast(ddClassType.SelectedItem, WelviNo.WC_ClassType).ClassTypeID
                 ' Stores an empty string when the QBO class dropdown is hidden or has no value
                 ' selected.
                 lobj_RevenueItem.QboClassId = If(ddQboClass.Visible AndAlso ddQboClass.SelectedValue IsNot Nothing, ddQboClass.SelectedValue, "")
@@ -293,7 +293,7 @@ Partial Public Class frmRevenueItemCodes
 
             Else
                 ' Edit a revenue item
-                Dim lobj_RevenueItem As WC_RevenueItem = New WC_RevenueItem()
+                Dim lobj_RevenueItem As WelviNo.WC_RevenueItem = New WelviNo.WC_RevenueItem()
                 lobj_RevenueItem.ItemNum = CType(txtItemNum.Text, Integer)
                 lobj_RevenueItem.BasePrice = CType(txtBaseprice.Text, Double)
                 lobj_RevenueItem.UnitPrice = CType(txtUnitPrice.Text, Double)
@@ -331,7 +331,7 @@ Partial Public Class frmRevenueItemCodes
                 lobj_RevenueItem.AccountingPackageID = CType(CType(ddAccountingPackage.SelectedItem, DataRowView)("AccountingPackageID"), Integer)
                 lobj_RevenueItem.PercentNotToDefer = CType(txtPercentNotToDefer.Text, Double)
                 lobj_RevenueItem.RevenueGroupID = CType(CType(ddRevenueGroup.SelectedItem, DataRowView)("RevenueGroupID"), Integer)
-                lobj_RevenueItem.ClassTypeID = DirectCast(ddClassType.SelectedItem, WC_ClassType).ClassTypeID
+                lobj_RevenueItem.ClassTypeID = DirectCast(ddClassType.SelectedItem, WelviNo.WC_ClassType).ClassTypeID
                 lobj_RevenueItem.QboClassId = If(ddQboClass.Visible AndAlso ddQboClass.SelectedValue IsNot Nothing, ddQboClass.SelectedValue, "")
                 Integer.TryParse(txtDefaultServicePeriodDays.Text, lobj_RevenueItem.DefaultServicePeriodDays)
                 nRevItemNum = lobj_RevenueItem.ItemNum

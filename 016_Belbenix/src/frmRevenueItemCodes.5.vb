@@ -2,7 +2,7 @@ Imports Belbenix.TelviTo
 Imports Belbenix.TelviTo.Intacct.API21
 Imports Belbenix.WelviNo
 Imports Belbenix.Belbenix_Utilities
-Imports Belbenix.BelreNo
+Imports BelreNo
 Imports System.Threading
 Imports Belbenix.TeltaTia.QuickBooksOnline.Dto
 

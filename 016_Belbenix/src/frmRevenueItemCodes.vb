@@ -9,7 +9,7 @@ Imports SyvaLio
 Imports TelviTo
 
 Partial Public Class frmRevenueItemCodes
-    Inherits BelreNo.WC_WindowsForm
+    Inherits WC_WindowsForm
     Private components As System.ComponentModel.IContainer
     ''' <summary>
     ''' Handles clauses bound to a WithEvents field follow the field. Assigning a new object

@@ -4,7 +4,7 @@ Imports WelviNo
 Imports TeltaTia
 
 Partial Public Class frmTemplateManager
-    Inherits BelreNo.WC_WindowsForm
+    Inherits WC_WindowsForm
 
     Private Sub SaveLocalFileAndSendToServer(ByVal FileText As String)
         Try

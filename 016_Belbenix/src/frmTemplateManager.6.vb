@@ -395,7 +395,7 @@ Partial Public Class frmTemplateManager
             Me.tvWebMenu.Nodes.Clear()
             Me.dsWebMenu.Tables(0).Clear()
 
-            Dim webMenu As New BelreNo.IG_WebMenu
+            Dim webMenu As New IG_WebMenu
             For Each Row As DataRow In webMenu.GetWebMenuRootMenuItemsDataTable(False).Rows
                 ' Each row is checked for associated content before its label is built, and the
                 ' label includes that content's title.
@@ -507,7 +507,7 @@ Partial Public Class frmTemplateManager
             If ClearSubItems Then
                 ParentTreeNode.Nodes.Clear()
             End If
-            Dim webMenu As New BelreNo.IG_WebMenu
+            Dim webMenu As New IG_WebMenu
             For Each Row As DataRow In webMenu.GetWebMenuChildMenuItemsDataTable(ParentMenuID, False).Rows
                 CheckWebMenuItemsForAssociatedContentRecords(Row)
 

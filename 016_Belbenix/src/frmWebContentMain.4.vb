@@ -182,7 +182,7 @@ Partial Public Class frmWebContentMain
                 GetWebContentURL()
             End If
 
-            For Each dr As DataRow In DsWebContent1.Tables(0).Rows
+            For Each dr As System.Data.DataRow In DsWebContent1.Tables(0).Rows
 
                 Dim mobj_Session_Activity = New IG_WC_Session_Activity
                 mobj_Session_Activity.ActivityDate = DateTime.Now.ToString
@@ -400,7 +400,7 @@ Partial Public Class frmWebContentMain
                         Dim int_ContentID As Integer = DsWebContent1.Tables(0).Rows(bsWebContent.Position)("ContentID")
                         Dim i As Integer = 0
                         For Each ReportParameterName As String In mobj_report_parameters.GetReportParameters(int_ContentID)
-                            Dim dr As DataRow = DsWebContentReportParameters1.Tables(0).NewRow
+                            Dim dr As System.Data.DataRow = DsWebContentReportParameters1.Tables(0).NewRow
                             dr("ParameterName") = ReportParameterName
                             dr("ContentID") = int_ContentID
                             dr("ParameterValues") = ""
@@ -681,7 +681,7 @@ Partial Public Class frmWebContentMain
             Dim mobj_WebContent As New IG_WebContent
 
 
-            For Each dr As DataRow In DsWebContent1.Tables(0).Rows
+            For Each dr As System.Data.DataRow In DsWebContent1.Tables(0).Rows
 
                 dr.EndEdit()
 

@@ -239,7 +239,7 @@ Public Class frmWebMenuItemEditor
 
     Private Sub GetParentMenuItems()
         Dim l_Data_Object As IG_Data
-        Dim l_row As DataRow
+        Dim l_row As System.Data.DataRow
         Try
             dsParentMenus.Tables(0).Rows.Clear()
             l_Data_Object = New IG_Data("")
@@ -298,9 +298,9 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
 
     Private Sub GetWebContentImages()
         Dim l_WebContent As IG_WebContent
-        Dim l_row As DataRow
-        Dim l_row2 As DataRow
-        Dim l_row3 As DataRow
+        Dim l_row As System.Data.DataRow
+        Dim l_row2 As System.Data.DataRow
+        Dim l_row3 As System.Data.DataRow
         Try
             l_WebContent = New IG_WebContent
             ' Each of the three tables starts with a blank row with ContentID 0, then receives its
@@ -326,8 +326,8 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
             dsWebContentImages2.Tables(0).Rows.Add(l_row2)
             dsWebContentImages3.Tables(0).Rows.Add(l_row3)
 
-            For Each row2 As DataRow In l_WebContent.GetWebContentImages.Rows
-                Dim l_row_1 As DataRow
+            For Each row2 As System.Data.DataRow In l_WebContent.GetWebContentImages.Rows
+                Dim l_row_1 As System.Data.DataRow
                 l_row_1 = dsWebContentImages1.Tables(0).NewRow
 
                 l_row_1.Item("Title") = row2("Title").ToString
@@ -336,7 +336,7 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
 
                 dsWebContentImages1.Tables(0).Rows.Add(l_row_1)
 
-                Dim l_row_2 As DataRow
+                Dim l_row_2 As System.Data.DataRow
                 l_row_2 = dsWebContentImages2.Tables(0).NewRow
 
                 l_row_2.Item("Title") = row2("Title").ToString
@@ -345,7 +345,7 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
 
                 dsWebContentImages2.Tables(0).Rows.Add(l_row_2)
 
-                Dim l_row_3 As DataRow
+                Dim l_row_3 As System.Data.DataRow
                 l_row_3 = dsWebContentImages3.Tables(0).NewRow
 
                 l_row_3.Item("Title") = row2("Title").ToString
@@ -361,7 +361,7 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
 
     Private Sub GetWebContentRecordsThatARENOTImages()
         Dim l_WebContent As IG_WebContent
-        Dim l_row As DataRow
+        Dim l_row As System.Data.DataRow
         Try
             ' The list is cleared and re-seeded with a blank ContentID 0 row, so repeated calls do
             ' not pile up rows.
@@ -375,8 +375,8 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
 
             dsWebContentRecords.Tables(0).Rows.Add(l_row)
 
-            For Each row2 As DataRow In l_WebContent.GetWebContentRecordsThatAreNotImages(0).Rows
-                Dim l_row_1 As DataRow
+            For Each row2 As System.Data.DataRow In l_WebContent.GetWebContentRecordsThatAreNotImages(0).Rows
+                Dim l_row_1 As System.Data.DataRow
                 l_row_1 = dsWebContentRecords.Tables(0).NewRow
 
                 l_row_1.Item("Title") = row2("Title").ToString
@@ -392,7 +392,7 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
 
     Private Sub GetContentTypes()
         Dim l_Data_Object As IG_Data
-        Dim l_row As DataRow
+        Dim l_row As System.Data.DataRow
         Try
             ' The list is cleared first, so the "None" row is always the only placeholder.
             dsContentType.Tables(0).Rows.Clear()
@@ -498,7 +498,7 @@ Select MenuText, MenuID From WebMenu Where not MenuID = [[MenuID]]
     Private Function GetValueField(ByVal DataTable As DataTable, ByVal DisplayValue As String, ByVal DisplayField As String, ByVal ValueField As String) As String
         Dim l_Value As String = ""
         Try
-            For Each row As DataRow In DataTable.Rows
+            For Each row As System.Data.DataRow In DataTable.Rows
                 If (row.Item(DisplayField).ToString.Trim.ToUpper = DisplayValue.Trim.ToUpper) Then
                     l_Value = row.Item(ValueField).ToString
                 End If

@@ -33,7 +33,8 @@ Partial Public Class DsAffPro
     End Function
 
     Partial Public Class AffProDataTable
-        Inherits Global.System.Data.TypedTableBase(Of AffProRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnAffCode As Global.System.Data.DataColumn
         Private columnProfileID As Global.System.Data.DataColumn
@@ -75,6 +76,10 @@ Partial Public Class DsAffPro
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddAffProRow(ByVal row As AffProRow)
             Me.Rows.Add(row)
         End Sub
@@ -86,6 +91,10 @@ Partial Public Class DsAffPro
         Public Sub RemoveAffProRow(ByVal row As AffProRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByAffProID(ByVal AffProID As Integer) As AffProRow
+            Return CType(Me.Rows.Find(New Object() {AffProID}), AffProRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As AffProDataTable = CType(MyBase.Clone, AffProDataTable)
@@ -110,13 +119,14 @@ Partial Public Class DsAffPro
             MyBase.Columns.Add(Me.columnProfileID)
             Me.columnAffProID = New Global.System.Data.DataColumn("AffProID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAffProID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnAffProID}, true))
             Me.columnAffCode.DefaultValue = ""
+            Me.columnAffCode.MaxLength = 254
             Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnAffProID.AutoIncrement = true
             Me.columnAffProID.AutoIncrementSeed = -1
             Me.columnAffProID.AutoIncrementStep = -1
             Me.columnAffProID.AllowDBNull = false
-            Me.columnAffProID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

@@ -33,7 +33,8 @@ Partial Public Class DsCommittee
     End Function
 
     Partial Public Class CommitteeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of CommitteeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnAffCode As Global.System.Data.DataColumn
         Private columnCommitteeType As Global.System.Data.DataColumn
@@ -56,6 +57,7 @@ Partial Public Class DsCommittee
         Private columnMeetZip As Global.System.Data.DataColumn
         Private columnMeetZipExt As Global.System.Data.DataColumn
         Private columnCommitteeID As Global.System.Data.DataColumn
+        Private columnIsAffinity As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -189,6 +191,12 @@ Partial Public Class DsCommittee
             End Get
         End Property
 
+        Public ReadOnly Property IsAffinityColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIsAffinity
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -201,6 +209,10 @@ Partial Public Class DsCommittee
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddCommitteeRow(ByVal row As CommitteeRow)
             Me.Rows.Add(row)
         End Sub
@@ -212,6 +224,10 @@ Partial Public Class DsCommittee
         Public Sub RemoveCommitteeRow(ByVal row As CommitteeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByCommitteeID(ByVal CommitteeID As Integer) As CommitteeRow
+            Return CType(Me.Rows.Find(New Object() {CommitteeID}), CommitteeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As CommitteeDataTable = CType(MyBase.Clone, CommitteeDataTable)
@@ -245,6 +261,7 @@ Partial Public Class DsCommittee
             Me.columnMeetZip = MyBase.Columns("MeetZip")
             Me.columnMeetZipExt = MyBase.Columns("MeetZipExt")
             Me.columnCommitteeID = MyBase.Columns("CommitteeID")
+            Me.columnIsAffinity = MyBase.Columns("IsAffinity")
         End Sub
 
         Private Sub InitClass()
@@ -290,6 +307,9 @@ Partial Public Class DsCommittee
             MyBase.Columns.Add(Me.columnMeetZipExt)
             Me.columnCommitteeID = New Global.System.Data.DataColumn("CommitteeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCommitteeID)
+            Me.columnIsAffinity = New Global.System.Data.DataColumn("IsAffinity", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIsAffinity)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnCommitteeID}, true))
             Me.columnAffCode.DefaultValue = ""
             Me.columnCommitteeType.DefaultValue = ""
             Me.columnName.DefaultValue = ""
@@ -310,7 +330,7 @@ Partial Public Class DsCommittee
             Me.columnCommitteeID.AutoIncrementSeed = -1
             Me.columnCommitteeID.AutoIncrementStep = -1
             Me.columnCommitteeID.AllowDBNull = false
-            Me.columnCommitteeID.Unique = true
+            Me.columnIsAffinity.DefaultValue = CType(false,Boolean)
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -771,6 +791,27 @@ Partial Public Class DsCommittee
 
         Public Sub SetCommitteeIDNull()
             Me(Me.tableCommittee.CommitteeIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property IsAffinity() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableCommittee.IsAffinityColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IsAffinity' in table 'Committee' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCommittee.IsAffinityColumn) = value
+            End Set
+        End Property
+
+        Public Function IsIsAffinityNull() As Boolean
+            Return Me.IsNull(Me.tableCommittee.IsAffinityColumn)
+        End Function
+
+        Public Sub SetIsAffinityNull()
+            Me(Me.tableCommittee.IsAffinityColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -33,7 +33,8 @@ Partial Public Class DsCustomFields
     End Function
 
     Partial Public Class CustomFieldsDataTable
-        Inherits Global.System.Data.TypedTableBase(Of CustomFieldsRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnChangedBy As Global.System.Data.DataColumn
         Private columnCustomFieldID As Global.System.Data.DataColumn
@@ -95,6 +96,10 @@ Partial Public Class DsCustomFields
                 Return CType(Me.Rows(index), CustomFieldsRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddCustomFieldsRow(ByVal row As CustomFieldsRow)
             Me.Rows.Add(row)

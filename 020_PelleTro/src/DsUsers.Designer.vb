@@ -33,7 +33,8 @@ Partial Public Class DsUsers
     End Function
 
     Partial Public Class UsersDataTable
-        Inherits Global.System.Data.TypedTableBase(Of UsersRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnUserName As Global.System.Data.DataColumn
         Private columnUserNum As Global.System.Data.DataColumn
@@ -48,12 +49,12 @@ Partial Public Class DsUsers
         Private columnUserRoleID As Global.System.Data.DataColumn
         Private columnInactive As Global.System.Data.DataColumn
         Private columnRate As Global.System.Data.DataColumn
-        Private columnPELNOVELContact As Global.System.Data.DataColumn
         Private columnDateStarted As Global.System.Data.DataColumn
         Private columnDateInactive As Global.System.Data.DataColumn
-        Private columnContactType As Global.System.Data.DataColumn
         Private columnDepartmentID As Global.System.Data.DataColumn
         Private columnSubDepartmentID As Global.System.Data.DataColumn
+        Private columnPELNOVELContact As Global.System.Data.DataColumn
+        Private columnContactType As Global.System.Data.DataColumn
         Private columniPadUser As Global.System.Data.DataColumn
         Private columnShowPasswords As Global.System.Data.DataColumn
 
@@ -141,12 +142,6 @@ Partial Public Class DsUsers
             End Get
         End Property
 
-        Public ReadOnly Property PELNOVELContactColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPELNOVELContact
-            End Get
-        End Property
-
         Public ReadOnly Property DateStartedColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnDateStarted
@@ -159,12 +154,6 @@ Partial Public Class DsUsers
             End Get
         End Property
 
-        Public ReadOnly Property ContactTypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnContactType
-            End Get
-        End Property
-
         Public ReadOnly Property DepartmentIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnDepartmentID
@@ -174,6 +163,18 @@ Partial Public Class DsUsers
         Public ReadOnly Property SubDepartmentIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnSubDepartmentID
+            End Get
+        End Property
+
+        Public ReadOnly Property PELNOVELContactColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPELNOVELContact
+            End Get
+        End Property
+
+        Public ReadOnly Property ContactTypeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnContactType
             End Get
         End Property
 
@@ -201,6 +202,10 @@ Partial Public Class DsUsers
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddUsersRow(ByVal row As UsersRow)
             Me.Rows.Add(row)
         End Sub
@@ -212,6 +217,10 @@ Partial Public Class DsUsers
         Public Sub RemoveUsersRow(ByVal row As UsersRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByUserNum(ByVal UserNum As Integer) As UsersRow
+            Return CType(Me.Rows.Find(New Object() {UserNum}), UsersRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As UsersDataTable = CType(MyBase.Clone, UsersDataTable)
@@ -237,12 +246,12 @@ Partial Public Class DsUsers
             Me.columnUserRoleID = MyBase.Columns("UserRoleID")
             Me.columnInactive = MyBase.Columns("Inactive")
             Me.columnRate = MyBase.Columns("Rate")
-            Me.columnPELNOVELContact = MyBase.Columns("PELNOVELContact")
             Me.columnDateStarted = MyBase.Columns("DateStarted")
             Me.columnDateInactive = MyBase.Columns("DateInactive")
-            Me.columnContactType = MyBase.Columns("ContactType")
             Me.columnDepartmentID = MyBase.Columns("DepartmentID")
             Me.columnSubDepartmentID = MyBase.Columns("SubDepartmentID")
+            Me.columnPELNOVELContact = MyBase.Columns("PELNOVELContact")
+            Me.columnContactType = MyBase.Columns("ContactType")
             Me.columniPadUser = MyBase.Columns("iPadUser")
             Me.columnShowPasswords = MyBase.Columns("ShowPasswords")
         End Sub
@@ -274,29 +283,29 @@ Partial Public Class DsUsers
             MyBase.Columns.Add(Me.columnInactive)
             Me.columnRate = New Global.System.Data.DataColumn("Rate", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRate)
-            Me.columnPELNOVELContact = New Global.System.Data.DataColumn("PELNOVELContact", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPELNOVELContact)
             Me.columnDateStarted = New Global.System.Data.DataColumn("DateStarted", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateStarted)
             Me.columnDateInactive = New Global.System.Data.DataColumn("DateInactive", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateInactive)
-            Me.columnContactType = New Global.System.Data.DataColumn("ContactType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnContactType)
             Me.columnDepartmentID = New Global.System.Data.DataColumn("DepartmentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDepartmentID)
             Me.columnSubDepartmentID = New Global.System.Data.DataColumn("SubDepartmentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSubDepartmentID)
+            Me.columnPELNOVELContact = New Global.System.Data.DataColumn("PELNOVELContact", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPELNOVELContact)
+            Me.columnContactType = New Global.System.Data.DataColumn("ContactType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnContactType)
             Me.columniPadUser = New Global.System.Data.DataColumn("iPadUser", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columniPadUser)
             Me.columnShowPasswords = New Global.System.Data.DataColumn("ShowPasswords", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShowPasswords)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnUserNum}, true))
             Me.columnUserName.DefaultValue = ""
             Me.columnUserName.MaxLength = 100
             Me.columnUserNum.AutoIncrement = true
             Me.columnUserNum.AutoIncrementSeed = -1
             Me.columnUserNum.AutoIncrementStep = -1
             Me.columnUserNum.AllowDBNull = false
-            Me.columnUserNum.Unique = true
             Me.columnProfileId.DefaultValue = CType(0,Integer)
             Me.columnFullName.DefaultValue = ""
             Me.columnFullName.MaxLength = 254
@@ -310,10 +319,10 @@ Partial Public Class DsUsers
             Me.columnUserRoleID.DefaultValue = CType(0,Integer)
             Me.columnInactive.DefaultValue = CType(false,Boolean)
             Me.columnRate.DefaultValue = CType(0,Decimal)
-            Me.columnPELNOVELContact.DefaultValue = ""
-            Me.columnContactType.DefaultValue = ""
             Me.columnDepartmentID.DefaultValue = CType(0,Integer)
             Me.columnSubDepartmentID.DefaultValue = CType(0,Integer)
+            Me.columnPELNOVELContact.DefaultValue = ""
+            Me.columnContactType.DefaultValue = ""
             Me.columniPadUser.DefaultValue = ""
             Me.columnShowPasswords.DefaultValue = CType(false,Boolean)
         End Sub
@@ -610,27 +619,6 @@ Partial Public Class DsUsers
             Me(Me.tableUsers.RateColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property PELNOVELContact() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableUsers.PELNOVELContactColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'PELNOVELContact' in table 'Users' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableUsers.PELNOVELContactColumn) = value
-            End Set
-        End Property
-
-        Public Function IsPELNOVELContactNull() As Boolean
-            Return Me.IsNull(Me.tableUsers.PELNOVELContactColumn)
-        End Function
-
-        Public Sub SetPELNOVELContactNull()
-            Me(Me.tableUsers.PELNOVELContactColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property DateStarted() As Date
             Get
                 Try
@@ -673,27 +661,6 @@ Partial Public Class DsUsers
             Me(Me.tableUsers.DateInactiveColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property ContactType() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableUsers.ContactTypeColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ContactType' in table 'Users' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableUsers.ContactTypeColumn) = value
-            End Set
-        End Property
-
-        Public Function IsContactTypeNull() As Boolean
-            Return Me.IsNull(Me.tableUsers.ContactTypeColumn)
-        End Function
-
-        Public Sub SetContactTypeNull()
-            Me(Me.tableUsers.ContactTypeColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property DepartmentID() As Integer
             Get
                 Try
@@ -734,6 +701,48 @@ Partial Public Class DsUsers
 
         Public Sub SetSubDepartmentIDNull()
             Me(Me.tableUsers.SubDepartmentIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property PELNOVELContact() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableUsers.PELNOVELContactColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PELNOVELContact' in table 'Users' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableUsers.PELNOVELContactColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPELNOVELContactNull() As Boolean
+            Return Me.IsNull(Me.tableUsers.PELNOVELContactColumn)
+        End Function
+
+        Public Sub SetPELNOVELContactNull()
+            Me(Me.tableUsers.PELNOVELContactColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ContactType() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableUsers.ContactTypeColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ContactType' in table 'Users' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableUsers.ContactTypeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsContactTypeNull() As Boolean
+            Return Me.IsNull(Me.tableUsers.ContactTypeColumn)
+        End Function
+
+        Public Sub SetContactTypeNull()
+            Me(Me.tableUsers.ContactTypeColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property iPadUser() As String

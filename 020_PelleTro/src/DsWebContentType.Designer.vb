@@ -33,7 +33,8 @@ Partial Public Class DsWebContentType
     End Function
 
     Partial Public Class WebContentTypeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of WebContentTypeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnContentType As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
@@ -75,6 +76,10 @@ Partial Public Class DsWebContentType
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddWebContentTypeRow(ByVal row As WebContentTypeRow)
             Me.Rows.Add(row)
         End Sub
@@ -86,6 +91,10 @@ Partial Public Class DsWebContentType
         Public Sub RemoveWebContentTypeRow(ByVal row As WebContentTypeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByContentTypeID(ByVal ContentTypeID As Integer) As WebContentTypeRow
+            Return CType(Me.Rows.Find(New Object() {ContentTypeID}), WebContentTypeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As WebContentTypeDataTable = CType(MyBase.Clone, WebContentTypeDataTable)
@@ -110,13 +119,13 @@ Partial Public Class DsWebContentType
             MyBase.Columns.Add(Me.columnDescr)
             Me.columnContentTypeID = New Global.System.Data.DataColumn("ContentTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContentTypeID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnContentTypeID}, true))
             Me.columnContentType.DefaultValue = ""
             Me.columnDescr.DefaultValue = ""
             Me.columnContentTypeID.AutoIncrement = true
             Me.columnContentTypeID.AutoIncrementSeed = -1
             Me.columnContentTypeID.AutoIncrementStep = -1
             Me.columnContentTypeID.AllowDBNull = false
-            Me.columnContentTypeID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

@@ -1068,6 +1068,7 @@ Public Class WC_CommonConversion_SelvaTix_Excel
             ProfileFaxPhone.ProfileID = mint_MasterProfileID
             ProfileFaxPhone.PhoneType = "Fax"
             ProfileFaxPhone.Phone = BelreNo.WC_PhoneUtilities.GetProperPhoneFromString(row.Item(mobj_MapManager.GetColumnName(WC_ExcelDataMap.ExcelColumnEnum.Fax)))
+            mobj_DestTable_ProfilePhone.Rows.Add(ProfileFaxPhone)
         End If
 
         If Not row.IsNull(mobj_MapManager.GetColumnName(WC_ExcelDataMap.ExcelColumnEnum.OrgPhone)) Then

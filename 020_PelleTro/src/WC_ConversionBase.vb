@@ -560,7 +560,7 @@ Imports WelviNo
         ' This carries no text and type Unknown; only ProgressPercent is set.
         Dim ConversionMessage As New WC_ConversionMessage
         ConversionMessage.Message = ""
-        ConversionMessage.MessageType = WC_ConversionMessage.MessageTypeEnum.Unknown
+        ConversionMessage.MessageType = WC_ConversionMessage.MessageTypeEnum.Message
         ConversionMessage.ProgressPercent = progressPercent
         RaiseEvent ProgressReported(ConversionMessage)
     End Sub
@@ -643,7 +643,7 @@ Imports WelviNo
         ConversionMessage.ProgressOverallPercent = overallProgressPercent
         ' Error messages are stamped with the current time and typed Error.
         ConversionMessage.MessageDateTime = DateTime.Now
-        ConversionMessage.MessageType = WC_ConversionMessage.MessageTypeEnum.Error
+        ConversionMessage.MessageType = WC_ConversionMessage.MessageTypeEnum.[Exception]
         RaiseEvent ProgressReported(ConversionMessage)
     End Sub
 
@@ -651,7 +651,7 @@ Imports WelviNo
         Dim ConversionMessage As New WC_ConversionMessage
         ConversionMessage.Message = Message.Trim
         ConversionMessage.MessageDateTime = DateTime.Now
-        ConversionMessage.MessageType = WC_ConversionMessage.MessageTypeEnum.Error
+        ConversionMessage.MessageType = WC_ConversionMessage.MessageTypeEnum.[Exception]
         RaiseEvent ProgressReported(ConversionMessage)
     End Sub
 

@@ -88,7 +88,7 @@ Public Class WC_ProfileNotesRTFScrubber
 
         ' DestinationConnectionString must already be set, so InitializeConnectionStrings has to
         ' run before this.
-        Me.ConversionGateway = New BelreNo.Belbenix_Conversion(DestinationConnectionString)
+        Me.ConversionGateway = New Belbenix_Conversion(DestinationConnectionString)
 
         'Create the SQL-specific data adapter used to read the notes
         Me.DestinationConnectionObject = New SqlConnection(DestinationConnectionString)

@@ -152,7 +152,7 @@ Public Class ZZZ_WC_Shell
         Me.DestinationDataAdapter.SelectCommand.CommandTimeout = 360
 
         ' Built after DestinationConnectionString so the gateway receives the current destination.
-        Me.ConversionGateway = New BelreNo.Belbenix_Conversion(Me.DestinationConnectionString)
+        Me.ConversionGateway = New Belbenix_Conversion(Me.DestinationConnectionString)
 
     End Sub
 

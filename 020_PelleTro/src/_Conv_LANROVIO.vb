@@ -60,7 +60,7 @@ Public Class _Conv_LANROVIO
     ''' Created in InitializeConversion with the destination connection string. Every destination
     ''' write goes through it.
     ''' </summary>
-    Dim mobj_ConversionGateway As BraraLin.Belbenix_Conversion
+    Dim mobj_ConversionGateway As Belbenix_Conversion
 #End Region
 
 #Region " Local Variable Declarations "
@@ -219,7 +219,7 @@ Public Class _Conv_LANROVIO
             mobj_SourceDataAdapter.SelectCommand.CommandTimeout = 360   ' added 7/3/2017
 
             ' Initiates ConversionGateway
-            mobj_ConversionGateway = New BraraLin.Belbenix_Conversion(mstr_DestinationConnectionString)
+            mobj_ConversionGateway = New Belbenix_Conversion(mstr_DestinationConnectionString)
         Catch ex As Exception
             Throw ex
         End Try

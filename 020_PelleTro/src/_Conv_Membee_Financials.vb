@@ -135,7 +135,7 @@ Public Class _Conv_Membee_Financials
 
     End Sub
 
-    Public Sub SetStatusMessage(ByVal StatusMessage As WelviNo.StatusMessage)
+    Public Sub SetStatusMessage(ByVal StatusMessage As StatusMessage)
         mobj_Message = StatusMessage
     End Sub
 

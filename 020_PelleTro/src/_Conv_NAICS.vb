@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports WelviNo.dsNAICS
+Imports PelleTro.dsNAICS
 Imports System.Data
 Imports System.Data.SqlClient
 Imports System.ComponentModel

@@ -1,9 +1,9 @@
 Option Strict Off
 Option Explicit On
 
-Imports WelviNo.dsWebContent
-Imports WelviNo.dsWebMenu
-Imports WelviNo.DsWebContentType
+Imports PelleTro.dsWebContent
+Imports PelleTro.dsWebMenu
+Imports PelleTro.DsWebContentType
 Imports System.Data.OleDb
 Imports System.Data.SqlClient
 Imports System.ComponentModel

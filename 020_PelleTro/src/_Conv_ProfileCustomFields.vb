@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports WelviNo.dsProfileCustomFields
+Imports PelleTro.dsProfileCustomFields
 Imports System.Data
 Imports System.Data.OleDb
 Imports System.Data.SqlClient

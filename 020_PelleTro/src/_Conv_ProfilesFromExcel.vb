@@ -2,10 +2,10 @@ Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Imports System.ComponentModel
-Imports WL = WelviNo.dsProfile
-Imports WL_Address = WelviNo.dsProfileAddress
-Imports WL_AffPro = WelviNo.DsAffPro
-Imports WL_Relations = WelviNo.dsProfileRelations
+Imports WL = PelleTro.dsProfile
+Imports WL_Address = PelleTro.dsProfileAddress
+Imports WL_AffPro = PelleTro.DsAffPro
+Imports WL_Relations = PelleTro.dsProfileRelations
 ''' <summary>
 ''' Imports people from the "names to add" sheet as new individual profiles. Each is linked to an
 ''' existing organisation profile by an employer/employee relation pair and gets one AffPro row. Set

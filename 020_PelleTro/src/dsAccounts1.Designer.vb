@@ -33,14 +33,16 @@ Partial Public Class dsAccounts1
     End Function
 
     Partial Public Class AccountsDataTable
-        Inherits Global.System.Data.TypedTableBase(Of AccountsRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnAccountNum As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
         Private columnAccountingPackageID As Global.System.Data.DataColumn
-        Private columnCheckbookID As Global.System.Data.DataColumn
+        Private columnCheckBookID As Global.System.Data.DataColumn
         Private columnExternalAccountId As Global.System.Data.DataColumn
         Private columnID As Global.System.Data.DataColumn
+        Private columnActive As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -66,9 +68,9 @@ Partial Public Class dsAccounts1
             End Get
         End Property
 
-        Public ReadOnly Property CheckbookIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property CheckBookIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnCheckbookID
+                Return Me.columnCheckBookID
             End Get
         End Property
 
@@ -84,6 +86,12 @@ Partial Public Class dsAccounts1
             End Get
         End Property
 
+        Public ReadOnly Property ActiveColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnActive
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -96,6 +104,10 @@ Partial Public Class dsAccounts1
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddAccountsRow(ByVal row As AccountsRow)
             Me.Rows.Add(row)
         End Sub
@@ -107,6 +119,10 @@ Partial Public Class dsAccounts1
         Public Sub RemoveAccountsRow(ByVal row As AccountsRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByID(ByVal ID As Integer) As AccountsRow
+            Return CType(Me.Rows.Find(New Object() {ID}), AccountsRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As AccountsDataTable = CType(MyBase.Clone, AccountsDataTable)
@@ -122,9 +138,10 @@ Partial Public Class dsAccounts1
             Me.columnAccountNum = MyBase.Columns("AccountNum")
             Me.columnDescr = MyBase.Columns("Descr")
             Me.columnAccountingPackageID = MyBase.Columns("AccountingPackageID")
-            Me.columnCheckbookID = MyBase.Columns("CheckbookID")
+            Me.columnCheckBookID = MyBase.Columns("CheckBookID")
             Me.columnExternalAccountId = MyBase.Columns("ExternalAccountId")
             Me.columnID = MyBase.Columns("ID")
+            Me.columnActive = MyBase.Columns("Active")
         End Sub
 
         Private Sub InitClass()
@@ -134,22 +151,25 @@ Partial Public Class dsAccounts1
             MyBase.Columns.Add(Me.columnDescr)
             Me.columnAccountingPackageID = New Global.System.Data.DataColumn("AccountingPackageID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAccountingPackageID)
-            Me.columnCheckbookID = New Global.System.Data.DataColumn("CheckbookID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCheckbookID)
+            Me.columnCheckBookID = New Global.System.Data.DataColumn("CheckBookID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheckBookID)
             Me.columnExternalAccountId = New Global.System.Data.DataColumn("ExternalAccountId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnExternalAccountId)
             Me.columnID = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnID)
+            Me.columnActive = New Global.System.Data.DataColumn("Active", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnActive)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnID}, true))
             Me.columnAccountNum.DefaultValue = ""
             Me.columnDescr.DefaultValue = ""
             Me.columnAccountingPackageID.DefaultValue = CType(0,Integer)
-            Me.columnCheckbookID.DefaultValue = CType(0,Integer)
+            Me.columnCheckBookID.DefaultValue = CType(0,Integer)
             Me.columnExternalAccountId.DefaultValue = CType(0,Integer)
             Me.columnID.AutoIncrement = true
             Me.columnID.AutoIncrementSeed = -1
             Me.columnID.AutoIncrementStep = -1
             Me.columnID.AllowDBNull = false
-            Me.columnID.Unique = true
+            Me.columnActive.DefaultValue = CType(false,Boolean)
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -234,25 +254,25 @@ Partial Public Class dsAccounts1
             Me(Me.tableAccounts.AccountingPackageIDColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property CheckbookID() As Integer
+        Public Property CheckBookID() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableAccounts.CheckbookIDColumn), Integer)
+                    Return CType(Me(Me.tableAccounts.CheckBookIDColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'CheckbookID' in table 'Accounts' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CheckBookID' in table 'Accounts' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableAccounts.CheckbookIDColumn) = value
+                Me(Me.tableAccounts.CheckBookIDColumn) = value
             End Set
         End Property
 
-        Public Function IsCheckbookIDNull() As Boolean
-            Return Me.IsNull(Me.tableAccounts.CheckbookIDColumn)
+        Public Function IsCheckBookIDNull() As Boolean
+            Return Me.IsNull(Me.tableAccounts.CheckBookIDColumn)
         End Function
 
-        Public Sub SetCheckbookIDNull()
-            Me(Me.tableAccounts.CheckbookIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetCheckBookIDNull()
+            Me(Me.tableAccounts.CheckBookIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ExternalAccountId() As Integer
@@ -295,6 +315,27 @@ Partial Public Class dsAccounts1
 
         Public Sub SetIDNull()
             Me(Me.tableAccounts.IDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Active() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableAccounts.ActiveColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Active' in table 'Accounts' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAccounts.ActiveColumn) = value
+            End Set
+        End Property
+
+        Public Function IsActiveNull() As Boolean
+            Return Me.IsNull(Me.tableAccounts.ActiveColumn)
+        End Function
+
+        Public Sub SetActiveNull()
+            Me(Me.tableAccounts.ActiveColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -33,15 +33,16 @@ Partial Public Class dsAddressType
     End Function
 
     Partial Public Class AddressTypeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of AddressTypeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnAddressType As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
-        Private columnDateCreated As Global.System.Data.DataColumn
-        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnBillingDefault As Global.System.Data.DataColumn
         Private columnMailingDefault As Global.System.Data.DataColumn
         Private columnPublic As Global.System.Data.DataColumn
+        Private columnDateCreated As Global.System.Data.DataColumn
+        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnAddressTypeID As Global.System.Data.DataColumn
 
         Public Sub New()
@@ -59,18 +60,6 @@ Partial Public Class dsAddressType
         Public ReadOnly Property DescrColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnDescr
-            End Get
-        End Property
-
-        Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateCreated
-            End Get
-        End Property
-
-        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateChanged
             End Get
         End Property
 
@@ -92,6 +81,18 @@ Partial Public Class dsAddressType
             End Get
         End Property
 
+        Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateCreated
+            End Get
+        End Property
+
+        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateChanged
+            End Get
+        End Property
+
         Public ReadOnly Property AddressTypeIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnAddressTypeID
@@ -110,6 +111,10 @@ Partial Public Class dsAddressType
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddAddressTypeRow(ByVal row As AddressTypeRow)
             Me.Rows.Add(row)
         End Sub
@@ -121,6 +126,10 @@ Partial Public Class dsAddressType
         Public Sub RemoveAddressTypeRow(ByVal row As AddressTypeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByAddressTypeID(ByVal AddressTypeID As Integer) As AddressTypeRow
+            Return CType(Me.Rows.Find(New Object() {AddressTypeID}), AddressTypeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As AddressTypeDataTable = CType(MyBase.Clone, AddressTypeDataTable)
@@ -135,11 +144,11 @@ Partial Public Class dsAddressType
         Friend Sub InitVars()
             Me.columnAddressType = MyBase.Columns("AddressType")
             Me.columnDescr = MyBase.Columns("Descr")
-            Me.columnDateCreated = MyBase.Columns("DateCreated")
-            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnBillingDefault = MyBase.Columns("BillingDefault")
             Me.columnMailingDefault = MyBase.Columns("MailingDefault")
             Me.columnPublic = MyBase.Columns("Public")
+            Me.columnDateCreated = MyBase.Columns("DateCreated")
+            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnAddressTypeID = MyBase.Columns("AddressTypeID")
         End Sub
 
@@ -148,18 +157,19 @@ Partial Public Class dsAddressType
             MyBase.Columns.Add(Me.columnAddressType)
             Me.columnDescr = New Global.System.Data.DataColumn("Descr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDescr)
-            Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateCreated)
-            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnBillingDefault = New Global.System.Data.DataColumn("BillingDefault", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBillingDefault)
             Me.columnMailingDefault = New Global.System.Data.DataColumn("MailingDefault", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMailingDefault)
             Me.columnPublic = New Global.System.Data.DataColumn("Public", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPublic)
+            Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateCreated)
+            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnAddressTypeID = New Global.System.Data.DataColumn("AddressTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddressTypeID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnAddressTypeID}, true))
             Me.columnAddressType.DefaultValue = ""
             Me.columnDescr.DefaultValue = ""
             Me.columnBillingDefault.DefaultValue = ""
@@ -169,7 +179,6 @@ Partial Public Class dsAddressType
             Me.columnAddressTypeID.AutoIncrementSeed = -1
             Me.columnAddressTypeID.AutoIncrementStep = -1
             Me.columnAddressTypeID.AllowDBNull = false
-            Me.columnAddressTypeID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -233,48 +242,6 @@ Partial Public Class dsAddressType
             Me(Me.tableAddressType.DescrColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property DateCreated() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableAddressType.DateCreatedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'AddressType' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableAddressType.DateCreatedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateCreatedNull() As Boolean
-            Return Me.IsNull(Me.tableAddressType.DateCreatedColumn)
-        End Function
-
-        Public Sub SetDateCreatedNull()
-            Me(Me.tableAddressType.DateCreatedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property DateChanged() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableAddressType.DateChangedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'AddressType' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableAddressType.DateChangedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateChangedNull() As Boolean
-            Return Me.IsNull(Me.tableAddressType.DateChangedColumn)
-        End Function
-
-        Public Sub SetDateChangedNull()
-            Me(Me.tableAddressType.DateChangedColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property BillingDefault() As String
             Get
                 Try
@@ -336,6 +303,48 @@ Partial Public Class dsAddressType
 
         Public Sub SetPublicNull()
             Me(Me.tableAddressType.PublicColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateCreated() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableAddressType.DateCreatedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'AddressType' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAddressType.DateCreatedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateCreatedNull() As Boolean
+            Return Me.IsNull(Me.tableAddressType.DateCreatedColumn)
+        End Function
+
+        Public Sub SetDateCreatedNull()
+            Me(Me.tableAddressType.DateCreatedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateChanged() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableAddressType.DateChangedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'AddressType' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAddressType.DateChangedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateChangedNull() As Boolean
+            Return Me.IsNull(Me.tableAddressType.DateChangedColumn)
+        End Function
+
+        Public Sub SetDateChangedNull()
+            Me(Me.tableAddressType.DateChangedColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property AddressTypeID() As Integer

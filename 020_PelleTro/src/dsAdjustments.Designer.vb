@@ -33,14 +33,12 @@ Partial Public Class dsAdjustments
     End Function
 
     Partial Public Class AdjustmentsDataTable
-        Inherits Global.System.Data.TypedTableBase(Of AdjustmentsRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnadjustmentdate As Global.System.Data.DataColumn
         Private columnapplydate As Global.System.Data.DataColumn
         Private columndescr As Global.System.Data.DataColumn
-        Private columnprofileid As Global.System.Data.DataColumn
-        Private columninvoicenum As Global.System.Data.DataColumn
-        Private columninvoicelineitemid As Global.System.Data.DataColumn
         Private columnadjustmenttypeid As Global.System.Data.DataColumn
         Private columnadjustmenttype As Global.System.Data.DataColumn
         Private columndatecreated As Global.System.Data.DataColumn
@@ -51,11 +49,14 @@ Partial Public Class dsAdjustments
         Private columnPostedBy As Global.System.Data.DataColumn
         Private columnBatch_Posting As Global.System.Data.DataColumn
         Private columnAdjustmentAmount As Global.System.Data.DataColumn
-        Private columnAdjustmentID As Global.System.Data.DataColumn
-        Private columnBatch_Creation As Global.System.Data.DataColumn
         Private columnPaymentID As Global.System.Data.DataColumn
-        Private columnReferenceNum As Global.System.Data.DataColumn
+        Private columnInvoiceNum As Global.System.Data.DataColumn
         Private columnUnappliedPaymentID As Global.System.Data.DataColumn
+        Private columnProfileID As Global.System.Data.DataColumn
+        Private columnBatch_Creation As Global.System.Data.DataColumn
+        Private columnInvoiceLineItemID As Global.System.Data.DataColumn
+        Private columnAdjustmentID As Global.System.Data.DataColumn
+        Private columnReferenceNum As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -78,24 +79,6 @@ Partial Public Class dsAdjustments
         Public ReadOnly Property descrColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columndescr
-            End Get
-        End Property
-
-        Public ReadOnly Property profileidColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnprofileid
-            End Get
-        End Property
-
-        Public ReadOnly Property invoicenumColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columninvoicenum
-            End Get
-        End Property
-
-        Public ReadOnly Property invoicelineitemidColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columninvoicelineitemid
             End Get
         End Property
 
@@ -159,9 +142,27 @@ Partial Public Class dsAdjustments
             End Get
         End Property
 
-        Public ReadOnly Property AdjustmentIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PaymentIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnAdjustmentID
+                Return Me.columnPaymentID
+            End Get
+        End Property
+
+        Public ReadOnly Property InvoiceNumColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInvoiceNum
+            End Get
+        End Property
+
+        Public ReadOnly Property UnappliedPaymentIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUnappliedPaymentID
+            End Get
+        End Property
+
+        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProfileID
             End Get
         End Property
 
@@ -171,21 +172,21 @@ Partial Public Class dsAdjustments
             End Get
         End Property
 
-        Public ReadOnly Property PaymentIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property InvoiceLineItemIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnPaymentID
+                Return Me.columnInvoiceLineItemID
+            End Get
+        End Property
+
+        Public ReadOnly Property AdjustmentIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAdjustmentID
             End Get
         End Property
 
         Public ReadOnly Property ReferenceNumColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnReferenceNum
-            End Get
-        End Property
-
-        Public ReadOnly Property UnappliedPaymentIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnUnappliedPaymentID
             End Get
         End Property
 
@@ -200,6 +201,10 @@ Partial Public Class dsAdjustments
                 Return CType(Me.Rows(index), AdjustmentsRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddAdjustmentsRow(ByVal row As AdjustmentsRow)
             Me.Rows.Add(row)
@@ -227,9 +232,6 @@ Partial Public Class dsAdjustments
             Me.columnadjustmentdate = MyBase.Columns("adjustmentdate")
             Me.columnapplydate = MyBase.Columns("applydate")
             Me.columndescr = MyBase.Columns("descr")
-            Me.columnprofileid = MyBase.Columns("profileid")
-            Me.columninvoicenum = MyBase.Columns("invoicenum")
-            Me.columninvoicelineitemid = MyBase.Columns("invoicelineitemid")
             Me.columnadjustmenttypeid = MyBase.Columns("adjustmenttypeid")
             Me.columnadjustmenttype = MyBase.Columns("adjustmenttype")
             Me.columndatecreated = MyBase.Columns("datecreated")
@@ -240,11 +242,14 @@ Partial Public Class dsAdjustments
             Me.columnPostedBy = MyBase.Columns("PostedBy")
             Me.columnBatch_Posting = MyBase.Columns("Batch_Posting")
             Me.columnAdjustmentAmount = MyBase.Columns("AdjustmentAmount")
-            Me.columnAdjustmentID = MyBase.Columns("AdjustmentID")
-            Me.columnBatch_Creation = MyBase.Columns("Batch_Creation")
             Me.columnPaymentID = MyBase.Columns("PaymentID")
-            Me.columnReferenceNum = MyBase.Columns("ReferenceNum")
+            Me.columnInvoiceNum = MyBase.Columns("InvoiceNum")
             Me.columnUnappliedPaymentID = MyBase.Columns("UnappliedPaymentID")
+            Me.columnProfileID = MyBase.Columns("ProfileID")
+            Me.columnBatch_Creation = MyBase.Columns("Batch_Creation")
+            Me.columnInvoiceLineItemID = MyBase.Columns("InvoiceLineItemID")
+            Me.columnAdjustmentID = MyBase.Columns("AdjustmentID")
+            Me.columnReferenceNum = MyBase.Columns("ReferenceNum")
         End Sub
 
         Private Sub InitClass()
@@ -254,12 +259,6 @@ Partial Public Class dsAdjustments
             MyBase.Columns.Add(Me.columnapplydate)
             Me.columndescr = New Global.System.Data.DataColumn("descr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columndescr)
-            Me.columnprofileid = New Global.System.Data.DataColumn("profileid", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnprofileid)
-            Me.columninvoicenum = New Global.System.Data.DataColumn("invoicenum", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columninvoicenum)
-            Me.columninvoicelineitemid = New Global.System.Data.DataColumn("invoicelineitemid", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columninvoicelineitemid)
             Me.columnadjustmenttypeid = New Global.System.Data.DataColumn("adjustmenttypeid", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnadjustmenttypeid)
             Me.columnadjustmenttype = New Global.System.Data.DataColumn("adjustmenttype", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -280,20 +279,23 @@ Partial Public Class dsAdjustments
             MyBase.Columns.Add(Me.columnBatch_Posting)
             Me.columnAdjustmentAmount = New Global.System.Data.DataColumn("AdjustmentAmount", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAdjustmentAmount)
-            Me.columnAdjustmentID = New Global.System.Data.DataColumn("AdjustmentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAdjustmentID)
-            Me.columnBatch_Creation = New Global.System.Data.DataColumn("Batch_Creation", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnBatch_Creation)
             Me.columnPaymentID = New Global.System.Data.DataColumn("PaymentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPaymentID)
-            Me.columnReferenceNum = New Global.System.Data.DataColumn("ReferenceNum", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnReferenceNum)
+            Me.columnInvoiceNum = New Global.System.Data.DataColumn("InvoiceNum", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInvoiceNum)
             Me.columnUnappliedPaymentID = New Global.System.Data.DataColumn("UnappliedPaymentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnUnappliedPaymentID)
+            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProfileID)
+            Me.columnBatch_Creation = New Global.System.Data.DataColumn("Batch_Creation", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBatch_Creation)
+            Me.columnInvoiceLineItemID = New Global.System.Data.DataColumn("InvoiceLineItemID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInvoiceLineItemID)
+            Me.columnAdjustmentID = New Global.System.Data.DataColumn("AdjustmentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAdjustmentID)
+            Me.columnReferenceNum = New Global.System.Data.DataColumn("ReferenceNum", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReferenceNum)
             Me.columndescr.DefaultValue = ""
-            Me.columnprofileid.DefaultValue = CType(0,Integer)
-            Me.columninvoicenum.DefaultValue = CType(0,Integer)
-            Me.columninvoicelineitemid.DefaultValue = CType(0,Integer)
             Me.columnadjustmenttypeid.DefaultValue = CType(0,Integer)
             Me.columnadjustmenttype.DefaultValue = ""
             Me.columnchangedby.DefaultValue = ""
@@ -301,11 +303,14 @@ Partial Public Class dsAdjustments
             Me.columnPostedBy.DefaultValue = ""
             Me.columnBatch_Posting.DefaultValue = ""
             Me.columnAdjustmentAmount.DefaultValue = CType(0,Double)
-            Me.columnAdjustmentID.DefaultValue = CType(0,Integer)
-            Me.columnBatch_Creation.DefaultValue = ""
             Me.columnPaymentID.DefaultValue = CType(0,Integer)
-            Me.columnReferenceNum.DefaultValue = ""
+            Me.columnInvoiceNum.DefaultValue = CType(0,Integer)
             Me.columnUnappliedPaymentID.DefaultValue = CType(0,Integer)
+            Me.columnProfileID.DefaultValue = CType(0,Integer)
+            Me.columnBatch_Creation.DefaultValue = ""
+            Me.columnInvoiceLineItemID.DefaultValue = CType(0,Integer)
+            Me.columnAdjustmentID.DefaultValue = CType(0,Integer)
+            Me.columnReferenceNum.DefaultValue = ""
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -388,69 +393,6 @@ Partial Public Class dsAdjustments
 
         Public Sub SetdescrNull()
             Me(Me.tableAdjustments.descrColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property profileid() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableAdjustments.profileidColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'profileid' in table 'Adjustments' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableAdjustments.profileidColumn) = value
-            End Set
-        End Property
-
-        Public Function IsprofileidNull() As Boolean
-            Return Me.IsNull(Me.tableAdjustments.profileidColumn)
-        End Function
-
-        Public Sub SetprofileidNull()
-            Me(Me.tableAdjustments.profileidColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property invoicenum() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableAdjustments.invoicenumColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'invoicenum' in table 'Adjustments' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableAdjustments.invoicenumColumn) = value
-            End Set
-        End Property
-
-        Public Function IsinvoicenumNull() As Boolean
-            Return Me.IsNull(Me.tableAdjustments.invoicenumColumn)
-        End Function
-
-        Public Sub SetinvoicenumNull()
-            Me(Me.tableAdjustments.invoicenumColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property invoicelineitemid() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableAdjustments.invoicelineitemidColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'invoicelineitemid' in table 'Adjustments' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableAdjustments.invoicelineitemidColumn) = value
-            End Set
-        End Property
-
-        Public Function IsinvoicelineitemidNull() As Boolean
-            Return Me.IsNull(Me.tableAdjustments.invoicelineitemidColumn)
-        End Function
-
-        Public Sub SetinvoicelineitemidNull()
-            Me(Me.tableAdjustments.invoicelineitemidColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property adjustmenttypeid() As Integer
@@ -663,25 +605,88 @@ Partial Public Class dsAdjustments
             Me(Me.tableAdjustments.AdjustmentAmountColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property AdjustmentID() As Integer
+        Public Property PaymentID() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableAdjustments.AdjustmentIDColumn), Integer)
+                    Return CType(Me(Me.tableAdjustments.PaymentIDColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'AdjustmentID' in table 'Adjustments' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PaymentID' in table 'Adjustments' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableAdjustments.AdjustmentIDColumn) = value
+                Me(Me.tableAdjustments.PaymentIDColumn) = value
             End Set
         End Property
 
-        Public Function IsAdjustmentIDNull() As Boolean
-            Return Me.IsNull(Me.tableAdjustments.AdjustmentIDColumn)
+        Public Function IsPaymentIDNull() As Boolean
+            Return Me.IsNull(Me.tableAdjustments.PaymentIDColumn)
         End Function
 
-        Public Sub SetAdjustmentIDNull()
-            Me(Me.tableAdjustments.AdjustmentIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetPaymentIDNull()
+            Me(Me.tableAdjustments.PaymentIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property InvoiceNum() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableAdjustments.InvoiceNumColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'InvoiceNum' in table 'Adjustments' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAdjustments.InvoiceNumColumn) = value
+            End Set
+        End Property
+
+        Public Function IsInvoiceNumNull() As Boolean
+            Return Me.IsNull(Me.tableAdjustments.InvoiceNumColumn)
+        End Function
+
+        Public Sub SetInvoiceNumNull()
+            Me(Me.tableAdjustments.InvoiceNumColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property UnappliedPaymentID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableAdjustments.UnappliedPaymentIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'UnappliedPaymentID' in table 'Adjustments' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAdjustments.UnappliedPaymentIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsUnappliedPaymentIDNull() As Boolean
+            Return Me.IsNull(Me.tableAdjustments.UnappliedPaymentIDColumn)
+        End Function
+
+        Public Sub SetUnappliedPaymentIDNull()
+            Me(Me.tableAdjustments.UnappliedPaymentIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ProfileID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableAdjustments.ProfileIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'Adjustments' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAdjustments.ProfileIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsProfileIDNull() As Boolean
+            Return Me.IsNull(Me.tableAdjustments.ProfileIDColumn)
+        End Function
+
+        Public Sub SetProfileIDNull()
+            Me(Me.tableAdjustments.ProfileIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Batch_Creation() As String
@@ -705,25 +710,46 @@ Partial Public Class dsAdjustments
             Me(Me.tableAdjustments.Batch_CreationColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property PaymentID() As Integer
+        Public Property InvoiceLineItemID() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableAdjustments.PaymentIDColumn), Integer)
+                    Return CType(Me(Me.tableAdjustments.InvoiceLineItemIDColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'PaymentID' in table 'Adjustments' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'InvoiceLineItemID' in table 'Adjustments' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableAdjustments.PaymentIDColumn) = value
+                Me(Me.tableAdjustments.InvoiceLineItemIDColumn) = value
             End Set
         End Property
 
-        Public Function IsPaymentIDNull() As Boolean
-            Return Me.IsNull(Me.tableAdjustments.PaymentIDColumn)
+        Public Function IsInvoiceLineItemIDNull() As Boolean
+            Return Me.IsNull(Me.tableAdjustments.InvoiceLineItemIDColumn)
         End Function
 
-        Public Sub SetPaymentIDNull()
-            Me(Me.tableAdjustments.PaymentIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetInvoiceLineItemIDNull()
+            Me(Me.tableAdjustments.InvoiceLineItemIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property AdjustmentID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableAdjustments.AdjustmentIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'AdjustmentID' in table 'Adjustments' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAdjustments.AdjustmentIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsAdjustmentIDNull() As Boolean
+            Return Me.IsNull(Me.tableAdjustments.AdjustmentIDColumn)
+        End Function
+
+        Public Sub SetAdjustmentIDNull()
+            Me(Me.tableAdjustments.AdjustmentIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ReferenceNum() As String
@@ -745,27 +771,6 @@ Partial Public Class dsAdjustments
 
         Public Sub SetReferenceNumNull()
             Me(Me.tableAdjustments.ReferenceNumColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property UnappliedPaymentID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableAdjustments.UnappliedPaymentIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'UnappliedPaymentID' in table 'Adjustments' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableAdjustments.UnappliedPaymentIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsUnappliedPaymentIDNull() As Boolean
-            Return Me.IsNull(Me.tableAdjustments.UnappliedPaymentIDColumn)
-        End Function
-
-        Public Sub SetUnappliedPaymentIDNull()
-            Me(Me.tableAdjustments.UnappliedPaymentIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -33,7 +33,8 @@ Partial Public Class dsAffiliation1
     End Function
 
     Partial Public Class AffiliationDataTable
-        Inherits Global.System.Data.TypedTableBase(Of AffiliationRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnAffCode As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
@@ -131,6 +132,10 @@ Partial Public Class dsAffiliation1
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddAffiliationRow(ByVal row As AffiliationRow)
             Me.Rows.Add(row)
         End Sub
@@ -142,6 +147,10 @@ Partial Public Class dsAffiliation1
         Public Sub RemoveAffiliationRow(ByVal row As AffiliationRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByAffID(ByVal AffID As Integer) As AffiliationRow
+            Return CType(Me.Rows.Find(New Object() {AffID}), AffiliationRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As AffiliationDataTable = CType(MyBase.Clone, AffiliationDataTable)
@@ -190,6 +199,7 @@ Partial Public Class dsAffiliation1
             MyBase.Columns.Add(Me.columnIsEntity)
             Me.columnAffID = New Global.System.Data.DataColumn("AffID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAffID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnAffID}, true))
             Me.columnAffCode.DefaultValue = ""
             Me.columnAffCode.MaxLength = 254
             Me.columnDescr.DefaultValue = ""
@@ -206,7 +216,6 @@ Partial Public Class dsAffiliation1
             Me.columnAffID.AutoIncrementSeed = -1
             Me.columnAffID.AutoIncrementStep = -1
             Me.columnAffID.AllowDBNull = false
-            Me.columnAffID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

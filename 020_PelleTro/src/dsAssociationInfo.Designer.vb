@@ -33,7 +33,8 @@ Partial Public Class dsAssociationInfo
     End Function
 
     Partial Public Class AssociationInfoDataTable
-        Inherits Global.System.Data.TypedTableBase(Of AssociationInfoRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnAssociationID As Global.System.Data.DataColumn
         Private columnOrgName As Global.System.Data.DataColumn
@@ -221,6 +222,10 @@ Partial Public Class dsAssociationInfo
                 Return CType(Me.Rows(index), AssociationInfoRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddAssociationInfoRow(ByVal row As AssociationInfoRow)
             Me.Rows.Add(row)

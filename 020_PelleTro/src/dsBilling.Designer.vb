@@ -33,17 +33,16 @@ Partial Public Class dsBilling
     End Function
 
     Partial Public Class BillingDataTable
-        Inherits Global.System.Data.TypedTableBase(Of BillingRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
-        Private columnProfileID As Global.System.Data.DataColumn
-        Private columnAnchorMonth As Global.System.Data.DataColumn
-        Private columnAnchorDay As Global.System.Data.DataColumn
-        Private columnStartingYear As Global.System.Data.DataColumn
-        Private columnRevenueItem As Global.System.Data.DataColumn
         Private columnInactive As Global.System.Data.DataColumn
         Private columnDateChanged As Global.System.Data.DataColumn
         Private columnChangedBy As Global.System.Data.DataColumn
         Private columnDateInactive As Global.System.Data.DataColumn
+        Private columnProfileID As Global.System.Data.DataColumn
+        Private columnAnchorMonth As Global.System.Data.DataColumn
+        Private columnRevenueItem As Global.System.Data.DataColumn
         Private columnQuantity As Global.System.Data.DataColumn
         Private columnUnitPrice As Global.System.Data.DataColumn
         Private columnBasePrice As Global.System.Data.DataColumn
@@ -53,6 +52,7 @@ Partial Public Class dsBilling
         Private columnYearlyAmount As Global.System.Data.DataColumn
         Private columnNotes As Global.System.Data.DataColumn
         Private columnDateCreated As Global.System.Data.DataColumn
+        Private columnStartingYear As Global.System.Data.DataColumn
         Private columnSoldBy As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
         Private columnOptions As Global.System.Data.DataColumn
@@ -60,6 +60,7 @@ Partial Public Class dsBilling
         Private columnInvoiceSeparately As Global.System.Data.DataColumn
         Private columnItemNum As Global.System.Data.DataColumn
         Private columnBillManually As Global.System.Data.DataColumn
+        Private columnAnchorDay As Global.System.Data.DataColumn
         Private columnServicePeriod_StartPeriodDay As Global.System.Data.DataColumn
         Private columnServicePeriod_EndPeriodDay As Global.System.Data.DataColumn
         Private columnApplyDateDay As Global.System.Data.DataColumn
@@ -87,42 +88,13 @@ Partial Public Class dsBilling
         Private columnIsARB As Global.System.Data.DataColumn
         Private columnARBID As Global.System.Data.DataColumn
         Private columnBillingID As Global.System.Data.DataColumn
+        Private columnEND As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
             Me.TableName = "Billing"
             Me.InitClass()
         End Sub
-
-        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnProfileID
-            End Get
-        End Property
-
-        Public ReadOnly Property AnchorMonthColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnAnchorMonth
-            End Get
-        End Property
-
-        Public ReadOnly Property AnchorDayColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnAnchorDay
-            End Get
-        End Property
-
-        Public ReadOnly Property StartingYearColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnStartingYear
-            End Get
-        End Property
-
-        Public ReadOnly Property RevenueItemColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRevenueItem
-            End Get
-        End Property
 
         Public ReadOnly Property InactiveColumn() As Global.System.Data.DataColumn
             Get
@@ -145,6 +117,24 @@ Partial Public Class dsBilling
         Public ReadOnly Property DateInactiveColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnDateInactive
+            End Get
+        End Property
+
+        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProfileID
+            End Get
+        End Property
+
+        Public ReadOnly Property AnchorMonthColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAnchorMonth
+            End Get
+        End Property
+
+        Public ReadOnly Property RevenueItemColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRevenueItem
             End Get
         End Property
 
@@ -202,6 +192,12 @@ Partial Public Class dsBilling
             End Get
         End Property
 
+        Public ReadOnly Property StartingYearColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartingYear
+            End Get
+        End Property
+
         Public ReadOnly Property SoldByColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnSoldBy
@@ -241,6 +237,12 @@ Partial Public Class dsBilling
         Public ReadOnly Property BillManuallyColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnBillManually
+            End Get
+        End Property
+
+        Public ReadOnly Property AnchorDayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAnchorDay
             End Get
         End Property
 
@@ -406,6 +408,12 @@ Partial Public Class dsBilling
             End Get
         End Property
 
+        Public ReadOnly Property ENDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEND
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -417,6 +425,10 @@ Partial Public Class dsBilling
                 Return CType(Me.Rows(index), BillingRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddBillingRow(ByVal row As BillingRow)
             Me.Rows.Add(row)
@@ -430,6 +442,10 @@ Partial Public Class dsBilling
             Me.Rows.Remove(row)
         End Sub
 
+        Public Function FindByBillingID(ByVal BillingID As Integer) As BillingRow
+            Return CType(Me.Rows.Find(New Object() {BillingID}), BillingRow)
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As BillingDataTable = CType(MyBase.Clone, BillingDataTable)
             cln.InitVars()
@@ -441,15 +457,13 @@ Partial Public Class dsBilling
         End Function
 
         Friend Sub InitVars()
-            Me.columnProfileID = MyBase.Columns("ProfileID")
-            Me.columnAnchorMonth = MyBase.Columns("AnchorMonth")
-            Me.columnAnchorDay = MyBase.Columns("AnchorDay")
-            Me.columnStartingYear = MyBase.Columns("StartingYear")
-            Me.columnRevenueItem = MyBase.Columns("RevenueItem")
             Me.columnInactive = MyBase.Columns("Inactive")
             Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnChangedBy = MyBase.Columns("ChangedBy")
             Me.columnDateInactive = MyBase.Columns("DateInactive")
+            Me.columnProfileID = MyBase.Columns("ProfileID")
+            Me.columnAnchorMonth = MyBase.Columns("AnchorMonth")
+            Me.columnRevenueItem = MyBase.Columns("RevenueItem")
             Me.columnQuantity = MyBase.Columns("Quantity")
             Me.columnUnitPrice = MyBase.Columns("UnitPrice")
             Me.columnBasePrice = MyBase.Columns("BasePrice")
@@ -459,6 +473,7 @@ Partial Public Class dsBilling
             Me.columnYearlyAmount = MyBase.Columns("YearlyAmount")
             Me.columnNotes = MyBase.Columns("Notes")
             Me.columnDateCreated = MyBase.Columns("DateCreated")
+            Me.columnStartingYear = MyBase.Columns("StartingYear")
             Me.columnSoldBy = MyBase.Columns("SoldBy")
             Me.columnDescr = MyBase.Columns("Descr")
             Me.columnOptions = MyBase.Columns("Options")
@@ -466,6 +481,7 @@ Partial Public Class dsBilling
             Me.columnInvoiceSeparately = MyBase.Columns("InvoiceSeparately")
             Me.columnItemNum = MyBase.Columns("ItemNum")
             Me.columnBillManually = MyBase.Columns("BillManually")
+            Me.columnAnchorDay = MyBase.Columns("AnchorDay")
             Me.columnServicePeriod_StartPeriodDay = MyBase.Columns("ServicePeriod_StartPeriodDay")
             Me.columnServicePeriod_EndPeriodDay = MyBase.Columns("ServicePeriod_EndPeriodDay")
             Me.columnApplyDateDay = MyBase.Columns("ApplyDateDay")
@@ -493,19 +509,10 @@ Partial Public Class dsBilling
             Me.columnIsARB = MyBase.Columns("IsARB")
             Me.columnARBID = MyBase.Columns("ARBID")
             Me.columnBillingID = MyBase.Columns("BillingID")
+            Me.columnEND = MyBase.Columns("END")
         End Sub
 
         Private Sub InitClass()
-            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnProfileID)
-            Me.columnAnchorMonth = New Global.System.Data.DataColumn("AnchorMonth", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAnchorMonth)
-            Me.columnAnchorDay = New Global.System.Data.DataColumn("AnchorDay", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAnchorDay)
-            Me.columnStartingYear = New Global.System.Data.DataColumn("StartingYear", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnStartingYear)
-            Me.columnRevenueItem = New Global.System.Data.DataColumn("RevenueItem", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRevenueItem)
             Me.columnInactive = New Global.System.Data.DataColumn("Inactive", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnInactive)
             Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
@@ -514,6 +521,12 @@ Partial Public Class dsBilling
             MyBase.Columns.Add(Me.columnChangedBy)
             Me.columnDateInactive = New Global.System.Data.DataColumn("DateInactive", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateInactive)
+            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProfileID)
+            Me.columnAnchorMonth = New Global.System.Data.DataColumn("AnchorMonth", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAnchorMonth)
+            Me.columnRevenueItem = New Global.System.Data.DataColumn("RevenueItem", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRevenueItem)
             Me.columnQuantity = New Global.System.Data.DataColumn("Quantity", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnQuantity)
             Me.columnUnitPrice = New Global.System.Data.DataColumn("UnitPrice", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
@@ -532,6 +545,8 @@ Partial Public Class dsBilling
             MyBase.Columns.Add(Me.columnNotes)
             Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateCreated)
+            Me.columnStartingYear = New Global.System.Data.DataColumn("StartingYear", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartingYear)
             Me.columnSoldBy = New Global.System.Data.DataColumn("SoldBy", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSoldBy)
             Me.columnDescr = New Global.System.Data.DataColumn("Descr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -546,6 +561,8 @@ Partial Public Class dsBilling
             MyBase.Columns.Add(Me.columnItemNum)
             Me.columnBillManually = New Global.System.Data.DataColumn("BillManually", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBillManually)
+            Me.columnAnchorDay = New Global.System.Data.DataColumn("AnchorDay", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAnchorDay)
             Me.columnServicePeriod_StartPeriodDay = New Global.System.Data.DataColumn("ServicePeriod_StartPeriodDay", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnServicePeriod_StartPeriodDay)
             Me.columnServicePeriod_EndPeriodDay = New Global.System.Data.DataColumn("ServicePeriod_EndPeriodDay", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
@@ -592,7 +609,7 @@ Partial Public Class dsBilling
             MyBase.Columns.Add(Me.columnSTZip)
             Me.columnSTZipExt = New Global.System.Data.DataColumn("STZipExt", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSTZipExt)
-            Me.columnCommunicateWithProfileID = New Global.System.Data.DataColumn("CommunicateWithProfileID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnCommunicateWithProfileID = New Global.System.Data.DataColumn("CommunicateWithProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCommunicateWithProfileID)
             Me.columnIsARB = New Global.System.Data.DataColumn("IsARB", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIsARB)
@@ -600,13 +617,14 @@ Partial Public Class dsBilling
             MyBase.Columns.Add(Me.columnARBID)
             Me.columnBillingID = New Global.System.Data.DataColumn("BillingID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBillingID)
-            Me.columnProfileID.DefaultValue = CType(0,Integer)
-            Me.columnAnchorMonth.DefaultValue = CType(0,Integer)
-            Me.columnAnchorDay.DefaultValue = CType(0,Integer)
-            Me.columnStartingYear.DefaultValue = CType(0,Integer)
-            Me.columnRevenueItem.DefaultValue = ""
+            Me.columnEND = New Global.System.Data.DataColumn("END", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEND)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnBillingID}, true))
             Me.columnInactive.DefaultValue = CType(false,Boolean)
             Me.columnChangedBy.DefaultValue = ""
+            Me.columnProfileID.DefaultValue = CType(0,Integer)
+            Me.columnAnchorMonth.DefaultValue = CType(0,Integer)
+            Me.columnRevenueItem.DefaultValue = ""
             Me.columnQuantity.DefaultValue = CType(0,Double)
             Me.columnUnitPrice.DefaultValue = CType(0,Double)
             Me.columnBasePrice.DefaultValue = CType(0,Double)
@@ -615,6 +633,7 @@ Partial Public Class dsBilling
             Me.columnAmountPerCycle.DefaultValue = CType(0,Double)
             Me.columnYearlyAmount.DefaultValue = CType(0,Double)
             Me.columnNotes.DefaultValue = ""
+            Me.columnStartingYear.DefaultValue = CType(0,Integer)
             Me.columnSoldBy.DefaultValue = CType(0,Integer)
             Me.columnDescr.DefaultValue = ""
             Me.columnOptions.DefaultValue = ""
@@ -622,6 +641,7 @@ Partial Public Class dsBilling
             Me.columnInvoiceSeparately.DefaultValue = CType(false,Boolean)
             Me.columnItemNum.DefaultValue = CType(0,Integer)
             Me.columnBillManually.DefaultValue = CType(false,Boolean)
+            Me.columnAnchorDay.DefaultValue = CType(0,Integer)
             Me.columnServicePeriod_StartPeriodDay.DefaultValue = CType(0,Integer)
             Me.columnServicePeriod_EndPeriodDay.DefaultValue = CType(0,Integer)
             Me.columnApplyDateDay.DefaultValue = CType(0,Integer)
@@ -644,14 +664,14 @@ Partial Public Class dsBilling
             Me.columnSTState.DefaultValue = ""
             Me.columnSTZip.DefaultValue = ""
             Me.columnSTZipExt.DefaultValue = ""
-            Me.columnCommunicateWithProfileID.DefaultValue = ""
+            Me.columnCommunicateWithProfileID.DefaultValue = CType(0,Integer)
             Me.columnIsARB.DefaultValue = CType(false,Boolean)
             Me.columnARBID.DefaultValue = CType(0,Integer)
             Me.columnBillingID.AutoIncrement = true
             Me.columnBillingID.AutoIncrementSeed = -1
             Me.columnBillingID.AutoIncrementStep = -1
             Me.columnBillingID.AllowDBNull = false
-            Me.columnBillingID.Unique = true
+            Me.columnEND.DefaultValue = ""
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -671,111 +691,6 @@ Partial Public Class dsBilling
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableBilling = CType(Me.Table, BillingDataTable)
-        End Sub
-
-        Public Property ProfileID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableBilling.ProfileIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'Billing' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableBilling.ProfileIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsProfileIDNull() As Boolean
-            Return Me.IsNull(Me.tableBilling.ProfileIDColumn)
-        End Function
-
-        Public Sub SetProfileIDNull()
-            Me(Me.tableBilling.ProfileIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property AnchorMonth() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableBilling.AnchorMonthColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'AnchorMonth' in table 'Billing' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableBilling.AnchorMonthColumn) = value
-            End Set
-        End Property
-
-        Public Function IsAnchorMonthNull() As Boolean
-            Return Me.IsNull(Me.tableBilling.AnchorMonthColumn)
-        End Function
-
-        Public Sub SetAnchorMonthNull()
-            Me(Me.tableBilling.AnchorMonthColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property AnchorDay() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableBilling.AnchorDayColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'AnchorDay' in table 'Billing' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableBilling.AnchorDayColumn) = value
-            End Set
-        End Property
-
-        Public Function IsAnchorDayNull() As Boolean
-            Return Me.IsNull(Me.tableBilling.AnchorDayColumn)
-        End Function
-
-        Public Sub SetAnchorDayNull()
-            Me(Me.tableBilling.AnchorDayColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property StartingYear() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableBilling.StartingYearColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'StartingYear' in table 'Billing' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableBilling.StartingYearColumn) = value
-            End Set
-        End Property
-
-        Public Function IsStartingYearNull() As Boolean
-            Return Me.IsNull(Me.tableBilling.StartingYearColumn)
-        End Function
-
-        Public Sub SetStartingYearNull()
-            Me(Me.tableBilling.StartingYearColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property RevenueItem() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableBilling.RevenueItemColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'RevenueItem' in table 'Billing' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableBilling.RevenueItemColumn) = value
-            End Set
-        End Property
-
-        Public Function IsRevenueItemNull() As Boolean
-            Return Me.IsNull(Me.tableBilling.RevenueItemColumn)
-        End Function
-
-        Public Sub SetRevenueItemNull()
-            Me(Me.tableBilling.RevenueItemColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Inactive() As Boolean
@@ -860,6 +775,69 @@ Partial Public Class dsBilling
 
         Public Sub SetDateInactiveNull()
             Me(Me.tableBilling.DateInactiveColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ProfileID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableBilling.ProfileIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'Billing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableBilling.ProfileIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsProfileIDNull() As Boolean
+            Return Me.IsNull(Me.tableBilling.ProfileIDColumn)
+        End Function
+
+        Public Sub SetProfileIDNull()
+            Me(Me.tableBilling.ProfileIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property AnchorMonth() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableBilling.AnchorMonthColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'AnchorMonth' in table 'Billing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableBilling.AnchorMonthColumn) = value
+            End Set
+        End Property
+
+        Public Function IsAnchorMonthNull() As Boolean
+            Return Me.IsNull(Me.tableBilling.AnchorMonthColumn)
+        End Function
+
+        Public Sub SetAnchorMonthNull()
+            Me(Me.tableBilling.AnchorMonthColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property RevenueItem() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableBilling.RevenueItemColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'RevenueItem' in table 'Billing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableBilling.RevenueItemColumn) = value
+            End Set
+        End Property
+
+        Public Function IsRevenueItemNull() As Boolean
+            Return Me.IsNull(Me.tableBilling.RevenueItemColumn)
+        End Function
+
+        Public Sub SetRevenueItemNull()
+            Me(Me.tableBilling.RevenueItemColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Quantity() As Double
@@ -1051,6 +1029,27 @@ Partial Public Class dsBilling
             Me(Me.tableBilling.DateCreatedColumn) = Global.System.Convert.DBNull
         End Sub
 
+        Public Property StartingYear() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableBilling.StartingYearColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'StartingYear' in table 'Billing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableBilling.StartingYearColumn) = value
+            End Set
+        End Property
+
+        Public Function IsStartingYearNull() As Boolean
+            Return Me.IsNull(Me.tableBilling.StartingYearColumn)
+        End Function
+
+        Public Sub SetStartingYearNull()
+            Me(Me.tableBilling.StartingYearColumn) = Global.System.Convert.DBNull
+        End Sub
+
         Public Property SoldBy() As Integer
             Get
                 Try
@@ -1196,6 +1195,27 @@ Partial Public Class dsBilling
 
         Public Sub SetBillManuallyNull()
             Me(Me.tableBilling.BillManuallyColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property AnchorDay() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableBilling.AnchorDayColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'AnchorDay' in table 'Billing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableBilling.AnchorDayColumn) = value
+            End Set
+        End Property
+
+        Public Function IsAnchorDayNull() As Boolean
+            Return Me.IsNull(Me.tableBilling.AnchorDayColumn)
+        End Function
+
+        Public Sub SetAnchorDayNull()
+            Me(Me.tableBilling.AnchorDayColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ServicePeriod_StartPeriodDay() As Integer
@@ -1681,10 +1701,10 @@ Partial Public Class dsBilling
             Me(Me.tableBilling.STZipExtColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property CommunicateWithProfileID() As String
+        Public Property CommunicateWithProfileID() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableBilling.CommunicateWithProfileIDColumn), String)
+                    Return CType(Me(Me.tableBilling.CommunicateWithProfileIDColumn), Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'CommunicateWithProfileID' in table 'Billing' is DBNull.", e)
                 End Try
@@ -1763,6 +1783,27 @@ Partial Public Class dsBilling
 
         Public Sub SetBillingIDNull()
             Me(Me.tableBilling.BillingIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property [END]() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableBilling.ENDColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'END' in table 'Billing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableBilling.ENDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsENDNull() As Boolean
+            Return Me.IsNull(Me.tableBilling.ENDColumn)
+        End Function
+
+        Public Sub SetENDNull()
+            Me(Me.tableBilling.ENDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

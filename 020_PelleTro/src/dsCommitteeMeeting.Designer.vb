@@ -33,7 +33,8 @@ Partial Public Class dsCommitteeMeeting
     End Function
 
     Partial Public Class CommitteeMeetingDataTable
-        Inherits Global.System.Data.TypedTableBase(Of CommitteeMeetingRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnCommitteeID As Global.System.Data.DataColumn
         Private columnTitle As Global.System.Data.DataColumn
@@ -52,6 +53,7 @@ Partial Public Class dsCommitteeMeeting
         Private columnDateCreated As Global.System.Data.DataColumn
         Private columnDateChanged As Global.System.Data.DataColumn
         Private columnChangedBy As Global.System.Data.DataColumn
+        Private columnMeetingID As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -161,6 +163,12 @@ Partial Public Class dsCommitteeMeeting
             End Get
         End Property
 
+        Public ReadOnly Property MeetingIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMeetingID
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -172,6 +180,10 @@ Partial Public Class dsCommitteeMeeting
                 Return CType(Me.Rows(index), CommitteeMeetingRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddCommitteeMeetingRow(ByVal row As CommitteeMeetingRow)
             Me.Rows.Add(row)
@@ -213,6 +225,7 @@ Partial Public Class dsCommitteeMeeting
             Me.columnDateCreated = MyBase.Columns("DateCreated")
             Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnChangedBy = MyBase.Columns("ChangedBy")
+            Me.columnMeetingID = MyBase.Columns("MeetingID")
         End Sub
 
         Private Sub InitClass()
@@ -250,6 +263,8 @@ Partial Public Class dsCommitteeMeeting
             MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnChangedBy = New Global.System.Data.DataColumn("ChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChangedBy)
+            Me.columnMeetingID = New Global.System.Data.DataColumn("MeetingID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMeetingID)
             Me.columnCommitteeID.DefaultValue = CType(0,Integer)
             Me.columnTitle.DefaultValue = ""
             Me.columnPurpose.DefaultValue = ""
@@ -263,6 +278,7 @@ Partial Public Class dsCommitteeMeeting
             Me.columnMeetingZip.DefaultValue = ""
             Me.columnMeetingZipExt.DefaultValue = ""
             Me.columnChangedBy.DefaultValue = ""
+            Me.columnMeetingID.DefaultValue = CType(0,Integer)
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -639,6 +655,27 @@ Partial Public Class dsCommitteeMeeting
 
         Public Sub SetChangedByNull()
             Me(Me.tableCommitteeMeeting.ChangedByColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property MeetingID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableCommitteeMeeting.MeetingIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'MeetingID' in table 'CommitteeMeeting' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCommitteeMeeting.MeetingIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsMeetingIDNull() As Boolean
+            Return Me.IsNull(Me.tableCommitteeMeeting.MeetingIDColumn)
+        End Function
+
+        Public Sub SetMeetingIDNull()
+            Me(Me.tableCommitteeMeeting.MeetingIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -33,7 +33,8 @@ Partial Public Class dsContact
     End Function
 
     Partial Public Class ContactDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ContactRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileId As Global.System.Data.DataColumn
         Private columnContactDate As Global.System.Data.DataColumn
@@ -201,6 +202,10 @@ Partial Public Class dsContact
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddContactRow(ByVal row As ContactRow)
             Me.Rows.Add(row)
         End Sub
@@ -212,6 +217,10 @@ Partial Public Class dsContact
         Public Sub RemoveContactRow(ByVal row As ContactRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByContactId(ByVal ContactId As Integer) As ContactRow
+            Return CType(Me.Rows.Find(New Object() {ContactId}), ContactRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ContactDataTable = CType(MyBase.Clone, ContactDataTable)
@@ -290,6 +299,7 @@ Partial Public Class dsContact
             MyBase.Columns.Add(Me.columnProjectID)
             Me.columnContactId = New Global.System.Data.DataColumn("ContactId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContactId)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnContactId}, true))
             Me.columnProfileId.DefaultValue = CType(0,Integer)
             Me.columnContactType.DefaultValue = ""
             Me.columnDescr.DefaultValue = ""
@@ -310,7 +320,6 @@ Partial Public Class dsContact
             Me.columnContactId.AutoIncrementSeed = -1
             Me.columnContactId.AutoIncrementStep = -1
             Me.columnContactId.AllowDBNull = false
-            Me.columnContactId.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

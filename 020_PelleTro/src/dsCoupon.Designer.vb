@@ -33,7 +33,8 @@ Partial Public Class dsCoupon
     End Function
 
     Partial Public Class CouponDataTable
-        Inherits Global.System.Data.TypedTableBase(Of CouponRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
         Private columnTitle As Global.System.Data.DataColumn
@@ -256,6 +257,10 @@ Partial Public Class dsCoupon
                 Return CType(Me.Rows(index), CouponRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddCouponRow(ByVal row As CouponRow)
             Me.Rows.Add(row)

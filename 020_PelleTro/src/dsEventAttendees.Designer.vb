@@ -33,7 +33,8 @@ Partial Public Class dsEventAttendees
     End Function
 
     Partial Public Class EventAttendeesDataTable
-        Inherits Global.System.Data.TypedTableBase(Of EventAttendeesRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
         Private columnPrefix As Global.System.Data.DataColumn
@@ -263,6 +264,10 @@ Partial Public Class dsEventAttendees
                 Return CType(Me.Rows(index), EventAttendeesRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddEventAttendeesRow(ByVal row As EventAttendeesRow)
             Me.Rows.Add(row)

@@ -33,25 +33,27 @@ Partial Public Class dsEventAttendeesHT
     End Function
 
     Partial Public Class EventAttendeesHTDataTable
-        Inherits Global.System.Data.TypedTableBase(Of EventAttendeesHTRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
-        Private columnEventSignUpID As Global.System.Data.DataColumn
+        Private columnOrgName As Global.System.Data.DataColumn
         Private columnProfileID As Global.System.Data.DataColumn
-        Private columnEventID As Global.System.Data.DataColumn
         Private columnPrefix As Global.System.Data.DataColumn
         Private columnFName As Global.System.Data.DataColumn
         Private columnMI As Global.System.Data.DataColumn
         Private columnLName As Global.System.Data.DataColumn
         Private columnSuffix As Global.System.Data.DataColumn
-        Private columnTitle As Global.System.Data.DataColumn
-        Private columnEmail As Global.System.Data.DataColumn
-        Private columnPhone As Global.System.Data.DataColumn
         Private columnAddress1 As Global.System.Data.DataColumn
         Private columnAddress2 As Global.System.Data.DataColumn
         Private columnCity As Global.System.Data.DataColumn
         Private columnState As Global.System.Data.DataColumn
         Private columnZip As Global.System.Data.DataColumn
         Private columnZipExt As Global.System.Data.DataColumn
+        Private columnEventSignUpID As Global.System.Data.DataColumn
+        Private columnEventID As Global.System.Data.DataColumn
+        Private columnTitle As Global.System.Data.DataColumn
+        Private columnEmail As Global.System.Data.DataColumn
+        Private columnPhone As Global.System.Data.DataColumn
         Private columnAttended As Global.System.Data.DataColumn
         Private columnCustom1 As Global.System.Data.DataColumn
         Private columnCustom2 As Global.System.Data.DataColumn
@@ -62,7 +64,6 @@ Partial Public Class dsEventAttendeesHT
         Private columnDateCreated As Global.System.Data.DataColumn
         Private columnDateChanged As Global.System.Data.DataColumn
         Private columnChangedBy As Global.System.Data.DataColumn
-        Private columnOrgName As Global.System.Data.DataColumn
         Private columnSurveyResponseID As Global.System.Data.DataColumn
         Private columnAttendeeID As Global.System.Data.DataColumn
 
@@ -72,21 +73,15 @@ Partial Public Class dsEventAttendeesHT
             Me.InitClass()
         End Sub
 
-        Public ReadOnly Property EventSignUpIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property OrgNameColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnEventSignUpID
+                Return Me.columnOrgName
             End Get
         End Property
 
         Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnProfileID
-            End Get
-        End Property
-
-        Public ReadOnly Property EventIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnEventID
             End Get
         End Property
 
@@ -117,24 +112,6 @@ Partial Public Class dsEventAttendeesHT
         Public ReadOnly Property SuffixColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnSuffix
-            End Get
-        End Property
-
-        Public ReadOnly Property TitleColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTitle
-            End Get
-        End Property
-
-        Public ReadOnly Property EmailColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnEmail
-            End Get
-        End Property
-
-        Public ReadOnly Property PhoneColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPhone
             End Get
         End Property
 
@@ -171,6 +148,36 @@ Partial Public Class dsEventAttendeesHT
         Public ReadOnly Property ZipExtColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnZipExt
+            End Get
+        End Property
+
+        Public ReadOnly Property EventSignUpIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEventSignUpID
+            End Get
+        End Property
+
+        Public ReadOnly Property EventIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEventID
+            End Get
+        End Property
+
+        Public ReadOnly Property TitleColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTitle
+            End Get
+        End Property
+
+        Public ReadOnly Property EmailColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEmail
+            End Get
+        End Property
+
+        Public ReadOnly Property PhoneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPhone
             End Get
         End Property
 
@@ -234,12 +241,6 @@ Partial Public Class dsEventAttendeesHT
             End Get
         End Property
 
-        Public ReadOnly Property OrgNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnOrgName
-            End Get
-        End Property
-
         Public ReadOnly Property SurveyResponseIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnSurveyResponseID
@@ -264,6 +265,10 @@ Partial Public Class dsEventAttendeesHT
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddEventAttendeesHTRow(ByVal row As EventAttendeesHTRow)
             Me.Rows.Add(row)
         End Sub
@@ -276,6 +281,10 @@ Partial Public Class dsEventAttendeesHT
             Me.Rows.Remove(row)
         End Sub
 
+        Public Function FindByAttendeeID(ByVal AttendeeID As Integer) As EventAttendeesHTRow
+            Return CType(Me.Rows.Find(New Object() {AttendeeID}), EventAttendeesHTRow)
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As EventAttendeesHTDataTable = CType(MyBase.Clone, EventAttendeesHTDataTable)
             cln.InitVars()
@@ -287,23 +296,24 @@ Partial Public Class dsEventAttendeesHT
         End Function
 
         Friend Sub InitVars()
-            Me.columnEventSignUpID = MyBase.Columns("EventSignUpID")
+            Me.columnOrgName = MyBase.Columns("OrgName")
             Me.columnProfileID = MyBase.Columns("ProfileID")
-            Me.columnEventID = MyBase.Columns("EventID")
             Me.columnPrefix = MyBase.Columns("Prefix")
             Me.columnFName = MyBase.Columns("FName")
             Me.columnMI = MyBase.Columns("MI")
             Me.columnLName = MyBase.Columns("LName")
             Me.columnSuffix = MyBase.Columns("Suffix")
-            Me.columnTitle = MyBase.Columns("Title")
-            Me.columnEmail = MyBase.Columns("Email")
-            Me.columnPhone = MyBase.Columns("Phone")
             Me.columnAddress1 = MyBase.Columns("Address1")
             Me.columnAddress2 = MyBase.Columns("Address2")
             Me.columnCity = MyBase.Columns("City")
             Me.columnState = MyBase.Columns("State")
             Me.columnZip = MyBase.Columns("Zip")
             Me.columnZipExt = MyBase.Columns("ZipExt")
+            Me.columnEventSignUpID = MyBase.Columns("EventSignUpID")
+            Me.columnEventID = MyBase.Columns("EventID")
+            Me.columnTitle = MyBase.Columns("Title")
+            Me.columnEmail = MyBase.Columns("Email")
+            Me.columnPhone = MyBase.Columns("Phone")
             Me.columnAttended = MyBase.Columns("Attended")
             Me.columnCustom1 = MyBase.Columns("Custom1")
             Me.columnCustom2 = MyBase.Columns("Custom2")
@@ -314,18 +324,15 @@ Partial Public Class dsEventAttendeesHT
             Me.columnDateCreated = MyBase.Columns("DateCreated")
             Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnChangedBy = MyBase.Columns("ChangedBy")
-            Me.columnOrgName = MyBase.Columns("OrgName")
             Me.columnSurveyResponseID = MyBase.Columns("SurveyResponseID")
             Me.columnAttendeeID = MyBase.Columns("AttendeeID")
         End Sub
 
         Private Sub InitClass()
-            Me.columnEventSignUpID = New Global.System.Data.DataColumn("EventSignUpID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnEventSignUpID)
+            Me.columnOrgName = New Global.System.Data.DataColumn("OrgName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOrgName)
             Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnProfileID)
-            Me.columnEventID = New Global.System.Data.DataColumn("EventID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnEventID)
             Me.columnPrefix = New Global.System.Data.DataColumn("Prefix", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPrefix)
             Me.columnFName = New Global.System.Data.DataColumn("FName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -336,12 +343,6 @@ Partial Public Class dsEventAttendeesHT
             MyBase.Columns.Add(Me.columnLName)
             Me.columnSuffix = New Global.System.Data.DataColumn("Suffix", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSuffix)
-            Me.columnTitle = New Global.System.Data.DataColumn("Title", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnTitle)
-            Me.columnEmail = New Global.System.Data.DataColumn("Email", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnEmail)
-            Me.columnPhone = New Global.System.Data.DataColumn("Phone", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPhone)
             Me.columnAddress1 = New Global.System.Data.DataColumn("Address1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddress1)
             Me.columnAddress2 = New Global.System.Data.DataColumn("Address2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -354,6 +355,16 @@ Partial Public Class dsEventAttendeesHT
             MyBase.Columns.Add(Me.columnZip)
             Me.columnZipExt = New Global.System.Data.DataColumn("ZipExt", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZipExt)
+            Me.columnEventSignUpID = New Global.System.Data.DataColumn("EventSignUpID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEventSignUpID)
+            Me.columnEventID = New Global.System.Data.DataColumn("EventID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEventID)
+            Me.columnTitle = New Global.System.Data.DataColumn("Title", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTitle)
+            Me.columnEmail = New Global.System.Data.DataColumn("Email", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEmail)
+            Me.columnPhone = New Global.System.Data.DataColumn("Phone", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPhone)
             Me.columnAttended = New Global.System.Data.DataColumn("Attended", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAttended)
             Me.columnCustom1 = New Global.System.Data.DataColumn("Custom1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -374,29 +385,29 @@ Partial Public Class dsEventAttendeesHT
             MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnChangedBy = New Global.System.Data.DataColumn("ChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChangedBy)
-            Me.columnOrgName = New Global.System.Data.DataColumn("OrgName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnOrgName)
             Me.columnSurveyResponseID = New Global.System.Data.DataColumn("SurveyResponseID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSurveyResponseID)
             Me.columnAttendeeID = New Global.System.Data.DataColumn("AttendeeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAttendeeID)
-            Me.columnEventSignUpID.DefaultValue = CType(0,Integer)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnAttendeeID}, true))
+            Me.columnOrgName.DefaultValue = ""
             Me.columnProfileID.DefaultValue = CType(0,Integer)
-            Me.columnEventID.DefaultValue = CType(0,Integer)
             Me.columnPrefix.DefaultValue = ""
             Me.columnFName.DefaultValue = ""
             Me.columnMI.DefaultValue = ""
             Me.columnLName.DefaultValue = ""
             Me.columnSuffix.DefaultValue = ""
-            Me.columnTitle.DefaultValue = ""
-            Me.columnEmail.DefaultValue = ""
-            Me.columnPhone.DefaultValue = ""
             Me.columnAddress1.DefaultValue = ""
             Me.columnAddress2.DefaultValue = ""
             Me.columnCity.DefaultValue = ""
             Me.columnState.DefaultValue = ""
             Me.columnZip.DefaultValue = ""
             Me.columnZipExt.DefaultValue = ""
+            Me.columnEventSignUpID.DefaultValue = CType(0,Integer)
+            Me.columnEventID.DefaultValue = CType(0,Integer)
+            Me.columnTitle.DefaultValue = ""
+            Me.columnEmail.DefaultValue = ""
+            Me.columnPhone.DefaultValue = ""
             Me.columnAttended.DefaultValue = CType(false,Boolean)
             Me.columnCustom1.DefaultValue = ""
             Me.columnCustom2.DefaultValue = ""
@@ -405,13 +416,11 @@ Partial Public Class dsEventAttendeesHT
             Me.columnCustom5.DefaultValue = ""
             Me.columnNotes.DefaultValue = ""
             Me.columnChangedBy.DefaultValue = ""
-            Me.columnOrgName.DefaultValue = ""
             Me.columnSurveyResponseID.DefaultValue = CType(0,Integer)
             Me.columnAttendeeID.AutoIncrement = true
             Me.columnAttendeeID.AutoIncrementSeed = -1
             Me.columnAttendeeID.AutoIncrementStep = -1
             Me.columnAttendeeID.AllowDBNull = false
-            Me.columnAttendeeID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -433,25 +442,25 @@ Partial Public Class dsEventAttendeesHT
             Me.tableEventAttendeesHT = CType(Me.Table, EventAttendeesHTDataTable)
         End Sub
 
-        Public Property EventSignUpID() As Integer
+        Public Property OrgName() As String
             Get
                 Try
-                    Return CType(Me(Me.tableEventAttendeesHT.EventSignUpIDColumn), Integer)
+                    Return CType(Me(Me.tableEventAttendeesHT.OrgNameColumn), String)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'EventSignUpID' in table 'EventAttendeesHT' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'OrgName' in table 'EventAttendeesHT' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableEventAttendeesHT.EventSignUpIDColumn) = value
+                Me(Me.tableEventAttendeesHT.OrgNameColumn) = value
             End Set
         End Property
 
-        Public Function IsEventSignUpIDNull() As Boolean
-            Return Me.IsNull(Me.tableEventAttendeesHT.EventSignUpIDColumn)
+        Public Function IsOrgNameNull() As Boolean
+            Return Me.IsNull(Me.tableEventAttendeesHT.OrgNameColumn)
         End Function
 
-        Public Sub SetEventSignUpIDNull()
-            Me(Me.tableEventAttendeesHT.EventSignUpIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetOrgNameNull()
+            Me(Me.tableEventAttendeesHT.OrgNameColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ProfileID() As Integer
@@ -473,27 +482,6 @@ Partial Public Class dsEventAttendeesHT
 
         Public Sub SetProfileIDNull()
             Me(Me.tableEventAttendeesHT.ProfileIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property EventID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableEventAttendeesHT.EventIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'EventID' in table 'EventAttendeesHT' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableEventAttendeesHT.EventIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsEventIDNull() As Boolean
-            Return Me.IsNull(Me.tableEventAttendeesHT.EventIDColumn)
-        End Function
-
-        Public Sub SetEventIDNull()
-            Me(Me.tableEventAttendeesHT.EventIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Prefix() As String
@@ -599,69 +587,6 @@ Partial Public Class dsEventAttendeesHT
 
         Public Sub SetSuffixNull()
             Me(Me.tableEventAttendeesHT.SuffixColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Title() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableEventAttendeesHT.TitleColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Title' in table 'EventAttendeesHT' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableEventAttendeesHT.TitleColumn) = value
-            End Set
-        End Property
-
-        Public Function IsTitleNull() As Boolean
-            Return Me.IsNull(Me.tableEventAttendeesHT.TitleColumn)
-        End Function
-
-        Public Sub SetTitleNull()
-            Me(Me.tableEventAttendeesHT.TitleColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Email() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableEventAttendeesHT.EmailColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Email' in table 'EventAttendeesHT' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableEventAttendeesHT.EmailColumn) = value
-            End Set
-        End Property
-
-        Public Function IsEmailNull() As Boolean
-            Return Me.IsNull(Me.tableEventAttendeesHT.EmailColumn)
-        End Function
-
-        Public Sub SetEmailNull()
-            Me(Me.tableEventAttendeesHT.EmailColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Phone() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableEventAttendeesHT.PhoneColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Phone' in table 'EventAttendeesHT' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableEventAttendeesHT.PhoneColumn) = value
-            End Set
-        End Property
-
-        Public Function IsPhoneNull() As Boolean
-            Return Me.IsNull(Me.tableEventAttendeesHT.PhoneColumn)
-        End Function
-
-        Public Sub SetPhoneNull()
-            Me(Me.tableEventAttendeesHT.PhoneColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Address1() As String
@@ -788,6 +713,111 @@ Partial Public Class dsEventAttendeesHT
 
         Public Sub SetZipExtNull()
             Me(Me.tableEventAttendeesHT.ZipExtColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property EventSignUpID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableEventAttendeesHT.EventSignUpIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'EventSignUpID' in table 'EventAttendeesHT' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEventAttendeesHT.EventSignUpIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsEventSignUpIDNull() As Boolean
+            Return Me.IsNull(Me.tableEventAttendeesHT.EventSignUpIDColumn)
+        End Function
+
+        Public Sub SetEventSignUpIDNull()
+            Me(Me.tableEventAttendeesHT.EventSignUpIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property EventID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableEventAttendeesHT.EventIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'EventID' in table 'EventAttendeesHT' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEventAttendeesHT.EventIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsEventIDNull() As Boolean
+            Return Me.IsNull(Me.tableEventAttendeesHT.EventIDColumn)
+        End Function
+
+        Public Sub SetEventIDNull()
+            Me(Me.tableEventAttendeesHT.EventIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Title() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableEventAttendeesHT.TitleColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Title' in table 'EventAttendeesHT' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEventAttendeesHT.TitleColumn) = value
+            End Set
+        End Property
+
+        Public Function IsTitleNull() As Boolean
+            Return Me.IsNull(Me.tableEventAttendeesHT.TitleColumn)
+        End Function
+
+        Public Sub SetTitleNull()
+            Me(Me.tableEventAttendeesHT.TitleColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Email() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableEventAttendeesHT.EmailColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Email' in table 'EventAttendeesHT' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEventAttendeesHT.EmailColumn) = value
+            End Set
+        End Property
+
+        Public Function IsEmailNull() As Boolean
+            Return Me.IsNull(Me.tableEventAttendeesHT.EmailColumn)
+        End Function
+
+        Public Sub SetEmailNull()
+            Me(Me.tableEventAttendeesHT.EmailColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Phone() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableEventAttendeesHT.PhoneColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Phone' in table 'EventAttendeesHT' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEventAttendeesHT.PhoneColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPhoneNull() As Boolean
+            Return Me.IsNull(Me.tableEventAttendeesHT.PhoneColumn)
+        End Function
+
+        Public Sub SetPhoneNull()
+            Me(Me.tableEventAttendeesHT.PhoneColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Attended() As Boolean
@@ -998,27 +1028,6 @@ Partial Public Class dsEventAttendeesHT
 
         Public Sub SetChangedByNull()
             Me(Me.tableEventAttendeesHT.ChangedByColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property OrgName() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableEventAttendeesHT.OrgNameColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'OrgName' in table 'EventAttendeesHT' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableEventAttendeesHT.OrgNameColumn) = value
-            End Set
-        End Property
-
-        Public Function IsOrgNameNull() As Boolean
-            Return Me.IsNull(Me.tableEventAttendeesHT.OrgNameColumn)
-        End Function
-
-        Public Sub SetOrgNameNull()
-            Me(Me.tableEventAttendeesHT.OrgNameColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property SurveyResponseID() As Integer

@@ -33,7 +33,8 @@ Partial Public Class dsEventSponsors
     End Function
 
     Partial Public Class EventSponsorsDataTable
-        Inherits Global.System.Data.TypedTableBase(Of EventSponsorsRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
         Private columnEventID As Global.System.Data.DataColumn
@@ -43,6 +44,7 @@ Partial Public Class dsEventSponsors
         Private columnSponsorLogoURL As Global.System.Data.DataColumn
         Private columnSponsorWebsite As Global.System.Data.DataColumn
         Private columnSponsorName As Global.System.Data.DataColumn
+        Private columnSponsorID As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -98,6 +100,12 @@ Partial Public Class dsEventSponsors
             End Get
         End Property
 
+        Public ReadOnly Property SponsorIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSponsorID
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -109,6 +117,10 @@ Partial Public Class dsEventSponsors
                 Return CType(Me.Rows(index), EventSponsorsRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddEventSponsorsRow(ByVal row As EventSponsorsRow)
             Me.Rows.Add(row)
@@ -141,6 +153,7 @@ Partial Public Class dsEventSponsors
             Me.columnSponsorLogoURL = MyBase.Columns("SponsorLogoURL")
             Me.columnSponsorWebsite = MyBase.Columns("SponsorWebsite")
             Me.columnSponsorName = MyBase.Columns("SponsorName")
+            Me.columnSponsorID = MyBase.Columns("SponsorID")
         End Sub
 
         Private Sub InitClass()
@@ -160,12 +173,15 @@ Partial Public Class dsEventSponsors
             MyBase.Columns.Add(Me.columnSponsorWebsite)
             Me.columnSponsorName = New Global.System.Data.DataColumn("SponsorName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSponsorName)
+            Me.columnSponsorID = New Global.System.Data.DataColumn("SponsorID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSponsorID)
             Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnEventID.DefaultValue = CType(0,Integer)
             Me.columnSponsorMessage.DefaultValue = ""
             Me.columnSponsorLogoURL.DefaultValue = ""
             Me.columnSponsorWebsite.DefaultValue = ""
             Me.columnSponsorName.DefaultValue = ""
+            Me.columnSponsorID.DefaultValue = CType(0,Integer)
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -353,6 +369,27 @@ Partial Public Class dsEventSponsors
 
         Public Sub SetSponsorNameNull()
             Me(Me.tableEventSponsors.SponsorNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property SponsorID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableEventSponsors.SponsorIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SponsorID' in table 'EventSponsors' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEventSponsors.SponsorIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsSponsorIDNull() As Boolean
+            Return Me.IsNull(Me.tableEventSponsors.SponsorIDColumn)
+        End Function
+
+        Public Sub SetSponsorIDNull()
+            Me(Me.tableEventSponsors.SponsorIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

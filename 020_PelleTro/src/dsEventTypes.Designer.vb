@@ -33,7 +33,8 @@ Partial Public Class dsEventTypes
     End Function
 
     Partial Public Class EventTypesDataTable
-        Inherits Global.System.Data.TypedTableBase(Of EventTypesRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnEventType As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
@@ -88,6 +89,10 @@ Partial Public Class dsEventTypes
                 Return CType(Me.Rows(index), EventTypesRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddEventTypesRow(ByVal row As EventTypesRow)
             Me.Rows.Add(row)

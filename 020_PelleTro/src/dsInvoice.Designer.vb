@@ -33,7 +33,8 @@ Partial Public Class dsInvoice
     End Function
 
     Partial Public Class InvoiceDataTable
-        Inherits Global.System.Data.TypedTableBase(Of InvoiceRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnInvoiceDate As Global.System.Data.DataColumn
         Private columnAmountPaid As Global.System.Data.DataColumn
@@ -87,6 +88,11 @@ Partial Public Class dsInvoice
         Private columnTrackingNumber As Global.System.Data.DataColumn
         Private columnEstimatedCollectionDate As Global.System.Data.DataColumn
         Private columnInvoiceNum As Global.System.Data.DataColumn
+        Private columnCurrent As Global.System.Data.DataColumn
+        Private column_30 As Global.System.Data.DataColumn
+        Private column_60 As Global.System.Data.DataColumn
+        Private column_90 As Global.System.Data.DataColumn
+        Private column_120 As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -406,6 +412,36 @@ Partial Public Class dsInvoice
             End Get
         End Property
 
+        Public ReadOnly Property CurrentColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCurrent
+            End Get
+        End Property
+
+        Public ReadOnly Property _30Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.column_30
+            End Get
+        End Property
+
+        Public ReadOnly Property _60Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.column_60
+            End Get
+        End Property
+
+        Public ReadOnly Property _90Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.column_90
+            End Get
+        End Property
+
+        Public ReadOnly Property _120Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.column_120
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -418,6 +454,10 @@ Partial Public Class dsInvoice
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddInvoiceRow(ByVal row As InvoiceRow)
             Me.Rows.Add(row)
         End Sub
@@ -429,6 +469,10 @@ Partial Public Class dsInvoice
         Public Sub RemoveInvoiceRow(ByVal row As InvoiceRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByInvoiceNum(ByVal InvoiceNum As Integer) As InvoiceRow
+            Return CType(Me.Rows.Find(New Object() {InvoiceNum}), InvoiceRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As InvoiceDataTable = CType(MyBase.Clone, InvoiceDataTable)
@@ -493,6 +537,11 @@ Partial Public Class dsInvoice
             Me.columnTrackingNumber = MyBase.Columns("TrackingNumber")
             Me.columnEstimatedCollectionDate = MyBase.Columns("EstimatedCollectionDate")
             Me.columnInvoiceNum = MyBase.Columns("InvoiceNum")
+            Me.columnCurrent = MyBase.Columns("Current")
+            Me.column_30 = MyBase.Columns("30")
+            Me.column_60 = MyBase.Columns("60")
+            Me.column_90 = MyBase.Columns("90")
+            Me.column_120 = MyBase.Columns("120")
         End Sub
 
         Private Sub InitClass()
@@ -600,6 +649,17 @@ Partial Public Class dsInvoice
             MyBase.Columns.Add(Me.columnEstimatedCollectionDate)
             Me.columnInvoiceNum = New Global.System.Data.DataColumn("InvoiceNum", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnInvoiceNum)
+            Me.columnCurrent = New Global.System.Data.DataColumn("Current", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCurrent)
+            Me.column_30 = New Global.System.Data.DataColumn("30", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.column_30)
+            Me.column_60 = New Global.System.Data.DataColumn("60", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.column_60)
+            Me.column_90 = New Global.System.Data.DataColumn("90", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.column_90)
+            Me.column_120 = New Global.System.Data.DataColumn("120", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.column_120)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnInvoiceNum}, true))
             Me.columnAmountPaid.DefaultValue = CType(0,Double)
             Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnBillToName.DefaultValue = ""
@@ -648,7 +708,11 @@ Partial Public Class dsInvoice
             Me.columnInvoiceNum.AutoIncrementSeed = -1
             Me.columnInvoiceNum.AutoIncrementStep = -1
             Me.columnInvoiceNum.AllowDBNull = false
-            Me.columnInvoiceNum.Unique = true
+            Me.columnCurrent.DefaultValue = ""
+            Me.column_30.DefaultValue = ""
+            Me.column_60.DefaultValue = ""
+            Me.column_90.DefaultValue = ""
+            Me.column_120.DefaultValue = ""
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1760,6 +1824,111 @@ Partial Public Class dsInvoice
 
         Public Sub SetInvoiceNumNull()
             Me(Me.tableInvoice.InvoiceNumColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Current() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableInvoice.CurrentColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Current' in table 'Invoice' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableInvoice.CurrentColumn) = value
+            End Set
+        End Property
+
+        Public Function IsCurrentNull() As Boolean
+            Return Me.IsNull(Me.tableInvoice.CurrentColumn)
+        End Function
+
+        Public Sub SetCurrentNull()
+            Me(Me.tableInvoice.CurrentColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property _30() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableInvoice._30Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column '_30' in table 'Invoice' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableInvoice._30Column) = value
+            End Set
+        End Property
+
+        Public Function Is_30Null() As Boolean
+            Return Me.IsNull(Me.tableInvoice._30Column)
+        End Function
+
+        Public Sub Set_30Null()
+            Me(Me.tableInvoice._30Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property _60() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableInvoice._60Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column '_60' in table 'Invoice' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableInvoice._60Column) = value
+            End Set
+        End Property
+
+        Public Function Is_60Null() As Boolean
+            Return Me.IsNull(Me.tableInvoice._60Column)
+        End Function
+
+        Public Sub Set_60Null()
+            Me(Me.tableInvoice._60Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property _90() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableInvoice._90Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column '_90' in table 'Invoice' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableInvoice._90Column) = value
+            End Set
+        End Property
+
+        Public Function Is_90Null() As Boolean
+            Return Me.IsNull(Me.tableInvoice._90Column)
+        End Function
+
+        Public Sub Set_90Null()
+            Me(Me.tableInvoice._90Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property _120() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableInvoice._120Column), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column '_120' in table 'Invoice' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableInvoice._120Column) = value
+            End Set
+        End Property
+
+        Public Function Is_120Null() As Boolean
+            Return Me.IsNull(Me.tableInvoice._120Column)
+        End Function
+
+        Public Sub Set_120Null()
+            Me(Me.tableInvoice._120Column) = Global.System.Convert.DBNull
         End Sub
 
     End Class

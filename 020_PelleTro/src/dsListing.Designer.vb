@@ -33,7 +33,8 @@ Partial Public Class dsListing
     End Function
 
     Partial Public Class ListingDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ListingRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
         Private columnCategoryID As Global.System.Data.DataColumn
@@ -95,8 +96,14 @@ Partial Public Class dsListing
         Private columnDetailsListingTypeID As Global.System.Data.DataColumn
         Private columnRelatedProfileIdOverride As Global.System.Data.DataColumn
         Private columnListingID As Global.System.Data.DataColumn
-        Private columnMobileAppListingTypeID As Global.System.Data.DataColumn
+        Private columnPrimaryListingCategory As Global.System.Data.DataColumn
+        Private columnPrimaryListingSubCategory As Global.System.Data.DataColumn
+        Private columnPrimaryListingDescr As Global.System.Data.DataColumn
+        Private columnPrimaryListingID As Global.System.Data.DataColumn
+        Private columnHeader As Global.System.Data.DataColumn
         Private columnRotateOrder As Global.System.Data.DataColumn
+        Private columnMobileAppListingTypeID As Global.System.Data.DataColumn
+        Private columnFacebookURL As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -464,15 +471,51 @@ Partial Public Class dsListing
             End Get
         End Property
 
-        Public ReadOnly Property MobileAppListingTypeIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PrimaryListingCategoryColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnMobileAppListingTypeID
+                Return Me.columnPrimaryListingCategory
+            End Get
+        End Property
+
+        Public ReadOnly Property PrimaryListingSubCategoryColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPrimaryListingSubCategory
+            End Get
+        End Property
+
+        Public ReadOnly Property PrimaryListingDescrColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPrimaryListingDescr
+            End Get
+        End Property
+
+        Public ReadOnly Property PrimaryListingIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPrimaryListingID
+            End Get
+        End Property
+
+        Public ReadOnly Property HeaderColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHeader
             End Get
         End Property
 
         Public ReadOnly Property RotateOrderColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnRotateOrder
+            End Get
+        End Property
+
+        Public ReadOnly Property MobileAppListingTypeIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMobileAppListingTypeID
+            End Get
+        End Property
+
+        Public ReadOnly Property FacebookURLColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFacebookURL
             End Get
         End Property
 
@@ -487,6 +530,10 @@ Partial Public Class dsListing
                 Return CType(Me.Rows(index), ListingRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddListingRow(ByVal row As ListingRow)
             Me.Rows.Add(row)
@@ -571,8 +618,14 @@ Partial Public Class dsListing
             Me.columnDetailsListingTypeID = MyBase.Columns("DetailsListingTypeID")
             Me.columnRelatedProfileIdOverride = MyBase.Columns("RelatedProfileIdOverride")
             Me.columnListingID = MyBase.Columns("ListingID")
-            Me.columnMobileAppListingTypeID = MyBase.Columns("MobileAppListingTypeID")
+            Me.columnPrimaryListingCategory = MyBase.Columns("PrimaryListingCategory")
+            Me.columnPrimaryListingSubCategory = MyBase.Columns("PrimaryListingSubCategory")
+            Me.columnPrimaryListingDescr = MyBase.Columns("PrimaryListingDescr")
+            Me.columnPrimaryListingID = MyBase.Columns("PrimaryListingID")
+            Me.columnHeader = MyBase.Columns("Header")
             Me.columnRotateOrder = MyBase.Columns("RotateOrder")
+            Me.columnMobileAppListingTypeID = MyBase.Columns("MobileAppListingTypeID")
+            Me.columnFacebookURL = MyBase.Columns("FacebookURL")
         End Sub
 
         Private Sub InitClass()
@@ -696,10 +749,22 @@ Partial Public Class dsListing
             MyBase.Columns.Add(Me.columnRelatedProfileIdOverride)
             Me.columnListingID = New Global.System.Data.DataColumn("ListingID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnListingID)
-            Me.columnMobileAppListingTypeID = New Global.System.Data.DataColumn("MobileAppListingTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnMobileAppListingTypeID)
+            Me.columnPrimaryListingCategory = New Global.System.Data.DataColumn("PrimaryListingCategory", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrimaryListingCategory)
+            Me.columnPrimaryListingSubCategory = New Global.System.Data.DataColumn("PrimaryListingSubCategory", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrimaryListingSubCategory)
+            Me.columnPrimaryListingDescr = New Global.System.Data.DataColumn("PrimaryListingDescr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrimaryListingDescr)
+            Me.columnPrimaryListingID = New Global.System.Data.DataColumn("PrimaryListingID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrimaryListingID)
+            Me.columnHeader = New Global.System.Data.DataColumn("Header", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHeader)
             Me.columnRotateOrder = New Global.System.Data.DataColumn("RotateOrder", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRotateOrder)
+            Me.columnMobileAppListingTypeID = New Global.System.Data.DataColumn("MobileAppListingTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMobileAppListingTypeID)
+            Me.columnFacebookURL = New Global.System.Data.DataColumn("FacebookURL", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFacebookURL)
             Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnCategoryID.DefaultValue = CType(0,Integer)
             Me.columnSubCategoryID.DefaultValue = CType(0,Integer)
@@ -757,8 +822,14 @@ Partial Public Class dsListing
             Me.columnDetailsListingTypeID.DefaultValue = CType(0,Integer)
             Me.columnRelatedProfileIdOverride.DefaultValue = ""
             Me.columnListingID.DefaultValue = CType(0,Integer)
-            Me.columnMobileAppListingTypeID.DefaultValue = CType(0,Integer)
+            Me.columnPrimaryListingCategory.DefaultValue = ""
+            Me.columnPrimaryListingSubCategory.DefaultValue = ""
+            Me.columnPrimaryListingDescr.DefaultValue = ""
+            Me.columnPrimaryListingID.DefaultValue = CType(0,Integer)
+            Me.columnHeader.DefaultValue = ""
             Me.columnRotateOrder.DefaultValue = ""
+            Me.columnMobileAppListingTypeID.DefaultValue = CType(0,Integer)
+            Me.columnFacebookURL.DefaultValue = ""
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2040,25 +2111,109 @@ Partial Public Class dsListing
             Me(Me.tableListing.ListingIDColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property MobileAppListingTypeID() As Integer
+        Public Property PrimaryListingCategory() As String
             Get
                 Try
-                    Return CType(Me(Me.tableListing.MobileAppListingTypeIDColumn), Integer)
+                    Return CType(Me(Me.tableListing.PrimaryListingCategoryColumn), String)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'MobileAppListingTypeID' in table 'Listing' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrimaryListingCategory' in table 'Listing' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableListing.MobileAppListingTypeIDColumn) = value
+                Me(Me.tableListing.PrimaryListingCategoryColumn) = value
             End Set
         End Property
 
-        Public Function IsMobileAppListingTypeIDNull() As Boolean
-            Return Me.IsNull(Me.tableListing.MobileAppListingTypeIDColumn)
+        Public Function IsPrimaryListingCategoryNull() As Boolean
+            Return Me.IsNull(Me.tableListing.PrimaryListingCategoryColumn)
         End Function
 
-        Public Sub SetMobileAppListingTypeIDNull()
-            Me(Me.tableListing.MobileAppListingTypeIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetPrimaryListingCategoryNull()
+            Me(Me.tableListing.PrimaryListingCategoryColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property PrimaryListingSubCategory() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableListing.PrimaryListingSubCategoryColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrimaryListingSubCategory' in table 'Listing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableListing.PrimaryListingSubCategoryColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPrimaryListingSubCategoryNull() As Boolean
+            Return Me.IsNull(Me.tableListing.PrimaryListingSubCategoryColumn)
+        End Function
+
+        Public Sub SetPrimaryListingSubCategoryNull()
+            Me(Me.tableListing.PrimaryListingSubCategoryColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property PrimaryListingDescr() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableListing.PrimaryListingDescrColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrimaryListingDescr' in table 'Listing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableListing.PrimaryListingDescrColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPrimaryListingDescrNull() As Boolean
+            Return Me.IsNull(Me.tableListing.PrimaryListingDescrColumn)
+        End Function
+
+        Public Sub SetPrimaryListingDescrNull()
+            Me(Me.tableListing.PrimaryListingDescrColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property PrimaryListingID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableListing.PrimaryListingIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrimaryListingID' in table 'Listing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableListing.PrimaryListingIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPrimaryListingIDNull() As Boolean
+            Return Me.IsNull(Me.tableListing.PrimaryListingIDColumn)
+        End Function
+
+        Public Sub SetPrimaryListingIDNull()
+            Me(Me.tableListing.PrimaryListingIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Header() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableListing.HeaderColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Header' in table 'Listing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableListing.HeaderColumn) = value
+            End Set
+        End Property
+
+        Public Function IsHeaderNull() As Boolean
+            Return Me.IsNull(Me.tableListing.HeaderColumn)
+        End Function
+
+        Public Sub SetHeaderNull()
+            Me(Me.tableListing.HeaderColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property RotateOrder() As String
@@ -2080,6 +2235,48 @@ Partial Public Class dsListing
 
         Public Sub SetRotateOrderNull()
             Me(Me.tableListing.RotateOrderColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property MobileAppListingTypeID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableListing.MobileAppListingTypeIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'MobileAppListingTypeID' in table 'Listing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableListing.MobileAppListingTypeIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsMobileAppListingTypeIDNull() As Boolean
+            Return Me.IsNull(Me.tableListing.MobileAppListingTypeIDColumn)
+        End Function
+
+        Public Sub SetMobileAppListingTypeIDNull()
+            Me(Me.tableListing.MobileAppListingTypeIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property FacebookURL() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableListing.FacebookURLColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'FacebookURL' in table 'Listing' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableListing.FacebookURLColumn) = value
+            End Set
+        End Property
+
+        Public Function IsFacebookURLNull() As Boolean
+            Return Me.IsNull(Me.tableListing.FacebookURLColumn)
+        End Function
+
+        Public Sub SetFacebookURLNull()
+            Me(Me.tableListing.FacebookURLColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

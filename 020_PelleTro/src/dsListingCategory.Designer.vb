@@ -33,7 +33,8 @@ Partial Public Class dsListingCategory
     End Function
 
     Partial Public Class ListingCategoryDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ListingCategoryRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnCategoryID As Global.System.Data.DataColumn
         Private columnCategory As Global.System.Data.DataColumn
@@ -158,6 +159,10 @@ Partial Public Class dsListingCategory
                 Return CType(Me.Rows(index), ListingCategoryRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddListingCategoryRow(ByVal row As ListingCategoryRow)
             Me.Rows.Add(row)

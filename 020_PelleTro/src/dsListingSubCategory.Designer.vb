@@ -33,7 +33,8 @@ Partial Public Class dsListingSubCategory
     End Function
 
     Partial Public Class ListingSubCategoryDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ListingSubCategoryRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnSubCategoryID As Global.System.Data.DataColumn
         Private columnCategoryID As Global.System.Data.DataColumn
@@ -131,6 +132,10 @@ Partial Public Class dsListingSubCategory
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddListingSubCategoryRow(ByVal row As ListingSubCategoryRow)
             Me.Rows.Add(row)
         End Sub
@@ -142,6 +147,10 @@ Partial Public Class dsListingSubCategory
         Public Sub RemoveListingSubCategoryRow(ByVal row As ListingSubCategoryRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindBySubCategoryID(ByVal SubCategoryID As Integer) As ListingSubCategoryRow
+            Return CType(Me.Rows.Find(New Object() {SubCategoryID}), ListingSubCategoryRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ListingSubCategoryDataTable = CType(MyBase.Clone, ListingSubCategoryDataTable)
@@ -190,11 +199,11 @@ Partial Public Class dsListingSubCategory
             MyBase.Columns.Add(Me.columnExpires)
             Me.columnDateExpires = New Global.System.Data.DataColumn("DateExpires", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateExpires)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnSubCategoryID}, true))
             Me.columnSubCategoryID.AutoIncrement = true
             Me.columnSubCategoryID.AutoIncrementSeed = -1
             Me.columnSubCategoryID.AutoIncrementStep = -1
             Me.columnSubCategoryID.AllowDBNull = false
-            Me.columnSubCategoryID.Unique = true
             Me.columnCategoryID.DefaultValue = CType(0,Integer)
             Me.columnSubCategory.DefaultValue = ""
             Me.columnSubCategory.MaxLength = 254

@@ -33,15 +33,16 @@ Partial Public Class dsMemberActivityType
     End Function
 
     Partial Public Class MemberActivityTypeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of MemberActivityTypeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnActivityType As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
-        Private columnDateCreated As Global.System.Data.DataColumn
-        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnAddCode As Global.System.Data.DataColumn
         Private columnDropCode As Global.System.Data.DataColumn
         Private columnChangeCode As Global.System.Data.DataColumn
+        Private columnDateCreated As Global.System.Data.DataColumn
+        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnActivityTypeID As Global.System.Data.DataColumn
 
         Public Sub New()
@@ -59,18 +60,6 @@ Partial Public Class dsMemberActivityType
         Public ReadOnly Property DescrColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnDescr
-            End Get
-        End Property
-
-        Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateCreated
-            End Get
-        End Property
-
-        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateChanged
             End Get
         End Property
 
@@ -92,6 +81,18 @@ Partial Public Class dsMemberActivityType
             End Get
         End Property
 
+        Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateCreated
+            End Get
+        End Property
+
+        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateChanged
+            End Get
+        End Property
+
         Public ReadOnly Property ActivityTypeIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnActivityTypeID
@@ -110,6 +111,10 @@ Partial Public Class dsMemberActivityType
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddMemberActivityTypeRow(ByVal row As MemberActivityTypeRow)
             Me.Rows.Add(row)
         End Sub
@@ -121,6 +126,10 @@ Partial Public Class dsMemberActivityType
         Public Sub RemoveMemberActivityTypeRow(ByVal row As MemberActivityTypeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByActivityTypeID(ByVal ActivityTypeID As Integer) As MemberActivityTypeRow
+            Return CType(Me.Rows.Find(New Object() {ActivityTypeID}), MemberActivityTypeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As MemberActivityTypeDataTable = CType(MyBase.Clone, MemberActivityTypeDataTable)
@@ -135,11 +144,11 @@ Partial Public Class dsMemberActivityType
         Friend Sub InitVars()
             Me.columnActivityType = MyBase.Columns("ActivityType")
             Me.columnDescr = MyBase.Columns("Descr")
-            Me.columnDateCreated = MyBase.Columns("DateCreated")
-            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnAddCode = MyBase.Columns("AddCode")
             Me.columnDropCode = MyBase.Columns("DropCode")
             Me.columnChangeCode = MyBase.Columns("ChangeCode")
+            Me.columnDateCreated = MyBase.Columns("DateCreated")
+            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnActivityTypeID = MyBase.Columns("ActivityTypeID")
         End Sub
 
@@ -148,18 +157,19 @@ Partial Public Class dsMemberActivityType
             MyBase.Columns.Add(Me.columnActivityType)
             Me.columnDescr = New Global.System.Data.DataColumn("Descr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDescr)
-            Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateCreated)
-            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnAddCode = New Global.System.Data.DataColumn("AddCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddCode)
             Me.columnDropCode = New Global.System.Data.DataColumn("DropCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDropCode)
             Me.columnChangeCode = New Global.System.Data.DataColumn("ChangeCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChangeCode)
+            Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateCreated)
+            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnActivityTypeID = New Global.System.Data.DataColumn("ActivityTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnActivityTypeID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnActivityTypeID}, true))
             Me.columnActivityType.DefaultValue = ""
             Me.columnDescr.DefaultValue = ""
             Me.columnAddCode.DefaultValue = ""
@@ -169,7 +179,6 @@ Partial Public Class dsMemberActivityType
             Me.columnActivityTypeID.AutoIncrementSeed = -1
             Me.columnActivityTypeID.AutoIncrementStep = -1
             Me.columnActivityTypeID.AllowDBNull = false
-            Me.columnActivityTypeID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -233,48 +242,6 @@ Partial Public Class dsMemberActivityType
             Me(Me.tableMemberActivityType.DescrColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property DateCreated() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableMemberActivityType.DateCreatedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'MemberActivityType' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableMemberActivityType.DateCreatedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateCreatedNull() As Boolean
-            Return Me.IsNull(Me.tableMemberActivityType.DateCreatedColumn)
-        End Function
-
-        Public Sub SetDateCreatedNull()
-            Me(Me.tableMemberActivityType.DateCreatedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property DateChanged() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableMemberActivityType.DateChangedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'MemberActivityType' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableMemberActivityType.DateChangedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateChangedNull() As Boolean
-            Return Me.IsNull(Me.tableMemberActivityType.DateChangedColumn)
-        End Function
-
-        Public Sub SetDateChangedNull()
-            Me(Me.tableMemberActivityType.DateChangedColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property AddCode() As String
             Get
                 Try
@@ -336,6 +303,48 @@ Partial Public Class dsMemberActivityType
 
         Public Sub SetChangeCodeNull()
             Me(Me.tableMemberActivityType.ChangeCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateCreated() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableMemberActivityType.DateCreatedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'MemberActivityType' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMemberActivityType.DateCreatedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateCreatedNull() As Boolean
+            Return Me.IsNull(Me.tableMemberActivityType.DateCreatedColumn)
+        End Function
+
+        Public Sub SetDateCreatedNull()
+            Me(Me.tableMemberActivityType.DateCreatedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateChanged() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableMemberActivityType.DateChangedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'MemberActivityType' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMemberActivityType.DateChangedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateChangedNull() As Boolean
+            Return Me.IsNull(Me.tableMemberActivityType.DateChangedColumn)
+        End Function
+
+        Public Sub SetDateChangedNull()
+            Me(Me.tableMemberActivityType.DateChangedColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ActivityTypeID() As Integer

@@ -33,16 +33,17 @@ Partial Public Class dsMemberType
     End Function
 
     Partial Public Class MemberTypeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of MemberTypeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnMemberType As Global.System.Data.DataColumn
         Private columnMemberTypeDescr As Global.System.Data.DataColumn
-        Private columnDateCreated As Global.System.Data.DataColumn
-        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnMemberIconBlue As Global.System.Data.DataColumn
         Private columnMemberIconGreen As Global.System.Data.DataColumn
         Private columnMemberIconPurple As Global.System.Data.DataColumn
         Private columnMemberIconYellow As Global.System.Data.DataColumn
+        Private columnDateCreated As Global.System.Data.DataColumn
+        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnID As Global.System.Data.DataColumn
 
         Public Sub New()
@@ -60,18 +61,6 @@ Partial Public Class dsMemberType
         Public ReadOnly Property MemberTypeDescrColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnMemberTypeDescr
-            End Get
-        End Property
-
-        Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateCreated
-            End Get
-        End Property
-
-        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateChanged
             End Get
         End Property
 
@@ -99,6 +88,18 @@ Partial Public Class dsMemberType
             End Get
         End Property
 
+        Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateCreated
+            End Get
+        End Property
+
+        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateChanged
+            End Get
+        End Property
+
         Public ReadOnly Property IDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnID
@@ -117,6 +118,10 @@ Partial Public Class dsMemberType
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddMemberTypeRow(ByVal row As MemberTypeRow)
             Me.Rows.Add(row)
         End Sub
@@ -128,6 +133,10 @@ Partial Public Class dsMemberType
         Public Sub RemoveMemberTypeRow(ByVal row As MemberTypeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByID(ByVal ID As Integer) As MemberTypeRow
+            Return CType(Me.Rows.Find(New Object() {ID}), MemberTypeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As MemberTypeDataTable = CType(MyBase.Clone, MemberTypeDataTable)
@@ -142,12 +151,12 @@ Partial Public Class dsMemberType
         Friend Sub InitVars()
             Me.columnMemberType = MyBase.Columns("MemberType")
             Me.columnMemberTypeDescr = MyBase.Columns("MemberTypeDescr")
-            Me.columnDateCreated = MyBase.Columns("DateCreated")
-            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnMemberIconBlue = MyBase.Columns("MemberIconBlue")
             Me.columnMemberIconGreen = MyBase.Columns("MemberIconGreen")
             Me.columnMemberIconPurple = MyBase.Columns("MemberIconPurple")
             Me.columnMemberIconYellow = MyBase.Columns("MemberIconYellow")
+            Me.columnDateCreated = MyBase.Columns("DateCreated")
+            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnID = MyBase.Columns("ID")
         End Sub
 
@@ -156,10 +165,6 @@ Partial Public Class dsMemberType
             MyBase.Columns.Add(Me.columnMemberType)
             Me.columnMemberTypeDescr = New Global.System.Data.DataColumn("MemberTypeDescr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMemberTypeDescr)
-            Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateCreated)
-            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnMemberIconBlue = New Global.System.Data.DataColumn("MemberIconBlue", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMemberIconBlue)
             Me.columnMemberIconGreen = New Global.System.Data.DataColumn("MemberIconGreen", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -168,8 +173,13 @@ Partial Public Class dsMemberType
             MyBase.Columns.Add(Me.columnMemberIconPurple)
             Me.columnMemberIconYellow = New Global.System.Data.DataColumn("MemberIconYellow", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMemberIconYellow)
+            Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateCreated)
+            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnID = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnID}, true))
             Me.columnMemberType.DefaultValue = ""
             Me.columnMemberTypeDescr.DefaultValue = ""
             Me.columnMemberIconBlue.DefaultValue = ""
@@ -180,7 +190,6 @@ Partial Public Class dsMemberType
             Me.columnID.AutoIncrementSeed = -1
             Me.columnID.AutoIncrementStep = -1
             Me.columnID.AllowDBNull = false
-            Me.columnID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -242,48 +251,6 @@ Partial Public Class dsMemberType
 
         Public Sub SetMemberTypeDescrNull()
             Me(Me.tableMemberType.MemberTypeDescrColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property DateCreated() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableMemberType.DateCreatedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'MemberType' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableMemberType.DateCreatedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateCreatedNull() As Boolean
-            Return Me.IsNull(Me.tableMemberType.DateCreatedColumn)
-        End Function
-
-        Public Sub SetDateCreatedNull()
-            Me(Me.tableMemberType.DateCreatedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property DateChanged() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableMemberType.DateChangedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'MemberType' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableMemberType.DateChangedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateChangedNull() As Boolean
-            Return Me.IsNull(Me.tableMemberType.DateChangedColumn)
-        End Function
-
-        Public Sub SetDateChangedNull()
-            Me(Me.tableMemberType.DateChangedColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property MemberIconBlue() As String
@@ -368,6 +335,48 @@ Partial Public Class dsMemberType
 
         Public Sub SetMemberIconYellowNull()
             Me(Me.tableMemberType.MemberIconYellowColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateCreated() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableMemberType.DateCreatedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateCreated' in table 'MemberType' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMemberType.DateCreatedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateCreatedNull() As Boolean
+            Return Me.IsNull(Me.tableMemberType.DateCreatedColumn)
+        End Function
+
+        Public Sub SetDateCreatedNull()
+            Me(Me.tableMemberType.DateCreatedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateChanged() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableMemberType.DateChangedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'MemberType' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMemberType.DateChangedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateChangedNull() As Boolean
+            Return Me.IsNull(Me.tableMemberType.DateChangedColumn)
+        End Function
+
+        Public Sub SetDateChangedNull()
+            Me(Me.tableMemberType.DateChangedColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ID() As Integer

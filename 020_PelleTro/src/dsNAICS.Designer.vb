@@ -33,7 +33,8 @@ Partial Public Class dsNAICS
     End Function
 
     Partial Public Class NAICSDataTable
-        Inherits Global.System.Data.TypedTableBase(Of NAICSRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnNAICS As Global.System.Data.DataColumn
         Private columnNAICSDescr As Global.System.Data.DataColumn
@@ -67,6 +68,10 @@ Partial Public Class dsNAICS
                 Return CType(Me.Rows(index), NAICSRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddNAICSRow(ByVal row As NAICSRow)
             Me.Rows.Add(row)

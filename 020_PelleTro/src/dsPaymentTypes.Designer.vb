@@ -33,22 +33,23 @@ Partial Public Class dsPaymentTypes
     End Function
 
     Partial Public Class PaymentTypesDataTable
-        Inherits Global.System.Data.TypedTableBase(Of PaymentTypesRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnPaymentType As Global.System.Data.DataColumn
         Private columnDescr As Global.System.Data.DataColumn
         Private columnGLAccountNum As Global.System.Data.DataColumn
         Private columnNormalBalance As Global.System.Data.DataColumn
-        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnDateCreated As Global.System.Data.DataColumn
+        Private columnDateChanged As Global.System.Data.DataColumn
         Private columnDebitAccount As Global.System.Data.DataColumn
         Private columnCreditAccount As Global.System.Data.DataColumn
         Private columnCashBasis As Global.System.Data.DataColumn
         Private columnCreditCardType As Global.System.Data.DataColumn
         Private columnAccountingPackageID As Global.System.Data.DataColumn
         Private columnCCGatewayID As Global.System.Data.DataColumn
-        Private columnCashType As Global.System.Data.DataColumn
         Private columnCheckType As Global.System.Data.DataColumn
+        Private columnCashType As Global.System.Data.DataColumn
         Private columnACHType As Global.System.Data.DataColumn
         Private columnPaymentTypeID As Global.System.Data.DataColumn
 
@@ -82,15 +83,15 @@ Partial Public Class dsPaymentTypes
             End Get
         End Property
 
-        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateChanged
-            End Get
-        End Property
-
         Public ReadOnly Property DateCreatedColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnDateCreated
+            End Get
+        End Property
+
+        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateChanged
             End Get
         End Property
 
@@ -130,15 +131,15 @@ Partial Public Class dsPaymentTypes
             End Get
         End Property
 
-        Public ReadOnly Property CashTypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCashType
-            End Get
-        End Property
-
         Public ReadOnly Property CheckTypeColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCheckType
+            End Get
+        End Property
+
+        Public ReadOnly Property CashTypeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCashType
             End Get
         End Property
 
@@ -166,6 +167,10 @@ Partial Public Class dsPaymentTypes
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddPaymentTypesRow(ByVal row As PaymentTypesRow)
             Me.Rows.Add(row)
         End Sub
@@ -177,6 +182,10 @@ Partial Public Class dsPaymentTypes
         Public Sub RemovePaymentTypesRow(ByVal row As PaymentTypesRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByPaymentTypeID(ByVal PaymentTypeID As Integer) As PaymentTypesRow
+            Return CType(Me.Rows.Find(New Object() {PaymentTypeID}), PaymentTypesRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As PaymentTypesDataTable = CType(MyBase.Clone, PaymentTypesDataTable)
@@ -193,16 +202,16 @@ Partial Public Class dsPaymentTypes
             Me.columnDescr = MyBase.Columns("Descr")
             Me.columnGLAccountNum = MyBase.Columns("GLAccountNum")
             Me.columnNormalBalance = MyBase.Columns("NormalBalance")
-            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnDateCreated = MyBase.Columns("DateCreated")
+            Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnDebitAccount = MyBase.Columns("DebitAccount")
             Me.columnCreditAccount = MyBase.Columns("CreditAccount")
             Me.columnCashBasis = MyBase.Columns("CashBasis")
             Me.columnCreditCardType = MyBase.Columns("CreditCardType")
             Me.columnAccountingPackageID = MyBase.Columns("AccountingPackageID")
             Me.columnCCGatewayID = MyBase.Columns("CCGatewayID")
-            Me.columnCashType = MyBase.Columns("CashType")
             Me.columnCheckType = MyBase.Columns("CheckType")
+            Me.columnCashType = MyBase.Columns("CashType")
             Me.columnACHType = MyBase.Columns("ACHType")
             Me.columnPaymentTypeID = MyBase.Columns("PaymentTypeID")
         End Sub
@@ -216,10 +225,10 @@ Partial Public Class dsPaymentTypes
             MyBase.Columns.Add(Me.columnGLAccountNum)
             Me.columnNormalBalance = New Global.System.Data.DataColumn("NormalBalance", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNormalBalance)
-            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateCreated)
+            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnDebitAccount = New Global.System.Data.DataColumn("DebitAccount", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDebitAccount)
             Me.columnCreditAccount = New Global.System.Data.DataColumn("CreditAccount", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -232,14 +241,15 @@ Partial Public Class dsPaymentTypes
             MyBase.Columns.Add(Me.columnAccountingPackageID)
             Me.columnCCGatewayID = New Global.System.Data.DataColumn("CCGatewayID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCCGatewayID)
-            Me.columnCashType = New Global.System.Data.DataColumn("CashType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCashType)
             Me.columnCheckType = New Global.System.Data.DataColumn("CheckType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCheckType)
+            Me.columnCashType = New Global.System.Data.DataColumn("CashType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCashType)
             Me.columnACHType = New Global.System.Data.DataColumn("ACHType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnACHType)
             Me.columnPaymentTypeID = New Global.System.Data.DataColumn("PaymentTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPaymentTypeID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnPaymentTypeID}, true))
             Me.columnPaymentType.DefaultValue = ""
             Me.columnPaymentType.MaxLength = 100
             Me.columnDescr.DefaultValue = ""
@@ -251,14 +261,13 @@ Partial Public Class dsPaymentTypes
             Me.columnCreditCardType.DefaultValue = ""
             Me.columnAccountingPackageID.DefaultValue = CType(0,Integer)
             Me.columnCCGatewayID.DefaultValue = CType(0,Integer)
-            Me.columnCashType.DefaultValue = ""
             Me.columnCheckType.DefaultValue = ""
+            Me.columnCashType.DefaultValue = ""
             Me.columnACHType.DefaultValue = ""
             Me.columnPaymentTypeID.AutoIncrement = true
             Me.columnPaymentTypeID.AutoIncrementSeed = -1
             Me.columnPaymentTypeID.AutoIncrementStep = -1
             Me.columnPaymentTypeID.AllowDBNull = false
-            Me.columnPaymentTypeID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -364,27 +373,6 @@ Partial Public Class dsPaymentTypes
             Me(Me.tablePaymentTypes.NormalBalanceColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property DateChanged() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tablePaymentTypes.DateChangedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'PaymentTypes' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tablePaymentTypes.DateChangedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateChangedNull() As Boolean
-            Return Me.IsNull(Me.tablePaymentTypes.DateChangedColumn)
-        End Function
-
-        Public Sub SetDateChangedNull()
-            Me(Me.tablePaymentTypes.DateChangedColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property DateCreated() As Date
             Get
                 Try
@@ -404,6 +392,27 @@ Partial Public Class dsPaymentTypes
 
         Public Sub SetDateCreatedNull()
             Me(Me.tablePaymentTypes.DateCreatedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateChanged() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tablePaymentTypes.DateChangedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'PaymentTypes' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tablePaymentTypes.DateChangedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateChangedNull() As Boolean
+            Return Me.IsNull(Me.tablePaymentTypes.DateChangedColumn)
+        End Function
+
+        Public Sub SetDateChangedNull()
+            Me(Me.tablePaymentTypes.DateChangedColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property DebitAccount() As String
@@ -532,27 +541,6 @@ Partial Public Class dsPaymentTypes
             Me(Me.tablePaymentTypes.CCGatewayIDColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property CashType() As String
-            Get
-                Try
-                    Return CType(Me(Me.tablePaymentTypes.CashTypeColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'CashType' in table 'PaymentTypes' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tablePaymentTypes.CashTypeColumn) = value
-            End Set
-        End Property
-
-        Public Function IsCashTypeNull() As Boolean
-            Return Me.IsNull(Me.tablePaymentTypes.CashTypeColumn)
-        End Function
-
-        Public Sub SetCashTypeNull()
-            Me(Me.tablePaymentTypes.CashTypeColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property CheckType() As String
             Get
                 Try
@@ -572,6 +560,27 @@ Partial Public Class dsPaymentTypes
 
         Public Sub SetCheckTypeNull()
             Me(Me.tablePaymentTypes.CheckTypeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property CashType() As String
+            Get
+                Try
+                    Return CType(Me(Me.tablePaymentTypes.CashTypeColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CashType' in table 'PaymentTypes' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tablePaymentTypes.CashTypeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsCashTypeNull() As Boolean
+            Return Me.IsNull(Me.tablePaymentTypes.CashTypeColumn)
+        End Function
+
+        Public Sub SetCashTypeNull()
+            Me(Me.tablePaymentTypes.CashTypeColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ACHType() As String

@@ -33,7 +33,8 @@ Partial Public Class dsPhoneType
     End Function
 
     Partial Public Class PhoneTypeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of PhoneTypeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnPhoneTypeID As Global.System.Data.DataColumn
         Private columnPhoneType As Global.System.Data.DataColumn
@@ -89,6 +90,10 @@ Partial Public Class dsPhoneType
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddPhoneTypeRow(ByVal row As PhoneTypeRow)
             Me.Rows.Add(row)
         End Sub
@@ -100,6 +105,10 @@ Partial Public Class dsPhoneType
         Public Sub RemovePhoneTypeRow(ByVal row As PhoneTypeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByPhoneTypeID(ByVal PhoneTypeID As Integer) As PhoneTypeRow
+            Return CType(Me.Rows.Find(New Object() {PhoneTypeID}), PhoneTypeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As PhoneTypeDataTable = CType(MyBase.Clone, PhoneTypeDataTable)
@@ -130,11 +139,11 @@ Partial Public Class dsPhoneType
             MyBase.Columns.Add(Me.columnDateCreated)
             Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateChanged)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnPhoneTypeID}, true))
             Me.columnPhoneTypeID.AutoIncrement = true
             Me.columnPhoneTypeID.AutoIncrementSeed = -1
             Me.columnPhoneTypeID.AutoIncrementStep = -1
             Me.columnPhoneTypeID.AllowDBNull = false
-            Me.columnPhoneTypeID.Unique = true
             Me.columnPhoneType.DefaultValue = ""
             Me.columnPhoneType.MaxLength = 50
             Me.columnPhoneTypeDescr.DefaultValue = ""

@@ -33,7 +33,8 @@ Partial Public Class dsProfileAddress
     End Function
 
     Partial Public Class ProfileAddressDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ProfileAddressRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnID As Global.System.Data.DataColumn
         Private columnProfileID As Global.System.Data.DataColumn
@@ -179,6 +180,10 @@ Partial Public Class dsProfileAddress
                 Return CType(Me.Rows(index), ProfileAddressRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddProfileAddressRow(ByVal row As ProfileAddressRow)
             Me.Rows.Add(row)

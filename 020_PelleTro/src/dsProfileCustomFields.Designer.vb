@@ -33,12 +33,13 @@ Partial Public Class dsProfileCustomFields
     End Function
 
     Partial Public Class ProfileCustomFieldsDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ProfileCustomFieldsRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnCustomFieldID As Global.System.Data.DataColumn
-        Private columnProfileID As Global.System.Data.DataColumn
         Private columnFieldValue As Global.System.Data.DataColumn
         Private columnID As Global.System.Data.DataColumn
+        Private columnProfileID As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -49,12 +50,6 @@ Partial Public Class dsProfileCustomFields
         Public ReadOnly Property CustomFieldIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCustomFieldID
-            End Get
-        End Property
-
-        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnProfileID
             End Get
         End Property
 
@@ -70,6 +65,12 @@ Partial Public Class dsProfileCustomFields
             End Get
         End Property
 
+        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProfileID
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -81,6 +82,10 @@ Partial Public Class dsProfileCustomFields
                 Return CType(Me.Rows(index), ProfileCustomFieldsRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddProfileCustomFieldsRow(ByVal row As ProfileCustomFieldsRow)
             Me.Rows.Add(row)
@@ -106,28 +111,24 @@ Partial Public Class dsProfileCustomFields
 
         Friend Sub InitVars()
             Me.columnCustomFieldID = MyBase.Columns("CustomFieldID")
-            Me.columnProfileID = MyBase.Columns("ProfileID")
             Me.columnFieldValue = MyBase.Columns("FieldValue")
             Me.columnID = MyBase.Columns("ID")
+            Me.columnProfileID = MyBase.Columns("ProfileID")
         End Sub
 
         Private Sub InitClass()
             Me.columnCustomFieldID = New Global.System.Data.DataColumn("CustomFieldID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCustomFieldID)
-            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnProfileID)
             Me.columnFieldValue = New Global.System.Data.DataColumn("FieldValue", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFieldValue)
             Me.columnID = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnID)
+            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProfileID)
             Me.columnCustomFieldID.DefaultValue = CType(0,Integer)
-            Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnFieldValue.DefaultValue = ""
-            Me.columnID.AutoIncrement = true
-            Me.columnID.AutoIncrementSeed = -1
-            Me.columnID.AutoIncrementStep = -1
-            Me.columnID.AllowDBNull = false
-            Me.columnID.Unique = true
+            Me.columnID.DefaultValue = CType(0,Integer)
+            Me.columnProfileID.DefaultValue = CType(0,Integer)
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -170,27 +171,6 @@ Partial Public Class dsProfileCustomFields
             Me(Me.tableProfileCustomFields.CustomFieldIDColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property ProfileID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableProfileCustomFields.ProfileIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'ProfileCustomFields' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableProfileCustomFields.ProfileIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsProfileIDNull() As Boolean
-            Return Me.IsNull(Me.tableProfileCustomFields.ProfileIDColumn)
-        End Function
-
-        Public Sub SetProfileIDNull()
-            Me(Me.tableProfileCustomFields.ProfileIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property FieldValue() As String
             Get
                 Try
@@ -231,6 +211,27 @@ Partial Public Class dsProfileCustomFields
 
         Public Sub SetIDNull()
             Me(Me.tableProfileCustomFields.IDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ProfileID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableProfileCustomFields.ProfileIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'ProfileCustomFields' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfileCustomFields.ProfileIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsProfileIDNull() As Boolean
+            Return Me.IsNull(Me.tableProfileCustomFields.ProfileIDColumn)
+        End Function
+
+        Public Sub SetProfileIDNull()
+            Me(Me.tableProfileCustomFields.ProfileIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -33,7 +33,8 @@ Partial Public Class dsProfileNotes
     End Function
 
     Partial Public Class ProfileNotesDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ProfileNotesRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
         Private columnNotes As Global.System.Data.DataColumn
@@ -74,6 +75,10 @@ Partial Public Class dsProfileNotes
                 Return CType(Me.Rows(index), ProfileNotesRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddProfileNotesRow(ByVal row As ProfileNotesRow)
             Me.Rows.Add(row)

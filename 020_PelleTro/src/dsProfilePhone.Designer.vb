@@ -33,7 +33,8 @@ Partial Public Class dsProfilePhone
     End Function
 
     Partial Public Class ProfilePhoneDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ProfilePhoneRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfilePhoneID As Global.System.Data.DataColumn
         Private columnProfileID As Global.System.Data.DataColumn
@@ -103,6 +104,10 @@ Partial Public Class dsProfilePhone
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddProfilePhoneRow(ByVal row As ProfilePhoneRow)
             Me.Rows.Add(row)
         End Sub
@@ -114,6 +119,10 @@ Partial Public Class dsProfilePhone
         Public Sub RemoveProfilePhoneRow(ByVal row As ProfilePhoneRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByProfilePhoneID(ByVal ProfilePhoneID As Integer) As ProfilePhoneRow
+            Return CType(Me.Rows.Find(New Object() {ProfilePhoneID}), ProfilePhoneRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ProfilePhoneDataTable = CType(MyBase.Clone, ProfilePhoneDataTable)
@@ -150,11 +159,11 @@ Partial Public Class dsProfilePhone
             MyBase.Columns.Add(Me.columnDateCreated)
             Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateChanged)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnProfilePhoneID}, true))
             Me.columnProfilePhoneID.AutoIncrement = true
             Me.columnProfilePhoneID.AutoIncrementSeed = -1
             Me.columnProfilePhoneID.AutoIncrementStep = -1
             Me.columnProfilePhoneID.AllowDBNull = false
-            Me.columnProfilePhoneID.Unique = true
             Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnPhone.DefaultValue = ""
             Me.columnPhone.MaxLength = 50

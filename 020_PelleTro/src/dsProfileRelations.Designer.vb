@@ -33,12 +33,11 @@ Partial Public Class dsProfileRelations
     End Function
 
     Partial Public Class ProfileRelationsDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ProfileRelationsRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
         Private columnRelProfileID As Global.System.Data.DataColumn
-        Private columnRelationTypeID As Global.System.Data.DataColumn
-        Private columnInvRelationTypeID As Global.System.Data.DataColumn
         Private columnRelationType As Global.System.Data.DataColumn
         Private columnInvRelationType As Global.System.Data.DataColumn
         Private columnDateCreated As Global.System.Data.DataColumn
@@ -46,8 +45,10 @@ Partial Public Class dsProfileRelations
         Private columnMainContact As Global.System.Data.DataColumn
         Private columnReceivesCommunication As Global.System.Data.DataColumn
         Private columnTitle As Global.System.Data.DataColumn
-        Private columnBillingContact As Global.System.Data.DataColumn
         Private columnRoleID As Global.System.Data.DataColumn
+        Private columnRelationTypeID As Global.System.Data.DataColumn
+        Private columnInvRelationTypeID As Global.System.Data.DataColumn
+        Private columnBillingContact As Global.System.Data.DataColumn
         Private columnRelationID As Global.System.Data.DataColumn
 
         Public Sub New()
@@ -65,18 +66,6 @@ Partial Public Class dsProfileRelations
         Public ReadOnly Property RelProfileIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnRelProfileID
-            End Get
-        End Property
-
-        Public ReadOnly Property RelationTypeIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRelationTypeID
-            End Get
-        End Property
-
-        Public ReadOnly Property InvRelationTypeIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnInvRelationTypeID
             End Get
         End Property
 
@@ -122,15 +111,27 @@ Partial Public Class dsProfileRelations
             End Get
         End Property
 
-        Public ReadOnly Property BillingContactColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnBillingContact
-            End Get
-        End Property
-
         Public ReadOnly Property RoleIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnRoleID
+            End Get
+        End Property
+
+        Public ReadOnly Property RelationTypeIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRelationTypeID
+            End Get
+        End Property
+
+        Public ReadOnly Property InvRelationTypeIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInvRelationTypeID
+            End Get
+        End Property
+
+        Public ReadOnly Property BillingContactColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBillingContact
             End Get
         End Property
 
@@ -152,6 +153,10 @@ Partial Public Class dsProfileRelations
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddProfileRelationsRow(ByVal row As ProfileRelationsRow)
             Me.Rows.Add(row)
         End Sub
@@ -163,6 +168,10 @@ Partial Public Class dsProfileRelations
         Public Sub RemoveProfileRelationsRow(ByVal row As ProfileRelationsRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByRelationID(ByVal RelationID As Integer) As ProfileRelationsRow
+            Return CType(Me.Rows.Find(New Object() {RelationID}), ProfileRelationsRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ProfileRelationsDataTable = CType(MyBase.Clone, ProfileRelationsDataTable)
@@ -177,8 +186,6 @@ Partial Public Class dsProfileRelations
         Friend Sub InitVars()
             Me.columnProfileID = MyBase.Columns("ProfileID")
             Me.columnRelProfileID = MyBase.Columns("RelProfileID")
-            Me.columnRelationTypeID = MyBase.Columns("RelationTypeID")
-            Me.columnInvRelationTypeID = MyBase.Columns("InvRelationTypeID")
             Me.columnRelationType = MyBase.Columns("RelationType")
             Me.columnInvRelationType = MyBase.Columns("InvRelationType")
             Me.columnDateCreated = MyBase.Columns("DateCreated")
@@ -186,8 +193,10 @@ Partial Public Class dsProfileRelations
             Me.columnMainContact = MyBase.Columns("MainContact")
             Me.columnReceivesCommunication = MyBase.Columns("ReceivesCommunication")
             Me.columnTitle = MyBase.Columns("Title")
-            Me.columnBillingContact = MyBase.Columns("BillingContact")
             Me.columnRoleID = MyBase.Columns("RoleID")
+            Me.columnRelationTypeID = MyBase.Columns("RelationTypeID")
+            Me.columnInvRelationTypeID = MyBase.Columns("InvRelationTypeID")
+            Me.columnBillingContact = MyBase.Columns("BillingContact")
             Me.columnRelationID = MyBase.Columns("RelationID")
         End Sub
 
@@ -196,10 +205,6 @@ Partial Public Class dsProfileRelations
             MyBase.Columns.Add(Me.columnProfileID)
             Me.columnRelProfileID = New Global.System.Data.DataColumn("RelProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRelProfileID)
-            Me.columnRelationTypeID = New Global.System.Data.DataColumn("RelationTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRelationTypeID)
-            Me.columnInvRelationTypeID = New Global.System.Data.DataColumn("InvRelationTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnInvRelationTypeID)
             Me.columnRelationType = New Global.System.Data.DataColumn("RelationType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRelationType)
             Me.columnInvRelationType = New Global.System.Data.DataColumn("InvRelationType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -214,28 +219,32 @@ Partial Public Class dsProfileRelations
             MyBase.Columns.Add(Me.columnReceivesCommunication)
             Me.columnTitle = New Global.System.Data.DataColumn("Title", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTitle)
-            Me.columnBillingContact = New Global.System.Data.DataColumn("BillingContact", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnBillingContact)
             Me.columnRoleID = New Global.System.Data.DataColumn("RoleID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRoleID)
+            Me.columnRelationTypeID = New Global.System.Data.DataColumn("RelationTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRelationTypeID)
+            Me.columnInvRelationTypeID = New Global.System.Data.DataColumn("InvRelationTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInvRelationTypeID)
+            Me.columnBillingContact = New Global.System.Data.DataColumn("BillingContact", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBillingContact)
             Me.columnRelationID = New Global.System.Data.DataColumn("RelationID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRelationID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnRelationID}, true))
             Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnRelProfileID.DefaultValue = CType(0,Integer)
-            Me.columnRelationTypeID.DefaultValue = CType(0,Integer)
-            Me.columnInvRelationTypeID.DefaultValue = CType(0,Integer)
             Me.columnRelationType.DefaultValue = ""
             Me.columnInvRelationType.DefaultValue = ""
             Me.columnMainContact.DefaultValue = CType(false,Boolean)
             Me.columnReceivesCommunication.DefaultValue = CType(false,Boolean)
             Me.columnTitle.DefaultValue = ""
-            Me.columnBillingContact.DefaultValue = CType(false,Boolean)
             Me.columnRoleID.DefaultValue = CType(0,Integer)
+            Me.columnRelationTypeID.DefaultValue = CType(0,Integer)
+            Me.columnInvRelationTypeID.DefaultValue = CType(0,Integer)
+            Me.columnBillingContact.DefaultValue = CType(false,Boolean)
             Me.columnRelationID.AutoIncrement = true
             Me.columnRelationID.AutoIncrementSeed = -1
             Me.columnRelationID.AutoIncrementStep = -1
             Me.columnRelationID.AllowDBNull = false
-            Me.columnRelationID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -297,48 +306,6 @@ Partial Public Class dsProfileRelations
 
         Public Sub SetRelProfileIDNull()
             Me(Me.tableProfileRelations.RelProfileIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property RelationTypeID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableProfileRelations.RelationTypeIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'RelationTypeID' in table 'ProfileRelations' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableProfileRelations.RelationTypeIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsRelationTypeIDNull() As Boolean
-            Return Me.IsNull(Me.tableProfileRelations.RelationTypeIDColumn)
-        End Function
-
-        Public Sub SetRelationTypeIDNull()
-            Me(Me.tableProfileRelations.RelationTypeIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property InvRelationTypeID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableProfileRelations.InvRelationTypeIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'InvRelationTypeID' in table 'ProfileRelations' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableProfileRelations.InvRelationTypeIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsInvRelationTypeIDNull() As Boolean
-            Return Me.IsNull(Me.tableProfileRelations.InvRelationTypeIDColumn)
-        End Function
-
-        Public Sub SetInvRelationTypeIDNull()
-            Me(Me.tableProfileRelations.InvRelationTypeIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property RelationType() As String
@@ -488,27 +455,6 @@ Partial Public Class dsProfileRelations
             Me(Me.tableProfileRelations.TitleColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property BillingContact() As Boolean
-            Get
-                Try
-                    Return CType(Me(Me.tableProfileRelations.BillingContactColumn), Boolean)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'BillingContact' in table 'ProfileRelations' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableProfileRelations.BillingContactColumn) = value
-            End Set
-        End Property
-
-        Public Function IsBillingContactNull() As Boolean
-            Return Me.IsNull(Me.tableProfileRelations.BillingContactColumn)
-        End Function
-
-        Public Sub SetBillingContactNull()
-            Me(Me.tableProfileRelations.BillingContactColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property RoleID() As Integer
             Get
                 Try
@@ -528,6 +474,69 @@ Partial Public Class dsProfileRelations
 
         Public Sub SetRoleIDNull()
             Me(Me.tableProfileRelations.RoleIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property RelationTypeID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableProfileRelations.RelationTypeIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'RelationTypeID' in table 'ProfileRelations' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfileRelations.RelationTypeIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsRelationTypeIDNull() As Boolean
+            Return Me.IsNull(Me.tableProfileRelations.RelationTypeIDColumn)
+        End Function
+
+        Public Sub SetRelationTypeIDNull()
+            Me(Me.tableProfileRelations.RelationTypeIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property InvRelationTypeID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableProfileRelations.InvRelationTypeIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'InvRelationTypeID' in table 'ProfileRelations' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfileRelations.InvRelationTypeIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsInvRelationTypeIDNull() As Boolean
+            Return Me.IsNull(Me.tableProfileRelations.InvRelationTypeIDColumn)
+        End Function
+
+        Public Sub SetInvRelationTypeIDNull()
+            Me(Me.tableProfileRelations.InvRelationTypeIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property BillingContact() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableProfileRelations.BillingContactColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'BillingContact' in table 'ProfileRelations' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableProfileRelations.BillingContactColumn) = value
+            End Set
+        End Property
+
+        Public Function IsBillingContactNull() As Boolean
+            Return Me.IsNull(Me.tableProfileRelations.BillingContactColumn)
+        End Function
+
+        Public Sub SetBillingContactNull()
+            Me(Me.tableProfileRelations.BillingContactColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property RelationID() As Integer

@@ -33,7 +33,8 @@ Partial Public Class dsRelationType
     End Function
 
     Partial Public Class RelationTypeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of RelationTypeRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnRelationTypeId As Global.System.Data.DataColumn
         Private columnRelationType As Global.System.Data.DataColumn
@@ -124,6 +125,10 @@ Partial Public Class dsRelationType
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddRelationTypeRow(ByVal row As RelationTypeRow)
             Me.Rows.Add(row)
         End Sub
@@ -135,6 +140,10 @@ Partial Public Class dsRelationType
         Public Sub RemoveRelationTypeRow(ByVal row As RelationTypeRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByRelationTypeId(ByVal RelationTypeId As Integer) As RelationTypeRow
+            Return CType(Me.Rows.Find(New Object() {RelationTypeId}), RelationTypeRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As RelationTypeDataTable = CType(MyBase.Clone, RelationTypeDataTable)
@@ -180,11 +189,11 @@ Partial Public Class dsRelationType
             MyBase.Columns.Add(Me.columnPrimaryRelation)
             Me.columnViewMembersOnly = New Global.System.Data.DataColumn("ViewMembersOnly", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnViewMembersOnly)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnRelationTypeId}, true))
             Me.columnRelationTypeId.AutoIncrement = true
             Me.columnRelationTypeId.AutoIncrementSeed = -1
             Me.columnRelationTypeId.AutoIncrementStep = -1
             Me.columnRelationTypeId.AllowDBNull = false
-            Me.columnRelationTypeId.Unique = true
             Me.columnRelationType.DefaultValue = ""
             Me.columnRelationDescr.DefaultValue = ""
             Me.columnInvRelationTypeId.DefaultValue = CType(0,Integer)

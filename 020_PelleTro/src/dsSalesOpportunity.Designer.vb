@@ -33,11 +33,12 @@ Partial Public Class dsSalesOpportunity
     End Function
 
     Partial Public Class SalesOpportunityDataTable
-        Inherits Global.System.Data.TypedTableBase(Of SalesOpportunityRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileID As Global.System.Data.DataColumn
-        Private columnWorkingWithProfileID As Global.System.Data.DataColumn
-        Private columnReferredByProfileID As Global.System.Data.DataColumn
+        Private columnWorkingwithprofileid As Global.System.Data.DataColumn
+        Private columnreferredbyProfileId As Global.System.Data.DataColumn
         Private columnItemNum As Global.System.Data.DataColumn
         Private columnProbability As Global.System.Data.DataColumn
         Private columnEsitmatedClose As Global.System.Data.DataColumn
@@ -45,30 +46,30 @@ Partial Public Class dsSalesOpportunity
         Private columnDescr As Global.System.Data.DataColumn
         Private columnAssignedTo As Global.System.Data.DataColumn
         Private columnClosed As Global.System.Data.DataColumn
-        Private columnClosedDate As Global.System.Data.DataColumn
+        Private columnclosedDate As Global.System.Data.DataColumn
         Private columnExpired As Global.System.Data.DataColumn
         Private columnExpireDate As Global.System.Data.DataColumn
         Private columnActualAmount As Global.System.Data.DataColumn
         Private columnSource As Global.System.Data.DataColumn
-        Private columnLost As Global.System.Data.DataColumn
         Private columnLostDate As Global.System.Data.DataColumn
         Private columnLostReason As Global.System.Data.DataColumn
         Private columnStarted As Global.System.Data.DataColumn
         Private columnDateStarted As Global.System.Data.DataColumn
         Private columnDateCreated As Global.System.Data.DataColumn
-        Private columnDateChanged As Global.System.Data.DataColumn
-        Private columnCreatedBy As Global.System.Data.DataColumn
-        Private columnLastChangedBy As Global.System.Data.DataColumn
-        Private columnLastChangeDate As Global.System.Data.DataColumn
+        Private columnDatechanged As Global.System.Data.DataColumn
+        Private columnCreatedby As Global.System.Data.DataColumn
         Private columnInitialPayment As Global.System.Data.DataColumn
         Private columnProposalDescr As Global.System.Data.DataColumn
         Private columnRenewalAmount As Global.System.Data.DataColumn
         Private columnAgreementDescr As Global.System.Data.DataColumn
+        Private columnLastChangedBy As Global.System.Data.DataColumn
+        Private columnActualRenewalAmount As Global.System.Data.DataColumn
+        Private columnLost As Global.System.Data.DataColumn
+        Private columnLastChangeDate As Global.System.Data.DataColumn
         Private columnPaymentTerms As Global.System.Data.DataColumn
         Private columnProposalURL As Global.System.Data.DataColumn
         Private columnAgreementURL As Global.System.Data.DataColumn
         Private columnProjectID As Global.System.Data.DataColumn
-        Private columnActualRenewalAmount As Global.System.Data.DataColumn
         Private columnSalesID As Global.System.Data.DataColumn
         Private columnItemName As Global.System.Data.DataColumn
 
@@ -84,15 +85,15 @@ Partial Public Class dsSalesOpportunity
             End Get
         End Property
 
-        Public ReadOnly Property WorkingWithProfileIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property WorkingwithprofileidColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnWorkingWithProfileID
+                Return Me.columnWorkingwithprofileid
             End Get
         End Property
 
-        Public ReadOnly Property ReferredByProfileIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property referredbyProfileIdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnReferredByProfileID
+                Return Me.columnreferredbyProfileId
             End Get
         End Property
 
@@ -138,9 +139,9 @@ Partial Public Class dsSalesOpportunity
             End Get
         End Property
 
-        Public ReadOnly Property ClosedDateColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property closedDateColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnClosedDate
+                Return Me.columnclosedDate
             End Get
         End Property
 
@@ -165,12 +166,6 @@ Partial Public Class dsSalesOpportunity
         Public ReadOnly Property SourceColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnSource
-            End Get
-        End Property
-
-        Public ReadOnly Property LostColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLost
             End Get
         End Property
 
@@ -204,27 +199,15 @@ Partial Public Class dsSalesOpportunity
             End Get
         End Property
 
-        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property DatechangedColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnDateChanged
+                Return Me.columnDatechanged
             End Get
         End Property
 
-        Public ReadOnly Property CreatedByColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property CreatedbyColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnCreatedBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastChangedByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastChangedBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastChangeDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastChangeDate
+                Return Me.columnCreatedby
             End Get
         End Property
 
@@ -252,6 +235,30 @@ Partial Public Class dsSalesOpportunity
             End Get
         End Property
 
+        Public ReadOnly Property LastChangedByColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastChangedBy
+            End Get
+        End Property
+
+        Public ReadOnly Property ActualRenewalAmountColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnActualRenewalAmount
+            End Get
+        End Property
+
+        Public ReadOnly Property LostColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLost
+            End Get
+        End Property
+
+        Public ReadOnly Property LastChangeDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastChangeDate
+            End Get
+        End Property
+
         Public ReadOnly Property PaymentTermsColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnPaymentTerms
@@ -273,12 +280,6 @@ Partial Public Class dsSalesOpportunity
         Public ReadOnly Property ProjectIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnProjectID
-            End Get
-        End Property
-
-        Public ReadOnly Property ActualRenewalAmountColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnActualRenewalAmount
             End Get
         End Property
 
@@ -306,6 +307,10 @@ Partial Public Class dsSalesOpportunity
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddSalesOpportunityRow(ByVal row As SalesOpportunityRow)
             Me.Rows.Add(row)
         End Sub
@@ -317,6 +322,10 @@ Partial Public Class dsSalesOpportunity
         Public Sub RemoveSalesOpportunityRow(ByVal row As SalesOpportunityRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindBySalesID(ByVal SalesID As Integer) As SalesOpportunityRow
+            Return CType(Me.Rows.Find(New Object() {SalesID}), SalesOpportunityRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As SalesOpportunityDataTable = CType(MyBase.Clone, SalesOpportunityDataTable)
@@ -330,8 +339,8 @@ Partial Public Class dsSalesOpportunity
 
         Friend Sub InitVars()
             Me.columnProfileID = MyBase.Columns("ProfileID")
-            Me.columnWorkingWithProfileID = MyBase.Columns("WorkingWithProfileID")
-            Me.columnReferredByProfileID = MyBase.Columns("ReferredByProfileID")
+            Me.columnWorkingwithprofileid = MyBase.Columns("Workingwithprofileid")
+            Me.columnreferredbyProfileId = MyBase.Columns("referredbyProfileId")
             Me.columnItemNum = MyBase.Columns("ItemNum")
             Me.columnProbability = MyBase.Columns("Probability")
             Me.columnEsitmatedClose = MyBase.Columns("EsitmatedClose")
@@ -339,30 +348,30 @@ Partial Public Class dsSalesOpportunity
             Me.columnDescr = MyBase.Columns("Descr")
             Me.columnAssignedTo = MyBase.Columns("AssignedTo")
             Me.columnClosed = MyBase.Columns("Closed")
-            Me.columnClosedDate = MyBase.Columns("ClosedDate")
+            Me.columnclosedDate = MyBase.Columns("closedDate")
             Me.columnExpired = MyBase.Columns("Expired")
             Me.columnExpireDate = MyBase.Columns("ExpireDate")
             Me.columnActualAmount = MyBase.Columns("ActualAmount")
             Me.columnSource = MyBase.Columns("Source")
-            Me.columnLost = MyBase.Columns("Lost")
             Me.columnLostDate = MyBase.Columns("LostDate")
             Me.columnLostReason = MyBase.Columns("LostReason")
             Me.columnStarted = MyBase.Columns("Started")
             Me.columnDateStarted = MyBase.Columns("DateStarted")
             Me.columnDateCreated = MyBase.Columns("DateCreated")
-            Me.columnDateChanged = MyBase.Columns("DateChanged")
-            Me.columnCreatedBy = MyBase.Columns("CreatedBy")
-            Me.columnLastChangedBy = MyBase.Columns("LastChangedBy")
-            Me.columnLastChangeDate = MyBase.Columns("LastChangeDate")
+            Me.columnDatechanged = MyBase.Columns("Datechanged")
+            Me.columnCreatedby = MyBase.Columns("Createdby")
             Me.columnInitialPayment = MyBase.Columns("InitialPayment")
             Me.columnProposalDescr = MyBase.Columns("ProposalDescr")
             Me.columnRenewalAmount = MyBase.Columns("RenewalAmount")
             Me.columnAgreementDescr = MyBase.Columns("AgreementDescr")
+            Me.columnLastChangedBy = MyBase.Columns("LastChangedBy")
+            Me.columnActualRenewalAmount = MyBase.Columns("ActualRenewalAmount")
+            Me.columnLost = MyBase.Columns("Lost")
+            Me.columnLastChangeDate = MyBase.Columns("LastChangeDate")
             Me.columnPaymentTerms = MyBase.Columns("PaymentTerms")
             Me.columnProposalURL = MyBase.Columns("ProposalURL")
             Me.columnAgreementURL = MyBase.Columns("AgreementURL")
             Me.columnProjectID = MyBase.Columns("ProjectID")
-            Me.columnActualRenewalAmount = MyBase.Columns("ActualRenewalAmount")
             Me.columnSalesID = MyBase.Columns("SalesID")
             Me.columnItemName = MyBase.Columns("ItemName")
         End Sub
@@ -370,10 +379,10 @@ Partial Public Class dsSalesOpportunity
         Private Sub InitClass()
             Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnProfileID)
-            Me.columnWorkingWithProfileID = New Global.System.Data.DataColumn("WorkingWithProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnWorkingWithProfileID)
-            Me.columnReferredByProfileID = New Global.System.Data.DataColumn("ReferredByProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnReferredByProfileID)
+            Me.columnWorkingwithprofileid = New Global.System.Data.DataColumn("Workingwithprofileid", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnWorkingwithprofileid)
+            Me.columnreferredbyProfileId = New Global.System.Data.DataColumn("referredbyProfileId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnreferredbyProfileId)
             Me.columnItemNum = New Global.System.Data.DataColumn("ItemNum", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnItemNum)
             Me.columnProbability = New Global.System.Data.DataColumn("Probability", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -388,8 +397,8 @@ Partial Public Class dsSalesOpportunity
             MyBase.Columns.Add(Me.columnAssignedTo)
             Me.columnClosed = New Global.System.Data.DataColumn("Closed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnClosed)
-            Me.columnClosedDate = New Global.System.Data.DataColumn("ClosedDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnClosedDate)
+            Me.columnclosedDate = New Global.System.Data.DataColumn("closedDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnclosedDate)
             Me.columnExpired = New Global.System.Data.DataColumn("Expired", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnExpired)
             Me.columnExpireDate = New Global.System.Data.DataColumn("ExpireDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
@@ -398,8 +407,6 @@ Partial Public Class dsSalesOpportunity
             MyBase.Columns.Add(Me.columnActualAmount)
             Me.columnSource = New Global.System.Data.DataColumn("Source", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSource)
-            Me.columnLost = New Global.System.Data.DataColumn("Lost", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnLost)
             Me.columnLostDate = New Global.System.Data.DataColumn("LostDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLostDate)
             Me.columnLostReason = New Global.System.Data.DataColumn("LostReason", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -410,14 +417,10 @@ Partial Public Class dsSalesOpportunity
             MyBase.Columns.Add(Me.columnDateStarted)
             Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateCreated)
-            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateChanged)
-            Me.columnCreatedBy = New Global.System.Data.DataColumn("CreatedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCreatedBy)
-            Me.columnLastChangedBy = New Global.System.Data.DataColumn("LastChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnLastChangedBy)
-            Me.columnLastChangeDate = New Global.System.Data.DataColumn("LastChangeDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnLastChangeDate)
+            Me.columnDatechanged = New Global.System.Data.DataColumn("Datechanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDatechanged)
+            Me.columnCreatedby = New Global.System.Data.DataColumn("Createdby", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCreatedby)
             Me.columnInitialPayment = New Global.System.Data.DataColumn("InitialPayment", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnInitialPayment)
             Me.columnProposalDescr = New Global.System.Data.DataColumn("ProposalDescr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -426,6 +429,14 @@ Partial Public Class dsSalesOpportunity
             MyBase.Columns.Add(Me.columnRenewalAmount)
             Me.columnAgreementDescr = New Global.System.Data.DataColumn("AgreementDescr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAgreementDescr)
+            Me.columnLastChangedBy = New Global.System.Data.DataColumn("LastChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastChangedBy)
+            Me.columnActualRenewalAmount = New Global.System.Data.DataColumn("ActualRenewalAmount", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnActualRenewalAmount)
+            Me.columnLost = New Global.System.Data.DataColumn("Lost", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLost)
+            Me.columnLastChangeDate = New Global.System.Data.DataColumn("LastChangeDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastChangeDate)
             Me.columnPaymentTerms = New Global.System.Data.DataColumn("PaymentTerms", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPaymentTerms)
             Me.columnProposalURL = New Global.System.Data.DataColumn("ProposalURL", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -434,15 +445,14 @@ Partial Public Class dsSalesOpportunity
             MyBase.Columns.Add(Me.columnAgreementURL)
             Me.columnProjectID = New Global.System.Data.DataColumn("ProjectID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnProjectID)
-            Me.columnActualRenewalAmount = New Global.System.Data.DataColumn("ActualRenewalAmount", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnActualRenewalAmount)
             Me.columnSalesID = New Global.System.Data.DataColumn("SalesID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSalesID)
             Me.columnItemName = New Global.System.Data.DataColumn("ItemName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnItemName)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnSalesID}, true))
             Me.columnProfileID.DefaultValue = CType(0,Integer)
-            Me.columnWorkingWithProfileID.DefaultValue = CType(0,Integer)
-            Me.columnReferredByProfileID.DefaultValue = CType(0,Integer)
+            Me.columnWorkingwithprofileid.DefaultValue = CType(0,Integer)
+            Me.columnreferredbyProfileId.DefaultValue = CType(0,Integer)
             Me.columnItemNum.DefaultValue = CType(0,Integer)
             Me.columnProbability.DefaultValue = ""
             Me.columnEstimatedAmount.DefaultValue = CType(0,Double)
@@ -452,25 +462,24 @@ Partial Public Class dsSalesOpportunity
             Me.columnExpired.DefaultValue = CType(false,Boolean)
             Me.columnActualAmount.DefaultValue = CType(0,Double)
             Me.columnSource.DefaultValue = ""
-            Me.columnLost.DefaultValue = CType(false,Boolean)
             Me.columnLostReason.DefaultValue = ""
             Me.columnStarted.DefaultValue = CType(false,Boolean)
-            Me.columnCreatedBy.DefaultValue = ""
-            Me.columnLastChangedBy.DefaultValue = ""
+            Me.columnCreatedby.DefaultValue = ""
             Me.columnInitialPayment.DefaultValue = CType(0,Double)
             Me.columnProposalDescr.DefaultValue = ""
             Me.columnRenewalAmount.DefaultValue = CType(0,Double)
             Me.columnAgreementDescr.DefaultValue = ""
+            Me.columnLastChangedBy.DefaultValue = ""
+            Me.columnActualRenewalAmount.DefaultValue = CType(0,Double)
+            Me.columnLost.DefaultValue = CType(false,Boolean)
             Me.columnPaymentTerms.DefaultValue = ""
             Me.columnProposalURL.DefaultValue = ""
             Me.columnAgreementURL.DefaultValue = ""
             Me.columnProjectID.DefaultValue = CType(0,Integer)
-            Me.columnActualRenewalAmount.DefaultValue = CType(0,Double)
             Me.columnSalesID.AutoIncrement = true
             Me.columnSalesID.AutoIncrementSeed = -1
             Me.columnSalesID.AutoIncrementStep = -1
             Me.columnSalesID.AllowDBNull = false
-            Me.columnSalesID.Unique = true
             Me.columnItemName.DefaultValue = ""
         End Sub
 
@@ -514,46 +523,46 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.ProfileIDColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property WorkingWithProfileID() As Integer
+        Public Property Workingwithprofileid() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableSalesOpportunity.WorkingWithProfileIDColumn), Integer)
+                    Return CType(Me(Me.tableSalesOpportunity.WorkingwithprofileidColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'WorkingWithProfileID' in table 'SalesOpportunity' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Workingwithprofileid' in table 'SalesOpportunity' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableSalesOpportunity.WorkingWithProfileIDColumn) = value
+                Me(Me.tableSalesOpportunity.WorkingwithprofileidColumn) = value
             End Set
         End Property
 
-        Public Function IsWorkingWithProfileIDNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.WorkingWithProfileIDColumn)
+        Public Function IsWorkingwithprofileidNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.WorkingwithprofileidColumn)
         End Function
 
-        Public Sub SetWorkingWithProfileIDNull()
-            Me(Me.tableSalesOpportunity.WorkingWithProfileIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetWorkingwithprofileidNull()
+            Me(Me.tableSalesOpportunity.WorkingwithprofileidColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property ReferredByProfileID() As Integer
+        Public Property referredbyProfileId() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableSalesOpportunity.ReferredByProfileIDColumn), Integer)
+                    Return CType(Me(Me.tableSalesOpportunity.referredbyProfileIdColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ReferredByProfileID' in table 'SalesOpportunity' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'referredbyProfileId' in table 'SalesOpportunity' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableSalesOpportunity.ReferredByProfileIDColumn) = value
+                Me(Me.tableSalesOpportunity.referredbyProfileIdColumn) = value
             End Set
         End Property
 
-        Public Function IsReferredByProfileIDNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.ReferredByProfileIDColumn)
+        Public Function IsreferredbyProfileIdNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.referredbyProfileIdColumn)
         End Function
 
-        Public Sub SetReferredByProfileIDNull()
-            Me(Me.tableSalesOpportunity.ReferredByProfileIDColumn) = Global.System.Convert.DBNull
+        Public Sub SetreferredbyProfileIdNull()
+            Me(Me.tableSalesOpportunity.referredbyProfileIdColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ItemNum() As Integer
@@ -703,25 +712,25 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.ClosedColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property ClosedDate() As Date
+        Public Property closedDate() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableSalesOpportunity.ClosedDateColumn), Date)
+                    Return CType(Me(Me.tableSalesOpportunity.closedDateColumn), Date)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedDate' in table 'SalesOpportunity' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'closedDate' in table 'SalesOpportunity' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableSalesOpportunity.ClosedDateColumn) = value
+                Me(Me.tableSalesOpportunity.closedDateColumn) = value
             End Set
         End Property
 
-        Public Function IsClosedDateNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.ClosedDateColumn)
+        Public Function IsclosedDateNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.closedDateColumn)
         End Function
 
-        Public Sub SetClosedDateNull()
-            Me(Me.tableSalesOpportunity.ClosedDateColumn) = Global.System.Convert.DBNull
+        Public Sub SetclosedDateNull()
+            Me(Me.tableSalesOpportunity.closedDateColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Expired() As Boolean
@@ -806,27 +815,6 @@ Partial Public Class dsSalesOpportunity
 
         Public Sub SetSourceNull()
             Me(Me.tableSalesOpportunity.SourceColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Lost() As Boolean
-            Get
-                Try
-                    Return CType(Me(Me.tableSalesOpportunity.LostColumn), Boolean)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Lost' in table 'SalesOpportunity' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableSalesOpportunity.LostColumn) = value
-            End Set
-        End Property
-
-        Public Function IsLostNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.LostColumn)
-        End Function
-
-        Public Sub SetLostNull()
-            Me(Me.tableSalesOpportunity.LostColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property LostDate() As Date
@@ -934,88 +922,46 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.DateCreatedColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property DateChanged() As Date
+        Public Property Datechanged() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableSalesOpportunity.DateChangedColumn), Date)
+                    Return CType(Me(Me.tableSalesOpportunity.DatechangedColumn), Date)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'SalesOpportunity' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Datechanged' in table 'SalesOpportunity' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableSalesOpportunity.DateChangedColumn) = value
+                Me(Me.tableSalesOpportunity.DatechangedColumn) = value
             End Set
         End Property
 
-        Public Function IsDateChangedNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.DateChangedColumn)
+        Public Function IsDatechangedNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.DatechangedColumn)
         End Function
 
-        Public Sub SetDateChangedNull()
-            Me(Me.tableSalesOpportunity.DateChangedColumn) = Global.System.Convert.DBNull
+        Public Sub SetDatechangedNull()
+            Me(Me.tableSalesOpportunity.DatechangedColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property CreatedBy() As String
+        Public Property Createdby() As String
             Get
                 Try
-                    Return CType(Me(Me.tableSalesOpportunity.CreatedByColumn), String)
+                    Return CType(Me(Me.tableSalesOpportunity.CreatedbyColumn), String)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'CreatedBy' in table 'SalesOpportunity' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Createdby' in table 'SalesOpportunity' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableSalesOpportunity.CreatedByColumn) = value
+                Me(Me.tableSalesOpportunity.CreatedbyColumn) = value
             End Set
         End Property
 
-        Public Function IsCreatedByNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.CreatedByColumn)
+        Public Function IsCreatedbyNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.CreatedbyColumn)
         End Function
 
-        Public Sub SetCreatedByNull()
-            Me(Me.tableSalesOpportunity.CreatedByColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property LastChangedBy() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableSalesOpportunity.LastChangedByColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'LastChangedBy' in table 'SalesOpportunity' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableSalesOpportunity.LastChangedByColumn) = value
-            End Set
-        End Property
-
-        Public Function IsLastChangedByNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.LastChangedByColumn)
-        End Function
-
-        Public Sub SetLastChangedByNull()
-            Me(Me.tableSalesOpportunity.LastChangedByColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property LastChangeDate() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableSalesOpportunity.LastChangeDateColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'LastChangeDate' in table 'SalesOpportunity' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableSalesOpportunity.LastChangeDateColumn) = value
-            End Set
-        End Property
-
-        Public Function IsLastChangeDateNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.LastChangeDateColumn)
-        End Function
-
-        Public Sub SetLastChangeDateNull()
-            Me(Me.tableSalesOpportunity.LastChangeDateColumn) = Global.System.Convert.DBNull
+        Public Sub SetCreatedbyNull()
+            Me(Me.tableSalesOpportunity.CreatedbyColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property InitialPayment() As Double
@@ -1102,6 +1048,90 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.AgreementDescrColumn) = Global.System.Convert.DBNull
         End Sub
 
+        Public Property LastChangedBy() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableSalesOpportunity.LastChangedByColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'LastChangedBy' in table 'SalesOpportunity' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableSalesOpportunity.LastChangedByColumn) = value
+            End Set
+        End Property
+
+        Public Function IsLastChangedByNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.LastChangedByColumn)
+        End Function
+
+        Public Sub SetLastChangedByNull()
+            Me(Me.tableSalesOpportunity.LastChangedByColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ActualRenewalAmount() As Double
+            Get
+                Try
+                    Return CType(Me(Me.tableSalesOpportunity.ActualRenewalAmountColumn), Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ActualRenewalAmount' in table 'SalesOpportunity' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableSalesOpportunity.ActualRenewalAmountColumn) = value
+            End Set
+        End Property
+
+        Public Function IsActualRenewalAmountNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.ActualRenewalAmountColumn)
+        End Function
+
+        Public Sub SetActualRenewalAmountNull()
+            Me(Me.tableSalesOpportunity.ActualRenewalAmountColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Lost() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableSalesOpportunity.LostColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Lost' in table 'SalesOpportunity' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableSalesOpportunity.LostColumn) = value
+            End Set
+        End Property
+
+        Public Function IsLostNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.LostColumn)
+        End Function
+
+        Public Sub SetLostNull()
+            Me(Me.tableSalesOpportunity.LostColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property LastChangeDate() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableSalesOpportunity.LastChangeDateColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'LastChangeDate' in table 'SalesOpportunity' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableSalesOpportunity.LastChangeDateColumn) = value
+            End Set
+        End Property
+
+        Public Function IsLastChangeDateNull() As Boolean
+            Return Me.IsNull(Me.tableSalesOpportunity.LastChangeDateColumn)
+        End Function
+
+        Public Sub SetLastChangeDateNull()
+            Me(Me.tableSalesOpportunity.LastChangeDateColumn) = Global.System.Convert.DBNull
+        End Sub
+
         Public Property PaymentTerms() As String
             Get
                 Try
@@ -1184,27 +1214,6 @@ Partial Public Class dsSalesOpportunity
 
         Public Sub SetProjectIDNull()
             Me(Me.tableSalesOpportunity.ProjectIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ActualRenewalAmount() As Double
-            Get
-                Try
-                    Return CType(Me(Me.tableSalesOpportunity.ActualRenewalAmountColumn), Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ActualRenewalAmount' in table 'SalesOpportunity' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableSalesOpportunity.ActualRenewalAmountColumn) = value
-            End Set
-        End Property
-
-        Public Function IsActualRenewalAmountNull() As Boolean
-            Return Me.IsNull(Me.tableSalesOpportunity.ActualRenewalAmountColumn)
-        End Function
-
-        Public Sub SetActualRenewalAmountNull()
-            Me(Me.tableSalesOpportunity.ActualRenewalAmountColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property SalesID() As Integer

@@ -33,10 +33,19 @@ Partial Public Class dsTasks
     End Function
 
     Partial Public Class TasksDataTable
-        Inherits Global.System.Data.TypedTableBase(Of TasksRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
-        Private columnDescr As Global.System.Data.DataColumn
+        Private columnProfileID As Global.System.Data.DataColumn
+        Private columnDateStarted As Global.System.Data.DataColumn
+        Private columnDateChanged As Global.System.Data.DataColumn
+        Private columnChangedBy As Global.System.Data.DataColumn
+        Private columnDateDue As Global.System.Data.DataColumn
+        Private columnClosed As Global.System.Data.DataColumn
+        Private columnDateClosed As Global.System.Data.DataColumn
+        Private columnClosedBy As Global.System.Data.DataColumn
         Private columnUserNum As Global.System.Data.DataColumn
+        Private columnDescr As Global.System.Data.DataColumn
         Private columnPriority As Global.System.Data.DataColumn
         Private columnMustConfirm As Global.System.Data.DataColumn
         Private columnConfirmed As Global.System.Data.DataColumn
@@ -44,20 +53,12 @@ Partial Public Class dsTasks
         Private columnConfirmedBy As Global.System.Data.DataColumn
         Private columnTaskType As Global.System.Data.DataColumn
         Private columnDateCreated As Global.System.Data.DataColumn
-        Private columnDateChanged As Global.System.Data.DataColumn
-        Private columnChangedBy As Global.System.Data.DataColumn
-        Private columnDateDue As Global.System.Data.DataColumn
         Private columnReminderFlag As Global.System.Data.DataColumn
         Private columnReminder As Global.System.Data.DataColumn
         Private columnStarted As Global.System.Data.DataColumn
-        Private columnDateStarted As Global.System.Data.DataColumn
         Private columnStartedBy As Global.System.Data.DataColumn
-        Private columnClosed As Global.System.Data.DataColumn
-        Private columnDateClosed As Global.System.Data.DataColumn
-        Private columnClosedBy As Global.System.Data.DataColumn
         Private columnGlobalTask As Global.System.Data.DataColumn
         Private columnContactID As Global.System.Data.DataColumn
-        Private columnProfileID As Global.System.Data.DataColumn
         Private columnNotes As Global.System.Data.DataColumn
         Private columnProjectID As Global.System.Data.DataColumn
         Private columnHours As Global.System.Data.DataColumn
@@ -70,18 +71,14 @@ Partial Public Class dsTasks
         Private columnActual As Global.System.Data.DataColumn
         Private columnCreateContactOnClose As Global.System.Data.DataColumn
         Private columnPublicNotes As Global.System.Data.DataColumn
-        Private columnParentTaskID As Global.System.Data.DataColumn
-        Private columnPercentComplete As Global.System.Data.DataColumn
         Private columnURL As Global.System.Data.DataColumn
+        Private columnParentTaskID As Global.System.Data.DataColumn
         Private columnOriginalDateDue As Global.System.Data.DataColumn
         Private columnEstimatedStartDate As Global.System.Data.DataColumn
         Private columnDaysDueFromParentTaskClosed As Global.System.Data.DataColumn
         Private columnMilestone As Global.System.Data.DataColumn
         Private columnFirstResponse As Global.System.Data.DataColumn
         Private columnInitialRequest As Global.System.Data.DataColumn
-        Private columnClosedSurveyResponse As Global.System.Data.DataColumn
-        Private columnClosedSurveyResponseDate As Global.System.Data.DataColumn
-        Private columnSalesID As Global.System.Data.DataColumn
         Private columnTaskIsError As Global.System.Data.DataColumn
         Private columnPhoneCall As Global.System.Data.DataColumn
         Private columnDidNotRespond As Global.System.Data.DataColumn
@@ -89,6 +86,10 @@ Partial Public Class dsTasks
         Private columnHowTo As Global.System.Data.DataColumn
         Private columnTechnical As Global.System.Data.DataColumn
         Private columnContactProfileID As Global.System.Data.DataColumn
+        Private columnPercentComplete As Global.System.Data.DataColumn
+        Private columnClosedSurveyResponse As Global.System.Data.DataColumn
+        Private columnClosedSurveyResponseDate As Global.System.Data.DataColumn
+        Private columnSalesID As Global.System.Data.DataColumn
         Private columnImpact As Global.System.Data.DataColumn
         Private columnSeverity As Global.System.Data.DataColumn
         Private columnLevelOfEffort As Global.System.Data.DataColumn
@@ -111,15 +112,63 @@ Partial Public Class dsTasks
             Me.InitClass()
         End Sub
 
-        Public ReadOnly Property DescrColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnDescr
+                Return Me.columnProfileID
+            End Get
+        End Property
+
+        Public ReadOnly Property DateStartedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateStarted
+            End Get
+        End Property
+
+        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateChanged
+            End Get
+        End Property
+
+        Public ReadOnly Property ChangedByColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChangedBy
+            End Get
+        End Property
+
+        Public ReadOnly Property DateDueColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateDue
+            End Get
+        End Property
+
+        Public ReadOnly Property ClosedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClosed
+            End Get
+        End Property
+
+        Public ReadOnly Property DateClosedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDateClosed
+            End Get
+        End Property
+
+        Public ReadOnly Property ClosedByColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClosedBy
             End Get
         End Property
 
         Public ReadOnly Property UserNumColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnUserNum
+            End Get
+        End Property
+
+        Public ReadOnly Property DescrColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDescr
             End Get
         End Property
 
@@ -165,24 +214,6 @@ Partial Public Class dsTasks
             End Get
         End Property
 
-        Public ReadOnly Property DateChangedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateChanged
-            End Get
-        End Property
-
-        Public ReadOnly Property ChangedByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnChangedBy
-            End Get
-        End Property
-
-        Public ReadOnly Property DateDueColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateDue
-            End Get
-        End Property
-
         Public ReadOnly Property ReminderFlagColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnReminderFlag
@@ -201,33 +232,9 @@ Partial Public Class dsTasks
             End Get
         End Property
 
-        Public ReadOnly Property DateStartedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateStarted
-            End Get
-        End Property
-
         Public ReadOnly Property StartedByColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnStartedBy
-            End Get
-        End Property
-
-        Public ReadOnly Property ClosedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnClosed
-            End Get
-        End Property
-
-        Public ReadOnly Property DateClosedColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDateClosed
-            End Get
-        End Property
-
-        Public ReadOnly Property ClosedByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnClosedBy
             End Get
         End Property
 
@@ -240,12 +247,6 @@ Partial Public Class dsTasks
         Public ReadOnly Property ContactIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnContactID
-            End Get
-        End Property
-
-        Public ReadOnly Property ProfileIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnProfileID
             End Get
         End Property
 
@@ -321,21 +322,15 @@ Partial Public Class dsTasks
             End Get
         End Property
 
-        Public ReadOnly Property ParentTaskIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnParentTaskID
-            End Get
-        End Property
-
-        Public ReadOnly Property PercentCompleteColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPercentComplete
-            End Get
-        End Property
-
         Public ReadOnly Property URLColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnURL
+            End Get
+        End Property
+
+        Public ReadOnly Property ParentTaskIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnParentTaskID
             End Get
         End Property
 
@@ -372,24 +367,6 @@ Partial Public Class dsTasks
         Public ReadOnly Property InitialRequestColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnInitialRequest
-            End Get
-        End Property
-
-        Public ReadOnly Property ClosedSurveyResponseColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnClosedSurveyResponse
-            End Get
-        End Property
-
-        Public ReadOnly Property ClosedSurveyResponseDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnClosedSurveyResponseDate
-            End Get
-        End Property
-
-        Public ReadOnly Property SalesIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnSalesID
             End Get
         End Property
 
@@ -432,6 +409,30 @@ Partial Public Class dsTasks
         Public ReadOnly Property ContactProfileIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnContactProfileID
+            End Get
+        End Property
+
+        Public ReadOnly Property PercentCompleteColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPercentComplete
+            End Get
+        End Property
+
+        Public ReadOnly Property ClosedSurveyResponseColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClosedSurveyResponse
+            End Get
+        End Property
+
+        Public ReadOnly Property ClosedSurveyResponseDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClosedSurveyResponseDate
+            End Get
+        End Property
+
+        Public ReadOnly Property SalesIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSalesID
             End Get
         End Property
 
@@ -537,6 +538,10 @@ Partial Public Class dsTasks
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddTasksRow(ByVal row As TasksRow)
             Me.Rows.Add(row)
         End Sub
@@ -549,6 +554,10 @@ Partial Public Class dsTasks
             Me.Rows.Remove(row)
         End Sub
 
+        Public Function FindByTaskId(ByVal TaskId As Integer) As TasksRow
+            Return CType(Me.Rows.Find(New Object() {TaskId}), TasksRow)
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As TasksDataTable = CType(MyBase.Clone, TasksDataTable)
             cln.InitVars()
@@ -560,8 +569,16 @@ Partial Public Class dsTasks
         End Function
 
         Friend Sub InitVars()
-            Me.columnDescr = MyBase.Columns("Descr")
+            Me.columnProfileID = MyBase.Columns("ProfileID")
+            Me.columnDateStarted = MyBase.Columns("DateStarted")
+            Me.columnDateChanged = MyBase.Columns("DateChanged")
+            Me.columnChangedBy = MyBase.Columns("ChangedBy")
+            Me.columnDateDue = MyBase.Columns("DateDue")
+            Me.columnClosed = MyBase.Columns("Closed")
+            Me.columnDateClosed = MyBase.Columns("DateClosed")
+            Me.columnClosedBy = MyBase.Columns("ClosedBy")
             Me.columnUserNum = MyBase.Columns("UserNum")
+            Me.columnDescr = MyBase.Columns("Descr")
             Me.columnPriority = MyBase.Columns("Priority")
             Me.columnMustConfirm = MyBase.Columns("MustConfirm")
             Me.columnConfirmed = MyBase.Columns("Confirmed")
@@ -569,20 +586,12 @@ Partial Public Class dsTasks
             Me.columnConfirmedBy = MyBase.Columns("ConfirmedBy")
             Me.columnTaskType = MyBase.Columns("TaskType")
             Me.columnDateCreated = MyBase.Columns("DateCreated")
-            Me.columnDateChanged = MyBase.Columns("DateChanged")
-            Me.columnChangedBy = MyBase.Columns("ChangedBy")
-            Me.columnDateDue = MyBase.Columns("DateDue")
             Me.columnReminderFlag = MyBase.Columns("ReminderFlag")
             Me.columnReminder = MyBase.Columns("Reminder")
             Me.columnStarted = MyBase.Columns("Started")
-            Me.columnDateStarted = MyBase.Columns("DateStarted")
             Me.columnStartedBy = MyBase.Columns("StartedBy")
-            Me.columnClosed = MyBase.Columns("Closed")
-            Me.columnDateClosed = MyBase.Columns("DateClosed")
-            Me.columnClosedBy = MyBase.Columns("ClosedBy")
             Me.columnGlobalTask = MyBase.Columns("GlobalTask")
             Me.columnContactID = MyBase.Columns("ContactID")
-            Me.columnProfileID = MyBase.Columns("ProfileID")
             Me.columnNotes = MyBase.Columns("Notes")
             Me.columnProjectID = MyBase.Columns("ProjectID")
             Me.columnHours = MyBase.Columns("Hours")
@@ -595,18 +604,14 @@ Partial Public Class dsTasks
             Me.columnActual = MyBase.Columns("Actual")
             Me.columnCreateContactOnClose = MyBase.Columns("CreateContactOnClose")
             Me.columnPublicNotes = MyBase.Columns("PublicNotes")
-            Me.columnParentTaskID = MyBase.Columns("ParentTaskID")
-            Me.columnPercentComplete = MyBase.Columns("PercentComplete")
             Me.columnURL = MyBase.Columns("URL")
+            Me.columnParentTaskID = MyBase.Columns("ParentTaskID")
             Me.columnOriginalDateDue = MyBase.Columns("OriginalDateDue")
             Me.columnEstimatedStartDate = MyBase.Columns("EstimatedStartDate")
             Me.columnDaysDueFromParentTaskClosed = MyBase.Columns("DaysDueFromParentTaskClosed")
             Me.columnMilestone = MyBase.Columns("Milestone")
             Me.columnFirstResponse = MyBase.Columns("FirstResponse")
             Me.columnInitialRequest = MyBase.Columns("InitialRequest")
-            Me.columnClosedSurveyResponse = MyBase.Columns("ClosedSurveyResponse")
-            Me.columnClosedSurveyResponseDate = MyBase.Columns("ClosedSurveyResponseDate")
-            Me.columnSalesID = MyBase.Columns("SalesID")
             Me.columnTaskIsError = MyBase.Columns("TaskIsError")
             Me.columnPhoneCall = MyBase.Columns("PhoneCall")
             Me.columnDidNotRespond = MyBase.Columns("DidNotRespond")
@@ -614,6 +619,10 @@ Partial Public Class dsTasks
             Me.columnHowTo = MyBase.Columns("HowTo")
             Me.columnTechnical = MyBase.Columns("Technical")
             Me.columnContactProfileID = MyBase.Columns("ContactProfileID")
+            Me.columnPercentComplete = MyBase.Columns("PercentComplete")
+            Me.columnClosedSurveyResponse = MyBase.Columns("ClosedSurveyResponse")
+            Me.columnClosedSurveyResponseDate = MyBase.Columns("ClosedSurveyResponseDate")
+            Me.columnSalesID = MyBase.Columns("SalesID")
             Me.columnImpact = MyBase.Columns("Impact")
             Me.columnSeverity = MyBase.Columns("Severity")
             Me.columnLevelOfEffort = MyBase.Columns("LevelOfEffort")
@@ -632,10 +641,26 @@ Partial Public Class dsTasks
         End Sub
 
         Private Sub InitClass()
-            Me.columnDescr = New Global.System.Data.DataColumn("Descr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDescr)
+            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProfileID)
+            Me.columnDateStarted = New Global.System.Data.DataColumn("DateStarted", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateStarted)
+            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateChanged)
+            Me.columnChangedBy = New Global.System.Data.DataColumn("ChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnChangedBy)
+            Me.columnDateDue = New Global.System.Data.DataColumn("DateDue", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateDue)
+            Me.columnClosed = New Global.System.Data.DataColumn("Closed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClosed)
+            Me.columnDateClosed = New Global.System.Data.DataColumn("DateClosed", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateClosed)
+            Me.columnClosedBy = New Global.System.Data.DataColumn("ClosedBy", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClosedBy)
             Me.columnUserNum = New Global.System.Data.DataColumn("UserNum", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnUserNum)
+            Me.columnDescr = New Global.System.Data.DataColumn("Descr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDescr)
             Me.columnPriority = New Global.System.Data.DataColumn("Priority", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPriority)
             Me.columnMustConfirm = New Global.System.Data.DataColumn("MustConfirm", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
@@ -650,34 +675,18 @@ Partial Public Class dsTasks
             MyBase.Columns.Add(Me.columnTaskType)
             Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateCreated)
-            Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateChanged)
-            Me.columnChangedBy = New Global.System.Data.DataColumn("ChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnChangedBy)
-            Me.columnDateDue = New Global.System.Data.DataColumn("DateDue", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateDue)
             Me.columnReminderFlag = New Global.System.Data.DataColumn("ReminderFlag", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnReminderFlag)
             Me.columnReminder = New Global.System.Data.DataColumn("Reminder", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnReminder)
             Me.columnStarted = New Global.System.Data.DataColumn("Started", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStarted)
-            Me.columnDateStarted = New Global.System.Data.DataColumn("DateStarted", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateStarted)
             Me.columnStartedBy = New Global.System.Data.DataColumn("StartedBy", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStartedBy)
-            Me.columnClosed = New Global.System.Data.DataColumn("Closed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnClosed)
-            Me.columnDateClosed = New Global.System.Data.DataColumn("DateClosed", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDateClosed)
-            Me.columnClosedBy = New Global.System.Data.DataColumn("ClosedBy", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnClosedBy)
             Me.columnGlobalTask = New Global.System.Data.DataColumn("GlobalTask", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnGlobalTask)
             Me.columnContactID = New Global.System.Data.DataColumn("ContactID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContactID)
-            Me.columnProfileID = New Global.System.Data.DataColumn("ProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnProfileID)
             Me.columnNotes = New Global.System.Data.DataColumn("Notes", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNotes)
             Me.columnProjectID = New Global.System.Data.DataColumn("ProjectID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
@@ -702,12 +711,10 @@ Partial Public Class dsTasks
             MyBase.Columns.Add(Me.columnCreateContactOnClose)
             Me.columnPublicNotes = New Global.System.Data.DataColumn("PublicNotes", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPublicNotes)
-            Me.columnParentTaskID = New Global.System.Data.DataColumn("ParentTaskID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnParentTaskID)
-            Me.columnPercentComplete = New Global.System.Data.DataColumn("PercentComplete", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPercentComplete)
             Me.columnURL = New Global.System.Data.DataColumn("URL", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnURL)
+            Me.columnParentTaskID = New Global.System.Data.DataColumn("ParentTaskID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnParentTaskID)
             Me.columnOriginalDateDue = New Global.System.Data.DataColumn("OriginalDateDue", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnOriginalDateDue)
             Me.columnEstimatedStartDate = New Global.System.Data.DataColumn("EstimatedStartDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
@@ -720,12 +727,6 @@ Partial Public Class dsTasks
             MyBase.Columns.Add(Me.columnFirstResponse)
             Me.columnInitialRequest = New Global.System.Data.DataColumn("InitialRequest", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnInitialRequest)
-            Me.columnClosedSurveyResponse = New Global.System.Data.DataColumn("ClosedSurveyResponse", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnClosedSurveyResponse)
-            Me.columnClosedSurveyResponseDate = New Global.System.Data.DataColumn("ClosedSurveyResponseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnClosedSurveyResponseDate)
-            Me.columnSalesID = New Global.System.Data.DataColumn("SalesID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnSalesID)
             Me.columnTaskIsError = New Global.System.Data.DataColumn("TaskIsError", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTaskIsError)
             Me.columnPhoneCall = New Global.System.Data.DataColumn("PhoneCall", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
@@ -740,6 +741,14 @@ Partial Public Class dsTasks
             MyBase.Columns.Add(Me.columnTechnical)
             Me.columnContactProfileID = New Global.System.Data.DataColumn("ContactProfileID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContactProfileID)
+            Me.columnPercentComplete = New Global.System.Data.DataColumn("PercentComplete", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPercentComplete)
+            Me.columnClosedSurveyResponse = New Global.System.Data.DataColumn("ClosedSurveyResponse", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClosedSurveyResponse)
+            Me.columnClosedSurveyResponseDate = New Global.System.Data.DataColumn("ClosedSurveyResponseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClosedSurveyResponseDate)
+            Me.columnSalesID = New Global.System.Data.DataColumn("SalesID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSalesID)
             Me.columnImpact = New Global.System.Data.DataColumn("Impact", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnImpact)
             Me.columnSeverity = New Global.System.Data.DataColumn("Severity", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -770,22 +779,23 @@ Partial Public Class dsTasks
             MyBase.Columns.Add(Me.columnTaskId)
             Me.columnUserName = New Global.System.Data.DataColumn("UserName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnUserName)
-            Me.columnDescr.DefaultValue = ""
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnTaskId}, true))
+            Me.columnProfileID.DefaultValue = CType(0,Integer)
+            Me.columnChangedBy.DefaultValue = ""
+            Me.columnClosed.DefaultValue = CType(false,Boolean)
+            Me.columnClosedBy.DefaultValue = CType(0,Integer)
             Me.columnUserNum.DefaultValue = CType(0,Integer)
+            Me.columnDescr.DefaultValue = ""
             Me.columnPriority.DefaultValue = ""
             Me.columnMustConfirm.DefaultValue = CType(false,Boolean)
             Me.columnConfirmed.DefaultValue = CType(false,Boolean)
             Me.columnConfirmedBy.DefaultValue = CType(0,Integer)
             Me.columnTaskType.DefaultValue = ""
-            Me.columnChangedBy.DefaultValue = ""
             Me.columnReminderFlag.DefaultValue = CType(false,Boolean)
             Me.columnStarted.DefaultValue = CType(false,Boolean)
             Me.columnStartedBy.DefaultValue = CType(0,Integer)
-            Me.columnClosed.DefaultValue = CType(false,Boolean)
-            Me.columnClosedBy.DefaultValue = CType(0,Integer)
             Me.columnGlobalTask.DefaultValue = CType(0,Integer)
             Me.columnContactID.DefaultValue = CType(0,Integer)
-            Me.columnProfileID.DefaultValue = CType(0,Integer)
             Me.columnNotes.DefaultValue = ""
             Me.columnProjectID.DefaultValue = CType(0,Integer)
             Me.columnHours.DefaultValue = CType(0,Double)
@@ -797,13 +807,10 @@ Partial Public Class dsTasks
             Me.columnActual.DefaultValue = CType(0,Double)
             Me.columnCreateContactOnClose.DefaultValue = CType(false,Boolean)
             Me.columnPublicNotes.DefaultValue = ""
-            Me.columnParentTaskID.DefaultValue = CType(0,Integer)
-            Me.columnPercentComplete.DefaultValue = CType(0,Integer)
             Me.columnURL.DefaultValue = ""
+            Me.columnParentTaskID.DefaultValue = CType(0,Integer)
             Me.columnDaysDueFromParentTaskClosed.DefaultValue = CType(0,Integer)
             Me.columnMilestone.DefaultValue = CType(false,Boolean)
-            Me.columnClosedSurveyResponse.DefaultValue = CType(0,Integer)
-            Me.columnSalesID.DefaultValue = CType(0,Integer)
             Me.columnTaskIsError.DefaultValue = CType(false,Boolean)
             Me.columnPhoneCall.DefaultValue = CType(false,Boolean)
             Me.columnDidNotRespond.DefaultValue = CType(false,Boolean)
@@ -811,6 +818,9 @@ Partial Public Class dsTasks
             Me.columnHowTo.DefaultValue = CType(false,Boolean)
             Me.columnTechnical.DefaultValue = CType(false,Boolean)
             Me.columnContactProfileID.DefaultValue = CType(0,Integer)
+            Me.columnPercentComplete.DefaultValue = CType(0,Integer)
+            Me.columnClosedSurveyResponse.DefaultValue = CType(0,Integer)
+            Me.columnSalesID.DefaultValue = CType(0,Integer)
             Me.columnImpact.DefaultValue = ""
             Me.columnSeverity.DefaultValue = ""
             Me.columnLevelOfEffort.DefaultValue = ""
@@ -828,7 +838,6 @@ Partial Public Class dsTasks
             Me.columnTaskId.AutoIncrementSeed = -1
             Me.columnTaskId.AutoIncrementStep = -1
             Me.columnTaskId.AllowDBNull = false
-            Me.columnTaskId.Unique = true
             Me.columnUserName.DefaultValue = ""
         End Sub
 
@@ -851,25 +860,172 @@ Partial Public Class dsTasks
             Me.tableTasks = CType(Me.Table, TasksDataTable)
         End Sub
 
-        Public Property Descr() As String
+        Public Property ProfileID() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableTasks.DescrColumn), String)
+                    Return CType(Me(Me.tableTasks.ProfileIDColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Descr' in table 'Tasks' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'Tasks' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableTasks.DescrColumn) = value
+                Me(Me.tableTasks.ProfileIDColumn) = value
             End Set
         End Property
 
-        Public Function IsDescrNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.DescrColumn)
+        Public Function IsProfileIDNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ProfileIDColumn)
         End Function
 
-        Public Sub SetDescrNull()
-            Me(Me.tableTasks.DescrColumn) = Global.System.Convert.DBNull
+        Public Sub SetProfileIDNull()
+            Me(Me.tableTasks.ProfileIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateStarted() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.DateStartedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateStarted' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.DateStartedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateStartedNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.DateStartedColumn)
+        End Function
+
+        Public Sub SetDateStartedNull()
+            Me(Me.tableTasks.DateStartedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateChanged() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.DateChangedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.DateChangedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateChangedNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.DateChangedColumn)
+        End Function
+
+        Public Sub SetDateChangedNull()
+            Me(Me.tableTasks.DateChangedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ChangedBy() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.ChangedByColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ChangedBy' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.ChangedByColumn) = value
+            End Set
+        End Property
+
+        Public Function IsChangedByNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ChangedByColumn)
+        End Function
+
+        Public Sub SetChangedByNull()
+            Me(Me.tableTasks.ChangedByColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateDue() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.DateDueColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateDue' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.DateDueColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateDueNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.DateDueColumn)
+        End Function
+
+        Public Sub SetDateDueNull()
+            Me(Me.tableTasks.DateDueColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Closed() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.ClosedColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Closed' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.ClosedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsClosedNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ClosedColumn)
+        End Function
+
+        Public Sub SetClosedNull()
+            Me(Me.tableTasks.ClosedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property DateClosed() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.DateClosedColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateClosed' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.DateClosedColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDateClosedNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.DateClosedColumn)
+        End Function
+
+        Public Sub SetDateClosedNull()
+            Me(Me.tableTasks.DateClosedColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ClosedBy() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.ClosedByColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedBy' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.ClosedByColumn) = value
+            End Set
+        End Property
+
+        Public Function IsClosedByNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ClosedByColumn)
+        End Function
+
+        Public Sub SetClosedByNull()
+            Me(Me.tableTasks.ClosedByColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property UserNum() As Integer
@@ -891,6 +1047,27 @@ Partial Public Class dsTasks
 
         Public Sub SetUserNumNull()
             Me(Me.tableTasks.UserNumColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Descr() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.DescrColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Descr' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.DescrColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDescrNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.DescrColumn)
+        End Function
+
+        Public Sub SetDescrNull()
+            Me(Me.tableTasks.DescrColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Priority() As String
@@ -1040,69 +1217,6 @@ Partial Public Class dsTasks
             Me(Me.tableTasks.DateCreatedColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property DateChanged() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.DateChangedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateChanged' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.DateChangedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateChangedNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.DateChangedColumn)
-        End Function
-
-        Public Sub SetDateChangedNull()
-            Me(Me.tableTasks.DateChangedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ChangedBy() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ChangedByColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ChangedBy' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ChangedByColumn) = value
-            End Set
-        End Property
-
-        Public Function IsChangedByNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ChangedByColumn)
-        End Function
-
-        Public Sub SetChangedByNull()
-            Me(Me.tableTasks.ChangedByColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property DateDue() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.DateDueColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateDue' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.DateDueColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateDueNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.DateDueColumn)
-        End Function
-
-        Public Sub SetDateDueNull()
-            Me(Me.tableTasks.DateDueColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property ReminderFlag() As Boolean
             Get
                 Try
@@ -1166,27 +1280,6 @@ Partial Public Class dsTasks
             Me(Me.tableTasks.StartedColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property DateStarted() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.DateStartedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateStarted' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.DateStartedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateStartedNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.DateStartedColumn)
-        End Function
-
-        Public Sub SetDateStartedNull()
-            Me(Me.tableTasks.DateStartedColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property StartedBy() As Integer
             Get
                 Try
@@ -1206,69 +1299,6 @@ Partial Public Class dsTasks
 
         Public Sub SetStartedByNull()
             Me(Me.tableTasks.StartedByColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Closed() As Boolean
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ClosedColumn), Boolean)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Closed' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ClosedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsClosedNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ClosedColumn)
-        End Function
-
-        Public Sub SetClosedNull()
-            Me(Me.tableTasks.ClosedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property DateClosed() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.DateClosedColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'DateClosed' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.DateClosedColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDateClosedNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.DateClosedColumn)
-        End Function
-
-        Public Sub SetDateClosedNull()
-            Me(Me.tableTasks.DateClosedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ClosedBy() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ClosedByColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedBy' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ClosedByColumn) = value
-            End Set
-        End Property
-
-        Public Function IsClosedByNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ClosedByColumn)
-        End Function
-
-        Public Sub SetClosedByNull()
-            Me(Me.tableTasks.ClosedByColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property GlobalTask() As Integer
@@ -1311,27 +1341,6 @@ Partial Public Class dsTasks
 
         Public Sub SetContactIDNull()
             Me(Me.tableTasks.ContactIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ProfileID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ProfileIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ProfileID' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ProfileIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsProfileIDNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ProfileIDColumn)
-        End Function
-
-        Public Sub SetProfileIDNull()
-            Me(Me.tableTasks.ProfileIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Notes() As String
@@ -1586,48 +1595,6 @@ Partial Public Class dsTasks
             Me(Me.tableTasks.PublicNotesColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property ParentTaskID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ParentTaskIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ParentTaskID' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ParentTaskIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsParentTaskIDNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ParentTaskIDColumn)
-        End Function
-
-        Public Sub SetParentTaskIDNull()
-            Me(Me.tableTasks.ParentTaskIDColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property PercentComplete() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.PercentCompleteColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'PercentComplete' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.PercentCompleteColumn) = value
-            End Set
-        End Property
-
-        Public Function IsPercentCompleteNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.PercentCompleteColumn)
-        End Function
-
-        Public Sub SetPercentCompleteNull()
-            Me(Me.tableTasks.PercentCompleteColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property URL() As String
             Get
                 Try
@@ -1647,6 +1614,27 @@ Partial Public Class dsTasks
 
         Public Sub SetURLNull()
             Me(Me.tableTasks.URLColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ParentTaskID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.ParentTaskIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ParentTaskID' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.ParentTaskIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsParentTaskIDNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ParentTaskIDColumn)
+        End Function
+
+        Public Sub SetParentTaskIDNull()
+            Me(Me.tableTasks.ParentTaskIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property OriginalDateDue() As Date
@@ -1773,69 +1761,6 @@ Partial Public Class dsTasks
 
         Public Sub SetInitialRequestNull()
             Me(Me.tableTasks.InitialRequestColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ClosedSurveyResponse() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ClosedSurveyResponseColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedSurveyResponse' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ClosedSurveyResponseColumn) = value
-            End Set
-        End Property
-
-        Public Function IsClosedSurveyResponseNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ClosedSurveyResponseColumn)
-        End Function
-
-        Public Sub SetClosedSurveyResponseNull()
-            Me(Me.tableTasks.ClosedSurveyResponseColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ClosedSurveyResponseDate() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.ClosedSurveyResponseDateColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedSurveyResponseDate' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.ClosedSurveyResponseDateColumn) = value
-            End Set
-        End Property
-
-        Public Function IsClosedSurveyResponseDateNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.ClosedSurveyResponseDateColumn)
-        End Function
-
-        Public Sub SetClosedSurveyResponseDateNull()
-            Me(Me.tableTasks.ClosedSurveyResponseDateColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property SalesID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableTasks.SalesIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'SalesID' in table 'Tasks' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTasks.SalesIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsSalesIDNull() As Boolean
-            Return Me.IsNull(Me.tableTasks.SalesIDColumn)
-        End Function
-
-        Public Sub SetSalesIDNull()
-            Me(Me.tableTasks.SalesIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property TaskIsError() As Boolean
@@ -1983,6 +1908,90 @@ Partial Public Class dsTasks
 
         Public Sub SetContactProfileIDNull()
             Me(Me.tableTasks.ContactProfileIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property PercentComplete() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.PercentCompleteColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PercentComplete' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.PercentCompleteColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPercentCompleteNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.PercentCompleteColumn)
+        End Function
+
+        Public Sub SetPercentCompleteNull()
+            Me(Me.tableTasks.PercentCompleteColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ClosedSurveyResponse() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.ClosedSurveyResponseColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedSurveyResponse' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.ClosedSurveyResponseColumn) = value
+            End Set
+        End Property
+
+        Public Function IsClosedSurveyResponseNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ClosedSurveyResponseColumn)
+        End Function
+
+        Public Sub SetClosedSurveyResponseNull()
+            Me(Me.tableTasks.ClosedSurveyResponseColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ClosedSurveyResponseDate() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.ClosedSurveyResponseDateColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ClosedSurveyResponseDate' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.ClosedSurveyResponseDateColumn) = value
+            End Set
+        End Property
+
+        Public Function IsClosedSurveyResponseDateNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.ClosedSurveyResponseDateColumn)
+        End Function
+
+        Public Sub SetClosedSurveyResponseDateNull()
+            Me(Me.tableTasks.ClosedSurveyResponseDateColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property SalesID() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableTasks.SalesIDColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SalesID' in table 'Tasks' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTasks.SalesIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsSalesIDNull() As Boolean
+            Return Me.IsNull(Me.tableTasks.SalesIDColumn)
+        End Function
+
+        Public Sub SetSalesIDNull()
+            Me(Me.tableTasks.SalesIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property Impact() As String

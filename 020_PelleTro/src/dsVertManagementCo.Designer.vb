@@ -33,7 +33,8 @@ Partial Public Class dsVertManagementCo
     End Function
 
     Partial Public Class VertAptAssoc_ProfileType_ManagementCompanyDataTable
-        Inherits Global.System.Data.TypedTableBase(Of VertAptAssoc_ProfileType_ManagementCompanyRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileId As Global.System.Data.DataColumn
         Private columnTotalUnitsInPortfolio As Global.System.Data.DataColumn
@@ -89,6 +90,10 @@ Partial Public Class dsVertManagementCo
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddVertAptAssoc_ProfileType_ManagementCompanyRow(ByVal row As VertAptAssoc_ProfileType_ManagementCompanyRow)
             Me.Rows.Add(row)
         End Sub
@@ -100,6 +105,10 @@ Partial Public Class dsVertManagementCo
         Public Sub RemoveVertAptAssoc_ProfileType_ManagementCompanyRow(ByVal row As VertAptAssoc_ProfileType_ManagementCompanyRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindById(ByVal Id As Integer) As VertAptAssoc_ProfileType_ManagementCompanyRow
+            Return CType(Me.Rows.Find(New Object() {Id}), VertAptAssoc_ProfileType_ManagementCompanyRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As VertAptAssoc_ProfileType_ManagementCompanyDataTable = CType(MyBase.Clone, VertAptAssoc_ProfileType_ManagementCompanyDataTable)
@@ -130,6 +139,7 @@ Partial Public Class dsVertManagementCo
             MyBase.Columns.Add(Me.columnVELVETIXId)
             Me.columnId = New Global.System.Data.DataColumn("Id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnId)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnId}, true))
             Me.columnProfileId.DefaultValue = CType(0,Integer)
             Me.columnTotalUnitsInPortfolio.DefaultValue = CType(0,Integer)
             Me.columnTotalUnitsInPortfolioOverridden.DefaultValue = CType(false,Boolean)
@@ -138,7 +148,6 @@ Partial Public Class dsVertManagementCo
             Me.columnId.AutoIncrementSeed = -1
             Me.columnId.AutoIncrementStep = -1
             Me.columnId.AllowDBNull = false
-            Me.columnId.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

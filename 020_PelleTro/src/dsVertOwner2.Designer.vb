@@ -33,13 +33,15 @@ Partial Public Class dsVertOwner2
     End Function
 
     Partial Public Class VertAptAssoc_ProfileType_OwnerDataTable
-        Inherits Global.System.Data.TypedTableBase(Of VertAptAssoc_ProfileType_OwnerRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnProfileId As Global.System.Data.DataColumn
         Private columnOwnerStatusTypeId As Global.System.Data.DataColumn
         Private columnTotalUnitsInPortfolio As Global.System.Data.DataColumn
         Private columnTotalUnitsInPortfolioOverridden As Global.System.Data.DataColumn
         Private columnVELVETIXId As Global.System.Data.DataColumn
+        Private columnId As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -77,6 +79,12 @@ Partial Public Class dsVertOwner2
             End Get
         End Property
 
+        Public ReadOnly Property IdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnId
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -88,6 +96,10 @@ Partial Public Class dsVertOwner2
                 Return CType(Me.Rows(index), VertAptAssoc_ProfileType_OwnerRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddVertAptAssoc_ProfileType_OwnerRow(ByVal row As VertAptAssoc_ProfileType_OwnerRow)
             Me.Rows.Add(row)
@@ -117,6 +129,7 @@ Partial Public Class dsVertOwner2
             Me.columnTotalUnitsInPortfolio = MyBase.Columns("TotalUnitsInPortfolio")
             Me.columnTotalUnitsInPortfolioOverridden = MyBase.Columns("TotalUnitsInPortfolioOverridden")
             Me.columnVELVETIXId = MyBase.Columns("VELVETIXId")
+            Me.columnId = MyBase.Columns("Id")
         End Sub
 
         Private Sub InitClass()
@@ -130,11 +143,14 @@ Partial Public Class dsVertOwner2
             MyBase.Columns.Add(Me.columnTotalUnitsInPortfolioOverridden)
             Me.columnVELVETIXId = New Global.System.Data.DataColumn("VELVETIXId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnVELVETIXId)
+            Me.columnId = New Global.System.Data.DataColumn("Id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnId)
             Me.columnProfileId.DefaultValue = CType(0,Integer)
             Me.columnOwnerStatusTypeId.DefaultValue = CType(0,Integer)
             Me.columnTotalUnitsInPortfolio.DefaultValue = CType(0,Integer)
             Me.columnTotalUnitsInPortfolioOverridden.DefaultValue = CType(false,Boolean)
             Me.columnVELVETIXId.DefaultValue = ""
+            Me.columnId.DefaultValue = CType(0,Integer)
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -259,6 +275,27 @@ Partial Public Class dsVertOwner2
 
         Public Sub SetVELVETIXIdNull()
             Me(Me.tableVertAptAssoc_ProfileType_Owner.VELVETIXIdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Id() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVertAptAssoc_ProfileType_Owner.IdColumn), Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Id' in table 'VertAptAssoc_ProfileType_Owner' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVertAptAssoc_ProfileType_Owner.IdColumn) = value
+            End Set
+        End Property
+
+        Public Function IsIdNull() As Boolean
+            Return Me.IsNull(Me.tableVertAptAssoc_ProfileType_Owner.IdColumn)
+        End Function
+
+        Public Sub SetIdNull()
+            Me(Me.tableVertAptAssoc_ProfileType_Owner.IdColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

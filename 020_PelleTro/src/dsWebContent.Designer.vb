@@ -33,7 +33,8 @@ Partial Public Class dsWebContent
     End Function
 
     Partial Public Class WebContentDataTable
-        Inherits Global.System.Data.TypedTableBase(Of WebContentRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnContentTitle As Global.System.Data.DataColumn
         Private columnContentDescr As Global.System.Data.DataColumn
@@ -61,14 +62,14 @@ Partial Public Class dsWebContent
         Private columnDateChanged As Global.System.Data.DataColumn
         Private columnRestrictedMessage As Global.System.Data.DataColumn
         Private columnShowRestrictedAsTeaser As Global.System.Data.DataColumn
-        Private columnReportDirectExport As Global.System.Data.DataColumn
-        Private columnReportDirectExportType As Global.System.Data.DataColumn
         Private columnNotifyEmail As Global.System.Data.DataColumn
-        Private columnInternal As Global.System.Data.DataColumn
         Private columnStartDate As Global.System.Data.DataColumn
         Private columnSQL As Global.System.Data.DataColumn
         Private columnSQLDirectExportType As Global.System.Data.DataColumn
+        Private columnInternal As Global.System.Data.DataColumn
         Private columnRoleID As Global.System.Data.DataColumn
+        Private columnReportDirectExport As Global.System.Data.DataColumn
+        Private columnReportDirectExportType As Global.System.Data.DataColumn
         Private columnContentID As Global.System.Data.DataColumn
 
         Public Sub New()
@@ -233,27 +234,9 @@ Partial Public Class dsWebContent
             End Get
         End Property
 
-        Public ReadOnly Property ReportDirectExportColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnReportDirectExport
-            End Get
-        End Property
-
-        Public ReadOnly Property ReportDirectExportTypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnReportDirectExportType
-            End Get
-        End Property
-
         Public ReadOnly Property NotifyEmailColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnNotifyEmail
-            End Get
-        End Property
-
-        Public ReadOnly Property InternalColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnInternal
             End Get
         End Property
 
@@ -275,9 +258,27 @@ Partial Public Class dsWebContent
             End Get
         End Property
 
+        Public ReadOnly Property InternalColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInternal
+            End Get
+        End Property
+
         Public ReadOnly Property RoleIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnRoleID
+            End Get
+        End Property
+
+        Public ReadOnly Property ReportDirectExportColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnReportDirectExport
+            End Get
+        End Property
+
+        Public ReadOnly Property ReportDirectExportTypeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnReportDirectExportType
             End Get
         End Property
 
@@ -299,6 +300,10 @@ Partial Public Class dsWebContent
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddWebContentRow(ByVal row As WebContentRow)
             Me.Rows.Add(row)
         End Sub
@@ -310,6 +315,10 @@ Partial Public Class dsWebContent
         Public Sub RemoveWebContentRow(ByVal row As WebContentRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByContentID(ByVal ContentID As Integer) As WebContentRow
+            Return CType(Me.Rows.Find(New Object() {ContentID}), WebContentRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As WebContentDataTable = CType(MyBase.Clone, WebContentDataTable)
@@ -348,14 +357,14 @@ Partial Public Class dsWebContent
             Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnRestrictedMessage = MyBase.Columns("RestrictedMessage")
             Me.columnShowRestrictedAsTeaser = MyBase.Columns("ShowRestrictedAsTeaser")
-            Me.columnReportDirectExport = MyBase.Columns("ReportDirectExport")
-            Me.columnReportDirectExportType = MyBase.Columns("ReportDirectExportType")
             Me.columnNotifyEmail = MyBase.Columns("NotifyEmail")
-            Me.columnInternal = MyBase.Columns("Internal")
             Me.columnStartDate = MyBase.Columns("StartDate")
             Me.columnSQL = MyBase.Columns("SQL")
             Me.columnSQLDirectExportType = MyBase.Columns("SQLDirectExportType")
+            Me.columnInternal = MyBase.Columns("Internal")
             Me.columnRoleID = MyBase.Columns("RoleID")
+            Me.columnReportDirectExport = MyBase.Columns("ReportDirectExport")
+            Me.columnReportDirectExportType = MyBase.Columns("ReportDirectExportType")
             Me.columnContentID = MyBase.Columns("ContentID")
         End Sub
 
@@ -412,24 +421,25 @@ Partial Public Class dsWebContent
             MyBase.Columns.Add(Me.columnRestrictedMessage)
             Me.columnShowRestrictedAsTeaser = New Global.System.Data.DataColumn("ShowRestrictedAsTeaser", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShowRestrictedAsTeaser)
-            Me.columnReportDirectExport = New Global.System.Data.DataColumn("ReportDirectExport", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnReportDirectExport)
-            Me.columnReportDirectExportType = New Global.System.Data.DataColumn("ReportDirectExportType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnReportDirectExportType)
             Me.columnNotifyEmail = New Global.System.Data.DataColumn("NotifyEmail", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNotifyEmail)
-            Me.columnInternal = New Global.System.Data.DataColumn("Internal", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnInternal)
             Me.columnStartDate = New Global.System.Data.DataColumn("StartDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStartDate)
             Me.columnSQL = New Global.System.Data.DataColumn("SQL", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSQL)
             Me.columnSQLDirectExportType = New Global.System.Data.DataColumn("SQLDirectExportType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSQLDirectExportType)
+            Me.columnInternal = New Global.System.Data.DataColumn("Internal", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInternal)
             Me.columnRoleID = New Global.System.Data.DataColumn("RoleID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRoleID)
+            Me.columnReportDirectExport = New Global.System.Data.DataColumn("ReportDirectExport", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReportDirectExport)
+            Me.columnReportDirectExportType = New Global.System.Data.DataColumn("ReportDirectExportType", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReportDirectExportType)
             Me.columnContentID = New Global.System.Data.DataColumn("ContentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContentID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnContentID}, true))
             Me.columnContentTitle.DefaultValue = ""
             Me.columnContentDescr.DefaultValue = ""
             Me.columnContentFormat.DefaultValue = ""
@@ -450,18 +460,17 @@ Partial Public Class dsWebContent
             Me.columnChangedBy.DefaultValue = ""
             Me.columnRestrictedMessage.DefaultValue = ""
             Me.columnShowRestrictedAsTeaser.DefaultValue = CType(false,Boolean)
-            Me.columnReportDirectExport.DefaultValue = CType(false,Boolean)
-            Me.columnReportDirectExportType.DefaultValue = ""
             Me.columnNotifyEmail.DefaultValue = ""
-            Me.columnInternal.DefaultValue = CType(false,Boolean)
             Me.columnSQL.DefaultValue = ""
             Me.columnSQLDirectExportType.DefaultValue = ""
+            Me.columnInternal.DefaultValue = CType(false,Boolean)
             Me.columnRoleID.DefaultValue = CType(0,Integer)
+            Me.columnReportDirectExport.DefaultValue = CType(false,Boolean)
+            Me.columnReportDirectExportType.DefaultValue = ""
             Me.columnContentID.AutoIncrement = true
             Me.columnContentID.AutoIncrementSeed = -1
             Me.columnContentID.AutoIncrementStep = -1
             Me.columnContentID.AllowDBNull = false
-            Me.columnContentID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1029,48 +1038,6 @@ Partial Public Class dsWebContent
             Me(Me.tableWebContent.ShowRestrictedAsTeaserColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property ReportDirectExport() As Boolean
-            Get
-                Try
-                    Return CType(Me(Me.tableWebContent.ReportDirectExportColumn), Boolean)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ReportDirectExport' in table 'WebContent' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebContent.ReportDirectExportColumn) = value
-            End Set
-        End Property
-
-        Public Function IsReportDirectExportNull() As Boolean
-            Return Me.IsNull(Me.tableWebContent.ReportDirectExportColumn)
-        End Function
-
-        Public Sub SetReportDirectExportNull()
-            Me(Me.tableWebContent.ReportDirectExportColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ReportDirectExportType() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableWebContent.ReportDirectExportTypeColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ReportDirectExportType' in table 'WebContent' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebContent.ReportDirectExportTypeColumn) = value
-            End Set
-        End Property
-
-        Public Function IsReportDirectExportTypeNull() As Boolean
-            Return Me.IsNull(Me.tableWebContent.ReportDirectExportTypeColumn)
-        End Function
-
-        Public Sub SetReportDirectExportTypeNull()
-            Me(Me.tableWebContent.ReportDirectExportTypeColumn) = Global.System.Convert.DBNull
-        End Sub
-
         Public Property NotifyEmail() As String
             Get
                 Try
@@ -1090,27 +1057,6 @@ Partial Public Class dsWebContent
 
         Public Sub SetNotifyEmailNull()
             Me(Me.tableWebContent.NotifyEmailColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Internal() As Boolean
-            Get
-                Try
-                    Return CType(Me(Me.tableWebContent.InternalColumn), Boolean)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Internal' in table 'WebContent' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebContent.InternalColumn) = value
-            End Set
-        End Property
-
-        Public Function IsInternalNull() As Boolean
-            Return Me.IsNull(Me.tableWebContent.InternalColumn)
-        End Function
-
-        Public Sub SetInternalNull()
-            Me(Me.tableWebContent.InternalColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property StartDate() As Date
@@ -1176,6 +1122,27 @@ Partial Public Class dsWebContent
             Me(Me.tableWebContent.SQLDirectExportTypeColumn) = Global.System.Convert.DBNull
         End Sub
 
+        Public Property Internal() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableWebContent.InternalColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Internal' in table 'WebContent' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebContent.InternalColumn) = value
+            End Set
+        End Property
+
+        Public Function IsInternalNull() As Boolean
+            Return Me.IsNull(Me.tableWebContent.InternalColumn)
+        End Function
+
+        Public Sub SetInternalNull()
+            Me(Me.tableWebContent.InternalColumn) = Global.System.Convert.DBNull
+        End Sub
+
         Public Property RoleID() As Integer
             Get
                 Try
@@ -1195,6 +1162,48 @@ Partial Public Class dsWebContent
 
         Public Sub SetRoleIDNull()
             Me(Me.tableWebContent.RoleIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ReportDirectExport() As Boolean
+            Get
+                Try
+                    Return CType(Me(Me.tableWebContent.ReportDirectExportColumn), Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ReportDirectExport' in table 'WebContent' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebContent.ReportDirectExportColumn) = value
+            End Set
+        End Property
+
+        Public Function IsReportDirectExportNull() As Boolean
+            Return Me.IsNull(Me.tableWebContent.ReportDirectExportColumn)
+        End Function
+
+        Public Sub SetReportDirectExportNull()
+            Me(Me.tableWebContent.ReportDirectExportColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ReportDirectExportType() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableWebContent.ReportDirectExportTypeColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ReportDirectExportType' in table 'WebContent' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebContent.ReportDirectExportTypeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsReportDirectExportTypeNull() As Boolean
+            Return Me.IsNull(Me.tableWebContent.ReportDirectExportTypeColumn)
+        End Function
+
+        Public Sub SetReportDirectExportTypeNull()
+            Me(Me.tableWebContent.ReportDirectExportTypeColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ContentID() As Integer

@@ -33,38 +33,27 @@ Partial Public Class dsWebInput
     End Function
 
     Partial Public Class WebInputDataTable
-        Inherits Global.System.Data.TypedTableBase(Of WebInputRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
-        Private columnQuestion As Global.System.Data.DataColumn
-        Private columnResponse As Global.System.Data.DataColumn
         Private columnWC_ProfileID1 As Global.System.Data.DataColumn
         Private columnWC_InvoiceNum As Global.System.Data.DataColumn
         Private columnWC_PaymentHeaderID As Global.System.Data.DataColumn
-        Private columnPageName As Global.System.Data.DataColumn
+        Private columnResponseID As Global.System.Data.DataColumn
         Private columnCreditCardNumber As Global.System.Data.DataColumn
+        Private columnPageName As Global.System.Data.DataColumn
+        Private columnQuestion As Global.System.Data.DataColumn
+        Private columnResponseDate As Global.System.Data.DataColumn
+        Private columnResponse As Global.System.Data.DataColumn
         Private columnChangedBy As Global.System.Data.DataColumn
         Private columnDateChanged As Global.System.Data.DataColumn
         Private columnDateCreated As Global.System.Data.DataColumn
-        Private columnResponseDate As Global.System.Data.DataColumn
-        Private columnResponseID As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
             Me.TableName = "WebInput"
             Me.InitClass()
         End Sub
-
-        Public ReadOnly Property QuestionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnQuestion
-            End Get
-        End Property
-
-        Public ReadOnly Property ResponseColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnResponse
-            End Get
-        End Property
 
         Public ReadOnly Property WC_ProfileID1Column() As Global.System.Data.DataColumn
             Get
@@ -84,15 +73,39 @@ Partial Public Class dsWebInput
             End Get
         End Property
 
-        Public ReadOnly Property PageNameColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property ResponseIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnPageName
+                Return Me.columnResponseID
             End Get
         End Property
 
         Public ReadOnly Property CreditCardNumberColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCreditCardNumber
+            End Get
+        End Property
+
+        Public ReadOnly Property PageNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPageName
+            End Get
+        End Property
+
+        Public ReadOnly Property QuestionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnQuestion
+            End Get
+        End Property
+
+        Public ReadOnly Property ResponseDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnResponseDate
+            End Get
+        End Property
+
+        Public ReadOnly Property ResponseColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnResponse
             End Get
         End Property
 
@@ -114,18 +127,6 @@ Partial Public Class dsWebInput
             End Get
         End Property
 
-        Public ReadOnly Property ResponseDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnResponseDate
-            End Get
-        End Property
-
-        Public ReadOnly Property ResponseIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnResponseID
-            End Get
-        End Property
-
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -137,6 +138,10 @@ Partial Public Class dsWebInput
                 Return CType(Me.Rows(index), WebInputRow)
             End Get
         End Property
+
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
 
         Public Sub AddWebInputRow(ByVal row As WebInputRow)
             Me.Rows.Add(row)
@@ -161,54 +166,54 @@ Partial Public Class dsWebInput
         End Function
 
         Friend Sub InitVars()
-            Me.columnQuestion = MyBase.Columns("Question")
-            Me.columnResponse = MyBase.Columns("Response")
             Me.columnWC_ProfileID1 = MyBase.Columns("WC_ProfileID1")
             Me.columnWC_InvoiceNum = MyBase.Columns("WC_InvoiceNum")
             Me.columnWC_PaymentHeaderID = MyBase.Columns("WC_PaymentHeaderID")
-            Me.columnPageName = MyBase.Columns("PageName")
+            Me.columnResponseID = MyBase.Columns("ResponseID")
             Me.columnCreditCardNumber = MyBase.Columns("CreditCardNumber")
+            Me.columnPageName = MyBase.Columns("PageName")
+            Me.columnQuestion = MyBase.Columns("Question")
+            Me.columnResponseDate = MyBase.Columns("ResponseDate")
+            Me.columnResponse = MyBase.Columns("Response")
             Me.columnChangedBy = MyBase.Columns("ChangedBy")
             Me.columnDateChanged = MyBase.Columns("DateChanged")
             Me.columnDateCreated = MyBase.Columns("DateCreated")
-            Me.columnResponseDate = MyBase.Columns("ResponseDate")
-            Me.columnResponseID = MyBase.Columns("ResponseID")
         End Sub
 
         Private Sub InitClass()
-            Me.columnQuestion = New Global.System.Data.DataColumn("Question", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnQuestion)
-            Me.columnResponse = New Global.System.Data.DataColumn("Response", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnResponse)
             Me.columnWC_ProfileID1 = New Global.System.Data.DataColumn("WC_ProfileID1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnWC_ProfileID1)
             Me.columnWC_InvoiceNum = New Global.System.Data.DataColumn("WC_InvoiceNum", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnWC_InvoiceNum)
             Me.columnWC_PaymentHeaderID = New Global.System.Data.DataColumn("WC_PaymentHeaderID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnWC_PaymentHeaderID)
-            Me.columnPageName = New Global.System.Data.DataColumn("PageName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPageName)
+            Me.columnResponseID = New Global.System.Data.DataColumn("ResponseID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnResponseID)
             Me.columnCreditCardNumber = New Global.System.Data.DataColumn("CreditCardNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCreditCardNumber)
+            Me.columnPageName = New Global.System.Data.DataColumn("PageName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPageName)
+            Me.columnQuestion = New Global.System.Data.DataColumn("Question", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnQuestion)
+            Me.columnResponseDate = New Global.System.Data.DataColumn("ResponseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnResponseDate)
+            Me.columnResponse = New Global.System.Data.DataColumn("Response", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnResponse)
             Me.columnChangedBy = New Global.System.Data.DataColumn("ChangedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChangedBy)
             Me.columnDateChanged = New Global.System.Data.DataColumn("DateChanged", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateChanged)
             Me.columnDateCreated = New Global.System.Data.DataColumn("DateCreated", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDateCreated)
-            Me.columnResponseDate = New Global.System.Data.DataColumn("ResponseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnResponseDate)
-            Me.columnResponseID = New Global.System.Data.DataColumn("ResponseID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnResponseID)
-            Me.columnQuestion.DefaultValue = ""
-            Me.columnResponse.DefaultValue = ""
             Me.columnWC_ProfileID1.DefaultValue = ""
             Me.columnWC_InvoiceNum.DefaultValue = CType(0,Integer)
             Me.columnWC_PaymentHeaderID.DefaultValue = CType(0,Integer)
-            Me.columnPageName.DefaultValue = ""
-            Me.columnCreditCardNumber.DefaultValue = ""
-            Me.columnChangedBy.DefaultValue = ""
             Me.columnResponseID.DefaultValue = CType(0,Integer)
+            Me.columnCreditCardNumber.DefaultValue = ""
+            Me.columnPageName.DefaultValue = ""
+            Me.columnQuestion.DefaultValue = ""
+            Me.columnResponse.DefaultValue = ""
+            Me.columnChangedBy.DefaultValue = ""
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -228,48 +233,6 @@ Partial Public Class dsWebInput
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableWebInput = CType(Me.Table, WebInputDataTable)
-        End Sub
-
-        Public Property Question() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableWebInput.QuestionColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Question' in table 'WebInput' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebInput.QuestionColumn) = value
-            End Set
-        End Property
-
-        Public Function IsQuestionNull() As Boolean
-            Return Me.IsNull(Me.tableWebInput.QuestionColumn)
-        End Function
-
-        Public Sub SetQuestionNull()
-            Me(Me.tableWebInput.QuestionColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property Response() As String
-            Get
-                Try
-                    Return CType(Me(Me.tableWebInput.ResponseColumn), String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'Response' in table 'WebInput' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebInput.ResponseColumn) = value
-            End Set
-        End Property
-
-        Public Function IsResponseNull() As Boolean
-            Return Me.IsNull(Me.tableWebInput.ResponseColumn)
-        End Function
-
-        Public Sub SetResponseNull()
-            Me(Me.tableWebInput.ResponseColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property WC_ProfileID1() As String
@@ -335,25 +298,25 @@ Partial Public Class dsWebInput
             Me(Me.tableWebInput.WC_PaymentHeaderIDColumn) = Global.System.Convert.DBNull
         End Sub
 
-        Public Property PageName() As String
+        Public Property ResponseID() As Integer
             Get
                 Try
-                    Return CType(Me(Me.tableWebInput.PageNameColumn), String)
+                    Return CType(Me(Me.tableWebInput.ResponseIDColumn), Integer)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'PageName' in table 'WebInput' is DBNull.", e)
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ResponseID' in table 'WebInput' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tableWebInput.PageNameColumn) = value
+                Me(Me.tableWebInput.ResponseIDColumn) = value
             End Set
         End Property
 
-        Public Function IsPageNameNull() As Boolean
-            Return Me.IsNull(Me.tableWebInput.PageNameColumn)
+        Public Function IsResponseIDNull() As Boolean
+            Return Me.IsNull(Me.tableWebInput.ResponseIDColumn)
         End Function
 
-        Public Sub SetPageNameNull()
-            Me(Me.tableWebInput.PageNameColumn) = Global.System.Convert.DBNull
+        Public Sub SetResponseIDNull()
+            Me(Me.tableWebInput.ResponseIDColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property CreditCardNumber() As String
@@ -375,6 +338,90 @@ Partial Public Class dsWebInput
 
         Public Sub SetCreditCardNumberNull()
             Me(Me.tableWebInput.CreditCardNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property PageName() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableWebInput.PageNameColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PageName' in table 'WebInput' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebInput.PageNameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPageNameNull() As Boolean
+            Return Me.IsNull(Me.tableWebInput.PageNameColumn)
+        End Function
+
+        Public Sub SetPageNameNull()
+            Me(Me.tableWebInput.PageNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Question() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableWebInput.QuestionColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Question' in table 'WebInput' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebInput.QuestionColumn) = value
+            End Set
+        End Property
+
+        Public Function IsQuestionNull() As Boolean
+            Return Me.IsNull(Me.tableWebInput.QuestionColumn)
+        End Function
+
+        Public Sub SetQuestionNull()
+            Me(Me.tableWebInput.QuestionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property ResponseDate() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableWebInput.ResponseDateColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ResponseDate' in table 'WebInput' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebInput.ResponseDateColumn) = value
+            End Set
+        End Property
+
+        Public Function IsResponseDateNull() As Boolean
+            Return Me.IsNull(Me.tableWebInput.ResponseDateColumn)
+        End Function
+
+        Public Sub SetResponseDateNull()
+            Me(Me.tableWebInput.ResponseDateColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Property Response() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableWebInput.ResponseColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Response' in table 'WebInput' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableWebInput.ResponseColumn) = value
+            End Set
+        End Property
+
+        Public Function IsResponseNull() As Boolean
+            Return Me.IsNull(Me.tableWebInput.ResponseColumn)
+        End Function
+
+        Public Sub SetResponseNull()
+            Me(Me.tableWebInput.ResponseColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Property ChangedBy() As String
@@ -438,48 +485,6 @@ Partial Public Class dsWebInput
 
         Public Sub SetDateCreatedNull()
             Me(Me.tableWebInput.DateCreatedColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ResponseDate() As Date
-            Get
-                Try
-                    Return CType(Me(Me.tableWebInput.ResponseDateColumn), Date)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ResponseDate' in table 'WebInput' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebInput.ResponseDateColumn) = value
-            End Set
-        End Property
-
-        Public Function IsResponseDateNull() As Boolean
-            Return Me.IsNull(Me.tableWebInput.ResponseDateColumn)
-        End Function
-
-        Public Sub SetResponseDateNull()
-            Me(Me.tableWebInput.ResponseDateColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Property ResponseID() As Integer
-            Get
-                Try
-                    Return CType(Me(Me.tableWebInput.ResponseIDColumn), Integer)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("The value for column 'ResponseID' in table 'WebInput' is DBNull.", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableWebInput.ResponseIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsResponseIDNull() As Boolean
-            Return Me.IsNull(Me.tableWebInput.ResponseIDColumn)
-        End Function
-
-        Public Sub SetResponseIDNull()
-            Me(Me.tableWebInput.ResponseIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -33,7 +33,8 @@ Partial Public Class dsWebMenu
     End Function
 
     Partial Public Class WebMenuDataTable
-        Inherits Global.System.Data.TypedTableBase(Of WebMenuRow)
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
 
         Private columnParentMenuID As Global.System.Data.DataColumn
         Private columnMenuText As Global.System.Data.DataColumn
@@ -208,6 +209,10 @@ Partial Public Class dsWebMenu
             End Get
         End Property
 
+        Public Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
         Public Sub AddWebMenuRow(ByVal row As WebMenuRow)
             Me.Rows.Add(row)
         End Sub
@@ -219,6 +224,10 @@ Partial Public Class dsWebMenu
         Public Sub RemoveWebMenuRow(ByVal row As WebMenuRow)
             Me.Rows.Remove(row)
         End Sub
+
+        Public Function FindByMenuID(ByVal MenuID As Integer) As WebMenuRow
+            Return CType(Me.Rows.Find(New Object() {MenuID}), WebMenuRow)
+        End Function
 
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As WebMenuDataTable = CType(MyBase.Clone, WebMenuDataTable)
@@ -300,6 +309,7 @@ Partial Public Class dsWebMenu
             MyBase.Columns.Add(Me.columnContentID)
             Me.columnMenuID = New Global.System.Data.DataColumn("MenuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMenuID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnMenuID}, true))
             Me.columnParentMenuID.DefaultValue = CType(0,Integer)
             Me.columnMenuText.DefaultValue = ""
             Me.columnImageURL.DefaultValue = ""
@@ -325,7 +335,6 @@ Partial Public Class dsWebMenu
             Me.columnMenuID.AutoIncrementSeed = -1
             Me.columnMenuID.AutoIncrementStep = -1
             Me.columnMenuID.AllowDBNull = false
-            Me.columnMenuID.Unique = true
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

@@ -118,7 +118,7 @@ Public Class WC_AdCampaignOrderDetailsManager
             ' Every item is reset, including deleted ones. Deleted items stay in the list, now
             ' marked NotModified, so a second Save of the same list does not try to delete them
             ' again.
-            For Each obj As WC_DataStructureBase In objCollection
+            For Each obj As WC_AdCampaignOrderDetails In objCollection
                 obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
             Next
 

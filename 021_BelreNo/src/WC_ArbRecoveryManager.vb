@@ -388,7 +388,7 @@ Public Class WC_ArbRecoveryManager
         mobj_WCInvoice.CommunicateWithProfileID = int_CommunicateWithProfileID
 
 
-        Dim mobj_Item As New WC_InvoiceLineItem
+        Dim mobj_Item As New TeltaTia.WC_InvoiceLineItem
 
         'Decide whether to set lineitems amount to the tax amount or the base line item amount.
         If bln_Taxable And dec_AmountPerCycle > 0 Then
@@ -434,7 +434,7 @@ Public Class WC_ArbRecoveryManager
 
                 End If
 
-                Dim obj_TaxItem As New WC_InvoiceLineItem
+                Dim obj_TaxItem As New TeltaTia.WC_InvoiceLineItem
 
                 'Decide whether to set salestax line item to the tax amount found or the max allowed amount.
                 If dec_TaxAmount = sngTaxAmount Then

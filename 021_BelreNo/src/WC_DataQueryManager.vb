@@ -114,7 +114,7 @@ Public Class WC_DataQueryManager
                 AndAlso obj.Job.JobID > 0 Then
                 Dim objJB As New WC_JobManager
                 objJB.ConnectionString = ConnectionString
-                objJB.Delete(obj.Job)
+                objJB.Delete(WC_DataModelBridge.ConvertTo(Of WC_Job)(obj.Job))
             End If
 
             If obj.JobID > 0 Then
@@ -385,7 +385,7 @@ Public Class WC_DataQueryManager
 
             'Build the Select fields.
             Dim bol_Continue As Boolean = True
-            For Each dqf As WelviNo.WC_DataQueryField In objQuery.SelectFields
+            For Each dqf As TeltaTia.WC_DataQueryField In objQuery.SelectFields
                 Select Case dqf.DataType.ToString.ToLower
                     Case "system.date", "system.datetime"
                         If bol_Continue = True Then
@@ -428,7 +428,7 @@ Public Class WC_DataQueryManager
             Dim prev_FilterGroupID As Integer = -1
             Dim sortedCollection As New WelviNo.WC_ObservableCollection(Of WelviNo.WC_DataQueryField)
             Dim dqfManager As New WC_DataQueryFieldManager
-            sortedCollection = dqfManager.SortDataQueryFieldCollection(objQuery.FilterFields)
+            sortedCollection = dqfManager.SortDataQueryFieldCollection(WC_DataModelBridge.ConvertTo(Of WelviNo.WC_ObservableCollection(Of WelviNo.WC_DataQueryField))(objQuery.FilterFields))
 
             For Each dqf As WelviNo.WC_DataQueryField In sortedCollection
                 If bol_Continue = True Then
@@ -508,7 +508,7 @@ Public Class WC_DataQueryManager
 
             'Build the Sort Fields.
             bol_Continue = True
-            For Each dqf As WelviNo.WC_DataQueryField In objQuery.SortFields
+            For Each dqf As TeltaTia.WC_DataQueryField In objQuery.SortFields
                 If bol_Continue = True Then
                     sb_Sort.Append(vbCrLf & "Order By " & _
                                    vbCrLf & dqf.FieldName & " " & dqf.SortDirectionSQLValue)
@@ -569,7 +569,7 @@ Public Class WC_DataQueryManager
                 AndAlso IncludeJobInfoInDataMapping Then
                 Dim objJB As New WC_JobManager
                 objJB.ConnectionString = ConnectionString
-                obj.Job = objJB.GetJob(obj.JobID)
+                obj.Job = WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_Job)(objJB.GetJob(obj.JobID))
             End If
         End If
 
@@ -577,7 +577,7 @@ Public Class WC_DataQueryManager
                 AndAlso IncludeUserInDataMapping Then
             Dim objUM As New WC_UserManager
             objUM.ConnectionString = ConnectionString
-            obj.User = objUM.GetUser(obj.UserNum)
+            obj.User = WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_User)(objUM.GetUser(obj.UserNum))
         End If
 
     End Sub
@@ -646,13 +646,13 @@ Public Class WC_DataQueryManager
         'Hold the XMLDefinition string temporarily so that we can set it to a blank string before 
         '  call to GetXMLDefinition so that the XMLDefinition is not recursive.
         Dim str_XMLDef As String = xmlDQ.XMLDefinition
-        For Each dqfSel As WelviNo.WC_DataQueryField In xmlDQ.SelectFields
+        For Each dqfSel As TeltaTia.WC_DataQueryField In xmlDQ.SelectFields
             Destination.SelectFields.Add(dqfSel)
         Next
-        For Each dqfSel As WelviNo.WC_DataQueryField In xmlDQ.FilterFields
+        For Each dqfSel As TeltaTia.WC_DataQueryField In xmlDQ.FilterFields
             Destination.FilterFields.Add(dqfSel)
         Next
-        For Each dqfSort As WelviNo.WC_DataQueryField In xmlDQ.SortFields
+        For Each dqfSort As TeltaTia.WC_DataQueryField In xmlDQ.SortFields
             Destination.SortFields.Add(dqfSort)
         Next
 

@@ -497,7 +497,7 @@ Partial Public Class WC_EventSignUpManager
 
     Private Sub CorrectPaymentAmountsForCustomFieldLineItems(ByRef Invoice As WC_Invoice)
         ' Every line item's PaymentObjectToUseWhenCreatingInvoicePayments must be non-null here.
-        For Each LineItem As WC_InvoiceLineItem In Invoice.InvoiceLineItems
+        For Each LineItem As TeltaTia.WC_InvoiceLineItem In Invoice.InvoiceLineItems
             Dim adjustmentAmountSum As Double = 0.0
             If LineItem.Adjustments IsNot Nothing Then
                 adjustmentAmountSum = LineItem.Adjustments.Sum(Function(x) x.AdjustmentAmount)

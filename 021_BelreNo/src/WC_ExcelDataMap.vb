@@ -194,6 +194,129 @@ Public Class WC_ExcelDataMap
         <WC_ExcelDataGroupAttribute("Profile", "The revenue item name of the invoice line item")>
         InvoiceItemName = 59
 
+        <WC_ExcelDataGroupAttribute("Profile", "Day of the month the dues billing is anchored to")>
+        AnchorDayOfMonth = 60
+
+        <WC_ExcelDataGroupAttribute("Profile", "Month the dues billing is anchored to")>
+        AnchorMonth = 61
+
+        <WC_ExcelDataGroupAttribute("Profile", "Billing address line 1")>
+        BillingAddress1 = 62
+
+        <WC_ExcelDataGroupAttribute("Profile", "Billing address line 2")>
+        BillingAddress2 = 63
+
+        <WC_ExcelDataGroupAttribute("Profile", "Billing address city")>
+        BillingCity = 64
+
+        <WC_ExcelDataGroupAttribute("Profile", "Email of the billing contact")>
+        BillingContactEmail = 65
+
+        <WC_ExcelDataGroupAttribute("Profile", "First name of the billing contact")>
+        BillingContactFirstName = 66
+
+        <WC_ExcelDataGroupAttribute("Profile", "Last name of the billing contact")>
+        BillingContactLastName = 67
+
+        <WC_ExcelDataGroupAttribute("Profile", "Title of the billing contact")>
+        BillingContactTitle = 68
+
+        <WC_ExcelDataGroupAttribute("Profile", "Work phone of the billing contact")>
+        BillingContactWorkPhone = 69
+
+        <WC_ExcelDataGroupAttribute("Profile", "Billing address country")>
+        BillingCountry = 70
+
+        <WC_ExcelDataGroupAttribute("Profile", "Billing address state")>
+        BillingState = 71
+
+        <WC_ExcelDataGroupAttribute("Profile", "Billing address zip code")>
+        BillingZip = 72
+
+        <WC_ExcelDataGroupAttribute("Profile", "Name of the company")>
+        Company = 73
+
+        <WC_ExcelDataGroupAttribute("Profile", "Number of full-time employees")>
+        EmployeesFT = 74
+
+        <WC_ExcelDataGroupAttribute("Profile", "Number of part-time employees")>
+        EmployeesPT = 75
+
+        <WC_ExcelDataGroupAttribute("Profile", "The date the billing ends")>
+        EndDate = 76
+
+        <WC_ExcelDataGroupAttribute("Profile", "Fax number of the organization")>
+        Fax = 77
+
+        <WC_ExcelDataGroupAttribute("Profile", "Amount of the invoice")>
+        InvoiceAmount = 78
+
+        <WC_ExcelDataGroupAttribute("Profile", "The date of the invoice")>
+        InvoiceDate = 79
+
+        <WC_ExcelDataGroupAttribute("Profile", "Description of the invoice")>
+        InvoiceDescription = 80
+
+        <WC_ExcelDataGroupAttribute("Profile", "Invoice number - (must be unique)")>
+        InvoiceNumber = 81
+
+        <WC_ExcelDataGroupAttribute("Profile", "The revenue item name")>
+        ItemName = 82
+
+        <WC_ExcelDataGroupAttribute("Profile", "Phone number of the organization")>
+        OrgPhone = 83
+
+        <WC_ExcelDataGroupAttribute("Profile", "How often the dues are billed")>
+        PaidFrequency = 84
+
+        <WC_ExcelDataGroupAttribute("Profile", "Email of the point of contact")>
+        PointofContactEmail = 85
+
+        <WC_ExcelDataGroupAttribute("Profile", "First name of the point of contact")>
+        PointofContactFirstName = 86
+
+        <WC_ExcelDataGroupAttribute("Profile", "Last name of the point of contact")>
+        PointofContactLastName = 87
+
+        <WC_ExcelDataGroupAttribute("Profile", "Title of the point of contact")>
+        PointofContactTitle = 88
+
+        <WC_ExcelDataGroupAttribute("Profile", "Work phone of the point of contact")>
+        PointofContactWorkPhone = 89
+
+        <WC_ExcelDataGroupAttribute("Profile", "Email of the referral")>
+        ReferralEmail = 90
+
+        <WC_ExcelDataGroupAttribute("Profile", "First name of the referral")>
+        ReferralFirstName = 91
+
+        <WC_ExcelDataGroupAttribute("Profile", "Last name of the referral")>
+        ReferralLastName = 92
+
+        <WC_ExcelDataGroupAttribute("Profile", "Title of the referral")>
+        ReferralTitle = 93
+
+        <WC_ExcelDataGroupAttribute("Profile", "Work phone of the referral")>
+        ReferralWorkPhone = 94
+
+        <WC_ExcelDataGroupAttribute("Profile", "Email of the secondary contact")>
+        SecondaryContactEmail = 95
+
+        <WC_ExcelDataGroupAttribute("Profile", "First name of the secondary contact")>
+        SecondaryContactFirstName = 96
+
+        <WC_ExcelDataGroupAttribute("Profile", "Last name of the secondary contact")>
+        SecondaryContactLastName = 97
+
+        <WC_ExcelDataGroupAttribute("Profile", "Title of the secondary contact")>
+        SecondaryContactTitle = 98
+
+        <WC_ExcelDataGroupAttribute("Profile", "Work phone of the secondary contact")>
+        SecondaryContactWorkPhone = 99
+
+        <WC_ExcelDataGroupAttribute("Profile", "Unit price of the revenue item")>
+        UnitPrice = 100
+
 
     End Enum
 

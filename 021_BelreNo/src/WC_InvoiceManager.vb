@@ -857,7 +857,7 @@ Public Class WC_InvoiceManager
         If Me.IncludeInvoiceLineItemsInDataMapping Then
             ' Create invoice line items collection object.
             Dim objInvoicelineItemManager As New WC_InvoiceLineItemManager
-            objInvoice.InvoiceLineItems = objInvoicelineItemManager.GetInvoiceLineItemsForInvoice(InvoiceNum, ConnectionString)
+            objInvoice.InvoiceLineItems = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_InvoiceLineItem)(objInvoicelineItemManager.GetInvoiceLineItemsForInvoice(InvoiceNum, ConnectionString))
         End If
 
         If Me.IncludeInvoicePaymentsInDataMapping Then
@@ -866,7 +866,7 @@ Public Class WC_InvoiceManager
             ' Payments hang off line items, so this only has something to attach to when line
             ' items were loaded above.
             For Each lineItem In objInvoice.InvoiceLineItems
-                lineItem.InvoicePayments = invoicePaymentManager.GetInvoicePaymentsForLineItem(WC_ListHelper.ConvertIntegerToListOfInteger(lineItem.LineItemID))
+                lineItem.InvoicePayments = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_InvoicePayment)(invoicePaymentManager.GetInvoicePaymentsForLineItem(WC_ListHelper.ConvertIntegerToListOfInteger(lineItem.LineItemID)))
             Next
         End If
 
@@ -1237,7 +1237,7 @@ Public Class WC_InvoiceManager
                 mobj_InvoiceLineItemManager.IncludeAdjustedAmountDueInDataMapping = True
             End If
 
-            obj.InvoiceLineItems = mobj_InvoiceLineItemManager.GetInvoiceLineItemsForInvoice(obj.InvoiceNum, "")
+            obj.InvoiceLineItems = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_InvoiceLineItem)(mobj_InvoiceLineItemManager.GetInvoiceLineItemsForInvoice(obj.InvoiceNum, ""))
 
         End If
 
@@ -1316,10 +1316,10 @@ Public Class WC_InvoiceManager
         ' payments their InvoicePayments, already on the invoice.
         If Me.IncludeLineItemAdjustmentsInDataMapping Then
             For Each li In objInvoice.InvoiceLineItems
-                li.Adjustments = admgr.GetAdjustmentsForInvoiceLineItem(li.LineItemID)
+                li.Adjustments = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_Adjustment)(admgr.GetAdjustmentsForInvoiceLineItem(li.LineItemID))
                 If Me.IncludePaymentAdjustmentsInDataMapping Then
-                    For Each pmt As WC_InvoicePayment In li.InvoicePayments
-                        pmt.Adjustments = admgr.GetAdjustmentsForInvoicePayment(pmt.PaymentID)
+                    For Each pmt As TeltaTia.WC_InvoicePayment In li.InvoicePayments
+                        pmt.Adjustments = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_Adjustment)(admgr.GetAdjustmentsForInvoicePayment(pmt.PaymentID))
                     Next
                 End If
             Next

@@ -32,13 +32,13 @@ Partial Public Class WC_ListingManager
                 ' An affiliation is attached only when it is available on the website and has a
                 ' non-empty Icon. Both conditions use And, so both sides are always evaluated.
                 If objListing.ProfileID = objAffPro.ProfileID AndAlso (objAffPro.ListIsAvailableOnWebsite And objAffPro.Icon <> "") Then
-                    objListing.Affiliations.Add(objAffPro)
+                    objListing.Affiliations.Add(WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_AffPro)(objAffPro))
                 End If
             Next
 
             For Each objCoupon As WC_Coupon In objActiveCouponsList
                 If objListing.ProfileID = objCoupon.ProfileID Then
-                    objListing.Coupons.Add(objCoupon)
+                    objListing.Coupons.Add(WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_Coupon)(objCoupon))
                 End If
             Next
         Next
@@ -280,7 +280,7 @@ Partial Public Class WC_ListingManager
         For Each objListing As WC_Listing In objListings
             For Each objAffPro As WC_AffPro In objAffProMasterList
                 If objListing.Profile_ProfileId = objAffPro.ProfileID AndAlso (objAffPro.ListIsAvailableOnWebsite And objAffPro.Icon <> "") Then
-                    objListing.Affiliations.Add(objAffPro)
+                    objListing.Affiliations.Add(WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_AffPro)(objAffPro))
                 End If
             Next
 
@@ -291,7 +291,7 @@ Partial Public Class WC_ListingManager
                     ' coupon expiring 9 March 12:00 stays and one expiring exactly 9 March 00:00
                     ' is dropped. The shared directory method applies no such date check.
                     If objCoupon.Expires > CDate(DateTime.Now.AddDays(-1).ToShortDateString) Then
-                        objListing.Coupons.Add(objCoupon)
+                        objListing.Coupons.Add(WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_Coupon)(objCoupon))
                     End If
                 End If
             Next

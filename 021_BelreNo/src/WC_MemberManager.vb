@@ -178,7 +178,7 @@ Public Class WC_MemberManager
 
 
             Dim Inv As New TeltaTia.WC_Invoice
-            Dim LineItem As New WelviNo.WC_InvoiceLineItem
+            Dim LineItem As New TeltaTia.WC_InvoiceLineItem
             Dim PayHeader As New WelviNo.WC_PaymentHeader
             Dim InvPayment As New WelviNo.WC_InvoicePayment
             Dim TaxManager As New WC_TaxManager

@@ -107,7 +107,7 @@ Public Class WC_PageManager
             Case "/searchadvanced/", "/advancedsearch/"
                 Return WC_Page.WC_PageType.DirectorySearchAdvanced
             Case "/directory/results/"
-                Return WC_Page.WC_PageType.DirectoryResults
+                Return WC_Page.WC_PageType.PageSearchResultAdvanced
             Case Else
                 'DO NOTHING, check has to be for contains
 
@@ -136,7 +136,7 @@ Public Class WC_PageManager
 
         ElseIf PathLower.Contains("/results/") = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryMatchCategoryID(Path) > 0 Then
-            Return WC_Page.WC_PageType.DirectoryResults
+            Return WC_Page.WC_PageType.PageSearchResultAdvanced
 
         ElseIf WC_QueryStringHelper.QueyrstringParameterExists("listingid", Path) = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryAndNameMatchListingID(Path) > 0 Then
@@ -144,7 +144,7 @@ Public Class WC_PageManager
 
         ElseIf PathLower.Contains("/results/") = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryAndSubCategoryMatchSubCategoryID(Path) > 0 Then
-            Return WC_Page.WC_PageType.DirectoryResults
+            Return WC_Page.WC_PageType.PageSearchResultAdvanced
 
         ElseIf WC_QueryStringHelper.QueyrstringParameterExists("listingid", Path) = True AndAlso
                     mobj_UrlRewriteManager.GetPathCategoryAndSubCategoryAndNameMatchListingID(Path) > 0 Then
@@ -400,7 +400,7 @@ Public Class WC_PageManager
                 Result = WC_ConfigSetting.SettingGroupEnum.PageSearch
             Case WC_Page.WC_PageType.DirectoryCategoryList
                 Result = WC_ConfigSetting.SettingGroupEnum.PageCategoriesAll
-            Case WC_Page.WC_PageType.DirectoryResults
+            Case WC_Page.WC_PageType.PageSearchResultAdvanced
                 Result = WC_ConfigSetting.SettingGroupEnum.PageSearchResult
             ' Map and directions pages use the same settings as the listing details page.
             Case WC_Page.WC_PageType.DirectoryListingDetails,

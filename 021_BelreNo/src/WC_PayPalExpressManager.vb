@@ -200,7 +200,7 @@ Public Class WC_PayPalExpressManager
         Dim RevenueItemManager As New WC_RevenueItemManager
         RevenueItemManager.ConnectionString = Me.ConnectionString
 
-        For Each LineItem As WC_InvoiceLineItem In Invoice.InvoiceLineItems
+        For Each LineItem As TeltaTia.WC_InvoiceLineItem In Invoice.InvoiceLineItems
             Call AddNecessaryDataToLineItem(LineItem)
         Next
 
@@ -208,7 +208,7 @@ Public Class WC_PayPalExpressManager
 
     End Function
 
-    Public Function AddInvoiceLineItemToPurchase(ByVal LineItem As WC_InvoiceLineItem)
+    Public Function AddInvoiceLineItemToPurchase(ByVal LineItem As TeltaTia.WC_InvoiceLineItem)
         If mlst_ItemsToPurchase.Count = 0 Then Throw New Exception("You must first call AddInvoiceToPurchase.")
         Dim bol_FoundBasketItem As Boolean = False
         For Each BasketItem As WC_Invoice In mlst_ItemsToPurchase
@@ -223,14 +223,14 @@ Public Class WC_PayPalExpressManager
         End If
     End Function
 
-    Public Sub AddNecessaryDataToLineItem(LineItem As WC_InvoiceLineItem)
+    Public Sub AddNecessaryDataToLineItem(LineItem As TeltaTia.WC_InvoiceLineItem)
         Dim RevenueItemManager As New WC_RevenueItemManager
         RevenueItemManager.ConnectionString = Me.ConnectionString
         Dim LineItemManager As New WC_InvoiceLineItemManager
         LineItemManager.ConnectionString = Me.ConnectionString
         If LineItem.Quantity <= 0 Then LineItem.Quantity = 1
         If LineItem.RevenueItem.ItemNum <= 0 Then
-            LineItem.RevenueItem = RevenueItemManager.GetRevenueItem(LineItem.ItemNum)
+            LineItem.RevenueItem = WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_RevenueItem)(RevenueItemManager.GetRevenueItem(LineItem.ItemNum))
         End If
         If LineItem.AdjustedAmountDue <= 0 Then
             If LineItem.LineItemID > 0 Then
@@ -300,7 +300,7 @@ Public Class WC_PayPalExpressManager
             Dim decTotal As Double = 0.0
             For Each InvoiceToPurchase As WC_Invoice In ItemsToPurchase
                 Dim n As Integer = 0
-                For Each InvoiceLineItem As WC_InvoiceLineItem In InvoiceToPurchase.InvoiceLineItems
+                For Each InvoiceLineItem As TeltaTia.WC_InvoiceLineItem In InvoiceToPurchase.InvoiceLineItems
                     If InvoiceLineItem.Descr.Trim = "" Then InvoiceLineItem.Descr = InvoiceLineItem.RevenueItem.Descr
 
                     If InvoiceLineItem.Descr.Trim = "" Then InvoiceLineItem.Descr = InvoiceLineItem.RevenueItem.ItemName

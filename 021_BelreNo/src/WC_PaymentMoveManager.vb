@@ -93,9 +93,9 @@ Public Class WC_PaymentMoveManager
         ' runs when both invoices passed.
         If SourceInvoice IsNot Nothing And DestinationInvoice IsNot Nothing Then
             dblTotalCost = 0
-            For Each objLineItem As WC_InvoiceLineItem In DestinationInvoice.InvoiceLineItems
+            For Each objLineItem As TeltaTia.WC_InvoiceLineItem In DestinationInvoice.InvoiceLineItems
                 dblAdjustments = 0
-                For Each objAdjustment As WC_Adjustment In objLineItem.Adjustments
+                For Each objAdjustment As TeltaTia.WC_Adjustment In objLineItem.Adjustments
                     dblAdjustments += objAdjustment.AdjustmentAmount
                 Next
                 ' The destination total is each line amount plus its adjustments. Example: a
@@ -120,8 +120,8 @@ Public Class WC_PaymentMoveManager
         Dim strCreditCardNum As String
         Dim intPaymentHeaderID As Integer
 
-        For Each objLineItem As WC_InvoiceLineItem In SourceInvoice.InvoiceLineItems
-            For Each objPayment As WC_InvoicePayment In objLineItem.InvoicePayments
+        For Each objLineItem As TeltaTia.WC_InvoiceLineItem In SourceInvoice.InvoiceLineItems
+            For Each objPayment As TeltaTia.WC_InvoicePayment In objLineItem.InvoicePayments
                 If objPayment.Posted Then
                     blnPostedFound = True
                 End If
@@ -141,10 +141,10 @@ Public Class WC_PaymentMoveManager
         strCreditCardNum = ""
         intPaymentHeaderID = 0
 
-        For Each objLineItem As WC_InvoiceLineItem In SourceInvoice.InvoiceLineItems
+        For Each objLineItem As TeltaTia.WC_InvoiceLineItem In SourceInvoice.InvoiceLineItems
             If objLineItem.InvoicePayments.Count <> 0 Then
                 blnPaymentsFound = True
-                For Each objPayment As WC_InvoicePayment In objLineItem.InvoicePayments
+                For Each objPayment As TeltaTia.WC_InvoicePayment In objLineItem.InvoicePayments
                     If intPaymentTypeID <> 0 Then
                         ' Every later payment must match the baseline on type, check number,
                         ' card number and payment header. The message is appended once for
@@ -173,7 +173,7 @@ Public Class WC_PaymentMoveManager
     Public Sub ValidateDestinationInvoice()
         Dim blnPaymentsFound As Boolean = False
 
-        For Each objLineItem As WC_InvoiceLineItem In DestinationInvoice.InvoiceLineItems
+        For Each objLineItem As TeltaTia.WC_InvoiceLineItem In DestinationInvoice.InvoiceLineItems
             If objLineItem.InvoicePayments.Count <> 0 Then
                 blnPaymentsFound = True
             End If
@@ -225,9 +225,9 @@ Public Class WC_PaymentMoveManager
         ' create leaves the source invoice as it was.
         If blnSuccess Then
             objInvoicePaymentManager = New WC_InvoicePaymentManager(Nothing, Nothing)
-            For Each objLineItem As WC_InvoiceLineItem In SourceInvoice.InvoiceLineItems
-                For Each objPayment As WC_InvoicePayment In objLineItem.InvoicePayments
-                    objInvoicePaymentManager.Delete(objPayment, Nothing, Nothing)
+            For Each objLineItem As TeltaTia.WC_InvoiceLineItem In SourceInvoice.InvoiceLineItems
+                For Each objPayment As TeltaTia.WC_InvoicePayment In objLineItem.InvoicePayments
+                    objInvoicePaymentManager.Delete(WC_DataModelBridge.ConvertTo(Of WC_InvoicePayment)(objPayment), Nothing, Nothing)
                 Next
             Next
         End If

@@ -217,10 +217,10 @@ Public Class WC_PromoCodeManager
             For Each objItem As WC_PromoCode In objCollection
                 ' Only new objects can be uncommited, so we check for this and force the insert if it is so.
                 If objItem.PromoCodeID = 0 Then
-                    objItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
+                    objItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                 End If
                 Select Case objItem.ObjectCollectionState
-                    Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
+                    Case WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Insert(objItem)
                     Case WC_DataStructureBase.WC_ObjectCollectionState.Modified
                         Update(objItem)

@@ -305,7 +305,7 @@ Public Class WC_ReceiptManager
         Return result
     End Function
 
-    Public Function GetLineItemReplacementCollection(lineItem As WC_InvoiceLineItem) As System.Collections.Specialized.NameValueCollection
+    Public Function GetLineItemReplacementCollection(lineItem As TeltaTia.WC_InvoiceLineItem) As System.Collections.Specialized.NameValueCollection
         Dim result As New System.Collections.Specialized.NameValueCollection
         Dim descr As String = lineItem.Descr
         ' A line item with no description of its own takes the revenue item's description. It
@@ -326,7 +326,7 @@ Public Class WC_ReceiptManager
         Return result
     End Function
 
-    Public Function GetAdjustmentReplacementCollection(adjustment As WC_Adjustment) As System.Collections.Specialized.NameValueCollection
+    Public Function GetAdjustmentReplacementCollection(adjustment As TeltaTia.WC_Adjustment) As System.Collections.Specialized.NameValueCollection
         Dim result As New System.Collections.Specialized.NameValueCollection
         result.Add("DESC", System.Web.HttpUtility.HtmlEncode(adjustment.Descr))
         result.Add("AMOUNT", adjustment.AdjustmentAmount.ToString("c"))
@@ -343,7 +343,7 @@ Public Class WC_ReceiptManager
         Return cfgMgr.GetConfigSetting(WC_ConfigSetting.SettingGroupEnum.WebConnect_Automated, "", "", WC_ConfigSetting.AutomaticReceiptsSettings.Receipt_Email_Message).SettingValue
     End Function
 
-    Public Function GenerateInvoiceLineItemTableRows(invoices As List(Of WC_InvoiceLineItem)) As String
+    Public Function GenerateInvoiceLineItemTableRows(invoices As List(Of TeltaTia.WC_InvoiceLineItem)) As String
 
         Dim tmpl = <tr>
                        <td>[[DESC]]</td>
@@ -367,7 +367,7 @@ Public Class WC_ReceiptManager
 
     End Function
 
-    Public Function GenerateAdjustmentTableRows(adjustments As List(Of WC_Adjustment))
+    Public Function GenerateAdjustmentTableRows(adjustments As List(Of TeltaTia.WC_Adjustment))
         Dim tmpl = <tr>
                        <td colspan="2" style="padding-left:20px;">Adjustment: [[DESC]]</td>
                        <td style="text-align:right">[[AMOUNT]]</td>

@@ -98,7 +98,7 @@ Public Class WC_RefundManager
                     RefundType = WC_RefundManager.RefundTypeEnum.FullRefund
                 End If
             Else
-                paypalRefundType = WC_PayPal.RefundTypeEnum.Other
+                paypalRefundType = WC_PayPal.RefundTypeEnum.OtherRefund
                 RefundType = WC_RefundManager.RefundTypeEnum.OtherRefund
             End If
 

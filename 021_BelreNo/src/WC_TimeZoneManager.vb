@@ -2,7 +2,7 @@ Imports WelviNo
 
 ''' <summary>
 ''' The time zones that associations and scheduled jobs can be set to: the zones of the United
-''' States and Canada, numbered by UniqueID.
+''' States and Canada, numbered by UniqueID. Name is the zone's system time zone ID.
 ''' </summary>
 Public Class WC_TimeZoneManager
 
@@ -13,7 +13,7 @@ Public Class WC_TimeZoneManager
         lst.Add(NewTimeZone(1, "Eastern", "Eastern Standard Time", -5, "Eastern Daylight Time", True, "EDT", "EST"))
         lst.Add(NewTimeZone(2, "Central", "Central Standard Time", -6, "Central Daylight Time", True, "CDT", "CST"))
         lst.Add(NewTimeZone(3, "Mountain", "Mountain Standard Time", -7, "Mountain Daylight Time", True, "MDT", "MST"))
-        lst.Add(NewTimeZone(4, "Arizona", "Mountain Standard Time (Arizona)", -7, "", False, "", "MST"))
+        lst.Add(NewTimeZone(4, "Arizona", "US Mountain Standard Time", -7, "", False, "", "MST"))
         lst.Add(NewTimeZone(5, "Pacific", "Pacific Standard Time", -8, "Pacific Daylight Time", True, "PDT", "PST"))
         lst.Add(NewTimeZone(6, "Alaska", "Alaskan Standard Time", -9, "Alaskan Daylight Time", True, "AKDT", "AKST"))
         lst.Add(NewTimeZone(7, "Hawaii", "Hawaiian Standard Time", -10, "", False, "", "HST"))
@@ -43,6 +43,22 @@ Public Class WC_TimeZoneManager
             Return If(objZone Is Nothing, 1, objZone.UniqueID)
         End Get
     End Property
+
+    ''' <summary>
+    ''' The system time zone of the zone with that ID; this machine's zone when the ID names none
+    ''' or the system does not know the zone.
+    ''' </summary>
+    Public Function GetTimeZoneInfo(ByVal TimeZoneID As Integer) As TimeZoneInfo
+        Dim objZone As WC_TimeZone = mlst_TimeZones.FirstOrDefault(Function(z) z.UniqueID = TimeZoneID)
+        If objZone Is Nothing Then Return TimeZoneInfo.Local
+        Try
+            Return TimeZoneInfo.FindSystemTimeZoneById(objZone.Name)
+        Catch ex As TimeZoneNotFoundException
+            Return TimeZoneInfo.Local
+        Catch ex As InvalidTimeZoneException
+            Return TimeZoneInfo.Local
+        End Try
+    End Function
 
     ''' <summary>
     ''' The zone with that ID; the default zone when the ID names none.

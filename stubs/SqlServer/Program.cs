@@ -77,7 +77,7 @@ namespace SqlServer
     // A column of a result set: its TDS type and how each value is written.
     class Col
     {
-        public string Name; public byte Type; public int Len; public byte Prec, Scale; public bool Plp;
+        public string Name; public byte Type; public int Len; public byte Prec, Scale; public bool Plp, Identity;
 
         public static Col Of(string name, string decl, List<object[]> rows, int i)
         {
@@ -124,7 +124,7 @@ namespace SqlServer
 
         public void WriteMeta(Tds w)
         {
-            w.Write(0); w.Write((ushort)0x0009); w.Write(Type);
+            w.Write(0); w.Write((ushort)(Identity ? 0x0019 : 0x0009)); w.Write(Type);
             if (Type == 0xE7 || Type == 0xA5) { w.Write((ushort)(Plp ? 0xFFFF : 8000)); if (Type == 0xE7) w.Write(Tds.Collation); }
             else { w.Write((byte)Len); if (Type == 0x6A) { w.Write(Prec); w.Write(Scale); } }
             w.BStr(Name);
@@ -446,32 +446,55 @@ namespace SqlServer
             }
         }
 
-        // The declared type of a table column with its size, e.g. decimal(18,2), which the reader gives without it.
-        static string DeclType(SqliteConnection db, string table, string col)
+        // The declared type of a table column with its size, e.g. decimal(18,2), which the reader gives without it, and its key part.
+        static (string type, long pk) DeclType(SqliteConnection db, string table, string col)
         {
-            using var c = new SqliteCommand("SELECT type FROM pragma_table_info($t) WHERE name = $c", db);
+            using var c = new SqliteCommand("SELECT type, pk FROM pragma_table_info($t) WHERE name = $c", db);
             c.Parameters.AddWithValue("$t", table); c.Parameters.AddWithValue("$c", col);
-            return c.ExecuteScalar() as string;
+            using var r = c.ExecuteReader();
+            return r.Read() ? (r.GetString(0), r.GetInt64(1)) : (null, 0);
         }
 
-        // Writes a result set from an open SQLite reader; returns the row count.
-        public static long WriteResult(Tds w, SqliteDataReader rd, bool metaOnly, SqliteConnection db)
+        // Writes a result set from an open SQLite reader; returns the row count. With browse (SET NO_BROWSETABLE ON,
+        // as SqlCommandBuilder and KeyInfo readers ask) the base tables and key columns follow in TABNAME and COLINFO.
+        public static long WriteResult(Tds w, SqliteDataReader rd, bool metaOnly, SqliteConnection db, bool browse = false)
         {
             int n = rd.FieldCount;
-            var decl = new string[n]; var names = new string[n];
+            var decl = new string[n]; var names = new string[n]; var tables = new string[n]; var baseCols = new string[n]; var keys = new bool[n];
             System.Data.DataTable schema = null;
             try { schema = rd.GetSchemaTable(); } catch { }
+            var cols = new Col[n];
             for (int i = 0; i < n; i++)
             {
                 names[i] = rd.GetName(i);
                 try { decl[i] = rd.GetDataTypeName(i); } catch { decl[i] = ""; }
-                if (schema != null && schema.Rows[i]["BaseTableName"] is string bt && schema.Rows[i]["BaseColumnName"] is string bc) decl[i] = DeclType(db, bt, bc) ?? decl[i];
-                if (names[i].IndexOfAny("(|+'*/".ToCharArray()) >= 0) names[i] = ""; }
+                if (schema != null && schema.Rows[i]["BaseTableName"] is string bt && schema.Rows[i]["BaseColumnName"] is string bc)
+                {
+                    var (type, pk) = DeclType(db, bt, bc);
+                    if (type != null) { decl[i] = type; tables[i] = bt; baseCols[i] = bc; keys[i] = pk > 0; }
+                }
+                if (names[i].IndexOfAny("(|+'*/".ToCharArray()) >= 0) names[i] = "";
+            }
             var rows = new List<object[]>();
             while (!metaOnly && rd.Read()) { var row = new object[n]; rd.GetValues(row); rows.Add(row); }
-            var cols = Enumerable.Range(0, n).Select(i => Col.Of(names[i], decl[i], rows, i)).ToArray();
+            for (int i = 0; i < n; i++) { cols[i] = Col.Of(names[i], decl[i], rows, i); cols[i].Identity = keys[i] && decl[i].Equals("INTEGER", StringComparison.OrdinalIgnoreCase); }
             w.Write((byte)0x81); w.Write((ushort)n);
             foreach (var c in cols) c.WriteMeta(w);
+            if (browse)
+            {
+                var tl = tables.Where(x => x != null).Distinct(StringComparer.OrdinalIgnoreCase).ToList();
+                var t = new Tds(); foreach (var x in tl) { t.Write((byte)1); t.UsStr(x); }
+                var b = t.Bytes; w.Write((byte)0xA4); w.Write((ushort)b.Length); w.Write(b);
+                t = new Tds();
+                for (int i = 0; i < n; i++)
+                {
+                    bool diff = tables[i] != null && !string.Equals(baseCols[i], names[i], StringComparison.Ordinal);
+                    t.Write((byte)(i + 1)); t.Write((byte)(tables[i] == null ? 0 : tl.FindIndex(x => x.Equals(tables[i], StringComparison.OrdinalIgnoreCase)) + 1));
+                    t.Write((byte)((tables[i] == null ? 0x04 : 0) | (keys[i] ? 0x08 : 0) | (diff ? 0x20 : 0)));
+                    if (diff) t.BStr(baseCols[i]);
+                }
+                b = t.Bytes; w.Write((byte)0xA5); w.Write((ushort)b.Length); w.Write(b);
+            }
             foreach (var row in rows) { w.Write((byte)0xD1); for (int i = 0; i < n; i++) cols[i].WriteValue(w, row[i]); }
             return rows.Count;
         }

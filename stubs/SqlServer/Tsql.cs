@@ -26,7 +26,7 @@ namespace SqlServer
         {
             if (v is long || v is double) return new DateTime(1900, 1, 1).AddDays(Convert.ToDouble(v, Inv));
             string s = Convert.ToString(v, Inv).Trim();
-            if (DateTime.TryParseExact(s, new[] { "yyyy-MM-dd HH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd", "yyyyMMdd", "yyyy-MM-ddTHH:mm:ss.fff", "yyyy-MM-ddTHH:mm:ss" }, Inv, DateTimeStyles.None, out var d)) return d;
+            if (DateTime.TryParseExact(s, new[] { "yyyy-MM-dd HH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd", "yyyyMMdd", "yyyyMMdd HH:mm:ss.fff", "yyyy-MM-ddTHH:mm:ss.fff", "yyyy-MM-ddTHH:mm:ss" }, Inv, DateTimeStyles.None, out var d)) return d;
             return DateTime.Parse(s, new CultureInfo("en-US"));
         }
 
@@ -50,6 +50,12 @@ namespace SqlServer
             c.CreateFunction("DATEADD", (string p, object n, object d) => d is null || n is null ? null : Iso(DateAdd(p, Convert.ToDouble(n, Inv), ToDate(d))));
             c.CreateFunction("DATEDIFF", (string p, object a, object b) => a is null || b is null ? null : (object)DateDiff(p, ToDate(a), ToDate(b)));
             c.CreateFunction("DATEPART", (string p, object d) => d is null ? null : (object)DatePart(p, ToDate(d)));
+            c.CreateFunction("DATENAME", (string p, object d) => d is null ? null : Part(p) == "month" ? ToDate(d).ToString("MMMM", Inv) : Part(p) == "weekday" ? ToDate(d).DayOfWeek.ToString() : DatePart(p, ToDate(d)).ToString(Inv));
+            c.CreateFunction("ISNUMERIC", (object v) => v is long || v is double || (v is string s && double.TryParse(s, NumberStyles.Float | NumberStyles.AllowThousands | NumberStyles.AllowCurrencySymbol, Inv, out _)) ? 1L : 0L);
+            c.CreateFunction("STR", (object v) => v is null ? null : Math.Round(Convert.ToDouble(v, Inv)).ToString(Inv).PadLeft(10));
+            c.CreateFunction("STUFF", (object s, object st, object n, object r) => s is null ? null : Convert.ToString(s, Inv).Remove(Convert.ToInt32(st) - 1, Math.Min(Convert.ToInt32(n), Convert.ToString(s, Inv).Length - Convert.ToInt32(st) + 1)).Insert(Convert.ToInt32(st) - 1, Convert.ToString(r, Inv) ?? ""));
+            c.CreateFunction("FLOOR", (object v) => v is null ? null : (object)Math.Floor(Convert.ToDouble(v, Inv)));
+            c.CreateFunction("CEILING", (object v) => v is null ? null : (object)Math.Ceiling(Convert.ToDouble(v, Inv)));
             c.CreateFunction("TSQL_CONVERT", (string t, object v) => Convert_(t, v, null));
             c.CreateFunction("TSQL_CONVERT", (string t, object v, object style) => Convert_(t, v, style));
         }
@@ -258,17 +264,22 @@ namespace SqlServer
                 string k = t[i]; string nx = i + 1 < t.Count ? t[i + 1] : "";
                 if (Is(k, "dbo", "[dbo]") && nx == ".") { t.RemoveRange(i, 2); i--; continue; }
                 if (k.StartsWith("@") && !k.StartsWith("@@")) { t[i] = k.ToLowerInvariant(); continue; }
+                if (Is(k, "sys", "INFORMATION_SCHEMA") && nx == "." && i + 2 < t.Count && Is(t[i + 2], "objects", "columns", "types", "tables"))
+                { t[i] = k + "_" + t[i + 2]; t.RemoveRange(i + 1, 2); continue; }
+                if (Is(k, "OBJECT_ID") && nx == "(")
+                { int c = Close(t, i + 1); t.Insert(c, "COLLATE NOCASE"); t.RemoveAt(i + 1); t[i] = "(SELECT id FROM sysobjects WHERE name ="; continue; }
                 if (Is(k, "@@IDENTITY")) { t[i] = "last_insert_rowid()"; continue; }
                 if (Is(k, "@@ROWCOUNT")) { t[i] = "changes()"; continue; }
                 if (Is(k, "@@TRANCOUNT")) { t[i] = "0"; continue; }
                 if (Is(k, "SCOPE_IDENTITY") && nx == "(") { t[i] = "last_insert_rowid"; continue; }
                 if (Is(k, "ISNULL") && nx == "(") { t[i] = "IFNULL"; continue; }
                 if (Is(k, "LEFT", "RIGHT") && nx == "(") { t[i] = "TSQL_" + k.ToUpperInvariant(); continue; }
-                if (Is(k, "DATEADD", "DATEDIFF", "DATEPART") && nx == "(" && i + 2 < t.Count && !t[i + 2].StartsWith("'")) { t[i + 2] = "'" + t[i + 2] + "'"; continue; }
-                if (k.StartsWith("'") && Regex.IsMatch(k, @"^'\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d\d(:\d\d(\.\d+)?)?( ?[AP]M)?)?'$", RegexOptions.IgnoreCase))
+                if (Is(k, "DATEADD", "DATEDIFF", "DATEPART", "DATENAME") && nx == "(" && i + 2 < t.Count && !t[i + 2].StartsWith("'")) { t[i + 2] = "'" + t[i + 2] + "'"; continue; }
+                if (k.StartsWith("'") && Regex.IsMatch(k, @"^'(\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d\d(:\d\d(\.\d+)?)?( ?[AP]M)?)?|\d{4}-\d\d-\d\d|\d{8} \d\d:\d\d:\d\d\.\d{3})'$", RegexOptions.IgnoreCase))
                 { t[i] = "'" + Iso(ToDate(k.Trim('\''))) + "'"; continue; }
                 if (Is(k, "WITH") && nx == "(" && i + 2 < t.Count && Is(t[i + 2], "NOLOCK", "READUNCOMMITTED", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "TABLOCK", "READPAST", "NOWAIT", "XLOCK", "PAGLOCK"))
                 { t.RemoveRange(i, Close(t, i + 1) - i + 1); i--; continue; }
+                if (Is(k, "OPTION") && nx == "(") { t.RemoveRange(i, Close(t, i + 1) - i + 1); i--; continue; }
                 if (k == "(" && Is(nx, "NOLOCK") && i + 2 < t.Count && t[i + 2] == ")") { t.RemoveRange(i, 3); i--; continue; }
                 if (Is(k, "CONVERT") && nx == "(")
                 {
@@ -385,7 +396,7 @@ namespace SqlServer
 
         public static void RunBatch(Session s, Tds w, string sql, IDictionary<string, object> args, bool inProc)
         {
-            bool fmtOnly = false;
+            bool fmtOnly = false, browse = false;
             var stmts = Split(Tokens(sql));
             byte doneTok = inProc ? (byte)0xFF : (byte)0xFD;
             int n = 0;
@@ -398,6 +409,7 @@ namespace SqlServer
                     if (Is(first, "SET"))
                     {
                         if (st.Count > 2 && Is(st[1], "FMTONLY")) fmtOnly = Is(st[2], "ON");
+                        if (st.Count > 2 && Is(st[1], "NO_BROWSETABLE")) browse = Is(st[2], "ON");
                         continue;
                     }
                     if (Is(first, "BEGIN") && st.Count > 1 && Is(st[1], "TRAN", "TRANSACTION")) { s.BeginTran(w); w.Done(doneTok, 1, 0, 0); continue; }
@@ -426,7 +438,7 @@ namespace SqlServer
                     ushort code = CmdOf(first);
                     if (rd.FieldCount > 0)
                     {
-                        long rows = Session.WriteResult(w, rd, fmtOnly, s.Db);
+                        long rows = Session.WriteResult(w, rd, fmtOnly, s.Db, browse);
                         w.Done(doneTok, 0x11, 0xC1, rows);
                     }
                     else
@@ -589,6 +601,25 @@ namespace SqlServer
             RunBatch(s, w, p.body, a, true);
         }
 
+        // SQL Server's catalog (sysobjects, syscolumns, systypes, sys.objects/columns/types/tables, INFORMATION_SCHEMA) as views.
+        const string BaseType = "lower(CASE WHEN instr(p.type, '(') > 0 THEN trim(substr(p.type, 1, instr(p.type, '(') - 1)) WHEN upper(p.type) = 'INTEGER' THEN 'int' ELSE trim(p.type) END)";
+        const string Size = "CAST(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, instr(p.type, '(') + 1) END AS INTEGER)";
+        static readonly string[] Catalog = {
+            "CREATE VIEW IF NOT EXISTS systypes AS SELECT column1 AS name, column2 AS xtype, column2 AS system_type_id, column2 AS user_type_id, column3 AS length FROM (VALUES ('int',56,4),('bigint',127,8),('smallint',52,2),('tinyint',48,1),('bit',104,1),('decimal',106,17),('numeric',108,17),('money',60,8),('smallmoney',122,4),('float',62,8),('real',59,4),('datetime',61,8),('smalldatetime',58,4),('date',40,3),('datetime2',42,8),('nvarchar',231,8000),('nchar',239,8000),('ntext',99,16),('varchar',167,8000),('char',175,8000),('text',35,16),('uniqueidentifier',36,16),('varbinary',165,8000),('binary',173,8000),('image',34,16),('xml',241,-1),('timestamp',189,8))",
+            "CREATE VIEW IF NOT EXISTS sysobjects AS SELECT m.name AS name, m.rowid AS id, CASE m.type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype, m.rowid AS object_id, CASE m.type WHEN 'table' THEN 'U ' ELSE 'V ' END AS type, CASE m.type WHEN 'table' THEN 'USER_TABLE' ELSE 'VIEW' END AS type_desc FROM sqlite_master m WHERE m.type IN ('table', 'view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE 'sys%' AND m.name NOT LIKE 'INFORMATION_SCHEMA%'",
+            "CREATE VIEW IF NOT EXISTS syscolumns AS SELECT o.id AS id, o.id AS object_id, p.name AS name, p.cid + 1 AS colid, p.cid + 1 AS column_id, t.xtype AS xtype, t.xtype AS system_type_id, t.xtype AS user_type_id, "
+                + "CASE WHEN " + BaseType + " IN ('nvarchar', 'nchar') THEN IFNULL(2 * " + Size + ", -1) WHEN " + BaseType + " IN ('varchar', 'char', 'varbinary', 'binary') THEN IFNULL(" + Size + ", -1) ELSE t.length END AS length, "
+                + "CASE WHEN " + BaseType + " IN ('nvarchar', 'nchar') THEN IFNULL(2 * " + Size + ", -1) WHEN " + BaseType + " IN ('varchar', 'char', 'varbinary', 'binary') THEN IFNULL(" + Size + ", -1) ELSE t.length END AS max_length, "
+                + "CASE WHEN p.pk = 1 AND upper(p.type) = 'INTEGER' THEN 1 ELSE 0 END AS is_identity, 1 - p.\"notnull\" AS is_nullable, 1 - p.\"notnull\" AS isnullable, " + BaseType + " AS type_name "
+                + "FROM sysobjects o JOIN pragma_table_info(o.name) p LEFT JOIN systypes t ON t.name = " + BaseType,
+            "CREATE VIEW IF NOT EXISTS sys_objects AS SELECT * FROM sysobjects",
+            "CREATE VIEW IF NOT EXISTS sys_tables AS SELECT * FROM sysobjects WHERE xtype = 'U'",
+            "CREATE VIEW IF NOT EXISTS sys_columns AS SELECT * FROM syscolumns",
+            "CREATE VIEW IF NOT EXISTS sys_types AS SELECT * FROM systypes",
+            "CREATE VIEW IF NOT EXISTS INFORMATION_SCHEMA_TABLES AS SELECT 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'U' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM sysobjects",
+            "CREATE VIEW IF NOT EXISTS INFORMATION_SCHEMA_COLUMNS AS SELECT 'dbo' AS TABLE_SCHEMA, o.name AS TABLE_NAME, c.name AS COLUMN_NAME, c.colid AS ORDINAL_POSITION, c.type_name AS DATA_TYPE, "
+                + "CASE WHEN c.type_name LIKE 'n%char' THEN c.length / 2 WHEN c.type_name LIKE '%char' THEN c.length END AS CHARACTER_MAXIMUM_LENGTH, CASE c.is_nullable WHEN 1 THEN 'YES' ELSE 'NO' END AS IS_NULLABLE FROM syscolumns c JOIN sysobjects o ON o.id = c.id" };
+
         // Loads db/schema.sql: batches separated by GO; CREATE PROCEDURE batches are kept whole.
         public static void LoadSchema(Session s, string text)
         {
@@ -604,6 +635,7 @@ namespace SqlServer
                     catch (Exception ex) { throw new Exception("schema: " + ex.Message + "\n" + sql); }
                 }
             }
+            foreach (var v in Catalog) s.Exec(v);
             using var cmd = s.Db.CreateCommand();
             cmd.CommandText = "SELECT p.name, lower(p.type) FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
             var text_ = new HashSet<string>(StringComparer.OrdinalIgnoreCase); var other = new HashSet<string>(StringComparer.OrdinalIgnoreCase);

@@ -47,7 +47,7 @@ namespace Xceed.Editors
     }
 
     /// <summary>A combo box whose drop-down shows Columns of the rows of DataSource; its value is ValueMember of the selected row.</summary>
-    public class WinComboBox : UserControl
+    public class WinComboBox : WinTextBoxBase
     {
         private readonly ComboBox _box = new ComboBox { Dock = DockStyle.Fill, DropDownStyle = ComboBoxStyle.DropDownList };
         public WinComboBox()
@@ -60,7 +60,6 @@ namespace Xceed.Editors
         public WinComboBoxDropDown DropDownControl { get; } = new WinComboBoxDropDown();
         public Control TextBoxArea { get; } = new TextBox();
         public bool AllowFreeText { get => _box.DropDownStyle == ComboBoxStyle.DropDown; set => _box.DropDownStyle = value ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList; }
-        public new EnhancedBorderStyle BorderStyle { get; set; }
         public ColumnWidthAdjustment ColumnWidthAdjustment { get; set; }
         public int MaxDropDownItems { get => _box.MaxDropDownItems; set => _box.MaxDropDownItems = value; }
         public Margins TextPadding { get; set; }
@@ -79,6 +78,12 @@ namespace Xceed.Editors
     }
 
     public class WinCheckBox : CheckBox { }
-    public class WinTextBoxBase : TextBox { public new EnhancedBorderStyle BorderStyle { get; set; } }
-    public class WinTextBox : WinTextBoxBase { }
+    /// <summary>Base of the text-area editors.</summary>
+    public class WinTextBoxBase : UserControl { public new EnhancedBorderStyle BorderStyle { get; set; } }
+    public class WinTextBox : WinTextBoxBase
+    {
+        private readonly TextBox _box = new TextBox { Dock = DockStyle.Fill };
+        public WinTextBox() { Controls.Add(_box); }
+        public override string Text { get => _box.Text; set => _box.Text = value; }
+    }
 }

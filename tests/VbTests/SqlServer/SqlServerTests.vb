@@ -13,6 +13,7 @@ Public Class SqlServerFixture
     Implements IDisposable
 
     Private mobj_Process As Process
+    Private mstr_DbFile As String
     Public ReadOnly ConnectionString As String
 
     Public Sub New()
@@ -26,7 +27,8 @@ Public Class SqlServerFixture
         listener.Start()
         Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
         listener.Stop()
-        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & port & " """ & Path.Combine(root, "db", "schema.sql") & """ """ & Path.Combine(Path.GetTempPath(), "sqlserver-test-" & port & ".db") & """")
+        mstr_DbFile = Path.Combine(Path.GetTempPath(), "sqlserver-test-" & port & ".db")
+        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & port & " """ & Path.Combine(root, "db", "schema.sql") & """ """ & mstr_DbFile & """")
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         mobj_Process = Process.Start(info)
@@ -38,6 +40,10 @@ Public Class SqlServerFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlConnection.ClearAllPools()
         If Not mobj_Process.HasExited Then mobj_Process.Kill()
+        mobj_Process.WaitForExit(5000)
+        For Each f In New String() {mstr_DbFile, mstr_DbFile & "-wal", mstr_DbFile & "-shm"}
+            If File.Exists(f) Then File.Delete(f)
+        Next
     End Sub
 End Class
 

@@ -1,0 +1,9 @@
+' The completion delegates and event-argument classes of this web service proxy, which no file held:
+' written in the proxy generator's form from the proxy's own events and methods.
+Option Strict Off
+Option Explicit On
+
+Namespace wsTPN
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub ProcessCardCompletedEventHandler(ByVal sender As Object, ByVal e As ProcessCardCompletedEventArgs)
+End Namespace
