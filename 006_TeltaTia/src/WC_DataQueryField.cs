@@ -32,7 +32,8 @@ namespace TeltaTia
             GreaterThanOrEqual = 6,
             StartsWith = 9,
             Contains = 10,
-            DoesNotContain = 11
+            DoesNotContain = 11,
+            EndsWith = 12       // the same number as WelviNo.WC_DataQueryField's EndsWith (the models convert enums by value)
         }
 
         public enum SortDirectionEnum
@@ -248,6 +249,7 @@ namespace TeltaTia
 
                     case FilterComparerEnum.StartsWith:
                     case FilterComparerEnum.Contains:
+                    case FilterComparerEnum.EndsWith:
                         return " LIKE ";
 
                     case FilterComparerEnum.DoesNotContain:

@@ -39,6 +39,9 @@ Partial Public Class WC_FileDownloadViewModel
     Private mstr_StartUpPath As String = ""
     Private mstr_LocalEXEPath As String = ""
     Private mobj_DeploymentType As DeploymentTypeEnum
+    Private mobj_DownloadCommand As WC_RelayCommand
+    Private mobj_CancelCommand As WC_RelayCommand
+    Private mobj_LaunchCommand As WC_RelayCommand
 #End Region
 
 #Region "Enums"

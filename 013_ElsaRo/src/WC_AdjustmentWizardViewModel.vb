@@ -1468,7 +1468,7 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
         ' Handlers come off the old invoices and their line items before the list is rebuilt.
         If mobj_InvoicesInSelectedProfileCollection.Count > 0 Then
             For Each objInvoice As WC_Invoice In mobj_InvoicesInSelectedProfileCollection
-                For Each objLineItem As WC_InvoiceLineItem In objInvoice.InvoiceLineItems
+                For Each objLineItem As TeltaTia.WC_InvoiceLineItem In objInvoice.InvoiceLineItems
                     RemoveHandler objLineItem.PropertyChanged, AddressOf PropertyValueChanged
                 Next
                 RemoveHandler objInvoice.PropertyChanged, AddressOf PropertyValueChanged
@@ -1485,7 +1485,7 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
 
                 ' Each invoice's line items are replaced by the result of
                 ' GetFirstInvoiceLineItemForInvoice.
-                objInvoice.InvoiceLineItems = mgr_lineItems.GetFirstInvoiceLineItemForInvoice(objInvoice.InvoiceNum, Nothing, Nothing)
+                objInvoice.InvoiceLineItems = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_InvoiceLineItem)(mgr_lineItems.GetFirstInvoiceLineItemForInvoice(objInvoice.InvoiceNum, Nothing, Nothing))
                 mobj_InvoicesInSelectedProfileCollection.Add(objInvoice)
             Next
             mobj_InvoicesInSelectedProfileCollectionViewSource.Source = mobj_InvoicesInSelectedProfileCollection
@@ -1515,11 +1515,11 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
         ' lines stay.
         If Me.SelectedInvoiceNum <> 0 And SelectedProfileID <> 0 Then
             Dim mgr_TransactionList As New WC_AdjustmentSourceTransactionManager
-            Dim enum_TranType As WC_Transaction.TransactionType = WC_Transaction.TransactionType.None
+            Dim enum_TranType As WC_Transaction.TransactionType = WC_Transaction.TransactionType.Undefined
             If Me.mbol_IsInvoiceAdjustment = True Then
-                enum_TranType = WC_Transaction.TransactionType.Invoice
+                enum_TranType = WC_Transaction.TransactionType.InvoiceLineItem
             ElseIf Me.mbol_IsPaymentAdjustment = True Then
-                enum_TranType = WC_Transaction.TransactionType.Payment
+                enum_TranType = WC_Transaction.TransactionType.InvoicePayment
             ElseIf Me.mbol_IsUnappliedPaymentAdjustment = True Then
                 enum_TranType = WC_Transaction.TransactionType.UnappliedPayment
             Else
@@ -1613,9 +1613,9 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
     ''' </summary>
     Public Sub GetHasRemainingTransactions()
         Dim mgr_Transactions As New WC_AdjustmentSourceTransactionManager
-        Dim enum_TranType As WC_Transaction.TransactionType = WC_Transaction.TransactionType.None
+        Dim enum_TranType As WC_Transaction.TransactionType = WC_Transaction.TransactionType.Undefined
         Dim lst_Transactions As New List(Of WC_AdjustmentSourceTransaction)
-        enum_TranType = WC_Transaction.TransactionType.Invoice
+        enum_TranType = WC_Transaction.TransactionType.InvoiceLineItem
         lst_Transactions = mgr_Transactions.PreviewGetAdjustmentSourceTransactions(SelectedInvoiceNum, SelectedProfileID, enum_TranType)
 
         If lst_Transactions.Count > 0 Then
@@ -1624,7 +1624,7 @@ Public Class WC_AdjustmentWizardViewModel : Inherits WC_WizardViewModelBase
             HasLineItemsRemaining = False
         End If
         lst_Transactions.Clear()
-        enum_TranType = WC_Transaction.TransactionType.Payment
+        enum_TranType = WC_Transaction.TransactionType.InvoicePayment
         lst_Transactions = mgr_Transactions.PreviewGetAdjustmentSourceTransactions(SelectedInvoiceNum, SelectedProfileID, enum_TranType)
 
         If lst_Transactions.Count > 0 Then

@@ -216,7 +216,7 @@ Partial Public Class WC_CCGatewaysViewModel
 
         ' Every property change sets the state, a selection change included. Only
         ' ObjectIsSelected, compared without case or surrounding spaces, leaves HasChanges alone.
-        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ModifyEntryState
+        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
         If (e.PropertyName.ToLower.Trim <> "objectisselected") Then
             HasChanges = True
         End If
@@ -245,10 +245,10 @@ Partial Public Class WC_CCGatewaysViewModel
             For Each objCCGateways As WC_CCGateways In e.NewItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewEntyState
+                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DeletedState
+                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -256,10 +256,10 @@ Partial Public Class WC_CCGatewaysViewModel
             For Each objCCGateways As WC_CCGateways In e.OldItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewEntyState
+                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DeletedState
+                        objCCGateways.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

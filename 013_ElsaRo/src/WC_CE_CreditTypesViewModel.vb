@@ -191,7 +191,7 @@ Partial Public Class WC_CE_CreditTypesViewModel
                         obj_CE_CreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        obj_CE_CreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj_CE_CreditType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

@@ -172,7 +172,7 @@ Partial Public Class WC_ClassTypeViewModel
         Dim objClassType As WC_ClassType = sender
 
         ' Selection changes also set the state but leave HasChanges as it was.
-        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ModifyEntryState
+        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
         If (e.PropertyName.ToLower.Trim <> "objectisselected") Then
             HasChanges = True
         End If
@@ -184,10 +184,10 @@ Partial Public Class WC_ClassTypeViewModel
             For Each objClassType As WC_ClassType In e.NewItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewEntyState
+                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DeletedState
+                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -195,10 +195,10 @@ Partial Public Class WC_ClassTypeViewModel
             For Each objClassType As WC_ClassType In e.OldItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewEntyState
+                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DeletedState
+                        objClassType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

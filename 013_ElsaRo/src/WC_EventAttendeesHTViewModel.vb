@@ -53,7 +53,7 @@ Public Class WC_EventAttendeesHTViewModel
                         objItem.Profile.ObjectCollectionState = WelviNo.WC_Profile.WC_ObjectCollectionState.Added
 
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        objItem.Profile.ObjectCollectionState = WelviNo.WC_Profile.WC_ObjectCollectionState.Deleted
+                        objItem.Profile.ObjectCollectionState = WelviNo.WC_Profile.WC_ObjectCollectionState.Removed
 
                 End Select
             Next

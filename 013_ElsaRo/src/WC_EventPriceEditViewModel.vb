@@ -292,7 +292,7 @@ Partial Public Class WC_EventPriceEditViewModel
 
     Private Sub PropertyValueChanged(sender As Object, e As System.ComponentModel.PropertyChangedEventArgs)
         'When data changes we need to set the state of the data structure to 'changed'
-        DirectCast(sender, WC_EventPrice).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Changed
+        DirectCast(sender, WC_EventPrice).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
         ' The name is lower-cased and trimmed so the selection flag is matched regardless of case
         ' or surrounding spaces.
         If e.PropertyName.ToLower.Trim <> "objectisselected" Then
@@ -311,7 +311,7 @@ Partial Public Class WC_EventPriceEditViewModel
                         objEventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        objEventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToDelete
+                        objEventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -323,7 +323,7 @@ Partial Public Class WC_EventPriceEditViewModel
                         objEventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        objEventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ToDelete
+                        objEventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

@@ -283,7 +283,7 @@ Partial Public Class WC_EventPriceNewViewModel
        Private Sub PropertyValueChanged(sender As Object, e As System.ComponentModel.PropertyChangedEventArgs)
            ' The sender is cast to WC_EventPrice, so this handler may only be attached to event
            ' prices. The state is set even for selection changes.
-           CType(sender, WC_EventPrice).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Updated
+           CType(sender, WC_EventPrice).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
            ' Matching is case-insensitive and ignores surrounding spaces, so a selection toggle
            ' never counts as an unsaved change.
            If e.PropertyName.ToLower().Trim() = "objectisselected" Then
@@ -305,7 +305,7 @@ Partial Public Class WC_EventPriceNewViewModel
                            HasChanges = True
 
                        Case Specialized.NotifyCollectionChangedAction.Remove
-                           lObj_EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                           lObj_EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                            HasChanges = True
 
                    End Select
@@ -319,7 +319,7 @@ Partial Public Class WC_EventPriceNewViewModel
                            HasChanges = True
 
                        Case Specialized.NotifyCollectionChangedAction.Remove
-                           lObj_EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                           lObj_EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                            HasChanges = True
                    End Select
                Next

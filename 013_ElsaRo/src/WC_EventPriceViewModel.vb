@@ -165,7 +165,7 @@ Public Class WC_EventPriceViewModel
         Dim cEventPriceAffCode As New WelviNo.WC_EventPriceAffCode
         cEventPriceAffCode.EventPriceID = EventPrice.EventPriceID
         cEventPriceAffCode.AffCode = AffCode.AffCode
-        cEventPriceAffCode.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.PendingAdd
+        cEventPriceAffCode.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 
         EventPriceAffCodeViewModel.EventPriceAffCode = cEventPriceAffCode
         mobj_EventPriceAffCodeCollection.Add(EventPriceAffCodeViewModel)
@@ -192,7 +192,7 @@ Public Class WC_EventPriceViewModel
         cEventPriceCreditType.CECreditType = CreditType.CECreditType
         cEventPriceCreditType.CECreditTypeID = CreditType.CECreditTypeID
         cEventPriceCreditType.Credits = Credits
-        cEventPriceCreditType.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.PendingAdd
+        cEventPriceCreditType.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 
         EventPriceCreditTypeViewModel.EventPriceCreditType = cEventPriceCreditType
         mobj_EventPriceCreditTypeCollection.Add(EventPriceCreditTypeViewModel)
@@ -219,10 +219,10 @@ Public Class WC_EventPriceViewModel
     ''' </summary>
     Private Sub PropertyValueChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs)
         If TypeOf sender Is Welvino.WC_EventPriceAffCode Then
-            DirectCast(sender, Welvino.WC_EventPriceAffCode).ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingUpdate
+            DirectCast(sender, Welvino.WC_EventPriceAffCode).ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Modified
         End If
         If TypeOf sender Is Welvino.WC_EventPriceCreditType Then
-            DirectCast(sender, Welvino.WC_EventPriceCreditType).ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingUpdate
+            DirectCast(sender, Welvino.WC_EventPriceCreditType).ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Modified
         End If
 
         '
@@ -244,13 +244,13 @@ Public Class WC_EventPriceViewModel
             For Each EventPriceAffCodeViewModel As WC_EventPriceAffCodeViewModel In e.NewItems
                 Select Case e.Action
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Add
-                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingSave
+                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         EventPrice.HasRestrictions = True
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
 
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingDelete
+                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
                 End Select
@@ -262,12 +262,12 @@ Public Class WC_EventPriceViewModel
 
                 Select Case e.Action
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Add
-                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingSave
+                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
 
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingDelete
+                        EventPriceAffCodeViewModel.EventPriceAffCode.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
                 End Select
@@ -284,12 +284,12 @@ Public Class WC_EventPriceViewModel
             For Each EventPriceCreditTypeViewModel As WC_EventPriceCECreditTypeViewModel In e.NewItems
                 Select Case e.Action
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Add
-                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingSave
+                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
 
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingDelete
+                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
                 End Select
@@ -299,12 +299,12 @@ Public Class WC_EventPriceViewModel
 
                 Select Case e.Action
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Add
-                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingSave
+                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Added
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
 
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.PendingDelete
+                        EventPriceCreditTypeViewModel.EventPriceCreditType.ObjectCollectionState = Welvino.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         ' the following is to ensure that the data entry form's close button functioning as "cancel" is disabled once a change has been made
                         HasChanges = True
                 End Select

@@ -346,7 +346,7 @@ Inherits WC_ViewModelBase
         ' However. do NOT do this for the property objectIsSelected changing, because that is part of the UISTate of 
         'the application and doesn't affect the data, so it shouldn't set the HasChanges flag (which is an
         'indicator of the need to save changes IN the data)
-        If TypeOf sender Is WC_EventPrice Then CType(CType(sender, WC_EventPrice), WC_DataStructureBase).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ChangesPending
+        If TypeOf sender Is WC_EventPrice Then CType(CType(sender, WC_EventPrice), WC_DataStructureBase).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
         If TypeOf sender Is WC_EventPrice Then
             ' The screen is dirtied only when the data object confirms that the named property
             ' really differs.
@@ -379,7 +379,7 @@ Inherits WC_ViewModelBase
                         objNewItem.EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objNewItem.EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objNewItem.EventPrice.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

@@ -266,7 +266,7 @@ Public Class WC_EventSignUpHTViewModel
     ''' </summary>
     Private Sub PropertyValueChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs)
         If TypeOf sender Is WelviNo.WC_EventAttendeesHT Then
-            DirectCast(sender, WelviNo.WC_EventAttendeesHT).ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.PendingUpdate
+            DirectCast(sender, WelviNo.WC_EventAttendeesHT).ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
             '-----------------------------------------------------
             ' lookup profile name in case user changed ID
             '-----------------------------------------------------
@@ -290,10 +290,10 @@ Public Class WC_EventSignUpHTViewModel
             For Each EventAttendeesHTViewModel As WC_EventAttendeesHTViewModel In e.NewItems
                 Select Case e.Action
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Add
-                        EventAttendeesHTViewModel.EventAttendeesHT.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.PendingSave
+                        EventAttendeesHTViewModel.EventAttendeesHT.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
 
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        EventAttendeesHTViewModel.EventAttendeesHT.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.PendingDelete
+                        EventAttendeesHTViewModel.EventAttendeesHT.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                 End Select
             Next
         End If

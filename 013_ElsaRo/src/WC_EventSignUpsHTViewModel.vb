@@ -1,7 +1,6 @@
 Imports System.Windows.Data
 Imports BelreNo
 Imports WelviNo
-Imports TeltaTia
 Public Class WC_EventSignUpsHTViewModel
     Inherits WC_ViewModelBase
 
@@ -190,9 +189,9 @@ Public Class WC_EventSignUpsHTViewModel
             For Each w As WC_EventSignUpHTViewModel In e.NewItems
                 Select Case e.Action
                     Case Specialized.NotifyCollectionChangedAction.Add
-                        w.EventSignUpsHT.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.AddToCollection
+                        w.EventSignUpsHT.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        w.EventSignUpsHT.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.RemoveFromCollection
+                        w.EventSignUpsHT.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                 End Select
             Next
         End If
@@ -225,7 +224,7 @@ Public Class WC_EventSignUpsHTViewModel
             End If
 
             'Call the state change handler
-            CType(sender, WC_EventSignUpsHT).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.ModifiedCollectionItem
+            CType(sender, WC_EventSignUpsHT).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
             ' Every property change on the entity marks it modified and flags the current row as
             ' changed. This includes ProfileReportName and PaymentTypeName assigned above, which
             ' raise their own events into this handler.
@@ -295,9 +294,9 @@ Public Class WC_EventSignUpsHTViewModel
         ' door.
         Select Case VM.EventSignUpsHT.PaymentType.ToUpper
             Case "MASTERCARD", "AMEX", "VISA", "DISCOVER"
-                enmpayopt = WC_EventSignUp.PaymentOptions.ProcessPayment
+                enmpayopt = WC_EventSignUp.PaymentOptions.PayInAdvance
             Case "BILLSIGNUP"
-                enmpayopt = WC_EventSignUp.PaymentOptions.BillSignUp
+                enmpayopt = WC_EventSignUp.PaymentOptions.PayLaterSendInvoice
             Case "PAYATDOOR"
                 enmpayopt = WC_EventSignUp.PaymentOptions.PayAtDoor
             Case Else

@@ -313,7 +313,7 @@ Partial Public Class WC_EventStartViewModel
         If TypeOf (sender) Is WelviNo.WC_Event Then
             ' Every property change marks the event Changed, selection included, even when
             ' HasChanges is left alone below.
-            CType(sender, WelviNo.WC_Event).ObjectCollectionState = WelviNo.WC_Event.WC_ObjectCollectionState.Changed
+            CType(sender, WelviNo.WC_Event).ObjectCollectionState = WelviNo.WC_Event.WC_ObjectCollectionState.Modified
         End If
 
         If TypeOf (sender) Is WelviNo.WC_Event Then
@@ -350,7 +350,7 @@ Partial Public Class WC_EventStartViewModel
                         HasChanges = True
 
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        objItem.ObjectCollectionState = WelviNo.WC_Event.WC_ObjectCollectionState.Deleted
+                        objItem.ObjectCollectionState = WelviNo.WC_Event.WC_ObjectCollectionState.Removed
                         HasChanges = True
 
                 End Select

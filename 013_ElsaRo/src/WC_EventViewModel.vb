@@ -359,11 +359,11 @@ Public Class WC_EventViewModel
             For Each obj As WC_Event In e.NewItems
                 Select Case e.Action
                     Case Specialized.NotifyCollectionChangedAction.Add
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NEW_OBJECT
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
 
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DELETED
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -371,11 +371,11 @@ Public Class WC_EventViewModel
             For Each obj As WC_Event In e.OldItems
                 Select Case e.Action
                     Case Specialized.NotifyCollectionChangedAction.Add
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NEW_OBJECT
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
 
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.DELETED
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

@@ -223,8 +223,8 @@ Public Class WC_ExcelImportViewModel
         AddHandler objConv.ProgressReported, AddressOf Conv_ReportProgress
 
         'Initialize and run the conversion
-        objConv.InitializeConversion()
-        objConv.RunConversion()
+        DirectCast(objConv, IWC_Conversion).InitializeConversion()
+        DirectCast(objConv, IWC_Conversion).RunConversion()
 
         'Return the conversion object to the UI
         e.Result = objConv
@@ -481,13 +481,13 @@ Public Class WC_ExcelImportViewModel
             Select Case mobj_ExcelConversionManager.ProfileIDHandling
                 Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerate
                     Return mconst_ProfileID_Auto
-                Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerateWithStartingID
+                Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerate_CustomID
                     ' For example, with StartingProfileID = 1000 this reads "...with a starting
                     ' value of 1000".
                     Return "Profile ID's will be automatically generated with a starting value of " & mobj_ExcelConversionManager.StartingProfileID.ToString
-                Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcel
+                Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile
                     Return mconst_ProfileID_Provided
-                Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.TestMode
+                Case WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile_TestMode
                     Return "Profile ID's are stored in the Excel data file. Only the following profile id's will be imported: " & mobj_ExcelConversionManager.TestProfileIDs
                 Case Else
                     Return "Please specify how you want profile IDs to be handled"
@@ -548,9 +548,9 @@ Public Class WC_ExcelImportViewModel
             ' True only for the four known modes. Any other enum value reports handling as not yet
             ' specified, matching the Case Else text in Setting_ProfileIDText.
             If mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerate _
-                Or mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerateWithStartingID _
-                Or mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcel _
-                Or mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.TestMode _
+                Or mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerate_CustomID _
+                Or mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile _
+                Or mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile_TestMode _
                 Then
 
                 Return True
@@ -591,7 +591,7 @@ Public Class WC_ExcelImportViewModel
 
             ' All three conditions must hold: a valid file, no pre-validation messages, and no
             ' conversion running. And evaluates every operand.
-            If mobj_ExcelConversionManager.Status_ExcelFile = WC_CommonConversion_SelvaTix_Excel.ExcelFileStatusEnum.Valid And _
+            If mobj_ExcelConversionManager.Status_ExcelFile = WC_CommonConversion_SelvaTix_Excel.ExcelFileStatusEnum.OK And _
                 mobj_ExcelConversionManager.PreValidationMessages.Count = 0 And _
                 mbol_ConversionStarted = False Then
 
@@ -606,7 +606,7 @@ Public Class WC_ExcelImportViewModel
 
 	Public ReadOnly Property Status_ValidExcelFile() As Boolean
 		Get
-			Return (mobj_ExcelConversionManager.Status_ExcelFile = WC_CommonConversion_SelvaTix_Excel.ExcelFileStatusEnum.Valid)
+			Return (mobj_ExcelConversionManager.Status_ExcelFile = WC_CommonConversion_SelvaTix_Excel.ExcelFileStatusEnum.OK)
 		End Get
 	End Property
 
@@ -625,12 +625,12 @@ Public Class WC_ExcelImportViewModel
 	''' </summary>
 	Public Property ProfileIDHandling_TestMode() As Boolean
 		Get
-			Return mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.TestMode
+			Return mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile_TestMode
 		End Get
 		Set(ByVal value As Boolean)
 			' The setter ignores value. Assigning True or False both select TestMode, and the same
 			' holds for the three sibling properties below.
-			mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.TestMode
+			mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile_TestMode
 			PropertyChangedProfileIDHandling()
 		End Set
 	End Property
@@ -648,20 +648,20 @@ Public Class WC_ExcelImportViewModel
 
     Public Property ProfileIDHandling_CustomID() As Boolean
         Get
-            Return mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerateWithStartingID
+            Return mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerate_CustomID
         End Get
         Set(ByVal value As Boolean)
-            mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerateWithStartingID
+            mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.AutoGenerate_CustomID
             PropertyChangedProfileIDHandling()
         End Set
     End Property
 
     Public Property ProfileIDHandling_ProvidedInExcel() As Boolean
         Get
-            Return mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcel
+            Return mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile
         End Get
         Set(ByVal value As Boolean)
-            mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcel
+            mobj_ExcelConversionManager.ProfileIDHandling = WC_CommonConversion_SelvaTix_Excel.ProfileIDHandlingEnum.ProvidedInExcelFile
             PropertyChangedProfileIDHandling()
         End Set
     End Property

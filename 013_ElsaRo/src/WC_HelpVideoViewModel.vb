@@ -223,7 +223,7 @@ Partial Public Class WC_HelpVideoViewModel
                         objHelpVideo.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objHelpVideo.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objHelpVideo.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.HasChanges = True
                 End Select
             Next
@@ -235,7 +235,7 @@ Partial Public Class WC_HelpVideoViewModel
                         objHelpVideo.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objHelpVideo.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objHelpVideo.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.HasChanges = True
 
                 End Select

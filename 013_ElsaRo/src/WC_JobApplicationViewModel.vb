@@ -237,7 +237,7 @@ Partial Public Class WC_JobApplicationViewModel
                         objJobApplication.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objJobApplication.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objJobApplication.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.HasChanges = True
                 End Select
             Next
@@ -249,7 +249,7 @@ Partial Public Class WC_JobApplicationViewModel
                         objJobApplication.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        objJobApplication.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objJobApplication.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.HasChanges = True
 
                 End Select

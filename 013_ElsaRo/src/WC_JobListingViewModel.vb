@@ -224,10 +224,10 @@ Public Class WC_JobListingViewModel
             For Each obj_JobListing As WC_JobListing In e.NewItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -235,10 +235,10 @@ Public Class WC_JobListingViewModel
             For Each obj_JobListing As WC_JobListing In e.OldItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj_JobListing.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

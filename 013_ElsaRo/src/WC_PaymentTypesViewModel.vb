@@ -185,7 +185,7 @@ Partial Public Class WC_PaymentTypesViewModel
                         obj_PaymentTypes.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         IsDirty = True
                     Case NotifyCollectionChangedAction.Remove
-                        obj_PaymentTypes.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj_PaymentTypes.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         IsDirty = True
                 End Select
             Next

@@ -829,11 +829,11 @@ Public Class WC_ReportViewModel
 
             Select Case parameterField.DiscreteOrRangeKind
                 Case DiscreteOrRangeKind.DiscreteValue
-                    parameterInformation.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.DiscreteValue
+                    parameterInformation.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.Discrete
                 Case DiscreteOrRangeKind.RangeValue
-                    parameterInformation.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.RangeValue
+                    parameterInformation.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.Range
                 Case DiscreteOrRangeKind.DiscreteAndRangeValue
-                    parameterInformation.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.DiscreteAndRangeValue
+                    parameterInformation.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.DiscreteOrRange
                 Case Else
                     Throw New Exception("DiscreteOrRangeKind Not Known")
             End Select
@@ -1575,7 +1575,7 @@ Public Class WC_ReportViewModel
             For Each tempParameterValue As WC_ReportParameterValue In tempParameter.ParameterCurrentValues
                 ' Only values marked DiscreteValue are sent as discrete. Every other value,
                 ' including DiscreteAndRangeValue, is sent as a range.
-                If tempParameterValue.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.DiscreteValue Then
+                If tempParameterValue.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.Discrete Then
                     Dim disParamValue = New CrystalDecisions.Shared.ParameterDiscreteValue
                     disParamValue.Value = tempParameterValue.ParameterValueDiscrete
                     paramValues.Add(disParamValue)
@@ -1625,7 +1625,7 @@ Public Class WC_ReportViewModel
             Dim tempParameterValue As New WC_ReportParameterValue
             tempParameterValue.ParameterType = mobj_ThisParameter.ParameterType
             tempParameterValue.ParameterName = mobj_ThisParameter.ParameterName
-            tempParameterValue.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.DiscreteValue
+            tempParameterValue.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.Discrete
             tempParameterValue.ParameterValueDiscrete = mobj_ThisParameter.ProposedCurrentValue_Discrete
 
             Dim bol_AlreadyHasParameterValue As Boolean = False
@@ -1675,7 +1675,7 @@ Public Class WC_ReportViewModel
             Dim tempParameterValue As New WC_ReportParameterValue
             tempParameterValue.ParameterType = mobj_ThisParameter.ParameterType
             tempParameterValue.ParameterName = mobj_ThisParameter.ParameterName
-            tempParameterValue.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.RangeValue
+            tempParameterValue.DiscreteOrRangeType = WC_ReportParameter.DiscreteOrRangeTypeEnum.Range
             tempParameterValue.ParameterValueRangeStart = mobj_ThisParameter.ProposedCurrentValue_RangeStart
             tempParameterValue.ParameterValueRangeEnd = mobj_ThisParameter.ProposedCurrentValue_RangeEnd
 
@@ -1730,7 +1730,7 @@ Public Class WC_ReportViewModel
 
     Public Sub SaveScheduledJobCommandMethod()
         If Me.JobID > 0 Then
-            Me.Job.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.MarkedForUpdate
+            Me.Job.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
 
         End If
 
@@ -1872,12 +1872,12 @@ Public Class WC_ReportViewModel
                     Select Case e.Action
                         Case Specialized.NotifyCollectionChangedAction.Add
 
-                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.MarkedForCreate
+                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Case Specialized.NotifyCollectionChangedAction.Remove
                             'lets check and see if this object is from a data store? Its just memory
                             'well lets handle the situation anyways
                             'lets mark the state as marked for deletion
-                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDeletion
+                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                     End Select
                 End If
 
@@ -1904,12 +1904,12 @@ Public Class WC_ReportViewModel
                     Select Case e.Action
                         Case Specialized.NotifyCollectionChangedAction.Add
 
-                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.MarkedForCreate
+                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Case Specialized.NotifyCollectionChangedAction.Remove
                             'lets check and see if this object is from a data store? Its just memory
                             'well lets handle the situation anyways
                             'lets mark the state as marked for deletion
-                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.MarkedForDeletion
+                            tempObject.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                     End Select
                 End If
 

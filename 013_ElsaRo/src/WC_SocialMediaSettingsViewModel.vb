@@ -448,13 +448,13 @@ Public Class WC_SocialMediaSettingsViewModel
             Dim lbol_Return As Boolean = False
             Dim lmgr As New WC_SocialMediaSettingsManager
 
-            If lmgr.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAuthenticationAccessTokenKey, Nothing, Nothing) Then
-                If CType(lmgr.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAuthenticationAccessTokenKey).SettingValue, Object).ToString.Trim <> "" Then
+            If lmgr.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterToken, Nothing, Nothing) Then
+                If CType(lmgr.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterToken).SettingValue, Object).ToString.Trim <> "" Then
                     lbol_Return = True
                 End If
             End If
-            If lmgr.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAuthenticationAccessTokenSecret, Nothing, Nothing) Then
-                If CType(lmgr.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterAuthenticationAccessTokenSecret).SettingValue, Object).ToString.Trim <> "" Then
+            If lmgr.HasSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterTokenSecret, Nothing, Nothing) Then
+                If CType(lmgr.GetSocialMediaSetting(WC_SocialMediaSetting.SettingNameEnum.TwitterTokenSecret).SettingValue, Object).ToString.Trim <> "" Then
                     lbol_Return = True
                 Else
                     lbol_Return = False
@@ -1027,7 +1027,7 @@ Public Class WC_SocialMediaSettingsViewModel
                     TwitterPublishUpcomingEvents = lobj_SocialMediaSetting.SettingValue
                 Case WC_SocialMediaSetting.SettingNameEnum.TwitterAdminEmail
                     TwitterAdminEmail = lobj_SocialMediaSetting.SettingValue
-                Case WC_SocialMediaSetting.SettingNameEnum.TwitterPromptUserToPost
+                Case WC_SocialMediaSetting.SettingNameEnum.TwitterPropmtUserToPost
                     TwitterPromptUserToPost = lobj_SocialMediaSetting.SettingValue
                 Case WC_SocialMediaSetting.SettingNameEnum.TimeOfDayForOfflineToPostings
                     TimeOfDayForOfflineToPostings = lobj_SocialMediaSetting.SettingValue
@@ -1154,7 +1154,7 @@ Public Class WC_SocialMediaSettingsViewModel
             llst_TwitterAdminEmail.SettingValue = TwitterAdminEmail
 
             Dim llst_TwitterPromptUserToPost As New WC_SocialMediaSetting
-            llst_TwitterPromptUserToPost.SettingName = WC_SocialMediaSetting.SettingNameEnum.TwitterPromptUserToPost
+            llst_TwitterPromptUserToPost.SettingName = WC_SocialMediaSetting.SettingNameEnum.TwitterPropmtUserToPost
             llst_TwitterPromptUserToPost.SettingValue = TwitterPromptUserToPost
 
             ' Twitter entries follow the Facebook ones. The OAuth token settings are not part

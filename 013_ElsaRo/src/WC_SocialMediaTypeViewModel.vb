@@ -147,7 +147,7 @@ Partial Public Class WC_SocialMediaTypeViewModel
     ''' </summary>
     Private Sub PropertyValueChanged(sender As Object, e As System.ComponentModel.PropertyChangedEventArgs)
         Dim objSocialMediaType As WC_SocialMediaType = DirectCast(sender, WC_SocialMediaType)
-        objSocialMediaType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Updated
+        objSocialMediaType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
 
         ' A selection change alone does not set HasChanges; the property name is compared
         ' lower-cased and trimmed.
@@ -167,7 +167,7 @@ Partial Public Class WC_SocialMediaTypeViewModel
                         HasChanges = True
 
                     Case Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -179,7 +179,7 @@ Partial Public Class WC_SocialMediaTypeViewModel
                         HasChanges = True
 
                     Case Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

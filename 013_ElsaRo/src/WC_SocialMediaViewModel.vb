@@ -245,7 +245,7 @@ Partial Public Class WC_SocialMediaViewModel
         Dim objSocialMedia As WC_SocialMedia = DirectCast(sender, WC_SocialMedia)
         ' Any property change marks the entry Updated, including ObjectIsSelected, and this
         ' replaces an earlier Added state.
-        objSocialMedia.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Updated
+        objSocialMedia.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
 
         ' A selection change alone does not set HasChanges; the property name is compared
         ' lower-cased and trimmed.
@@ -265,7 +265,7 @@ Partial Public Class WC_SocialMediaViewModel
                         HasChanges = True
 
                     Case Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -277,7 +277,7 @@ Partial Public Class WC_SocialMediaViewModel
                         HasChanges = True
 
                     Case Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        objClassificationType.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

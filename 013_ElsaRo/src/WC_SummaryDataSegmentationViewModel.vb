@@ -370,7 +370,7 @@ Public Class WC_SummaryDataSegmentationViewModel
 					intSubDeptID = CInt(CurrentOtherFilterValue4)
 				End If
 
-				mobj_SummaryDataElements = New WC_ObservableCollection_Pivot(Of WC_SummaryDataElement)(objCorpUtilities.GetCorpRevenueSegmentationData(Me.StartDate, Me.EndDate, WC_SummaryDataElement.TimePeriodTypeEnum.Monthly, strOrgType, intRepID, intDeptID, intSubDeptID))
+				mobj_SummaryDataElements = New WC_ObservableCollection_Pivot(Of WC_SummaryDataElement)(objCorpUtilities.GetCorpRevenueSegmentationData(Me.StartDate, Me.EndDate, WC_SummaryDataElement.TimePeriodTypeEnum.Month, strOrgType, intRepID, intDeptID, intSubDeptID))
 				mobj_SummaryDataElements.PivotPropertyName = "TimePeriodDisplayName"
 				mobj_SummaryDataElements.PivotSegmentPropertyName = "DisplayName"
 

@@ -194,7 +194,7 @@ Partial Public Class WC_UserViewModel
                         obj_NewItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.HasChanges = True
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        obj_NewItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj_NewItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.HasChanges = True
                 End Select
             Next
@@ -206,7 +206,7 @@ Partial Public Class WC_UserViewModel
                         obj_OldItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         Me.HasChanges = True
                     Case Specialized.NotifyCollectionChangedAction.Remove
-                        obj_OldItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj_OldItem.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         Me.HasChanges = True
                 End Select
             Next

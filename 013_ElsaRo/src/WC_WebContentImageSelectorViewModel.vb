@@ -114,7 +114,7 @@ Partial Public Class WC_WebContentImageSelectorViewModel
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Add
                         obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Case System.Collections.Specialized.NotifyCollectionChangedAction.Remove
-                        obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Removed
                 End Select
             Next
         End If

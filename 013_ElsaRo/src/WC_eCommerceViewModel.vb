@@ -472,7 +472,7 @@ Partial Public Class WC_eCommerceViewModel
         ' The sender is marked Dirty for every property change, selection included; only the
         ' HasChanges flag below ignores ObjectIsSelected. The name test is trimmed and
         ' case-insensitive, so "ObjectIsSelected" and " objectisselected " are both ignored.
-        CType(sender, WC_eCom_Items).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Dirty
+        CType(sender, WC_eCom_Items).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
 
         ' Setting only the ObjectIsSelected property does not count as a change
         If e.PropertyName.ToLower.Trim = "objectisselected" Then
@@ -497,10 +497,10 @@ Partial Public Class WC_eCommerceViewModel
             For Each obj As WC_eCom_Items In e.NewItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next
@@ -508,10 +508,10 @@ Partial Public Class WC_eCommerceViewModel
             For Each obj As WC_eCom_Items In e.OldItems
                 Select Case e.Action
                     Case NotifyCollectionChangedAction.Add
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                         HasChanges = True
                     Case NotifyCollectionChangedAction.Remove
-                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Deleted
+                        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         HasChanges = True
                 End Select
             Next

@@ -33,6 +33,11 @@ Imports System.ComponentModel
         StartsWith = 9
         Contains = 10
         DoesNotContain = 11
+        ''' <summary>
+        ''' 12, not 7 or 8, so that no number a removed member may have left in stored queries is
+        ''' reused. The field lists in AvailableFilterComparers do not offer it.
+        ''' </summary>
+        EndsWith = 12
     End Enum
 
 #End Region
@@ -263,7 +268,7 @@ Imports System.ComponentModel
                 ' StartsWith and Contains both map to LIKE, so only the filter value's pattern can
                 ' tell them apart. The spaces around the operator let it be joined directly
                 ' between column and value.
-                Case FilterComparerEnum.Contains, FilterComparerEnum.StartsWith
+                Case FilterComparerEnum.Contains, FilterComparerEnum.StartsWith, FilterComparerEnum.EndsWith
                     str_Result = " LIKE "
                 Case FilterComparerEnum.DoesNotContain
                     str_Result = " NOT LIKE "

@@ -75,4 +75,42 @@ Public Class WC_EventSignUpEventPricePromoCode
         End Set
     End Property
 
+    ''' <summary>
+    ''' The sign-up's EventID and ProfileID and the code's text (PromoCode), read with the row
+    ''' from EventSignUps and PromoCode. They are no columns of this table, so, like Adjustment,
+    ''' they have no WC_DataStructure attribute.
+    ''' </summary>
+    Private mint_EventID As Integer = 0
+    Public Property EventID As Integer
+        Get
+            Return mint_EventID
+        End Get
+        Set(value As Integer)
+            mint_EventID = value
+            OnPropertyChanged("EventID")
+        End Set
+    End Property
+
+    Private mint_ProfileID As Integer = 0
+    Public Property ProfileID As Integer
+        Get
+            Return mint_ProfileID
+        End Get
+        Set(value As Integer)
+            mint_ProfileID = value
+            OnPropertyChanged("ProfileID")
+        End Set
+    End Property
+
+    Private mstr_PromoCode As String = ""
+    Public Property PromoCode As String
+        Get
+            Return mstr_PromoCode
+        End Get
+        Set(value As String)
+            mstr_PromoCode = value
+            OnPropertyChanged("PromoCode")
+        End Set
+    End Property
+
 End Class

@@ -15,6 +15,12 @@ Public Class WC_Logon
         User = 2
         Member = 3
         Visitor = 4
+        ''' <summary>
+        ''' No level (a token that grants none). It is numbered after Visitor so that a comparison
+        ''' such as level &lt;= Member still matches only Admin, User and Member. It has no
+        ''' counterpart in AuthenticationLevelAbbreviated.
+        ''' </summary>
+        None = 5
     End Enum
     ''' <summary>
     ''' Each member has the same number as its counterpart in AuthenticationLevel, 1 to 4 in the

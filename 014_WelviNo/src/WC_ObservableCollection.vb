@@ -8,9 +8,11 @@ Public Class WC_ObservableCollection(Of T)
   Inherits System.Collections.ObjectModel.ObservableCollection(Of T)
 
   ''' <summary>
-  ''' Stays unbound until CollectionView is first read.
+  ''' Stays unbound until CollectionView is first read. Held as Object and made on that first read,
+  ''' so that a collection can be made where WPF's PresentationFramework is absent (Mono): a field's
+  ''' type is loaded with the class.
   ''' </summary>
-  Private mobj_CollectionViewSource As New CollectionViewSource
+  Private mobj_CollectionViewSource As Object = Nothing
   ''' <summary>
   ''' Setting this False after construction keeps the state marking but stops attaching and
   ''' detaching item PropertyChanged handlers.
@@ -97,15 +99,17 @@ Public Class WC_ObservableCollection(Of T)
 #Region " Properties for the member variables."
   Public ReadOnly Property CollectionView As CollectionView
     Get
-      If mobj_CollectionViewSource.Source Is Nothing Then
-        mobj_CollectionViewSource.Source = Me
+      If mobj_CollectionViewSource Is Nothing Then mobj_CollectionViewSource = New CollectionViewSource
+      Dim cvs As CollectionViewSource = CType(mobj_CollectionViewSource, CollectionViewSource)
+      If cvs.Source Is Nothing Then
+        cvs.Source = Me
       End If
       ' Moves to the first item only when nothing is current. An empty collection returns a view
       ' with no current item.
-      If Me.Count > 0 AndAlso mobj_CollectionViewSource.View.CurrentItem Is Nothing Then
-        mobj_CollectionViewSource.View.MoveCurrentToFirst()
+      If Me.Count > 0 AndAlso cvs.View.CurrentItem Is Nothing Then
+        cvs.View.MoveCurrentToFirst()
       End If
-      Return mobj_CollectionViewSource.View
+      Return cvs.View
     End Get
   End Property
 #End Region

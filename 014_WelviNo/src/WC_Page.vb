@@ -45,6 +45,12 @@ Public Class WC_Page
         PortalEventRegistrations = 18
         PortalLogin = 19
         PayPalExpressReturn = 20
+        ' Page types 021's WC_PageManager and WC_PageModuleManager name besides the above.
+        Home = 21
+        Form = 22
+        Reviews = 23
+        PageSearchEvent = 24
+        PageSearchResultAdvanced = 25
     End Enum
     Public Property PageType As WC_PageType
         Get

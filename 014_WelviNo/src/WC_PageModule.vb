@@ -136,5 +136,13 @@ Public Class WC_PageModule
         PortalLogin = 31
 
         PayPalExpressReturn = 32
+
+        ' Modules that a theme region places and that have no default region (021
+        ' WC_PageRegionManager.GetDefaultPageRegionForModuleType).
+        General = 33
+        DetailedMenu = 34
+        ProductInfo = 35
+        NewsletterRegistration = 36
+        GoogleMapsLocator = 37
     End Enum
 End Class

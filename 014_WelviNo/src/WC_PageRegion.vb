@@ -45,6 +45,22 @@ Public Class WC_PageRegion
         phFooter2 = 11
         phFooter3 = 12
         phFooter4 = 13
+        ' The regions of a website theme, one per WebsiteThemeSettings.ThemeRegion*ModuleName
+        ' setting, top to bottom (021 WC_PageManager.GetModulesForthisPage).
+        HeaderLarge = 14
+        HeaderSmall = 15
+        PreMainContent = 16
+        PreContent = 17
+        Content = 18
+        PostContent = 19
+        PostMainContent = 20
+        PreLeftSideBar = 21
+        LeftSideBar = 22
+        PostLeftSideBar = 23
+        PreRightSideBar = 24
+        RightSideBar = 25
+        PostRightSideBar = 26
+        Footer = 27
     End Enum
     Public Property PageRegionType As WC_PageRegionType
         Get

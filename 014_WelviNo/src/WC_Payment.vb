@@ -12,6 +12,12 @@ Public Class WC_Payment
         Cash
         Check
         CreditCard
+        ''' <summary>
+        ''' A payment type that is neither cash nor check (021 WC_PaymentTypesManager), and a
+        ''' payment taken by an outside event system (021 WC_CVentManager).
+        ''' </summary>
+        PrePayment
+        EventPayment
     End Enum
 
     Private mdbl_Amount As Double = 0

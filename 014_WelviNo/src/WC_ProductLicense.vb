@@ -48,6 +48,14 @@ Imports System.Security.Cryptography
         ExtraAccountingPackage
         ECommerce
         VoterVoice
+        ' Named by 021's WC_ProductLicenseManager and WC_WelraNoUtilities; appended, so they take
+        ' new numbers (33 to 38) that no stored licence holds.
+        AdvancedLocal
+        AllPlusAccount
+        ApiAccessPremium
+        BelbenixLocal
+        DynamicGPIntegration
+        WC_Corp
 
     End Enum
 #End Region

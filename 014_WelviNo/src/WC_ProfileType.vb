@@ -852,6 +852,8 @@ Public Class WC_MemberType
 		Purple
 		Red
 		Yellow
+		' No colour flag set: the plain member icon (GetMemberIconColor, GetColorIconForLegacyWebclient in 021).
+		None
 	End Enum
 
 	Private mint_ID As Integer = 0

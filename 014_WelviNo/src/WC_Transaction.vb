@@ -478,6 +478,11 @@ Public Class WC_Transaction
         Adjustment = 2
         UnappliedPayment = 3
         Undefined = 4
+        ''' <summary>
+        ''' A filter value for every type (021 WC_TransactionDetailManager, SQL parameter "All"); no
+        ''' transaction has it as its TranType.
+        ''' </summary>
+        All = 5
     End Enum
 #End Region
 End Class

@@ -794,8 +794,8 @@ Public Class IG_CreditCardProcessing
 			Dim BelbenixCardConnectClient As New SyvaLio.Integration.CardConnect.CardConnectClient
 			Dim belbenixCCTransaction As New WelviNo.WC_CreditCardTransaction
 			Dim BelbenixCCTransactionManager As New BelreNo.WC_CreditCardTransactionManager
-			Dim RefundRequest As New TeltaTia.Integration.CardConnect.WC_RefundRequest
-			Dim RefundResponse As TeltaTia.Integration.CardConnect.WC_RefundResponse
+			Dim RefundRequest As New WelviNo.WC_CardConnectRefundRequest
+			Dim RefundResponse As WelviNo.WC_CardConnectRefundResponse
 
 			belbenixCCTransaction = BelbenixCCTransactionManager.GetCC_Transaction(Me.CCTransactionID)
 			RefundRequest.amount = belbenixCCTransaction.Amount

@@ -228,7 +228,7 @@ Public Class frmCCGateways
     ''' every type.
     ''' </summary>
     Private Sub FormatGridViewRow(ByVal Row As DataGridViewRow)
-        Dim WCSS As WelviNo.WC_SystemSettings
+        Dim WCSS As TeltaTia.WC_SystemSettings
         Dim SM As BelreNo.WC_SystemSettingsManager
 
         Try
@@ -261,7 +261,7 @@ Public Class frmCCGateways
 
                         ' System settings are read again for each type 1 row on every formatting
                         ' pass.
-                        WCSS = New WelviNo.WC_SystemSettings
+                        WCSS = New TeltaTia.WC_SystemSettings
                         SM = New BelreNo.WC_SystemSettingsManager
 
                         WCSS = SM.GetSettingsList(0)

@@ -46,13 +46,13 @@ Partial Public Class frmCQRollCallData
         Dim capwizusers = objCapWizManager.GetCapWizIDFromProfiles(profiles)
 
         'build list
-        Dim webProfiles As List(Of TeltaTia.CQRollCall.Dto.AdvocateDto) = New List(Of TeltaTia.CQRollCall.Dto.AdvocateDto)()
+        Dim webProfiles As List(Of WelviNo.WC_AdvocateDto) = New List(Of WelviNo.WC_AdvocateDto)()
         Dim cqclient As SyvaLio.CQRollCall.WC_CQRollCallClient
 
         For Each profile As WelviNo.WC_Profile In profiles
-            Dim WebProfile As TeltaTia.CQRollCall.Dto.AdvocateDto = New TeltaTia.CQRollCall.Dto.AdvocateDto
-            Dim email As TeltaTia.CQRollCall.Dto.EmailAddressDto = New TeltaTia.CQRollCall.Dto.EmailAddressDto()
-            Dim address As TeltaTia.CQRollCall.Dto.PostalAddressDto = New TeltaTia.CQRollCall.Dto.PostalAddressDto()
+            Dim WebProfile As WelviNo.WC_AdvocateDto = New WelviNo.WC_AdvocateDto
+            Dim email As WelviNo.WC_EmailAddressDto = New WelviNo.WC_EmailAddressDto()
+            Dim address As WelviNo.WC_PostalAddressDto = New WelviNo.WC_PostalAddressDto()
 
             WebProfile.active = True
             WebProfile.advocateSourceTypeId = "5"
@@ -109,7 +109,7 @@ Partial Public Class frmCQRollCallData
         ' Lists of 100 or fewer profiles are sent in one call. Larger lists are split by index.
         If webProfiles.Count > 100 Then
 
-            Dim postProfiles As List(Of TeltaTia.CQRollCall.Dto.AdvocateDto) = New List(Of TeltaTia.CQRollCall.Dto.AdvocateDto)()
+            Dim postProfiles As List(Of WelviNo.WC_AdvocateDto) = New List(Of WelviNo.WC_AdvocateDto)()
 
             For i As Integer = 0 To webProfiles.Count - 1
                 postProfiles.Add(webProfiles(i))
@@ -121,7 +121,7 @@ Partial Public Class frmCQRollCallData
                     'if increments of 100 or at the end of list...
                     cqclient.UploadProfiles(postProfiles)
                     postProfiles = Nothing
-                    postProfiles = New List(Of TeltaTia.CQRollCall.Dto.AdvocateDto)()
+                    postProfiles = New List(Of WelviNo.WC_AdvocateDto)()
                 End If
             Next
 
@@ -251,7 +251,7 @@ Partial Public Class frmCQRollCallData
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
-        Dim criteria As TeltaTia.CQRollCall.Dto.PersonSearchCriteriaDto = New TeltaTia.CQRollCall.Dto.PersonSearchCriteriaDto()
+        Dim criteria As WelviNo.WC_PersonSearchCriteriaDto = New WelviNo.WC_PersonSearchCriteriaDto()
 
         ' When all users are requested, the criteria go out empty. Otherwise both bounds are cut
         ' to whole days and repeated as a yyyy-MM-dd query, for example

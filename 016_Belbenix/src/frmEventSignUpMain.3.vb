@@ -165,10 +165,10 @@ Partial Public Class frmEventSignUpMain
                             objCCTransactionList = objCCTransactionManager.GetCC_TransactionList(lstCCRecord).Item(0)
                         End If
 
-                        Dim lstWC_Invoices As New List(Of WelviNo.WC_Invoice)
+                        Dim lstWC_Invoices As New List(Of TeltaTia.WC_Invoice)
                         Dim objInvoiceManager As New BelreNo.WC_InvoiceManager("")
                         lstWC_Invoices = objInvoiceManager.GetInvoicesByEventSignUpID(CInt(Me.txtEventSignUpID.Text.Trim))
-                        For Each objWC_Invoice As WelviNo.WC_Invoice In lstWC_Invoices
+                        For Each objWC_Invoice As TeltaTia.WC_Invoice In lstWC_Invoices
                             objRevenueManager.CreatePayments(objWC_Invoice, objCCTransactionList, CInt(Me.ddPaymentType.SelectedValue))
                         Next
 

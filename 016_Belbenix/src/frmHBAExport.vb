@@ -280,7 +280,7 @@ Public Class frmHBAExport
                 ' A failed parse leaves 0, which shows the no-profile message.
                 Integer.TryParse(OBJcell.Value.ToString, clickedProfileId)
                 If clickedProfileId > 0 Then
-                    GetWPFCommandObject.Profile_ViewProfile(clickedProfileId)
+                    WC_WindowsFormApplication.GetWPFCommandObject.Profile_ViewProfile(clickedProfileId)
                 Else
                     MessageBox.Show("There is no profile associated with this validation issue.")
                 End If
@@ -298,7 +298,7 @@ Public Class frmHBAExport
             Dim cell As DataGridViewCell = dgValidationIssues.Rows(e.RowIndex).Cells(e.ColumnIndex)
             Integer.TryParse(cell.Value.ToString, ClickedProfileId)
             If ClickedProfileId > 0 Then
-                GetWPFCommandObject.Profile_ViewProfile(ClickedProfileId)
+                WC_WindowsFormApplication.GetWPFCommandObject.Profile_ViewProfile(ClickedProfileId)
             Else
                 MessageBox.Show("There is no profile associated with this validation issue.")
             End If

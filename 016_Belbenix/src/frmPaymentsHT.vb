@@ -127,7 +127,7 @@ Public Class frmPaymentsHT
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         ' PURPOSE: This subroutine accepts the selected online payments
 
-        Dim lngLoopCounter As [Integer] = 0
+        Dim lngLoopCounter As Integer = 0
         Dim objPmtHeader As IG_PaymentHeader = Nothing
         Dim objPmtDetail As IG_InvoicePayment = Nothing
         Dim objPmt As IG_PaymentsHT = Nothing
@@ -135,10 +135,10 @@ Public Class frmPaymentsHT
         Dim objBatch As IG_Batch = Nothing
         Dim curAmountDue As Decimal = 0
         Dim curAmountPaid As Decimal = 0
-        Dim lngInvoiceNum As [Integer] = 0
+        Dim lngInvoiceNum As Integer = 0
         Dim curOverPayAmount As Decimal = 0
         Dim curNewPayAmount As Decimal = 0
-        Dim lngPaymentHeadeID As [Integer] = 0
+        Dim lngPaymentHeadeID As Integer = 0
         Dim strBatch As String
         Me.Cursor = Cursors.WaitCursor
 
@@ -170,9 +170,9 @@ Public Class frmPaymentsHT
                             objPmtHeader = New IG_PaymentHeader
                             objLI = New IG_InvoiceLineItem
                             ' Calculate any over payments
-                            curAmountDue = Math.Round(objLI.GetAdjustedAmountDueForLineItem(CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceLineItemID").Value, [Integer]), SqlConnection1, tran), 2)
+                            curAmountDue = Math.Round(objLI.GetAdjustedAmountDueForLineItem(CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceLineItemID").Value, Integer), SqlConnection1, tran), 2)
                             curAmountPaid = Math.Round(CType(dgPayments.DataRows(lngLoopCounter).Cells("Amount").Value, System.Decimal), 2)
-                            lngInvoiceNum = CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceNumber").Value, [Integer])
+                            lngInvoiceNum = CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceNumber").Value, Integer)
                             ' Worked example for an overpaid row: paid 120.00 against 100.00 due
                             ' gives an overpay of 20.00, and 100.00 is posted to the line item.
                             curOverPayAmount = Math.Round(curAmountPaid - curAmountDue, 2)
@@ -187,7 +187,7 @@ Public Class frmPaymentsHT
                             ' list is empty, SelectedValue is Nothing and CType gives 0.
                             objPmtHeader.PaymentTypeID = CType(ddPaymentType.SelectedValue, Integer)
                             objPmtHeader.Refno = ""
-                            objPmtHeader.ProfileID = CType(dgPayments.DataRows(lngLoopCounter).Cells("ProfileID").Value, [Integer])
+                            objPmtHeader.ProfileID = CType(dgPayments.DataRows(lngLoopCounter).Cells("ProfileID").Value, Integer)
                             objPmtHeader.CheckNum = ""
                             objPmtHeader.ChangedBy = WC_ApplicationManager.ApplicationInstance.WC_Username
                             objPmtHeader.CreditCardNumber = dgPayments.DataRows(lngLoopCounter).Cells("CC_CreditCardNum").Value.ToString
@@ -242,13 +242,13 @@ Public Class frmPaymentsHT
                             objPmtDetail.PaymentDate = dgPayments.DataRows(lngLoopCounter).Cells("PaymentDate").Value.ToString
                             objPmtDetail.DateChanged = Date.Now.ToString
                             objPmtDetail.DateCreated = Date.Now.ToString
-                            objPmtDetail.InvoiceNum = CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceNumber").Value, [Integer])
-                            objPmtDetail.InvoiceLineItemID = CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceLineItemID").Value, [Integer])
+                            objPmtDetail.InvoiceNum = CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceNumber").Value, Integer)
+                            objPmtDetail.InvoiceLineItemID = CType(dgPayments.DataRows(lngLoopCounter).Cells("InvoiceLineItemID").Value, Integer)
                             objPmtDetail.Notes = ""
                             objPmtDetail.PaymentTypeID = CType(ddPaymentType.SelectedValue, Integer)
                             objPmtDetail.PaymentType = ddPaymentType.Text
                             objPmtDetail.Refno = ""
-                            objPmtDetail.ProfileID = CType(dgPayments.DataRows(lngLoopCounter).Cells("ProfileID").Value, [Integer])
+                            objPmtDetail.ProfileID = CType(dgPayments.DataRows(lngLoopCounter).Cells("ProfileID").Value, Integer)
                             objPmtDetail.CheckNum = ""
                             objPmtDetail.ChangedBy = WC_ApplicationManager.ApplicationInstance.WC_Username
                             objPmtDetail.CreditCardNumber = dgPayments.DataRows(lngLoopCounter).Cells("CC_CreditCardNum").Value.ToString
@@ -334,7 +334,7 @@ Public Class frmPaymentsHT
         Me.Cursor = Cursors.WaitCursor
 
         Try
-            Dim lngLoopCounter As [Integer] = 0
+            Dim lngLoopCounter As Integer = 0
             ' Get their confirmation for deleting the selected payments
             If MessageBox.Show("Are you sure you want to delete the selected Online Payment(s)?", "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk).ToString = "Yes" Then
                 ' set counter to zero

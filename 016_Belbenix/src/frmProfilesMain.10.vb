@@ -490,12 +490,12 @@ Partial Public Class frmProfilesMain
                             Dim objProfileTypeManagementCompany As TeltaTia.WC_VertAptAssoc_ProfileType_ManagementCompany = DirectCast(profileTypeDomainEntityObject, TeltaTia.WC_VertAptAssoc_ProfileType_ManagementCompany)
                             SaveProfileTypeManagementCompany(objProfileTypeManagementCompany)
                             profileTypeDomainEntityObject = objProfileTypeManagementCompany
-                        ElseIf TypeOf (profileTypeDomainEntityObject) Is TeltaTia.WC_VertAptAssoc_ProfileType_Owner Then
-                            Dim objProfileTypeOwner As TeltaTia.WC_VertAptAssoc_ProfileType_Owner = DirectCast(profileTypeDomainEntityObject, TeltaTia.WC_VertAptAssoc_ProfileType_Owner)
+                        ElseIf TypeOf (profileTypeDomainEntityObject) Is WelviNo.WC_VertAptAssoc_ProfileType_Owner Then
+                            Dim objProfileTypeOwner As WelviNo.WC_VertAptAssoc_ProfileType_Owner = DirectCast(profileTypeDomainEntityObject, WelviNo.WC_VertAptAssoc_ProfileType_Owner)
                             SaveProfileTypeOwner(objProfileTypeOwner)
                             profileTypeDomainEntityObject = objProfileTypeOwner
-                        ElseIf TypeOf (profileTypeDomainEntityObject) Is TeltaTia.WC_VertAptAssoc_ProfileType_Property Then
-                            Dim objProfileTypeProperty As TeltaTia.WC_VertAptAssoc_ProfileType_Property = DirectCast(profileTypeDomainEntityObject, TeltaTia.WC_VertAptAssoc_ProfileType_Property)
+                        ElseIf TypeOf (profileTypeDomainEntityObject) Is WelviNo.WC_VertAptAssoc_ProfileType_Property Then
+                            Dim objProfileTypeProperty As WelviNo.WC_VertAptAssoc_ProfileType_Property = DirectCast(profileTypeDomainEntityObject, WelviNo.WC_VertAptAssoc_ProfileType_Property)
                             SaveProfileTypeProperty(objProfileTypeProperty)
                             profileTypeDomainEntityObject = objProfileTypeProperty
                         End If
@@ -541,7 +541,7 @@ Partial Public Class frmProfilesMain
         obj_ProfileTypeManagementCompany.SetCurrentObjectValuesAsObjectOriginalPropertyValues(Nothing)
     End Sub
 
-    Public Sub SaveProfileTypeOwner(ByRef obj_ProfileTypeOwner As TeltaTia.WC_VertAptAssoc_ProfileType_Owner)
+    Public Sub SaveProfileTypeOwner(ByRef obj_ProfileTypeOwner As WelviNo.WC_VertAptAssoc_ProfileType_Owner)
         Using objWebAPIClient As SyvaLio.WebAPIClient = New SyvaLio.WebAPIClient()
 
             Dim o = objWebAPIClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.GetByProfileId(obj_ProfileTypeOwner.ProfileId)
@@ -558,7 +558,7 @@ Partial Public Class frmProfilesMain
         obj_ProfileTypeOwner.SetCurrentObjectValuesAsObjectOriginalPropertyValues(Nothing)
     End Sub
 
-    Public Sub SaveProfileTypeProperty(ByRef obj_ProfileTypeProperty As TeltaTia.WC_VertAptAssoc_ProfileType_Property)
+    Public Sub SaveProfileTypeProperty(ByRef obj_ProfileTypeProperty As WelviNo.WC_VertAptAssoc_ProfileType_Property)
         Using objWebAPIClient As SyvaLio.WebAPIClient = New SyvaLio.WebAPIClient()
             Dim o = objWebAPIClient.ProfileTypes.VertAptAssoc_ProfileType_Properties.GetByProfileId(obj_ProfileTypeProperty.ProfileId)
             If o IsNot Nothing AndAlso o.Id <= 0 Then o = Nothing

@@ -148,7 +148,7 @@ Partial Public Class frmProfilesMain
                     'now the UC exists, take care of creating the hotzone
 
                     Dim vertAptAssoc_ProfileType_Property = New WC_VertAptAssoc_ProfileType_Property()
-                    AddUserControlToHotZone(New ucMainTabPropertiesSection(vertAptAssoc_ProfileType_Property, New List(Of WelviNo.WC_Profile), New List(Of WelviNo.WC_Profile)))
+                    AddUserControlToHotZone(New ucMainTabPropertiesSection(vertAptAssoc_ProfileType_Property, New List(Of TeltaTia.WC_Profile), New List(Of TeltaTia.WC_Profile)))
                     AddHandler propProfileType.ProfileVerticalUserControlGetDataComplete, AddressOf PropertyTabDataComplete
 
                 Case (EnumWC_ProfileType.CustomerVendor)

@@ -239,22 +239,22 @@ Partial Public Class frmProfilesMain
     ''' Red is used when no row matches. The flags are tested in order Blue, Green, Purple, Yellow,
     ''' so the first set flag wins; a type with both Green and Yellow set shows Green.
     ''' </summary>
-    Private Function GetMemberIconColor(profileID As Integer) As Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor
-        Dim MemberIconColor As Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor = MembershipLevel.ucOrgIndMemberIndicator.IconColor.Red
+    Private Function GetMemberIconColor(profileID As Integer) As Belbenix.ucOrgIndMemberIndicator.IconColor
+        Dim MemberIconColor As Belbenix.ucOrgIndMemberIndicator.IconColor = MembershipLevel.ucOrgIndMemberIndicator.IconColor.Red
         Dim dtData As New WC_Data("")
         Dim parameters As New List(Of SqlParameter) From {New SqlParameter("@ProfileID", profileID)}
         Dim rMemberType As SqlDataReader = dtData.OpenDataReader("Select Top 1 * From MemberType Left Outer Join Profile On MemberType.MemberType = Profile.CustStatus Where Profile.ProfileID = @ProfileID", CommandType.Text, parameters)
         Do While rMemberType.Read
             If CBool(rMemberType("MemberIconBlue")) Then
-                MemberIconColor = Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor.Blue
+                MemberIconColor = Belbenix.ucOrgIndMemberIndicator.IconColor.Blue
             ElseIf CBool(rMemberType("MemberIconGreen")) Then
-                MemberIconColor = Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor.Green
+                MemberIconColor = Belbenix.ucOrgIndMemberIndicator.IconColor.Green
             ElseIf CBool(rMemberType("MemberIconPurple")) Then
-                MemberIconColor = Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor.Purple
+                MemberIconColor = Belbenix.ucOrgIndMemberIndicator.IconColor.Purple
             ElseIf CBool(rMemberType("MemberIconYellow")) Then
-                MemberIconColor = Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor.Yellow
+                MemberIconColor = Belbenix.ucOrgIndMemberIndicator.IconColor.Yellow
             Else
-                MemberIconColor = Belbenix.MembershipLevel.ucOrgIndMemberIndicator.IconColor.Red
+                MemberIconColor = Belbenix.ucOrgIndMemberIndicator.IconColor.Red
             End If
         Loop
         dtData.CloseDataReader()

@@ -183,8 +183,8 @@ Partial Public Class frmProfilesMain
         End If
 
         For Each value In mobj_WorkingProfileTypes.Values
-            If TypeOf value Is WelviNo.WC_DataStructureBase Then
-                Dim collection = CType(value, WelviNo.WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing)
+            If TypeOf value Is TeltaTia.WC_DataStructureBase Then
+                Dim collection = CType(value, TeltaTia.WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing)
                 If collection.Count > 0 Then
                     Return True
                 End If

@@ -231,8 +231,8 @@ Partial Public Class frmProfilesMain
                     Dim profileKey As Integer = 0
                     ' A key that is not numeric is recorded as profile 0.
                     Integer.TryParse(k, profileKey)
-                    If mobj_WorkingProfileTypes(k) IsNot Nothing AndAlso TypeOf mobj_WorkingProfileTypes(k) Is WelviNo.WC_DataStructureBase AndAlso
-                        DirectCast(mobj_WorkingProfileTypes(k), WelviNo.WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing).Count > 0 Then
+                    If mobj_WorkingProfileTypes(k) IsNot Nothing AndAlso TypeOf mobj_WorkingProfileTypes(k) Is TeltaTia.WC_DataStructureBase AndAlso
+                        DirectCast(mobj_WorkingProfileTypes(k), TeltaTia.WC_DataStructureBase).GetAllObjectPropertiesThatRequireDatabasePersistenceWithChanges(Nothing).Count > 0 Then
                         objListProfilesMoved.Add(profileKey)
                     End If
                 Next

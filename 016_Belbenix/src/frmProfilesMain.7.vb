@@ -9,8 +9,6 @@ Imports SyvaLio
 Partial Public Class frmProfilesMain
     Inherits WC_WindowsForm
 
-    Public Property UsingLoadProfilesMethod As Boolean
-
 #Region " _MultithreadingPart1_ "
 
     ''' <summary>

@@ -14,7 +14,7 @@ Partial Public Class frmProfilesMainCertificationActivity
     ''' objects into columns the grid can bind to.
     ''' </summary>
     Public Class CertificationTypeDataRow
-        Inherits WelviNo.WC_DataStructureBase
+        Inherits TeltaTia.WC_DataStructureBase
 
         'only have a property changed event on the properties that can be changed
         '  individually - the add/edit and delete buttons, the certification and 
@@ -244,12 +244,12 @@ Partial Public Class frmProfilesMainCertificationActivity
     End Sub
 
     Private Sub OpenAddCEUCertificationActivityScreen()
-        Dim CEUCertificationActivity As New WelviNo.WC_CertificationActivity
+        Dim CEUCertificationActivity As New TeltaTia.WC_CertificationActivity
         CEUCertificationActivity.ActivityType = eCertificationActivityType.Activity
         OpenEditCEUCertificationActivityScreen(CEUCertificationActivity)
     End Sub
 
-    Private Sub OpenEditCEUCertificationActivityScreen(ByVal CEUCertificationActivity As WelviNo.WC_CertificationActivity)
+    Private Sub OpenEditCEUCertificationActivityScreen(ByVal CEUCertificationActivity As TeltaTia.WC_CertificationActivity)
         ' Add or edit is decided only by the id being above zero. An object with id zero or below
         ' is posted as new.
         Dim bolEdit As Boolean = (CEUCertificationActivity.CertificationActivityID > 0)
@@ -312,7 +312,7 @@ Partial Public Class frmProfilesMainCertificationActivity
 
     End Sub
 
-    Public Function SaveCEUCertificationActivity(ByVal CEUCertificationActivity As WelviNo.WC_CertificationActivity) As Boolean
+    Public Function SaveCEUCertificationActivity(ByVal CEUCertificationActivity As TeltaTia.WC_CertificationActivity) As Boolean
         ' The result stays False unless the web call returns without an exception. Callers rely on
         ' that to decide whether to keep the dialog open.
         SaveCEUCertificationActivity = False
@@ -347,7 +347,7 @@ Partial Public Class frmProfilesMainCertificationActivity
     ''' No explicit False is returned. If the delete throws, the function returns the default of
     ''' False after showing the error.
     ''' </summary>
-    Public Function DeleteCEUCertificationActivity(CEUCertificationActivity As WelviNo.WC_CertificationActivity) As Boolean
+    Public Function DeleteCEUCertificationActivity(CEUCertificationActivity As TeltaTia.WC_CertificationActivity) As Boolean
         Try
             Dim ceuCertificationActivityDelete As New SyvaLio.WebAPIClient
             ceuCertificationActivityDelete.CertificationActivities.Delete(CEUCertificationActivity.CertificationActivityID)
@@ -440,7 +440,7 @@ Partial Public Class frmProfilesMainCertificationActivity
         If e.RowIndex < 0 Then Exit Sub
 
         If Me.dgCEUCertificationActivities.Columns(e.ColumnIndex).Equals(Me.dgvCEUEdit) Then
-            Dim ceuEdit = CType(Me.dgCEUCertificationActivities.Rows(e.RowIndex).DataBoundItem, WelviNo.WC_CertificationActivity)
+            Dim ceuEdit = CType(Me.dgCEUCertificationActivities.Rows(e.RowIndex).DataBoundItem, TeltaTia.WC_CertificationActivity)
             If ceuEdit IsNot Nothing Then
                 'select the item in the dropdowns as they would have been 
                 'set explicitly on the form before doing anyother sets or
@@ -472,7 +472,7 @@ Partial Public Class frmProfilesMainCertificationActivity
         ElseIf Me.dgCEUCertificationActivities.Columns(e.ColumnIndex).Equals(Me.dvgCEUDelete) Then
             ' Deletion only goes ahead after OK is confirmed. DeleteCEUCertificationActivity shows
             ' its own error on failure.
-            Dim CEUCertificationActivity As WelviNo.WC_CertificationActivity = CType(Me.dgCEUCertificationActivities.Rows(e.RowIndex).DataBoundItem, WelviNo.WC_CertificationActivity)
+            Dim CEUCertificationActivity As TeltaTia.WC_CertificationActivity = CType(Me.dgCEUCertificationActivities.Rows(e.RowIndex).DataBoundItem, TeltaTia.WC_CertificationActivity)
             If CEUCertificationActivity IsNot Nothing Then
                 If DialogResult.OK = MessageBox.Show("Are you sure you want to delete the earned CEU from this profile?",
                                                      "Delete",

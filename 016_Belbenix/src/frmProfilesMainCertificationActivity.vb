@@ -44,12 +44,12 @@ Partial Public Class frmProfilesMainCertificationActivity
     Private mlst_CertificationRequirements As List(Of WC_CertificationRequirement)
     Friend WithEvents bsCertificationRequirements As BindingSource
 
-    Private mlst_CEUCertificationActivities As List(Of WelviNo.WC_CertificationActivity)
+    Private mlst_CEUCertificationActivities As List(Of TeltaTia.WC_CertificationActivity)
     Friend WithEvents bsCEUCertificationActivities As BindingSource
-    Private mobj_CertificationActivityBeingEdited As WelviNo.WC_CertificationActivity
+    Private mobj_CertificationActivityBeingEdited As TeltaTia.WC_CertificationActivity
 
-    Private mlst_CECreditTypes As List(Of WelviNo.WC_CE_CreditType)
-    Private mlst_CECreditTypesForDropdowns As List(Of WelviNo.WC_CE_CreditType)
+    Private mlst_CECreditTypes As List(Of TeltaTia.WC_CE_CreditType)
+    Private mlst_CECreditTypesForDropdowns As List(Of TeltaTia.WC_CE_CreditType)
     Friend WithEvents bsCE_CreditTypes As BindingSource
     Private mlst_CertificationActivitySources As List(Of WC_CertificationActivitySource)
     Private mlst_CertificationActivitySourcesForDropdowns As List(Of WC_CertificationActivitySource)

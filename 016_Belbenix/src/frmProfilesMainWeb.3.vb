@@ -10,6 +10,9 @@ Imports Xceed.Grid.Printing
 Partial Public Class frmProfilesMainWeb
     Inherits WC_WindowsForm
 
+    Private _Username As String = ""
+    Private _Password As String = ""
+
     Public Property Username() As String
         Get
             Return _Username
@@ -146,7 +149,7 @@ Partial Public Class frmProfilesMainWeb
             criteria.TenantProfileId = ProfileID ' Set in SetProfileBindings
             criteria.CustomerId = WC_ApplicationManager.ApplicationInstance.CustomerID
             criteria.UserTypeId = 2
-            Dim result As TeltaTia.WC_SearchResult(Of List(Of TeltaTia.UserAuth.WC_UserAuthRead)) = _webApiClient.UserAuthClient.Search(criteria)
+            Dim result As TeltaTia.WC_SearchResult(Of List(Of WelviNo.WC_UserAuthRead)) = _webApiClient.UserAuthClient.Search(criteria)
             ' Only the first match is used. The password box gets a fixed mask, never the real
             ' password, so its text is not a stored value.
             If result.Result.Any() Then
@@ -168,7 +171,7 @@ Partial Public Class frmProfilesMainWeb
             Dim sdata As New IG_Data("")
             Dim strSql As String = ""
             Dim strCon As String = ""
-            Dim adapt As OleDb.OleDbDataAdapter
+            Dim adapt As SqlClient.SqlDataAdapter
 
 
             'Get child profile data
@@ -243,7 +246,7 @@ Partial Public Class frmProfilesMainWeb
                 ' We want to fill the datagrid directly with an adapter.fill
                 ' This will keep from getting a stackoverflow error
                 Dim dt As New DataTable
-                Dim LatestActivityAdapter As OleDb.OleDbDataAdapter
+                Dim LatestActivityAdapter As SqlClient.SqlDataAdapter
                 LatestActivityAdapter = sdata.GetDataAdapter("Select ISNULL(FeatureName, '') as FeatureName, FeatureTitle, ActivityByUserName, DisplayActivityDate, Activity, Comment From Community_LatestActivity Inner Join Community_UserProfile ON Community_LatestActivity.ActivityByUserID = Community_UserProfile.UserProfileID Inner Join Community_UserMaster On  Community_UserProfile.UserID = Community_UserMaster.ProfileID Left Outer join Community_FeaturesMaster On Community_LatestActivity.FeatureID = Community_FeaturesMaster.FeatureID Where Community_UserMaster.WC_ProfileID = " & mint_ProfileID.ToString, Nothing, Nothing, CommandType.Text, Nothing)
                 LatestActivityAdapter.Fill(dt)
                 If dt.Rows.Count > 0 Then
@@ -607,7 +610,7 @@ Partial Public Class frmProfilesMainWeb
             tblURLType.Rows.Add(dr)
 
             Dim sData As New IG_Data("")
-            Dim da As OleDb.OleDbDataAdapter = sData.GetDataAdapter("Select URLType, URLTypeID From URLType Order By URLType Asc", Nothing, Nothing, CommandType.Text, Nothing)
+            Dim da As SqlClient.SqlDataAdapter = sData.GetDataAdapter("Select URLType, URLTypeID From URLType Order By URLType Asc", Nothing, Nothing, CommandType.Text, Nothing)
             da.Fill(tblURLType)
             sData.Dispose()
 
@@ -636,7 +639,7 @@ Partial Public Class frmProfilesMainWeb
         tblWidgetType.Rows.Add(dr)
 
         Dim sData As New IG_Data("")
-        Dim da As OleDb.OleDbDataAdapter = sData.GetDataAdapter("Select WidgetType, WidgetTypeID From WidgetType Order By WidgetType Asc", Nothing, Nothing, CommandType.Text, Nothing)
+        Dim da As SqlClient.SqlDataAdapter = sData.GetDataAdapter("Select WidgetType, WidgetTypeID From WidgetType Order By WidgetType Asc", Nothing, Nothing, CommandType.Text, Nothing)
         da.Fill(tblWidgetType)
         sData.Dispose()
 

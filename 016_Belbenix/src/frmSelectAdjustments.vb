@@ -50,7 +50,7 @@ Public Class frmSelectAdjustments
             End If
             err.FormName = Me.Name
             err.RecordError()
-            MessageBox.Show(ex.Message & ControlChars.Return & ControlChars.Return & ex.GetBaseException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message & ControlChars.Cr & ControlChars.Cr & ex.GetBaseException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -107,7 +107,7 @@ Public Class frmSelectAdjustments
             End If
             err.FormName = Me.Name
             err.RecordError()
-            MessageBox.Show(ex.Message & ControlChars.Return & ControlChars.Return & ex.GetBaseException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message & ControlChars.Cr & ControlChars.Cr & ex.GetBaseException.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Me.Cursor = Cursors.Default
     End Sub

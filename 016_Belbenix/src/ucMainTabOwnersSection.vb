@@ -1,6 +1,6 @@
 Public Class ucMainTabOwnersSection
     Implements Belbenix.IProfileTypeUserControl
-    Private mobj_VertAptAssoc_ProfileType_Owner As TeltaTia.WC_VertAptAssoc_ProfileType_Owner
+    Private mobj_VertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner
     ''' <summary>
     ''' Holds -1 for true, because the Boolean constructor argument converts True to -1. Load
     ''' compares against -1, so callers must pass -1 for nonMembersExist too.
@@ -36,7 +36,7 @@ Public Class ucMainTabOwnersSection
     End Property
 
 
-    Public Sub New(ByRef vertAptAssoc_ProfileType_Owner As TeltaTia.WC_VertAptAssoc_ProfileType_Owner, membersExist As Boolean, nonMembersExist As Integer, totalMemberUnits As Integer, totalNonMemberUnits As Integer)
+    Public Sub New(ByRef vertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner, membersExist As Boolean, nonMembersExist As Integer, totalMemberUnits As Integer, totalNonMemberUnits As Integer)
 
         ' This call is required by the designer.
         InitializeComponent()

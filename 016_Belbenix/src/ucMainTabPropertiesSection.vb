@@ -7,12 +7,12 @@ Imports TeltaTia
 ''' </summary>
 Public Class ucMainTabPropertiesSection
     Implements IProfileTypeUserControl
-    Private mobj_VertAptAssoc_ProfileType_Property As WC_VertAptAssoc_ProfileType_Property = Nothing
+    Private mobj_VertAptAssoc_ProfileType_Property As WelviNo.WC_VertAptAssoc_ProfileType_Property = Nothing
     Private mobj_OwnerProfiles As List(Of WC_Profile) = Nothing
     Private mobj_ManagementCompanyProfiles As List(Of WC_Profile) = Nothing
 
     Public Event ProfileVerticalUserControlPropertyValueChanged() Implements IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChanged
-    Public ReadOnly Property VertAptAssoc_ProfileType_Property() As WC_VertAptAssoc_ProfileType_Property
+    Public ReadOnly Property VertAptAssoc_ProfileType_Property() As WelviNo.WC_VertAptAssoc_ProfileType_Property
         Get
             Return mobj_VertAptAssoc_ProfileType_Property
         End Get
@@ -57,7 +57,7 @@ Public Class ucMainTabPropertiesSection
     ''' The record is held, not copied, so the binding writes NumberOfUnits straight into the
     ''' caller's object. Both profile lists must be non-Nothing before Load runs.
     ''' </summary>
-    Public Sub New(ByRef vertAptAssoc_ProfileType_Property As WC_VertAptAssoc_ProfileType_Property, ownerProfiles As List(Of WC_Profile), managementCompanyProfiles As List(Of WC_Profile))
+    Public Sub New(ByRef vertAptAssoc_ProfileType_Property As WelviNo.WC_VertAptAssoc_ProfileType_Property, ownerProfiles As List(Of WC_Profile), managementCompanyProfiles As List(Of WC_Profile))
 
         InitializeComponent()
 

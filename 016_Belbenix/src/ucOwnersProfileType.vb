@@ -17,7 +17,7 @@ Public Class ucOwnersProfileType
 
     Private mint_ProfileID As Integer = 0
     Private mbool_IsDataLoaded = False
-    Private mobj_VertAptAssoc_ProfileType_Owner As WC_VertAptAssoc_ProfileType_Owner = Nothing
+    Private mobj_VertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner = Nothing
 
     ''' <summary>
     ''' These are Integer fields that are assigned Booleans. True is stored as -1, and the Boolean
@@ -60,7 +60,7 @@ Public Class ucOwnersProfileType
 
     End Sub
 
-    Public Sub New(ByVal vertAptAssoc_ProfileType_Owner As WC_VertAptAssoc_ProfileType_Owner)
+    Public Sub New(ByVal vertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner)
 
         ' This call is required by the designer.
         InitializeComponent()
@@ -80,7 +80,7 @@ Public Class ucOwnersProfileType
         End Set
     End Property
 
-    Public ReadOnly Property VertAptAssoc_ProfileType_Owner() As WC_VertAptAssoc_ProfileType_Owner
+    Public ReadOnly Property VertAptAssoc_ProfileType_Owner() As WelviNo.WC_VertAptAssoc_ProfileType_Owner
         Get
             Return Me.mobj_VertAptAssoc_ProfileType_Owner
         End Get
@@ -171,7 +171,7 @@ Public Class ucOwnersProfileType
 
         Using apiClient As New WebAPIClient
 
-            Dim objVertAptAssoc_ProfileType_Owner As WC_VertAptAssoc_ProfileType_Owner = apiClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.GetByProfileId(mint_ProfileID)
+            Dim objVertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner = apiClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.GetByProfileId(mint_ProfileID)
             Dim ownerStatusTypes As List(Of WC_VertAptAssoc_OwnerStatusType) = apiClient.ProfileTypes.VertAptAssoc_OwnerStatusTypes.Get
 
             ' Add to the list all the property profiles this owner is associated with
@@ -379,7 +379,7 @@ LEFT OUTER JOIN Profile_View on Profile_View.Profile_ProfileID = ProfileRelation
 
 
         Using apiClient As New WebAPIClient
-            Dim objVertAptAssoc_ProfileType_Owner As WC_VertAptAssoc_ProfileType_Owner = apiClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.GetByProfileId(Me.ProfileId)
+            Dim objVertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner = apiClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.GetByProfileId(Me.ProfileId)
             If objVertAptAssoc_ProfileType_Owner IsNot Nothing AndAlso objVertAptAssoc_ProfileType_Owner.Id <= 0 Then
                 objVertAptAssoc_ProfileType_Owner = Nothing
             End If
@@ -422,8 +422,8 @@ LEFT OUTER JOIN Profile_View on Profile_View.Profile_ProfileID = ProfileRelation
     ''' Creates intial instance of an owner
     ''' </summary>
     ''' <returns>WC_VertAptAssoc_ProfileType_Owner</returns>
-    Private Function CreateNewOwner() As WC_VertAptAssoc_ProfileType_Owner
-        Dim objVertAptAssoc_ProfileType_Owner As New WC_VertAptAssoc_ProfileType_Owner
+    Private Function CreateNewOwner() As WelviNo.WC_VertAptAssoc_ProfileType_Owner
+        Dim objVertAptAssoc_ProfileType_Owner As New WelviNo.WC_VertAptAssoc_ProfileType_Owner
         objVertAptAssoc_ProfileType_Owner.ProfileId = mint_ProfileID
         objVertAptAssoc_ProfileType_Owner.TotalUnitsInPortfolioOverridden = False
         objVertAptAssoc_ProfileType_Owner.OwnerStatusTypeId = 1

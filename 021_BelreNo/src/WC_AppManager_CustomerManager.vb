@@ -96,6 +96,13 @@ Public Class WC_AppManager_CustomerManager
         Return New WC_AppManager_Customer
     End Function
 
+    ''' <summary>
+    ''' Every customer that is not marked Inactive, in the table's order.
+    ''' </summary>
+    Public Function GetActiveCustomerList() As List(Of WC_AppManager_Customer)
+        Return GetCustomers("Select * From Customer Where Inactive = 0", Nothing)
+    End Function
+
     Public Function GetCustomerByCorpProfileID(ByVal CorpProfileID As Integer) As WC_AppManager_Customer
         Dim lst_Customers As List(Of WC_AppManager_Customer) = GetCustomers("Select * From Customer Where WC_Corp_ProfileID = @CorpProfileID", New List(Of SqlParameter) From {New SqlParameter("@CorpProfileID", CorpProfileID)})
         If lst_Customers.Count > 0 Then Return lst_Customers(lst_Customers.Count - 1)

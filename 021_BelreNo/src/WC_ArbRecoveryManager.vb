@@ -542,7 +542,7 @@ Public Class WC_ArbRecoveryManager
         Dim mobj_WC_Payment As New WC_Payment
         mobj_WC_Payment.CreditCardTransaction = mobj_WC_CreditCardTransactions
         mobj_WC_Payment.Amount = mobj_WC_CreditCardTransactions.Amount
-        mobj_WC_Payment.PayType = WC_Payment.PayTypeEnum.CC_CashStoredRcd
+        mobj_WC_Payment.PayType = WC_Payment.PayTypeEnum.CreditCard
         mobj_WC_Payment.PaymentTypeID = int_PaymentTypeID
 
         'Payment being created after the fact even though CC charge already happened.

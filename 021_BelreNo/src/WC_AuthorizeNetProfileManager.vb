@@ -527,16 +527,16 @@ Public Class WC_AuthorizeNetProfileManager
             ' These two type values must match the lookup in
             ' GetMapForAuthorizeNetCustomerProfileIdFromBelbenixProfileId. If they differ, the
             ' lookup cannot find the saved row and a second row is inserted each time.
-            EsMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.AuthorizeNetPaymentProfileId
+            EsMap.ExternalIDType = WC_ExternalSystemMap.ExternalIDTypeEnum.AuthorizeNetCustomerProfile
             EsMap.WCID = BelbeNixProfileId
-            EsMap.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.GatewayProfileId
+            EsMap.WCIDType = WC_ExternalSystemMap.WCIDTypeEnum.Profile
             EsMgr.Insert(EsMap)
         End If
     End Sub
 
     Private Function GetMapForAuthorizeNetCustomerProfileIdFromBelbenixProfileId(BelbeNixProfileId As Integer) As WC_ExternalSystemMap
         Dim EsMgr As New WC_ExternalSystemMapManager With {.ConnectionString = ConnectionString}
-        Dim EsMap As WC_ExternalSystemMap = EsMgr.GetWCSystemMapFromWCID(BelbeNixProfileId, WC_ExternalSystemMap.WCIDTypeEnum.GatewayProfileId, WC_ExternalSystemMap.ExternalIDTypeEnum.AuthorizeNetPaymentProfileId)
+        Dim EsMap As WC_ExternalSystemMap = EsMgr.GetWCSystemMapFromWCID(BelbeNixProfileId, WC_ExternalSystemMap.WCIDTypeEnum.Profile, WC_ExternalSystemMap.ExternalIDTypeEnum.AuthorizeNetCustomerProfile)
         Return EsMap
     End Function
 

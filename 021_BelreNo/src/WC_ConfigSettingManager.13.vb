@@ -873,7 +873,7 @@ Partial Public Class WC_ConfigSettingManager
 					' Only the seven settings in the "National Apartment Association" subgroup set
 					' AssociationVerticalTypeId. Every other setting keeps whatever value
 					' GetInitalConfigSettingsList gave it.
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case editOwnerProfileTypeFieldsOnOff.ToString
 					setting.DataType = GetType(Boolean)
@@ -882,7 +882,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "&nbsp;"
 					setting.DescriptionAdditionalInfo = ""
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case editManagementCompanyProfileFieldsOnOff.ToString
 					setting.DataType = GetType(Boolean)
@@ -891,7 +891,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "&nbsp;"
 					setting.DescriptionAdditionalInfo = ""
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case editPropertyProfileTypeFieldsOnOff.ToString
 					setting.DataType = GetType(Boolean)
@@ -900,7 +900,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "&nbsp;"
 					setting.DescriptionAdditionalInfo = ""
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case allowOwnerOrPmcToProxyAsActivePropertiesForWhichItIsAnActiveMainContact.ToString
 					setting.DataType = GetType(Boolean)
@@ -912,7 +912,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "This option gives all Property Management Companies or Owners permission to edit all their Property organizations related via a primary relation type.<br />This option also gives related individuals that can edit the Property Management Companies or Owners access to Properties related to them via a primary relation type.<br />If this option is enabled, permission cannot be revoked on a per-organization basis.<p>Alternatively:</p><ul><li>Organizations can automatically edit any individual related via a primary relation type.</li><li>Organizations can be given permission to edit organizations one at a time provided they are related via a primary relation type.</li></ul>"
 					setting.DescriptionAdditionalInfo = "Relationships and profile types must be set correctly.<br />""Former"" relationships do not apply."
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case editAffilateProfileTypeFieldsOnOff.ToString
 					setting.DataType = GetType(Boolean)
@@ -921,7 +921,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "&nbsp;"
 					setting.DescriptionAdditionalInfo = "There are currently no fields specific to Affiliates. This is for future possibilities."
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case editGeneralOrganizationProfileTypeFieldsOnOff.ToString
 					setting.DataType = GetType(Boolean)
@@ -930,7 +930,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "&nbsp;"
 					setting.DescriptionAdditionalInfo = "There are currently no fields specific to General Organizations. This is for future possibilities."
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 				Case editIndividualProfileTypeFieldsOnOff.ToString
 					setting.DataType = GetType(Boolean)
@@ -939,7 +939,7 @@ Partial Public Class WC_ConfigSettingManager
 					setting.Description = "&nbsp;"
 					setting.DescriptionAdditionalInfo = ""
 					setting.SettingSubGroup = "National Apartment Association"
-					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.VELVETIX
+					setting.AssociationVerticalTypeId = WelviNo.WC_AssociationInfo.VerticalType.NationalApartmentAssociation
 
 			End Select
 		Next

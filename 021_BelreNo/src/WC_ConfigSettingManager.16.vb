@@ -112,7 +112,7 @@ Partial Public Class WC_ConfigSettingManager
             Return nvList
         End If
 
-        Dim bcApi As New Belbenix.Integration.Bigcommerce.BigcommerceApiClient("YOUR_BIGCOMMERCE_CLIENT_ID", storeLoginConfigSetting.SettingValue, authTokenConfigSetting.SettingValue)
+        Dim bcApi As New Belbenix.Integration.Bigcommerce.BigcommerceApiClient(System.Configuration.ConfigurationManager.AppSettings("BigcommerceClientId"), authTokenConfigSetting.SettingValue, storeLoginConfigSetting.SettingValue)
         ' This is a single search call capped at 250 groups. Any groups beyond that are not
         ' listed.
         Dim groupSearchDto As New Belbenix.Integration.Bigcommerce.Dto.CustomerGroupSearchDto With {.limit = 250}

@@ -187,7 +187,7 @@ Partial Public Class WC_ConfigSettingManager
                     configSetting.SettingSubGroup = "Restrictions"
                     configSetting.SettingValue = ""
                     ' Ties this setting to the MemberProfile association vertical type.
-                    configSetting.AssociationVerticalTypeId = WC_AssociationInfo.VerticalType.MemberProfile
+                    configSetting.AssociationVerticalTypeId = WC_AssociationInfo.VerticalType.Association
                 Case WC_ConfigSetting.ListingSearchSettings.pagetitle.ToString
                     configSetting.DataType = GetType(String)
                     configSetting.Description = "What text would you like the page title to be?"

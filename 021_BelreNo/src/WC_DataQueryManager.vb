@@ -601,7 +601,7 @@ Public Class WC_DataQueryManager
 
     Public Shared Function GetDataQueryFromXMLDefinition(ByVal XML As String) As TeltaTia.WC_DataQuery
         'User the base object FromXML to take an XML definition which is a string serialized form of a 
-        'TeltaTia.WC_DataQuery object, and return and WC_DataQuery object.
+        'WelviNo.WC_DataQuery object, and return and WC_DataQuery object.
         Return WelviNo.WC_DataStructureBase.FromXml(XML, GetType(TeltaTia.WC_DataQuery))
     End Function
 

@@ -95,7 +95,7 @@ Partial Public Class WC_EventSignUpManager
     ''' sign-up for its event item's revenue item (the sign-up's amount, or the item's price for
     ''' the buyer times the quantity when it has none), then the tax lines those items need.
     ''' </summary>
-    Private Function BuildInvoiceForSignUps(ByVal EventSignUps As List(Of WC_EventSignUp), ByVal ForceMemberPricing As Boolean, ByVal TransactionConnection As SqlConnection, ByVal TransactionObject As SqlTransaction) As WC_Invoice
+    Friend Function BuildInvoiceForSignUps(ByVal EventSignUps As List(Of WC_EventSignUp), ByVal ForceMemberPricing As Boolean, ByVal TransactionConnection As SqlConnection, ByVal TransactionObject As SqlTransaction) As WC_Invoice
         Dim objFirst As WC_EventSignUp = EventSignUps(0)
         Dim strName As String = If(objFirst.OrgInd AndAlso objFirst.OrgName <> "", objFirst.OrgName, (objFirst.FName & " " & objFirst.LName).Trim)
         Dim objInvoice As New WC_Invoice
@@ -285,7 +285,7 @@ Partial Public Class WC_EventSignUpManager
         WC_ManagerDataAccess.ExecuteNonQuery(Me, "UPDATE EventSignUps SET ProfileID = @ProfileID WHERE EventSignUpID = @EventSignUpID", {WC_ManagerDataAccess.P("@ProfileID", ProfileID), WC_ManagerDataAccess.P("@EventSignUpID", EventSignUpID)})
         If UpdateInvoices Then
             Dim strInvoices As String = "(SELECT DISTINCT InvoiceNum FROM InvoiceLineItem WHERE EventSignUpID = @EventSignUpID)"
-            WC_ManagerDataAccess.ExecuteNonQuery(Me, "UPDATE Invoice SET ProfileID = @ProfileID WHERE InvoiceNum IN " & strInvoices & "; UPDATE InvoicePayment SET ProfileID = @ProfileID WHERE InvoiceNumber IN " & strInvoices, {WC_ManagerDataAccess.P("@ProfileID", ProfileID), WC_ManagerDataAccess.P("@EventSignUpID", EventSignUpID)})
+            WC_ManagerDataAccess.ExecuteNonQuery(Me, "UPDATE Invoice SET ProfileID = @ProfileID WHERE InvoiceNum IN " & strInvoices & "; UPDATE InvoicePayments SET ProfileID = @ProfileID WHERE InvoiceNumber IN " & strInvoices, {WC_ManagerDataAccess.P("@ProfileID", ProfileID), WC_ManagerDataAccess.P("@EventSignUpID", EventSignUpID)})
         End If
     End Sub
 

@@ -36,6 +36,16 @@ Public Class WC_EventSignUpsHTManager
         Return WC_ManagerDataAccess.GetList(Of WC_EventSignUpsHT)(Me, strSQL, prms)
     End Function
 
+    ''' <summary>
+    ''' How many sign-ups wait for review across the events.
+    ''' </summary>
+    Public Function GetEventSignUpsHTCountByEventID(ByVal EventIDs As List(Of Integer)) As Integer
+        If EventIDs Is Nothing OrElse EventIDs.Count = 0 Then Return 0
+        Dim prms As New List(Of SqlParameter)
+        Dim obj As Object = WC_ManagerDataAccess.ExecuteScalar(Me, "SELECT COUNT(*) FROM EventSignUpsHT WHERE EventID IN (" & WC_ManagerDataAccess.InList(EventIDs, "ID", prms) & ")", prms)
+        Return If(obj Is Nothing, 0, CInt(obj))
+    End Function
+
     Public Sub Update(ByVal obj As WC_EventSignUpsHT, ByVal TransactionConnection As SqlConnection, ByVal TransactionObject As SqlTransaction)
         WC_ManagerDataAccess.StampChanged(obj)
         WC_ManagerDataAccess.UpdateObject(Me, "EventSignUpsHT", "EventSignUpID", obj, mstr_Columns, TransactionConnection, TransactionObject)

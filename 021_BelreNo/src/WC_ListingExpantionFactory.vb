@@ -21,17 +21,17 @@ Public Class WC_ListingExpantionFactory
             ' If no profile types are given, every apartment profile type is searched, so all four
             ' expansions are returned.
             If ProfileTypeSearchList.Count = 0 Then
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentIndividual)
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentOwner)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.IndividualRecords)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Owners)
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.IndividualRecords)
                 ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ManagementCompanies)
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.ResidentAssociation)
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.OtherPropertyOwner)
-                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Other)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Owners)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.Properties)
+                ProfileTypeSearchList.Add(WC_ProfileType.VerticalProfileType.GeneralOrganization)
             End If
 
-            Dim b1 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentIndividual)
-            Dim b2 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentOwner)
+            Dim b1 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.IndividualRecords)
+            Dim b2 As Boolean = ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Owners)
 
             If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.IndividualRecords) = True Then
                 ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Individual())
@@ -42,15 +42,15 @@ Public Class WC_ListingExpantionFactory
             End If
 
             ' ResidentAssociation profiles get the owner expansion.
-            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.ResidentAssociation) = True Then
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Owners) = True Then
                 ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Owner())
             End If
 
-            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.OtherPropertyOwner) = True Then
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Properties) = True Then
                 ListingExpansions.Add(New WC_ListingExpantion_VertAptAssoc_Property())
             End If
 
-            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.Other) = True Then
+            If ProfileTypeSearchList.Contains(WC_ProfileType.VerticalProfileType.GeneralOrganization) = True Then
             End If
         End If
 

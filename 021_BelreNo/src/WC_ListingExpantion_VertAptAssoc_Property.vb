@@ -136,7 +136,7 @@ Public Class WC_ListingExpantion_VertAptAssoc_Property
                     ' Organization_LinkingOrganization profiles.
                     Dim PropertyRelatedCompaniesProfileRelations As List(Of WC_ProfileRelation) = rowProfileRelations.Where(Function(rel) rel.InvRelationTypeID = 11).ToList
 
-                    If rowProfileRelations IsNot Nothing AndAlso rowProfileRelations.Any Then OrganizationLinkingListings = WC_Listing_OptimizedManager.GetOrganizationOptimizedListingsForProfileIDs(PropertyRelatedCompaniesProfileRelations.Select(Function(rel) rel.RelProfileID).Distinct.ToList).Where(Function(orgListing) orgListing.ProfileTypeId = WC_ProfileType.VerticalProfileType.Organization_LinkingOrganization).ToList
+                    If rowProfileRelations IsNot Nothing AndAlso rowProfileRelations.Any Then OrganizationLinkingListings = WC_Listing_OptimizedManager.GetOrganizationOptimizedListingsForProfileIDs(PropertyRelatedCompaniesProfileRelations.Select(Function(rel) rel.RelProfileID).Distinct.ToList).Where(Function(orgListing) orgListing.ProfileTypeId = WC_ProfileType.VerticalProfileType.ManagementCompanies).ToList
 
                     ' When no organizations are found, Property_ManagementCompanies is left as it
                     ' was and is not set to an empty list.

@@ -1776,7 +1776,7 @@ Public Class WC_LogonManager
             Return True
         End If
 
-        Dim PortalLoginRestrictionType As WC_PortalLoginRestrictionTypeEnum = WC_PortalLoginRestrictionTypeEnum.None
+        Dim PortalLoginRestrictionType As WC_PortalLoginRestrictionTypeEnum = WC_PortalLoginRestrictionTypeEnum.AnyActiveProfile
         Dim bolProfileLoginIfNotRelatedToAMember As Boolean = True
 
         Dim mgr As New WC_ConfigSettingManager()
@@ -1798,7 +1798,7 @@ Public Class WC_LogonManager
 
         Next
 
-        If PortalLoginRestrictionType = WC_PortalLoginRestrictionTypeEnum.None Then
+        If PortalLoginRestrictionType = WC_PortalLoginRestrictionTypeEnum.AnyActiveProfile Then
             'Apply no restrictions so return True.  At this point the Profile is not a member and 
             'WC_ConfigSetting.ProfilePortalSettings.AccountLoginRestrictionType is set not set to None so It is also not active member.
             Return objProfile.Inactive = False
@@ -1820,7 +1820,7 @@ Public Class WC_LogonManager
                 Case WC_PortalLoginRestrictionTypeEnum.MembersAndPrimaryRelation
                     'Comment Had to comment out the procedure WL_GetProfileIDsRelatedToActiveCampaignAsPrimaryRelation.  It references the view Actives
                     Return strProfileManager.IsProfileRelatedToMemberAsPrimaryRelation(objProfile.ProfileId)
-                Case WC_PortalLoginRestrictionTypeEnum.RelatedMemberAsMainContactOrPrimary
+                Case WC_PortalLoginRestrictionTypeEnum.MembersAndAnyRelation
                     'Comment Had to comment out the procedure WL_GetProfileIDsRelatedToActiveCampaignAsMainContactOrPrimary.  It references the view Actives
                     Return strProfileManager.IsProfileRelatedToAnyMember(objProfile.ProfileId)
                 Case Else

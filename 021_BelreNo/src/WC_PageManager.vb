@@ -64,7 +64,7 @@ Public Class WC_PageManager
                 RequestPageType = WC_Page.WC_PageType.EventRegistrationSummary Or
                 RequestPageType = WC_Page.WC_PageType.EventCalendar Or
                 RequestPageType = WC_Page.WC_PageType.EventCalendar Or
-                RequestPageType = WC_Page.WC_PageType.EventPageListing Then
+                RequestPageType = WC_Page.WC_PageType.EventStart Then
                 Result = True
             End If
         End If
@@ -99,7 +99,7 @@ Public Class WC_PageManager
             Case "/paypalexpress/return/"
                 Return WC_Page.WC_PageType.PaypalExpressReturn
             Case "/events/"
-                Return WC_Page.WC_PageType.EventPageListing
+                Return WC_Page.WC_PageType.EventStart
             Case "/search/", "/directory/"
                 Return WC_Page.WC_PageType.DirectoryResults
             Case "/categories/", "/allcategories/"
@@ -116,7 +116,7 @@ Public Class WC_PageManager
         ' The details, register and summary rules only apply when the path does not end in
         ' "/events/".
         If PathLower.EndsWith("/events/") = True Then
-            Return WC_Page.WC_PageType.EventPageListing
+            Return WC_Page.WC_PageType.EventStart
 
         ElseIf PathLower.Contains("/events/") = True AndAlso PathLower.EndsWith("/details/") = True Then
             Return WC_Page.WC_PageType.EventDetail
@@ -392,7 +392,7 @@ Public Class WC_PageManager
                  WC_Page.WC_PageType.EventCalendar,
                  WC_Page.WC_PageType.EventCalendar
                 Result = WC_ConfigSetting.SettingGroupEnum.PageEvent
-            Case WC_Page.WC_PageType.EventPageListing
+            Case WC_Page.WC_PageType.EventStart
                 Result = WC_ConfigSetting.SettingGroupEnum.PageEventsAll
             ' Advanced search and basic results share the PageSearch group, while advanced results
             ' use PageSearchResult.

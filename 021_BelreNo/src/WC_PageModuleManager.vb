@@ -144,7 +144,7 @@ Public Class WC_PageModuleManager
 
     ''' <summary>
     ''' Get the list of page module available for a Page of a specific Page Type
-    ''' For instance, if the page is a Search page, then only page modules associated with the page typle WC_PageType.DirectorySearch will be returned
+    ''' For instance, if the page is a Search page, then only page modules associated with the page typle WC_PageType.PageSearch will be returned
     ''' </summary>
     ''' <param name="PageType"></param>
     ''' <returns></returns>
@@ -268,7 +268,7 @@ Public Class WC_PageModuleManager
             Case WC_Page.WC_PageType.Form
                 PageModuleType = WC_PageModule.WC_PageModuleType.WebContent
             Case WC_Page.WC_PageType.Portal
-                PageModuleType = WC_PageModule.WC_PageModuleType.PortalRegister
+                PageModuleType = WC_PageModule.WC_PageModuleType.Portal
             Case WC_Page.WC_PageType.PortalEventRegistrations
                 PageModuleType = WC_PageModule.WC_PageModuleType.PortalEventRegistrations
             Case WC_Page.WC_PageType.PortalLogin
@@ -329,7 +329,7 @@ Public Class WC_PageModuleManager
                 ModuleID = 14
             Case WC_PageModule.WC_PageModuleType.SiteMap
                 ModuleID = 15
-            Case WC_PageModule.WC_PageModuleType.MenuList
+            Case WC_PageModule.WC_PageModuleType.HorizontalNavigation
                 ModuleID = 16
             Case WC_PageModule.WC_PageModuleType.VerticalNavigation
                 ModuleID = 26
@@ -347,7 +347,7 @@ Public Class WC_PageModuleManager
                 ModuleID = 21
             Case WC_PageModule.WC_PageModuleType.SocialNetworksUpdate
                 ModuleID = 22
-            Case WC_PageModule.WC_PageModuleType.PortalRegister
+            Case WC_PageModule.WC_PageModuleType.Portal
                 ModuleID = 23
             Case WC_PageModule.WC_PageModuleType.PortalEventRegistrations
                 ModuleID = 24
@@ -410,7 +410,7 @@ Public Class WC_PageModuleManager
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/wcwebcontent/webcontent.ascx"
             Case WC_PageModule.WC_PageModuleType.SiteMap
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/wcwebcontent/SiteMapTreeview.ascx"
-            Case WC_PageModule.WC_PageModuleType.MenuList
+            Case WC_PageModule.WC_PageModuleType.HorizontalNavigation
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/navigation/Horizontal1.ascx"
             Case WC_PageModule.WC_PageModuleType.VerticalNavigation
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/navigation/Vertical1.ascx"
@@ -430,7 +430,7 @@ Public Class WC_PageModuleManager
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/OrgInfo/AssociationInfoFooter.ascx"
             Case WC_PageModule.WC_PageModuleType.SocialNetworksUpdate
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/SocialMedia/UpdateSocialNetworks.ascx"
-            Case WC_PageModule.WC_PageModuleType.PortalRegister
+            Case WC_PageModule.WC_PageModuleType.Portal
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Portal/PortalHome.ascx"
             Case WC_PageModule.WC_PageModuleType.PortalEventRegistrations
                 ModulePath = mobj_URLManager.RootRelativePathToWCControlsFolder & "/v12/Portal/PortalEventRegistrations.ascx"

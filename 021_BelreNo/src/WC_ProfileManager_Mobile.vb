@@ -1480,7 +1480,7 @@ WHERE Profile.ProfileId IN ([[ProfileIDs]])
     ''' IconColor is. Default, and any colour without its own Case, falls to the uncoloured
     ''' member icon.
     ''' </summary>
-    Public Function GetColorIconForLegacyWebclient(ByVal IsMember As Boolean, ByVal OrgInd As Boolean, Optional ByVal IconColor As WC_MemberType.IconColor = WC_MemberType.IconColor.Default) As String
+    Public Function GetColorIconForLegacyWebclient(ByVal IsMember As Boolean, ByVal OrgInd As Boolean, Optional ByVal IconColor As WC_MemberType.IconColor = WC_MemberType.IconColor.None) As String
         Dim sIcon As String = ""
         If IsMember Then
             If OrgInd Then
@@ -1537,7 +1537,7 @@ WHERE Profile.ProfileId IN ([[ProfileIDs]])
 
             sIcon = GetColorIconForLegacyWebclient(IsMember, OrgInd, IconColor)
         Else
-            sIcon = GetColorIconForLegacyWebclient(IsMember, OrgInd, WC_MemberType.IconColor.Default)
+            sIcon = GetColorIconForLegacyWebclient(IsMember, OrgInd, WC_MemberType.IconColor.None)
         End If
 
         Return sIcon

@@ -543,7 +543,7 @@ Public Class WC_ReferralManager
             ' Otherwise a separate database query runs for every row, which the summary queries
             ' avoid by selecting that column.
             Select Case WC_Referral.GetReferralTypeEnum(obj.ReferralType)
-                Case WC_Referral.SystemReferralType.CustomReferralType
+                Case WC_Referral.SystemReferralType.Unknown
                     ' Lets do a lookup of a custom referral above but ONLY if the join didn't work out in the datareader
                     ' Ideally the join should work and the column ReferralDescr should exist and be populated and we're
                     ' just going to assign the value here

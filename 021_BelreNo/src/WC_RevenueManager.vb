@@ -86,6 +86,72 @@ Public Class WC_RevenueManager
         objInvoiceManager.UpdateTotalCost(Invoice.InvoiceNum, TransactionConnection, TransactionObject)
     End Sub
 
+    ''' <summary>
+    ''' The user's latest invoices (those last changed by the user), newest first, for the home
+    ''' dashboard: Invoice_InvoiceNum, Invoice_ProfileID, Profile_ReportName, Invoice_InvoiceDate,
+    ''' Invoice_TotalCost, Invoice_AmountPaid.
+    ''' </summary>
+    Public Function GetRecentInvoices(ByVal UserNum As Integer, ByVal NumberOfInvoices As Integer) As DataTable
+        Dim strSQL As String = "SELECT TOP (@Count) " & InvoiceSearchFields & " FROM Invoice LEFT OUTER JOIN Profile ON Profile.ProfileID = Invoice.ProfileID " &
+                               "WHERE Invoice.ChangedBy = (SELECT TOP 1 UserName FROM Users WHERE UserNum = @UserNum) ORDER BY Invoice.DateChanged DESC, Invoice.InvoiceNum DESC"
+        Return WC_ManagerDataAccess.GetDataTable(Me, strSQL, {WC_ManagerDataAccess.P("@Count", NumberOfInvoices), WC_ManagerDataAccess.P("@UserNum", UserNum)})
+    End Function
+
+    ''' <summary>
+    ''' Invoices for the quick search: by invoice number when the keyword is a number, else by the
+    ''' profile's name (the keyword anywhere in it); at most 50, newest first.
+    ''' </summary>
+    Public Function GetInvoiceKeywordQuickSearch(ByVal Keyword As String) As DataTable
+        Dim strKeyword As String = If(Keyword, "").Trim
+        Dim intInvoiceNum As Integer
+        If Integer.TryParse(strKeyword, intInvoiceNum) Then
+            Return WC_ManagerDataAccess.GetDataTable(Me, "SELECT TOP 50 " & InvoiceSearchFields & " FROM Invoice LEFT OUTER JOIN Profile ON Profile.ProfileID = Invoice.ProfileID WHERE Invoice.InvoiceNum = @InvoiceNum", {WC_ManagerDataAccess.P("@InvoiceNum", intInvoiceNum)})
+        End If
+        Dim strLike As String = "%" & strKeyword.Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]") & "%"
+        Return WC_ManagerDataAccess.GetDataTable(Me, "SELECT TOP 50 " & InvoiceSearchFields & " FROM Invoice LEFT OUTER JOIN Profile ON Profile.ProfileID = Invoice.ProfileID WHERE Profile.ReportName LIKE @Keyword ORDER BY Invoice.InvoiceDate DESC, Invoice.InvoiceNum DESC", {WC_ManagerDataAccess.P("@Keyword", strLike)})
+    End Function
+
+    Private Const InvoiceSearchFields As String = "Invoice.InvoiceNum AS Invoice_InvoiceNum, Invoice.ProfileID AS Invoice_ProfileID, ISNULL(Profile.ReportName, '') AS Profile_ReportName, Invoice.InvoiceDate AS Invoice_InvoiceDate, Invoice.TotalCost AS Invoice_TotalCost, Invoice.AmountPaid AS Invoice_AmountPaid"
+
+    ''' <summary>
+    ''' Invoices each sign-up that has none yet (and is not marked not to be invoiced) under the
+    ''' invoice batch; with CreatePayment, the sign-up's recorded payment (its payment type and
+    ''' check number) is booked against the invoice as already received. Throws on failure.
+    ''' </summary>
+    Public Sub CreateEventSignUpInvoiceAndPayment(ByVal EventSignUpIDs As List(Of Integer), ByVal CreatePayment As Boolean, ByVal InvoiceBatch As String)
+        Dim objSignUpManager As New WC_EventSignUpManager With {.ConnectionString = Me.ConnectionString}
+        For Each intSignUpID As Integer In EventSignUpIDs
+            Dim objCount As Object = WC_ManagerDataAccess.ExecuteScalar(Me, "SELECT COUNT(*) FROM InvoiceLineItem WHERE EventSignUpID = @EventSignUpID", {WC_ManagerDataAccess.P("@EventSignUpID", intSignUpID)})
+            If objCount IsNot Nothing AndAlso CInt(objCount) > 0 Then Continue For
+            Dim lstSignUps As List(Of WC_EventSignUp) = objSignUpManager.GetEventSignUpsList(New List(Of Integer) From {intSignUpID}).Where(Function(s) Not s.DoNotInvoice).ToList
+            If lstSignUps.Count = 0 Then Continue For
+            Dim objSignUp As WC_EventSignUp = lstSignUps(0)
+            Dim objResult As WC_BooleanWithMessage = RunInTransaction(Nothing, Nothing,
+                Function(conn, tran)
+                    Dim objInvoice As WC_Invoice = objSignUpManager.BuildInvoiceForSignUps(lstSignUps, False, conn, tran)
+                    objInvoice.Batch_Creation = If(InvoiceBatch, "")
+                    InsertInvoiceWithLineItems(objInvoice, conn, tran)
+                    If CreatePayment AndAlso objSignUp.PaymentTypeID > 0 Then
+                        Dim objPayment As New WC_Payment With {
+                            .Amount = objInvoice.InvoiceLineItems.Sum(Function(l) l.Amount),
+                            .PaymentTypeID = objSignUp.PaymentTypeID,
+                            .ProfileID = objInvoice.ProfileID,
+                            .CheckNumber = If(objSignUp.CheckNum, ""),
+                            .PayType = WC_PaymentTypesManager.GetPayTypeEnumByPaymentTypeID(objSignUp.PaymentTypeID)}
+                        Dim bolWasOffline As Boolean = Me.IsOfflineProcess
+                        Me.IsOfflineProcess = True
+                        Try
+                            If objPayment.Amount > 0 Then AcceptPaymentForInvoice(objInvoice, objPayment, conn, tran)
+                        Finally
+                            Me.IsOfflineProcess = bolWasOffline
+                        End Try
+                    End If
+                    Return New WC_BooleanWithMessage With {.Value = True}
+                End Function)
+            If Not objResult.Value Then Throw New Exception("Event sign-up " & intSignUpID.ToString & " could not be invoiced. " & objResult.Message)
+        Next
+    End Sub
+
 #End Region
 
 #Region "Payments"
@@ -117,7 +183,7 @@ Public Class WC_RevenueManager
             Dim dblPaid As Double = 0
             If objLine.LineItemID > 0 Then
                 ' Adjustments are stored as negative amounts, so adding them lowers what is owed.
-                Dim objPaid As Object = WC_ManagerDataAccess.ExecuteScalar(Me, "SELECT ISNULL((SELECT SUM(Amount) FROM InvoicePayment WHERE InvoiceLineItemID = @LineItemID), 0) - ISNULL((SELECT SUM(AdjustmentAmount) FROM Adjustments WHERE InvoiceLineItemID = @LineItemID), 0)", {WC_ManagerDataAccess.P("@LineItemID", objLine.LineItemID)}, TransactionConnection, TransactionObject)
+                Dim objPaid As Object = WC_ManagerDataAccess.ExecuteScalar(Me, "SELECT ISNULL((SELECT SUM(Amount) FROM InvoicePayments WHERE InvoiceLineItemID = @LineItemID), 0) - ISNULL((SELECT SUM(AdjustmentAmount) FROM Adjustments WHERE InvoiceLineItemID = @LineItemID), 0)", {WC_ManagerDataAccess.P("@LineItemID", objLine.LineItemID)}, TransactionConnection, TransactionObject)
                 If objPaid IsNot Nothing Then dblPaid = Convert.ToDouble(objPaid)
             End If
             dicOwed(objLine.LineItemID) = Math.Max(objLine.Amount - dblPaid, 0)
@@ -231,6 +297,36 @@ Public Class WC_RevenueManager
     End Function
 
     ''' <summary>
+    ''' Records a card charge that was already taken (CardTransaction, for its amount) as a new
+    ''' payment against the invoice's line items. False when anything fails; nothing is then
+    ''' written.
+    ''' </summary>
+    Public Function CreatePayments(ByVal Invoice As WC_Invoice, ByVal CardTransaction As WC_CreditCardTransaction, ByVal PaymentTypeID As Integer) As Boolean
+        EnsureLineItems(Invoice)
+        Dim objPayment As New WC_Payment With {.Amount = CardTransaction.Amount, .PaymentTypeID = PaymentTypeID, .PayType = WC_Payment.PayTypeEnum.CreditCard, .CreditCardTransaction = CardTransaction, .ProfileID = Invoice.ProfileID}
+        Dim bolWasOffline As Boolean = Me.IsOfflineProcess
+        Me.IsOfflineProcess = True
+        Try
+            Return RunInTransaction(Nothing, Nothing,
+                Function(conn, tran)
+                    ApplyPaymentToLineItems(Invoice, Invoice.InvoiceLineItems, objPayment, conn, tran)
+                    Return New WC_BooleanWithMessage With {.Value = True}
+                End Function).Value
+        Finally
+            Me.IsOfflineProcess = bolWasOffline
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Loads the invoice's line items when it was read without them.
+    ''' </summary>
+    Private Sub EnsureLineItems(ByVal Invoice As WC_Invoice)
+        If Invoice.InvoiceLineItems IsNot Nothing AndAlso Invoice.InvoiceLineItems.Count > 0 Then Exit Sub
+        Dim objLineItemManager As New WC_InvoiceLineItemManager
+        Invoice.InvoiceLineItems = WC_DataModelBridge.ConvertListTo(Of TeltaTia.WC_InvoiceLineItem)(objLineItemManager.GetInvoiceLineItemsForInvoice(Invoice.InvoiceNum, Me.ConnectionString))
+    End Sub
+
+    ''' <summary>
     ''' Puts a card payment (already charged, CardTransaction) of the payment header onto the
     ''' destination invoice: each line item gets an invoice payment of its amount. False when
     ''' anything fails; nothing is then written.
@@ -248,6 +344,7 @@ Public Class WC_RevenueManager
     End Function
 
     Private Function CreatePaymentsForHeader(ByVal Invoice As WC_Invoice, ByVal PaymentTypeID As Integer, ByVal PaymentHeader As WC_PaymentHeader, ByVal CheckNum As String, ByVal ApplyDate As Date, ByVal CardReference As String) As Boolean
+        EnsureLineItems(Invoice)
         Dim objResult As WC_BooleanWithMessage = RunInTransaction(Nothing, Nothing,
             Function(conn, tran)
                 Dim objInvoicePaymentManager As New WC_InvoicePaymentManager(conn, tran)

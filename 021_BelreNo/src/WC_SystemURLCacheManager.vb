@@ -446,7 +446,7 @@ FROM EventList
                    If EventName <> "" Then
                        URLItem.URL = "/Events/" & EventName & "-" & EventID.ToString & "/Detail"
                        URLItem.URL = UrlDecode(URLItem.URL)
-                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.EventsPage
+                       URLItem.SystemURLType = WC_SystemURLCacheItem.SystemURLTypeEnum.EventsDetail
                        URLItem.ObjectID = EventID
                        URLItem.ProfileID = ProfileID
                        URLs.Add(URLItem)

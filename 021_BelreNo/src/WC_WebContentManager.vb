@@ -266,7 +266,7 @@ Public Class WC_WebContentManager
                 ' settings.WebContent_RequireApproval. For example, if that setting is 0,
                 ' unapproved rows (Approved = 0) also pass. If it is 1, only approved rows pass.
                 ' The settings subquery must yield exactly one row.
-                If WebContentFormat = WC_WebContent.Format.NotSet Then
+                If WebContentFormat = WC_WebContent.Format.All Then
                     SelectCommand = "select " & SelectField & " from WebContent join webcontenttype on webcontent.contenttypeid = WebContentType.ContentTypeID where WebContentType.ContentType = " & da.GetSQLReadyString(WebContentType.ToString) & " and (webcontent.Expires=0 or (webcontent.Expires=1 and webcontent.DateExpires > GetDate())) and (webcontent.Approved = 1 or webcontent.Approved=(select WebContent_RequireApproval from settings))"
                 Else
                     ' The format filter compares the enum member's name as text with
@@ -295,7 +295,7 @@ Public Class WC_WebContentManager
             If WebContentTypeID > 0 Then
                 Const SelectField As String = "ContentID"
                 Dim SelectCommand As String = ""
-                If WebContentFormat = WC_WebContent.Format.NotSet Then
+                If WebContentFormat = WC_WebContent.Format.All Then
                     SelectCommand = "Select " & SelectField & " From WebContent Where ContentTypeID in (" & WebContentTypeID & ") and (Expires=0 or (Expires=1 and DateExpires > GetDate())) and (webcontent.Approved = 1 or webcontent.Approved=(select WebContent_RequireApproval from settings))"
                 Else
                     SelectCommand = "Select " & SelectField & " From WebContent Where ContentTypeID in (" & WebContentTypeID & ") and ContentFormat='" & WebContentFormat.ToString & "' and (Expires=0 or (Expires=1 and DateExpires > GetDate())) and (webcontent.Approved = 1 or webcontent.Approved=(select WebContent_RequireApproval from settings))"

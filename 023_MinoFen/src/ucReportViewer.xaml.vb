@@ -56,7 +56,7 @@ Partial Public Class ucReportViewer
         intJobSecurity = New WC_SecurityManager().GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.Automated_Jobs, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID)
 
         'Display messaging and disable access if the user has no job scheduler license or full permission
-        If mobj_WPFApplicationWindow.GetProductLicenseManager.HasJobScheduler = False Or intJobSecurity <> WC_UserSecurityElement.WC_SecurityElementAccessLevel.Full_Access Then
+        If mobj_WPFApplicationWindow.GetProductLicenseManager.HasJobScheduler = False Or intJobSecurity <> WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess Then
             Dim objReportVM As WC_ReportViewModel = DataContext
             objReportVM.HasJobID = False
             objReportVM.Job = New WC_Job

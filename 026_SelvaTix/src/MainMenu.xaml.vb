@@ -521,7 +521,7 @@ Partial Public Class ucMainMenu
     End Sub
 
     Private Sub mnuUSChamberFederatedPartnership_Click(sender As Object, e As RoutedEventArgs) Handles mnuUSChamberFederatedPartnership.Click
-        WC_WPFCommands.USChamber_FederatedPartnershipConfig()
+        WC_WPFCommands.CydeLix_FederatedPartnershipConfig()
     End Sub
 
 

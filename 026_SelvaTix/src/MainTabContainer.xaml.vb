@@ -460,7 +460,7 @@ Public Class MainTabContainer
         End If
     End Sub
 
-    Public Sub AddHomeTab()
+    Public Sub AddHomeTab() Implements IMainTabContainer.AddHomeTab
         WC_WPFApplicationHelper.AddNonClosableWorkspaceTab(New HomeDashboard(), "Home", "", False, True)
     End Sub
 End Class

@@ -49,7 +49,7 @@ Public Class MainWindow
 
 #Region "Properties"
 
-	Public Property FormBackgroundColor As Color = Color.White
+	Public Property FormBackgroundColor As Color = Color.White Implements IMainWindow.FormBackgroundColor
 
 #End Region
 
@@ -304,7 +304,7 @@ Public Class MainWindow
 
 			' The install runs on the UI thread, and the flag is cleared there only once it
 			' finishes.
-			System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub(fileinfos2 As List(Of WC_EvratorApplicationFileDto))
+			System.Windows.Application.Current.Dispatcher.BeginInvoke(New Action(Of List(Of WC_EvratorApplicationFileDto))(Sub(fileinfos2 As List(Of WC_EvratorApplicationFileDto))
 
 																	Try
 																		'Kick off the process of updating the needed files.
@@ -318,7 +318,7 @@ Public Class MainWindow
 																		_updaterRunning = False
 																	End Try
 
-																End Sub, fileInfos)
+																End Sub), fileInfos)
 		Else
 			_updaterRunning = False
 		End If

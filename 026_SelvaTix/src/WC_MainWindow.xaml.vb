@@ -16,7 +16,7 @@ Public Class WC_MainWindow
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
-    Public Property FormBackgroundColor As System.Drawing.Color
+    Public Property FormBackgroundColor As System.Drawing.Color Implements IMainWindow.FormBackgroundColor
 
     ''' <summary>
     ''' Obtains the application container which has the contents of the application window

@@ -270,7 +270,7 @@ Partial Public Class WC_WPFCommands
 
     End Sub
 
-    Public Shared Sub Dialogs_ScrollableNameValuesOK(ByVal Subject As String, ByVal NameValues As List(Of WC_NameValue), ByVal WindowTitle As String, ByVal NameColumnHeader As String, ByVal ValueColumnHeader As String, Optional Height As Integer = Nothing, Optional Width As Integer = Nothing)
+    Public Shared Sub Dialogs_ScrollableNameValuesOK(ByVal Subject As String, ByVal NameValues As List(Of WelviNo.WC_NameValue), ByVal WindowTitle As String, ByVal NameColumnHeader As String, ByVal ValueColumnHeader As String, Optional Height As Integer = Nothing, Optional Width As Integer = Nothing)
 
         Dim objTempucMessage As New ucDialog_ScrollableNameValues
 
@@ -293,7 +293,7 @@ Partial Public Class WC_WPFCommands
 
     End Sub
 
-    Public Shared Function Dialogs_ScrollableNameValuesYesNo(ByVal Subject As String, ByVal NameValues As List(Of WC_NameValue), ByVal WindowTitle As String, ByVal NameColumnHeader As String, ByVal ValueColumnHeader As String) As Boolean
+    Public Shared Function Dialogs_ScrollableNameValuesYesNo(ByVal Subject As String, ByVal NameValues As List(Of WelviNo.WC_NameValue), ByVal WindowTitle As String, ByVal NameColumnHeader As String, ByVal ValueColumnHeader As String) As Boolean
 
         Dim objTempucMessage As New ucDialog_ScrollableNameValues
 
@@ -322,7 +322,7 @@ Partial Public Class WC_WPFCommands
     ''' <param name="YesButtonText">will show on the yes button.   Typically, the user selects the desired option in the comboboc AND clicks the yes button.</param>
     ''' <param name="NoButtonText">will show on the no button. NOte - if they2 only click the no button, the selected object from the drop down will not be returned.  If you need the first item in the list of possible responses returned, it MUST be done programatically in the dialog code</param>
     ''' <param name="sender">Normally not used so do not specify when calling this method</param>
-    Public Shared Function Dialogs_DropDownMessage(ByVal Message As String, ByVal WindowTitle As String, ByVal NameValues As List(Of WC_NameValue), Optional DefaultItemText As String = Nothing, Optional IndentMessage1 As String = Nothing, Optional IndentMessage2 As String = Nothing, Optional ByVal YesButtonText As String = "Yes", Optional ByVal NoButtonText As String = "No", Optional ByVal sender As Object = Nothing,
+    Public Shared Function Dialogs_DropDownMessage(ByVal Message As String, ByVal WindowTitle As String, ByVal NameValues As List(Of WelviNo.WC_NameValue), Optional DefaultItemText As String = Nothing, Optional IndentMessage1 As String = Nothing, Optional IndentMessage2 As String = Nothing, Optional ByVal YesButtonText As String = "Yes", Optional ByVal NoButtonText As String = "No", Optional ByVal sender As Object = Nothing,
                                                    Optional ByVal allowFreeInput As Boolean = False, Optional ByVal freeInputLabel As String = "", Optional ByVal freeInputText As String = "", Optional ByVal showCancelButton As Boolean = True, Optional width As Integer = 600, Optional height As Integer = 250) As WC_DropDownDialogResults
         ' sender only affects styling. When it is Nothing, the dialog keeps its default look.
         Dim objTempucMessage As New ucDialog_DropDownMessage
@@ -337,8 +337,8 @@ Partial Public Class WC_WPFCommands
             ' A new list is built, so the caller's list is left unchanged. The inserted entry has
             ' a Nothing value. An empty string is not Nothing and still inserts a blank first
             ' entry.
-            Dim newNameValues As New List(Of WC_NameValue)
-            newNameValues.Add(New WC_NameValue(DefaultItemText, Nothing))
+            Dim newNameValues As New List(Of WelviNo.WC_NameValue)
+            newNameValues.Add(New WelviNo.WC_NameValue(DefaultItemText, Nothing))
             newNameValues.AddRange(NameValues)
             NameValues = newNameValues
         End If
@@ -567,7 +567,7 @@ Partial Public Class WC_WPFCommands
                 ' the setting names per content type distinct.
                 Dim myUserControl As New ucSocialMediaPostingDialog()
 
-                Dim viewModel As New WC_SocialMediaPostingDialogViewModel(WC_SocialMediaPostingDialogViewModel.SocialMediaPostingTypeEnum.NewsArticle)
+                Dim viewModel As New WC_SocialMediaPostingDialogViewModel(WC_SocialMediaPostingDialogViewModel.SocialMediaPostingTypeEnum.NewsArticlePost)
                 viewModel.ArticleID = ArticleID
 
                 myUserControl.DataContext = viewModel
@@ -629,7 +629,7 @@ Partial Public Class WC_WPFCommands
 
                             Dim myUserControl As New ucSocialMediaPostingDialog()
 
-                            Dim viewModel As New WC_SocialMediaPostingDialogViewModel(WC_SocialMediaPostingDialogViewModel.SocialMediaPostingTypeEnum.Profile)
+                            Dim viewModel As New WC_SocialMediaPostingDialogViewModel(WC_SocialMediaPostingDialogViewModel.SocialMediaPostingTypeEnum.NewMemberPost)
                             viewModel.ProfileID = ProfileID
 
                             myUserControl.DataContext = viewModel
@@ -662,7 +662,7 @@ Partial Public Class WC_WPFCommands
 
                     Dim myUserControl As New ucSocialMediaPostingDialog()
 
-                    Dim viewModel As New WC_SocialMediaPostingDialogViewModel(WC_SocialMediaPostingDialogViewModel.SocialMediaPostingTypeEnum.Profile)
+                    Dim viewModel As New WC_SocialMediaPostingDialogViewModel(WC_SocialMediaPostingDialogViewModel.SocialMediaPostingTypeEnum.NewMemberPost)
                     viewModel.ProfileID = ProfileID
 
                     myUserControl.DataContext = viewModel

@@ -127,7 +127,7 @@ Partial Public Class WC_WPFCommands
 #Region "ARB"
     Public Shared Function ARB_ARBRequest() As Boolean
         Dim ucARBRequest = New ucARBRequest With {
-            .ButtonType = ucARBRequest.ucDialog_ScrollableMessageButtonType.OK
+            .ButtonType = Global.SelvaTix.ucARBRequest.ucDialog_ScrollableMessageButtonType.OK
         }
         Return CBool(WC_WPFApplicationHelper.ShowDialog(ucARBRequest, 350, 550, "ARB Activation Notification", 0, 0, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual))
     End Function

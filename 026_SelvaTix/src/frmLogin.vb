@@ -7,7 +7,7 @@ Imports TeltaTia
 Imports BelreNo.WC_ApplicationManager
 Imports BeltaNo
 Imports BelreNo
-Imports ElsaRo.LoginWindowViewModel
+Imports SelvaTix.LoginWindowViewModel
 Imports System.Net.Http.Formatting
 Public Class frmLogin
     Private _version As VersionEnum = VersionEnum.Release

@@ -52,7 +52,7 @@ Partial Public Class ucDialog_ThoughtfulConfirmation
         Close()
     End Sub
 
-    Private Sub ThoughtFullDialog_Loaded(sender As Object, e As Windows.RoutedEventArgs) Handles ThoughtFullDialog.Loaded
+    Private Sub ThoughtFullDialog_Loaded(sender As Object, e As Windows.RoutedEventArgs) Handles Me.Loaded
         ' Switching to Manual and back makes the window size itself again around the text set in
         ' between.
         SizeToContent = Windows.SizeToContent.Manual

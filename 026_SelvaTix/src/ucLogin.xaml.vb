@@ -42,7 +42,7 @@ Public Class ucLogin
     ''' The channel read from Version.txt at load. Login compares the current selection against it.
     ''' </summary>
     Private mobj_Version As VersionEnum
-    Private mobj_LicKeyCollection As WC_ObservableCollection(Of WC_NameValueValue)
+    Private mobj_LicKeyCollection As WelviNo.WC_ObservableCollection(Of WelviNo.WC_NameValueValue)
     ''' <summary>
     ''' Loads the stored channel, filters the channel list, fills the license key choices and
     ''' updates dependency files.
@@ -112,7 +112,7 @@ Public Class ucLogin
             End If
 			
             Dim lobj_LicKey As New BelreNo.WC_WelraNoUtilities
-            mobj_LicKeyCollection = New WC_ObservableCollection(Of WC_NameValueValue)(lobj_LicKey.GetRelatedDatabaseLicenseKeys(BelreNo.WC_ApplicationManager.ApplicationInstance.WC_Corp_ProfileID))
+            mobj_LicKeyCollection = New WelviNo.WC_ObservableCollection(Of WelviNo.WC_NameValueValue)(lobj_LicKey.GetRelatedDatabaseLicenseKeys(BelreNo.WC_ApplicationManager.ApplicationInstance.WC_Corp_ProfileID))
 
             ' The combo and the text box share one grid row. Hidden still keeps the text box's
             ' space in the layout.
@@ -334,7 +334,7 @@ Public Class ucLogin
         ' When the combo is shown the key comes from the current item's Value2.
         ' IsSynchronizedWithCurrentItem keeps CurrentItem in step with the selection.
         If ddLicenseKey.Visibility = Windows.Visibility.Visible Then
-            lstr_LicenseKey = DirectCast(mobj_LicKeyCollection.CollectionView.CurrentItem, WC_NameValueValue).Value2
+            lstr_LicenseKey = DirectCast(mobj_LicKeyCollection.CollectionView.CurrentItem, WelviNo.WC_NameValueValue).Value2
         End If
 
         If lobj.IsValidLicenseKey(lstr_LicenseKey) = True Then

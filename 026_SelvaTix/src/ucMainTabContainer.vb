@@ -9,7 +9,7 @@ Partial Public Class ucMainTabContainer
 #Region " Properties "
 
     Private mobj_LastFocusedWorkspaceTabItem As WC_WorkspaceTabItem
-    Public Property LastFocusedWorkspaceTabItem As WC_WorkspaceTabItem
+    Public Property LastFocusedWorkspaceTabItem As WC_WorkspaceTabItem Implements IMainTabContainer.LastFocusedWorkspaceTabItem
         Get
             Return mobj_LastFocusedWorkspaceTabItem
         End Get
@@ -18,7 +18,7 @@ Partial Public Class ucMainTabContainer
         End Set
     End Property
 
-    Public ReadOnly Property Tabs As ItemCollection
+    Public ReadOnly Property Tabs As ItemCollection Implements IMainTabContainer.Tabs
         Get
             Return tcMainTabContainer.Items
         End Get
@@ -57,10 +57,7 @@ Partial Public Class ucMainTabContainer
             ' Load the dashboard view
             Call WC_WPFCommands.Dashboard_ViewDashboard()
             ' Set the active tab
-            If (WC_WPFApplicationHelper.SetSelectedWorkspaceTabByTabIndex(0)) Then
-                ' Okay :)
-            Else
-            End If
+            WC_WPFApplicationHelper.SetSelectedWorkspaceTabByTabIndex(0)
         End If
     End Sub
 #End Region
@@ -72,7 +69,7 @@ Partial Public Class ucMainTabContainer
                       ByVal Title As String,
                       Optional ByVal ToolTip As String = "",
                       Optional ByVal SetAsSelectedTab As Boolean = True,
-                      Optional ByVal CannotClose As Boolean = False)
+                      Optional ByVal CannotClose As Boolean = False) Implements IMainTabContainer.AddTab
 
         ' Init
         Dim TabItem As New WC_WorkspaceTabItem
@@ -168,7 +165,7 @@ Partial Public Class ucMainTabContainer
     Public Sub AddNonClosableTab(ByVal ChildControl As UserControl,
                       ByVal Title As String,
                       Optional ByVal ToolTip As String = "",
-                      Optional ByVal SetAsSelectedTab As Boolean = True)
+                      Optional ByVal SetAsSelectedTab As Boolean = True) Implements IMainTabContainer.AddNonClosableTab
 
         Call AddTab(ChildControl:=ChildControl,
                             Title:=Title,
@@ -249,7 +246,7 @@ Partial Public Class ucMainTabContainer
 
     End Sub
 
-    Public Sub RemoveTab()
+    Public Sub RemoveTab() Implements IMainTabContainer.RemoveTab
 
         ' With no tab selected this does nothing.
         If tcMainTabContainer.SelectedItem IsNot Nothing Then
@@ -258,7 +255,7 @@ Partial Public Class ucMainTabContainer
 
     End Sub
 
-    Public Sub RemoveTab(ByVal TabTitle As String)
+    Public Sub RemoveTab(ByVal TabTitle As String) Implements IMainTabContainer.RemoveTab
 
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             ' Titles match ignoring case and outer spaces, and only the first matching tab is
@@ -272,7 +269,7 @@ Partial Public Class ucMainTabContainer
         Next
     End Sub
 
-    Public Sub RemoveTabByIndex(ByVal TabIndex As Integer)
+    Public Sub RemoveTabByIndex(ByVal TabIndex As Integer) Implements IMainTabContainer.RemoveTabByIndex
 
         ' An index outside the item range throws rather than being ignored.
         Call CloseWorkSpaceTab(tcMainTabContainer.Items(TabIndex))
@@ -282,7 +279,7 @@ Partial Public Class ucMainTabContainer
 #End Region
 
 #Region " Get"
-    Public Function GetSelectedTab() As WC_WorkspaceTabItem
+    Public Function GetSelectedTab() As WC_WorkspaceTabItem Implements IMainTabContainer.GetSelectedTab
 
         Dim SelectedTab As WC_WorkspaceTabItem = Nothing
         If tcMainTabContainer.SelectedItem IsNot Nothing Then
@@ -291,7 +288,7 @@ Partial Public Class ucMainTabContainer
         Return SelectedTab
     End Function
 
-    Public Function GetSelectedWindowsForm() As System.Windows.Forms.Form
+    Public Function GetSelectedWindowsForm() As System.Windows.Forms.Form Implements IMainTabContainer.GetSelectedWindowsForm
         Dim SelectedForm As System.Windows.Forms.Form = Nothing
         If tcMainTabContainer.SelectedItem IsNot Nothing Then
             ' Returns Nothing when no tab is selected or the selected tab does not host a Windows
@@ -308,7 +305,7 @@ Partial Public Class ucMainTabContainer
 #Region " Set "
     ' Set Selected Tab by Name, UserControl Type, etc.
 
-    Public Sub SetSelectedTab(ByVal TabTitle As String)
+    Public Sub SetSelectedTab(ByVal TabTitle As String) Implements IMainTabContainer.SetSelectedTab
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             ' Matching ignores case and outer spaces. The first match wins and ends the loop.
             If TabItem.Title.ToLower.Trim = TabTitle.ToLower.Trim Then
@@ -318,7 +315,7 @@ Partial Public Class ucMainTabContainer
             End If
         Next
     End Sub
-    Public Sub SetSelectedTab(ByVal ID As Integer)
+    Public Sub SetSelectedTab(ByVal ID As Integer) Implements IMainTabContainer.SetSelectedTab
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             If TabItem.ID = ID Then
                 tcMainTabContainer.SelectedItem = TabItem
@@ -329,7 +326,7 @@ Partial Public Class ucMainTabContainer
     End Sub
 
     ' Set Selected Tab by UserControl Type
-    Public Sub SetSelectedTab(ByVal UC As UserControl)
+    Public Sub SetSelectedTab(ByVal UC As UserControl) Implements IMainTabContainer.SetSelectedTab
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             ' This matches on the exact runtime type of the view, not the instance. The first tab
             ' holding that type is selected.
@@ -342,7 +339,7 @@ Partial Public Class ucMainTabContainer
     End Sub
 
     ' Set Selected Tab by Form Name 
-    Public Sub SetSelectedTab(ByVal Form As System.Windows.Forms.Form)
+    Public Sub SetSelectedTab(ByVal Form As System.Windows.Forms.Form) Implements IMainTabContainer.SetSelectedTab
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             ' Only tabs that embed a Windows Forms form are checked, compared by form name
             ' ignoring case and outer spaces.
@@ -368,7 +365,7 @@ Partial Public Class ucMainTabContainer
 
     End Sub
 
-    Public Sub SetSelectedTabByIndex(ByVal TabIndex As Integer)
+    Public Sub SetSelectedTabByIndex(ByVal TabIndex As Integer) Implements IMainTabContainer.SetSelectedTabByIndex
         tcMainTabContainer.SelectedIndex = TabIndex
         BeginScrollTabIntoView()
     End Sub
@@ -377,7 +374,7 @@ Partial Public Class ucMainTabContainer
 
 #Region " WindowsForms "
 
-    Public Function GetWindowsFormChild(ByVal FormName As String) As Forms.Form
+    Public Function GetWindowsFormChild(ByVal FormName As String) As Forms.Form Implements IMainTabContainer.GetWindowsFormChild
 
         Dim RetForm As System.Windows.Forms.Form = Nothing
         For Each Form As System.Windows.Forms.Form In GetAllWindowsFormChildren()
@@ -392,7 +389,7 @@ Partial Public Class ucMainTabContainer
 
     End Function
 
-    Public Function GetAllWindowsFormChildren() As System.Collections.Generic.List(Of Windows.Forms.Form)
+    Public Function GetAllWindowsFormChildren() As System.Collections.Generic.List(Of Windows.Forms.Form) Implements IMainTabContainer.GetAllWindowsFormChildren
         Dim WindowsForms As New List(Of System.Windows.Forms.Form)
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             ' if content is a windows forms host

@@ -12,12 +12,12 @@ Imports BeltaNo
 Public Class ucVertAptAssoc_OtherAssociation
 
   Private mobj_WebAPIClient As New WebAPIClient
-  Private mlst_OtherAssociations As New WC_ObservableCollection(Of WC_VertAptAssoc_OtherAssociation)
-  Public Property OtherAssociations As WC_ObservableCollection(Of WC_VertAptAssoc_OtherAssociation)
+  Private mlst_OtherAssociations As New WelviNo.WC_ObservableCollection(Of TeltaTia.WC_VertAptAssoc_OtherAssociation)
+  Public Property OtherAssociations As WelviNo.WC_ObservableCollection(Of TeltaTia.WC_VertAptAssoc_OtherAssociation)
     Get
       Return mlst_OtherAssociations
     End Get
-    Set(value As WC_ObservableCollection(Of WC_VertAptAssoc_OtherAssociation))
+    Set(value As WelviNo.WC_ObservableCollection(Of TeltaTia.WC_VertAptAssoc_OtherAssociation))
       mlst_OtherAssociations = value
     End Set
   End Property
@@ -37,7 +37,7 @@ Public Class ucVertAptAssoc_OtherAssociation
   ''' </summary>
   Private Sub GetData()
     mlst_OtherAssociations.Clear()
-    For Each _OtherAssociation As WC_VertAptAssoc_OtherAssociation In mobj_WebAPIClient.ProfileTypes.VertAptAssoc_OtherAssociations.GetAll.ToList
+    For Each _OtherAssociation As TeltaTia.WC_VertAptAssoc_OtherAssociation In mobj_WebAPIClient.ProfileTypes.VertAptAssoc_OtherAssociations.GetAll.ToList
       mlst_OtherAssociations.Add(_OtherAssociation)
     Next
     ' The details pane binds to CurrentItem, so it must use the same view as the list.
@@ -47,14 +47,14 @@ Public Class ucVertAptAssoc_OtherAssociation
 #End Region
 #Region " Buttons "
   Private Sub btnNew_Click(sender As Object, e As RoutedEventArgs) Handles btnNew.Click
-    mlst_OtherAssociations.Add(New WC_VertAptAssoc_OtherAssociation)
+    mlst_OtherAssociations.Add(New TeltaTia.WC_VertAptAssoc_OtherAssociation)
     ' Making the new row current shows it in the details pane before its field gets focus.
     mlst_OtherAssociations.CollectionView.MoveCurrentToLast()
     txtAssociation.Focus()
   End Sub
   Private Sub btnSave_Click(sender As Object, e As RoutedEventArgs) Handles btnSave.Click
     If WC_WPFDisplayMessage.DisplayYesNoQuestion("Are you sure you want to save your changes?", Nothing) = MessageBoxResult.Yes Then
-      For Each _OtherAssociation As WC_VertAptAssoc_OtherAssociation In mlst_OtherAssociations
+      For Each _OtherAssociation As TeltaTia.WC_VertAptAssoc_OtherAssociation In mlst_OtherAssociations
         ' A row with ID zero or less is inserted. Every other row is updated, whether or not it
         ' changed.
         If _OtherAssociation.ID <= 0 Then
@@ -71,7 +71,7 @@ Public Class ucVertAptAssoc_OtherAssociation
   End Sub
   Private Sub btnDelete_Click(sender As Object, e As RoutedEventArgs) Handles btnDelete.Click
     If WC_WPFDisplayMessage.DisplayYesNoQuestion("Are you sure you want to delete the selected items?", Nothing) = MessageBoxResult.Yes Then
-      For Each _OtherAssociation As WC_VertAptAssoc_OtherAssociation In mlst_OtherAssociations
+      For Each _OtherAssociation As TeltaTia.WC_VertAptAssoc_OtherAssociation In mlst_OtherAssociations
         If _OtherAssociation.ObjectIsSelected Then
           mobj_WebAPIClient.ProfileTypes.VertAptAssoc_OtherAssociations.Delete(_OtherAssociation.ID)
         End If

@@ -12,12 +12,12 @@ Imports BeltaNo
 Public Class ucVertAptAssoc_ProfileDesignation
 
   Private mobj_WebAPIClient As New WebAPIClient
-  Private mlst_ProfileDesignations As New WC_ObservableCollection(Of WC_VertAptAssoc_ProfileDesignation)
-  Public Property ProfileDesignations As WC_ObservableCollection(Of WC_VertAptAssoc_ProfileDesignation)
+  Private mlst_ProfileDesignations As New WelviNo.WC_ObservableCollection(Of TeltaTia.WC_VertAptAssoc_ProfileDesignation)
+  Public Property ProfileDesignations As WelviNo.WC_ObservableCollection(Of TeltaTia.WC_VertAptAssoc_ProfileDesignation)
     Get
       Return mlst_ProfileDesignations
     End Get
-    Set(value As WC_ObservableCollection(Of WC_VertAptAssoc_ProfileDesignation))
+    Set(value As WelviNo.WC_ObservableCollection(Of TeltaTia.WC_VertAptAssoc_ProfileDesignation))
       mlst_ProfileDesignations = value
     End Set
   End Property
@@ -37,7 +37,7 @@ Public Class ucVertAptAssoc_ProfileDesignation
   ''' </summary>
   Private Sub GetData()
     mlst_ProfileDesignations.Clear()
-    For Each _ProfileDesignation As WC_VertAptAssoc_ProfileDesignation In mobj_WebAPIClient.ProfileTypes.VertAptAssoc_ProfileDesignations.GetAll.ToList
+    For Each _ProfileDesignation As TeltaTia.WC_VertAptAssoc_ProfileDesignation In mobj_WebAPIClient.ProfileTypes.VertAptAssoc_ProfileDesignations.GetAll.ToList
       mlst_ProfileDesignations.Add(_ProfileDesignation)
     Next
     ' The details pane binds to CurrentItem, so it must use the same view as the list.
@@ -47,14 +47,14 @@ Public Class ucVertAptAssoc_ProfileDesignation
 #End Region
 #Region " Buttons "
   Private Sub btnNew_Click(sender As Object, e As RoutedEventArgs) Handles btnNew.Click
-    mlst_ProfileDesignations.Add(New WC_VertAptAssoc_ProfileDesignation)
+    mlst_ProfileDesignations.Add(New TeltaTia.WC_VertAptAssoc_ProfileDesignation)
     ' Making the new row current shows it in the details pane before its field gets focus.
     mlst_ProfileDesignations.CollectionView.MoveCurrentToLast()
     txtDesignation.Focus()
   End Sub
   Private Sub btnSave_Click(sender As Object, e As RoutedEventArgs) Handles btnSave.Click
     If WC_WPFDisplayMessage.DisplayYesNoQuestion("Are you sure you want to save your changes?", Nothing) = MessageBoxResult.Yes Then
-      For Each _ProfileDesignation As WC_VertAptAssoc_ProfileDesignation In mlst_ProfileDesignations
+      For Each _ProfileDesignation As TeltaTia.WC_VertAptAssoc_ProfileDesignation In mlst_ProfileDesignations
         ' A row with ID zero or less is inserted. Every other row is updated, whether or not it
         ' changed.
         If _ProfileDesignation.ID <= 0 Then
@@ -71,7 +71,7 @@ Public Class ucVertAptAssoc_ProfileDesignation
   End Sub
   Private Sub btnDelete_Click(sender As Object, e As RoutedEventArgs) Handles btnDelete.Click
     If WC_WPFDisplayMessage.DisplayYesNoQuestion("Are you sure you want to delete the selected items?", Nothing) = MessageBoxResult.Yes Then
-      For Each _ProfileDesignation As WC_VertAptAssoc_ProfileDesignation In mlst_ProfileDesignations
+      For Each _ProfileDesignation As TeltaTia.WC_VertAptAssoc_ProfileDesignation In mlst_ProfileDesignations
         If _ProfileDesignation.ObjectIsSelected Then
           mobj_WebAPIClient.ProfileTypes.VertAptAssoc_ProfileDesignations.Delete(_ProfileDesignation.ID)
         End If

@@ -29,7 +29,7 @@ Public Class ucProfileRelationRole
     '* Access:         Private
     '* Notes:          Variable to hold the collection of Profile Relation Role objects
     '****************************************************************************************************
-    Private mlst_ProfileRelationRoles As New WC_ObservableCollection(Of WC_ProfileRelationRole)
+    Private mlst_ProfileRelationRoles As New WelviNo.WC_ObservableCollection(Of WC_ProfileRelationRole)
 
 #End Region
 
@@ -37,15 +37,15 @@ Public Class ucProfileRelationRole
 
     '**************************************************************************************************
     '* Name: ProfileDesignations
-    '* Type: Property (WC_ObservableCollection(Of WC_ProfileRelationRole))
+    '* Type: Property (WelviNo.WC_ObservableCollection(Of WC_ProfileRelationRole))
     '* Access: Public
     '* Notes: Exposes the private Profile Relation Roles
     '**************************************************************************************************
-    Public Property ProfileDesignations() As WC_ObservableCollection(Of WC_ProfileRelationRole)
+    Public Property ProfileDesignations() As WelviNo.WC_ObservableCollection(Of WC_ProfileRelationRole)
         Get
             Return mlst_ProfileRelationRoles
         End Get
-        Set(value As WC_ObservableCollection(Of WC_ProfileRelationRole))
+        Set(value As WelviNo.WC_ObservableCollection(Of WC_ProfileRelationRole))
             ' Setting the property only replaces the field. The list and DataContext keep the
             ' previous view until GetData runs again, and GetData then refills the new collection.
             mlst_ProfileRelationRoles = value

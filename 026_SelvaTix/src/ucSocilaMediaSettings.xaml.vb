@@ -26,7 +26,7 @@ Public Class ucSocilaMediaSettings
 
 
     Private Sub imgHelp_MouseDown(sender As Object, e As MouseEventArgs) Handles imgHelp.MouseDown
-        WC_WPFCommands.WebBrowsing_ViewWebPageInDefaultBrowser(paValue:="http://support.helpdesk.example/default.asp?id=1229&Lang=1&SID=")
+        WC_WPFCommands.WebBrowsing_ViewWebPageInDefaultBrowser(URL:="http://support.helpdesk.example/default.asp?id=1229&Lang=1&SID=")
     End Sub
 
     Private Sub wbSocialMediaSettings_Navigated(sender As Object, e As Windows.Navigation.NavigationEventArgs) Handles wbSocialMediaSettings.Navigated

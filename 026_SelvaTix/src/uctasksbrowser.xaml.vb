@@ -1,4 +1,4 @@
-Imports telerik = Telerik.Windows.Controls
+Imports telerikControls = Telerik.Windows.Controls
 Imports telerikData = Telerik.Windows.Data
 Imports EVRATOR = BelreNo
 Imports System.ComponentModel
@@ -143,7 +143,7 @@ Public Class ucTasksBrowser
     ''' <summary>
     ''' Set Foreground And Background Color of a row based on Task Type Color
     ''' </summary>
-    Private Sub OnGridRowLoaded(ByVal Sender As Object, ByVal e As telerik.GridView.RowLoadedEventArgs) Handles dgData.RowLoaded
+    Private Sub OnGridRowLoaded(ByVal Sender As Object, ByVal e As telerikControls.GridView.RowLoadedEventArgs) Handles dgData.RowLoaded
         ' Items that are Nothing or not a WC_Task leave the row with the grid's own colours.
         If e.DataElement IsNot Nothing Then
             If TypeOf e.DataElement Is WCL.WC_Task Then

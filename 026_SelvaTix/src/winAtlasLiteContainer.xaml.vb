@@ -29,7 +29,7 @@ Public Class winAtlasLiteContainer : Inherits WC_Window
     End Property
 
 
-    Public Property FormBackgroundColor As System.Drawing.Color Implements IMainContainer.FormBackgroundColor
+    Public Property FormBackgroundColor As System.Drawing.Color Implements IMainWindow.FormBackgroundColor
         Get
             Return _FormBackgroundColor
         End Get
@@ -71,65 +71,87 @@ Public Class winAtlasLiteContainer : Inherits WC_Window
     Private Sub ApplicationDoEventsDelegate()
     End Sub
 
-    Public Function GetAllWindowsFormChildren() As System.Collections.Generic.List(Of System.Windows.Forms.Form) Implements IMainContainer.GetAllWindowsFormChildren  'MainContainer
+    Public Function GetAllWindowsFormChildren() As System.Collections.Generic.List(Of System.Windows.Forms.Form) Implements IMainTabContainer.GetAllWindowsFormChildren  'MainContainer
         Return Me.wpfMainTabContainer.GetAllWindowsFormChildren
     End Function
 
-    Public Function GetWindowsFormChild(FormName As String) As Form Implements IMainContainer.GetWindowsFormChild
+    Public Function GetWindowsFormChild(FormName As String) As Form Implements IMainWindow.GetWindowsFormChild, IMainTabContainer.GetWindowsFormChild
         Me.wpfMainTabContainer.GetWindowsFormChild(FormName)
         Return Nothing
     End Function
 
-    Public Sub AddTab(ChildControl As System.Windows.Controls.UserControl, Title As String, Optional ToolTip As String = "", Optional SetAsSelectedTab As Boolean = True, Optional CannotClose As Boolean = False) Implements IMainContainer.AddTab
+    Public Sub AddTab(ChildControl As System.Windows.Controls.UserControl, Title As String, Optional ToolTip As String = "", Optional SetAsSelectedTab As Boolean = True, Optional CannotClose As Boolean = False) Implements IMainTabContainer.AddTab
         Me.wpfMainTabContainer.AddTab(ChildControl, Title, ToolTip, SetAsSelectedTab, False)
     End Sub
 
-    Public Sub AddNonClosableTab(ChildControl As System.Windows.Controls.UserControl, Title As String, Optional ToolTip As String = "", Optional SetAsSelectedTab As Boolean = True) Implements IMainContainer.AddNonClosableTab
+    Public Sub AddNonClosableTab(ChildControl As System.Windows.Controls.UserControl, Title As String, Optional ToolTip As String = "", Optional SetAsSelectedTab As Boolean = True) Implements IMainTabContainer.AddNonClosableTab
         Me.wpfMainTabContainer.AddNonClosableTab(ChildControl, Title, ToolTip, SetAsSelectedTab)
     End Sub
 
-    Public Sub AddTab(frm As Form) Implements IMainContainer.AddTab
+    Public Sub AddTab(frm As Form) Implements IMainWindow.AddTab
         WC_WPFApplicationHelper.AddWorkspaceTab(frm, False, "", "")
     End Sub
 
-    Public Function GetSelectedTab() As WC_WorkspaceTabItem Implements IMainContainer.GetSelectedTab
+    Public Function GetSelectedTab() As WC_WorkspaceTabItem Implements IMainTabContainer.GetSelectedTab
         Return wpfMainTabContainer.GetSelectedTab
     End Function
 
-    Public Function GetSelectedWindowsForm() As Form Implements IMainContainer.GetSelectedWindowsForm   'MainContainer
+    Public Function GetSelectedWindowsForm() As Form Implements IMainTabContainer.GetSelectedWindowsForm   'MainContainer
         Return Me.wpfMainTabContainer.GetSelectedWindowsForm
     End Function
 
-    Public Sub RemoveTab() Implements IMainContainer.RemoveTab
+    Public Sub RemoveTab() Implements IMainWindow.RemoveTab, IMainTabContainer.RemoveTab
         wpfMainTabContainer.RemoveTab()
     End Sub
 
-    Public Sub RemoveTab(Name As String) Implements IMainContainer.RemoveTab
+    Public Sub RemoveTab(Name As String) Implements IMainTabContainer.RemoveTab
         wpfMainTabContainer.RemoveTab(Name)
     End Sub
 
-    Public Sub SetSelectedTab(TabTitle As String) Implements IMainContainer.SetSelectedTab  'CURRENTLY IMPLEMENTED
+    Public Sub SetSelectedTab(TabTitle As String) Implements IMainTabContainer.SetSelectedTab  'CURRENTLY IMPLEMENTED
         wpfMainTabContainer.SetSelectedTab(TabTitle)
     End Sub
 
-    Public Sub SetSelectedTab(ID As Integer) Implements IMainContainer.SetSelectedTab
+    Public Sub SetSelectedTab(ID As Integer) Implements IMainTabContainer.SetSelectedTab
         wpfMainTabContainer.SetSelectedTab(ID)
     End Sub
 
-    Public Sub SetSelectedTab(UserControl As System.Windows.Controls.UserControl) Implements IMainContainer.SetSelectedTab
+    Public Sub SetSelectedTab(UserControl As System.Windows.Controls.UserControl) Implements IMainTabContainer.SetSelectedTab
         wpfMainTabContainer.SetSelectedTab(UserControl)
     End Sub
 
-    Public Sub SetSelectedTab(Form As Form) Implements IMainContainer.SetSelectedTab   'CURRENTLY IMPLEMENTED
+    Public Sub SetSelectedTab(Form As Form) Implements IMainTabContainer.SetSelectedTab   'CURRENTLY IMPLEMENTED
         wpfMainTabContainer.SetSelectedTab(Form)
     End Sub
 
-    Public Sub SetSelectedTab(FormType As Type) Implements IMainContainer.SetSelectedTab
+    Public Sub SetSelectedTab(FormType As Type)
         wpfMainTabContainer.SetSelectedTab(FormType)
     End Sub
 
-    Public Sub SetSelectedTabByIndex(TabIndex As Integer) Implements IMainContainer.SetSelectedTabByIndex
+    Public Sub SetSelectedTabByIndex(TabIndex As Integer) Implements IMainTabContainer.SetSelectedTabByIndex
         wpfMainTabContainer.SetSelectedTabByIndex(TabIndex)
+    End Sub
+
+    ' The members below hand the rest of the shell's interfaces to the inner tab container.
+    Public Sub AddTab(ChildControl As System.Windows.Controls.UserControl, Optional Title As String = "", Optional ToolTip As String = "") Implements IMainWindow.AddTab
+        Me.wpfMainTabContainer.AddTab(ChildControl, Title, ToolTip)
+    End Sub
+
+    Public Property LastFocusedWorkspaceTabItem As WC_WorkspaceTabItem Implements IMainTabContainer.LastFocusedWorkspaceTabItem
+        Get
+            Return Me.wpfMainTabContainer.LastFocusedWorkspaceTabItem
+        End Get
+        Set(value As WC_WorkspaceTabItem)
+            Me.wpfMainTabContainer.LastFocusedWorkspaceTabItem = value
+        End Set
+    End Property
+
+    Public Function CloseWorkSpaceTab(WorkspaceTabItem As WC_WorkspaceTabItem) As Boolean Implements IMainTabContainer.CloseWorkSpaceTab
+        Return Me.wpfMainTabContainer.CloseWorkSpaceTab(WorkspaceTabItem)
+    End Function
+
+    Public Sub RemoveTabByIndex(TabIndex As Integer) Implements IMainTabContainer.RemoveTabByIndex
+        Me.wpfMainTabContainer.RemoveTabByIndex(TabIndex)
     End Sub
 
     Public Sub AddHomeTab() Implements IMainTabContainer.AddHomeTab
@@ -161,34 +183,34 @@ Public Class winAtlasLiteContainer : Inherits WC_Window
         Return Me.GetTabContainer.GetAllWindowsFormChildren()
     End Function
 
-    Public Sub ShowStatusProgressBar() Implements IMainWindow.ShowStatusProgressBar  'IMAIN WINDOW
+    Public Sub ShowStatusProgressBar() Implements IMainWindow.ShowStatusProgressBar, IMainContainer.ShowStatusProgressBar  'IMAIN WINDOW
         ' This window has no progress bar; every progress overload only sets the same "Loading..."
         ' text and ignores any count or value passed in.
         Me.lblMessage.Content = "Loading..."
         ApplicationDoEvents()
     End Sub
 
-    Public Sub ShowStatusProgressDefinitive() Implements IMainWindow.ShowStatusProgressDefinitive
+    Public Sub ShowStatusProgressDefinitive() Implements IMainContainer.ShowStatusProgressDefinitive
         Me.lblMessage.Content = "Loading..."
         ApplicationDoEvents()
     End Sub
 
-    Public Sub ShowStatusProgressDefinitive(totalItems As Integer) Implements IMainWindow.ShowStatusProgressDefinitive
+    Public Sub ShowStatusProgressDefinitive(totalItems As Integer) Implements IMainContainer.ShowStatusProgressDefinitive
         Me.lblMessage.Content = "Loading..."
         ApplicationDoEvents()
     End Sub
 
-    Public Sub ShowStatusProgressDefinitiveReportProgress(progress As Double) Implements IMainWindow.ShowStatusProgressDefinitiveReportProgress
+    Public Sub ShowStatusProgressDefinitiveReportProgress(progress As Double) Implements IMainContainer.ShowStatusProgressDefinitiveReportProgress
         Me.lblMessage.Content = "Loading..."
         ApplicationDoEvents()
     End Sub
 
-    Public Sub ShowStatusProgressDefinitiveReportProgress(currentItem As Integer) Implements IMainWindow.ShowStatusProgressDefinitiveReportProgress
+    Public Sub ShowStatusProgressDefinitiveReportProgress(currentItem As Integer) Implements IMainContainer.ShowStatusProgressDefinitiveReportProgress
         Me.lblMessage.Content = "Loading..."
         ApplicationDoEvents()
     End Sub
 
-    Public Sub StopStatusProgressBar() Implements IMainWindow.StopStatusProgressBar   'IMAIN WINDOW
+    Public Sub StopStatusProgressBar() Implements IMainWindow.StopStatusProgressBar, IMainContainer.StopStatusProgressBar   'IMAIN WINDOW
         ' Clearing the text ends the loading state; pumping again makes the blank label show at
         ' once.
         Me.lblMessage.Content = ""

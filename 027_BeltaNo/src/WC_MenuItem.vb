@@ -20,7 +20,7 @@ Public Class WC_MenuItem : Inherits Controls.MenuItem
     ''' <summary>
     ''' With this default no role lookup is done, so the item keeps its XAML state.
     ''' </summary>
-    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed
+    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.None
     Private mobj_ProductName As WC_ProductLicense.WC_ProductName = WC_ProductLicense.WC_ProductName.None
     Private mstr_LicensePermissionMethod As String = ""
 
@@ -62,17 +62,17 @@ Public Class WC_MenuItem : Inherits Controls.MenuItem
         If (DesignerProperties.GetIsInDesignMode(Me) = False) Then ' needs to be checked so tht it dosent cause the designer not to show the control on the UI.
             ' Read keeps the item enabled and leaves its visibility unchanged. Only Denied
             ' collapses it. Any other access level changes nothing.
-            If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed) Then
+            If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.None) Then
                 Dim lint_AccessLevel As WC_UserSecurityElement.WC_SecurityElementAccessLevel = 0
 
                 lint_AccessLevel = WC_WPFApplicationHelper.SecurityManager.GetUserAccessType(SecurityElement, ApplicationInstance.WC_UserRoleID)
                 Select Case lint_AccessLevel
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadWrite
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
                         Me.IsEnabled = True
                         Me.Visibility = Windows.Visibility.Visible
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Read
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadOnlyAccess
                         Me.IsEnabled = True
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Denied
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.NoAccess
                         Me.Visibility = Windows.Visibility.Collapsed
                 End Select
             End If
@@ -108,7 +108,7 @@ End Class
 ''' Top-level menu item that applies only the role-based check, with no licence checks.
 ''' </summary>
 Public Class WC_MenuItemTopLevel : Inherits Controls.MenuItem
-    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed
+    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.None
 
     Public Property SecurityElement As WC_SecurityElement.WC_SecurityElementName
         Get
@@ -127,17 +127,17 @@ Public Class WC_MenuItemTopLevel : Inherits Controls.MenuItem
 
     Public Sub SetSecurity()
         If (DesignerProperties.GetIsInDesignMode(Me) = False) Then ' needs to be checked so tht it dosent cause the designer not to show the control on the UI.
-            If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed) Then
+            If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.None) Then
                 Dim lint_AccessLevel As WC_UserSecurityElement.WC_SecurityElementAccessLevel = 0
 
                 lint_AccessLevel = WC_WPFApplicationHelper.SecurityManager.GetUserAccessType(SecurityElement, ApplicationInstance.WC_UserRoleID)
                 Select Case lint_AccessLevel
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadWrite
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
                         Me.IsEnabled = True
                         Me.Visibility = Windows.Visibility.Visible
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Read
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadOnlyAccess
                         Me.IsEnabled = True
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Denied
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.NoAccess
                         Me.Visibility = Windows.Visibility.Collapsed
                 End Select
             End If
@@ -152,7 +152,7 @@ End Class
 ''' </summary>
 Public Class WC_MenuItem_Separator : Inherits Separator
 
-    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed
+    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.None
     Private mobj_ProductName As WC_ProductLicense.WC_ProductName = WC_ProductLicense.WC_ProductName.None
     Private mstr_LicensePermissionMethod As String = ""
 
@@ -192,17 +192,17 @@ Public Class WC_MenuItem_Separator : Inherits Separator
 
     Public Sub SetSecurity()
         If (DesignerProperties.GetIsInDesignMode(Me) = False) Then ' needs to be checked so tht it dosent cause the designer not to show the control on the UI
-            If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed) Then
+            If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.None) Then
                 Dim lint_AccessLevel As WC_UserSecurityElement.WC_SecurityElementAccessLevel
 
                 lint_AccessLevel = WC_WPFApplicationHelper.SecurityManager.GetUserAccessType(SecurityElement, ApplicationInstance.WC_UserRoleID)
                 Select Case lint_AccessLevel
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadWrite
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
                         Me.IsEnabled = True
                         Me.Visibility = Windows.Visibility.Visible
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Read
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadOnlyAccess
                         Me.IsEnabled = True
-                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Denied
+                    Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.NoAccess
                         Me.Visibility = Windows.Visibility.Collapsed
                 End Select
             End If

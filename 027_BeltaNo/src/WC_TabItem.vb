@@ -4,7 +4,7 @@ Imports Telerik.Windows.Controls
 
 Public Class WC_TabItem : Inherits RadTabItem
     Private mbol_InitalLoadComplete As Boolean = False
-    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed
+    Private mobj_SecurityElement As WC_SecurityElement.WC_SecurityElementName = WC_SecurityElement.WC_SecurityElementName.None
 
     Public Event LoadedInitally(sender As Object, e As Windows.RoutedEventArgs)
 
@@ -44,18 +44,18 @@ Public Class WC_TabItem : Inherits RadTabItem
     Public Sub SetSecurity()
         ' This method has no design-mode check of its own. Only Me_Load guards against the
         ' designer.
-        If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.Dummy_TopAccessAllowed) Then
+        If (SecurityElement <> WC_SecurityElement.WC_SecurityElementName.None) Then
             Dim lint_AccessLevel As WC_UserSecurityElement.WC_SecurityElementAccessLevel
 
             lint_AccessLevel = WC_WPFApplicationHelper.SecurityManager.GetUserAccessType(SecurityElement, ApplicationInstance.WC_UserRoleID)
             Select Case lint_AccessLevel
-                Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadWrite
+                Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
                     Me.IsEnabled = True
                     Me.Visibility = Windows.Visibility.Visible
-                Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Read
+                Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.ReadOnlyAccess
                     ' Unlike the menu items, Read access disables the tab.
                     Me.IsEnabled = False
-                Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.Denied
+                Case WC_UserSecurityElement.WC_SecurityElementAccessLevel.NoAccess
                     Me.Visibility = Windows.Visibility.Collapsed
             End Select
         End If

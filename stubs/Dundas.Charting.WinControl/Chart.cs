@@ -1,169 +1,203 @@
-// Stand-in for Dundas.Charting.WinControl (outside library, not available): Dundas' names over the
-// System.Windows.Forms.DataVisualization chart, which does the drawing.
+// Stand-in for Dundas.Charting.WinControl (outside library, not available). A chart keeps its series,
+// their points, areas, legends and titles, and draws the first area's series plainly: pie series as a
+// pie, every other type as bars (Gantt/range series as bars from the first to the second Y value).
+// (System.Windows.Forms.DataVisualization is not used: under Mono it is an unimplemented skeleton.)
 using System;
+using System.Collections;
+using System.Collections.Generic;
 using System.Drawing;
-using MSC = System.Windows.Forms.DataVisualization.Charting;
+using System.Linq;
+using System.Windows.Forms;
 
 namespace Dundas.Charting.WinControl
 {
     public enum BorderSkinStyle { None = 0, Emboss, Raised, Sunken, FrameThin1, FrameThin2, FrameThin3, FrameThin4, FrameThin5, FrameThin6, FrameTitle1, FrameTitle2, FrameTitle3, FrameTitle4, FrameTitle5, FrameTitle6, FrameTitle7, FrameTitle8 }
-    public enum ChartColorPalette { None = 0, Bright, Grayscale, Excel, Light, Pastel, EarthTones, SemiTransparent, Berry, Chocolate, Fire, SeaGreen, BrightPastel, BrightPastel4 = BrightPastel }
+    public enum ChartColorPalette { None = 0, Dundas, Pastel, EarthTones, SemiTransparent, Light, Excel, Berry, Chocolate, Fire, SeaGreen, BrightPastel, BrightPastel4 }
     public enum ChartDashStyle { NotSet = 0, Dash, DashDot, DashDotDot, Dot, Solid }
-    public enum ChartValueTypes { Auto = 0, Double, Single, Int32, Int64, UInt32, UInt64, String, DateTime, Date, Time, DateTimeOffset }
+    public enum ChartValueTypes { Auto = 0, Double, Single, Int32, Int64, UInt32, UInt64, String, DateTime, Date, Time }
     public enum DateTimeIntervalType { Auto = 0, Number, Years, Months, Weeks, Days, Hours, Minutes, Seconds, Milliseconds, NotSet }
     public enum GradientType { None = 0, LeftRight, TopBottom, Center, DiagonalLeft, DiagonalRight, HorizontalCenter, VerticalCenter }
     public enum IntervalAutoMode { FixedCount = 0, VariableCount }
     public enum LightStyle { None = 0, Simplistic, Realistic }
     public enum LabelOutsidePlotAreaStyle { Yes = 0, No, Partial }
 
-    static class Map
+    public class NamedList<T> : List<T> where T : class
     {
-        public static MSC.ChartDashStyle Dash(ChartDashStyle s) => (MSC.ChartDashStyle)(int)s;
-        public static MSC.DateTimeIntervalType Interval(DateTimeIntervalType t) => t == DateTimeIntervalType.NotSet ? MSC.DateTimeIntervalType.NotSet : (MSC.DateTimeIntervalType)(int)t;
-        public static MSC.GradientStyle Gradient(GradientType g) => (MSC.GradientStyle)(int)g;
-    }
-
-    public class Chart : MSC.Chart
-    {
-        public Chart() { Series = new SeriesCollection(base.Series); BorderSkin = new BorderSkin(base.BorderSkin); }
-        public new SeriesCollection Series { get; }
-        public new BorderSkin BorderSkin { get; }
-        public ChartUI UI { get; } = new ChartUI();
-        public new ChartColorPalette Palette { get => (ChartColorPalette)(int)base.Palette; set => base.Palette = (MSC.ChartColorPalette)(int)value; }
-        public Color BackGradientEndColor { get => BackSecondaryColor; set => BackSecondaryColor = value; }
-        public GradientType BackGradientType { get => (GradientType)(int)BackGradientStyle; set => BackGradientStyle = Map.Gradient(value); }
-        public ChartDashStyle BorderLineStyle { get => (ChartDashStyle)(int)BorderlineDashStyle; set => BorderlineDashStyle = Map.Dash(value); }
-    }
-
-    public class ChartUI { public Toolbar Toolbar { get; } = new Toolbar(); }
-    public class Toolbar
-    {
-        public bool Enabled { get; set; }
-        public Color BorderColor { get; set; }
-        public BorderSkin BorderSkin { get; } = new BorderSkin(new MSC.BorderSkin());
+        private readonly Func<T, string> _name;
+        internal NamedList(Func<T, string> name) { _name = name; }
+        public T this[string name] => Find(x => string.Equals(_name(x), name, StringComparison.OrdinalIgnoreCase));
     }
 
     public class BorderSkin
     {
-        private readonly MSC.BorderSkin _b;
-        internal BorderSkin(MSC.BorderSkin b) { _b = b; }
-        public BorderSkinStyle SkinStyle { get => (BorderSkinStyle)(int)_b.SkinStyle; set => _b.SkinStyle = (MSC.BorderSkinStyle)(int)value; }
-        public Color PageColor { get => _b.PageColor; set => _b.PageColor = value; }
-        public Color FrameBackColor { get => _b.BackColor; set => _b.BackColor = value; }
-        public Color FrameBackGradientEndColor { get => _b.BackSecondaryColor; set => _b.BackSecondaryColor = value; }
+        public BorderSkinStyle SkinStyle { get; set; }
+        public Color PageColor { get; set; }
+        public Color FrameBackColor { get; set; }
+        public Color FrameBackGradientEndColor { get; set; }
+    }
+    public class Toolbar { public bool Enabled { get; set; } public Color BorderColor { get; set; } public BorderSkin BorderSkin { get; } = new BorderSkin(); }
+    public class ChartUI { public Toolbar Toolbar { get; } = new Toolbar(); }
+
+    public class DataPoint
+    {
+        public DataPoint(object x, double[] y) { XValue = x; YValues = y; }
+        public object XValue { get; }
+        public double[] YValues { get; }
+        public string AxisLabel => Convert.ToString(XValue);
     }
 
-    public class SeriesCollection
+    public class DataPointCollection : List<DataPoint>
     {
-        private readonly MSC.SeriesCollection _c;
-        internal SeriesCollection(MSC.SeriesCollection c) { _c = c; }
-        public int Count => _c.Count;
-        public Series this[int index] => (Series)_c[index];
-        public Series this[string name] => (Series)_c[name];
-        public void Add(Series s) => _c.Add(s);
-        public Series Add(string name) { var s = new Series { Name = name }; _c.Add(s); return s; }
-        public void Clear() => _c.Clear();
-    }
-
-    public class Series : MSC.Series
-    {
-        /// <summary>The chart type by name, as Dundas wrote it ("Pie", "Line", "Gantt").</summary>
-        public new string ChartType
+        private static double Num(object v) => v is DateTime d ? d.ToOADate() : v == null || v == DBNull.Value ? 0 : Convert.ToDouble(v);
+        public DataPoint AddXY(object xValue, params object[] yValues)
         {
-            get => base.ChartType.ToString();
-            set => base.ChartType = string.Equals(value, "Gantt", StringComparison.OrdinalIgnoreCase) ? MSC.SeriesChartType.RangeBar : (MSC.SeriesChartType)Enum.Parse(typeof(MSC.SeriesChartType), value, true);
+            var p = new DataPoint(xValue, yValues.Select(Num).ToArray()); Add(p); return p;
         }
-        public bool ShowLabelAsValue { get => IsValueShownAsLabel; set => IsValueShownAsLabel = value; }
-        public string CustomAttributes { get => CustomProperties; set => CustomProperties = value ?? ""; }
-        public SmartLabels SmartLabels => new SmartLabels(SmartLabelStyle);
-        public new ChartValueTypes YValueType { get => (ChartValueTypes)(int)base.YValueType; set => base.YValueType = (MSC.ChartValueType)(int)value; }
-    }
-    public class SmartLabels
-    {
-        private readonly MSC.SmartLabelStyle _s;
-        internal SmartLabels(MSC.SmartLabelStyle s) { _s = s; }
-        public bool Enabled { get => _s.Enabled; set => _s.Enabled = value; }
-        public LabelOutsidePlotAreaStyle AllowOutsidePlotArea { get => (LabelOutsidePlotAreaStyle)(int)_s.AllowOutsidePlotArea; set => _s.AllowOutsidePlotArea = (MSC.LabelOutsidePlotAreaStyle)(int)value; }
+        /// <summary>Replaces the points: the i-th X value with the i-th value of each Y list.</summary>
+        public void DataBindXY(IEnumerable xValues, params IEnumerable[] yValues)
+        {
+            Clear();
+            var xs = xValues.Cast<object>().ToList();
+            var ys = yValues.Select(y => y.Cast<object>().ToList()).ToList();
+            for (int i = 0; i < xs.Count; i++) AddXY(xs[i], ys.Select(y => i < y.Count ? y[i] : null).ToArray());
+        }
     }
 
-    public class ChartArea : MSC.ChartArea
+    public class SmartLabels { public bool Enabled { get; set; } public LabelOutsidePlotAreaStyle AllowOutsidePlotArea { get; set; } }
+
+    public class Series
     {
-        public ChartArea()
-        {
-            Area3DStyle = new Area3DStyle(base.Area3DStyle);
-            AxisX = new Axis(base.AxisX); AxisY = new Axis(base.AxisY); AxisX2 = new Axis(base.AxisX2); AxisY2 = new Axis(base.AxisY2);
-        }
-        public new Area3DStyle Area3DStyle { get; }
-        public new Axis AxisX { get; }
-        public new Axis AxisY { get; }
-        public new Axis AxisX2 { get; }
-        public new Axis AxisY2 { get; }
-        public new ChartDashStyle BorderStyle { get => (ChartDashStyle)(int)BorderDashStyle; set => BorderDashStyle = Map.Dash(value); }
+        public string Name { get; set; } = "";
+        /// <summary>The chart type by name, as Dundas wrote it ("Pie", "Line", "Gantt", "Column").</summary>
+        public string ChartType { get; set; } = "Column";
+        public bool ShowLabelAsValue { get; set; }
+        public string CustomAttributes { get; set; } = "";
+        public int ShadowOffset { get; set; }
+        public Color BorderColor { get; set; }
+        public Color Color { get; set; } = Color.Empty;
+        public Font Font { get; set; }
+        public string LabelFormat { get; set; } = "";
+        public int YValuesPerPoint { get; set; } = 1;
+        public ChartValueTypes YValueType { get; set; }
+        public string ChartArea { get; set; } = "";
+        public SmartLabels SmartLabels { get; } = new SmartLabels();
+        public DataPointCollection Points { get; } = new DataPointCollection();
     }
+
     public class Area3DStyle
     {
-        private readonly MSC.ChartArea3DStyle _s;
-        internal Area3DStyle(MSC.ChartArea3DStyle s) { _s = s; }
-        public bool Enable3D { get => _s.Enable3D; set => _s.Enable3D = value; }
-        public LightStyle Light { get => (LightStyle)(int)_s.LightStyle; set => _s.LightStyle = (MSC.LightStyle)(int)value; }
-        public bool RightAngleAxes { get => _s.IsRightAngleAxes; set => _s.IsRightAngleAxes = value; }
-        public int WallWidth { get => _s.WallWidth; set => _s.WallWidth = value; }
-        public int XAngle { get => _s.Inclination; set => _s.Inclination = Math.Max(-90, Math.Min(90, value)); }
-        public int YAngle { get => _s.Rotation; set => _s.Rotation = Math.Max(-180, Math.Min(180, value)); }
-    }
-    public class Axis
-    {
-        private readonly MSC.Axis _a;
-        internal Axis(MSC.Axis a) { _a = a; MajorGrid = new Grid(a.MajorGrid); MinorGrid = new Grid(a.MinorGrid); MajorTickMark = new TickMark(a.MajorTickMark); MinorTickMark = new TickMark(a.MinorTickMark); LabelStyle = new LabelStyle(a.LabelStyle); }
-        public Grid MajorGrid { get; }
-        public Grid MinorGrid { get; }
-        public TickMark MajorTickMark { get; }
-        public TickMark MinorTickMark { get; }
-        public LabelStyle LabelStyle { get; }
-        public Color LineColor { get => _a.LineColor; set => _a.LineColor = value; }
-        public double Interval { get => _a.Interval; set => _a.Interval = value; }
-        public IntervalAutoMode IntervalAutoMode { get => (IntervalAutoMode)(int)_a.IntervalAutoMode; set => _a.IntervalAutoMode = (MSC.IntervalAutoMode)(int)value; }
-        public bool LabelsAutoFit { get => _a.IsLabelAutoFit; set => _a.IsLabelAutoFit = value; }
-        public bool StartFromZero { get => _a.IsStartedFromZero; set => _a.IsStartedFromZero = value; }
-        public bool Interlaced { get => _a.IsInterlaced; set => _a.IsInterlaced = value; }
+        public bool Enable3D { get; set; }
+        public LightStyle Light { get; set; }
+        public bool RightAngleAxes { get; set; } = true;
+        public int WallWidth { get; set; }
+        public int XAngle { get; set; } = 30;
+        public int YAngle { get; set; } = 30;
     }
     public class Grid
     {
-        private readonly MSC.Grid _g;
-        internal Grid(MSC.Grid g) { _g = g; }
-        public bool Enabled { get => _g.Enabled; set => _g.Enabled = value; }
-        public bool Disabled { get => !_g.Enabled; set => _g.Enabled = !value; }
-        public Color LineColor { get => _g.LineColor; set => _g.LineColor = value; }
-        public ChartDashStyle LineStyle { get => (ChartDashStyle)(int)_g.LineDashStyle; set => _g.LineDashStyle = Map.Dash(value); }
-        public double Interval { get => _g.Interval; set => _g.Interval = value; }
-        public double IntervalOffset { get => _g.IntervalOffset; set => _g.IntervalOffset = value; }
+        public bool Enabled { get; set; } = true;
+        public bool Disabled { get => !Enabled; set => Enabled = !value; }
+        public Color LineColor { get; set; } = Color.Black;
+        public ChartDashStyle LineStyle { get; set; } = ChartDashStyle.Solid;
+        public double Interval { get; set; }
+        public double IntervalOffset { get; set; }
         public DateTimeIntervalType IntervalType { get; set; }
         public DateTimeIntervalType IntervalOffsetType { get; set; }
     }
-    public class TickMark
-    {
-        private readonly MSC.TickMark _t;
-        internal TickMark(MSC.TickMark t) { _t = t; }
-        public bool Enabled { get => _t.Enabled; set => _t.Enabled = value; }
-        public bool Disabled { get => !_t.Enabled; set => _t.Enabled = !value; }
-        public Color LineColor { get => _t.LineColor; set => _t.LineColor = value; }
-        public double Interval { get => _t.Interval; set => _t.Interval = value; }
-        public double IntervalOffset { get => _t.IntervalOffset; set => _t.IntervalOffset = value; }
-        public DateTimeIntervalType IntervalType { get; set; }
-        public DateTimeIntervalType IntervalOffsetType { get; set; }
-    }
+    public class TickMark : Grid { }
     public class LabelStyle
     {
-        private readonly MSC.LabelStyle _l;
-        internal LabelStyle(MSC.LabelStyle l) { _l = l; }
-        public string Format { get => _l.Format; set => _l.Format = value; }
-        public Font Font { get => _l.Font; set => _l.Font = value; }
-        public double Interval { get => _l.Interval; set => _l.Interval = value; }
-        public double IntervalOffset { get => _l.IntervalOffset; set => _l.IntervalOffset = value; }
-        public DateTimeIntervalType IntervalType { get => (DateTimeIntervalType)(int)_l.IntervalType; set => _l.IntervalType = Map.Interval(value); }
-        public DateTimeIntervalType IntervalOffsetType { get => (DateTimeIntervalType)(int)_l.IntervalOffsetType; set => _l.IntervalOffsetType = Map.Interval(value); }
+        public string Format { get; set; } = "";
+        public Font Font { get; set; }
+        public double Interval { get; set; }
+        public double IntervalOffset { get; set; }
+        public DateTimeIntervalType IntervalType { get; set; }
+        public DateTimeIntervalType IntervalOffsetType { get; set; }
     }
+    public class Axis
+    {
+        public Grid MajorGrid { get; } = new Grid();
+        public Grid MinorGrid { get; } = new Grid { Enabled = false };
+        public TickMark MajorTickMark { get; } = new TickMark();
+        public TickMark MinorTickMark { get; } = new TickMark { Enabled = false };
+        public LabelStyle LabelStyle { get; } = new LabelStyle();
+        public Color LineColor { get; set; } = Color.Black;
+        public double Interval { get; set; }
+        public IntervalAutoMode IntervalAutoMode { get; set; }
+        public bool LabelsAutoFit { get; set; } = true;
+        public bool StartFromZero { get; set; } = true;
+        public bool Interlaced { get; set; }
+    }
+    public class ChartArea
+    {
+        public string Name { get; set; } = "";
+        public Color BackColor { get; set; } = Color.Empty;
+        public Color BorderColor { get; set; } = Color.Black;
+        public ChartDashStyle BorderStyle { get; set; }
+        public int ShadowOffset { get; set; }
+        public Area3DStyle Area3DStyle { get; } = new Area3DStyle();
+        public Axis AxisX { get; } = new Axis();
+        public Axis AxisY { get; } = new Axis();
+        public Axis AxisX2 { get; } = new Axis();
+        public Axis AxisY2 { get; } = new Axis();
+    }
+    public class Legend
+    {
+        public string Name { get; set; } = "";
+        public bool AutoFitText { get; set; } = true;
+        public bool Enabled { get; set; } = true;
+        public Color BackColor { get; set; } = Color.Empty;
+        public Color BorderColor { get; set; } = Color.Empty;
+        public Font Font { get; set; }
+        public int ShadowOffset { get; set; }
+    }
+    public class Title { public string Name { get; set; } = ""; public string Text { get; set; } = ""; }
 
-    public class Legend : MSC.Legend { public bool AutoFitText { get => IsTextAutoFit; set => IsTextAutoFit = value; } }
-    public class Title : MSC.Title { }
+    public class Chart : Control
+    {
+        private static readonly Color[] Colors = { Color.SteelBlue, Color.Orange, Color.SeaGreen, Color.IndianRed, Color.MediumPurple, Color.Goldenrod, Color.CadetBlue, Color.Peru };
+        public Chart() { DoubleBuffered = true; }
+        public NamedList<Series> Series { get; } = new NamedList<Series>(s => s.Name);
+        public NamedList<ChartArea> ChartAreas { get; } = new NamedList<ChartArea>(a => a.Name);
+        public NamedList<Legend> Legends { get; } = new NamedList<Legend>(l => l.Name);
+        public NamedList<Title> Titles { get; } = new NamedList<Title>(t => t.Name);
+        public BorderSkin BorderSkin { get; } = new BorderSkin();
+        public ChartUI UI { get; } = new ChartUI();
+        public ChartColorPalette Palette { get; set; }
+        public Color BackGradientEndColor { get; set; }
+        public GradientType BackGradientType { get; set; }
+        public Color BorderLineColor { get; set; }
+        public ChartDashStyle BorderLineStyle { get; set; }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            var g = e.Graphics; var r = ClientRectangle; r.Inflate(-8, -8);
+            if (Titles.Count > 0) { g.DrawString(Titles[0].Text, Font, Brushes.Black, r.Left, r.Top); r.Y += Font.Height + 4; r.Height -= Font.Height + 4; }
+            var pie = Series.FirstOrDefault(s => string.Equals(s.ChartType, "Pie", StringComparison.OrdinalIgnoreCase) || string.Equals(s.ChartType, "Doughnut", StringComparison.OrdinalIgnoreCase));
+            if (pie != null)
+            {
+                double total = pie.Points.Sum(p => Math.Abs(p.YValues.FirstOrDefault()));
+                float start = 0; int d = Math.Min(r.Width, r.Height);
+                for (int i = 0; i < pie.Points.Count && total > 0; i++)
+                {
+                    float sweep = (float)(360 * Math.Abs(pie.Points[i].YValues.FirstOrDefault()) / total);
+                    using (var b = new SolidBrush(Colors[i % Colors.Length])) g.FillPie(b, r.Left, r.Top, d, d, start, sweep);
+                    start += sweep;
+                }
+                return;
+            }
+            var points = Series.SelectMany((s, si) => s.Points.Select(p => (si, p))).ToList();
+            if (points.Count == 0) return;
+            double lo = Math.Min(0, points.Min(t => t.p.YValues.DefaultIfEmpty(0).Min())), hi = Math.Max(0, points.Max(t => t.p.YValues.DefaultIfEmpty(0).Max()));
+            if (hi <= lo) hi = lo + 1;
+            float w = (float)r.Width / points.Count;
+            for (int i = 0; i < points.Count; i++)
+            {
+                var y = points[i].p.YValues; double a = y.Length > 1 ? y[0] : 0, b = y.Length > 1 ? y[1] : y.FirstOrDefault();
+                float top = r.Bottom - (float)((Math.Max(a, b) - lo) / (hi - lo) * r.Height), bottom = r.Bottom - (float)((Math.Min(a, b) - lo) / (hi - lo) * r.Height);
+                using (var br = new SolidBrush(Colors[points[i].si % Colors.Length])) g.FillRectangle(br, r.Left + i * w + 1, top, Math.Max(1, w - 2), Math.Max(1, bottom - top));
+            }
+        }
+    }
 }

@@ -48,7 +48,14 @@ namespace Telerik.Windows.Controls
         }
     }
 
-    public class RadTabControl : TabControl { }
+    public class RadTabControl : TabControl
+    {
+        /// <summary>Brings the tab of the item into view.</summary>
+        public void ScrollIntoView(object item)
+        {
+            (ItemContainerGenerator.ContainerFromItem(item) as FrameworkElement ?? item as FrameworkElement)?.BringIntoView();
+        }
+    }
 
     public class RadTabItem : TabItem { }
 

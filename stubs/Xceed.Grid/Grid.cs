@@ -85,6 +85,8 @@ namespace Xceed.Grid
             set { if (_sort == value) return; _sort = value; SortDirectionChanged?.Invoke(this, EventArgs.Empty); GridControl?.ApplySort(); }
         }
         public void Initialize(string fieldName) { FieldName = fieldName; if (string.IsNullOrEmpty(Title)) Title = fieldName; }
+        /// <summary>An unbound column: its cells hold values of dataType that the code sets.</summary>
+        public void Initialize(string fieldName, Type dataType) { Initialize(fieldName); DataType = dataType; }
         public override string ToString() => FieldName;
     }
     public class DataBoundColumn : Column
@@ -311,18 +313,32 @@ namespace Xceed.Grid
             return true;
         }
     }
-    public class RowSelection : List<Row> { }
+    /// <summary>The selected rows; enumerated as plain objects, as the grid's own collections are.</summary>
+    public class RowSelection : IEnumerable
+    {
+        private readonly List<Row> _rows = new List<Row>();
+        private readonly GridControl _grid;
+        internal RowSelection(GridControl grid) { _grid = grid; }
+        public int Count => _rows.Count;
+        public Row this[int index] => _rows[index];
+        public bool Contains(Row row) => _rows.Contains(row);
+        public void Add(Row row) { if (row == null || _rows.Contains(row)) return; if (_grid.SelectionMode == SelectionMode.One) _rows.Clear(); _rows.Add(row); _grid.OnSelectedRowsChanged(); }
+        public void Remove(Row row) { if (_rows.Remove(row)) _grid.OnSelectedRowsChanged(); }
+        public void Clear() { if (_rows.Count == 0) return; _rows.Clear(); _grid.OnSelectedRowsChanged(); }
+        internal void Reset() => _rows.Clear();
+        public IEnumerator GetEnumerator() => _rows.ToArray().GetEnumerator();
+    }
 
     public class GridControl : Control, ISupportInitialize
     {
-        public GridControl() { Columns = new ColumnList(this); DataRows = new DataRowList(this); }
+        public GridControl() { Columns = new ColumnList(this); DataRows = new DataRowList(this); _selected = new RowSelection(this); }
         public event AddingDataRowEventHandler AddingDataRow;
         public event EventHandler SelectedRowsChanged;
         public event EventHandler DataRowsChanged;
         public event EventHandler CurrentCellChanged;
         public new event ScrollEventHandler Scroll;
         private object _dataSource; private string _dataMember = ""; private bool _initializing;
-        private readonly RowSelection _selected = new RowSelection();
+        private readonly RowSelection _selected;
 
         public ColumnList Columns { get; }
         public DataRowList DataRows { get; }
@@ -369,7 +385,7 @@ namespace Xceed.Grid
         /// <summary>Rebuilds the data rows from the data source, one per source row, with a cell per column.</summary>
         public void Bind()
         {
-            DataRows.Clear(); _selected.Clear(); CurrentCell = null; CurrentRow = null;
+            DataRows.Clear(); _selected.Reset(); CurrentCell = null; CurrentRow = null;
             SourceList = ResolveList();
             if (SourceList == null) { OnDataRowsChanged(); return; }
             var props = SourceList is ITypedList tl ? tl.GetItemProperties(null) : (SourceList.Count > 0 ? TypeDescriptor.GetProperties(SourceList[0]) : null);

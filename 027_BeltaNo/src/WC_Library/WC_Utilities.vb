@@ -21,7 +21,7 @@ Namespace WC_Library
         ''' </summary>
         Public Sub RecordUserSessionData(ByVal ActivityName As String)
             Dim lobj_SessionManager As New WC_SessionManager
-            lobj_SessionManager.AddSessionTrackingData(lobj_SessionManager.ActiveSessionID, "Activity", "", ActivityName, "")
+            lobj_SessionManager.AddSessionTrackingData(WC_SessionManager.ActiveSessionID, "Activity", "", ActivityName, "")
         End Sub
 
     End Class
