@@ -500,6 +500,14 @@ Public Class WC_ContactType
             OnPropertyChanged("DateChanged")
         End Set
     End Property
+
+    ''' <summary>
+    ''' The type as a pick-list entry: ContactType both shown and returned, as the contact type
+    ''' lists show it.
+    ''' </summary>
+    Public Function ToNameValue() As WC_NameValue
+        Return New WC_NameValue(ContactType, ContactType)
+    End Function
 End Class
 Public Class WC_MemberActivityType
     Inherits WC_DataStructureBase

@@ -48,14 +48,15 @@ Imports System.Security.Cryptography
         ExtraAccountingPackage
         ECommerce
         VoterVoice
-        ' Named by 021's WC_ProductLicenseManager and WC_WelraNoUtilities; appended, so they take
-        ' new numbers (33 to 38) that no stored licence holds.
+        ' Named by 021's WC_ProductLicenseManager and WC_WelraNoUtilities and 016's frmProfilesMainWeb; appended, so they take
+        ' new numbers (33 to 39) that no stored licence holds.
         AdvancedLocal
         AllPlusAccount
         ApiAccessPremium
         BelbenixLocal
         DynamicGPIntegration
         WC_Corp
+        WC_CoreLink
 
     End Enum
 #End Region

@@ -483,6 +483,10 @@ Public Class WC_Transaction
         ''' transaction has it as its TranType.
         ''' </summary>
         All = 5
+        ''' <summary>
+        ''' Named by 026's ucPostTransactions filter; TranType never gives it.
+        ''' </summary>
+        Service = 6
     End Enum
 #End Region
 End Class

@@ -176,6 +176,8 @@ Public Class WC_UserAuthUpsert
     Public Property ChangedBy As String = ""
     Public Property TenantProfileId As Integer = 0
     Public Property TenantUserNum As Integer = 0
+    Public Property Email As String = ""
+    Public Property Tenant As String = ""
 End Class
 
 ''' <summary>

@@ -1,4 +1,4 @@
-Imports Belbenix.ws_WCInternalService
+Imports BelreNo.ws_WCInternalService
 
 Public Class IG_ZipCode
 

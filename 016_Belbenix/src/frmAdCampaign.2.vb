@@ -4,7 +4,7 @@ Partial Public Class frmAdCampaign
 
 #Region " Form Fields & Intializations "
 
-    Private Sub frmAdCampaign_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAdCampaign_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
         Try
 

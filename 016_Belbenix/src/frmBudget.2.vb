@@ -9,7 +9,7 @@ Partial Public Class frmBudget
 
 #Region "Form"
 #Region "Events"
-    Private Sub frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The wait cursor is reset on every path, since GetSetUp catches all exceptions itself.
         Me.Cursor = Cursors.WaitCursor
         GetSetUp()

@@ -288,7 +288,7 @@ Partial Public Class frmCommitteeMeetingMain
         End If
     End Sub
 
-    Private Sub cmdExcelExport_Click(sender As Object, e As EventArgs)
+    Private Sub cmdExcelExport_Click(sender As Object, e As EventArgs) Handles cmdExcelExport.Click
         Dim lobj_Excel As New IG_ExcelExport
         lobj_Excel.CreateExcelFileFromXceedGrid(dgAttendees)
         lobj_Excel = Nothing

@@ -59,7 +59,7 @@ Partial Public Class frmEComEditItem
     ''' Runs every data-bound setup before the record is read, because the edit path sets
     ''' SelectedValue on these lists. Any failure here is logged and shown, and the form stays open.
     ''' </summary>
-    Private Sub frmECOM_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmECOM_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             dgItemOptions.ContextMenu = ContextMenu1

@@ -336,9 +336,9 @@ Partial Public Class frmEventSignUpInsert
             ' SelectedIndexChanged handler searches to decide whether the chosen type is a card
             ' type.
             mdt_PaymentTypes.Clear()
-            Using newData As New IG_Data()
-                newData.GetDataAdapter("Select * From PaymentTypes").Fill(mdt_PaymentTypes)
-            End Using
+            Dim newData As New IG_Data()
+            newData.GetDataAdapter("Select * From PaymentTypes").Fill(mdt_PaymentTypes)
+            newData.Dispose()
         Catch ex As Exception
             Throw ex
         Finally

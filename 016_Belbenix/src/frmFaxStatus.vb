@@ -1,5 +1,5 @@
 Imports System.IO
-Imports Belbenix.wsinterfax
+Imports BelreNo.wsinterfax
 
 Public Class frmFaxStatus
 
@@ -50,8 +50,8 @@ Public Class frmFaxStatus
         '***
 
         Me.Cursor = Cursors.WaitCursor
-        Dim iFax As Belbenix.wsinterfax.InterFax
-        Dim iFaxStatus() As Belbenix.wsinterfax.FaxItem
+        Dim iFax As BelreNo.wsinterfax.InterFax
+        Dim iFaxStatus() As BelreNo.wsinterfax.FaxItem
         Dim iTotalFaxStatuses As Integer
         Dim iStatusesReturned As Integer
         Dim iResult As Long
@@ -96,7 +96,7 @@ Public Class frmFaxStatus
             ' block then logs it and re-enables the buttons disabled just above.
             iFaxCount = CInt(ddFaxItems.Text)
 
-            iFax = New Belbenix.wsinterfax.InterFax
+            iFax = New BelreNo.wsinterfax.InterFax
             ReDim iFaxStatus(iFaxCount)
             vText = ""
             iFaxStatus = iFax.FaxStatus(txtUsername.Text, txtPassword.Text, 99999999, iFaxCount, iTotalFaxStatuses, iStatusesReturned, CInt(iResult))

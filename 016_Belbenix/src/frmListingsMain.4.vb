@@ -171,7 +171,7 @@ Partial Public Class frmListingsMain
         End If
     End Sub
 
-    Private Sub lnkGetMap_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkGetMap_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkGetMap.LinkClicked
 
         Dim frmMapForm = New frmMap()
         frmMapForm.MdiParent = Me.MdiParent

@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Private Sub TestYourConnectionSpeedToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TestYourConnectionSpeedToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim bandWidthTestUrl = My.WebServices.WCInternalService.GetBandWidthTestURL
+            Dim bandWidthTestUrl = WC_WindowsFormApplication.ApplicationInstance.WCInternalService.GetBandWidthTestURL
             Process.Start(bandWidthTestUrl)
         Catch ex As Exception
             Throw ex

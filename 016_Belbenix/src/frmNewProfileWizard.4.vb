@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports Belbenix.ws_WCInternalService
+Imports BelreNo.ws_WCInternalService
 Imports Xceed.Grid
 Imports Xceed.Grid.DataCardView
 Imports Xceed.Grid.Reporting

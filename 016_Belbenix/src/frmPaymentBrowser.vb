@@ -3,7 +3,7 @@ Imports BelreNo
 Partial Public Class frmPaymentBrowser
     Inherits WC_WindowsForm
 
-    Private Sub frmPaymentBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPaymentBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Turn on the wait cursor
         Me.Cursor = Cursors.WaitCursor

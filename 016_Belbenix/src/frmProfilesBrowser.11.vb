@@ -5,7 +5,6 @@ Imports Telerik.Windows.Controls.GridView
 Imports Belbenix.CoreBusinessLayer
 Imports BelreNo
 Imports Belbenix.ServerCentral
-Imports BelreNo
 
 Imports Telerik.Windows.Controls
 Imports Microsoft.Dynamics.GP.eConnect

@@ -223,7 +223,7 @@ Partial Public Class frmProfilesMain
             If txtZip.Text.Trim <> "" And IsNumeric(txtZip.Text.Trim) Then
                 If WC_ApplicationManager.ApplicationInstance.ZipCodeLookup = True Then
                     Dim objZipCode As New IG_ZipCode
-                    Dim drZipCodeData As Belbenix.ws_WCInternalService.dsZipCodes.ZipCodesRow = objZipCode.GetZipCodeData(txtZip.Text.Trim)
+                    Dim drZipCodeData As BelreNo.ws_WCInternalService.dsZipCodes.ZipCodesRow = objZipCode.GetZipCodeData(txtZip.Text.Trim)
                     txtCity.Text = drZipCodeData.City
                     ddState.Text = drZipCodeData.State
                     txtCounty.Text = drZipCodeData.County

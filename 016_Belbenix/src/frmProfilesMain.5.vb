@@ -214,7 +214,7 @@ Partial Public Class frmProfilesMain
                                 If selectedProfileId = control.ProfileId Then
 
                                     'Make sure the controls are reloaded
-                                    Dim safePopulate As MethodInvoker = AddressOf control.RefreshData
+                                    Dim safePopulate As MethodInvoker = AddressOf control.RefreshDependentData
                                     ' Called from the UI thread, Invoke runs the delegate
                                     ' synchronously.
                                     Invoke(safePopulate)

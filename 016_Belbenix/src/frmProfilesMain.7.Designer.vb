@@ -59,7 +59,7 @@ Partial Class frmProfilesMain
     Friend WithEvents savedLabel As System.Windows.Forms.Label
     Friend WithEvents fadeTimer As System.Windows.Forms.Timer
     Friend WithEvents ChangeTimer As System.Windows.Forms.Timer
-    Friend WithEvents DsProfiles1_Profile As Belbenix.dsProfile.ProfileDataTable
+    Friend WithEvents DsProfiles1_Profile As Belbenix.dsProfiles.ProfileDataTable
     Friend WithEvents ChangeDetectionBackgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents txtExternalId As TextBox
     Friend WithEvents lblExternalId As Label

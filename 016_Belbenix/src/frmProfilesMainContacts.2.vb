@@ -21,7 +21,7 @@ Partial Public Class frmProfilesMainContacts
     ''' Setup errors are logged with user, database and form name, then shown, and the form stays
     ''' open.
     ''' </summary>
-    Private Sub frnProfilesMainContacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frnProfilesMainContacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             GetSetup()
         Catch ex As Exception

@@ -16,7 +16,7 @@ Partial Public Class frmProfilesMainEvents
         End Set
     End Property
 
-    Private Sub frmProfilesMainEvents_Load(sender As Object, e As EventArgs)
+    Private Sub frmProfilesMainEvents_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The connection string must be assigned before GetSetup, which queries the database.
             SqlConnection1.ConnectionString = WC_ApplicationManager.ApplicationInstance.ConnectionString

@@ -16,7 +16,7 @@ Partial Public Class frmProfilesMainTransactions
 	''' answers Yes, logs it as a contact on this profile. The contact-type dialog is shown first,
 	''' so the missing-email message only appears after it closes.
 	''' </summary>
-	Private Sub mnuSendReceipt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub mnuSendReceipt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSendReceipt.Click
 		Dim con_manager As New WC_ContactManager
 		Dim ctype_manager As New WC_ContactTypeManager
 		Dim receiptMgr As New WC_ReceiptManager

@@ -422,17 +422,17 @@ Partial Public Class frmProfilesMainWeb
 #End Region
 
 #Region "Export Grid to Excel"
-    Private Sub cmdExcelBannerAds_Click(sender As Object, e As EventArgs)
+    Private Sub cmdExcelBannerAds_Click(sender As Object, e As EventArgs) Handles cmdExcelBannerAds.Click
         Dim anExcelReport As New IG_ExcelExport()
         anExcelReport.CreateExcelFileFromXceedGrid(dgBannerAds)
         anExcelReport = Nothing
     End Sub
-    Private Sub cmdExcelCoupons_Click(sender As Object, e As EventArgs)
+    Private Sub cmdExcelCoupons_Click(sender As Object, e As EventArgs) Handles cmdExcelCoupons.Click
         Dim anExcelReport As New IG_ExcelExport()
         anExcelReport.CreateExcelFileFromXceedGrid(dgCoupons)
         anExcelReport = Nothing
     End Sub
-    Private Sub cmdRefreshWebInfo_Click(sender As Object, e As EventArgs)
+    Private Sub cmdRefreshWebInfo_Click(sender As Object, e As EventArgs) Handles cmdRefreshWebInfo.Click
         GetProfileChildRecords()
     End Sub
 #End Region

@@ -311,7 +311,7 @@ Partial Public Class frmProjectInsert
 #End Region
 
 
-    Private Sub dteDateDue_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub dteDateDue_ValueChanged(sender As Object, e As EventArgs) Handles dteDateDue.ValueChanged
         Me.dteOriginalDateDue.Value = dteDateDue.Value
     End Sub
 

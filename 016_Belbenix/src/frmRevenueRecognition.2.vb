@@ -1,7 +1,7 @@
 Partial Public Class frmRevenueRecognition
     Inherits WC_WindowsForm
 
-    Private Sub frmRevenueRecognition_Load(sender As Object, e As EventArgs)
+    Private Sub frmRevenueRecognition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             dgRevenue.ContextMenu = Me.ContextMenu1

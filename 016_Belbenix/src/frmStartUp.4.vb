@@ -10,7 +10,7 @@ Partial Public Class frmStartUp
     Friend WithEvents cellColumnManagerRow3ContactProfileName4 As Xceed.Grid.ColumnManagerCell
     Private mstr_WebsiteRootFolder As String
 
-    Private Sub frmStartUp_Load(sender As Object, e As System.EventArgs)
+    Private Sub frmStartUp_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         FormSetUp()
 

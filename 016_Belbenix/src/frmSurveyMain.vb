@@ -76,8 +76,8 @@ Public Class frmSurveyMain
         Catch ex As Exception
             Dim MyErr As New IG_Error
             MyErr.ErrorDate = Date.Now.ToString()
-            MyErr.UserName = ApplicationInstance.WC_Username
-            MyErr.DBName = ApplicationInstance.InitialCatalog
+            MyErr.UserName = WC_ApplicationManager.ApplicationInstance.WC_Username
+            MyErr.DBName = WC_ApplicationManager.ApplicationInstance.InitialCatalog
             MyErr.StackTrace = ex.StackTrace
             MyErr.ErrorMessage = ex.Message
             If Not ex.InnerException Is Nothing Then
@@ -123,8 +123,8 @@ Public Class frmSurveyMain
             Catch ex As Exception
                 Dim MyErr As New IG_Error
                 MyErr.ErrorDate = Date.Now.ToString()
-                MyErr.UserName = ApplicationInstance.WC_Username
-                MyErr.DBName = ApplicationInstance.InitialCatalog
+                MyErr.UserName = WC_ApplicationManager.ApplicationInstance.WC_Username
+                MyErr.DBName = WC_ApplicationManager.ApplicationInstance.InitialCatalog
                 MyErr.StackTrace = ex.StackTrace
                 MyErr.ErrorMessage = ex.Message
                 If Not ex.InnerException Is Nothing Then
@@ -230,8 +230,8 @@ Public Class frmSurveyMain
         Catch ex As Exception
             Dim MyErr As New IG_Error
             MyErr.ErrorDate = Date.Now.ToString()
-            MyErr.UserName = ApplicationInstance.WC_Username
-            MyErr.DBName = ApplicationInstance.InitialCatalog
+            MyErr.UserName = WC_ApplicationManager.ApplicationInstance.WC_Username
+            MyErr.DBName = WC_ApplicationManager.ApplicationInstance.InitialCatalog
             MyErr.StackTrace = ex.StackTrace
             MyErr.ErrorMessage = ex.Message
             If Not ex.InnerException Is Nothing Then
@@ -283,7 +283,7 @@ Public Class frmSurveyMain
         Dim mainPath As String
         ' Process.Start hands the URL to the default browser. An empty ID yields an empty SurveyID
         ' value.
-        mainPath = ApplicationInstance.WebRoot() & mstr_WebsiteRootFolder & "/WCPages/WCSurveys/Survey.aspx?SurveyID=" & txtSurveyID.Text
+        mainPath = WC_ApplicationManager.ApplicationInstance.WebRoot() & mstr_WebsiteRootFolder & "/WCPages/WCSurveys/Survey.aspx?SurveyID=" & txtSurveyID.Text
         Process.Start(mainPath)
     End Sub
 End Class

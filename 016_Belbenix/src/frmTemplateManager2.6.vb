@@ -624,7 +624,7 @@ Partial Public Class frmTemplateManager2
                     If lint_CALLANIXPosition > 0 Then
                         lstr_WebControlPath = Node.FullPath.ToUpper.Substring(lint_CALLANIXPosition)
                         ' The web control path is sent from "/CALLANIX" onward, upper-cased.
-                        lds_WebFileProps = My.WebServices.WCWebControlService.GetWebControlProperties(lstr_WebControlPath)
+                        lds_WebFileProps = WC_WindowsFormApplication.ApplicationInstance.WCWebControlService.GetWebControlProperties(lstr_WebControlPath)
 
                         If lds_WebFileProps.Tables.Count > 0 Then
 

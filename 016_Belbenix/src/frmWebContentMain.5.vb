@@ -178,7 +178,7 @@ Partial Public Class frmWebContentMain
     ''' <summary>
     ''' Carries no Handles clause, so it runs only when attached with AddHandler.
     ''' </summary>
-    Private Sub ddApprovedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ddApprovedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddApprovedBy.SelectedIndexChanged
         Try
 
             If bsWebContent.Position >= 0 Then

@@ -41,7 +41,7 @@ Public Class frmWebControlPropeties
         End Try
     End Sub
 
-    Private Sub dgWebControlProperties_click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub dgWebControlProperties_click(ByVal sender As Object, ByVal e As EventArgs) Handles dgWebControlProperties.Click
         Try
             Dim dr As Xceed.Grid.DataRow
             Dim UserControlName As String = ""

@@ -15,7 +15,7 @@ Public Class ucIndividualsProfileType
     Dim mbool_IsDataLoaded = False
     Dim mobj_VertAptAssoc_ProfileType_Individual As WC_VertAptAssoc_ProfileType_Individual = Nothing
 
-    Public Event ProfileVerticalUserControlPropertyValueChanged(obj As WC_VertAptAssoc_Product) Implements IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChanged
+    Public Event ProfileVerticalUserControlPropertyValueChanged As IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChangedEventHandler Implements IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChanged
 
 
     Public Sub New()

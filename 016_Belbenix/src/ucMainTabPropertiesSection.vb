@@ -11,7 +11,7 @@ Public Class ucMainTabPropertiesSection
     Private mobj_OwnerProfiles As List(Of WC_Profile) = Nothing
     Private mobj_ManagementCompanyProfiles As List(Of WC_Profile) = Nothing
 
-    Public Event ProfileVerticalUserControlPropertyValueChanged() Implements IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChanged
+    Public Event ProfileVerticalUserControlPropertyValueChanged As IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChangedEventHandler Implements IProfileVerticalUserControl.ProfileVerticalUserControlPropertyValueChanged
     Public ReadOnly Property VertAptAssoc_ProfileType_Property() As WelviNo.WC_VertAptAssoc_ProfileType_Property
         Get
             Return mobj_VertAptAssoc_ProfileType_Property
@@ -27,7 +27,7 @@ Public Class ucMainTabPropertiesSection
             Return mobj_ManagementCompanyProfiles
         End Get
     End Property
-    Public ReadOnly Property IsDirty As Boolean
+    Public ReadOnly Property IsDirty As Boolean Implements IProfileVerticalUserControl.IsDirty
         Get
             ' Only the focused control is checked, and only a TextBox or NumericUpDown; its bound
             ' values are compared with the record's originals, so any other focus reports not
@@ -43,7 +43,7 @@ Public Class ucMainTabPropertiesSection
             Return False
         End Get
     End Property
-    Public Property ProfileId As Integer
+    Public Property ProfileId As Integer Implements IProfileVerticalUserControl.ProfileId
         Get
             Return VertAptAssoc_ProfileType_Property.ProfileId
         End Get

@@ -71,7 +71,7 @@ Public Class ucOwnersProfileType
 
     End Sub
 
-    Public Property ProfileId() As Integer
+    Public Property ProfileId() As Integer Implements IProfileVerticalUserControl.ProfileId
         Get
             Return Me.mint_ProfileID
         End Get
@@ -154,7 +154,7 @@ Public Class ucOwnersProfileType
 
     End Sub
 
-    Private Sub GetDataAsync() Implements IProfileVerticalUserControl.GetDataAsync
+    Private Sub GetDataAsync()
         Dim backgroundWorker As New BackgroundWorker
 
         AddHandler backgroundWorker.DoWork, AddressOf GetDataDoWork
@@ -284,7 +284,7 @@ Public Class ucOwnersProfileType
     ''' <summary>
     ''' This refreshes only the totals and labels. TotalUnitsInPortfolio is not recalculated here.
     ''' </summary>
-    Public Sub RefreshDependentData()
+    Public Sub RefreshDependentData() Implements IProfileVerticalUserControl.RefreshDependentData
         GetMemberAndNonMemberTotalUnitsData()
         PopulateMemberNonMemberTotalUnitsLabels()
     End Sub

@@ -75,7 +75,7 @@ Public Class ucSupplierProfileType
 
     End Sub
 
-    Public Sub RefreshDependentData()
+    Public Sub RefreshDependentData() Implements IProfileTypeUserControl.RefreshDependentData
 
         Using client As New SyvaLio.WebAPIClient
         End Using

@@ -26,7 +26,7 @@ Partial Public Class ucMainMenu
     Private Sub AffinityTypesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles mnuAffinityTypesToolStripMenuItem.Click
         ' Form items use the four-argument overload: the form instance, one flag, then two
         ' strings, all left at False and empty throughout this menu.
-        Call Belbenix.WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmAffinityTypes, False, "", "")
+        Call WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmAffinityTypes, False, "", "")
     End Sub
 
     ''' <summary>
@@ -54,7 +54,7 @@ Partial Public Class ucMainMenu
     End Sub
 
     Private Sub AffinityMemberTypeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles mnuAffinityMemberTypeToolStripMenuItem.Click
-        Call Belbenix.WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmAffinityMemberTypes, False, "", "")
+        Call WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmAffinityMemberTypes, False, "", "")
     End Sub
 
     ''' <summary>
@@ -68,21 +68,21 @@ Partial Public Class ucMainMenu
     ''' Coupon Type Form
     ''' </summary>
     Private Sub CouponTypesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles mnuCouponTypesToolStripMenuItem.Click
-        Call Belbenix.WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmCouponTypes, False, "", "")
+        Call WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmCouponTypes, False, "", "")
     End Sub
 
     ''' <summary>
     ''' Cost Centers Form
     ''' </summary>
     Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles mnuToolStripMenuItem8.Click
-        Call Belbenix.WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmCostCenter, False, "", "")
+        Call WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmCostCenter, False, "", "")
     End Sub
 
     ''' <summary>
     ''' Transaction Type Form
     ''' </summary>
     Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles mnuToolStripMenuItem9.Click
-        Call Belbenix.WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmTransactions, False, "", "")
+        Call WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmTransactions, False, "", "")
     End Sub
 
     ''' <summary>

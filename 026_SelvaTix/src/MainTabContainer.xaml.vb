@@ -196,10 +196,10 @@ Public Class MainTabContainer
 
         If iWidthLeftForNextTab < Me.tcMainTabContainer.Items.Count Then
 
-            Me.tcMainTabContainer.ScrollIntoView(Me.tcMainTabContainer(iWidthLeftForNextTab))
+            Me.tcMainTabContainer.ScrollIntoView(Me.tcMainTabContainer.Items(iWidthLeftForNextTab))
 
         Else 'scroll last possible
-            Me.tcMainTabContainer.ScrollIntoView(Me.tcMainTabContainer(iSelectedIndex))
+            Me.tcMainTabContainer.ScrollIntoView(Me.tcMainTabContainer.Items(iSelectedIndex))
 
         End If
     End Sub
@@ -411,7 +411,7 @@ Public Class MainTabContainer
         Next
     End Sub
 
-    Public Sub SetSelectedTab(FormType As Type)
+    Public Sub SetSelectedTab(FormType As Type) Implements IMainTabContainer.SetSelectedTab
         For Each i_TabItem As WC_WorkspaceTabItem In Me.tcMainTabContainer.Items
             If TypeOf (i_TabItem.Content) Is ucWindowsFormHost Then
                 ' The type must match exactly, and this overload is not part of IMainTabContainer.

@@ -35,12 +35,12 @@ Public Class ucEventsSelectStart
     Private Sub lnkPendingEventRegistrations_Click(sender As Object, e As RoutedEventArgs) Handles lnkPendingEventRegistrations.Click
         Dim myEventIDs As Generic.List(Of Integer) = New Generic.List(Of Integer)
         Dim myEventSignUpsHTManager As WC_EventSignUpsHTManager = New WC_EventSignUpsHTManager
-        Dim myEventSignUpsHTList As Generic.List(Of WC_EventSignUpsHT) = New Generic.List(Of WC_EventSignUpsHT)
+        Dim myEventSignUpsHTList As Generic.List(Of WelviNo.WC_EventSignUpsHT) = New Generic.List(Of WelviNo.WC_EventSignUpsHT)
 
         myEventSignUpsHTList = myEventSignUpsHTManager.GetAllEventSignUpsHTList()
 
         'Create List of all events with signups.
-        For Each myEventSignUpsHT As WC_EventSignUpsHT In myEventSignUpsHTList
+        For Each myEventSignUpsHT As WelviNo.WC_EventSignUpsHT In myEventSignUpsHTList
             myEventIDs.Add(myEventSignUpsHT.EventID)
         Next
 

@@ -82,6 +82,7 @@ Public Interface IMainTabContainer
     Sub SetSelectedTab(ID As Integer)
     Sub SetSelectedTab(UC As System.Windows.Controls.UserControl)
     Sub SetSelectedTab(Form As System.Windows.Forms.Form)
+    Sub SetSelectedTab(FormType As System.Type)
     Sub SetSelectedTabByIndex(TabIndex As Integer)
     Function GetWindowsFormChild(FormName As String) As System.Windows.Forms.Form
     Function GetAllWindowsFormChildren() As List(Of System.Windows.Forms.Form)

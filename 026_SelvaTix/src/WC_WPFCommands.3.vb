@@ -26,7 +26,7 @@ Partial Public Class WC_WPFCommands
             Dim vm As New ElsaRo.WC_EventSignUpsHTViewModel(s, False)
             ucEPR.DataContext = vm
 
-            Call (WC_WPFApplicationHelper.ShowDialog(ucEPR, 650, 850, "Pending Event Sign Ups", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual))
+            Call WC_WPFApplicationHelper.ShowDialog(ucEPR, 650, 850, "Pending Event Sign Ups", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual)
         Else
             WebBrowsing_ViewWebPageInBackOfficeSpaApp("/event/" & EventID.ToString & "/registrations/pending")
         End If
@@ -48,7 +48,7 @@ Partial Public Class WC_WPFCommands
             ucEPR.DataContext = vm
         End If
 
-        Call (WC_WPFApplicationHelper.ShowDialog(ucEPR, 650, 850, "Pending Event Sign Ups", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual))
+        Call WC_WPFApplicationHelper.ShowDialog(ucEPR, 650, 850, "Pending Event Sign Ups", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual)
 
 
 
@@ -229,7 +229,7 @@ Partial Public Class WC_WPFCommands
         Dim vw As New ucEventItems
         Dim vm As New ElsaRo.WC_EventPricesViewModel(EventID)
         vw.DataContext = vm
-        Call (WC_WPFApplicationHelper.ShowDialog(vw, 650, 850, "Event Items", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual))
+        Call WC_WPFApplicationHelper.ShowDialog(vw, 650, 850, "Event Items", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual)
 
 
     End Sub
@@ -246,7 +246,7 @@ Partial Public Class WC_WPFCommands
             ' command leaves.
             vm.NewCommand.Execute(Nothing)
             vw.DataContext = vm
-            Call (WC_WPFApplicationHelper.ShowDialog(vw, 650, 850, "Event Items", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual))
+            Call WC_WPFApplicationHelper.ShowDialog(vw, 650, 850, "Event Items", 650, 850, System.Windows.ResizeMode.CanResizeWithGrip, Nothing, System.Windows.SizeToContent.Manual)
 
         End If
     End Sub

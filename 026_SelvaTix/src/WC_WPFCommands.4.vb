@@ -20,7 +20,7 @@ Partial Public Class WC_WPFCommands
         Dim blnReturnValue2 As Boolean = False
 
         'need to make sure we don't hijack the work that wc_wpf is doing by moving it here for v13... might find a better way to handle this
-        blnReturnValue2 = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("DNH", WC_QueryStringHelper.ExpectedType.bool, objURI.AbsoluteUri)
+        blnReturnValue2 = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("DNH", WC_QueryStringHelper.ExpectedType.BooleanType, objURI.AbsoluteUri)
 
         Dim strPathAndQuery As String = objURI.PathAndQuery
         ' Path without its query string, used only by the page redirects at the end.
@@ -33,8 +33,8 @@ Partial Public Class WC_WPFCommands
             Dim intEventID As Integer
 
 
-            Dim VarTask As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("Feature", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery)
-            Dim VarEventID As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+            Dim VarTask As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("Feature", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery)
+            Dim VarEventID As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
 
             intEventID = CInt(VarEventID)
             strTask = VarTask.ToString.Trim
@@ -53,7 +53,7 @@ Partial Public Class WC_WPFCommands
                         Dim strSignUpIDArray As String
                         ' The value is read from a lowercased copy of the path, which changes
                         ' nothing in a list of numeric IDs.
-                        Dim strVariable = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("signupids", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery.ToLower)
+                        Dim strVariable = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("signupids", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery.ToLower)
                         strSignUpIDArray = CStr(strVariable)
 
                         ' VB string comparison treats Nothing as equal to "", so a missing or
@@ -109,7 +109,7 @@ Partial Public Class WC_WPFCommands
                         Dim objProfile As WC_Profile
                         Dim intProfileID As Integer
                         Dim strProfileIDArray As String
-                        Dim strVariable = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("ProfileIDs", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery.ToLower)
+                        Dim strVariable = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("ProfileIDs", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery.ToLower)
                         strProfileIDArray = CStr(strVariable)
 
 
@@ -154,7 +154,7 @@ Partial Public Class WC_WPFCommands
                         Dim objEventAttendee As WC_EventAttendee
                         Dim intEventAttendeeID As Integer
                         Dim strEventAttendeeIDArray As String
-                        Dim strVariable = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("EventAttendeeIDs", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery.ToLower)
+                        Dim strVariable = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("EventAttendeeIDs", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery.ToLower)
                         strEventAttendeeIDArray = CStr(strVariable)
 
 
@@ -349,7 +349,7 @@ Partial Public Class WC_WPFCommands
                     Project_NewProject(intEventID)
                     blnReturnValue = True
                 Case "EditProject".ToLower.Trim
-                    Dim varProjectID As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("ProjectID", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+                    Dim varProjectID As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("ProjectID", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
                     Dim intProjectID As Integer = CInt(varProjectID)
                     Project_ViewProject(intProjectID)
                     blnReturnValue = True
@@ -357,7 +357,7 @@ Partial Public Class WC_WPFCommands
                 Case "ApplyPaymentToInvoices".ToLower.Trim
 
                     Dim strInvoiceIDArray As String
-                    Dim VarInvoiceIDArray As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("invoicenums", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery.ToLower)
+                    Dim VarInvoiceIDArray As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("invoicenums", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery.ToLower)
                     strInvoiceIDArray = CStr(VarInvoiceIDArray)
 
                     If strInvoiceIDArray <> "" Then
@@ -370,7 +370,7 @@ Partial Public Class WC_WPFCommands
                 Case "EditInvoices".ToLower.Trim
 
                     Dim strInvoiceIDArray As String
-                    Dim VarInvoiceIDArray As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("invoicenums", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery.ToLower)
+                    Dim VarInvoiceIDArray As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("invoicenums", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery.ToLower)
                     strInvoiceIDArray = CStr(VarInvoiceIDArray)
 
                     If strInvoiceIDArray <> "" Then
@@ -381,7 +381,7 @@ Partial Public Class WC_WPFCommands
 
                 Case "ViewCreditCardTransactionsForInvoiceNums".ToLower.Trim
                     Dim strInvoiceIDArray As String
-                    Dim VarInvoiceIDArray As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("invoicenums", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery.ToLower)
+                    Dim VarInvoiceIDArray As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("invoicenums", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery.ToLower)
                     strInvoiceIDArray = CStr(VarInvoiceIDArray)
 
                     If strInvoiceIDArray <> "" Then
@@ -408,7 +408,7 @@ Partial Public Class WC_WPFCommands
             Dim CurrentEventID As Integer = GetEventIDFromURL(ucBrowser.URL)
             Dim blnCopyEvent As Boolean = False
 
-            blnCopyEvent = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("copyevent", WC_QueryStringHelper.ExpectedType.bool, objURI.AbsoluteUri)
+            blnCopyEvent = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("copyevent", WC_QueryStringHelper.ExpectedType.BooleanType, objURI.AbsoluteUri)
 
 
             ' Tabs are renamed only for pages tied to a positive event ID, and never while the tab
@@ -509,7 +509,7 @@ Partial Public Class WC_WPFCommands
             Case "/external/wcpages/v12/webclient/event/edit.aspx"
                 If Not blnReturnValue2 Then
                     ' Only a positive event ID triggers the version check.
-                    Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+                    Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
                     If intEventIDForPageValidation > 0 Then
                         ' Events with Version below 2 open in the native screens instead of the
                         ' portal page, and the navigation is reported handled.
@@ -520,7 +520,7 @@ Partial Public Class WC_WPFCommands
                     End If
                 End If
             Case "/external/wcpages/v12/webclient/event/detail.aspx"
-                Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+                Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
                 If intEventIDForPageValidation > 0 Then
                     If New WC_EventManager().GetEvent(intEventIDForPageValidation).Version < 2 Then
                         WC_WPFCommands.Event_ViewEvents(WC_ListHelper.ConvertIntegerToListOfInteger(intEventIDForPageValidation))
@@ -528,7 +528,7 @@ Partial Public Class WC_WPFCommands
                     End If
                 End If
             Case "/external/wcpages/v12/webclient/event/dashboard.aspx"
-                Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+                Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
                 If intEventIDForPageValidation > 0 Then
                     If New WC_EventManager().GetEvent(intEventIDForPageValidation).Version < 2 Then
                         WC_WPFCommands.Event_ViewEvents(WC_ListHelper.ConvertIntegerToListOfInteger(intEventIDForPageValidation))
@@ -537,7 +537,7 @@ Partial Public Class WC_WPFCommands
                 End If
 
             Case "/external/wcpages/v12/webclient/event/management.aspx"
-                Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+                Dim intEventIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("eventid", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
                 If intEventIDForPageValidation > 0 Then
                     If New WC_EventManager().GetEvent(intEventIDForPageValidation).Version < 2 Then
                         WC_WPFCommands.Event_ManageRegistrations(WC_ListHelper.ConvertIntegerToListOfInteger(intEventIDForPageValidation))
@@ -547,7 +547,7 @@ Partial Public Class WC_WPFCommands
             ' Profile paths are matched without the "/external/wcpages" prefix the event paths
             ' carry, so each group matches only URLs of its own exact shape.
             Case "/v12/webclient/profile/detail.aspx"
-                Dim intProfileIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("profileid", WC_QueryStringHelper.ExpectedType.int32, strPathAndQuery)
+                Dim intProfileIDForPageValidation As Integer = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("profileid", WC_QueryStringHelper.ExpectedType.NumberType, strPathAndQuery)
                 If intProfileIDForPageValidation > 0 Then
                     WC_WPFCommands.Profile_ViewProfile(intProfileIDForPageValidation)
                     blnReturnValue = True
@@ -557,7 +557,7 @@ Partial Public Class WC_WPFCommands
                 WC_WPFApplicationHelper.RemoveWorkSpaceTab("Merge Profiles")
             Case "/external/wcpages/v12/webclient/help/video.aspx"
                 If Not blnReturnValue2 Then
-                    Dim strKeyword As String = CStr(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("keyword", WC_QueryStringHelper.ExpectedType.Str, strPathAndQuery))
+                    Dim strKeyword As String = CStr(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("keyword", WC_QueryStringHelper.ExpectedType.StringType, strPathAndQuery))
                     ' A missing or blank keyword opens nothing and leaves the navigation
                     ' unhandled.
                     If Not String.IsNullOrWhiteSpace(strKeyword) Then

@@ -341,7 +341,7 @@ Partial Public Class WC_WPFCommands
                 ' reverse fill order. Only invoices with no InvoicePayments rows are copied, and
                 ' this costs one count query per row.
                 For intInvoiceRowCount As Integer = dsInvoices.Tables(0).Rows.Count - 1 To 0 Step -1
-                    If CType(Objsql.ExecuteScalarCommand("Select Count(*) from InvoicePayments Where InvoiceNumber = " & dsInvoices.Tables(0).Rows(intInvoiceRowCount)("InvoiceNum").ToString, WC_Data.ExpectedType.IntegerType, Nothing, Nothing), Integer) = 0 Then
+                    If CType(Objsql.ExecuteScalarCommand("Select Count(*) from InvoicePayments Where InvoiceNumber = " & dsInvoices.Tables(0).Rows(intInvoiceRowCount)("InvoiceNum").ToString, WC_Data.ExpectedType.NumberType, Nothing, Nothing), Integer) = 0 Then
                         arlInvoicesWithoutPayments.Add(dsInvoices.Tables(0).Rows(intInvoiceRowCount)("InvoiceNum"))
                         objInvoiceAutoPayment.DsInvoicesAndProfiles1.Tables(0).ImportRow(dsInvoices.Tables(0).Rows(intInvoiceRowCount))
                     End If

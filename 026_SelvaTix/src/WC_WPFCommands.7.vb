@@ -327,7 +327,7 @@ Partial Public Class WC_WPFCommands
         oQuickReports.OpenQuickReport(WC_WPFApplicationHelper.GetSelectedWorkspaceWindowsForm(), WC_ApplicationManager.ApplicationInstance.WC_Username)
     End Sub
     Public Shared Sub Report_ReportMetaDataEditor()
-        Dim Viewer = New ucReportMetaEditor()
+        Dim Viewer = New ucReportMetaEditor2()
         Dim VM = New WC_ReportMetaEditorViewModel()
         Viewer.DataContext = VM
         WC_WPFApplicationHelper.AddWorkspaceTab(Viewer, "", "", False, True)

@@ -580,13 +580,13 @@ Partial Public Class WC_WPFCommands
                 Dim socialManager As New WC_SocialMediaIntegrationManager
 
 
-                If oSocialSettingHelper.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewsPostToTwitter) Then
+                If oSocialSettingHelper.GetSocialMediaSettingValue(WelviNo.WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNews) Then
 
                     socialManager.PostNewsArticleToTwitter(ArticleID)
 
                 End If
 
-                If oSocialSettingHelper.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.NewsPostToFacebook) Then
+                If oSocialSettingHelper.GetSocialMediaSettingValue(WelviNo.WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNews) Then
 
                     socialManager.PostNewsArticleToFacebook(ArticleID)
 
@@ -641,11 +641,11 @@ Partial Public Class WC_WPFCommands
                             'No need to prompt ... we just auto post to social media channels.
                             Dim socialManager As New WC_SocialMediaIntegrationManager
 
-                            If oSocialSettingHelper.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.MemberPostToTwitter) Then
+                            If oSocialSettingHelper.GetSocialMediaSettingValue(WelviNo.WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNewMembers) Then
                                 socialManager.PostNewMemberToTwitter(ProfileID)
                             End If
 
-                            If oSocialSettingHelper.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.MemberPostToFacebook) Then
+                            If oSocialSettingHelper.GetSocialMediaSettingValue(WelviNo.WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNewMembers) Then
                                 socialManager.PostNewMemberToFacebook(ProfileID)
                             End If
 
@@ -674,11 +674,11 @@ Partial Public Class WC_WPFCommands
                     'No need to prompt ... we just auto post to social media channels.
                     Dim socialManager As New WC_SocialMediaIntegrationManager
 
-                    If oSocialSettingHelper.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.MemberPostToTwitter) Then
+                    If oSocialSettingHelper.GetSocialMediaSettingValue(WelviNo.WC_SocialMediaSetting.SettingNameEnum.TwitterPublishNewMembers) Then
                         socialManager.PostNewMemberToTwitter(ProfileID)
                     End If
 
-                    If oSocialSettingHelper.GetSocialMediaSettingValue(WC_SocialMediaSetting.SettingNameEnum.MemberPostToFacebook) Then
+                    If oSocialSettingHelper.GetSocialMediaSettingValue(WelviNo.WC_SocialMediaSetting.SettingNameEnum.FacebookPublishNewMembers) Then
                         socialManager.PostNewMemberToFacebook(ProfileID)
                     End If
 
@@ -821,15 +821,15 @@ Partial Public Class WC_WPFCommands
         ' level or others.  We do not yet check which one so if you have add permissions you can see the page and if you cannot add but can
         ' edit, it checks inside to deny you adding a new one.
 
-        Return WC_WindowsFormApplication.GetProductLicenseManager().HasMembershipLevelManagement AndAlso WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.MemberCollectionManagementPages, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.[Delete] AndAlso
-                                                                     WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.OtherProfileManagement, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.[Delete]
+        Return WC_WindowsFormApplication.GetProductLicenseManager().HasMembershipLevelManagement AndAlso WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.MemberCollectionManagementPages, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess AndAlso
+                                                                     WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.OtherProfileManagement, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
 
     End Function
 
     Public Shared Function MembershipLevel_CanMassAssignMembershipLevelToProfiles() As Boolean
 
         ' Besides the licence, only Delete access on Listings passes.
-        Return WC_WindowsFormApplication.GetProductLicenseManager().HasMembershipLevelManagement AndAlso WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.Listings, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.[Delete]
+        Return WC_WindowsFormApplication.GetProductLicenseManager().HasMembershipLevelManagement AndAlso WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.Listings, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
 
     End Function
 

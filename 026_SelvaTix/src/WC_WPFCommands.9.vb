@@ -23,7 +23,7 @@ Partial Public Class WC_WPFCommands
         Return CType(WC_ApplicationManager.ApplicationInstance.SecurityManager.
                         GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.ProfileSelector_ProfileSelectorSettings_ToolsMenu,
                                           WC_ApplicationManager.ApplicationInstance.WC_UserRoleID), WC_UserSecurityElement.WC_SecurityElementAccessLevel) _
-                        = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FULL_ACCESS
+                        = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
     End Function
 
     Public Shared Sub SendEmailFromFromSPA()

@@ -79,10 +79,10 @@ Partial Public Class WC_WPFCommands
         Dim objARBManager As New WC_ARBSubscriptionManager
 
         Dim objData As New WC_Data("")
-        Dim gatewayTypeId = objData.ExecuteScalarCommand("select top 1 GatewayTypeId From arb inner Join PaymentTypes On Arb.PaymentTypeID = PaymentTypes.PaymentTypeID Inner Join CCGateways On PaymentTypes.CCGatewayID = CCGAteways.CCGAtewayID Where ArbID = " & intARBID.ToString)
+        Dim gatewayTypeId = objData.ExecuteScalarCommand("select top 1 GatewayTypeId From arb inner Join PaymentTypes On Arb.PaymentTypeID = PaymentTypes.PaymentTypeID Inner Join CCGateways On PaymentTypes.CCGatewayID = CCGAteways.CCGAtewayID Where ArbID = " & intARBID.ToString, WC_Data.ExpectedType.NumberType)
         ' TOP 1 has no ORDER BY, so when several billing rows share this ARB, which one is
         ' used is not defined. NOLOCK lets the read proceed without waiting on writers' locks.
-        Dim billingId = objData.ExecuteScalarCommand("select top 1 BillingId From Billing WITH (NOLOCK) Where ArbID = " & intARBID.ToString)
+        Dim billingId = objData.ExecuteScalarCommand("select top 1 BillingId From Billing WITH (NOLOCK) Where ArbID = " & intARBID.ToString, WC_Data.ExpectedType.NumberType)
         ' Gateway type 6 cancels through the web API by billing ID. Every other type cancels
         ' through WC_ARBSubscriptionManager by ARB ID.
         If gatewayTypeId = 6 Then

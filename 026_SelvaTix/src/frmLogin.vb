@@ -85,7 +85,7 @@ Public Class frmLogin
 
 					'Extract token
 					Log("Extracting access_token")
-					Dim access_token As String = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("access_token", WC_QueryStringHelper.ExpectedType.String, url)
+					Dim access_token As String = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("access_token", WC_QueryStringHelper.ExpectedType.StringType, url)
 					Log("access_token " & If(String.IsNullOrEmpty(access_token), "missing", "received"))
 
 					Dim adfsUserInfoEndpoint As String = _environmentConfig.BelbenixAuthUrl & "/connect/userinfo"

@@ -113,7 +113,7 @@ Public Class ucAssociationInfo
     ''' Raised by SourceUpdated from every bound field. Item(0) throws if nothing has loaded yet.
     ''' </summary>
     Private Sub OnDataUpdate()
-        Me.mcol_AssociationInfoCollection.Item(0).ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Changed
+        Me.mcol_AssociationInfoCollection.Item(0).ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Modified
         Me.btnSave.IsEnabled = True
     End Sub
 

@@ -18,7 +18,7 @@ Public Class ucCreditCardGateways
         ' Checks only run once a gateway exists. The first gateway is always added without the
         ' licence limit or the Card on File prompt.
         If vm.CCGatewaysCollectionView.Count >= 1 Then
-            Dim NumberOfGatewaysAllowed As Integer = WC_ProductLicenseManager.GetNumberOfAccountingPackagesAllowed()
+            Dim NumberOfGatewaysAllowed As Integer = WC_WPFCommonDataManager.ProductLicenseManager.GetNumberOfAccountingPackagesAllowed()
 
             ' With a limit of 2 and 2 gateways already listed, adding is refused. With 1 listed,
             ' it goes on to the Card on File check.

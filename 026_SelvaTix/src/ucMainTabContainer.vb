@@ -352,7 +352,7 @@ Partial Public Class ucMainTabContainer
     End Sub
 
     ' Set Selected Tab by Form Type (DataForm type)
-    Public Sub SetSelectedTab(ByVal FormType As System.Type)
+    Public Sub SetSelectedTab(ByVal FormType As System.Type) Implements IMainTabContainer.SetSelectedTab
 
         For Each TabItem As WC_WorkspaceTabItem In tcMainTabContainer.Items
             ' The type must be exactly the form's type; a form of a derived type does not match.

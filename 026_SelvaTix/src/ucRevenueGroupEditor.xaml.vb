@@ -132,14 +132,14 @@ Public Class ucRevenueGroupEditor
 
     If dgData.SelectedItem Is Nothing Then Exit Sub
 
-    CType(dgData.SelectedItem, Data.DataRowView).Row.Delete()
+    CType(dgData.SelectedItem, System.Data.DataRowView).Row.Delete()
     btnSave.IsEnabled = True
 
   End Sub
 
   Private Sub btnNew_Click(sender As Object, e As RoutedEventArgs) Handles btnNew.Click
 
-    Dim drv As Data.DataRow = mobj_DataManager.RevenueGroupTable.NewRow()
+    Dim drv As System.Data.DataRow = mobj_DataManager.RevenueGroupTable.NewRow()
     mobj_DataManager.SetDefaultRowValues(drv)
     mobj_DataManager.RevenueGroupTable.Rows.Add(drv)
     ' This relies on the row just added being the last item in RevenueGroupView, so the grid

@@ -35,7 +35,7 @@ Public Class ucSocilaMediaSettings
         ' all other navigations are ignored.
         If Not e.Uri.AbsolutePath.ToLower().EndsWith("facebookauthlanding.aspx") Then Return
 
-        Dim code As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists(paQueryStringParameterName:="code", paExpectedType:=WC_QueryStringHelper.ExpectedType.String, paURL:=e.Uri.AbsoluteUri)
+        Dim code As Object = WC_QueryStringHelper.GetQueryStringParameterValueIfExists(ParameterName:="code", ExpectedType:=WC_QueryStringHelper.ExpectedType.StringType, URL:=e.Uri.AbsoluteUri)
         ' A missing or blank code leaves the landing page showing.
         If String.IsNullOrWhiteSpace(code) Then Return
 

@@ -244,7 +244,7 @@ Public Class ucTasksEditor
     ''' part. An ID of 0 means no project or no profile.
     ''' </summary>
     Private Sub SetDefaultNewValues(obj As WC_Task, Optional ProjectID As Integer = 0, Optional ProfileID As Integer = 0)
-        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.OCS_New
+        obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
         obj.UserNum = WC_ApplicationManager.ApplicationInstance.WC_UserNum
         obj.AssignedBy = WC_ApplicationManager.ApplicationInstance.WC_UserNum
         obj.ConfirmedBy = WC_ApplicationManager.ApplicationInstance.WC_UserNum
@@ -282,7 +282,7 @@ Public Class ucTasksEditor
             End If
 
             ' This assumes a WC_Task is selected whenever the collection is not empty.
-            CType(Me.navDataNavigator.SelectedItem, WC_Task).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.OCS_Modified
+            CType(Me.navDataNavigator.SelectedItem, WC_Task).ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
             Me.navDataNavigator.EnableSave()
         End If
     End Sub

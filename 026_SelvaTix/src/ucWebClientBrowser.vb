@@ -264,7 +264,7 @@ Public Class ucWebClientBrowser
 
             If WC_QueryStringHelper.QueyrstringParameterExists("mp", strURL) = True Then
 
-                If WC_QueryStringHelper.GetQueryStringParameterValueIfExists("mp", WC_QueryStringHelper.ExpectedType.String, strURL).ToString.ToLower <> "smartclient" Then
+                If WC_QueryStringHelper.GetQueryStringParameterValueIfExists("mp", WC_QueryStringHelper.ExpectedType.StringType, strURL).ToString.ToLower <> "smartclient" Then
 
                     '   Strip any mp parameter other than SmartClient for correct display in the web client.
                     strURL = WC_QueryStringHelper.RemoveQueryStringParameterFromURL(strURL, "mp")
@@ -377,7 +377,7 @@ Public Class ucWebClientBrowser
             If lobj_Entry.Name.Trim <> "" Then
 
                 '   A URL with "DNH" in the querystring is treated as a file and opened in the default browser.
-                If CType(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("DNH", WC_QueryStringHelper.ExpectedType.Boolean, lstr_URL), Boolean) = True Then
+                If CType(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("DNH", WC_QueryStringHelper.ExpectedType.BooleanType, lstr_URL), Boolean) = True Then
 
                     '   Launch file from browser.
                     WC_WPFCommands.WebBrowsing_ViewWebPageInDefaultBrowser(lstr_URL)
@@ -388,18 +388,18 @@ Public Class ucWebClientBrowser
 
                 End If
 
-                If WC_QueryStringHelper.GetQueryStringParameterValueIfExists("message", WC_QueryStringHelper.ExpectedType.String, lstr_URL) <> "" Then
+                If WC_QueryStringHelper.GetQueryStringParameterValueIfExists("message", WC_QueryStringHelper.ExpectedType.StringType, lstr_URL) <> "" Then
 
                     '   A message is in the URL, so the message is shown here.
-                    WC_WPFDisplayMessage.DisplayInformationMessage(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("message", WC_QueryStringHelper.ExpectedType.String, lstr_URL), "Message")
+                    WC_WPFDisplayMessage.DisplayInformationMessage(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("message", WC_QueryStringHelper.ExpectedType.StringType, lstr_URL), "Message")
 
                 End If
 
-                If WC_QueryStringHelper.GetQueryStringParameterValueIfExists("clipboard", WC_QueryStringHelper.ExpectedType.String, lstr_URL) <> "" Then
+                If WC_QueryStringHelper.GetQueryStringParameterValueIfExists("clipboard", WC_QueryStringHelper.ExpectedType.StringType, lstr_URL) <> "" Then
 
                     Dim lstr_ValueToPlaceIntoClipboard As String
 
-                    lstr_ValueToPlaceIntoClipboard = WC_QueryStringHelper.Decode(CType(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("clipboard", WC_QueryStringHelper.ExpectedType.String, lstr_URL), String))
+                    lstr_ValueToPlaceIntoClipboard = WC_QueryStringHelper.Decode(CType(WC_QueryStringHelper.GetQueryStringParameterValueIfExists("clipboard", WC_QueryStringHelper.ExpectedType.StringType, lstr_URL), String))
 
                     System.Windows.Clipboard.SetData(System.Windows.DataFormats.Text, lstr_ValueToPlaceIntoClipboard)
 

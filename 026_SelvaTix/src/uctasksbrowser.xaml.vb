@@ -114,7 +114,7 @@ Public Class ucTasksBrowser
         If e.Error IsNot Nothing Then
             WC_WPFDisplayMessage.DisplayErrorMessage(e.Error, "")
         Else
-            Dim objData = CType(e.Result, Collections.Generic.List(Of WCL.WC_Task))
+            Dim objData = CType(e.Result, Collections.Generic.List(Of TeltaTia.WC_Task))
             Dim cvs As New CollectionViewSource
             cvs.Source = objData
             dgData.ItemsSource = cvs.View
@@ -130,7 +130,7 @@ Public Class ucTasksBrowser
         If e.Error IsNot Nothing Then
             WC_WPFDisplayMessage.DisplayErrorMessage(e.Error, "")
         Else
-            Dim objData = CType(e.Result, Collections.Generic.List(Of WCL.WC_Task))
+            Dim objData = CType(e.Result, Collections.Generic.List(Of TeltaTia.WC_Task))
             Dim cvs As New CollectionViewSource
             cvs.Source = objData
             dgData.ItemsSource = cvs.View
@@ -146,9 +146,9 @@ Public Class ucTasksBrowser
     Private Sub OnGridRowLoaded(ByVal Sender As Object, ByVal e As telerikControls.GridView.RowLoadedEventArgs) Handles dgData.RowLoaded
         ' Items that are Nothing or not a WC_Task leave the row with the grid's own colours.
         If e.DataElement IsNot Nothing Then
-            If TypeOf e.DataElement Is WCL.WC_Task Then
-                Dim objObject As WCL.WC_Task
-                objObject = CType(e.DataElement, WCL.WC_Task)
+            If TypeOf e.DataElement Is TeltaTia.WC_Task Then
+                Dim objObject As TeltaTia.WC_Task
+                objObject = CType(e.DataElement, TeltaTia.WC_Task)
                 ' Lower-casing lets "Default" in any case match below, and BrushConverter reads
                 ' named colours without regard to case.
                 Dim bForeColor As String = mobj_TaskTypeManager.GetTaskTypeFontColor(objObject.TaskType).Trim.ToLower()
@@ -202,7 +202,7 @@ Public Class ucTasksBrowser
         ' Ids follow the grid's selection order, and with nothing selected an empty list is
         ' passed. Every selected item must be a WC_Task or the CType throws.
         For Each objObject As Object In dgData.SelectedItems
-            objList.Add(CType(objObject, WCL.WC_Task).TaskId)
+            objList.Add(CType(objObject, TeltaTia.WC_Task).TaskId)
         Next
         WC_WPFCommands.Task_ViewTasks(objList, 0)
     End Sub

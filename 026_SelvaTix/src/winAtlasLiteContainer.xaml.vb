@@ -124,7 +124,7 @@ Public Class winAtlasLiteContainer : Inherits WC_Window
         wpfMainTabContainer.SetSelectedTab(Form)
     End Sub
 
-    Public Sub SetSelectedTab(FormType As Type)
+    Public Sub SetSelectedTab(FormType As Type) Implements IMainTabContainer.SetSelectedTab
         wpfMainTabContainer.SetSelectedTab(FormType)
     End Sub
 

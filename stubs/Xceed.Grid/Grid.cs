@@ -17,6 +17,7 @@ namespace Xceed.Grid
     public enum HorizontalAlignment { Default = 0, Left, Center, Right }
     public enum VerticalAlignment { Default = 0, Top, Center, Bottom }
     [Flags] public enum CellEditorDisplayConditions { None = 0, MouseOverCell = 1, MouseOverRow = 2, RowIsCurrent = 4, CellIsCurrent = 8, Always = 16 }
+    public enum ScrollDirection { None = 0, Up, Down, PageUp, PageDown, Top, Bottom, Left, Right }
     public enum StatFunction { None = 0, Count, Sum, Average, Minimum, Maximum }
 
     public delegate void ValueChangingEventHandler(object sender, ValueChangingEventArgs e);
@@ -336,7 +337,6 @@ namespace Xceed.Grid
         public event EventHandler SelectedRowsChanged;
         public event EventHandler DataRowsChanged;
         public event EventHandler CurrentCellChanged;
-        public new event ScrollEventHandler Scroll;
         private object _dataSource; private string _dataMember = ""; private bool _initializing;
         private readonly RowSelection _selected;
 
@@ -423,6 +423,24 @@ namespace Xceed.Grid
                               : (k.SortDirection == SortDirection.Ascending ? o.ThenBy(f, cmp) : o.ThenByDescending(f, cmp));
             }
             rows = o.ToList(); DataRows.Clear(); DataRows.AddRange(rows);
+        }
+
+        /// <summary>Index of the first data row in view.</summary>
+        public int FirstVisibleRowIndex { get; private set; }
+        /// <summary>Moves the rows in view; Bottom brings the last row into view.</summary>
+        public void Scroll(ScrollDirection direction)
+        {
+            int last = Math.Max(0, DataRows.Count - 1), i = FirstVisibleRowIndex;
+            switch (direction)
+            {
+                case ScrollDirection.Up: i--; break;
+                case ScrollDirection.Down: i++; break;
+                case ScrollDirection.PageUp: i -= 10; break;
+                case ScrollDirection.PageDown: i += 10; break;
+                case ScrollDirection.Top: i = 0; break;
+                case ScrollDirection.Bottom: i = last; break;
+            }
+            FirstVisibleRowIndex = Math.Max(0, Math.Min(last, i));
         }
 
         /// <summary>The data rows in their displayed order.</summary>

@@ -10,5 +10,7 @@ namespace TeltaTia.Notification
         public string Message { get; set; }
         public string MessageInHtml { get; set; }
         public string Action { get; set; }
+        /// <summary>A withdrawn notification; the program shows none that is inactive.</summary>
+        public bool Inactive { get; set; }
     }
 }

@@ -15,9 +15,11 @@ namespace TeltaTia.Revenue
     }
 
     /// <summary>
-    /// What the web API returns when a billing's ARB subscription is cancelled.
+    /// What the web API returns when a billing's ARB subscription is cancelled: the same result
+    /// (Success, Message, SubscriptionKey, GatewayTypeId) as WelviNo.WC_ArbCommandResult, which the
+    /// gateway managers return for the other gateways.
     /// </summary>
-    public class WC_ArbCancelResult
+    public class WC_ArbCancelResult : WelviNo.WC_ArbCommandResult
     {
     }
 }

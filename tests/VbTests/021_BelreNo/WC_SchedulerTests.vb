@@ -32,7 +32,12 @@ Namespace BelreNoTests
             WC_Scheduler.ScheduleJobIfNecessary(objJob, TriggerBuilder.Create().StartNow().Build())
             WC_Scheduler.GetScheduler().Start().GetAwaiter().GetResult()
 
-            Assert.True(SignalJob.Ran.Wait(TimeSpan.FromSeconds(20)))
+            Try
+                Assert.True(SignalJob.Ran.Wait(TimeSpan.FromSeconds(20)))
+            Finally
+                ' No scheduler thread is left running when the test process ends.
+                WC_Scheduler.GetScheduler().Shutdown(True).GetAwaiter().GetResult()
+            End Try
         End Sub
 
         <Fact>

@@ -24,6 +24,8 @@ namespace TeltaTia.Vertical.HBA
     /// </summary>
     public class WC_HbaCodeInt
     {
+        public int Code { get; set; }
+        public string Descr { get; set; }
     }
 
     /// <summary>
@@ -31,6 +33,8 @@ namespace TeltaTia.Vertical.HBA
     /// </summary>
     public class WC_HbaCodeString
     {
+        public string Code { get; set; }
+        public string Descr { get; set; }
     }
 
     /// <summary>

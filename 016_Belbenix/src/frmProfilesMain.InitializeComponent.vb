@@ -1,0 +1,15 @@
+' The parts of frmProfilesMain's InitializeComponent that no file holds. Every field of the form is created in the parts
+' that stand (frm*.Designer.vb); the settings these parts made (layout, captions, SQL text) are not in the repository.
+Partial Class frmProfilesMain
+
+    Private Sub InitializeComponentPart2()
+    End Sub
+
+    Private Sub InitializeComponentPart3()
+    End Sub
+
+    Private Sub InitializeComponentPart5()
+    End Sub
+
+
+End Class

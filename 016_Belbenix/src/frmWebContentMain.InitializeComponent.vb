@@ -1,0 +1,370 @@
+' Designer code for frmWebContentMain that no file holds: it creates the controls, components, adapters and commands that
+' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
+' them (layout, captions, SQL text) is not in the repository.
+Partial Class frmWebContentMain
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.DataColumn6 = New System.Data.DataColumn()
+        Me.DataColumn7 = New System.Data.DataColumn()
+        Me.DataColumn8 = New System.Data.DataColumn()
+        Me.ContextMenu3 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem4 = New System.Windows.Forms.MenuItem()
+        Me.SqlSelectCommand6 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlConnection2 = New System.Data.SqlClient.SqlConnection()
+        Me.daWebContentDataExportParameters = New System.Data.SqlClient.SqlDataAdapter()
+        Me.DsWebContentDataExportParameters1 = New Belbenix.dsWebContentDataExportParameters()
+        Me.TabPage12 = New System.Windows.Forms.TabPage()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.ddUserRole = New System.Windows.Forms.ComboBox()
+        Me.dgContentViews = New Xceed.Grid.GridControl()
+        Me.dgReportParameters = New Xceed.Grid.GridControl()
+        Me.dgDataExport = New Xceed.Grid.GridControl()
+        Me.dgAnnonymousWebInterestTypes = New Xceed.Grid.GridControl()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.txtContentTitle = New System.Windows.Forms.TextBox()
+        Me.txtContentDescr = New System.Windows.Forms.TextBox()
+        Me.txtProfileID = New System.Windows.Forms.TextBox()
+        Me.chkExpires = New System.Windows.Forms.CheckBox()
+        Me.dteDateExpires = New System.Windows.Forms.DateTimePicker()
+        Me.chkRestrictForMembersOnly = New System.Windows.Forms.CheckBox()
+        Me.chkRestrictForAffiliations = New System.Windows.Forms.CheckBox()
+        Me.txtMenuText = New System.Windows.Forms.TextBox()
+        Me.txtPageTitle = New System.Windows.Forms.TextBox()
+        Me.ddContentFormat = New System.Windows.Forms.ComboBox()
+        Me.ddContentType = New System.Windows.Forms.ComboBox()
+        Me.ddReferralType = New System.Windows.Forms.ComboBox()
+        Me.ReferralTypeLabel = New System.Windows.Forms.Label()
+        Me.lblProfileName = New System.Windows.Forms.Label()
+        Me.txtHTML = New System.Windows.Forms.TextBox()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.txtMetaDescr = New System.Windows.Forms.TextBox()
+        Me.txtMetaKeywords = New System.Windows.Forms.TextBox()
+        Me.cmdFileLookUp = New System.Windows.Forms.Button()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.txtFileType = New System.Windows.Forms.TextBox()
+        Me.grpHTML = New System.Windows.Forms.GroupBox()
+        Me.grpFile = New System.Windows.Forms.GroupBox()
+        Me.DsUserPickList1 = New Belbenix.dsUserPickList()
+        Me.SqlSelectCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlConnection1 = New System.Data.SqlClient.SqlConnection()
+        Me.daWebContentType = New System.Data.SqlClient.SqlDataAdapter()
+        Me.cmdProfileLookUp = New System.Windows.Forms.Button()
+        Me.txtProfileLookUpReturnTextBox = New System.Windows.Forms.TextBox()
+        Me.TabPage5 = New System.Windows.Forms.TabPage()
+        Me.grpAccessProperties = New System.Windows.Forms.GroupBox()
+        Me.ddAffCodes = New System.Windows.Forms.ComboBox()
+        Me.cmdAdd = New System.Windows.Forms.Button()
+        Me.ContextMenu1 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem1 = New System.Windows.Forms.MenuItem()
+        Me.bsWebContent = New System.Windows.Forms.BindingSource()
+        Me.SqlSelectCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlDeleteCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.daWebContent = New System.Data.SqlClient.SqlDataAdapter()
+        Me.ddNavigator = New System.Windows.Forms.ComboBox()
+        Me.cmdNew = New System.Windows.Forms.Button()
+        Me.cmdSave = New System.Windows.Forms.Button()
+        Me.cmdDelete = New System.Windows.Forms.Button()
+        Me.cmdLookup = New System.Windows.Forms.Button()
+        Me.cmdLast = New System.Windows.Forms.Button()
+        Me.cmdNext = New System.Windows.Forms.Button()
+        Me.cmdPrevious = New System.Windows.Forms.Button()
+        Me.cmdFirst = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtContentID = New System.Windows.Forms.TextBox()
+        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.grpAffiliations = New System.Windows.Forms.GroupBox()
+        Me.DsWebContentAffCodes1 = New Belbenix.dsWebContentAffCodes()
+        Me.SqlSelectCommand3 = New System.Data.SqlClient.SqlCommand()
+        Me.daWebContentAffCodes = New System.Data.SqlClient.SqlDataAdapter()
+        Me.dteContentDate = New System.Windows.Forms.DateTimePicker()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txtrestrictedAccessMessage = New System.Windows.Forms.TextBox()
+        Me.chkShowRestrictedAsTeaser = New System.Windows.Forms.CheckBox()
+        Me.dgAffCodes = New Xceed.Grid.GridControl()
+        Me.lnkOpenFile = New System.Windows.Forms.LinkLabel()
+        Me.TabPage6 = New System.Windows.Forms.TabPage()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.chkApproved = New System.Windows.Forms.CheckBox()
+        Me.ddApprovedBy = New System.Windows.Forms.ComboBox()
+        Me.dteApprovedDate = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtNotifyEmail = New System.Windows.Forms.TextBox()
+        Me.grpReportFile = New System.Windows.Forms.GroupBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.ddReportDirectExportType = New System.Windows.Forms.ComboBox()
+        Me.chkReportDirectExport = New System.Windows.Forms.CheckBox()
+        Me.TabControl2 = New System.Windows.Forms.TabControl()
+        Me.TabPage7 = New System.Windows.Forms.TabPage()
+        Me.TabPage8 = New System.Windows.Forms.TabPage()
+        Me.TabPage9 = New System.Windows.Forms.TabPage()
+        Me.DsWebContent1 = New Belbenix.dsWebContent()
+        Me.DsWebContentType1 = New Belbenix.dsWebContentType()
+        Me.SqlSelectCommand4 = New System.Data.SqlClient.SqlCommand()
+        Me.daWebContentViews = New System.Data.SqlClient.SqlDataAdapter()
+        Me.DsWebContentViews1 = New Belbenix.dsWebContentViews()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.DsWebContentReportParameters1 = New Belbenix.dsWebContentReportParameters()
+        Me.SqlSelectCommand5 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlDeleteCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.daWebContentReportParameters = New System.Data.SqlClient.SqlDataAdapter()
+        Me.cmdAcceptReportParameters = New System.Windows.Forms.Button()
+        Me.lblLoadingReportParameters = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.lblLoadParameters = New System.Windows.Forms.Label()
+        Me.lnkHTMLEditor = New System.Windows.Forms.LinkLabel()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.txtURL = New System.Windows.Forms.TextBox()
+        Me.TabPage10 = New System.Windows.Forms.TabPage()
+        Me.DsWebContentReportParameters2 = New Belbenix.dsWebContentReportParameters()
+        Me.ddDatExportType = New System.Windows.Forms.ComboBox()
+        Me.ContextMenu2 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem3 = New System.Windows.Forms.MenuItem()
+        Me.grpDataExport = New System.Windows.Forms.GroupBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.txtSQL = New System.Windows.Forms.TextBox()
+        Me.dteStartDate = New System.Windows.Forms.DateTimePicker()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.chkInternal = New System.Windows.Forms.CheckBox()
+        Me.TabPage11 = New System.Windows.Forms.TabPage()
+        Me.grpAnnonymousWebInterests = New System.Windows.Forms.GroupBox()
+        Me.cmdAddAnnonWebInterest = New System.Windows.Forms.Button()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.ddAnnonymousWebInterestType = New System.Windows.Forms.ComboBox()
+        Me.dsWebContentAnnonymousWebInterestTypesDropDown = New System.Data.DataSet()
+        Me.DataTable2 = New System.Data.DataTable()
+        Me.DataColumn5 = New System.Data.DataColumn()
+        Me.SqlSelectCommand6.Connection = Me.SqlConnection2
+        Me.SqlConnection2.ConnectionString = BelreNo.WC_ApplicationManager.ApplicationInstance.ConnectionString
+        Me.daWebContentDataExportParameters.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        Me.SqlSelectCommand1.Connection = Me.SqlConnection2
+        Me.SqlConnection1.ConnectionString = BelreNo.WC_ApplicationManager.ApplicationInstance.ConnectionString
+        Me.daWebContentType.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        Me.SqlSelectCommand2.Connection = Me.SqlConnection2
+        Me.SqlInsertCommand1.Connection = Me.SqlConnection2
+        Me.SqlUpdateCommand1.Connection = Me.SqlConnection2
+        Me.SqlDeleteCommand1.Connection = Me.SqlConnection2
+        Me.daWebContent.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        Me.SqlSelectCommand3.Connection = Me.SqlConnection2
+        Me.daWebContentAffCodes.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        Me.SqlSelectCommand4.Connection = Me.SqlConnection2
+        Me.daWebContentViews.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        Me.SqlSelectCommand5.Connection = Me.SqlConnection2
+        Me.SqlInsertCommand2.Connection = Me.SqlConnection2
+        Me.SqlUpdateCommand2.Connection = Me.SqlConnection2
+        Me.SqlDeleteCommand2.Connection = Me.SqlConnection2
+        Me.daWebContentReportParameters.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        '
+        ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
+        '
+        Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
+        pnlLayout.Dock = System.Windows.Forms.DockStyle.Fill
+        pnlLayout.AutoScroll = True
+        pnlLayout.Name = "pnlLayout"
+        Me.Label15.Name = "Label15"
+        pnlLayout.Controls.Add(Me.Label15)
+        Me.ddUserRole.Name = "ddUserRole"
+        pnlLayout.Controls.Add(Me.ddUserRole)
+        Me.dgContentViews.Name = "dgContentViews"
+        pnlLayout.Controls.Add(Me.dgContentViews)
+        Me.dgReportParameters.Name = "dgReportParameters"
+        pnlLayout.Controls.Add(Me.dgReportParameters)
+        Me.dgDataExport.Name = "dgDataExport"
+        pnlLayout.Controls.Add(Me.dgDataExport)
+        Me.dgAnnonymousWebInterestTypes.Name = "dgAnnonymousWebInterestTypes"
+        pnlLayout.Controls.Add(Me.dgAnnonymousWebInterestTypes)
+        Me.TabControl1.Name = "TabControl1"
+        pnlLayout.Controls.Add(Me.TabControl1)
+        Me.txtContentTitle.Name = "txtContentTitle"
+        pnlLayout.Controls.Add(Me.txtContentTitle)
+        Me.txtContentDescr.Name = "txtContentDescr"
+        pnlLayout.Controls.Add(Me.txtContentDescr)
+        Me.txtProfileID.Name = "txtProfileID"
+        pnlLayout.Controls.Add(Me.txtProfileID)
+        Me.chkExpires.Name = "chkExpires"
+        pnlLayout.Controls.Add(Me.chkExpires)
+        Me.dteDateExpires.Name = "dteDateExpires"
+        pnlLayout.Controls.Add(Me.dteDateExpires)
+        Me.chkRestrictForMembersOnly.Name = "chkRestrictForMembersOnly"
+        pnlLayout.Controls.Add(Me.chkRestrictForMembersOnly)
+        Me.chkRestrictForAffiliations.Name = "chkRestrictForAffiliations"
+        pnlLayout.Controls.Add(Me.chkRestrictForAffiliations)
+        Me.txtMenuText.Name = "txtMenuText"
+        pnlLayout.Controls.Add(Me.txtMenuText)
+        Me.txtPageTitle.Name = "txtPageTitle"
+        pnlLayout.Controls.Add(Me.txtPageTitle)
+        Me.ddContentFormat.Name = "ddContentFormat"
+        pnlLayout.Controls.Add(Me.ddContentFormat)
+        Me.ddContentType.Name = "ddContentType"
+        pnlLayout.Controls.Add(Me.ddContentType)
+        Me.ddReferralType.Name = "ddReferralType"
+        pnlLayout.Controls.Add(Me.ddReferralType)
+        Me.ReferralTypeLabel.Name = "ReferralTypeLabel"
+        pnlLayout.Controls.Add(Me.ReferralTypeLabel)
+        Me.lblProfileName.Name = "lblProfileName"
+        pnlLayout.Controls.Add(Me.lblProfileName)
+        Me.txtHTML.Name = "txtHTML"
+        pnlLayout.Controls.Add(Me.txtHTML)
+        Me.txtMetaDescr.Name = "txtMetaDescr"
+        pnlLayout.Controls.Add(Me.txtMetaDescr)
+        Me.txtMetaKeywords.Name = "txtMetaKeywords"
+        pnlLayout.Controls.Add(Me.txtMetaKeywords)
+        Me.cmdFileLookUp.Name = "cmdFileLookUp"
+        pnlLayout.Controls.Add(Me.cmdFileLookUp)
+        Me.txtFileType.Name = "txtFileType"
+        pnlLayout.Controls.Add(Me.txtFileType)
+        Me.grpHTML.Name = "grpHTML"
+        pnlLayout.Controls.Add(Me.grpHTML)
+        Me.grpFile.Name = "grpFile"
+        pnlLayout.Controls.Add(Me.grpFile)
+        Me.cmdProfileLookUp.Name = "cmdProfileLookUp"
+        pnlLayout.Controls.Add(Me.cmdProfileLookUp)
+        Me.txtProfileLookUpReturnTextBox.Name = "txtProfileLookUpReturnTextBox"
+        pnlLayout.Controls.Add(Me.txtProfileLookUpReturnTextBox)
+        Me.grpAccessProperties.Name = "grpAccessProperties"
+        pnlLayout.Controls.Add(Me.grpAccessProperties)
+        Me.ddAffCodes.Name = "ddAffCodes"
+        pnlLayout.Controls.Add(Me.ddAffCodes)
+        Me.cmdAdd.Name = "cmdAdd"
+        pnlLayout.Controls.Add(Me.cmdAdd)
+        Me.ddNavigator.Name = "ddNavigator"
+        pnlLayout.Controls.Add(Me.ddNavigator)
+        Me.cmdNew.Name = "cmdNew"
+        pnlLayout.Controls.Add(Me.cmdNew)
+        Me.cmdSave.Name = "cmdSave"
+        pnlLayout.Controls.Add(Me.cmdSave)
+        Me.cmdDelete.Name = "cmdDelete"
+        pnlLayout.Controls.Add(Me.cmdDelete)
+        Me.cmdLookup.Name = "cmdLookup"
+        pnlLayout.Controls.Add(Me.cmdLookup)
+        Me.cmdLast.Name = "cmdLast"
+        pnlLayout.Controls.Add(Me.cmdLast)
+        Me.cmdNext.Name = "cmdNext"
+        pnlLayout.Controls.Add(Me.cmdNext)
+        Me.cmdPrevious.Name = "cmdPrevious"
+        pnlLayout.Controls.Add(Me.cmdPrevious)
+        Me.cmdFirst.Name = "cmdFirst"
+        pnlLayout.Controls.Add(Me.cmdFirst)
+        Me.Label1.Name = "Label1"
+        pnlLayout.Controls.Add(Me.Label1)
+        Me.txtContentID.Name = "txtContentID"
+        pnlLayout.Controls.Add(Me.txtContentID)
+        Me.LinkLabel1.Name = "LinkLabel1"
+        pnlLayout.Controls.Add(Me.LinkLabel1)
+        Me.grpAffiliations.Name = "grpAffiliations"
+        pnlLayout.Controls.Add(Me.grpAffiliations)
+        Me.dteContentDate.Name = "dteContentDate"
+        pnlLayout.Controls.Add(Me.dteContentDate)
+        Me.Label4.Name = "Label4"
+        pnlLayout.Controls.Add(Me.Label4)
+        Me.txtrestrictedAccessMessage.Name = "txtrestrictedAccessMessage"
+        pnlLayout.Controls.Add(Me.txtrestrictedAccessMessage)
+        Me.chkShowRestrictedAsTeaser.Name = "chkShowRestrictedAsTeaser"
+        pnlLayout.Controls.Add(Me.chkShowRestrictedAsTeaser)
+        Me.dgAffCodes.Name = "dgAffCodes"
+        pnlLayout.Controls.Add(Me.dgAffCodes)
+        Me.lnkOpenFile.Name = "lnkOpenFile"
+        pnlLayout.Controls.Add(Me.lnkOpenFile)
+        Me.GroupBox2.Name = "GroupBox2"
+        pnlLayout.Controls.Add(Me.GroupBox2)
+        Me.chkApproved.Name = "chkApproved"
+        pnlLayout.Controls.Add(Me.chkApproved)
+        Me.ddApprovedBy.Name = "ddApprovedBy"
+        pnlLayout.Controls.Add(Me.ddApprovedBy)
+        Me.dteApprovedDate.Name = "dteApprovedDate"
+        pnlLayout.Controls.Add(Me.dteApprovedDate)
+        Me.Label2.Name = "Label2"
+        pnlLayout.Controls.Add(Me.Label2)
+        Me.txtNotifyEmail.Name = "txtNotifyEmail"
+        pnlLayout.Controls.Add(Me.txtNotifyEmail)
+        Me.grpReportFile.Name = "grpReportFile"
+        pnlLayout.Controls.Add(Me.grpReportFile)
+        Me.Label5.Name = "Label5"
+        pnlLayout.Controls.Add(Me.Label5)
+        Me.ddReportDirectExportType.Name = "ddReportDirectExportType"
+        pnlLayout.Controls.Add(Me.ddReportDirectExportType)
+        Me.chkReportDirectExport.Name = "chkReportDirectExport"
+        pnlLayout.Controls.Add(Me.chkReportDirectExport)
+        Me.TabControl2.Name = "TabControl2"
+        pnlLayout.Controls.Add(Me.TabControl2)
+        Me.Label7.Name = "Label7"
+        pnlLayout.Controls.Add(Me.Label7)
+        Me.cmdAcceptReportParameters.Name = "cmdAcceptReportParameters"
+        pnlLayout.Controls.Add(Me.cmdAcceptReportParameters)
+        Me.lblLoadingReportParameters.Name = "lblLoadingReportParameters"
+        pnlLayout.Controls.Add(Me.lblLoadingReportParameters)
+        Me.Label8.Name = "Label8"
+        pnlLayout.Controls.Add(Me.Label8)
+        Me.lblLoadParameters.Name = "lblLoadParameters"
+        pnlLayout.Controls.Add(Me.lblLoadParameters)
+        Me.lnkHTMLEditor.Name = "lnkHTMLEditor"
+        pnlLayout.Controls.Add(Me.lnkHTMLEditor)
+        Me.Label6.Name = "Label6"
+        pnlLayout.Controls.Add(Me.Label6)
+        Me.txtURL.Name = "txtURL"
+        pnlLayout.Controls.Add(Me.txtURL)
+        Me.ddDatExportType.Name = "ddDatExportType"
+        pnlLayout.Controls.Add(Me.ddDatExportType)
+        Me.grpDataExport.Name = "grpDataExport"
+        pnlLayout.Controls.Add(Me.grpDataExport)
+        Me.Label12.Name = "Label12"
+        pnlLayout.Controls.Add(Me.Label12)
+        Me.Label11.Name = "Label11"
+        pnlLayout.Controls.Add(Me.Label11)
+        Me.Label10.Name = "Label10"
+        pnlLayout.Controls.Add(Me.Label10)
+        Me.txtSQL.Name = "txtSQL"
+        pnlLayout.Controls.Add(Me.txtSQL)
+        Me.dteStartDate.Name = "dteStartDate"
+        pnlLayout.Controls.Add(Me.dteStartDate)
+        Me.Label13.Name = "Label13"
+        pnlLayout.Controls.Add(Me.Label13)
+        Me.chkInternal.Name = "chkInternal"
+        pnlLayout.Controls.Add(Me.chkInternal)
+        Me.grpAnnonymousWebInterests.Name = "grpAnnonymousWebInterests"
+        pnlLayout.Controls.Add(Me.grpAnnonymousWebInterests)
+        Me.cmdAddAnnonWebInterest.Name = "cmdAddAnnonWebInterest"
+        pnlLayout.Controls.Add(Me.cmdAddAnnonWebInterest)
+        Me.Label14.Name = "Label14"
+        pnlLayout.Controls.Add(Me.Label14)
+        Me.ddAnnonymousWebInterestType.Name = "ddAnnonymousWebInterestType"
+        pnlLayout.Controls.Add(Me.ddAnnonymousWebInterestType)
+        Me.TabPage12.Name = "TabPage12"
+        Me.TabControl1.Controls.Add(Me.TabPage12)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabPage3.Name = "TabPage3"
+        Me.TabControl1.Controls.Add(Me.TabPage3)
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabControl1.Controls.Add(Me.TabPage4)
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabControl1.Controls.Add(Me.TabPage5)
+        Me.TabPage6.Name = "TabPage6"
+        Me.TabControl1.Controls.Add(Me.TabPage6)
+        Me.TabPage7.Name = "TabPage7"
+        Me.TabControl1.Controls.Add(Me.TabPage7)
+        Me.TabPage8.Name = "TabPage8"
+        Me.TabControl1.Controls.Add(Me.TabPage8)
+        Me.TabPage9.Name = "TabPage9"
+        Me.TabControl1.Controls.Add(Me.TabPage9)
+        Me.TabPage10.Name = "TabPage10"
+        Me.TabControl1.Controls.Add(Me.TabPage10)
+        Me.TabPage11.Name = "TabPage11"
+        Me.TabControl1.Controls.Add(Me.TabPage11)
+        Me.Controls.Add(pnlLayout)
+        Me.ClientSize = New System.Drawing.Size(800, 600)
+        Me.Name = "frmWebContentMain"
+    End Sub
+
+End Class

@@ -1,0 +1,1797 @@
+' Designer code for frmWebPreferences that no file holds: it creates the controls, components, adapters and commands that
+' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
+' them (layout, captions, SQL text) is not in the repository.
+Partial Class frmWebPreferences
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.ComboBox66 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox67 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox68 = New System.Windows.Forms.ComboBox()
+        Me.ddECSTodayFontFamily = New System.Windows.Forms.ComboBox()
+        Me.TextBox22 = New System.Windows.Forms.TextBox()
+        Me.TextBox23 = New System.Windows.Forms.TextBox()
+        Me.Label95 = New System.Windows.Forms.Label()
+        Me.Label96 = New System.Windows.Forms.Label()
+        Me.Label97 = New System.Windows.Forms.Label()
+        Me.Label98 = New System.Windows.Forms.Label()
+        Me.Label99 = New System.Windows.Forms.Label()
+        Me.Label100 = New System.Windows.Forms.Label()
+        Me.Label101 = New System.Windows.Forms.Label()
+        Me.Label102 = New System.Windows.Forms.Label()
+        Me.Label103 = New System.Windows.Forms.Label()
+        Me.Label104 = New System.Windows.Forms.Label()
+        Me.Label105 = New System.Windows.Forms.Label()
+        Me.Label106 = New System.Windows.Forms.Label()
+        Me.Label107 = New System.Windows.Forms.Label()
+        Me.TextBox24 = New System.Windows.Forms.TextBox()
+        Me.ComboBox70 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox71 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox72 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox73 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox74 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox75 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox76 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox77 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox78 = New System.Windows.Forms.ComboBox()
+        Me.TextBox25 = New System.Windows.Forms.TextBox()
+        Me.TextBox26 = New System.Windows.Forms.TextBox()
+        Me.Label108 = New System.Windows.Forms.Label()
+        Me.Label109 = New System.Windows.Forms.Label()
+        Me.Label110 = New System.Windows.Forms.Label()
+        Me.Label111 = New System.Windows.Forms.Label()
+        Me.Label112 = New System.Windows.Forms.Label()
+        Me.Label113 = New System.Windows.Forms.Label()
+        Me.Label114 = New System.Windows.Forms.Label()
+        Me.Label115 = New System.Windows.Forms.Label()
+        Me.Label116 = New System.Windows.Forms.Label()
+        Me.Label117 = New System.Windows.Forms.Label()
+        Me.Label118 = New System.Windows.Forms.Label()
+        Me.Label119 = New System.Windows.Forms.Label()
+        Me.Label122 = New System.Windows.Forms.Label()
+        Me.TextBox27 = New System.Windows.Forms.TextBox()
+        Me.ComboBox80 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox81 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox82 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox83 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox84 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox85 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox86 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox87 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox88 = New System.Windows.Forms.ComboBox()
+        Me.TextBox28 = New System.Windows.Forms.TextBox()
+        Me.TextBox29 = New System.Windows.Forms.TextBox()
+        Me.Label123 = New System.Windows.Forms.Label()
+        Me.Label124 = New System.Windows.Forms.Label()
+        Me.Label125 = New System.Windows.Forms.Label()
+        Me.Label126 = New System.Windows.Forms.Label()
+        Me.Label127 = New System.Windows.Forms.Label()
+        Me.Label128 = New System.Windows.Forms.Label()
+        Me.Label129 = New System.Windows.Forms.Label()
+        Me.Label130 = New System.Windows.Forms.Label()
+        Me.Label131 = New System.Windows.Forms.Label()
+        Me.Label132 = New System.Windows.Forms.Label()
+        Me.Label133 = New System.Windows.Forms.Label()
+        Me.Label134 = New System.Windows.Forms.Label()
+        Me.Label135 = New System.Windows.Forms.Label()
+        Me.TextBox30 = New System.Windows.Forms.TextBox()
+        Me.ComboBox90 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox91 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox92 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox93 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox94 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox95 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox96 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox97 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox98 = New System.Windows.Forms.ComboBox()
+        Me.TextBox31 = New System.Windows.Forms.TextBox()
+        Me.TextBox32 = New System.Windows.Forms.TextBox()
+        Me.Label136 = New System.Windows.Forms.Label()
+        Me.Label137 = New System.Windows.Forms.Label()
+        Me.Label55 = New System.Windows.Forms.Label()
+        Me.TextBox10 = New System.Windows.Forms.TextBox()
+        Me.ComboBox30 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox31 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox32 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox33 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox34 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox35 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox36 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox37 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox38 = New System.Windows.Forms.ComboBox()
+        Me.TextBox11 = New System.Windows.Forms.TextBox()
+        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.Label56 = New System.Windows.Forms.Label()
+        Me.Label57 = New System.Windows.Forms.Label()
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Label59 = New System.Windows.Forms.Label()
+        Me.Label60 = New System.Windows.Forms.Label()
+        Me.Label61 = New System.Windows.Forms.Label()
+        Me.Label62 = New System.Windows.Forms.Label()
+        Me.Label63 = New System.Windows.Forms.Label()
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Label65 = New System.Windows.Forms.Label()
+        Me.Label66 = New System.Windows.Forms.Label()
+        Me.Label67 = New System.Windows.Forms.Label()
+        Me.Label68 = New System.Windows.Forms.Label()
+        Me.TextBox13 = New System.Windows.Forms.TextBox()
+        Me.ComboBox40 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox41 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox42 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox43 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox44 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox45 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox46 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox47 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox48 = New System.Windows.Forms.ComboBox()
+        Me.TextBox14 = New System.Windows.Forms.TextBox()
+        Me.TextBox17 = New System.Windows.Forms.TextBox()
+        Me.Label69 = New System.Windows.Forms.Label()
+        Me.Label70 = New System.Windows.Forms.Label()
+        Me.Label71 = New System.Windows.Forms.Label()
+        Me.Label72 = New System.Windows.Forms.Label()
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.Label74 = New System.Windows.Forms.Label()
+        Me.Label75 = New System.Windows.Forms.Label()
+        Me.Label76 = New System.Windows.Forms.Label()
+        Me.Label77 = New System.Windows.Forms.Label()
+        Me.Label78 = New System.Windows.Forms.Label()
+        Me.Label79 = New System.Windows.Forms.Label()
+        Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
+        Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.ComboBox50 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox51 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox52 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox53 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox54 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox55 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox56 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox57 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox58 = New System.Windows.Forms.ComboBox()
+        Me.TextBox19 = New System.Windows.Forms.TextBox()
+        Me.TextBox20 = New System.Windows.Forms.TextBox()
+        Me.Label82 = New System.Windows.Forms.Label()
+        Me.Label83 = New System.Windows.Forms.Label()
+        Me.Label84 = New System.Windows.Forms.Label()
+        Me.Label85 = New System.Windows.Forms.Label()
+        Me.Label86 = New System.Windows.Forms.Label()
+        Me.Label87 = New System.Windows.Forms.Label()
+        Me.Label88 = New System.Windows.Forms.Label()
+        Me.Label89 = New System.Windows.Forms.Label()
+        Me.Label90 = New System.Windows.Forms.Label()
+        Me.Label91 = New System.Windows.Forms.Label()
+        Me.Label92 = New System.Windows.Forms.Label()
+        Me.Label93 = New System.Windows.Forms.Label()
+        Me.Label94 = New System.Windows.Forms.Label()
+        Me.TextBox21 = New System.Windows.Forms.TextBox()
+        Me.ComboBox60 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox61 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox62 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox63 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox64 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox65 = New System.Windows.Forms.ComboBox()
+        Me.Label164 = New System.Windows.Forms.Label()
+        Me.ddMessageFont = New System.Windows.Forms.ComboBox()
+        Me.Label165 = New System.Windows.Forms.Label()
+        Me.Label166 = New System.Windows.Forms.Label()
+        Me.txtEmailFooter = New System.Windows.Forms.TextBox()
+        Me.Label167 = New System.Windows.Forms.Label()
+        Me.txtBorderWidth = New System.Windows.Forms.TextBox()
+        Me.Label168 = New System.Windows.Forms.Label()
+        Me.txtGenericAdBanner = New System.Windows.Forms.TextBox()
+        Me.Label169 = New System.Windows.Forms.Label()
+        Me.chkShowURL = New System.Windows.Forms.CheckBox()
+        Me.chkShowAllReps = New System.Windows.Forms.CheckBox()
+        Me.chkShowRepPersonalEmail = New System.Windows.Forms.CheckBox()
+        Me.chkShowEmail = New System.Windows.Forms.CheckBox()
+        Me.chkShowFax = New System.Windows.Forms.CheckBox()
+        Me.chkShowMessage = New System.Windows.Forms.CheckBox()
+        Me.chkShowMapLink = New System.Windows.Forms.CheckBox()
+        Me.chkShowAllCategories = New System.Windows.Forms.CheckBox()
+        Me.chkShowMainContact = New System.Windows.Forms.CheckBox()
+        Me.chkRotateMembers = New System.Windows.Forms.CheckBox()
+        Me.chkShowPhone2 = New System.Windows.Forms.CheckBox()
+        Me.chkShowMemberSince = New System.Windows.Forms.CheckBox()
+        Me.TabPage20 = New System.Windows.Forms.TabPage()
+        Me.TabPage21 = New System.Windows.Forms.TabPage()
+        Me.TabPage22 = New System.Windows.Forms.TabPage()
+        Me.TabPage23 = New System.Windows.Forms.TabPage()
+        Me.Label170 = New System.Windows.Forms.Label()
+        Me.txtAdminEmail = New System.Windows.Forms.TextBox()
+        Me.Label173 = New System.Windows.Forms.Label()
+        Me.txtDaysToStoreLoginCookie = New System.Windows.Forms.TextBox()
+        Me.Label174 = New System.Windows.Forms.Label()
+        Me.txtBadMemberLogoURL = New System.Windows.Forms.TextBox()
+        Me.Label175 = New System.Windows.Forms.Label()
+        Me.txtGoodMemberLogoURL = New System.Windows.Forms.TextBox()
+        Me.Label176 = New System.Windows.Forms.Label()
+        Me.txtPay = New System.Windows.Forms.TextBox()
+        Me.chkEnableWhosWho = New System.Windows.Forms.CheckBox()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.chkEnableNews = New System.Windows.Forms.CheckBox()
+        Me.chkAllowProfileUpdate = New System.Windows.Forms.CheckBox()
+        Me.chkAllowDuesPayOnline = New System.Windows.Forms.CheckBox()
+        Me.chkAllowCouponUpdate = New System.Windows.Forms.CheckBox()
+        Me.chkApprovalRequired = New System.Windows.Forms.CheckBox()
+        Me.Label171 = New System.Windows.Forms.Label()
+        Me.txtCouponAdminEmail = New System.Windows.Forms.TextBox()
+        Me.Label177 = New System.Windows.Forms.Label()
+        Me.TextBox39 = New System.Windows.Forms.TextBox()
+        Me.Label179 = New System.Windows.Forms.Label()
+        Me.txtModuleName = New System.Windows.Forms.TextBox()
+        Me.chkAllowEventCategorySelect = New System.Windows.Forms.CheckBox()
+        Me.Label172 = New System.Windows.Forms.Label()
+        Me.TextBox37 = New System.Windows.Forms.TextBox()
+        Me.CheckBox4 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox5 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox6 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox7 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox8 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox9 = New System.Windows.Forms.CheckBox()
+        Me.Label178 = New System.Windows.Forms.Label()
+        Me.txtEcommAdminEmail = New System.Windows.Forms.TextBox()
+        Me.chkAllowCanadainShipping = New System.Windows.Forms.CheckBox()
+        Me.txtTPNClientCode = New System.Windows.Forms.TextBox()
+        Me.Label180 = New System.Windows.Forms.Label()
+        Me.txtCCEmail = New System.Windows.Forms.TextBox()
+        Me.Label181 = New System.Windows.Forms.Label()
+        Me.chkAllowMBShipping = New System.Windows.Forms.CheckBox()
+        Me.chkAcceptVisa = New System.Windows.Forms.CheckBox()
+        Me.chkAcceptMasterCard = New System.Windows.Forms.CheckBox()
+        Me.chkAllowAmex = New System.Windows.Forms.CheckBox()
+        Me.chkAllowJapCC = New System.Windows.Forms.CheckBox()
+        Me.TabPage24 = New System.Windows.Forms.TabPage()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox10 = New System.Windows.Forms.CheckBox()
+        Me.TextBox38 = New System.Windows.Forms.TextBox()
+        Me.Label182 = New System.Windows.Forms.Label()
+        Me.TextBox41 = New System.Windows.Forms.TextBox()
+        Me.CheckBox11 = New System.Windows.Forms.CheckBox()
+        Me.Label184 = New System.Windows.Forms.Label()
+        Me.FontItalicCheckBox = New System.Windows.Forms.CheckBox()
+        Me.HorizontalOffSetTextBox = New System.Windows.Forms.TextBox()
+        Me.VerticalOffSetTextBox = New System.Windows.Forms.TextBox()
+        Me.txtWMForeColor = New System.Windows.Forms.TextBox()
+        Me.FontUnderlineCheckBox = New System.Windows.Forms.CheckBox()
+        Me.FontSizeTextBox = New System.Windows.Forms.TextBox()
+        Me.TabPage29 = New System.Windows.Forms.TabPage()
+        Me.txtWMMenuStyleBackColor = New System.Windows.Forms.TextBox()
+        Me.txtWMMenuStyleBorderColor = New System.Windows.Forms.TextBox()
+        Me.MenuStyleBorderWidthTextBox = New System.Windows.Forms.TextBox()
+        Me.MenuStyleFontBoldCheckBox = New System.Windows.Forms.CheckBox()
+        Me.MenuStyleFontItalicCheckBox = New System.Windows.Forms.CheckBox()
+        Me.MenuStyleFontUnderlineCheckBox = New System.Windows.Forms.CheckBox()
+        Me.MenuStyleFontSizeTextBox = New System.Windows.Forms.TextBox()
+        Me.txtWBMenuStyleForeColor = New System.Windows.Forms.TextBox()
+        Me.MenuStyleHeightTextBox = New System.Windows.Forms.TextBox()
+        Me.MenuStyleWidthTextBox = New System.Windows.Forms.TextBox()
+        Me.TabPage30 = New System.Windows.Forms.TabPage()
+        Me.txtWMHoverStyleBackColor = New System.Windows.Forms.TextBox()
+        Me.txtWMHoverStyleBorderColor = New System.Windows.Forms.TextBox()
+        Me.HoverStyleBorderWidthTextBox = New System.Windows.Forms.TextBox()
+        Me.HoverStyleFontBoldCheckBox = New System.Windows.Forms.CheckBox()
+        Me.HoverStyleFontItalicCheckBox = New System.Windows.Forms.CheckBox()
+        Me.HoverStyleFontUnderlineCheckBox = New System.Windows.Forms.CheckBox()
+        Me.HoverStyleFontSizeTextBox = New System.Windows.Forms.TextBox()
+        Me.txtWMHoverStyleForeColor = New System.Windows.Forms.TextBox()
+        Me.HoverStyleHeightTextBox = New System.Windows.Forms.TextBox()
+        Me.HoverStyleWidthTextBox = New System.Windows.Forms.TextBox()
+        Me.SqlSelectCommand5 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand5 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand5 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlDeleteCommand5 = New System.Data.SqlClient.SqlCommand()
+        Me.daWebMenuStyle = New System.Data.SqlClient.SqlDataAdapter()
+        Me.ddFontNameTextBox = New System.Windows.Forms.ComboBox()
+        Me.ddMenuStyleFontName = New System.Windows.Forms.ComboBox()
+        Me.ddHoverStyleFontName = New System.Windows.Forms.ComboBox()
+        Me.ddBorderStyle = New System.Windows.Forms.ComboBox()
+        Me.ddMenuStyleBorderStyle = New System.Windows.Forms.ComboBox()
+        Me.ddHoverStyleBorderStyle = New System.Windows.Forms.ComboBox()
+        Me.chkAllowDiscover = New System.Windows.Forms.CheckBox()
+        Me.WebSettingsBindingSource = New System.Windows.Forms.BindingSource()
+        Me.chkAllowChangeQty = New System.Windows.Forms.CheckBox()
+        Me.chkAllowMemberPricing = New System.Windows.Forms.CheckBox()
+        Me.Label206 = New System.Windows.Forms.Label()
+        Me.Label205 = New System.Windows.Forms.Label()
+        Me.txtSalesTax = New System.Windows.Forms.TextBox()
+        Me.txtStartOrderNumber = New System.Windows.Forms.TextBox()
+        Me.chkOverrideCSS = New System.Windows.Forms.CheckBox()
+        Me.lnkloadSampleCSS = New System.Windows.Forms.LinkLabel()
+        Me.chkeComAdvancedDetailPage = New CheckBox()
+        Me.advancedDetailPageLabel = New Label()
+        Me.txtGlobalSHFormula = New TextBox()
+        Me.ddGlobalSHItemNum = New ComboBox()
+        Me.lblGlobalSHItemNum = New Label()
+        Me.chkGlobalSH = New CheckBox()
+        Me.Label208 = New Label()
+        Me.Label207 = New Label()
+        Me.chkDoNotDisplayTransactionHistory = New CheckBox()
+        Me.SqlDeleteCommand4 = New System.Data.SqlClient.SqlCommand()
+        Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.FontDialog1 = New System.Windows.Forms.FontDialog()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.txtWelcomeMessage = New System.Windows.Forms.TextBox()
+        Me.SqlCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlConnection1 = New System.Data.SqlClient.SqlConnection()
+        Me.cmdSave = New System.Windows.Forms.Button()
+        Me.cmdCancel = New System.Windows.Forms.Button()
+        Me.cmdDone = New System.Windows.Forms.Button()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.mnuColorLookUp = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem1 = New System.Windows.Forms.MenuItem()
+        Me.mnuFontLookUp = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.TabPage5 = New System.Windows.Forms.TabPage()
+        Me.TabPage6 = New System.Windows.Forms.TabPage()
+        Me.TabPage8 = New System.Windows.Forms.TabPage()
+        Me.TabPage9 = New System.Windows.Forms.TabPage()
+        Me.TabPage10 = New System.Windows.Forms.TabPage()
+        Me.TabPage11 = New System.Windows.Forms.TabPage()
+        Me.TabPage12 = New System.Windows.Forms.TabPage()
+        Me.TabPage13 = New System.Windows.Forms.TabPage()
+        Me.TabPage14 = New System.Windows.Forms.TabPage()
+        Me.TabControl3 = New System.Windows.Forms.TabControl()
+        Me.TabPage15 = New System.Windows.Forms.TabPage()
+        Me.TabPage16 = New System.Windows.Forms.TabPage()
+        Me.ComboBox107 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox108 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox109 = New System.Windows.Forms.ComboBox()
+        Me.TextBox15 = New System.Windows.Forms.TextBox()
+        Me.TextBox16 = New System.Windows.Forms.TextBox()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.Label120 = New System.Windows.Forms.Label()
+        Me.txtCSS = New System.Windows.Forms.TextBox()
+        Me.Label121 = New System.Windows.Forms.Label()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.TabControl4 = New System.Windows.Forms.TabControl()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.TabPage7 = New System.Windows.Forms.TabPage()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.Label51 = New System.Windows.Forms.Label()
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox8 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox9 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.txtGSHeaderBorderColor = New System.Windows.Forms.TextBox()
+        Me.ddGSHeaderBorderStyle = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderTextFormation = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderTextAlign = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderBorderWidth = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderTextDecoration = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderFontWeight = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderFontVariant = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderFontSize = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderFontStyle = New System.Windows.Forms.ComboBox()
+        Me.ddGSHeaderFontFamily = New System.Windows.Forms.ComboBox()
+        Me.txtGSHeaderForeColor = New System.Windows.Forms.TextBox()
+        Me.txtGSHeaderBackColor = New System.Windows.Forms.TextBox()
+        Me.daGeneralStyle = New System.Data.SqlClient.SqlDataAdapter()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox4 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox6 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox7 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox8 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox9 = New System.Windows.Forms.ComboBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.ddGSBodyFontFamily = New System.Windows.Forms.ComboBox()
+        Me.TabControl2 = New System.Windows.Forms.TabControl()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.ComboBox10 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox11 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox12 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox13 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox14 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox15 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox16 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox17 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox18 = New System.Windows.Forms.ComboBox()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.ComboBox20 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox21 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox22 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox23 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox24 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox25 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox26 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox27 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox28 = New System.Windows.Forms.ComboBox()
+        Me.TextBox8 = New System.Windows.Forms.TextBox()
+        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.Label46 = New System.Windows.Forms.Label()
+        Me.Label47 = New System.Windows.Forms.Label()
+        Me.Label48 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label50 = New System.Windows.Forms.Label()
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Label53 = New System.Windows.Forms.Label()
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.Label138 = New System.Windows.Forms.Label()
+        Me.Label139 = New System.Windows.Forms.Label()
+        Me.Label140 = New System.Windows.Forms.Label()
+        Me.Label141 = New System.Windows.Forms.Label()
+        Me.Label142 = New System.Windows.Forms.Label()
+        Me.Label143 = New System.Windows.Forms.Label()
+        Me.Label144 = New System.Windows.Forms.Label()
+        Me.Label145 = New System.Windows.Forms.Label()
+        Me.Label146 = New System.Windows.Forms.Label()
+        Me.Label147 = New System.Windows.Forms.Label()
+        Me.Label148 = New System.Windows.Forms.Label()
+        Me.ddECSTitleFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddECSDayHeaderFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddECSDayFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddECSWeekendDayFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddECSOtherMonthDayFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddECSSelectedDayFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddELSHeaderFontFamily = New System.Windows.Forms.ComboBox()
+        Me.ddELSBodyFontFamily = New System.Windows.Forms.ComboBox()
+        Me.SqlSelectCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlDeleteCommand2 = New System.Data.SqlClient.SqlCommand()
+        Me.DsWebPreferencesEventListStyle1 = New dsWebPreferencesEventListStyle()
+        Me.daEventListStyle = New System.Data.SqlClient.SqlDataAdapter()
+        Me.daEventCalendarStyle = New System.Data.SqlClient.SqlDataAdapter()
+        Me.SqlSelectCommand3 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand3 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand3 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlDeleteCommand3 = New System.Data.SqlClient.SqlCommand()
+        Me.DsWebPreferencesEventCalendarStyle1 = New dsWebPreferencesEventCalendarStyle()
+        Me.TabPage17 = New System.Windows.Forms.TabPage()
+        Me.GroupBox12 = New System.Windows.Forms.GroupBox()
+        Me.TextBox33 = New System.Windows.Forms.TextBox()
+        Me.TextBox34 = New System.Windows.Forms.TextBox()
+        Me.TextBox35 = New System.Windows.Forms.TextBox()
+        Me.Label149 = New System.Windows.Forms.Label()
+        Me.Label150 = New System.Windows.Forms.Label()
+        Me.Label151 = New System.Windows.Forms.Label()
+        Me.Label152 = New System.Windows.Forms.Label()
+        Me.Label153 = New System.Windows.Forms.Label()
+        Me.Label154 = New System.Windows.Forms.Label()
+        Me.Label155 = New System.Windows.Forms.Label()
+        Me.Label156 = New System.Windows.Forms.Label()
+        Me.Label157 = New System.Windows.Forms.Label()
+        Me.Label158 = New System.Windows.Forms.Label()
+        Me.Label159 = New System.Windows.Forms.Label()
+        Me.Label160 = New System.Windows.Forms.Label()
+        Me.Label161 = New System.Windows.Forms.Label()
+        Me.ddGSHyperlinkBorderStyle = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkTextTransformation = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkTextAlign = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkBorderWidth = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkTextDecoration = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkFontWeight = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkFontVariant = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkFontSize = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkFontStyle = New System.Windows.Forms.ComboBox()
+        Me.ddGSHyperlinkFontFamily = New System.Windows.Forms.ComboBox()
+        Me.DsWebPreferencesGeneralStyle1 = New dsWebPreferencesGeneralStyle()
+        Me.SqlSelectCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlDeleteCommand1 = New System.Data.SqlClient.SqlCommand()
+        Me.TabPage18 = New System.Windows.Forms.TabPage()
+        Me.daWebSettings = New System.Data.SqlClient.SqlDataAdapter()
+        Me.TabControl5 = New System.Windows.Forms.TabControl()
+        Me.TabPage19 = New System.Windows.Forms.TabPage()
+        Me.txtHighLightBoxColor = New System.Windows.Forms.TextBox()
+        Me.Label162 = New System.Windows.Forms.Label()
+        Me.Label163 = New System.Windows.Forms.Label()
+        Me.txtIRReportCode = New System.Windows.Forms.TextBox()
+        Me.ddDirectoryFormat = New System.Windows.Forms.ComboBox()
+        Me.dsDirectoryFormats = New System.Data.DataSet()
+        Me.DataTable1 = New System.Data.DataTable()
+        Me.DataColumn1 = New System.Data.DataColumn()
+        Me.DataColumn2 = New System.Data.DataColumn()
+        Me.TextBox40 = New System.Windows.Forms.TextBox()
+        Me.Label183 = New System.Windows.Forms.Label()
+        Me.txtMessageFontSize = New System.Windows.Forms.TextBox()
+        Me.txtDaysToShowNewMemIcon = New System.Windows.Forms.TextBox()
+        Me.Label186 = New System.Windows.Forms.Label()
+        Me.txtNewIconURL = New System.Windows.Forms.TextBox()
+        Me.Label187 = New System.Windows.Forms.Label()
+        Me.txtDaysAMemberIsNew = New System.Windows.Forms.TextBox()
+        Me.Label188 = New System.Windows.Forms.Label()
+        Me.txtNewIconImageName = New System.Windows.Forms.TextBox()
+        Me.chkLaunchNewBrowserWindow = New System.Windows.Forms.CheckBox()
+        Me.TabPage25 = New System.Windows.Forms.TabPage()
+        Me.txtUnsubscribeEmail = New System.Windows.Forms.TextBox()
+        Me.Label189 = New System.Windows.Forms.Label()
+        Me.Label190 = New System.Windows.Forms.Label()
+        Me.TextBox36 = New System.Windows.Forms.TextBox()
+        Me.CheckBox12 = New System.Windows.Forms.CheckBox()
+        Me.TextBox42 = New System.Windows.Forms.TextBox()
+        Me.Label191 = New System.Windows.Forms.Label()
+        Me.Label192 = New System.Windows.Forms.Label()
+        Me.TextBox43 = New System.Windows.Forms.TextBox()
+        Me.Label193 = New System.Windows.Forms.Label()
+        Me.TextBox44 = New System.Windows.Forms.TextBox()
+        Me.Label194 = New System.Windows.Forms.Label()
+        Me.TextBox45 = New System.Windows.Forms.TextBox()
+        Me.Label195 = New System.Windows.Forms.Label()
+        Me.TextBox46 = New System.Windows.Forms.TextBox()
+        Me.Label196 = New System.Windows.Forms.Label()
+        Me.TextBox47 = New System.Windows.Forms.TextBox()
+        Me.Label197 = New System.Windows.Forms.Label()
+        Me.TextBox48 = New System.Windows.Forms.TextBox()
+        Me.Label198 = New System.Windows.Forms.Label()
+        Me.TextBox49 = New System.Windows.Forms.TextBox()
+        Me.Label199 = New System.Windows.Forms.Label()
+        Me.TextBox50 = New System.Windows.Forms.TextBox()
+        Me.Label201 = New System.Windows.Forms.Label()
+        Me.TextBox52 = New System.Windows.Forms.TextBox()
+        Me.chkShowPhone1 = New System.Windows.Forms.CheckBox()
+        Me.Label200 = New System.Windows.Forms.Label()
+        Me.txtMinReferrals = New System.Windows.Forms.TextBox()
+        Me.TabPage26 = New System.Windows.Forms.TabPage()
+        Me.txtFrontDeskMessage = New System.Windows.Forms.TextBox()
+        Me.Label202 = New System.Windows.Forms.Label()
+        Me.txtFrontDeskMemberMessage = New System.Windows.Forms.TextBox()
+        Me.Label203 = New System.Windows.Forms.Label()
+        Me.SqlSelectCommand4 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlInsertCommand4 = New System.Data.SqlClient.SqlCommand()
+        Me.SqlUpdateCommand4 = New System.Data.SqlClient.SqlCommand()
+        Me.CheckBox13 = New System.Windows.Forms.CheckBox()
+        Me.txtDefaultIRReportDays = New System.Windows.Forms.TextBox()
+        Me.Label185 = New System.Windows.Forms.Label()
+        Me.DsWebSettings1 = New Belbenix.dsWebSettings()
+        Me.chkHyperlinkMainContactEmail = New System.Windows.Forms.CheckBox()
+        Me.chkMailTo = New System.Windows.Forms.CheckBox()
+        Me.Label204 = New System.Windows.Forms.Label()
+        Me.txtEmailImageName = New System.Windows.Forms.TextBox()
+        Me.chkIncludeDescrInSearch = New System.Windows.Forms.CheckBox()
+        Me.CheckBox14 = New System.Windows.Forms.CheckBox()
+        Me.chkIncludeBusDescrIncategorySearch = New System.Windows.Forms.CheckBox()
+        Me.chkCouponShowCategory = New System.Windows.Forms.CheckBox()
+        Me.TabPage27 = New System.Windows.Forms.TabPage()
+        Me.DsWebMenuStyle = New Belbenix.dsWebMenuStyle()
+        Me.WebMenuStyleBindingSource = New System.Windows.Forms.BindingSource()
+        Me.TabControl6 = New System.Windows.Forms.TabControl()
+        Me.TabPage28 = New System.Windows.Forms.TabPage()
+        Me.BorderWidthTextBox = New System.Windows.Forms.TextBox()
+        Me.HeightTextBox = New System.Windows.Forms.TextBox()
+        Me.IDTextBox = New System.Windows.Forms.TextBox()
+        Me.WidthTextBox = New System.Windows.Forms.TextBox()
+        Me.DissapearAfterTextBox = New System.Windows.Forms.TextBox()
+        Me.BottomSeperatorImageURLTextBox = New System.Windows.Forms.TextBox()
+        Me.TopSeperatorImageURLTextBox = New System.Windows.Forms.TextBox()
+        Me.txtWMBorderColor = New System.Windows.Forms.TextBox()
+        Me.FontBoldCheckBox = New System.Windows.Forms.CheckBox()
+        Me.PopOutImageURLTextBox = New System.Windows.Forms.TextBox()
+        Me.EnableDefaultPopOutImageCheckBox = New System.Windows.Forms.CheckBox()
+        Me.txtWMBackColor = New System.Windows.Forms.TextBox()
+        Me.SqlSelectCommand5.Connection = Me.SqlConnection1
+        Me.SqlInsertCommand5.Connection = Me.SqlConnection1
+        Me.SqlUpdateCommand5.Connection = Me.SqlConnection1
+        Me.SqlDeleteCommand5.Connection = Me.SqlConnection1
+        Me.daWebMenuStyle.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
+        Me.SqlDeleteCommand4.Connection = Me.SqlConnection1
+        Me.SqlCommand1.Connection = Me.SqlConnection1
+        Me.SqlConnection1.ConnectionString = BelreNo.WC_ApplicationManager.ApplicationInstance.ConnectionString
+        Me.daGeneralStyle.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
+        Me.SqlSelectCommand2.Connection = Me.SqlConnection1
+        Me.SqlInsertCommand2.Connection = Me.SqlConnection1
+        Me.SqlUpdateCommand2.Connection = Me.SqlConnection1
+        Me.SqlDeleteCommand2.Connection = Me.SqlConnection1
+        Me.daEventListStyle.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
+        Me.daEventCalendarStyle.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
+        Me.SqlSelectCommand3.Connection = Me.SqlConnection1
+        Me.SqlInsertCommand3.Connection = Me.SqlConnection1
+        Me.SqlUpdateCommand3.Connection = Me.SqlConnection1
+        Me.SqlDeleteCommand3.Connection = Me.SqlConnection1
+        Me.SqlSelectCommand1.Connection = Me.SqlConnection1
+        Me.SqlInsertCommand1.Connection = Me.SqlConnection1
+        Me.SqlUpdateCommand1.Connection = Me.SqlConnection1
+        Me.SqlDeleteCommand1.Connection = Me.SqlConnection1
+        Me.daWebSettings.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
+        Me.SqlSelectCommand4.Connection = Me.SqlConnection1
+        Me.SqlInsertCommand4.Connection = Me.SqlConnection1
+        Me.SqlUpdateCommand4.Connection = Me.SqlConnection1
+        '
+        ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
+        '
+        Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
+        pnlLayout.Dock = System.Windows.Forms.DockStyle.Fill
+        pnlLayout.AutoScroll = True
+        pnlLayout.Name = "pnlLayout"
+        Me.ComboBox66.Name = "ComboBox66"
+        pnlLayout.Controls.Add(Me.ComboBox66)
+        Me.ComboBox67.Name = "ComboBox67"
+        pnlLayout.Controls.Add(Me.ComboBox67)
+        Me.ComboBox68.Name = "ComboBox68"
+        pnlLayout.Controls.Add(Me.ComboBox68)
+        Me.ddECSTodayFontFamily.Name = "ddECSTodayFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSTodayFontFamily)
+        Me.TextBox22.Name = "TextBox22"
+        pnlLayout.Controls.Add(Me.TextBox22)
+        Me.TextBox23.Name = "TextBox23"
+        pnlLayout.Controls.Add(Me.TextBox23)
+        Me.Label95.Name = "Label95"
+        pnlLayout.Controls.Add(Me.Label95)
+        Me.Label96.Name = "Label96"
+        pnlLayout.Controls.Add(Me.Label96)
+        Me.Label97.Name = "Label97"
+        pnlLayout.Controls.Add(Me.Label97)
+        Me.Label98.Name = "Label98"
+        pnlLayout.Controls.Add(Me.Label98)
+        Me.Label99.Name = "Label99"
+        pnlLayout.Controls.Add(Me.Label99)
+        Me.Label100.Name = "Label100"
+        pnlLayout.Controls.Add(Me.Label100)
+        Me.Label101.Name = "Label101"
+        pnlLayout.Controls.Add(Me.Label101)
+        Me.Label102.Name = "Label102"
+        pnlLayout.Controls.Add(Me.Label102)
+        Me.Label103.Name = "Label103"
+        pnlLayout.Controls.Add(Me.Label103)
+        Me.Label104.Name = "Label104"
+        pnlLayout.Controls.Add(Me.Label104)
+        Me.Label105.Name = "Label105"
+        pnlLayout.Controls.Add(Me.Label105)
+        Me.Label106.Name = "Label106"
+        pnlLayout.Controls.Add(Me.Label106)
+        Me.Label107.Name = "Label107"
+        pnlLayout.Controls.Add(Me.Label107)
+        Me.TextBox24.Name = "TextBox24"
+        pnlLayout.Controls.Add(Me.TextBox24)
+        Me.ComboBox70.Name = "ComboBox70"
+        pnlLayout.Controls.Add(Me.ComboBox70)
+        Me.ComboBox71.Name = "ComboBox71"
+        pnlLayout.Controls.Add(Me.ComboBox71)
+        Me.ComboBox72.Name = "ComboBox72"
+        pnlLayout.Controls.Add(Me.ComboBox72)
+        Me.ComboBox73.Name = "ComboBox73"
+        pnlLayout.Controls.Add(Me.ComboBox73)
+        Me.ComboBox74.Name = "ComboBox74"
+        pnlLayout.Controls.Add(Me.ComboBox74)
+        Me.ComboBox75.Name = "ComboBox75"
+        pnlLayout.Controls.Add(Me.ComboBox75)
+        Me.ComboBox76.Name = "ComboBox76"
+        pnlLayout.Controls.Add(Me.ComboBox76)
+        Me.ComboBox77.Name = "ComboBox77"
+        pnlLayout.Controls.Add(Me.ComboBox77)
+        Me.ComboBox78.Name = "ComboBox78"
+        pnlLayout.Controls.Add(Me.ComboBox78)
+        Me.TextBox25.Name = "TextBox25"
+        pnlLayout.Controls.Add(Me.TextBox25)
+        Me.TextBox26.Name = "TextBox26"
+        pnlLayout.Controls.Add(Me.TextBox26)
+        Me.Label108.Name = "Label108"
+        pnlLayout.Controls.Add(Me.Label108)
+        Me.Label109.Name = "Label109"
+        pnlLayout.Controls.Add(Me.Label109)
+        Me.Label110.Name = "Label110"
+        pnlLayout.Controls.Add(Me.Label110)
+        Me.Label111.Name = "Label111"
+        pnlLayout.Controls.Add(Me.Label111)
+        Me.Label112.Name = "Label112"
+        pnlLayout.Controls.Add(Me.Label112)
+        Me.Label113.Name = "Label113"
+        pnlLayout.Controls.Add(Me.Label113)
+        Me.Label114.Name = "Label114"
+        pnlLayout.Controls.Add(Me.Label114)
+        Me.Label115.Name = "Label115"
+        pnlLayout.Controls.Add(Me.Label115)
+        Me.Label116.Name = "Label116"
+        pnlLayout.Controls.Add(Me.Label116)
+        Me.Label117.Name = "Label117"
+        pnlLayout.Controls.Add(Me.Label117)
+        Me.Label118.Name = "Label118"
+        pnlLayout.Controls.Add(Me.Label118)
+        Me.Label119.Name = "Label119"
+        pnlLayout.Controls.Add(Me.Label119)
+        Me.Label122.Name = "Label122"
+        pnlLayout.Controls.Add(Me.Label122)
+        Me.TextBox27.Name = "TextBox27"
+        pnlLayout.Controls.Add(Me.TextBox27)
+        Me.ComboBox80.Name = "ComboBox80"
+        pnlLayout.Controls.Add(Me.ComboBox80)
+        Me.ComboBox81.Name = "ComboBox81"
+        pnlLayout.Controls.Add(Me.ComboBox81)
+        Me.ComboBox82.Name = "ComboBox82"
+        pnlLayout.Controls.Add(Me.ComboBox82)
+        Me.ComboBox83.Name = "ComboBox83"
+        pnlLayout.Controls.Add(Me.ComboBox83)
+        Me.ComboBox84.Name = "ComboBox84"
+        pnlLayout.Controls.Add(Me.ComboBox84)
+        Me.ComboBox85.Name = "ComboBox85"
+        pnlLayout.Controls.Add(Me.ComboBox85)
+        Me.ComboBox86.Name = "ComboBox86"
+        pnlLayout.Controls.Add(Me.ComboBox86)
+        Me.ComboBox87.Name = "ComboBox87"
+        pnlLayout.Controls.Add(Me.ComboBox87)
+        Me.ComboBox88.Name = "ComboBox88"
+        pnlLayout.Controls.Add(Me.ComboBox88)
+        Me.TextBox28.Name = "TextBox28"
+        pnlLayout.Controls.Add(Me.TextBox28)
+        Me.TextBox29.Name = "TextBox29"
+        pnlLayout.Controls.Add(Me.TextBox29)
+        Me.Label123.Name = "Label123"
+        pnlLayout.Controls.Add(Me.Label123)
+        Me.Label124.Name = "Label124"
+        pnlLayout.Controls.Add(Me.Label124)
+        Me.Label125.Name = "Label125"
+        pnlLayout.Controls.Add(Me.Label125)
+        Me.Label126.Name = "Label126"
+        pnlLayout.Controls.Add(Me.Label126)
+        Me.Label127.Name = "Label127"
+        pnlLayout.Controls.Add(Me.Label127)
+        Me.Label128.Name = "Label128"
+        pnlLayout.Controls.Add(Me.Label128)
+        Me.Label129.Name = "Label129"
+        pnlLayout.Controls.Add(Me.Label129)
+        Me.Label130.Name = "Label130"
+        pnlLayout.Controls.Add(Me.Label130)
+        Me.Label131.Name = "Label131"
+        pnlLayout.Controls.Add(Me.Label131)
+        Me.Label132.Name = "Label132"
+        pnlLayout.Controls.Add(Me.Label132)
+        Me.Label133.Name = "Label133"
+        pnlLayout.Controls.Add(Me.Label133)
+        Me.Label134.Name = "Label134"
+        pnlLayout.Controls.Add(Me.Label134)
+        Me.Label135.Name = "Label135"
+        pnlLayout.Controls.Add(Me.Label135)
+        Me.TextBox30.Name = "TextBox30"
+        pnlLayout.Controls.Add(Me.TextBox30)
+        Me.ComboBox90.Name = "ComboBox90"
+        pnlLayout.Controls.Add(Me.ComboBox90)
+        Me.ComboBox91.Name = "ComboBox91"
+        pnlLayout.Controls.Add(Me.ComboBox91)
+        Me.ComboBox92.Name = "ComboBox92"
+        pnlLayout.Controls.Add(Me.ComboBox92)
+        Me.ComboBox93.Name = "ComboBox93"
+        pnlLayout.Controls.Add(Me.ComboBox93)
+        Me.ComboBox94.Name = "ComboBox94"
+        pnlLayout.Controls.Add(Me.ComboBox94)
+        Me.ComboBox95.Name = "ComboBox95"
+        pnlLayout.Controls.Add(Me.ComboBox95)
+        Me.ComboBox96.Name = "ComboBox96"
+        pnlLayout.Controls.Add(Me.ComboBox96)
+        Me.ComboBox97.Name = "ComboBox97"
+        pnlLayout.Controls.Add(Me.ComboBox97)
+        Me.ComboBox98.Name = "ComboBox98"
+        pnlLayout.Controls.Add(Me.ComboBox98)
+        Me.TextBox31.Name = "TextBox31"
+        pnlLayout.Controls.Add(Me.TextBox31)
+        Me.TextBox32.Name = "TextBox32"
+        pnlLayout.Controls.Add(Me.TextBox32)
+        Me.Label136.Name = "Label136"
+        pnlLayout.Controls.Add(Me.Label136)
+        Me.Label137.Name = "Label137"
+        pnlLayout.Controls.Add(Me.Label137)
+        Me.Label55.Name = "Label55"
+        pnlLayout.Controls.Add(Me.Label55)
+        Me.TextBox10.Name = "TextBox10"
+        pnlLayout.Controls.Add(Me.TextBox10)
+        Me.ComboBox30.Name = "ComboBox30"
+        pnlLayout.Controls.Add(Me.ComboBox30)
+        Me.ComboBox31.Name = "ComboBox31"
+        pnlLayout.Controls.Add(Me.ComboBox31)
+        Me.ComboBox32.Name = "ComboBox32"
+        pnlLayout.Controls.Add(Me.ComboBox32)
+        Me.ComboBox33.Name = "ComboBox33"
+        pnlLayout.Controls.Add(Me.ComboBox33)
+        Me.ComboBox34.Name = "ComboBox34"
+        pnlLayout.Controls.Add(Me.ComboBox34)
+        Me.ComboBox35.Name = "ComboBox35"
+        pnlLayout.Controls.Add(Me.ComboBox35)
+        Me.ComboBox36.Name = "ComboBox36"
+        pnlLayout.Controls.Add(Me.ComboBox36)
+        Me.ComboBox37.Name = "ComboBox37"
+        pnlLayout.Controls.Add(Me.ComboBox37)
+        Me.ComboBox38.Name = "ComboBox38"
+        pnlLayout.Controls.Add(Me.ComboBox38)
+        Me.TextBox11.Name = "TextBox11"
+        pnlLayout.Controls.Add(Me.TextBox11)
+        Me.TextBox12.Name = "TextBox12"
+        pnlLayout.Controls.Add(Me.TextBox12)
+        Me.Label56.Name = "Label56"
+        pnlLayout.Controls.Add(Me.Label56)
+        Me.Label57.Name = "Label57"
+        pnlLayout.Controls.Add(Me.Label57)
+        Me.Label58.Name = "Label58"
+        pnlLayout.Controls.Add(Me.Label58)
+        Me.Label59.Name = "Label59"
+        pnlLayout.Controls.Add(Me.Label59)
+        Me.Label60.Name = "Label60"
+        pnlLayout.Controls.Add(Me.Label60)
+        Me.Label61.Name = "Label61"
+        pnlLayout.Controls.Add(Me.Label61)
+        Me.Label62.Name = "Label62"
+        pnlLayout.Controls.Add(Me.Label62)
+        Me.Label63.Name = "Label63"
+        pnlLayout.Controls.Add(Me.Label63)
+        Me.Label64.Name = "Label64"
+        pnlLayout.Controls.Add(Me.Label64)
+        Me.Label65.Name = "Label65"
+        pnlLayout.Controls.Add(Me.Label65)
+        Me.Label66.Name = "Label66"
+        pnlLayout.Controls.Add(Me.Label66)
+        Me.Label67.Name = "Label67"
+        pnlLayout.Controls.Add(Me.Label67)
+        Me.Label68.Name = "Label68"
+        pnlLayout.Controls.Add(Me.Label68)
+        Me.TextBox13.Name = "TextBox13"
+        pnlLayout.Controls.Add(Me.TextBox13)
+        Me.ComboBox40.Name = "ComboBox40"
+        pnlLayout.Controls.Add(Me.ComboBox40)
+        Me.ComboBox41.Name = "ComboBox41"
+        pnlLayout.Controls.Add(Me.ComboBox41)
+        Me.ComboBox42.Name = "ComboBox42"
+        pnlLayout.Controls.Add(Me.ComboBox42)
+        Me.ComboBox43.Name = "ComboBox43"
+        pnlLayout.Controls.Add(Me.ComboBox43)
+        Me.ComboBox44.Name = "ComboBox44"
+        pnlLayout.Controls.Add(Me.ComboBox44)
+        Me.ComboBox45.Name = "ComboBox45"
+        pnlLayout.Controls.Add(Me.ComboBox45)
+        Me.ComboBox46.Name = "ComboBox46"
+        pnlLayout.Controls.Add(Me.ComboBox46)
+        Me.ComboBox47.Name = "ComboBox47"
+        pnlLayout.Controls.Add(Me.ComboBox47)
+        Me.ComboBox48.Name = "ComboBox48"
+        pnlLayout.Controls.Add(Me.ComboBox48)
+        Me.TextBox14.Name = "TextBox14"
+        pnlLayout.Controls.Add(Me.TextBox14)
+        Me.TextBox17.Name = "TextBox17"
+        pnlLayout.Controls.Add(Me.TextBox17)
+        Me.Label69.Name = "Label69"
+        pnlLayout.Controls.Add(Me.Label69)
+        Me.Label70.Name = "Label70"
+        pnlLayout.Controls.Add(Me.Label70)
+        Me.Label71.Name = "Label71"
+        pnlLayout.Controls.Add(Me.Label71)
+        Me.Label72.Name = "Label72"
+        pnlLayout.Controls.Add(Me.Label72)
+        Me.Label73.Name = "Label73"
+        pnlLayout.Controls.Add(Me.Label73)
+        Me.Label74.Name = "Label74"
+        pnlLayout.Controls.Add(Me.Label74)
+        Me.Label75.Name = "Label75"
+        pnlLayout.Controls.Add(Me.Label75)
+        Me.Label76.Name = "Label76"
+        pnlLayout.Controls.Add(Me.Label76)
+        Me.Label77.Name = "Label77"
+        pnlLayout.Controls.Add(Me.Label77)
+        Me.Label78.Name = "Label78"
+        pnlLayout.Controls.Add(Me.Label78)
+        Me.Label79.Name = "Label79"
+        pnlLayout.Controls.Add(Me.Label79)
+        Me.Label80.Name = "Label80"
+        pnlLayout.Controls.Add(Me.Label80)
+        Me.Label81.Name = "Label81"
+        pnlLayout.Controls.Add(Me.Label81)
+        Me.TextBox18.Name = "TextBox18"
+        pnlLayout.Controls.Add(Me.TextBox18)
+        Me.ComboBox50.Name = "ComboBox50"
+        pnlLayout.Controls.Add(Me.ComboBox50)
+        Me.ComboBox51.Name = "ComboBox51"
+        pnlLayout.Controls.Add(Me.ComboBox51)
+        Me.ComboBox52.Name = "ComboBox52"
+        pnlLayout.Controls.Add(Me.ComboBox52)
+        Me.ComboBox53.Name = "ComboBox53"
+        pnlLayout.Controls.Add(Me.ComboBox53)
+        Me.ComboBox54.Name = "ComboBox54"
+        pnlLayout.Controls.Add(Me.ComboBox54)
+        Me.ComboBox55.Name = "ComboBox55"
+        pnlLayout.Controls.Add(Me.ComboBox55)
+        Me.ComboBox56.Name = "ComboBox56"
+        pnlLayout.Controls.Add(Me.ComboBox56)
+        Me.ComboBox57.Name = "ComboBox57"
+        pnlLayout.Controls.Add(Me.ComboBox57)
+        Me.ComboBox58.Name = "ComboBox58"
+        pnlLayout.Controls.Add(Me.ComboBox58)
+        Me.TextBox19.Name = "TextBox19"
+        pnlLayout.Controls.Add(Me.TextBox19)
+        Me.TextBox20.Name = "TextBox20"
+        pnlLayout.Controls.Add(Me.TextBox20)
+        Me.Label82.Name = "Label82"
+        pnlLayout.Controls.Add(Me.Label82)
+        Me.Label83.Name = "Label83"
+        pnlLayout.Controls.Add(Me.Label83)
+        Me.Label84.Name = "Label84"
+        pnlLayout.Controls.Add(Me.Label84)
+        Me.Label85.Name = "Label85"
+        pnlLayout.Controls.Add(Me.Label85)
+        Me.Label86.Name = "Label86"
+        pnlLayout.Controls.Add(Me.Label86)
+        Me.Label87.Name = "Label87"
+        pnlLayout.Controls.Add(Me.Label87)
+        Me.Label88.Name = "Label88"
+        pnlLayout.Controls.Add(Me.Label88)
+        Me.Label89.Name = "Label89"
+        pnlLayout.Controls.Add(Me.Label89)
+        Me.Label90.Name = "Label90"
+        pnlLayout.Controls.Add(Me.Label90)
+        Me.Label91.Name = "Label91"
+        pnlLayout.Controls.Add(Me.Label91)
+        Me.Label92.Name = "Label92"
+        pnlLayout.Controls.Add(Me.Label92)
+        Me.Label93.Name = "Label93"
+        pnlLayout.Controls.Add(Me.Label93)
+        Me.Label94.Name = "Label94"
+        pnlLayout.Controls.Add(Me.Label94)
+        Me.TextBox21.Name = "TextBox21"
+        pnlLayout.Controls.Add(Me.TextBox21)
+        Me.ComboBox60.Name = "ComboBox60"
+        pnlLayout.Controls.Add(Me.ComboBox60)
+        Me.ComboBox61.Name = "ComboBox61"
+        pnlLayout.Controls.Add(Me.ComboBox61)
+        Me.ComboBox62.Name = "ComboBox62"
+        pnlLayout.Controls.Add(Me.ComboBox62)
+        Me.ComboBox63.Name = "ComboBox63"
+        pnlLayout.Controls.Add(Me.ComboBox63)
+        Me.ComboBox64.Name = "ComboBox64"
+        pnlLayout.Controls.Add(Me.ComboBox64)
+        Me.ComboBox65.Name = "ComboBox65"
+        pnlLayout.Controls.Add(Me.ComboBox65)
+        Me.Label164.Name = "Label164"
+        pnlLayout.Controls.Add(Me.Label164)
+        Me.ddMessageFont.Name = "ddMessageFont"
+        pnlLayout.Controls.Add(Me.ddMessageFont)
+        Me.Label165.Name = "Label165"
+        pnlLayout.Controls.Add(Me.Label165)
+        Me.Label166.Name = "Label166"
+        pnlLayout.Controls.Add(Me.Label166)
+        Me.txtEmailFooter.Name = "txtEmailFooter"
+        pnlLayout.Controls.Add(Me.txtEmailFooter)
+        Me.Label167.Name = "Label167"
+        pnlLayout.Controls.Add(Me.Label167)
+        Me.txtBorderWidth.Name = "txtBorderWidth"
+        pnlLayout.Controls.Add(Me.txtBorderWidth)
+        Me.Label168.Name = "Label168"
+        pnlLayout.Controls.Add(Me.Label168)
+        Me.txtGenericAdBanner.Name = "txtGenericAdBanner"
+        pnlLayout.Controls.Add(Me.txtGenericAdBanner)
+        Me.Label169.Name = "Label169"
+        pnlLayout.Controls.Add(Me.Label169)
+        Me.chkShowURL.Name = "chkShowURL"
+        pnlLayout.Controls.Add(Me.chkShowURL)
+        Me.chkShowAllReps.Name = "chkShowAllReps"
+        pnlLayout.Controls.Add(Me.chkShowAllReps)
+        Me.chkShowRepPersonalEmail.Name = "chkShowRepPersonalEmail"
+        pnlLayout.Controls.Add(Me.chkShowRepPersonalEmail)
+        Me.chkShowEmail.Name = "chkShowEmail"
+        pnlLayout.Controls.Add(Me.chkShowEmail)
+        Me.chkShowFax.Name = "chkShowFax"
+        pnlLayout.Controls.Add(Me.chkShowFax)
+        Me.chkShowMessage.Name = "chkShowMessage"
+        pnlLayout.Controls.Add(Me.chkShowMessage)
+        Me.chkShowMapLink.Name = "chkShowMapLink"
+        pnlLayout.Controls.Add(Me.chkShowMapLink)
+        Me.chkShowAllCategories.Name = "chkShowAllCategories"
+        pnlLayout.Controls.Add(Me.chkShowAllCategories)
+        Me.chkShowMainContact.Name = "chkShowMainContact"
+        pnlLayout.Controls.Add(Me.chkShowMainContact)
+        Me.chkRotateMembers.Name = "chkRotateMembers"
+        pnlLayout.Controls.Add(Me.chkRotateMembers)
+        Me.chkShowPhone2.Name = "chkShowPhone2"
+        pnlLayout.Controls.Add(Me.chkShowPhone2)
+        Me.chkShowMemberSince.Name = "chkShowMemberSince"
+        pnlLayout.Controls.Add(Me.chkShowMemberSince)
+        Me.Label170.Name = "Label170"
+        pnlLayout.Controls.Add(Me.Label170)
+        Me.txtAdminEmail.Name = "txtAdminEmail"
+        pnlLayout.Controls.Add(Me.txtAdminEmail)
+        Me.Label173.Name = "Label173"
+        pnlLayout.Controls.Add(Me.Label173)
+        Me.txtDaysToStoreLoginCookie.Name = "txtDaysToStoreLoginCookie"
+        pnlLayout.Controls.Add(Me.txtDaysToStoreLoginCookie)
+        Me.Label174.Name = "Label174"
+        pnlLayout.Controls.Add(Me.Label174)
+        Me.txtBadMemberLogoURL.Name = "txtBadMemberLogoURL"
+        pnlLayout.Controls.Add(Me.txtBadMemberLogoURL)
+        Me.Label175.Name = "Label175"
+        pnlLayout.Controls.Add(Me.Label175)
+        Me.txtGoodMemberLogoURL.Name = "txtGoodMemberLogoURL"
+        pnlLayout.Controls.Add(Me.txtGoodMemberLogoURL)
+        Me.Label176.Name = "Label176"
+        pnlLayout.Controls.Add(Me.Label176)
+        Me.txtPay.Name = "txtPay"
+        pnlLayout.Controls.Add(Me.txtPay)
+        Me.chkEnableWhosWho.Name = "chkEnableWhosWho"
+        pnlLayout.Controls.Add(Me.chkEnableWhosWho)
+        Me.CheckBox1.Name = "CheckBox1"
+        pnlLayout.Controls.Add(Me.CheckBox1)
+        Me.chkEnableNews.Name = "chkEnableNews"
+        pnlLayout.Controls.Add(Me.chkEnableNews)
+        Me.chkAllowProfileUpdate.Name = "chkAllowProfileUpdate"
+        pnlLayout.Controls.Add(Me.chkAllowProfileUpdate)
+        Me.chkAllowDuesPayOnline.Name = "chkAllowDuesPayOnline"
+        pnlLayout.Controls.Add(Me.chkAllowDuesPayOnline)
+        Me.chkAllowCouponUpdate.Name = "chkAllowCouponUpdate"
+        pnlLayout.Controls.Add(Me.chkAllowCouponUpdate)
+        Me.chkApprovalRequired.Name = "chkApprovalRequired"
+        pnlLayout.Controls.Add(Me.chkApprovalRequired)
+        Me.Label171.Name = "Label171"
+        pnlLayout.Controls.Add(Me.Label171)
+        Me.txtCouponAdminEmail.Name = "txtCouponAdminEmail"
+        pnlLayout.Controls.Add(Me.txtCouponAdminEmail)
+        Me.Label177.Name = "Label177"
+        pnlLayout.Controls.Add(Me.Label177)
+        Me.TextBox39.Name = "TextBox39"
+        pnlLayout.Controls.Add(Me.TextBox39)
+        Me.Label179.Name = "Label179"
+        pnlLayout.Controls.Add(Me.Label179)
+        Me.txtModuleName.Name = "txtModuleName"
+        pnlLayout.Controls.Add(Me.txtModuleName)
+        Me.chkAllowEventCategorySelect.Name = "chkAllowEventCategorySelect"
+        pnlLayout.Controls.Add(Me.chkAllowEventCategorySelect)
+        Me.Label172.Name = "Label172"
+        pnlLayout.Controls.Add(Me.Label172)
+        Me.TextBox37.Name = "TextBox37"
+        pnlLayout.Controls.Add(Me.TextBox37)
+        Me.CheckBox4.Name = "CheckBox4"
+        pnlLayout.Controls.Add(Me.CheckBox4)
+        Me.CheckBox5.Name = "CheckBox5"
+        pnlLayout.Controls.Add(Me.CheckBox5)
+        Me.CheckBox6.Name = "CheckBox6"
+        pnlLayout.Controls.Add(Me.CheckBox6)
+        Me.CheckBox7.Name = "CheckBox7"
+        pnlLayout.Controls.Add(Me.CheckBox7)
+        Me.CheckBox8.Name = "CheckBox8"
+        pnlLayout.Controls.Add(Me.CheckBox8)
+        Me.CheckBox9.Name = "CheckBox9"
+        pnlLayout.Controls.Add(Me.CheckBox9)
+        Me.Label178.Name = "Label178"
+        pnlLayout.Controls.Add(Me.Label178)
+        Me.txtEcommAdminEmail.Name = "txtEcommAdminEmail"
+        pnlLayout.Controls.Add(Me.txtEcommAdminEmail)
+        Me.chkAllowCanadainShipping.Name = "chkAllowCanadainShipping"
+        pnlLayout.Controls.Add(Me.chkAllowCanadainShipping)
+        Me.txtTPNClientCode.Name = "txtTPNClientCode"
+        pnlLayout.Controls.Add(Me.txtTPNClientCode)
+        Me.Label180.Name = "Label180"
+        pnlLayout.Controls.Add(Me.Label180)
+        Me.txtCCEmail.Name = "txtCCEmail"
+        pnlLayout.Controls.Add(Me.txtCCEmail)
+        Me.Label181.Name = "Label181"
+        pnlLayout.Controls.Add(Me.Label181)
+        Me.chkAllowMBShipping.Name = "chkAllowMBShipping"
+        pnlLayout.Controls.Add(Me.chkAllowMBShipping)
+        Me.chkAcceptVisa.Name = "chkAcceptVisa"
+        pnlLayout.Controls.Add(Me.chkAcceptVisa)
+        Me.chkAcceptMasterCard.Name = "chkAcceptMasterCard"
+        pnlLayout.Controls.Add(Me.chkAcceptMasterCard)
+        Me.chkAllowAmex.Name = "chkAllowAmex"
+        pnlLayout.Controls.Add(Me.chkAllowAmex)
+        Me.chkAllowJapCC.Name = "chkAllowJapCC"
+        pnlLayout.Controls.Add(Me.chkAllowJapCC)
+        Me.CheckBox2.Name = "CheckBox2"
+        pnlLayout.Controls.Add(Me.CheckBox2)
+        Me.CheckBox10.Name = "CheckBox10"
+        pnlLayout.Controls.Add(Me.CheckBox10)
+        Me.TextBox38.Name = "TextBox38"
+        pnlLayout.Controls.Add(Me.TextBox38)
+        Me.Label182.Name = "Label182"
+        pnlLayout.Controls.Add(Me.Label182)
+        Me.TextBox41.Name = "TextBox41"
+        pnlLayout.Controls.Add(Me.TextBox41)
+        Me.CheckBox11.Name = "CheckBox11"
+        pnlLayout.Controls.Add(Me.CheckBox11)
+        Me.Label184.Name = "Label184"
+        pnlLayout.Controls.Add(Me.Label184)
+        Me.FontItalicCheckBox.Name = "FontItalicCheckBox"
+        pnlLayout.Controls.Add(Me.FontItalicCheckBox)
+        Me.HorizontalOffSetTextBox.Name = "HorizontalOffSetTextBox"
+        pnlLayout.Controls.Add(Me.HorizontalOffSetTextBox)
+        Me.VerticalOffSetTextBox.Name = "VerticalOffSetTextBox"
+        pnlLayout.Controls.Add(Me.VerticalOffSetTextBox)
+        Me.txtWMForeColor.Name = "txtWMForeColor"
+        pnlLayout.Controls.Add(Me.txtWMForeColor)
+        Me.FontUnderlineCheckBox.Name = "FontUnderlineCheckBox"
+        pnlLayout.Controls.Add(Me.FontUnderlineCheckBox)
+        Me.FontSizeTextBox.Name = "FontSizeTextBox"
+        pnlLayout.Controls.Add(Me.FontSizeTextBox)
+        Me.txtWMMenuStyleBackColor.Name = "txtWMMenuStyleBackColor"
+        pnlLayout.Controls.Add(Me.txtWMMenuStyleBackColor)
+        Me.txtWMMenuStyleBorderColor.Name = "txtWMMenuStyleBorderColor"
+        pnlLayout.Controls.Add(Me.txtWMMenuStyleBorderColor)
+        Me.MenuStyleBorderWidthTextBox.Name = "MenuStyleBorderWidthTextBox"
+        pnlLayout.Controls.Add(Me.MenuStyleBorderWidthTextBox)
+        Me.MenuStyleFontBoldCheckBox.Name = "MenuStyleFontBoldCheckBox"
+        pnlLayout.Controls.Add(Me.MenuStyleFontBoldCheckBox)
+        Me.MenuStyleFontItalicCheckBox.Name = "MenuStyleFontItalicCheckBox"
+        pnlLayout.Controls.Add(Me.MenuStyleFontItalicCheckBox)
+        Me.MenuStyleFontUnderlineCheckBox.Name = "MenuStyleFontUnderlineCheckBox"
+        pnlLayout.Controls.Add(Me.MenuStyleFontUnderlineCheckBox)
+        Me.MenuStyleFontSizeTextBox.Name = "MenuStyleFontSizeTextBox"
+        pnlLayout.Controls.Add(Me.MenuStyleFontSizeTextBox)
+        Me.txtWBMenuStyleForeColor.Name = "txtWBMenuStyleForeColor"
+        pnlLayout.Controls.Add(Me.txtWBMenuStyleForeColor)
+        Me.MenuStyleHeightTextBox.Name = "MenuStyleHeightTextBox"
+        pnlLayout.Controls.Add(Me.MenuStyleHeightTextBox)
+        Me.MenuStyleWidthTextBox.Name = "MenuStyleWidthTextBox"
+        pnlLayout.Controls.Add(Me.MenuStyleWidthTextBox)
+        Me.txtWMHoverStyleBackColor.Name = "txtWMHoverStyleBackColor"
+        pnlLayout.Controls.Add(Me.txtWMHoverStyleBackColor)
+        Me.txtWMHoverStyleBorderColor.Name = "txtWMHoverStyleBorderColor"
+        pnlLayout.Controls.Add(Me.txtWMHoverStyleBorderColor)
+        Me.HoverStyleBorderWidthTextBox.Name = "HoverStyleBorderWidthTextBox"
+        pnlLayout.Controls.Add(Me.HoverStyleBorderWidthTextBox)
+        Me.HoverStyleFontBoldCheckBox.Name = "HoverStyleFontBoldCheckBox"
+        pnlLayout.Controls.Add(Me.HoverStyleFontBoldCheckBox)
+        Me.HoverStyleFontItalicCheckBox.Name = "HoverStyleFontItalicCheckBox"
+        pnlLayout.Controls.Add(Me.HoverStyleFontItalicCheckBox)
+        Me.HoverStyleFontUnderlineCheckBox.Name = "HoverStyleFontUnderlineCheckBox"
+        pnlLayout.Controls.Add(Me.HoverStyleFontUnderlineCheckBox)
+        Me.HoverStyleFontSizeTextBox.Name = "HoverStyleFontSizeTextBox"
+        pnlLayout.Controls.Add(Me.HoverStyleFontSizeTextBox)
+        Me.txtWMHoverStyleForeColor.Name = "txtWMHoverStyleForeColor"
+        pnlLayout.Controls.Add(Me.txtWMHoverStyleForeColor)
+        Me.HoverStyleHeightTextBox.Name = "HoverStyleHeightTextBox"
+        pnlLayout.Controls.Add(Me.HoverStyleHeightTextBox)
+        Me.HoverStyleWidthTextBox.Name = "HoverStyleWidthTextBox"
+        pnlLayout.Controls.Add(Me.HoverStyleWidthTextBox)
+        Me.ddFontNameTextBox.Name = "ddFontNameTextBox"
+        pnlLayout.Controls.Add(Me.ddFontNameTextBox)
+        Me.ddMenuStyleFontName.Name = "ddMenuStyleFontName"
+        pnlLayout.Controls.Add(Me.ddMenuStyleFontName)
+        Me.ddHoverStyleFontName.Name = "ddHoverStyleFontName"
+        pnlLayout.Controls.Add(Me.ddHoverStyleFontName)
+        Me.ddBorderStyle.Name = "ddBorderStyle"
+        pnlLayout.Controls.Add(Me.ddBorderStyle)
+        Me.ddMenuStyleBorderStyle.Name = "ddMenuStyleBorderStyle"
+        pnlLayout.Controls.Add(Me.ddMenuStyleBorderStyle)
+        Me.ddHoverStyleBorderStyle.Name = "ddHoverStyleBorderStyle"
+        pnlLayout.Controls.Add(Me.ddHoverStyleBorderStyle)
+        Me.chkAllowDiscover.Name = "chkAllowDiscover"
+        pnlLayout.Controls.Add(Me.chkAllowDiscover)
+        Me.chkAllowChangeQty.Name = "chkAllowChangeQty"
+        pnlLayout.Controls.Add(Me.chkAllowChangeQty)
+        Me.chkAllowMemberPricing.Name = "chkAllowMemberPricing"
+        pnlLayout.Controls.Add(Me.chkAllowMemberPricing)
+        Me.Label206.Name = "Label206"
+        pnlLayout.Controls.Add(Me.Label206)
+        Me.Label205.Name = "Label205"
+        pnlLayout.Controls.Add(Me.Label205)
+        Me.txtSalesTax.Name = "txtSalesTax"
+        pnlLayout.Controls.Add(Me.txtSalesTax)
+        Me.txtStartOrderNumber.Name = "txtStartOrderNumber"
+        pnlLayout.Controls.Add(Me.txtStartOrderNumber)
+        Me.chkOverrideCSS.Name = "chkOverrideCSS"
+        pnlLayout.Controls.Add(Me.chkOverrideCSS)
+        Me.lnkloadSampleCSS.Name = "lnkloadSampleCSS"
+        pnlLayout.Controls.Add(Me.lnkloadSampleCSS)
+        Me.chkeComAdvancedDetailPage.Name = "chkeComAdvancedDetailPage"
+        pnlLayout.Controls.Add(Me.chkeComAdvancedDetailPage)
+        Me.advancedDetailPageLabel.Name = "advancedDetailPageLabel"
+        pnlLayout.Controls.Add(Me.advancedDetailPageLabel)
+        Me.txtGlobalSHFormula.Name = "txtGlobalSHFormula"
+        pnlLayout.Controls.Add(Me.txtGlobalSHFormula)
+        Me.ddGlobalSHItemNum.Name = "ddGlobalSHItemNum"
+        pnlLayout.Controls.Add(Me.ddGlobalSHItemNum)
+        Me.lblGlobalSHItemNum.Name = "lblGlobalSHItemNum"
+        pnlLayout.Controls.Add(Me.lblGlobalSHItemNum)
+        Me.chkGlobalSH.Name = "chkGlobalSH"
+        pnlLayout.Controls.Add(Me.chkGlobalSH)
+        Me.Label208.Name = "Label208"
+        pnlLayout.Controls.Add(Me.Label208)
+        Me.Label207.Name = "Label207"
+        pnlLayout.Controls.Add(Me.Label207)
+        Me.chkDoNotDisplayTransactionHistory.Name = "chkDoNotDisplayTransactionHistory"
+        pnlLayout.Controls.Add(Me.chkDoNotDisplayTransactionHistory)
+        Me.Label1.Name = "Label1"
+        pnlLayout.Controls.Add(Me.Label1)
+        Me.Label5.Name = "Label5"
+        pnlLayout.Controls.Add(Me.Label5)
+        Me.txtWelcomeMessage.Name = "txtWelcomeMessage"
+        pnlLayout.Controls.Add(Me.txtWelcomeMessage)
+        Me.cmdSave.Name = "cmdSave"
+        pnlLayout.Controls.Add(Me.cmdSave)
+        Me.cmdCancel.Name = "cmdCancel"
+        pnlLayout.Controls.Add(Me.cmdCancel)
+        Me.cmdDone.Name = "cmdDone"
+        pnlLayout.Controls.Add(Me.cmdDone)
+        Me.TabControl1.Name = "TabControl1"
+        pnlLayout.Controls.Add(Me.TabControl1)
+        Me.TabControl3.Name = "TabControl3"
+        pnlLayout.Controls.Add(Me.TabControl3)
+        Me.ComboBox107.Name = "ComboBox107"
+        pnlLayout.Controls.Add(Me.ComboBox107)
+        Me.ComboBox108.Name = "ComboBox108"
+        pnlLayout.Controls.Add(Me.ComboBox108)
+        Me.ComboBox109.Name = "ComboBox109"
+        pnlLayout.Controls.Add(Me.ComboBox109)
+        Me.TextBox15.Name = "TextBox15"
+        pnlLayout.Controls.Add(Me.TextBox15)
+        Me.TextBox16.Name = "TextBox16"
+        pnlLayout.Controls.Add(Me.TextBox16)
+        Me.GroupBox7.Name = "GroupBox7"
+        pnlLayout.Controls.Add(Me.GroupBox7)
+        Me.Label120.Name = "Label120"
+        pnlLayout.Controls.Add(Me.Label120)
+        Me.txtCSS.Name = "txtCSS"
+        pnlLayout.Controls.Add(Me.txtCSS)
+        Me.Label121.Name = "Label121"
+        pnlLayout.Controls.Add(Me.Label121)
+        Me.GroupBox1.Name = "GroupBox1"
+        pnlLayout.Controls.Add(Me.GroupBox1)
+        Me.TabControl4.Name = "TabControl4"
+        pnlLayout.Controls.Add(Me.TabControl4)
+        Me.GroupBox2.Name = "GroupBox2"
+        pnlLayout.Controls.Add(Me.GroupBox2)
+        Me.Label25.Name = "Label25"
+        pnlLayout.Controls.Add(Me.Label25)
+        Me.Label26.Name = "Label26"
+        pnlLayout.Controls.Add(Me.Label26)
+        Me.Label27.Name = "Label27"
+        pnlLayout.Controls.Add(Me.Label27)
+        Me.Label28.Name = "Label28"
+        pnlLayout.Controls.Add(Me.Label28)
+        Me.Label29.Name = "Label29"
+        pnlLayout.Controls.Add(Me.Label29)
+        Me.Label30.Name = "Label30"
+        pnlLayout.Controls.Add(Me.Label30)
+        Me.Label31.Name = "Label31"
+        pnlLayout.Controls.Add(Me.Label31)
+        Me.Label32.Name = "Label32"
+        pnlLayout.Controls.Add(Me.Label32)
+        Me.Label33.Name = "Label33"
+        pnlLayout.Controls.Add(Me.Label33)
+        Me.Label34.Name = "Label34"
+        pnlLayout.Controls.Add(Me.Label34)
+        Me.Label35.Name = "Label35"
+        pnlLayout.Controls.Add(Me.Label35)
+        Me.Label36.Name = "Label36"
+        pnlLayout.Controls.Add(Me.Label36)
+        Me.Label37.Name = "Label37"
+        pnlLayout.Controls.Add(Me.Label37)
+        Me.GroupBox3.Name = "GroupBox3"
+        pnlLayout.Controls.Add(Me.GroupBox3)
+        Me.Label51.Name = "Label51"
+        pnlLayout.Controls.Add(Me.Label51)
+        Me.GroupBox4.Name = "GroupBox4"
+        pnlLayout.Controls.Add(Me.GroupBox4)
+        Me.GroupBox5.Name = "GroupBox5"
+        pnlLayout.Controls.Add(Me.GroupBox5)
+        Me.GroupBox6.Name = "GroupBox6"
+        pnlLayout.Controls.Add(Me.GroupBox6)
+        Me.GroupBox8.Name = "GroupBox8"
+        pnlLayout.Controls.Add(Me.GroupBox8)
+        Me.GroupBox9.Name = "GroupBox9"
+        pnlLayout.Controls.Add(Me.GroupBox9)
+        Me.GroupBox10.Name = "GroupBox10"
+        pnlLayout.Controls.Add(Me.GroupBox10)
+        Me.GroupBox11.Name = "GroupBox11"
+        pnlLayout.Controls.Add(Me.GroupBox11)
+        Me.txtGSHeaderBorderColor.Name = "txtGSHeaderBorderColor"
+        pnlLayout.Controls.Add(Me.txtGSHeaderBorderColor)
+        Me.ddGSHeaderBorderStyle.Name = "ddGSHeaderBorderStyle"
+        pnlLayout.Controls.Add(Me.ddGSHeaderBorderStyle)
+        Me.ddGSHeaderTextFormation.Name = "ddGSHeaderTextFormation"
+        pnlLayout.Controls.Add(Me.ddGSHeaderTextFormation)
+        Me.ddGSHeaderTextAlign.Name = "ddGSHeaderTextAlign"
+        pnlLayout.Controls.Add(Me.ddGSHeaderTextAlign)
+        Me.ddGSHeaderBorderWidth.Name = "ddGSHeaderBorderWidth"
+        pnlLayout.Controls.Add(Me.ddGSHeaderBorderWidth)
+        Me.ddGSHeaderTextDecoration.Name = "ddGSHeaderTextDecoration"
+        pnlLayout.Controls.Add(Me.ddGSHeaderTextDecoration)
+        Me.ddGSHeaderFontWeight.Name = "ddGSHeaderFontWeight"
+        pnlLayout.Controls.Add(Me.ddGSHeaderFontWeight)
+        Me.ddGSHeaderFontVariant.Name = "ddGSHeaderFontVariant"
+        pnlLayout.Controls.Add(Me.ddGSHeaderFontVariant)
+        Me.ddGSHeaderFontSize.Name = "ddGSHeaderFontSize"
+        pnlLayout.Controls.Add(Me.ddGSHeaderFontSize)
+        Me.ddGSHeaderFontStyle.Name = "ddGSHeaderFontStyle"
+        pnlLayout.Controls.Add(Me.ddGSHeaderFontStyle)
+        Me.ddGSHeaderFontFamily.Name = "ddGSHeaderFontFamily"
+        pnlLayout.Controls.Add(Me.ddGSHeaderFontFamily)
+        Me.txtGSHeaderForeColor.Name = "txtGSHeaderForeColor"
+        pnlLayout.Controls.Add(Me.txtGSHeaderForeColor)
+        Me.txtGSHeaderBackColor.Name = "txtGSHeaderBackColor"
+        pnlLayout.Controls.Add(Me.txtGSHeaderBackColor)
+        Me.TextBox1.Name = "TextBox1"
+        pnlLayout.Controls.Add(Me.TextBox1)
+        Me.ComboBox1.Name = "ComboBox1"
+        pnlLayout.Controls.Add(Me.ComboBox1)
+        Me.ComboBox2.Name = "ComboBox2"
+        pnlLayout.Controls.Add(Me.ComboBox2)
+        Me.ComboBox3.Name = "ComboBox3"
+        pnlLayout.Controls.Add(Me.ComboBox3)
+        Me.ComboBox4.Name = "ComboBox4"
+        pnlLayout.Controls.Add(Me.ComboBox4)
+        Me.ComboBox5.Name = "ComboBox5"
+        pnlLayout.Controls.Add(Me.ComboBox5)
+        Me.ComboBox6.Name = "ComboBox6"
+        pnlLayout.Controls.Add(Me.ComboBox6)
+        Me.ComboBox7.Name = "ComboBox7"
+        pnlLayout.Controls.Add(Me.ComboBox7)
+        Me.ComboBox8.Name = "ComboBox8"
+        pnlLayout.Controls.Add(Me.ComboBox8)
+        Me.ComboBox9.Name = "ComboBox9"
+        pnlLayout.Controls.Add(Me.ComboBox9)
+        Me.TextBox2.Name = "TextBox2"
+        pnlLayout.Controls.Add(Me.TextBox2)
+        Me.TextBox3.Name = "TextBox3"
+        pnlLayout.Controls.Add(Me.TextBox3)
+        Me.Label2.Name = "Label2"
+        pnlLayout.Controls.Add(Me.Label2)
+        Me.Label3.Name = "Label3"
+        pnlLayout.Controls.Add(Me.Label3)
+        Me.Label4.Name = "Label4"
+        pnlLayout.Controls.Add(Me.Label4)
+        Me.Label6.Name = "Label6"
+        pnlLayout.Controls.Add(Me.Label6)
+        Me.Label7.Name = "Label7"
+        pnlLayout.Controls.Add(Me.Label7)
+        Me.Label8.Name = "Label8"
+        pnlLayout.Controls.Add(Me.Label8)
+        Me.Label9.Name = "Label9"
+        pnlLayout.Controls.Add(Me.Label9)
+        Me.Label10.Name = "Label10"
+        pnlLayout.Controls.Add(Me.Label10)
+        Me.Label11.Name = "Label11"
+        pnlLayout.Controls.Add(Me.Label11)
+        Me.Label12.Name = "Label12"
+        pnlLayout.Controls.Add(Me.Label12)
+        Me.Label13.Name = "Label13"
+        pnlLayout.Controls.Add(Me.Label13)
+        Me.Label14.Name = "Label14"
+        pnlLayout.Controls.Add(Me.Label14)
+        Me.Label15.Name = "Label15"
+        pnlLayout.Controls.Add(Me.Label15)
+        Me.ddGSBodyFontFamily.Name = "ddGSBodyFontFamily"
+        pnlLayout.Controls.Add(Me.ddGSBodyFontFamily)
+        Me.TabControl2.Name = "TabControl2"
+        pnlLayout.Controls.Add(Me.TabControl2)
+        Me.TextBox4.Name = "TextBox4"
+        pnlLayout.Controls.Add(Me.TextBox4)
+        Me.ComboBox10.Name = "ComboBox10"
+        pnlLayout.Controls.Add(Me.ComboBox10)
+        Me.ComboBox11.Name = "ComboBox11"
+        pnlLayout.Controls.Add(Me.ComboBox11)
+        Me.ComboBox12.Name = "ComboBox12"
+        pnlLayout.Controls.Add(Me.ComboBox12)
+        Me.ComboBox13.Name = "ComboBox13"
+        pnlLayout.Controls.Add(Me.ComboBox13)
+        Me.ComboBox14.Name = "ComboBox14"
+        pnlLayout.Controls.Add(Me.ComboBox14)
+        Me.ComboBox15.Name = "ComboBox15"
+        pnlLayout.Controls.Add(Me.ComboBox15)
+        Me.ComboBox16.Name = "ComboBox16"
+        pnlLayout.Controls.Add(Me.ComboBox16)
+        Me.ComboBox17.Name = "ComboBox17"
+        pnlLayout.Controls.Add(Me.ComboBox17)
+        Me.ComboBox18.Name = "ComboBox18"
+        pnlLayout.Controls.Add(Me.ComboBox18)
+        Me.TextBox5.Name = "TextBox5"
+        pnlLayout.Controls.Add(Me.TextBox5)
+        Me.TextBox6.Name = "TextBox6"
+        pnlLayout.Controls.Add(Me.TextBox6)
+        Me.Label16.Name = "Label16"
+        pnlLayout.Controls.Add(Me.Label16)
+        Me.Label17.Name = "Label17"
+        pnlLayout.Controls.Add(Me.Label17)
+        Me.Label18.Name = "Label18"
+        pnlLayout.Controls.Add(Me.Label18)
+        Me.Label19.Name = "Label19"
+        pnlLayout.Controls.Add(Me.Label19)
+        Me.Label20.Name = "Label20"
+        pnlLayout.Controls.Add(Me.Label20)
+        Me.Label21.Name = "Label21"
+        pnlLayout.Controls.Add(Me.Label21)
+        Me.Label22.Name = "Label22"
+        pnlLayout.Controls.Add(Me.Label22)
+        Me.Label23.Name = "Label23"
+        pnlLayout.Controls.Add(Me.Label23)
+        Me.Label24.Name = "Label24"
+        pnlLayout.Controls.Add(Me.Label24)
+        Me.Label38.Name = "Label38"
+        pnlLayout.Controls.Add(Me.Label38)
+        Me.Label39.Name = "Label39"
+        pnlLayout.Controls.Add(Me.Label39)
+        Me.Label40.Name = "Label40"
+        pnlLayout.Controls.Add(Me.Label40)
+        Me.Label41.Name = "Label41"
+        pnlLayout.Controls.Add(Me.Label41)
+        Me.TextBox7.Name = "TextBox7"
+        pnlLayout.Controls.Add(Me.TextBox7)
+        Me.ComboBox20.Name = "ComboBox20"
+        pnlLayout.Controls.Add(Me.ComboBox20)
+        Me.ComboBox21.Name = "ComboBox21"
+        pnlLayout.Controls.Add(Me.ComboBox21)
+        Me.ComboBox22.Name = "ComboBox22"
+        pnlLayout.Controls.Add(Me.ComboBox22)
+        Me.ComboBox23.Name = "ComboBox23"
+        pnlLayout.Controls.Add(Me.ComboBox23)
+        Me.ComboBox24.Name = "ComboBox24"
+        pnlLayout.Controls.Add(Me.ComboBox24)
+        Me.ComboBox25.Name = "ComboBox25"
+        pnlLayout.Controls.Add(Me.ComboBox25)
+        Me.ComboBox26.Name = "ComboBox26"
+        pnlLayout.Controls.Add(Me.ComboBox26)
+        Me.ComboBox27.Name = "ComboBox27"
+        pnlLayout.Controls.Add(Me.ComboBox27)
+        Me.ComboBox28.Name = "ComboBox28"
+        pnlLayout.Controls.Add(Me.ComboBox28)
+        Me.TextBox8.Name = "TextBox8"
+        pnlLayout.Controls.Add(Me.TextBox8)
+        Me.TextBox9.Name = "TextBox9"
+        pnlLayout.Controls.Add(Me.TextBox9)
+        Me.Label42.Name = "Label42"
+        pnlLayout.Controls.Add(Me.Label42)
+        Me.Label43.Name = "Label43"
+        pnlLayout.Controls.Add(Me.Label43)
+        Me.Label44.Name = "Label44"
+        pnlLayout.Controls.Add(Me.Label44)
+        Me.Label45.Name = "Label45"
+        pnlLayout.Controls.Add(Me.Label45)
+        Me.Label46.Name = "Label46"
+        pnlLayout.Controls.Add(Me.Label46)
+        Me.Label47.Name = "Label47"
+        pnlLayout.Controls.Add(Me.Label47)
+        Me.Label48.Name = "Label48"
+        pnlLayout.Controls.Add(Me.Label48)
+        Me.Label49.Name = "Label49"
+        pnlLayout.Controls.Add(Me.Label49)
+        Me.Label50.Name = "Label50"
+        pnlLayout.Controls.Add(Me.Label50)
+        Me.Label52.Name = "Label52"
+        pnlLayout.Controls.Add(Me.Label52)
+        Me.Label53.Name = "Label53"
+        pnlLayout.Controls.Add(Me.Label53)
+        Me.Label54.Name = "Label54"
+        pnlLayout.Controls.Add(Me.Label54)
+        Me.Label138.Name = "Label138"
+        pnlLayout.Controls.Add(Me.Label138)
+        Me.Label139.Name = "Label139"
+        pnlLayout.Controls.Add(Me.Label139)
+        Me.Label140.Name = "Label140"
+        pnlLayout.Controls.Add(Me.Label140)
+        Me.Label141.Name = "Label141"
+        pnlLayout.Controls.Add(Me.Label141)
+        Me.Label142.Name = "Label142"
+        pnlLayout.Controls.Add(Me.Label142)
+        Me.Label143.Name = "Label143"
+        pnlLayout.Controls.Add(Me.Label143)
+        Me.Label144.Name = "Label144"
+        pnlLayout.Controls.Add(Me.Label144)
+        Me.Label145.Name = "Label145"
+        pnlLayout.Controls.Add(Me.Label145)
+        Me.Label146.Name = "Label146"
+        pnlLayout.Controls.Add(Me.Label146)
+        Me.Label147.Name = "Label147"
+        pnlLayout.Controls.Add(Me.Label147)
+        Me.Label148.Name = "Label148"
+        pnlLayout.Controls.Add(Me.Label148)
+        Me.ddECSTitleFontFamily.Name = "ddECSTitleFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSTitleFontFamily)
+        Me.ddECSDayHeaderFontFamily.Name = "ddECSDayHeaderFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSDayHeaderFontFamily)
+        Me.ddECSDayFontFamily.Name = "ddECSDayFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSDayFontFamily)
+        Me.ddECSWeekendDayFontFamily.Name = "ddECSWeekendDayFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSWeekendDayFontFamily)
+        Me.ddECSOtherMonthDayFontFamily.Name = "ddECSOtherMonthDayFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSOtherMonthDayFontFamily)
+        Me.ddECSSelectedDayFontFamily.Name = "ddECSSelectedDayFontFamily"
+        pnlLayout.Controls.Add(Me.ddECSSelectedDayFontFamily)
+        Me.ddELSHeaderFontFamily.Name = "ddELSHeaderFontFamily"
+        pnlLayout.Controls.Add(Me.ddELSHeaderFontFamily)
+        Me.ddELSBodyFontFamily.Name = "ddELSBodyFontFamily"
+        pnlLayout.Controls.Add(Me.ddELSBodyFontFamily)
+        Me.GroupBox12.Name = "GroupBox12"
+        pnlLayout.Controls.Add(Me.GroupBox12)
+        Me.TextBox33.Name = "TextBox33"
+        pnlLayout.Controls.Add(Me.TextBox33)
+        Me.TextBox34.Name = "TextBox34"
+        pnlLayout.Controls.Add(Me.TextBox34)
+        Me.TextBox35.Name = "TextBox35"
+        pnlLayout.Controls.Add(Me.TextBox35)
+        Me.Label149.Name = "Label149"
+        pnlLayout.Controls.Add(Me.Label149)
+        Me.Label150.Name = "Label150"
+        pnlLayout.Controls.Add(Me.Label150)
+        Me.Label151.Name = "Label151"
+        pnlLayout.Controls.Add(Me.Label151)
+        Me.Label152.Name = "Label152"
+        pnlLayout.Controls.Add(Me.Label152)
+        Me.Label153.Name = "Label153"
+        pnlLayout.Controls.Add(Me.Label153)
+        Me.Label154.Name = "Label154"
+        pnlLayout.Controls.Add(Me.Label154)
+        Me.Label155.Name = "Label155"
+        pnlLayout.Controls.Add(Me.Label155)
+        Me.Label156.Name = "Label156"
+        pnlLayout.Controls.Add(Me.Label156)
+        Me.Label157.Name = "Label157"
+        pnlLayout.Controls.Add(Me.Label157)
+        Me.Label158.Name = "Label158"
+        pnlLayout.Controls.Add(Me.Label158)
+        Me.Label159.Name = "Label159"
+        pnlLayout.Controls.Add(Me.Label159)
+        Me.Label160.Name = "Label160"
+        pnlLayout.Controls.Add(Me.Label160)
+        Me.Label161.Name = "Label161"
+        pnlLayout.Controls.Add(Me.Label161)
+        Me.ddGSHyperlinkBorderStyle.Name = "ddGSHyperlinkBorderStyle"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkBorderStyle)
+        Me.ddGSHyperlinkTextTransformation.Name = "ddGSHyperlinkTextTransformation"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkTextTransformation)
+        Me.ddGSHyperlinkTextAlign.Name = "ddGSHyperlinkTextAlign"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkTextAlign)
+        Me.ddGSHyperlinkBorderWidth.Name = "ddGSHyperlinkBorderWidth"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkBorderWidth)
+        Me.ddGSHyperlinkTextDecoration.Name = "ddGSHyperlinkTextDecoration"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkTextDecoration)
+        Me.ddGSHyperlinkFontWeight.Name = "ddGSHyperlinkFontWeight"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkFontWeight)
+        Me.ddGSHyperlinkFontVariant.Name = "ddGSHyperlinkFontVariant"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkFontVariant)
+        Me.ddGSHyperlinkFontSize.Name = "ddGSHyperlinkFontSize"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkFontSize)
+        Me.ddGSHyperlinkFontStyle.Name = "ddGSHyperlinkFontStyle"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkFontStyle)
+        Me.ddGSHyperlinkFontFamily.Name = "ddGSHyperlinkFontFamily"
+        pnlLayout.Controls.Add(Me.ddGSHyperlinkFontFamily)
+        Me.TabControl5.Name = "TabControl5"
+        pnlLayout.Controls.Add(Me.TabControl5)
+        Me.txtHighLightBoxColor.Name = "txtHighLightBoxColor"
+        pnlLayout.Controls.Add(Me.txtHighLightBoxColor)
+        Me.Label162.Name = "Label162"
+        pnlLayout.Controls.Add(Me.Label162)
+        Me.Label163.Name = "Label163"
+        pnlLayout.Controls.Add(Me.Label163)
+        Me.txtIRReportCode.Name = "txtIRReportCode"
+        pnlLayout.Controls.Add(Me.txtIRReportCode)
+        Me.ddDirectoryFormat.Name = "ddDirectoryFormat"
+        pnlLayout.Controls.Add(Me.ddDirectoryFormat)
+        Me.TextBox40.Name = "TextBox40"
+        pnlLayout.Controls.Add(Me.TextBox40)
+        Me.Label183.Name = "Label183"
+        pnlLayout.Controls.Add(Me.Label183)
+        Me.txtMessageFontSize.Name = "txtMessageFontSize"
+        pnlLayout.Controls.Add(Me.txtMessageFontSize)
+        Me.txtDaysToShowNewMemIcon.Name = "txtDaysToShowNewMemIcon"
+        pnlLayout.Controls.Add(Me.txtDaysToShowNewMemIcon)
+        Me.Label186.Name = "Label186"
+        pnlLayout.Controls.Add(Me.Label186)
+        Me.txtNewIconURL.Name = "txtNewIconURL"
+        pnlLayout.Controls.Add(Me.txtNewIconURL)
+        Me.Label187.Name = "Label187"
+        pnlLayout.Controls.Add(Me.Label187)
+        Me.txtDaysAMemberIsNew.Name = "txtDaysAMemberIsNew"
+        pnlLayout.Controls.Add(Me.txtDaysAMemberIsNew)
+        Me.Label188.Name = "Label188"
+        pnlLayout.Controls.Add(Me.Label188)
+        Me.txtNewIconImageName.Name = "txtNewIconImageName"
+        pnlLayout.Controls.Add(Me.txtNewIconImageName)
+        Me.chkLaunchNewBrowserWindow.Name = "chkLaunchNewBrowserWindow"
+        pnlLayout.Controls.Add(Me.chkLaunchNewBrowserWindow)
+        Me.txtUnsubscribeEmail.Name = "txtUnsubscribeEmail"
+        pnlLayout.Controls.Add(Me.txtUnsubscribeEmail)
+        Me.Label189.Name = "Label189"
+        pnlLayout.Controls.Add(Me.Label189)
+        Me.Label190.Name = "Label190"
+        pnlLayout.Controls.Add(Me.Label190)
+        Me.TextBox36.Name = "TextBox36"
+        pnlLayout.Controls.Add(Me.TextBox36)
+        Me.CheckBox12.Name = "CheckBox12"
+        pnlLayout.Controls.Add(Me.CheckBox12)
+        Me.TextBox42.Name = "TextBox42"
+        pnlLayout.Controls.Add(Me.TextBox42)
+        Me.Label191.Name = "Label191"
+        pnlLayout.Controls.Add(Me.Label191)
+        Me.Label192.Name = "Label192"
+        pnlLayout.Controls.Add(Me.Label192)
+        Me.TextBox43.Name = "TextBox43"
+        pnlLayout.Controls.Add(Me.TextBox43)
+        Me.Label193.Name = "Label193"
+        pnlLayout.Controls.Add(Me.Label193)
+        Me.TextBox44.Name = "TextBox44"
+        pnlLayout.Controls.Add(Me.TextBox44)
+        Me.Label194.Name = "Label194"
+        pnlLayout.Controls.Add(Me.Label194)
+        Me.TextBox45.Name = "TextBox45"
+        pnlLayout.Controls.Add(Me.TextBox45)
+        Me.Label195.Name = "Label195"
+        pnlLayout.Controls.Add(Me.Label195)
+        Me.TextBox46.Name = "TextBox46"
+        pnlLayout.Controls.Add(Me.TextBox46)
+        Me.Label196.Name = "Label196"
+        pnlLayout.Controls.Add(Me.Label196)
+        Me.TextBox47.Name = "TextBox47"
+        pnlLayout.Controls.Add(Me.TextBox47)
+        Me.Label197.Name = "Label197"
+        pnlLayout.Controls.Add(Me.Label197)
+        Me.TextBox48.Name = "TextBox48"
+        pnlLayout.Controls.Add(Me.TextBox48)
+        Me.Label198.Name = "Label198"
+        pnlLayout.Controls.Add(Me.Label198)
+        Me.TextBox49.Name = "TextBox49"
+        pnlLayout.Controls.Add(Me.TextBox49)
+        Me.Label199.Name = "Label199"
+        pnlLayout.Controls.Add(Me.Label199)
+        Me.TextBox50.Name = "TextBox50"
+        pnlLayout.Controls.Add(Me.TextBox50)
+        Me.Label201.Name = "Label201"
+        pnlLayout.Controls.Add(Me.Label201)
+        Me.TextBox52.Name = "TextBox52"
+        pnlLayout.Controls.Add(Me.TextBox52)
+        Me.chkShowPhone1.Name = "chkShowPhone1"
+        pnlLayout.Controls.Add(Me.chkShowPhone1)
+        Me.Label200.Name = "Label200"
+        pnlLayout.Controls.Add(Me.Label200)
+        Me.txtMinReferrals.Name = "txtMinReferrals"
+        pnlLayout.Controls.Add(Me.txtMinReferrals)
+        Me.txtFrontDeskMessage.Name = "txtFrontDeskMessage"
+        pnlLayout.Controls.Add(Me.txtFrontDeskMessage)
+        Me.Label202.Name = "Label202"
+        pnlLayout.Controls.Add(Me.Label202)
+        Me.txtFrontDeskMemberMessage.Name = "txtFrontDeskMemberMessage"
+        pnlLayout.Controls.Add(Me.txtFrontDeskMemberMessage)
+        Me.Label203.Name = "Label203"
+        pnlLayout.Controls.Add(Me.Label203)
+        Me.CheckBox13.Name = "CheckBox13"
+        pnlLayout.Controls.Add(Me.CheckBox13)
+        Me.txtDefaultIRReportDays.Name = "txtDefaultIRReportDays"
+        pnlLayout.Controls.Add(Me.txtDefaultIRReportDays)
+        Me.Label185.Name = "Label185"
+        pnlLayout.Controls.Add(Me.Label185)
+        Me.chkHyperlinkMainContactEmail.Name = "chkHyperlinkMainContactEmail"
+        pnlLayout.Controls.Add(Me.chkHyperlinkMainContactEmail)
+        Me.chkMailTo.Name = "chkMailTo"
+        pnlLayout.Controls.Add(Me.chkMailTo)
+        Me.Label204.Name = "Label204"
+        pnlLayout.Controls.Add(Me.Label204)
+        Me.txtEmailImageName.Name = "txtEmailImageName"
+        pnlLayout.Controls.Add(Me.txtEmailImageName)
+        Me.chkIncludeDescrInSearch.Name = "chkIncludeDescrInSearch"
+        pnlLayout.Controls.Add(Me.chkIncludeDescrInSearch)
+        Me.CheckBox14.Name = "CheckBox14"
+        pnlLayout.Controls.Add(Me.CheckBox14)
+        Me.chkIncludeBusDescrIncategorySearch.Name = "chkIncludeBusDescrIncategorySearch"
+        pnlLayout.Controls.Add(Me.chkIncludeBusDescrIncategorySearch)
+        Me.chkCouponShowCategory.Name = "chkCouponShowCategory"
+        pnlLayout.Controls.Add(Me.chkCouponShowCategory)
+        Me.TabControl6.Name = "TabControl6"
+        pnlLayout.Controls.Add(Me.TabControl6)
+        Me.BorderWidthTextBox.Name = "BorderWidthTextBox"
+        pnlLayout.Controls.Add(Me.BorderWidthTextBox)
+        Me.HeightTextBox.Name = "HeightTextBox"
+        pnlLayout.Controls.Add(Me.HeightTextBox)
+        Me.IDTextBox.Name = "IDTextBox"
+        pnlLayout.Controls.Add(Me.IDTextBox)
+        Me.WidthTextBox.Name = "WidthTextBox"
+        pnlLayout.Controls.Add(Me.WidthTextBox)
+        Me.DissapearAfterTextBox.Name = "DissapearAfterTextBox"
+        pnlLayout.Controls.Add(Me.DissapearAfterTextBox)
+        Me.BottomSeperatorImageURLTextBox.Name = "BottomSeperatorImageURLTextBox"
+        pnlLayout.Controls.Add(Me.BottomSeperatorImageURLTextBox)
+        Me.TopSeperatorImageURLTextBox.Name = "TopSeperatorImageURLTextBox"
+        pnlLayout.Controls.Add(Me.TopSeperatorImageURLTextBox)
+        Me.txtWMBorderColor.Name = "txtWMBorderColor"
+        pnlLayout.Controls.Add(Me.txtWMBorderColor)
+        Me.FontBoldCheckBox.Name = "FontBoldCheckBox"
+        pnlLayout.Controls.Add(Me.FontBoldCheckBox)
+        Me.PopOutImageURLTextBox.Name = "PopOutImageURLTextBox"
+        pnlLayout.Controls.Add(Me.PopOutImageURLTextBox)
+        Me.EnableDefaultPopOutImageCheckBox.Name = "EnableDefaultPopOutImageCheckBox"
+        pnlLayout.Controls.Add(Me.EnableDefaultPopOutImageCheckBox)
+        Me.txtWMBackColor.Name = "txtWMBackColor"
+        pnlLayout.Controls.Add(Me.txtWMBackColor)
+        Me.TabPage20.Name = "TabPage20"
+        Me.TabControl1.Controls.Add(Me.TabPage20)
+        Me.TabPage21.Name = "TabPage21"
+        Me.TabControl1.Controls.Add(Me.TabPage21)
+        Me.TabPage22.Name = "TabPage22"
+        Me.TabControl1.Controls.Add(Me.TabPage22)
+        Me.TabPage23.Name = "TabPage23"
+        Me.TabControl1.Controls.Add(Me.TabPage23)
+        Me.TabPage24.Name = "TabPage24"
+        Me.TabControl1.Controls.Add(Me.TabPage24)
+        Me.TabPage29.Name = "TabPage29"
+        Me.TabControl1.Controls.Add(Me.TabPage29)
+        Me.TabPage30.Name = "TabPage30"
+        Me.TabControl1.Controls.Add(Me.TabPage30)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabControl1.Controls.Add(Me.TabPage4)
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabControl1.Controls.Add(Me.TabPage5)
+        Me.TabPage6.Name = "TabPage6"
+        Me.TabControl1.Controls.Add(Me.TabPage6)
+        Me.TabPage8.Name = "TabPage8"
+        Me.TabControl1.Controls.Add(Me.TabPage8)
+        Me.TabPage9.Name = "TabPage9"
+        Me.TabControl1.Controls.Add(Me.TabPage9)
+        Me.TabPage10.Name = "TabPage10"
+        Me.TabControl1.Controls.Add(Me.TabPage10)
+        Me.TabPage11.Name = "TabPage11"
+        Me.TabControl1.Controls.Add(Me.TabPage11)
+        Me.TabPage12.Name = "TabPage12"
+        Me.TabControl1.Controls.Add(Me.TabPage12)
+        Me.TabPage13.Name = "TabPage13"
+        Me.TabControl1.Controls.Add(Me.TabPage13)
+        Me.TabPage14.Name = "TabPage14"
+        Me.TabControl1.Controls.Add(Me.TabPage14)
+        Me.TabPage15.Name = "TabPage15"
+        Me.TabControl1.Controls.Add(Me.TabPage15)
+        Me.TabPage16.Name = "TabPage16"
+        Me.TabControl1.Controls.Add(Me.TabPage16)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabPage3.Name = "TabPage3"
+        Me.TabControl1.Controls.Add(Me.TabPage3)
+        Me.TabPage7.Name = "TabPage7"
+        Me.TabControl1.Controls.Add(Me.TabPage7)
+        Me.TabPage17.Name = "TabPage17"
+        Me.TabControl1.Controls.Add(Me.TabPage17)
+        Me.TabPage18.Name = "TabPage18"
+        Me.TabControl1.Controls.Add(Me.TabPage18)
+        Me.TabPage19.Name = "TabPage19"
+        Me.TabControl1.Controls.Add(Me.TabPage19)
+        Me.TabPage25.Name = "TabPage25"
+        Me.TabControl1.Controls.Add(Me.TabPage25)
+        Me.TabPage26.Name = "TabPage26"
+        Me.TabControl1.Controls.Add(Me.TabPage26)
+        Me.TabPage27.Name = "TabPage27"
+        Me.TabControl1.Controls.Add(Me.TabPage27)
+        Me.TabPage28.Name = "TabPage28"
+        Me.TabControl1.Controls.Add(Me.TabPage28)
+        Me.Controls.Add(pnlLayout)
+        Me.ClientSize = New System.Drawing.Size(800, 600)
+        Me.Name = "frmWebPreferences"
+    End Sub
+
+End Class
