@@ -376,7 +376,7 @@ Public Class WC_SummaryDataSegmentationViewModel
 
 				mobj_SummaryDataElements.PivotDateYearPropertyName = "TimePeriodValue_Year"
 				mobj_SummaryDataElements.PivotDateMonthPropertyName = "TimePeriodValue_Month"
-				mobj_SummaryDataElements.PivotType = BelreNo.WC_PELNOVELConstants.COL_SummaryDataElementPivotType.PivotByDate
+				mobj_SummaryDataElements.PivotType = WC_ObservableCollection_Pivot(Of WC_SummaryDataElement).PivotTypeEnum.DateDisplayAsMonthAndYear
 
 				' Month and year are passed separately and the day is dropped. A range from
 				' November of one year to February of the next gives start month 11, end month 2

@@ -125,6 +125,21 @@ Public Class IG_Adjustment
         End Try
     End Function
 
+    ''' <summary>Posts the adjustment AdjustmentID (Posted, DatePosted, PostedBy, Batch_Posting), within the caller's transaction when one is given.</summary>
+    Public Function PostAdjustment(ByVal DatePosted As Date, ByVal PostedBy As String, ByVal BatchPosting As String, Optional ByVal TransactionConnection As SqlConnection = Nothing, Optional ByVal TransactionObject As SqlTransaction = Nothing) As String
+        Try
+            SetCommand("UPDATE Adjustments SET Posted = 1, DatePosted = @DatePosted, PostedBy = @PostedBy, Batch_Posting = @Batch_Posting WHERE AdjustmentID = @AdjustmentID", TransactionConnection, TransactionObject)
+            SqlCommand1.Parameters.AddWithValue("@DatePosted", DatePosted)
+            SqlCommand1.Parameters.AddWithValue("@PostedBy", PostedBy & "")
+            SqlCommand1.Parameters.AddWithValue("@Batch_Posting", BatchPosting & "")
+            SqlCommand1.Parameters.AddWithValue("@AdjustmentID", AdjustmentID)
+            SqlCommand1.ExecuteNonQuery()
+            Return "Adjustment " & AdjustmentID.ToString & " Posted"
+        Finally
+            CloseOwnConnection()
+        End Try
+    End Function
+
     ''' <summary>Deletes the adjustment AdjustmentID within the caller's transaction. A posted adjustment is refused.</summary>
     Public Function DeleteAdjustment(ByVal TransactionConnection As SqlConnection, ByVal TransactionObject As SqlTransaction) As String
         Try

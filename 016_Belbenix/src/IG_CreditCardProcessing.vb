@@ -863,11 +863,11 @@ Public Class IG_CreditCardProcessing
 
 			Select Case CountryCode
 				Case "CAN", "CA", "CANADA"
-					bsapi.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.Canadian
+					bsapi.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.CAD
 				Case "MEX", "MX", "MEXICO"
-					bsapi.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.Mexican
+					bsapi.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.MEX
 				Case Else
-					bsapi.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.US
+					bsapi.CurrencyType = WC_Beanstream.BeanstreamCurrencyType.USD
 			End Select
 
 			assoInfo = Nothing

@@ -114,6 +114,37 @@ Public Class IG_Fax
       If SqlConnection1.State = ConnectionState.Open Then SqlConnection1.Close()
     End Try
   End Sub
+  ''' <summary>
+  ''' Sends the file to the fax number through the InterFax service (SendfaxEx: the file's bytes, its
+  ''' extension as file type and its size). On success, and when asked, a contact of the given type is
+  ''' recorded for the profile. Returns the text shown to the user: the transaction ID, or the error's
+  ''' description when the service answers with a negative code.
+  ''' </summary>
+  Public Function SendFax(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal FileName As String, _
+                          ByVal CreateContact As Boolean, ByVal ContactType As String, ByVal ProfileID As Integer, _
+                          ByVal FileSize As String, ByVal Subject As String) As String
+    Dim FileData() As Byte = System.IO.File.ReadAllBytes(FileName)
+    Dim FileType As String = System.IO.Path.GetExtension(FileName).TrimStart("."c).ToUpper
+
+    Dim lng_Result As Long = WC_WindowsFormApplication.ApplicationInstance.Interfax.SendfaxEx(Username, Password, FaxNumber, FileData, FileType, FileSize, DateTime.Now, False, "", Subject, "")
+    If lng_Result < 0 Then
+      Return "The fax was not sent: " & GetFaxErrorCodeDescription(lng_Result)
+    End If
+
+    If CreateContact = True And ProfileID > 0 Then
+      Dim lobj_Contact As New IG_Contact
+      lobj_Contact.ContactDate = DateTime.Now.ToShortDateString
+      lobj_Contact.ContactDescription = "Fax sent to " & FaxNumber & ": " & System.IO.Path.GetFileName(FileName)
+      lobj_Contact.Contactee = BelreNo.WC_ApplicationManager.ApplicationInstance.WC_Username
+      lobj_Contact.ContactType = ContactType
+      lobj_Contact.ProfileID = ProfileID
+      lobj_Contact.Subject = Subject
+      lobj_Contact.InsertContact(Nothing, Nothing)
+    End If
+
+    Return "The fax was sent. Transaction ID: " & lng_Result.ToString
+  End Function
+
   Public ReadOnly Property GetFaxPassword() As String
     Get
       Return (mstr_FaxPassword)

@@ -146,6 +146,49 @@ Partial Public Class IG_ReportMeta
     End Sub
 
     ''' <summary>
+    ''' Opens the report file and adds one ReportMeta row for it: its summary information (title, author,
+    ''' subject, keywords, comments), parameter names, record selection formula and source tables.
+    ''' </summary>
+    Public Sub AddReportMetaDataRow(ReportFile As FileInfo, IsCustom As Boolean)
+        RaiseEvent BuildingMetaDataForReport(ReportFile.Name)
+
+        Dim rptVM As WC_ReportViewModel = New WC_ReportViewModel(ReportFile.FullName)
+        rptVM.LoadReport()
+        Dim rpt As ReportDocument = rptVM.Report
+
+        Dim Parameters As New List(Of String)
+        For Each Parameter As ParameterFieldDefinition In rpt.DataDefinition.ParameterFields
+            Parameters.Add(Parameter.ParameterFieldName)
+        Next
+        Dim SourceTables As New List(Of String)
+        For Each SourceTable As Table In rpt.Database.Tables
+            SourceTables.Add(SourceTable.Name)
+        Next
+
+        Dim Row As dsReportMeta.ReportMetaRow = mobj_ReportMetaDataSet.ReportMeta.NewReportMetaRow()
+        Row.FileName = ReportFile.Name
+        Row.FilePath = ReportFile.FullName
+        Row.Title = rpt.SummaryInfo.ReportTitle
+        Row.Author = rpt.SummaryInfo.ReportAuthor
+        Row.Comments = rpt.SummaryInfo.ReportComments
+        Row.Keywords = rpt.SummaryInfo.KeywordsInReport
+        Row.Subject = rpt.SummaryInfo.ReportSubject
+        Row.Parameters = String.Join(", ", Parameters)
+        Row.RecordSelectionFormula = rpt.RecordSelectionFormula
+        Row.GroupSelectionFormula = ""
+        Row.Formulas = ""
+        Row.SQL = ""
+        Row.GroupBy = ""
+        Row.SortBy = ""
+        Row.SourceDataTables = String.Join(", ", SourceTables)
+        Row.Custom = IsCustom
+        Row.DateChanged = ReportFile.LastWriteTime
+        mobj_ReportMetaDataSet.ReportMeta.AddReportMetaRow(Row)
+
+        rpt.Close()
+    End Sub
+
+    ''' <summary>
     ''' Copies the row's fields into the report's summary information and overwrites the .rpt file
     ''' in place.
     ''' </summary>

@@ -1541,7 +1541,7 @@ Public Class IG_WebContent
 
     Public Sub ClearDirectoryCacheIfNecessaryForWebContentRecord(ByVal ContentID As Integer)
         ' A new manager is made on every call.
-        Dim mngr As New Belbenix.BelreNo.WC_WebContentManager
+        Dim mngr As New BelreNo.WC_WebContentManager
         mngr.ClearDirectoryCacheIfNecessaryForWebContentRecord(ContentID)
     End Sub
 

@@ -349,7 +349,7 @@ SqlClient.SqlTransaction) As Boolean
             ' With the Readonly scope, not every field is loaded. The lists built next hold
             ' one ID each. An ID of 0 is expected to find nothing, and a new blank WC_Profile
             ' is used instead, so UpdateProfile always receives a non-Nothing core profile.
-            myMapping.ProfileListMappingFieldListScope = BelreNo.WC_ProfileManager.ProfileListObjectMappingFieldListScope.Readonly
+            myMapping.ProfileListMappingFieldListScope = BelreNo.WC_ProfileManager.ProfileListObjectMappingFieldListScope.Full
 
             'Declare a Profile core object
             Dim CoreProfile1 As WelviNo.WC_Profile = myMapping.GetProfileList(New List(Of Integer) From {mobj_Profile1.ProfileID}, "").FirstOrDefault
@@ -734,7 +734,7 @@ SqlClient.SqlTransaction) As Boolean
             Dim tempProfileAddressMgr As New BelreNo.WC_ProfileAddressManager
             Dim tempAddress As New WelviNo.WC_ProfileAddress
             tempAddress = mapIG_ProfileAddressToWC_ProfileAddress(profileAddress)
-            tempAddress.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+            tempAddress.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
             tempProfileAddressMgr.Insert(tempAddress, TransactionConnection, TransactionObject)
             retAddressId = tempAddress.ID
         Catch ex As Exception
@@ -758,12 +758,12 @@ SqlClient.SqlTransaction) As Boolean
             ' A positive ID updates the existing profile. Otherwise, a new one is inserted.
             If Not (tempProfile.ProfileId <= 0) Then
                 ' must be an existing profile, so do an update!
-                tempProfile.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.ExistingObject
+                tempProfile.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
                 tempProfileMgr.Update(tempProfile, TransactionConnection, TransactionObject)
                 retProfileId = tempProfile.ProfileId
             Else
                 ' key must be 0 (somehow), so set it to NEW, and do an INSERT
-                tempProfile.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.NewObject
+                tempProfile.ObjectCollectionState = WelviNo.WC_DataStructureBase.WC_ObjectCollectionState.Added
                 tempProfileMgr.Insert(tempProfile, TransactionConnection, TransactionObject)
                 ' After an insert, the new ID is read from the manager, not from tempProfile.
                 retProfileId = tempProfileMgr.mint_RecentlyInsertedProfileID

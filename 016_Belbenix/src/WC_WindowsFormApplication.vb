@@ -56,6 +56,20 @@ Public Class WC_WindowsFormApplication
         Return GetWPFMainWindow.WPF_ApplicationHelper
     End Function
 
+    ''' <summary>
+    ''' Reads a Shared Boolean property of the WPF program's WC_VersionHelper (which stands above this
+    ''' part), found through the main window's assembly. False when there is no main window or no such property.
+    ''' </summary>
+    Public Shared Function GetVersionHelperFlag(ByVal PropertyName As String) As Boolean
+        If System.Windows.Application.Current Is Nothing OrElse System.Windows.Application.Current.MainWindow Is Nothing Then Return False
+        Dim asm As System.Reflection.Assembly = System.Windows.Application.Current.MainWindow.GetType().Assembly
+        Dim helperType As Type = asm.GetTypes().FirstOrDefault(Function(t) t.Name = "WC_VersionHelper")
+        If helperType Is Nothing Then Return False
+        Dim prop As System.Reflection.PropertyInfo = helperType.GetProperty(PropertyName, System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.Static)
+        If prop Is Nothing Then Return False
+        Return CBool(prop.GetValue(Nothing, Nothing))
+    End Function
+
     Public Shared Function GetProductLicenseManager()
         Return GetWPFApplicationHelperObject.GetProductLicenseManager
     End Function

@@ -43,49 +43,19 @@ Partial Public Class dsCCGateways
 
         Public Sub New()
             MyBase.New("CCGateways")
-            Me.Columns.Add("GatewayTypeID", GetType(Integer))
-            Me.Columns.Add("AuthNet_APILogin", GetType(String))
-            Me.Columns.Add("AuthNet_APITranKey", GetType(String))
-            Me.Columns.Add("PayPal_Username", GetType(String))
-            Me.Columns.Add("PayPal_IP", GetType(String))
             Me.Columns.Add("CCGatewayID", GetType(Integer))
             Me.Columns.Add("EntityID", GetType(Integer))
             Me.Columns.Add("Name", GetType(String))
+            Me.Columns.Add("GatewayTypeID", GetType(Integer))
+            Me.Columns.Add("AuthNet_APILogin", GetType(String))
             Me.Columns.Add("AuthNet_Password", GetType(String))
+            Me.Columns.Add("AuthNet_APITranKey", GetType(String))
             Me.Columns.Add("TPN_VendorCode", GetType(String))
             Me.Columns.Add("TPN_Password", GetType(String))
             Me.Columns.Add("TPN_EncryptKey", GetType(String))
+            Me.Columns.Add("PayPal_Username", GetType(String))
+            Me.Columns.Add("PayPal_IP", GetType(String))
         End Sub
-
-        Public ReadOnly Property GatewayTypeIDColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("GatewayTypeID")
-            End Get
-        End Property
-
-        Public ReadOnly Property AuthNet_APILoginColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("AuthNet_APILogin")
-            End Get
-        End Property
-
-        Public ReadOnly Property AuthNet_APITranKeyColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("AuthNet_APITranKey")
-            End Get
-        End Property
-
-        Public ReadOnly Property PayPal_UsernameColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("PayPal_Username")
-            End Get
-        End Property
-
-        Public ReadOnly Property PayPal_IPColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("PayPal_IP")
-            End Get
-        End Property
 
         Public ReadOnly Property CCGatewayIDColumn() As System.Data.DataColumn
             Get
@@ -105,9 +75,27 @@ Partial Public Class dsCCGateways
             End Get
         End Property
 
+        Public ReadOnly Property GatewayTypeIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("GatewayTypeID")
+            End Get
+        End Property
+
+        Public ReadOnly Property AuthNet_APILoginColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("AuthNet_APILogin")
+            End Get
+        End Property
+
         Public ReadOnly Property AuthNet_PasswordColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("AuthNet_Password")
+            End Get
+        End Property
+
+        Public ReadOnly Property AuthNet_APITranKeyColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("AuthNet_APITranKey")
             End Get
         End Property
 
@@ -126,6 +114,18 @@ Partial Public Class dsCCGateways
         Public ReadOnly Property TPN_EncryptKeyColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("TPN_EncryptKey")
+            End Get
+        End Property
+
+        Public ReadOnly Property PayPal_UsernameColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("PayPal_Username")
+            End Get
+        End Property
+
+        Public ReadOnly Property PayPal_IPColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("PayPal_IP")
             End Get
         End Property
 
@@ -151,9 +151,9 @@ Partial Public Class dsCCGateways
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddCCGatewaysRow(ByVal GatewayTypeID As Integer, ByVal AuthNet_APILogin As String, ByVal AuthNet_APITranKey As String, ByVal PayPal_Username As String, ByVal PayPal_IP As String, ByVal CCGatewayID As Integer, ByVal EntityID As Integer, ByVal Name As String, ByVal AuthNet_Password As String, ByVal TPN_VendorCode As String, ByVal TPN_Password As String, ByVal TPN_EncryptKey As String) As CCGatewaysRow
+        Public Overloads Function AddCCGatewaysRow(ByVal CCGatewayID As Integer, ByVal EntityID As Integer, ByVal Name As String, ByVal GatewayTypeID As Integer, ByVal AuthNet_APILogin As String, ByVal AuthNet_Password As String, ByVal AuthNet_APITranKey As String, ByVal TPN_VendorCode As String, ByVal TPN_Password As String, ByVal TPN_EncryptKey As String, ByVal PayPal_Username As String, ByVal PayPal_IP As String) As CCGatewaysRow
             Dim row As CCGatewaysRow = CType(Me.NewRow, CCGatewaysRow)
-            row.ItemArray = New Object() {GatewayTypeID, AuthNet_APILogin, AuthNet_APITranKey, PayPal_Username, PayPal_IP, CCGatewayID, EntityID, Name, AuthNet_Password, TPN_VendorCode, TPN_Password, TPN_EncryptKey}
+            row.ItemArray = New Object() {CCGatewayID, EntityID, Name, GatewayTypeID, AuthNet_APILogin, AuthNet_Password, AuthNet_APITranKey, TPN_VendorCode, TPN_Password, TPN_EncryptKey, PayPal_Username, PayPal_IP}
             Me.Rows.Add(row)
             Return row
         End Function
@@ -213,91 +213,6 @@ Partial Public Class dsCCGateways
             Me.tableCCGateways = CType(Me.Table, CCGatewaysDataTable)
         End Sub
 
-        Public Property GatewayTypeID() As Integer
-            Get
-                Return CType(Me(Me.tableCCGateways.GatewayTypeIDColumn), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me(Me.tableCCGateways.GatewayTypeIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsGatewayTypeIDNull() As Boolean
-            Return Me.IsNull(Me.tableCCGateways.GatewayTypeIDColumn)
-        End Function
-
-        Public Sub SetGatewayTypeIDNull()
-            Me(Me.tableCCGateways.GatewayTypeIDColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property AuthNet_APILogin() As String
-            Get
-                Return CType(Me(Me.tableCCGateways.AuthNet_APILoginColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableCCGateways.AuthNet_APILoginColumn) = value
-            End Set
-        End Property
-
-        Public Function IsAuthNet_APILoginNull() As Boolean
-            Return Me.IsNull(Me.tableCCGateways.AuthNet_APILoginColumn)
-        End Function
-
-        Public Sub SetAuthNet_APILoginNull()
-            Me(Me.tableCCGateways.AuthNet_APILoginColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property AuthNet_APITranKey() As String
-            Get
-                Return CType(Me(Me.tableCCGateways.AuthNet_APITranKeyColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableCCGateways.AuthNet_APITranKeyColumn) = value
-            End Set
-        End Property
-
-        Public Function IsAuthNet_APITranKeyNull() As Boolean
-            Return Me.IsNull(Me.tableCCGateways.AuthNet_APITranKeyColumn)
-        End Function
-
-        Public Sub SetAuthNet_APITranKeyNull()
-            Me(Me.tableCCGateways.AuthNet_APITranKeyColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property PayPal_Username() As String
-            Get
-                Return CType(Me(Me.tableCCGateways.PayPal_UsernameColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableCCGateways.PayPal_UsernameColumn) = value
-            End Set
-        End Property
-
-        Public Function IsPayPal_UsernameNull() As Boolean
-            Return Me.IsNull(Me.tableCCGateways.PayPal_UsernameColumn)
-        End Function
-
-        Public Sub SetPayPal_UsernameNull()
-            Me(Me.tableCCGateways.PayPal_UsernameColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property PayPal_IP() As String
-            Get
-                Return CType(Me(Me.tableCCGateways.PayPal_IPColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableCCGateways.PayPal_IPColumn) = value
-            End Set
-        End Property
-
-        Public Function IsPayPal_IPNull() As Boolean
-            Return Me.IsNull(Me.tableCCGateways.PayPal_IPColumn)
-        End Function
-
-        Public Sub SetPayPal_IPNull()
-            Me(Me.tableCCGateways.PayPal_IPColumn) = System.Convert.DBNull
-        End Sub
-
         Public Property CCGatewayID() As Integer
             Get
                 Return CType(Me(Me.tableCCGateways.CCGatewayIDColumn), Integer)
@@ -349,6 +264,40 @@ Partial Public Class dsCCGateways
             Me(Me.tableCCGateways.NameColumn) = System.Convert.DBNull
         End Sub
 
+        Public Property GatewayTypeID() As Integer
+            Get
+                Return CType(Me(Me.tableCCGateways.GatewayTypeIDColumn), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableCCGateways.GatewayTypeIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsGatewayTypeIDNull() As Boolean
+            Return Me.IsNull(Me.tableCCGateways.GatewayTypeIDColumn)
+        End Function
+
+        Public Sub SetGatewayTypeIDNull()
+            Me(Me.tableCCGateways.GatewayTypeIDColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property AuthNet_APILogin() As String
+            Get
+                Return CType(Me(Me.tableCCGateways.AuthNet_APILoginColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCCGateways.AuthNet_APILoginColumn) = value
+            End Set
+        End Property
+
+        Public Function IsAuthNet_APILoginNull() As Boolean
+            Return Me.IsNull(Me.tableCCGateways.AuthNet_APILoginColumn)
+        End Function
+
+        Public Sub SetAuthNet_APILoginNull()
+            Me(Me.tableCCGateways.AuthNet_APILoginColumn) = System.Convert.DBNull
+        End Sub
+
         Public Property AuthNet_Password() As String
             Get
                 Return CType(Me(Me.tableCCGateways.AuthNet_PasswordColumn), String)
@@ -364,6 +313,23 @@ Partial Public Class dsCCGateways
 
         Public Sub SetAuthNet_PasswordNull()
             Me(Me.tableCCGateways.AuthNet_PasswordColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property AuthNet_APITranKey() As String
+            Get
+                Return CType(Me(Me.tableCCGateways.AuthNet_APITranKeyColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCCGateways.AuthNet_APITranKeyColumn) = value
+            End Set
+        End Property
+
+        Public Function IsAuthNet_APITranKeyNull() As Boolean
+            Return Me.IsNull(Me.tableCCGateways.AuthNet_APITranKeyColumn)
+        End Function
+
+        Public Sub SetAuthNet_APITranKeyNull()
+            Me(Me.tableCCGateways.AuthNet_APITranKeyColumn) = System.Convert.DBNull
         End Sub
 
         Public Property TPN_VendorCode() As String
@@ -415,6 +381,40 @@ Partial Public Class dsCCGateways
 
         Public Sub SetTPN_EncryptKeyNull()
             Me(Me.tableCCGateways.TPN_EncryptKeyColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property PayPal_Username() As String
+            Get
+                Return CType(Me(Me.tableCCGateways.PayPal_UsernameColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCCGateways.PayPal_UsernameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPayPal_UsernameNull() As Boolean
+            Return Me.IsNull(Me.tableCCGateways.PayPal_UsernameColumn)
+        End Function
+
+        Public Sub SetPayPal_UsernameNull()
+            Me(Me.tableCCGateways.PayPal_UsernameColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property PayPal_IP() As String
+            Get
+                Return CType(Me(Me.tableCCGateways.PayPal_IPColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCCGateways.PayPal_IPColumn) = value
+            End Set
+        End Property
+
+        Public Function IsPayPal_IPNull() As Boolean
+            Return Me.IsNull(Me.tableCCGateways.PayPal_IPColumn)
+        End Function
+
+        Public Sub SetPayPal_IPNull()
+            Me(Me.tableCCGateways.PayPal_IPColumn) = System.Convert.DBNull
         End Sub
     End Class
 

@@ -43,13 +43,14 @@ Partial Public Class dsCapWiz_Profiles
 
         Public Sub New()
             MyBase.New("CapWiz_Profiles")
-            Me.Columns.Add("capwiz_id", GetType(Integer))
-            Me.Columns.Add("federal_district", GetType(String))
-            Me.Columns.Add("last_update", GetType(Date))
+            Me.Columns.Add("ID", GetType(Integer))
             Me.Columns.Add("ProfileID", GetType(Integer))
+            Me.Columns.Add("capwiz_id", GetType(Integer))
+            Me.Columns.Add("subscription_status", GetType(String))
+            Me.Columns.Add("federal_district", GetType(String))
             Me.Columns.Add("state_district_upper", GetType(String))
             Me.Columns.Add("state_district_lower", GetType(String))
-            Me.Columns.Add("subscription_status", GetType(String))
+            Me.Columns.Add("last_update", GetType(Date))
             Me.Columns.Add("RepType", GetType(String))
             Me.Columns.Add("district", GetType(String))
             Me.Columns.Add("first_name", GetType(String))
@@ -70,8 +71,19 @@ Partial Public Class dsCapWiz_Profiles
             Me.Columns.Add("recipient_full", GetType(String))
             Me.Columns.Add("subject", GetType(String))
             Me.Columns.Add("date_sent", GetType(Date))
-            Me.Columns.Add("ID", GetType(Integer))
         End Sub
+
+        Public ReadOnly Property IDColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("ID")
+            End Get
+        End Property
+
+        Public ReadOnly Property ProfileIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("ProfileID")
+            End Get
+        End Property
 
         Public ReadOnly Property capwiz_idColumn() As System.Data.DataColumn
             Get
@@ -79,21 +91,15 @@ Partial Public Class dsCapWiz_Profiles
             End Get
         End Property
 
+        Public ReadOnly Property subscription_statusColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("subscription_status")
+            End Get
+        End Property
+
         Public ReadOnly Property federal_districtColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("federal_district")
-            End Get
-        End Property
-
-        Public ReadOnly Property last_updateColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("last_update")
-            End Get
-        End Property
-
-        Public ReadOnly Property ProfileIDColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("ProfileID")
             End Get
         End Property
 
@@ -109,9 +115,9 @@ Partial Public Class dsCapWiz_Profiles
             End Get
         End Property
 
-        Public ReadOnly Property subscription_statusColumn() As System.Data.DataColumn
+        Public ReadOnly Property last_updateColumn() As System.Data.DataColumn
             Get
-                Return Me.Columns("subscription_status")
+                Return Me.Columns("last_update")
             End Get
         End Property
 
@@ -235,12 +241,6 @@ Partial Public Class dsCapWiz_Profiles
             End Get
         End Property
 
-        Public ReadOnly Property IDColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("ID")
-            End Get
-        End Property
-
         <System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -263,9 +263,9 @@ Partial Public Class dsCapWiz_Profiles
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddCapWiz_ProfilesRow(ByVal capwiz_id As Integer, ByVal federal_district As String, ByVal last_update As Date, ByVal ProfileID As Integer, ByVal state_district_upper As String, ByVal state_district_lower As String, ByVal subscription_status As String, ByVal RepType As String, ByVal district As String, ByVal first_name As String, ByVal full_description As String, ByVal last_name As String, ByVal office As String, ByVal party As String, ByVal seat_id As String, ByVal title As String, ByVal url As String, ByVal action_date As Date, ByVal actual_delivery_method As String, ByVal alert As String, ByVal alert_id As Integer, ByVal delivery_status As String, ByVal intended_delivery_method As String, ByVal message_id As Integer, ByVal recipient_full As String, ByVal subject As String, ByVal date_sent As Date, ByVal ID As Integer) As CapWiz_ProfilesRow
+        Public Overloads Function AddCapWiz_ProfilesRow(ByVal ID As Integer, ByVal ProfileID As Integer, ByVal capwiz_id As Integer, ByVal subscription_status As String, ByVal federal_district As String, ByVal state_district_upper As String, ByVal state_district_lower As String, ByVal last_update As Date, ByVal RepType As String, ByVal district As String, ByVal first_name As String, ByVal full_description As String, ByVal last_name As String, ByVal office As String, ByVal party As String, ByVal seat_id As String, ByVal title As String, ByVal url As String, ByVal action_date As Date, ByVal actual_delivery_method As String, ByVal alert As String, ByVal alert_id As Integer, ByVal delivery_status As String, ByVal intended_delivery_method As String, ByVal message_id As Integer, ByVal recipient_full As String, ByVal subject As String, ByVal date_sent As Date) As CapWiz_ProfilesRow
             Dim row As CapWiz_ProfilesRow = CType(Me.NewRow, CapWiz_ProfilesRow)
-            row.ItemArray = New Object() {capwiz_id, federal_district, last_update, ProfileID, state_district_upper, state_district_lower, subscription_status, RepType, district, first_name, full_description, last_name, office, party, seat_id, title, url, action_date, actual_delivery_method, alert, alert_id, delivery_status, intended_delivery_method, message_id, recipient_full, subject, date_sent, ID}
+            row.ItemArray = New Object() {ID, ProfileID, capwiz_id, subscription_status, federal_district, state_district_upper, state_district_lower, last_update, RepType, district, first_name, full_description, last_name, office, party, seat_id, title, url, action_date, actual_delivery_method, alert, alert_id, delivery_status, intended_delivery_method, message_id, recipient_full, subject, date_sent}
             Me.Rows.Add(row)
             Return row
         End Function
@@ -325,55 +325,21 @@ Partial Public Class dsCapWiz_Profiles
             Me.tableCapWiz_Profiles = CType(Me.Table, CapWiz_ProfilesDataTable)
         End Sub
 
-        Public Property capwiz_id() As Integer
+        Public Property ID() As Integer
             Get
-                Return CType(Me(Me.tableCapWiz_Profiles.capwiz_idColumn), Integer)
+                Return CType(Me(Me.tableCapWiz_Profiles.IDColumn), Integer)
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableCapWiz_Profiles.capwiz_idColumn) = value
+                Me(Me.tableCapWiz_Profiles.IDColumn) = value
             End Set
         End Property
 
-        Public Function Iscapwiz_idNull() As Boolean
-            Return Me.IsNull(Me.tableCapWiz_Profiles.capwiz_idColumn)
+        Public Function IsIDNull() As Boolean
+            Return Me.IsNull(Me.tableCapWiz_Profiles.IDColumn)
         End Function
 
-        Public Sub Setcapwiz_idNull()
-            Me(Me.tableCapWiz_Profiles.capwiz_idColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property federal_district() As String
-            Get
-                Return CType(Me(Me.tableCapWiz_Profiles.federal_districtColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableCapWiz_Profiles.federal_districtColumn) = value
-            End Set
-        End Property
-
-        Public Function Isfederal_districtNull() As Boolean
-            Return Me.IsNull(Me.tableCapWiz_Profiles.federal_districtColumn)
-        End Function
-
-        Public Sub Setfederal_districtNull()
-            Me(Me.tableCapWiz_Profiles.federal_districtColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property last_update() As Date
-            Get
-                Return CType(Me(Me.tableCapWiz_Profiles.last_updateColumn), Date)
-            End Get
-            Set(ByVal value As Date)
-                Me(Me.tableCapWiz_Profiles.last_updateColumn) = value
-            End Set
-        End Property
-
-        Public Function Islast_updateNull() As Boolean
-            Return Me.IsNull(Me.tableCapWiz_Profiles.last_updateColumn)
-        End Function
-
-        Public Sub Setlast_updateNull()
-            Me(Me.tableCapWiz_Profiles.last_updateColumn) = System.Convert.DBNull
+        Public Sub SetIDNull()
+            Me(Me.tableCapWiz_Profiles.IDColumn) = System.Convert.DBNull
         End Sub
 
         Public Property ProfileID() As Integer
@@ -391,6 +357,57 @@ Partial Public Class dsCapWiz_Profiles
 
         Public Sub SetProfileIDNull()
             Me(Me.tableCapWiz_Profiles.ProfileIDColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property capwiz_id() As Integer
+            Get
+                Return CType(Me(Me.tableCapWiz_Profiles.capwiz_idColumn), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableCapWiz_Profiles.capwiz_idColumn) = value
+            End Set
+        End Property
+
+        Public Function Iscapwiz_idNull() As Boolean
+            Return Me.IsNull(Me.tableCapWiz_Profiles.capwiz_idColumn)
+        End Function
+
+        Public Sub Setcapwiz_idNull()
+            Me(Me.tableCapWiz_Profiles.capwiz_idColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property subscription_status() As String
+            Get
+                Return CType(Me(Me.tableCapWiz_Profiles.subscription_statusColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCapWiz_Profiles.subscription_statusColumn) = value
+            End Set
+        End Property
+
+        Public Function Issubscription_statusNull() As Boolean
+            Return Me.IsNull(Me.tableCapWiz_Profiles.subscription_statusColumn)
+        End Function
+
+        Public Sub Setsubscription_statusNull()
+            Me(Me.tableCapWiz_Profiles.subscription_statusColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property federal_district() As String
+            Get
+                Return CType(Me(Me.tableCapWiz_Profiles.federal_districtColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCapWiz_Profiles.federal_districtColumn) = value
+            End Set
+        End Property
+
+        Public Function Isfederal_districtNull() As Boolean
+            Return Me.IsNull(Me.tableCapWiz_Profiles.federal_districtColumn)
+        End Function
+
+        Public Sub Setfederal_districtNull()
+            Me(Me.tableCapWiz_Profiles.federal_districtColumn) = System.Convert.DBNull
         End Sub
 
         Public Property state_district_upper() As String
@@ -427,21 +444,21 @@ Partial Public Class dsCapWiz_Profiles
             Me(Me.tableCapWiz_Profiles.state_district_lowerColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property subscription_status() As String
+        Public Property last_update() As Date
             Get
-                Return CType(Me(Me.tableCapWiz_Profiles.subscription_statusColumn), String)
+                Return CType(Me(Me.tableCapWiz_Profiles.last_updateColumn), Date)
             End Get
-            Set(ByVal value As String)
-                Me(Me.tableCapWiz_Profiles.subscription_statusColumn) = value
+            Set(ByVal value As Date)
+                Me(Me.tableCapWiz_Profiles.last_updateColumn) = value
             End Set
         End Property
 
-        Public Function Issubscription_statusNull() As Boolean
-            Return Me.IsNull(Me.tableCapWiz_Profiles.subscription_statusColumn)
+        Public Function Islast_updateNull() As Boolean
+            Return Me.IsNull(Me.tableCapWiz_Profiles.last_updateColumn)
         End Function
 
-        Public Sub Setsubscription_statusNull()
-            Me(Me.tableCapWiz_Profiles.subscription_statusColumn) = System.Convert.DBNull
+        Public Sub Setlast_updateNull()
+            Me(Me.tableCapWiz_Profiles.last_updateColumn) = System.Convert.DBNull
         End Sub
 
         Public Property RepType() As String
@@ -782,23 +799,6 @@ Partial Public Class dsCapWiz_Profiles
 
         Public Sub Setdate_sentNull()
             Me(Me.tableCapWiz_Profiles.date_sentColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property ID() As Integer
-            Get
-                Return CType(Me(Me.tableCapWiz_Profiles.IDColumn), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me(Me.tableCapWiz_Profiles.IDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsIDNull() As Boolean
-            Return Me.IsNull(Me.tableCapWiz_Profiles.IDColumn)
-        End Function
-
-        Public Sub SetIDNull()
-            Me(Me.tableCapWiz_Profiles.IDColumn) = System.Convert.DBNull
         End Sub
     End Class
 

@@ -43,22 +43,22 @@ Partial Public Class dsCheckbooks
 
         Public Sub New()
             MyBase.New("Checkbooks")
-            Me.Columns.Add("CheckbookName", GetType(String))
-            Me.Columns.Add("BankAccountNumber", GetType(String))
-            Me.Columns.Add("BankID", GetType(Integer))
-            Me.Columns.Add("MDGPCheckbookID", GetType(String))
             Me.Columns.Add("CheckbookID", GetType(Integer))
+            Me.Columns.Add("CheckbookName", GetType(String))
+            Me.Columns.Add("BankID", GetType(Integer))
+            Me.Columns.Add("BankAccountNumber", GetType(String))
+            Me.Columns.Add("MDGPCheckbookID", GetType(String))
         End Sub
+
+        Public ReadOnly Property CheckbookIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("CheckbookID")
+            End Get
+        End Property
 
         Public ReadOnly Property CheckbookNameColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("CheckbookName")
-            End Get
-        End Property
-
-        Public ReadOnly Property BankAccountNumberColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("BankAccountNumber")
             End Get
         End Property
 
@@ -68,15 +68,15 @@ Partial Public Class dsCheckbooks
             End Get
         End Property
 
-        Public ReadOnly Property MDGPCheckbookIDColumn() As System.Data.DataColumn
+        Public ReadOnly Property BankAccountNumberColumn() As System.Data.DataColumn
             Get
-                Return Me.Columns("MDGPCheckbookID")
+                Return Me.Columns("BankAccountNumber")
             End Get
         End Property
 
-        Public ReadOnly Property CheckbookIDColumn() As System.Data.DataColumn
+        Public ReadOnly Property MDGPCheckbookIDColumn() As System.Data.DataColumn
             Get
-                Return Me.Columns("CheckbookID")
+                Return Me.Columns("MDGPCheckbookID")
             End Get
         End Property
 
@@ -102,9 +102,9 @@ Partial Public Class dsCheckbooks
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddCheckbooksRow(ByVal CheckbookName As String, ByVal BankAccountNumber As String, ByVal BankID As Integer, ByVal MDGPCheckbookID As String, ByVal CheckbookID As Integer) As CheckbooksRow
+        Public Overloads Function AddCheckbooksRow(ByVal CheckbookID As Integer, ByVal CheckbookName As String, ByVal BankID As Integer, ByVal BankAccountNumber As String, ByVal MDGPCheckbookID As String) As CheckbooksRow
             Dim row As CheckbooksRow = CType(Me.NewRow, CheckbooksRow)
-            row.ItemArray = New Object() {CheckbookName, BankAccountNumber, BankID, MDGPCheckbookID, CheckbookID}
+            row.ItemArray = New Object() {CheckbookID, CheckbookName, BankID, BankAccountNumber, MDGPCheckbookID}
             Me.Rows.Add(row)
             Return row
         End Function
@@ -164,6 +164,23 @@ Partial Public Class dsCheckbooks
             Me.tableCheckbooks = CType(Me.Table, CheckbooksDataTable)
         End Sub
 
+        Public Property CheckbookID() As Integer
+            Get
+                Return CType(Me(Me.tableCheckbooks.CheckbookIDColumn), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableCheckbooks.CheckbookIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsCheckbookIDNull() As Boolean
+            Return Me.IsNull(Me.tableCheckbooks.CheckbookIDColumn)
+        End Function
+
+        Public Sub SetCheckbookIDNull()
+            Me(Me.tableCheckbooks.CheckbookIDColumn) = System.Convert.DBNull
+        End Sub
+
         Public Property CheckbookName() As String
             Get
                 Return CType(Me(Me.tableCheckbooks.CheckbookNameColumn), String)
@@ -179,23 +196,6 @@ Partial Public Class dsCheckbooks
 
         Public Sub SetCheckbookNameNull()
             Me(Me.tableCheckbooks.CheckbookNameColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property BankAccountNumber() As String
-            Get
-                Return CType(Me(Me.tableCheckbooks.BankAccountNumberColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableCheckbooks.BankAccountNumberColumn) = value
-            End Set
-        End Property
-
-        Public Function IsBankAccountNumberNull() As Boolean
-            Return Me.IsNull(Me.tableCheckbooks.BankAccountNumberColumn)
-        End Function
-
-        Public Sub SetBankAccountNumberNull()
-            Me(Me.tableCheckbooks.BankAccountNumberColumn) = System.Convert.DBNull
         End Sub
 
         Public Property BankID() As Integer
@@ -215,6 +215,23 @@ Partial Public Class dsCheckbooks
             Me(Me.tableCheckbooks.BankIDColumn) = System.Convert.DBNull
         End Sub
 
+        Public Property BankAccountNumber() As String
+            Get
+                Return CType(Me(Me.tableCheckbooks.BankAccountNumberColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableCheckbooks.BankAccountNumberColumn) = value
+            End Set
+        End Property
+
+        Public Function IsBankAccountNumberNull() As Boolean
+            Return Me.IsNull(Me.tableCheckbooks.BankAccountNumberColumn)
+        End Function
+
+        Public Sub SetBankAccountNumberNull()
+            Me(Me.tableCheckbooks.BankAccountNumberColumn) = System.Convert.DBNull
+        End Sub
+
         Public Property MDGPCheckbookID() As String
             Get
                 Return CType(Me(Me.tableCheckbooks.MDGPCheckbookIDColumn), String)
@@ -230,23 +247,6 @@ Partial Public Class dsCheckbooks
 
         Public Sub SetMDGPCheckbookIDNull()
             Me(Me.tableCheckbooks.MDGPCheckbookIDColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property CheckbookID() As Integer
-            Get
-                Return CType(Me(Me.tableCheckbooks.CheckbookIDColumn), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me(Me.tableCheckbooks.CheckbookIDColumn) = value
-            End Set
-        End Property
-
-        Public Function IsCheckbookIDNull() As Boolean
-            Return Me.IsNull(Me.tableCheckbooks.CheckbookIDColumn)
-        End Function
-
-        Public Sub SetCheckbookIDNull()
-            Me(Me.tableCheckbooks.CheckbookIDColumn) = System.Convert.DBNull
         End Sub
     End Class
 

@@ -43,16 +43,22 @@ Partial Public Class dsEntityDomains
 
         Public Sub New()
             MyBase.New("EntityDomains")
+            Me.Columns.Add("Domain", GetType(String))
             Me.Columns.Add("EntityDomainID", GetType(Integer))
             Me.Columns.Add("EntityID", GetType(Integer))
-            Me.Columns.Add("Domain", GetType(String))
             Me.Columns.Add("PathFromRootToEntityPagesFolder", GetType(String))
             Me.Columns.Add("DomainTypeID", GetType(Integer))
             Me.Columns.Add("RedirectToDomain", GetType(String))
             Me.Columns.Add("AdvancedCMS", GetType(Boolean))
-            Me.Columns.Add("ReportName", GetType(String))
             Me.Columns.Add("SettingBatch", GetType(String))
+            Me.Columns.Add("ReportName", GetType(String))
         End Sub
+
+        Public ReadOnly Property DomainColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("Domain")
+            End Get
+        End Property
 
         Public ReadOnly Property EntityDomainIDColumn() As System.Data.DataColumn
             Get
@@ -63,12 +69,6 @@ Partial Public Class dsEntityDomains
         Public ReadOnly Property EntityIDColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("EntityID")
-            End Get
-        End Property
-
-        Public ReadOnly Property DomainColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("Domain")
             End Get
         End Property
 
@@ -96,15 +96,15 @@ Partial Public Class dsEntityDomains
             End Get
         End Property
 
-        Public ReadOnly Property ReportNameColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("ReportName")
-            End Get
-        End Property
-
         Public ReadOnly Property SettingBatchColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("SettingBatch")
+            End Get
+        End Property
+
+        Public ReadOnly Property ReportNameColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("ReportName")
             End Get
         End Property
 
@@ -130,9 +130,9 @@ Partial Public Class dsEntityDomains
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddEntityDomainsRow(ByVal EntityDomainID As Integer, ByVal EntityID As Integer, ByVal Domain As String, ByVal PathFromRootToEntityPagesFolder As String, ByVal DomainTypeID As Integer, ByVal RedirectToDomain As String, ByVal AdvancedCMS As Boolean, ByVal ReportName As String, ByVal SettingBatch As String) As EntityDomainsRow
+        Public Overloads Function AddEntityDomainsRow(ByVal Domain As String, ByVal EntityDomainID As Integer, ByVal EntityID As Integer, ByVal PathFromRootToEntityPagesFolder As String, ByVal DomainTypeID As Integer, ByVal RedirectToDomain As String, ByVal AdvancedCMS As Boolean, ByVal SettingBatch As String, ByVal ReportName As String) As EntityDomainsRow
             Dim row As EntityDomainsRow = CType(Me.NewRow, EntityDomainsRow)
-            row.ItemArray = New Object() {EntityDomainID, EntityID, Domain, PathFromRootToEntityPagesFolder, DomainTypeID, RedirectToDomain, AdvancedCMS, ReportName, SettingBatch}
+            row.ItemArray = New Object() {Domain, EntityDomainID, EntityID, PathFromRootToEntityPagesFolder, DomainTypeID, RedirectToDomain, AdvancedCMS, SettingBatch, ReportName}
             Me.Rows.Add(row)
             Return row
         End Function
@@ -192,6 +192,23 @@ Partial Public Class dsEntityDomains
             Me.tableEntityDomains = CType(Me.Table, EntityDomainsDataTable)
         End Sub
 
+        Public Property Domain() As String
+            Get
+                Return CType(Me(Me.tableEntityDomains.DomainColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableEntityDomains.DomainColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDomainNull() As Boolean
+            Return Me.IsNull(Me.tableEntityDomains.DomainColumn)
+        End Function
+
+        Public Sub SetDomainNull()
+            Me(Me.tableEntityDomains.DomainColumn) = System.Convert.DBNull
+        End Sub
+
         Public Property EntityDomainID() As Integer
             Get
                 Return CType(Me(Me.tableEntityDomains.EntityDomainIDColumn), Integer)
@@ -224,23 +241,6 @@ Partial Public Class dsEntityDomains
 
         Public Sub SetEntityIDNull()
             Me(Me.tableEntityDomains.EntityIDColumn) = System.Convert.DBNull
-        End Sub
-
-        Public Property Domain() As String
-            Get
-                Return CType(Me(Me.tableEntityDomains.DomainColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableEntityDomains.DomainColumn) = value
-            End Set
-        End Property
-
-        Public Function IsDomainNull() As Boolean
-            Return Me.IsNull(Me.tableEntityDomains.DomainColumn)
-        End Function
-
-        Public Sub SetDomainNull()
-            Me(Me.tableEntityDomains.DomainColumn) = System.Convert.DBNull
         End Sub
 
         Public Property PathFromRootToEntityPagesFolder() As String
@@ -311,23 +311,6 @@ Partial Public Class dsEntityDomains
             Me(Me.tableEntityDomains.AdvancedCMSColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property ReportName() As String
-            Get
-                Return CType(Me(Me.tableEntityDomains.ReportNameColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableEntityDomains.ReportNameColumn) = value
-            End Set
-        End Property
-
-        Public Function IsReportNameNull() As Boolean
-            Return Me.IsNull(Me.tableEntityDomains.ReportNameColumn)
-        End Function
-
-        Public Sub SetReportNameNull()
-            Me(Me.tableEntityDomains.ReportNameColumn) = System.Convert.DBNull
-        End Sub
-
         Public Property SettingBatch() As String
             Get
                 Return CType(Me(Me.tableEntityDomains.SettingBatchColumn), String)
@@ -343,6 +326,23 @@ Partial Public Class dsEntityDomains
 
         Public Sub SetSettingBatchNull()
             Me(Me.tableEntityDomains.SettingBatchColumn) = System.Convert.DBNull
+        End Sub
+
+        Public Property ReportName() As String
+            Get
+                Return CType(Me(Me.tableEntityDomains.ReportNameColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableEntityDomains.ReportNameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsReportNameNull() As Boolean
+            Return Me.IsNull(Me.tableEntityDomains.ReportNameColumn)
+        End Function
+
+        Public Sub SetReportNameNull()
+            Me(Me.tableEntityDomains.ReportNameColumn) = System.Convert.DBNull
         End Sub
     End Class
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Typed DataSet dsReferrals: MemberReferrals, ReferralSummary.
+''' Typed DataSet dsReferrals: MemberReferrals.
 ''' Tables and columns are those that frmProfilesMainReferrals select and read (designer TableMappings, SELECT text,
 ''' typed row members); the column types follow the adapters' SqlParameters.
 ''' </summary>
@@ -8,7 +8,6 @@ Partial Public Class dsReferrals
     Inherits System.Data.DataSet
 
     Private tableMemberReferrals As MemberReferralsDataTable
-    Private tableReferralSummary As ReferralSummaryDataTable
 
     Public Sub New()
         MyBase.New()
@@ -16,21 +15,12 @@ Partial Public Class dsReferrals
         Me.Namespace = "http://www.tempuri.org/dsReferrals.xsd"
         Me.tableMemberReferrals = New MemberReferralsDataTable()
         MyBase.Tables.Add(Me.tableMemberReferrals)
-        Me.tableReferralSummary = New ReferralSummaryDataTable()
-        MyBase.Tables.Add(Me.tableReferralSummary)
     End Sub
 
     <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)>
     Public ReadOnly Property MemberReferrals() As MemberReferralsDataTable
         Get
             Return Me.tableMemberReferrals
-        End Get
-    End Property
-
-    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)>
-    Public ReadOnly Property ReferralSummary() As ReferralSummaryDataTable
-        Get
-            Return Me.tableReferralSummary
         End Get
     End Property
 
@@ -42,7 +32,6 @@ Partial Public Class dsReferrals
 
     Friend Sub InitVars()
         Me.tableMemberReferrals = CType(MyBase.Tables("MemberReferrals"), MemberReferralsDataTable)
-        Me.tableReferralSummary = CType(MyBase.Tables("ReferralSummary"), ReferralSummaryDataTable)
     End Sub
 
     Public Delegate Sub MemberReferralsRowChangeEventHandler(ByVal sender As Object, ByVal e As MemberReferralsRowChangeEvent)
@@ -298,120 +287,6 @@ Partial Public Class dsReferrals
         End Sub
 
         Public ReadOnly Property Row() As MemberReferralsRow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
-
-    Public Delegate Sub ReferralSummaryRowChangeEventHandler(ByVal sender As Object, ByVal e As ReferralSummaryRowChangeEvent)
-
-    <System.Serializable()>
-    Partial Public Class ReferralSummaryDataTable
-        Inherits System.Data.DataTable
-        Implements System.Collections.IEnumerable
-
-        Public Sub New()
-            MyBase.New("ReferralSummary")
-        End Sub
-
-        <System.ComponentModel.Browsable(False)>
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As ReferralSummaryRow
-            Get
-                Return CType(Me.Rows(index), ReferralSummaryRow)
-            End Get
-        End Property
-
-        Public Event ReferralSummaryRowChanging As ReferralSummaryRowChangeEventHandler
-        Public Event ReferralSummaryRowChanged As ReferralSummaryRowChangeEventHandler
-        Public Event ReferralSummaryRowDeleting As ReferralSummaryRowChangeEventHandler
-        Public Event ReferralSummaryRowDeleted As ReferralSummaryRowChangeEventHandler
-
-        Public Overloads Sub AddReferralSummaryRow(ByVal row As ReferralSummaryRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Function NewReferralSummaryRow() As ReferralSummaryRow
-            Return CType(Me.NewRow, ReferralSummaryRow)
-        End Function
-
-        Public Sub RemoveReferralSummaryRow(ByVal row As ReferralSummaryRow)
-            Me.Rows.Remove(row)
-        End Sub
-
-        Public Overridable Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
-
-        Protected Overrides Function CreateInstance() As System.Data.DataTable
-            Return New ReferralSummaryDataTable()
-        End Function
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As System.Data.DataRowBuilder) As System.Data.DataRow
-            Return New ReferralSummaryRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As System.Type
-            Return GetType(ReferralSummaryRow)
-        End Function
-
-        Protected Overrides Sub OnRowChanged(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanged(e)
-            RaiseEvent ReferralSummaryRowChanged(Me, New ReferralSummaryRowChangeEvent(CType(e.Row, ReferralSummaryRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowChanging(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanging(e)
-            RaiseEvent ReferralSummaryRowChanging(Me, New ReferralSummaryRowChangeEvent(CType(e.Row, ReferralSummaryRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleted(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleted(e)
-            RaiseEvent ReferralSummaryRowDeleted(Me, New ReferralSummaryRowChangeEvent(CType(e.Row, ReferralSummaryRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleting(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleting(e)
-            RaiseEvent ReferralSummaryRowDeleting(Me, New ReferralSummaryRowChangeEvent(CType(e.Row, ReferralSummaryRow), e.Action))
-        End Sub
-    End Class
-
-    Partial Public Class ReferralSummaryRow
-        Inherits System.Data.DataRow
-
-        Private tableReferralSummary As ReferralSummaryDataTable
-
-        Friend Sub New(ByVal rb As System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tableReferralSummary = CType(Me.Table, ReferralSummaryDataTable)
-        End Sub
-    End Class
-
-    Public Class ReferralSummaryRowChangeEvent
-        Inherits System.EventArgs
-
-        Private eventRow As ReferralSummaryRow
-        Private eventAction As System.Data.DataRowAction
-
-        Public Sub New(ByVal row As ReferralSummaryRow, ByVal action As System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As ReferralSummaryRow
             Get
                 Return Me.eventRow
             End Get

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Typed DataSet dsWebContentSelect: WebContent, Profile.
+''' Typed DataSet dsWebContentSelect: WebContent.
 ''' Tables and columns are those that frmTemplateManager2, frmURLDialogPicker, frmWebContentBrowser select and read (designer TableMappings, SELECT text,
 ''' typed row members); the column types follow the adapters' SqlParameters.
 ''' </summary>
@@ -8,7 +8,6 @@ Partial Public Class dsWebContentSelect
     Inherits System.Data.DataSet
 
     Private tableWebContent As WebContentDataTable
-    Private tableProfile As ProfileDataTable
 
     Public Sub New()
         MyBase.New()
@@ -16,21 +15,12 @@ Partial Public Class dsWebContentSelect
         Me.Namespace = "http://www.tempuri.org/dsWebContentSelect.xsd"
         Me.tableWebContent = New WebContentDataTable()
         MyBase.Tables.Add(Me.tableWebContent)
-        Me.tableProfile = New ProfileDataTable()
-        MyBase.Tables.Add(Me.tableProfile)
     End Sub
 
     <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)>
     Public ReadOnly Property WebContent() As WebContentDataTable
         Get
             Return Me.tableWebContent
-        End Get
-    End Property
-
-    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)>
-    Public ReadOnly Property Profile() As ProfileDataTable
-        Get
-            Return Me.tableProfile
         End Get
     End Property
 
@@ -42,7 +32,6 @@ Partial Public Class dsWebContentSelect
 
     Friend Sub InitVars()
         Me.tableWebContent = CType(MyBase.Tables("WebContent"), WebContentDataTable)
-        Me.tableProfile = CType(MyBase.Tables("Profile"), ProfileDataTable)
     End Sub
 
     Public Delegate Sub WebContentRowChangeEventHandler(ByVal sender As Object, ByVal e As WebContentRowChangeEvent)
@@ -77,6 +66,7 @@ Partial Public Class dsWebContentSelect
             Me.Columns.Add("MetaKeywords", GetType(String))
             Me.Columns.Add("MetaDescription", GetType(String))
             Me.Columns.Add("PageTitle", GetType(String))
+            Me.Columns.Add("ReportName", GetType(String))
         End Sub
 
         Public ReadOnly Property ProfileNameColumn() As System.Data.DataColumn
@@ -217,6 +207,12 @@ Partial Public Class dsWebContentSelect
             End Get
         End Property
 
+        Public ReadOnly Property ReportNameColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("ReportName")
+            End Get
+        End Property
+
         <System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -239,9 +235,9 @@ Partial Public Class dsWebContentSelect
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddWebContentRow(ByVal ProfileName As String, ByVal ApprovedByName As String, ByVal ContentID As Integer, ByVal ContentTitle As String, ByVal ContentDescr As String, ByVal ContentFormat As String, ByVal FileType As String, ByVal ContentTypeID As Integer, ByVal ContentFile As String, ByVal HTML As String, ByVal ReferralType As String, ByVal ProfileID As Integer, ByVal Expires As Date, ByVal DateExpires As Date, ByVal Approved As Boolean, ByVal ApprovedBy As String, ByVal ApprovedDate As Date, ByVal RestrictForMembersOnly As Boolean, ByVal RestrcitForAffiliations As String, ByVal MenuText As String, ByVal MetaKeywords As String, ByVal MetaDescription As String, ByVal PageTitle As String) As WebContentRow
+        Public Overloads Function AddWebContentRow(ByVal ProfileName As String, ByVal ApprovedByName As String, ByVal ContentID As Integer, ByVal ContentTitle As String, ByVal ContentDescr As String, ByVal ContentFormat As String, ByVal FileType As String, ByVal ContentTypeID As Integer, ByVal ContentFile As String, ByVal HTML As String, ByVal ReferralType As String, ByVal ProfileID As Integer, ByVal Expires As Date, ByVal DateExpires As Date, ByVal Approved As Boolean, ByVal ApprovedBy As String, ByVal ApprovedDate As Date, ByVal RestrictForMembersOnly As Boolean, ByVal RestrcitForAffiliations As String, ByVal MenuText As String, ByVal MetaKeywords As String, ByVal MetaDescription As String, ByVal PageTitle As String, ByVal ReportName As String) As WebContentRow
             Dim row As WebContentRow = CType(Me.NewRow, WebContentRow)
-            row.ItemArray = New Object() {ProfileName, ApprovedByName, ContentID, ContentTitle, ContentDescr, ContentFormat, FileType, ContentTypeID, ContentFile, HTML, ReferralType, ProfileID, Expires, DateExpires, Approved, ApprovedBy, ApprovedDate, RestrictForMembersOnly, RestrcitForAffiliations, MenuText, MetaKeywords, MetaDescription, PageTitle}
+            row.ItemArray = New Object() {ProfileName, ApprovedByName, ContentID, ContentTitle, ContentDescr, ContentFormat, FileType, ContentTypeID, ContentFile, HTML, ReferralType, ProfileID, Expires, DateExpires, Approved, ApprovedBy, ApprovedDate, RestrictForMembersOnly, RestrcitForAffiliations, MenuText, MetaKeywords, MetaDescription, PageTitle, ReportName}
             Me.Rows.Add(row)
             Return row
         End Function
@@ -691,6 +687,23 @@ Partial Public Class dsWebContentSelect
         Public Sub SetPageTitleNull()
             Me(Me.tableWebContent.PageTitleColumn) = System.Convert.DBNull
         End Sub
+
+        Public Property ReportName() As String
+            Get
+                Return CType(Me(Me.tableWebContent.ReportNameColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableWebContent.ReportNameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsReportNameNull() As Boolean
+            Return Me.IsNull(Me.tableWebContent.ReportNameColumn)
+        End Function
+
+        Public Sub SetReportNameNull()
+            Me(Me.tableWebContent.ReportNameColumn) = System.Convert.DBNull
+        End Sub
     End Class
 
     Public Class WebContentRowChangeEvent
@@ -706,151 +719,6 @@ Partial Public Class dsWebContentSelect
         End Sub
 
         Public ReadOnly Property Row() As WebContentRow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
-
-    Public Delegate Sub ProfileRowChangeEventHandler(ByVal sender As Object, ByVal e As ProfileRowChangeEvent)
-
-    <System.Serializable()>
-    Partial Public Class ProfileDataTable
-        Inherits System.Data.DataTable
-        Implements System.Collections.IEnumerable
-
-        Public Sub New()
-            MyBase.New("Profile")
-            Me.Columns.Add("ReportName", GetType(String))
-        End Sub
-
-        Public ReadOnly Property ReportNameColumn() As System.Data.DataColumn
-            Get
-                Return Me.Columns("ReportName")
-            End Get
-        End Property
-
-        <System.ComponentModel.Browsable(False)>
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As ProfileRow
-            Get
-                Return CType(Me.Rows(index), ProfileRow)
-            End Get
-        End Property
-
-        Public Event ProfileRowChanging As ProfileRowChangeEventHandler
-        Public Event ProfileRowChanged As ProfileRowChangeEventHandler
-        Public Event ProfileRowDeleting As ProfileRowChangeEventHandler
-        Public Event ProfileRowDeleted As ProfileRowChangeEventHandler
-
-        Public Overloads Sub AddProfileRow(ByVal row As ProfileRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Overloads Function AddProfileRow(ByVal ReportName As String) As ProfileRow
-            Dim row As ProfileRow = CType(Me.NewRow, ProfileRow)
-            row.ItemArray = New Object() {ReportName}
-            Me.Rows.Add(row)
-            Return row
-        End Function
-
-        Public Function NewProfileRow() As ProfileRow
-            Return CType(Me.NewRow, ProfileRow)
-        End Function
-
-        Public Sub RemoveProfileRow(ByVal row As ProfileRow)
-            Me.Rows.Remove(row)
-        End Sub
-
-        Public Overridable Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
-
-        Protected Overrides Function CreateInstance() As System.Data.DataTable
-            Return New ProfileDataTable()
-        End Function
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As System.Data.DataRowBuilder) As System.Data.DataRow
-            Return New ProfileRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As System.Type
-            Return GetType(ProfileRow)
-        End Function
-
-        Protected Overrides Sub OnRowChanged(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanged(e)
-            RaiseEvent ProfileRowChanged(Me, New ProfileRowChangeEvent(CType(e.Row, ProfileRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowChanging(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanging(e)
-            RaiseEvent ProfileRowChanging(Me, New ProfileRowChangeEvent(CType(e.Row, ProfileRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleted(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleted(e)
-            RaiseEvent ProfileRowDeleted(Me, New ProfileRowChangeEvent(CType(e.Row, ProfileRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleting(ByVal e As System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleting(e)
-            RaiseEvent ProfileRowDeleting(Me, New ProfileRowChangeEvent(CType(e.Row, ProfileRow), e.Action))
-        End Sub
-    End Class
-
-    Partial Public Class ProfileRow
-        Inherits System.Data.DataRow
-
-        Private tableProfile As ProfileDataTable
-
-        Friend Sub New(ByVal rb As System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tableProfile = CType(Me.Table, ProfileDataTable)
-        End Sub
-
-        Public Property ReportName() As String
-            Get
-                Return CType(Me(Me.tableProfile.ReportNameColumn), String)
-            End Get
-            Set(ByVal value As String)
-                Me(Me.tableProfile.ReportNameColumn) = value
-            End Set
-        End Property
-
-        Public Function IsReportNameNull() As Boolean
-            Return Me.IsNull(Me.tableProfile.ReportNameColumn)
-        End Function
-
-        Public Sub SetReportNameNull()
-            Me(Me.tableProfile.ReportNameColumn) = System.Convert.DBNull
-        End Sub
-    End Class
-
-    Public Class ProfileRowChangeEvent
-        Inherits System.EventArgs
-
-        Private eventRow As ProfileRow
-        Private eventAction As System.Data.DataRowAction
-
-        Public Sub New(ByVal row As ProfileRow, ByVal action As System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As ProfileRow
             Get
                 Return Me.eventRow
             End Get

@@ -167,7 +167,7 @@ Partial Class frmBenefitTypeCodes
         WC_ApplicationManager2.ROSqlUsername = ""
         WC_SecurityManager2.CacheMinutes = 0
         WC_SecurityManager2.ConnectionString = ""
-        WC_SecurityManager2.DataListMappingFieldListScope = BelreNo.WC_DataManagerBase.DataListObjectMappingFieldListScope.AllFields
+        WC_SecurityManager2.DataListMappingFieldListScope = BelreNo.WC_DataManagerBase.DataListObjectMappingFieldListScope.Full
         WC_SecurityManager2.TransactionConnection = Nothing
         WC_SecurityManager2.TransactionObject = Nothing
         WC_ApplicationManager2.SecurityManager = WC_SecurityManager2

@@ -191,13 +191,13 @@ Partial Public Class frmCQRollCallData
 
         Select Case ddMode
             Case "Update"
-                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Both
+                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Subscribed
             Case "Subscribe"
-                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Both
+                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Subscribed
             Case "Disable"
-                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.None
+                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Disabled
             Case Else
-                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Both
+                retval = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Subscribed
         End Select
 
         Return retval

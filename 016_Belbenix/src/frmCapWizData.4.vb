@@ -134,13 +134,13 @@ Partial Public Class frmCapWizData
         Dim output As New BelreNo.WC_CapWizManager.CapWizSubscriptionType
         Select Case ddMode
             Case "Update"
-                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Update
+                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Subscribed
             Case "Subscribe"
-                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Update
+                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Subscribed
             Case "Disable"
-                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Disable
+                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Disabled
             Case Else
-                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Update
+                output = BelreNo.WC_CapWizManager.CapWizSubscriptionType.Subscribed
 
         End Select
 

@@ -281,7 +281,7 @@ Partial Public Class frmCreditCardPayments
                         lo_CCProcess.SecurityCode = Me.dgCCPayments.DataRows(li_X).Cells("PIN").Value.ToString
                         lo_CCProcess.State = Me.dgCCPayments.DataRows(li_X).Cells("State").Value.ToString
                         ' The payment header ID is what is passed as MIVILIXOrderID.
-                        lo_CCProcess.MIVILIXOrderID = Me.dgCCPayments.DataRows(li_X).Cells("PaymentHeaderID").Value
+                        lo_CCProcess.TPNOrderID = Me.dgCCPayments.DataRows(li_X).Cells("PaymentHeaderID").Value
                         lo_CCProcess.TypeOfCard = Me.dgCCPayments.DataRows(li_X).Cells("CardType").Value.ToString
                         lo_CCProcess.YearExpires = lo_CCProcess.ConvertValidThroughToExpiresYear(Me.dgCCPayments.DataRows(li_X).Cells("ValidThrough").Value.ToString)
                         lo_CCProcess.Zip = Me.dgCCPayments.DataRows(li_X).Cells("Zip").Value.ToString

@@ -40,6 +40,7 @@ Public Class frmIntacctAccounts
             Dim acctPck As WC_AccountingPackage = wbManager.GetAccountingPackage(AccountingPackageID)
             If acctPck Is Nothing Then Throw New Exception("Cannot find Intacct accounting package with ID " & AccountingPackageID)
             Dim IntacctClass As WC_Intacct = New WC_Intacct(acctPck.Intacct_CustomerID, acctPck.Intacct_UserID, acctPck.Intacct_Password)
+            IntacctClass.ConnectionString = WC_ApplicationManager.ApplicationInstance.ConnectionString
             Dim dt As DataTable
 
             dt = IntacctClass.GetIntacctAccountsNotInSyvaTix()

@@ -328,7 +328,7 @@ Partial Public Class frmInvoicesMain
             ' CREATE DATA CONNECTION
             Dim invM As New WC_InvoiceManager("")
             Dim ilM As New WC_InvoiceLineItemManager
-            Dim newInvoice As New WC_Invoice()
+            Dim newInvoice As New TeltaTia.WC_Invoice()
 
             ' ASSIGN VALUES TO INVOICE PROPTIES
             newInvoice.ProfileID = CInt(txtProfileID.Text)

@@ -283,7 +283,7 @@ SaveRecord:
                 Dim myIGAudit As New IG_Audit
                 ' GetChanges still sees the pending edits here, because the update runs on the
                 ' copy, not on DsInvoice1.
-                If myIGAudit.AuditInvoice Then myIGAudit.CreateAuditRecordsForUpdate(DsInvoice1.Tables("Invoice").GetChanges(), "InvoiceNum", "Invoice", WC_ApplicationManager.ApplicationInstance.WC_UserNum)
+                If myIGAudit.AuditInvoice Then myIGAudit.CreateAuditRecordsForUpdate(DsInvoice1.Tables("Invoice").GetChanges(), "InvoiceNum", "Invoice", WC_ApplicationManager.ApplicationInstance.WC_UserNum, "", False)
             End If
 
             ' Only dtDirtyRecords is accepted by Update. DsInvoice1 rows keep their Original

@@ -704,7 +704,7 @@ Partial Public Class frmListingInsert
             Dim profileId As Integer = 0
             Integer.TryParse(txtProfileID.Text, profileId)
             Dim mgrProfile As WC_ProfileManager = New WC_ProfileManager()
-            mgrProfile.ProfileListMappingFieldListScope = WC_ProfileManager.ProfileListObjectMappingFieldListScope.ScopeKentico
+            mgrProfile.ProfileListMappingFieldListScope = WC_ProfileManager.ProfileListObjectMappingFieldListScope.Moderate
 
             Dim mgrRelations As WC_ProfileRelationManager = New WC_ProfileRelationManager()
             Dim listRelations = mgrRelations.GetProfileRelationsListByProfileID(New List(Of Integer) From {profileId})

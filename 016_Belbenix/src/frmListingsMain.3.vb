@@ -608,9 +608,9 @@ Partial Public Class frmListingsMain
                     ' Toggling active removes the profile, directory and facility system URL
                     ' entries for this profile and listing.
                     If dr("active", DataRowVersion.Original) <> dr("active", DataRowVersion.Current) Then
-                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Profile, dr("profileid"), dr("ListingID"))
-                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Directory, dr("profileid"), dr("ListingID"))
-                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.Facility, dr("profileid"), dr("ListingID"))
+                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingName, dr("profileid"), dr("ListingID"))
+                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategoryName, dr("profileid"), dr("ListingID"))
+                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategorySubcategoryName, dr("profileid"), dr("ListingID"))
                         If dr("OverrideProfileSettings") = True Then
                             keyname = txtDisplayName.Text
                         Else
@@ -689,7 +689,7 @@ Partial Public Class frmListingsMain
         Integer.TryParse(txtProfileID.Text, profileId)
 
         Dim profileManager As New BelreNo.WC_ProfileManager
-        profileManager.ProfileListMappingFieldListScope = BelreNo.WC_ProfileManager.ProfileListObjectMappingFieldListScope.ProfileRelationCombo
+        profileManager.ProfileListMappingFieldListScope = BelreNo.WC_ProfileManager.ProfileListObjectMappingFieldListScope.Minimal
 
         Dim relationManager As New BelreNo.WC_ProfileRelationManager
 

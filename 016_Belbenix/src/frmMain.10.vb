@@ -176,7 +176,7 @@ Partial Public Class frmMain
         Dim myform As New frmWPFHost
         myform.Text = "Job Scheduler"
         ' The hosted WPF control and the title are assigned before the host form is shown.
-        myform.WPFUserControl = New ElsaRo.Management.Jobs
+        myform.WPFUserControl = New Jobs
         myform.WindowState = FormWindowState.Maximized
         myform.MdiParent = Me
         myform.ShowInSelvaTix()
@@ -187,7 +187,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         Dim myform As New frmWPFHost
         myform.Text = "Twitter Settings"
-        myform.WPFUserControl = New ElsaRo.Management.TwitterSettings
+        myform.WPFUserControl = New TwitterSettings
         myform.WindowState = FormWindowState.Maximized
         myform.MdiParent = Me
         myform.ShowInSelvaTix()

@@ -154,7 +154,7 @@ Partial Public Class frmMessageStatus
         Me.cellDataRow1DateCreated = New Xceed.Grid.DataCell()
         Me.cellDataRow1DateChanged = New Xceed.Grid.DataCell()
         Me.cellDataRow1ChangedBy = New Xceed.Grid.DataCell()
-        Me.DsCommunicationQueue1 = New Belbenix.dsCommunicationQueue()
+        Me.DsCommunicationQueue1 = New WC_Comm.dsCommunicationQueue()
         Me.GroupByRow2 = New Xceed.Grid.GroupByRow()
         Me.ColumnManagerRow2 = New Xceed.Grid.ColumnManagerRow()
         Me.cellColumnManagerRow2CommunicationID = New Xceed.Grid.ColumnManagerCell()

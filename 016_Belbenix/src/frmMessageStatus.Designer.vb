@@ -31,7 +31,7 @@ Partial Class frmMessageStatus
     Friend WithEvents daSentLog As System.Data.SqlClient.SqlDataAdapter
     Friend WithEvents SqlSelectCommand3 As System.Data.SqlClient.SqlCommand
     Friend WithEvents DsMessageQueue1 As Belbenix.dsMessageQueue
-    Friend WithEvents DsCommunicationQueue1 As Belbenix.dsCommunicationQueue
+    Friend WithEvents DsCommunicationQueue1 As WC_Comm.dsCommunicationQueue
     Friend WithEvents DsSentLog1 As Belbenix.dsSentLog
 
     Friend WithEvents colMessageID As Xceed.Grid.DataBoundColumn

@@ -670,7 +670,7 @@ Partial Public Class frmNewProfileWizard
 
             ' Lookup runs only for a numeric zip and only when the application has zip-code lookup
             ' turned on; City, State and County are overwritten each time.
-            If txtZip.Text.Trim <> "" And IsNumeric(txtZip.Text.Trim) = True Then
+            If txtZip.Text.Trim <> "" And Microsoft.VisualBasic.IsNumeric(txtZip.Text.Trim) = True Then
 
                 If BelreNo.WC_ApplicationManager.ApplicationInstance.ZipCodeLookup = True Then
 

@@ -83,7 +83,7 @@ Partial Public Class frmOptionaRevItemModifyInvoice
             objOpRevSetting.OptedOut = objOpRevitem.OptOut
             ' Only items in the NewObject state send an amount, marked as overridden. The others
             ' leave the amount to the server.
-            If objOpRevitem.ObjectState = WC_DataStructureBase.ObjectStateEnum.NewObject Then
+            If objOpRevitem.ObjectState = WC_DataStructureBase.ObjectStateEnum.Added Then
                 objOpRevSetting.CustomAmount = CDec(objOpRevitem.ComputedAmount)
                 objOpRevSetting.Overridden = True
             End If

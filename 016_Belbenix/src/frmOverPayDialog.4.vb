@@ -92,7 +92,7 @@ Partial Public Class frmOverPayDialog
 
             ' The "None" entry with UserNum 0 is added before the fill so it is always the first
             ' user in the list. Clearing the dataset first keeps a reload from adding it twice.
-            Dim dr As DataRow
+            Dim dr As System.Data.DataRow
             dr = DsUserPickList1.Tables(0).NewRow()
             dr("Username") = "None"
             dr("UserNum") = 0

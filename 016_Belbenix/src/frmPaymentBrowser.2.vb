@@ -246,7 +246,7 @@ Partial Public Class frmPaymentBrowser
             Next
             ' With no rows selected nothing is scheduled and no message is shown.
             If distinctInvoiceNUmbers.Any Then
-                Dim revClient As New SyvaLio.WC_RevenueClient
+                Dim revClient As New SyvaLio.Revenue.WC_RevenueClient
                 ' This only schedules the work. Completion is reported later by e-mail, not to
                 ' this form.
                 revClient.ProcessOptionalRevenueItems(distinctInvoiceNUmbers)

@@ -48,9 +48,9 @@ Partial Public Class frmPaymentInsert
                     ' forced and not all are Add, mresult stays Yes and the dialog opens without a
                     ' prompt.
                     If optionalRevenueItems.Any(Function(x) x.ForceModification) OrElse
-                        optionalRevenueItems.All(Function(y) y.Action = WC_OptionalRevenueItem.Actions.Add) Then
+                        optionalRevenueItems.All(Function(y) y.Action = WC_OptionalRevenueItem.WC_OptionalRevenueItemAction.Add) Then
                         isNewItem = False
-                        If optionalRevenueItems.All(Function(y) y.Action = WC_OptionalRevenueItem.Actions.Add) Then
+                        If optionalRevenueItems.All(Function(y) y.Action = WC_OptionalRevenueItem.WC_OptionalRevenueItemAction.Add) Then
                             mresult = DialogResult.No
                         End If
                     ElseIf DsOpenInvoiceLineItems1.Invoice.Rows.Cast(Of dsOpenInvoiceLineItems.InvoiceRow).Any(Function(x) x.ItemNum = optionalRevenueItems.Trigger) Then
@@ -124,7 +124,7 @@ Partial Public Class frmPaymentInsert
             Dim mUnappliedAmount As Decimal = 0.0
             ' The text is converted to Decimal implicitly. Non-numeric text throws, which the
             ' outer Catch logs and shows to the user.
-            Dim mPaymentAmount As Decimal = Decimal.Round(txtAmount.Text, 2)
+            Dim mPaymentAmount As Decimal = Decimal.Round(CDec(txtAmount.Text), 2)
             Dim mOpenInvoiceAmount As Decimal = 0.0
             Dim mbol_CCPaymentTypeID As Boolean = False
             Dim mdbl_OpenInvLineItemAmount As Decimal = 0.0

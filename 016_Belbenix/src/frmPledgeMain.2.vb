@@ -26,6 +26,13 @@ Partial Public Class frmPledgeMain
 
 #End Region
 
+    ''' <summary>
+    ''' Collects the pledges to show (as frmTasksMain.AddTaskID does); they are loaded when the form loads.
+    ''' </summary>
+    Public Sub AddPledgeID(ByVal PledgeID As Integer)
+        mary_PledgeIDs.Add(PledgeID)
+    End Sub
+
     Public Sub New()
         ' The base form must be built before InitializeComponent creates and wires the controls
         ' declared below.

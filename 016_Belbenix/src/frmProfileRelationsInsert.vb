@@ -310,7 +310,7 @@ Public Sub New()
                             {
                                 New ProfileRelationTypeChangeDto() With
                                 {
-                                    .ActionTaken = WC_DataStructureBase.WC_ObjectCollectionState.Inserted,
+                                    .ActionTaken = WC_DataStructureBase.WC_ObjectCollectionState.Added,
                                     .RelationID = pp.RelationID
                                 }
                             })

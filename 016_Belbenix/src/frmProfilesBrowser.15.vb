@@ -249,7 +249,7 @@ Partial Public Class frmProfilesBrowser
         Dim processCount As Integer = 0
 
         'Assign Profiles to assignedTo
-        profileManager.ProfileListMappingFieldListScope = BelreNo.WC_ProfileManager.ProfileListObjectMappingFieldListScope.CustomFieldList
+        profileManager.ProfileListMappingFieldListScope = BelreNo.WC_ProfileManager.ProfileListObjectMappingFieldListScope.Custom
         ' Loads only the fields this loop reads and the summary prints.
         profileManager.CustomProfileListMappingFieldList = "Profile_ReportName, Profile_ProfileId, Profile_AssignedTo, Profile_AssignedToUserName"
         Dim profileList As List(Of WDS.WC_Profile) = profileManager.GetProfiles(profileIds)

@@ -555,7 +555,7 @@ Partial Public Class frmProfilesMain
                 objWebAPIClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.Put(obj_ProfileTypeOwner.Id, obj_ProfileTypeOwner)
             End If
         End Using
-        obj_ProfileTypeOwner.SetCurrentObjectValuesAsObjectOriginalPropertyValues(Nothing)
+        obj_ProfileTypeOwner.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
     End Sub
 
     Public Sub SaveProfileTypeProperty(ByRef obj_ProfileTypeProperty As WelviNo.WC_VertAptAssoc_ProfileType_Property)
@@ -569,7 +569,7 @@ Partial Public Class frmProfilesMain
                 objWebAPIClient.ProfileTypes.VertAptAssoc_ProfileType_Properties.Put(obj_ProfileTypeProperty.Id, obj_ProfileTypeProperty)
             End If
         End Using
-        obj_ProfileTypeProperty.SetCurrentObjectValuesAsObjectOriginalPropertyValues(Nothing)
+        obj_ProfileTypeProperty.SetCurrentObjectValuesAsObjectOriginalPropertyValues()
     End Sub
 
 #End Region

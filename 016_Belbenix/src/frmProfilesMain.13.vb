@@ -126,7 +126,7 @@ Partial Public Class frmProfilesMain
                         ' logging below.
                         Dim profileId As Integer = CInt(Me.txtProfileID.Text)
                         Dim client As New WebAPIClient
-                        Dim r As WC_DropMemberResult = client.Membership.DropMember(profileId, mdc.DropActivityTypeID, Nothing)
+                        Dim r As TeltaTia.Profile.WC_DropMemberResult = client.Membership.DropMember(profileId, mdc.DropActivityTypeID, Nothing)
 
                         '' display result
                         Dim rstr As New StringBuilder
@@ -240,7 +240,7 @@ Partial Public Class frmProfilesMain
     ''' so the first set flag wins; a type with both Green and Yellow set shows Green.
     ''' </summary>
     Private Function GetMemberIconColor(profileID As Integer) As Belbenix.ucOrgIndMemberIndicator.IconColor
-        Dim MemberIconColor As Belbenix.ucOrgIndMemberIndicator.IconColor = MembershipLevel.ucOrgIndMemberIndicator.IconColor.Red
+        Dim MemberIconColor As Belbenix.ucOrgIndMemberIndicator.IconColor = Belbenix.ucOrgIndMemberIndicator.IconColor.Red
         Dim dtData As New WC_Data("")
         Dim parameters As New List(Of SqlParameter) From {New SqlParameter("@ProfileID", profileID)}
         Dim rMemberType As SqlDataReader = dtData.OpenDataReader("Select Top 1 * From MemberType Left Outer Join Profile On MemberType.MemberType = Profile.CustStatus Where Profile.ProfileID = @ProfileID", CommandType.Text, parameters)

@@ -363,7 +363,7 @@ Partial Public Class frmProfilesMain
 
         GetConfigSettingUIUpdatesAsync()
 
-        If WC_VersionHelper.IsCertificationModuleEnabled = False Then
+        If WC_WindowsFormApplication.GetVersionHelperFlag("IsCertificationModuleEnabled") = False Then
             TabControl1.TabPages.Remove(tpCertifications)
         End If
         ' These flags are set before profile type data and e-mails load, so the steps below run
@@ -401,7 +401,7 @@ Partial Public Class frmProfilesMain
         ' If counting CivicProfileReps fails, the Civic Data tab stays hidden.
         Try
             Dim data As New WC_Data("")
-            If CInt(data.ExecuteScalarCommand("Select count(*) from CivicProfileReps", WC_Data.ExpectedType.Number, Nothing, Nothing)) > 0 Then
+            If CInt(data.ExecuteScalarCommand("Select count(*) from CivicProfileReps", WC_Data.ExpectedType.NumberType, Nothing, Nothing)) > 0 Then
                 civicProfileFound = True
             End If
         Catch ex As Exception

@@ -401,7 +401,7 @@ Partial Public Class frmProfilesMain
         Dim lobj_Data As New WC_Data("")
         ' isnull makes this 0 when no anonymous profile is configured, and the check below then
         ' compares against 0.
-        Dim lint_AnnonymousProfileID As Integer = lobj_Data.ExecuteScalarCommand("Select isnull(Revenue_AnnonymousProfileID, 0) From Settings", WC_Data.ExpectedType.Integer, Nothing, Nothing)
+        Dim lint_AnnonymousProfileID As Integer = lobj_Data.ExecuteScalarCommand("Select isnull(Revenue_AnnonymousProfileID, 0) From Settings", WC_Data.ExpectedType.NumberType, Nothing, Nothing)
         If CInt(txtProfileID.Text) <> lint_AnnonymousProfileID Then
 
             'It is not the Annonymous Profile So Confirm delete with the user

@@ -643,7 +643,7 @@ Partial Public Class frmProfilesMain
                     Case "Certifications"
 
                         ' With the certification module off, visiting this tab does nothing.
-                        If (WC_VersionHelper.IsCertificationModuleEnabled) Then
+                        If (WC_WindowsFormApplication.GetVersionHelperFlag("IsCertificationModuleEnabled")) Then
 
                             Dim ctlCerts As frmProfilesMainCertificationActivity
 

@@ -153,7 +153,7 @@ Partial Public Class frmProfilesMain
 
                 ' The Member tab work, including the password clearing below, happens only with
                 ' Update access.
-                If GetAccessTypeForSecurityElement("    Member Tab") = Belbenix.WC_Global.enmAuthAccessType.Update Then
+                If GetAccessTypeForSecurityElement("    Member Tab") = BelreNo.WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess Then
                     For Each drRow As DataRow In Me.DsProfiles1.Tables("Profile").Rows
                         Dim intProfileID As Integer = CType(drRow("ProfileID"), Integer)
                         Dim strProfileReportName As String = CType(drRow("ReportName"), String)

@@ -189,7 +189,7 @@ Public Class frmProfilesMainListings
                         Dim ListingID As Int32 = CType(DR.Cells.Item("ListingID").Value, Int32)
                         ' The listing is fetched before it is deleted so that its CategoryID and
                         ' SubCategoryID can still be read for the cache clears below.
-                        Dim WC_Listing As WC_Listing = lm.GetListing(ListingID)
+                        Dim WC_Listing As TeltaTia.WC_Listing = lm.GetListing(ListingID)
                         Listing.DeleteListing(ListingID)
                         Dim dm As New WC_DirectoryManager
                         ' Up to three cache clears per listing: by listing ID, by category, and by

@@ -556,7 +556,7 @@ Public Class frmProfilesMainRelatedProfiles
 
                     End If
 
-                    Dim profilePermissionTypeId As Integer = CInt(Profile.ProfilePermissionTypeEnum.EditProfile)
+                    Dim profilePermissionTypeId As Integer = CInt(Profile.ProfilePermissionTypeEnum.Edit)
                     ' The new permission runs from the related profile to this one. That is the
                     ' same direction the load query joins on, so after the reload RelIsEditor
                     ' reads True. Removal happens only when a loaded permission Id exists.
@@ -584,7 +584,7 @@ Public Class frmProfilesMainRelatedProfiles
                     ' this item just needs to have the RelationId and OldRelationTypeId filled
                     profileRelationTypeChanges.Add(New ProfileRelationTypeChangeDto() With {.RelationID = CType(CType(drRelatedProfilesRow, Xceed.Grid.CellRow).Cells("RelationID").Value, Integer),
                                                                                             .OldRelationTypeID = oldRelationTypeId,
-                                                                                            .ActionTaken = WC_DataStructureBase.WC_ObjectCollectionState.WC_ObjectState_Updated})
+                                                                                            .ActionTaken = WC_DataStructureBase.WC_ObjectCollectionState.Modified})
 
                 End If
 
@@ -694,7 +694,7 @@ Public Class frmProfilesMainRelatedProfiles
             ' The relation no longer exists after the delete. The change record therefore carries
             ' both profile IDs and the old type instead of a RelationID.
             profileRelationTypeChanges.Add(New ProfileRelationTypeChangeDto() With {
-                                           .ActionTaken = WC_DataStructureBase.WC_ObjectCollectionState.WC_ObjectState_Deleted,
+                                           .ActionTaken = WC_DataStructureBase.WC_ObjectCollectionState.Removed,
                                            .OldRelationTypeID = intRelationTypeID,
                                            .ProfileID = intProfileID,
                                            .RelProfileID = intRelProfileID
@@ -897,7 +897,7 @@ Public Class frmProfilesMainRelatedProfiles
     ''' returns False.
     ''' </summary>
     Private Function RelationMustBeEditor(ByVal editorProfileId As Integer) As Boolean
-        Return mdict_ProfileIdsWithEditAccess.ContainsKey(editorProfileId) AndAlso Profile.PermissionGrantMethodEnum.RelationshipPermission = mdict_ProfileIdsWithEditAccess(editorProfileId)
+        Return mdict_ProfileIdsWithEditAccess.ContainsKey(editorProfileId) AndAlso Profile.PermissionGrantMethodEnum.Relationship = mdict_ProfileIdsWithEditAccess(editorProfileId)
     End Function
 
     ''' <summary>
@@ -1092,14 +1092,14 @@ Public Class frmProfilesMainRelatedProfiles
 
 
         'Get the profileIds this user can edit
-        Dim mdict_ProfileIdsWithEditAccess As IDictionary(Of Integer, Profile.PermissionGrantMethodEnum) = _webApi.Profiles.GetProfileIdsAndGrantMethodWithSecurityRight(mint_ProfileID, Profile.ProfilePermissionTypeEnum.EditProfile)
+        Dim mdict_ProfileIdsWithEditAccess As IDictionary(Of Integer, Profile.PermissionGrantMethodEnum) = _webApi.Profiles.GetProfileIdsAndGrantMethodWithSecurityRight(mint_ProfileID, Profile.ProfilePermissionTypeEnum.Edit)
         ' The result order is fixed: 0 is the edit-access dictionary, 1 the dataset, and 2 the
         ' roles, only when requested. GetDataCompleted reads them by index.
         alstReturn.Add(mdict_ProfileIdsWithEditAccess)
 
         ' Declare Data Adapter, Get Dataset
         Dim PrimaryProfilesViaProfileIdSelect As String = "WITH ProfilePermissionCte AS (SELECT DISTINCT Id, ProfileId, TargetProfileId, ProfilePermissionTypeId FROM ProfilePermission WHERE TargetProfileId = " & mint_ProfileID.ToString &
-            " and ProfilePermissionTypeId = " & CInt(Profile.ProfilePermissionTypeEnum.EditProfile) & ") " &
+            " and ProfilePermissionTypeId = " & CInt(Profile.ProfilePermissionTypeEnum.Edit) & ") " &
             "select Profile.ASF, Profile.Member, TotalUnits = isnull(Profile_View.Profile_NumberOfUnits, 0), Profile.WorkPhone, " &
             "Profile.HomePhone, " &
             "Profile.Email, " &

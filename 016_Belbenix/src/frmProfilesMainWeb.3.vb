@@ -263,7 +263,7 @@ Partial Public Class frmProfilesMainWeb
             End If
 
             ' Check that they have a license for the feature [reenable check to do profile imaging]
-            If WC_VersionHelper.IsProfileImageFeatureEnabled = True Then
+            If WC_WindowsFormApplication.GetVersionHelperFlag("IsProfileImageFeatureEnabled") = True Then
                 GetProfileImage()
             End If
 

@@ -522,7 +522,7 @@ Partial Public Class frmProfilesMainWeb
                     Dim newEmail As String = WC_ProfileManager.GetProfileEmail(Me.ProfileID, "")
 
                     'Upsert the user
-                    Dim upsertUser As New WC_UserAuthUpsert()
+                    Dim upsertUser As New WelviNo.WC_UserAuthUpsert()
 
                     upsertUser.CustomerId = WC_ApplicationManager.ApplicationInstance.CustomerID
                     upsertUser.ChangedBy = WC_ApplicationManager.ApplicationInstance.WC_Username
@@ -536,7 +536,7 @@ Partial Public Class frmProfilesMainWeb
                     upsertUser.UserTypeId = 2
 
                     Dim NewAuthUserId As Integer = _webApiClient.UserAuthClient.UpsertAuthorizedUser(upsertUser)
-                    Dim NewAuthUser As WC_UserAuthRead = _webApiClient.UserAuthClient.GetAuthorizedUser(NewAuthUserId)
+                    Dim NewAuthUser As WelviNo.WC_UserAuthRead = _webApiClient.UserAuthClient.GetAuthorizedUser(NewAuthUserId)
 
                     _isDirty = False
                     ' From now on, Cancel restores this value.

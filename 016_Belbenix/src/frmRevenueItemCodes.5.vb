@@ -1,10 +1,10 @@
-Imports Belbenix.TelviTo
-Imports Belbenix.TelviTo.Intacct.API21
-Imports Belbenix.WelviNo
+Imports TelviTo
+Imports TelviTo.Intacct.API21
+Imports WelviNo
 Imports Belbenix.Belbenix_Utilities
 Imports BelreNo
 Imports System.Threading
-Imports Belbenix.TeltaTia.QuickBooksOnline.Dto
+Imports TeltaTia.QuickBooksOnline.Dto
 
 Partial Public Class frmRevenueItemCodes
   Inherits WC_WindowsForm
@@ -66,12 +66,12 @@ Partial Public Class frmRevenueItemCodes
 
     obj_AccountingPackage = obj_AccountingPackageManager.GetAccountingPackage(AccountingPackageID)
 
-    If obj_AccountingPackage.PackageType = WC_AccountingPackageManager.AccountingPackageTypeEnum.QuickBooksDesktop Then
+    If obj_AccountingPackage.PackageType = WelviNo.WC_AccountingPackage.AccountingPackageType.Quickbooks Then
       ddClassType.Visible = True
       Label29.Visible = True
 
       ddQboClass.Visible = False
-    ElseIf obj_AccountingPackage.PackageType = WC_AccountingPackageManager.AccountingPackageTypeEnum.QuickBooksOnline Then
+    ElseIf obj_AccountingPackage.PackageType = WelviNo.WC_AccountingPackage.AccountingPackageType.QuickbooksOnline Then
       ddQboClass.Visible = True
       Label29.Visible = True
 

@@ -208,9 +208,9 @@ Public Class ucIndividualsProfileType
                     objWC_VertAptAssoc_ProfileType_Individual_Designation.DesignationID =
                         chklstProfileDesignations.Items(int_ChkLst_ItemIndex).ID
                     If objWC_VertAptAssoc_ProfileType_Individual_Designation.ID <= 0 Then
-                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_New
+                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Else
-                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Has_Changed
+                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     End If
                     lst_WC_VertAptAssoc_ProfileType_Individual_Designation.Add(objWC_VertAptAssoc_ProfileType_Individual_Designation)
                 Else
@@ -222,7 +222,7 @@ Public Class ucIndividualsProfileType
                         objWC_VertAptAssoc_ProfileType_Individual_Designation.IndividualID = mobj_VertAptAssoc_ProfileType_Individual.ID
                         objWC_VertAptAssoc_ProfileType_Individual_Designation.DesignationID =
                             chklstProfileDesignations.Items(int_ChkLst_ItemIndex).ID
-                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_Deleted
+                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         lst_WC_VertAptAssoc_ProfileType_Individual_Designation.Add(objWC_VertAptAssoc_ProfileType_Individual_Designation)
                     End If
                 End If
@@ -247,10 +247,10 @@ Public Class ucIndividualsProfileType
                         chklstOtherAssociations.Items(int_ChkLst_ItemIndex).ID
                     If objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ID <= 0 Then
                         objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState =
-                            WC_DataStructureBase.WC_ObjectCollectionState.Is_New
+                            WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Else
                         objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState =
-                            WC_DataStructureBase.WC_ObjectCollectionState.Has_Changed
+                            WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     End If
                     lst_WC_VertAptAssoc_ProfileType_Individual_OtherAssociation.
                     Add(objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation)
@@ -263,7 +263,7 @@ Public Class ucIndividualsProfileType
                             chklstOtherAssociations.Items(int_ChkLst_ItemIndex).ID
                         objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ID =
                             chklstOtherAssociations.Items(int_ChkLst_ItemIndex).ObjectData
-                        objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_Deleted
+                        objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                         lst_WC_VertAptAssoc_ProfileType_Individual_OtherAssociation.Add(objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation)
                     End If
                 End If
@@ -366,16 +366,16 @@ Public Class ucIndividualsProfileType
                     objWC_VertAptAssoc_ProfileType_Individual_Designation.DesignationID =
                     chklstProfileDesignations.Items(intItemIndex).ID
                     If objWC_VertAptAssoc_ProfileType_Individual_Designation.ID <= 0 Then
-                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_New
+                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Else
-                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Has_Changed
+                        objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     End If
                     mobj_VertAptAssoc_ProfileType_Individual.Designations = mobj_VertAptAssoc_ProfileType_Individual.Designations.Concat(
                         {objWC_VertAptAssoc_ProfileType_Individual_Designation})
                 Else
                     ' An existing link, which may have been marked Is_Deleted by an earlier
                     ' untick, is set back to Has_Changed.
-                    objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Has_Changed
+                    objWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                 End If
             Else
                 For Each objtWC_VertAptAssoc_ProfileType_Individual_Designation As WC_VertAptAssoc_ProfileType_Individual_Designation In lstWC_VertAptAssoc_ProfileType_Individual_Designations
@@ -385,7 +385,7 @@ Public Class ucIndividualsProfileType
                         mobj_VertAptAssoc_ProfileType_Individual.Designations = mobj_VertAptAssoc_ProfileType_Individual.Designations.Except(
                         {objtWC_VertAptAssoc_ProfileType_Individual_Designation})
                     Else
-                        objtWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_Deleted
+                        objtWC_VertAptAssoc_ProfileType_Individual_Designation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                     End If
                 Next
             End If
@@ -414,14 +414,14 @@ Public Class ucIndividualsProfileType
                     objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.OtherAssociationID =
                     chklstOtherAssociations.Items(intItemIndex).ID
                     If objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ID <= 0 Then
-                        objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_New
+                        objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Added
                     Else
-                        objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Has_Changed
+                        objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                     End If
                     mobj_VertAptAssoc_ProfileType_Individual.OtherAssociations = mobj_VertAptAssoc_ProfileType_Individual.OtherAssociations.Concat(
                         {objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation})
                 Else
-                    objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Has_Changed
+                    objWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified
                 End If
             Else
                 For Each objtWC_VertAptAssoc_ProfileType_Individual_OtherAssociation As WC_VertAptAssoc_ProfileType_Individual_OtherAssociation In lstWC_VertAptAssoc_ProfileType_Individual_OtherAssociations
@@ -429,7 +429,7 @@ Public Class ucIndividualsProfileType
                         mobj_VertAptAssoc_ProfileType_Individual.OtherAssociations = mobj_VertAptAssoc_ProfileType_Individual.OtherAssociations.Except(
                         {objtWC_VertAptAssoc_ProfileType_Individual_OtherAssociation})
                     Else
-                        objtWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Is_Deleted
+                        objtWC_VertAptAssoc_ProfileType_Individual_OtherAssociation.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Removed
                     End If
                 Next
             End If

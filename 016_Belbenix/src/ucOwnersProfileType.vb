@@ -172,7 +172,7 @@ Public Class ucOwnersProfileType
         Using apiClient As New WebAPIClient
 
             Dim objVertAptAssoc_ProfileType_Owner As WelviNo.WC_VertAptAssoc_ProfileType_Owner = apiClient.ProfileTypes.VertAptAssoc_ProfileType_Owners.GetByProfileId(mint_ProfileID)
-            Dim ownerStatusTypes As List(Of WC_VertAptAssoc_OwnerStatusType) = apiClient.ProfileTypes.VertAptAssoc_OwnerStatusTypes.Get
+            Dim ownerStatusTypes As List(Of WelviNo.WC_VertAptAssoc_OwnerStatusType) = apiClient.ProfileTypes.VertAptAssoc_OwnerStatusTypes.Get
 
             ' Add to the list all the property profiles this owner is associated with
             Dim relatedPropertyProfiles = apiClient.Profiles.GetRelatedProfiles(mint_ProfileID, 10)
@@ -254,7 +254,7 @@ Public Class ucOwnersProfileType
             If numTotalUnitsOwned.DataBindings("Value") Is Nothing Then numTotalUnitsOwned.DataBindings.Add("Value", mobj_VertAptAssoc_ProfileType_Owner, "TotalUnitsInPortfolio", True, DataSourceUpdateMode.OnPropertyChanged)
 
             'ddlOwnerStatusType
-            Dim xOwnerStatusTypes As List(Of WC_VertAptAssoc_OwnerStatusType) = e.Result(1)
+            Dim xOwnerStatusTypes As List(Of WelviNo.WC_VertAptAssoc_OwnerStatusType) = e.Result(1)
             ddlOwnerStatusType.DataSource = xOwnerStatusTypes
             ddlOwnerStatusType.DisplayMember = "Name"
             ddlOwnerStatusType.ValueMember = "Id"

@@ -31,6 +31,39 @@ Public Class WC_AssociationInfoManager
     End Sub
 
     ''' <summary>
+    ''' Every AssociationInfo row (in practice the one row), for the editing screen.
+    ''' </summary>
+    Public Function GetAssociationInfoList() As List(Of WC_AssociationInfo)
+        Return WC_ManagerDataAccess.GetList(Of WC_AssociationInfo)(Me, "SELECT * FROM AssociationInfo ORDER BY AssociationID", Nothing)
+    End Function
+
+    ''' <summary>
+    ''' Writes the added and changed rows of the list back in one transaction (a new row when
+    ''' AssociationID is 0); the rows are Unchanged afterwards.
+    ''' </summary>
+    Public Sub Save(ByVal objCollection As List(Of WC_AssociationInfo))
+        Using conn As New SqlConnection(If(Me.ConnectionString.Trim <> "", Me.ConnectionString, WC_ApplicationManager.ApplicationInstance.ConnectionString))
+            conn.Open()
+            Dim tran As SqlTransaction = conn.BeginTransaction()
+            Try
+                For Each obj As WC_AssociationInfo In objCollection
+                    If obj.AssociationID = 0 AndAlso obj.ObjectCollectionState <> WC_DataStructureBase.WC_ObjectCollectionState.Removed Then
+                        obj.AssociationID = WC_ManagerDataAccess.InsertObject(Me, "AssociationInfo", obj, mstr_Columns, conn, tran)
+                    ElseIf obj.AssociationID > 0 AndAlso obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Modified Then
+                        WC_ManagerDataAccess.UpdateObject(Me, "AssociationInfo", "AssociationID", obj, mstr_Columns, conn, tran)
+                    End If
+                Next
+                tran.Commit()
+            Catch ex As Exception
+                WC_SQLTransaction.RollBackTransaction(tran, ex)
+            End Try
+        End Using
+        For Each obj As WC_AssociationInfo In objCollection
+            obj.ObjectCollectionState = WC_DataStructureBase.WC_ObjectCollectionState.Unchanged
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The association's details from the application's database.
     ''' </summary>
     Public Shared Function GetAssociationInfoObject() As WC_AssociationInfo

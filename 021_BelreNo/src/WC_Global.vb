@@ -15,4 +15,11 @@ Public Class WC_Global
 
     End Class
 
+    ''' <summary>
+    ''' True when the value is set: neither Nothing nor a database NULL.
+    ''' </summary>
+    Public Shared Function IsNotNull(ByVal Value As Object) As Boolean
+        Return Value IsNot Nothing AndAlso Not Convert.IsDBNull(Value)
+    End Function
+
 End Class

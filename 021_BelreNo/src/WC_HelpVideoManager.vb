@@ -22,6 +22,13 @@ Public Class WC_HelpVideoManager
     End Function
 
     ''' <summary>
+    ''' Deletes the video's row (by ID), inside the given transaction when one is passed.
+    ''' </summary>
+    Public Sub Delete(ByVal obj As WC_HelpVideo, ByVal TransactionConnection As SqlConnection, ByVal TransactionObject As SqlTransaction)
+        WC_ManagerDataAccess.DeleteByKey(Me, "HelpVideo", "ID", obj.ID, TransactionConnection, TransactionObject)
+    End Sub
+
+    ''' <summary>
     ''' Inserts new (ID 0), updates changed and deletes removed videos in one transaction.
     ''' </summary>
     Public Sub Save(ByVal objCollection As List(Of WC_HelpVideo))

@@ -124,6 +124,13 @@ Public Class WC_SecurityElement
         None
         Query_Tool
         MySavedQueries_Module
+        ' Elements the WPF client (SelvaTix) and the report viewer check that no earlier member
+        ' stands for; appended so that no value above moves.
+        Automated_Jobs
+        MemberCollectionManagementPages
+        OtherProfileManagement
+        ProfileSelector_ProfileSelectorSettings_ToolsMenu
+        ebiz_DropMember
     End Enum
     Public Enum WC_SecurityElementType
         Command

@@ -87,7 +87,7 @@ Public Class ucDataQuery
 
         ' A click inside a row template inherits that row's WC_DataQueryField as DataContext.
         ' Clicks on empty list space give no field, and the selection is left unchanged.
-        Dim row As WC_DataQueryField = TryCast(source.DataContext, WC_DataQueryField)
+        Dim row As TeltaTia.WC_DataQueryField = TryCast(source.DataContext, TeltaTia.WC_DataQueryField)
 
         If row IsNot Nothing Then
             dgSelectedFields.SelectedItem = row
@@ -105,7 +105,7 @@ Public Class ucDataQuery
             ' SelectedIndex is used directly as an index into SelectFields, so the list's item
             ' order must match SelectFields. Example: index 2 is removed and reinserted at 1, and
             ' the selection follows it to 1.
-            Dim dataQueryField As WC_DataQueryField = context.DataQuery.SelectFields(index)
+            Dim dataQueryField As TeltaTia.WC_DataQueryField = context.DataQuery.SelectFields(index)
             context.DataQuery.SelectFields.RemoveAt(index)
             context.DataQuery.SelectFields.Insert(index - 1, dataQueryField)
             ' Removing the item clears the list's selection, so the selection is set again after
@@ -125,7 +125,7 @@ Public Class ucDataQuery
             ' The last row cannot move down. With 4 fields, index 3 fails 3 + 1 < 4 and nothing
             ' happens.
             If index + 1 < context.DataQuery.SelectFields.Count Then
-                Dim dataQueryField As WC_DataQueryField = context.DataQuery.SelectFields(index)
+                Dim dataQueryField As TeltaTia.WC_DataQueryField = context.DataQuery.SelectFields(index)
                 context.DataQuery.SelectFields.RemoveAt(index)
                 context.DataQuery.SelectFields.Insert(index + 1, dataQueryField)
                 dgSelectedFields.SelectedIndex = index + 1
@@ -689,7 +689,7 @@ Public Class ucDataQuery
     Private Sub chkSelectAllSelectedFields_Checked(sender As Object, e As Windows.RoutedEventArgs) Handles chkSelectAllSelectedFields.Checked
         Dim objVM As WC_DataQueryViewModel = CType(DataContext, WC_DataQueryViewModel)
 
-        For Each obj As WC_DataQueryField In objVM.DataQuery.SelectFields
+        For Each obj As TeltaTia.WC_DataQueryField In objVM.DataQuery.SelectFields
             obj.ObjectIsSelected = True
         Next
     End Sub
@@ -697,7 +697,7 @@ Public Class ucDataQuery
     Private Sub chkSelectAllSelectedFields_Unchecked(sender As Object, e As Windows.RoutedEventArgs) Handles chkSelectAllSelectedFields.Unchecked
         Dim objVM As WC_DataQueryViewModel = CType(DataContext, WC_DataQueryViewModel)
 
-        For Each obj As WC_DataQueryField In objVM.DataQuery.SelectFields
+        For Each obj As TeltaTia.WC_DataQueryField In objVM.DataQuery.SelectFields
             obj.ObjectIsSelected = False
         Next
     End Sub
@@ -705,7 +705,7 @@ Public Class ucDataQuery
     Private Sub chkSelectAllAvailableFields_Checked(sender As Object, e As Windows.RoutedEventArgs) Handles chkSelectAllAvailableFields.Checked
         Dim objVM As WC_DataQueryViewModel = CType(DataContext, WC_DataQueryViewModel)
 
-        For Each obj As WC_DataQueryField In objVM.AvailableFieldCollection
+        For Each obj As TeltaTia.WC_DataQueryField In objVM.AvailableFieldCollection
             obj.ObjectIsSelected = True
         Next
     End Sub
@@ -713,7 +713,7 @@ Public Class ucDataQuery
     Private Sub chkSelectAllAvailableFields_Unchecked(sender As Object, e As Windows.RoutedEventArgs) Handles chkSelectAllAvailableFields.Unchecked
         Dim objVM As WC_DataQueryViewModel = CType(DataContext, WC_DataQueryViewModel)
 
-        For Each obj As WC_DataQueryField In objVM.AvailableFieldCollection
+        For Each obj As TeltaTia.WC_DataQueryField In objVM.AvailableFieldCollection
             obj.ObjectIsSelected = False
         Next
     End Sub
@@ -723,7 +723,7 @@ Public Class ucDataQuery
         Dim btn As WC_LinkButton = TryCast(e.Source, WC_LinkButton)
         Dim objVM As WC_DataQueryViewModel = CType(Me.DataContext, WC_DataQueryViewModel)
         ' e.Source is the link button itself, and its DataContext is the filter row to remove.
-        Dim objDataSource As WC_DataQueryField = CType(btn.DataContext, WC_DataQueryField)
+        Dim objDataSource As TeltaTia.WC_DataQueryField = CType(btn.DataContext, TeltaTia.WC_DataQueryField)
 
         objVM.RemoveFilterCommandMethod(objDataSource)
 
@@ -761,7 +761,7 @@ Public Class ucDataQuery
         Dim objVM As WC_DataQueryViewModel = CType(Me.DataContext, WC_DataQueryViewModel)
 
         ' The link's DataContext is the sort row to remove.
-        Dim objDataSource As WC_DataQueryField = CType(btn.DataContext, WC_DataQueryField)
+        Dim objDataSource As TeltaTia.WC_DataQueryField = CType(btn.DataContext, TeltaTia.WC_DataQueryField)
 
 
         objVM.RemoveSortCommandMethod(objDataSource)
@@ -1305,10 +1305,10 @@ Public Class ucDataQuery
     Private Sub AvailableField_SelectionChanged(sender As Object, e As SelectionChangedEventArgs)
 
         Dim objVM As WC_DataQueryViewModel = CType(Me.DataContext, WC_DataQueryViewModel)
-        Dim objDataQueryField As WC_DataQueryField = Nothing
+        Dim objDataQueryField As TeltaTia.WC_DataQueryField = Nothing
 
-        If TypeOf (CType(sender, FrameworkElement).DataContext) Is WC_DataQueryField Then
-            objDataQueryField = CType(CType(sender, FrameworkElement).DataContext, WC_DataQueryField)
+        If TypeOf (CType(sender, FrameworkElement).DataContext) Is TeltaTia.WC_DataQueryField Then
+            objDataQueryField = CType(CType(sender, FrameworkElement).DataContext, TeltaTia.WC_DataQueryField)
         End If
 
         ' When the combo's DataContext is not a WC_DataQueryField, Nothing is passed on.

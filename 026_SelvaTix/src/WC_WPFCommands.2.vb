@@ -8,7 +8,7 @@ Partial Public Class WC_WPFCommands
 
     'Profile commands
     Public Shared Sub Profile_FindCompanies()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             Dim Browser As New frmProfilesBrowser
             Browser.ddProfileFields.SelectedIndex = 10
             Browser.rdoTrue.Checked = True
@@ -18,7 +18,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Function Profile_FindWithAdvancedQuery(Optional AdvancedQuery As String = Nothing) As frmProfilesBrowser
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             Dim Browser As New frmProfilesBrowser()
             ' A null query is passed on as an empty string.
             Browser.AddAdvancedQuery(If(AdvancedQuery Is Nothing, "", AdvancedQuery))
@@ -33,7 +33,7 @@ Partial Public Class WC_WPFCommands
     End Function
 
     Public Shared Sub Profile_FindAdvancedProfileIds(ProfileIds As IEnumerable(Of Integer))
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             If ProfileIds Is Nothing Then
                 ProfileIds = New List(Of Integer)
             End If
@@ -50,14 +50,14 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Profile_NewOrganizationWizard()
         ' And, not AndAlso, is used, so both permission checks always run even when the first one
         ' fails.
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Event, False) = True And CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True And CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.New_Organization_Wizard, False) = True Then
             Dim Form As New frmNewProfileWizard
             Form.ShowDialog()
         End If
     End Sub
 
     Public Shared Sub Profile_NewProspectOrganizationWizard()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Event, False) = True And CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True And CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.New_Organization_Wizard, False) = True Then
             Dim Form As New frmNewProfileWizard
             Form.chkProspect.Checked = True
             Form.ShowDialog()
@@ -65,7 +65,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewOrganization()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.rdoOrg.Checked = True
             Form.ShowDialog()
@@ -73,7 +73,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewMember()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.chkMember.Checked = True
             Form.ShowDialog()
@@ -81,7 +81,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewMemberOrganization()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.chkMember.Checked = True
             Form.rdoOrg.Checked = True
@@ -90,7 +90,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewIndividual()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.rdoInd.Checked = True
             Form.ShowDialog()
@@ -98,7 +98,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewMemberIndividual()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.chkMember.Checked = True
             Form.rdoInd.Checked = True
@@ -107,7 +107,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewProspect()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.chkProspect.Checked = True
             Form.ShowDialog()
@@ -115,7 +115,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_NewProfile()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfilesInsert
             Form.ShowDialog()
         End If
@@ -165,7 +165,7 @@ Partial Public Class WC_WPFCommands
     End Function
 
     Public Shared Sub Profile_ViewProfileChangeRequests_Unprocessed()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             ' CBool throws if the stored setting value cannot be converted to a Boolean.
             If CBool(WC_WPFCommonDataManager.ConfigSettingsManager.GetConfigSetting(WC_ConfigSetting.SettingGroupEnum.ProfileUpdateForm, "", "", WC_ConfigSetting.ProfileUpdateFormSettings.UseNewProfileUpdateForm).SettingValue) Then
                 Dim LogonManager As New WC_LogonManager
@@ -187,7 +187,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_AddAMember(Optional ProfileId As Integer? = Nothing)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_AddMember, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Set_Profile_As_Member, False) = True Then
             ' A missing ID, 0, or a negative ID opens the new profile page instead of the member
             ' page for that profile.
             If ProfileId.HasValue AndAlso ProfileId.Value > 0 Then
@@ -202,7 +202,7 @@ Partial Public Class WC_WPFCommands
     ''' differs.
     ''' </summary>
     Public Shared Sub Profile_AddAProspect(Optional ProfileId As Integer? = Nothing)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Ebiz_AddProspect, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Set_Profile_As_Prospect, False) = True Then
             If ProfileId.HasValue AndAlso ProfileId.Value > 0 Then
                 WebBrowsing_ViewWebPageInBackOfficeSpaApp("profile/" & ProfileId.Value & "?addMember=true")
             Else
@@ -230,7 +230,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Profile_ViewBatchDropMembers()
         ' Batch drop management is gated by the add member permission, while the drop settings
         ' pages use ebiz_DropMember.
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_AddMember, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Set_Profile_As_Member, False) = True Then
             Dim BelbeNix As New WC_SystemURLManager
             Dim strURL As String = BelbeNix.GetWCPagesV12FolderPath_Secure & "/WebClient/profile/membership/batchdropmanagement.aspx"
             WebBrowsing_ViewLegacyWebClientPageInDefaultBrowser(strURL)
@@ -238,7 +238,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_CreateNewRelatedProfile(ProfileID As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim RelatedProfile As WC_Profile = WC_ProfileManager.GetProfile(ProfileID, "")
 
             ' The new profile copies the contact and address fields of the related profile. Names
@@ -270,7 +270,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_RelateExistingProfile(ProfileID As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfileRelationsInsert
             Form.txtProfileID.Text = ProfileID.ToString()
             Form.txtASF.Text = WC_ProfileManager.GetProfileASF(ProfileID)
@@ -284,7 +284,7 @@ Partial Public Class WC_WPFCommands
     ''' dialog holds when it closes.
     ''' </summary>
     Public Shared Function Profile_RelateExistingProfileWithGivenRelationType(ProfileID As Integer, RelationTypeToUse As String) As Integer
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Profile_CreateProfile, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, False) = True Then
             Dim Form As New frmProfileRelationsInsert
             Form.txtProfileID.Text = ProfileID.ToString()
             Form.txtASF.Text = WC_ProfileManager.GetProfileASF(ProfileID)
@@ -319,7 +319,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Function CanChangeProfileMembershipLevelAndApplyChanges() As Boolean
         ' Permission is checked without showing a message, so the result can be used to enable or
         ' disable controls quietly.
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_AddMember, False) = True Then Return True Else Return False
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Set_Profile_As_Member, False) = True Then Return True Else Return False
     End Function
 
     Public Shared Sub Listing_NewListing(ProfileID As Integer, Optional IsFromMemberActivation As Boolean = False)
@@ -355,7 +355,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Task_FindTask()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Task_FindTask, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Tasks_And_Projects_Module, False) = True Then
             ' Only one task browser tab is kept. A second call selects the existing tab instead of
             ' opening another.
             If WC_WPFApplicationHelper.IsWorkspaceFormOpen(GetType(frmTasksBrowser)) = False Then
@@ -456,7 +456,7 @@ Partial Public Class WC_WPFCommands
         ' once after the loop rather than once per event.
         Dim anyAdded As Boolean = False
 
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Event_FindEvent, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
             For Each EventID In EventIDs
                 ' IDs of 0 or less are skipped without a message.
                 If EventID > 0 Then
@@ -548,7 +548,7 @@ Partial Public Class WC_WPFCommands
         Dim Event_MainForm As New IG_Event
         Dim anyAdded As Boolean = False
 
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ebiz_Event_FindEvent, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True Then
             For Each EventID In EventIDs
                 If EventID > 0 Then
                     Dim objEvent As New WC_Event

@@ -70,7 +70,7 @@ Partial Public Class WC_WPFCommands
 
         ' Creating commands pass False as the second argument, while viewing and reporting
         ' commands pass True.
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, False) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True Then
             If WC_WPFCommonDataManager.EventsUsingVersion2 Then
                 WebBrowsing_ViewWebPageInBackOfficeSpaApp("/events/new")
             Else
@@ -82,7 +82,7 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Sub Event_NewEvent2()
 
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, False) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True Then
             If WC_WPFCommonDataManager.EventsUsingVersion2 Then
                 WebBrowsing_ViewWebPageInBackOfficeSpaApp("/events/new")
             Else
@@ -98,7 +98,7 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Sub Event_SelectEvents(Optional ByVal csvEventIDs As String = "")
 
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
             If WC_WPFCommonDataManager.EventsUsingVersion2 Then
                 WebBrowsing_ViewWebClientWebPageInApplication(WC_WPFCommonDataManager.SystemURLManager.GetWebClientEventHomePage_FullQualified_Secure(), "Select Events", True, False)
             Else
@@ -118,7 +118,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Event_ViewPendingEventSubmissions()
 
 
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
             WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmEventsHT, False, "", "")
 
         End If
@@ -127,7 +127,7 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Sub Event_FindEvents()
 
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
             If WC_WPFCommonDataManager.EventsUsingVersion2 Then
                 WC_WPFCommonDataManager.SystemURLManager.GetWebClientEventHomePage_FullQualified_Secure()
                 WebBrowsing_ViewWebPageInBackOfficeSpaApp("/events")
@@ -148,7 +148,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Event_NewRegistration(ByVal EventID As Integer, Optional ByVal EventName As String = "")
 
 
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, False) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True Then
 
             WebBrowsing_ViewWebPageInBackOfficeSpaApp("/event/" & EventID.ToString & "/registration/new")
 
@@ -158,7 +158,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Event_NewRegistration()
 
 
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, False) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, False) = True Then
 
             Dim ud As New ucEventPickerDialog
             ud.HeaderText = "Click on the event you want to add a registration for"
@@ -173,7 +173,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Event_ViewAttendeesReport(ByVal EventID As Integer)
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
 
 
             Dim sCrit As String
@@ -186,7 +186,7 @@ Partial Public Class WC_WPFCommands
         End If
     End Sub
     Public Shared Sub Event_ViewAttendeesReport()
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
 
             Dim ud As New ucEventPickerDialog
             ud.HeaderText = "Click on the event you want to view an attendance report for"
@@ -199,7 +199,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Event_PrintNameBadges(ByVal EventID As Integer)
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
 
 
             Dim sCrit As String
@@ -213,7 +213,7 @@ Partial Public Class WC_WPFCommands
         End If
     End Sub
     Public Shared Sub Event_PrintNameBadges()
-        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events, True) = True Then
+        If CanExecuteCommand(BelreNo.WC_SecurityElement.WC_SecurityElementName.Events_Module, True) = True Then
 
             Dim ud As New ucEventPickerDialog
             ud.HeaderText = "Click on the event you want to print name badges for"

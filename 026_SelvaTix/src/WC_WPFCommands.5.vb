@@ -54,13 +54,13 @@ Partial Public Class WC_WPFCommands
 
 #Region "Contact Commands"
     Public Shared Sub Contact_NewContact()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ContactsSecurityElement, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Contacts_Module, False) = True Then
             WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmContactsInsert(), False, "", "")
         End If
     End Sub
 
     Public Shared Sub Contact_NewContact(ByVal ProfileID As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ContactsSecurityElement, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Contacts_Module, False) = True Then
             Dim frmContacts As New Belbenix.frmContactsInsert()
             frmContacts.txtProfileID.Text = ProfileID.ToString
             WC_WPFApplicationHelper.AddWorkspaceTab(frmContacts, False, "", "")
@@ -87,7 +87,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Contact_FindContacts()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ContactsSecurityElement, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Contacts_Module, False) = True Then
             ' Only one browser tab is kept; a second request focuses the existing tab instead of
             ' opening another.
             If Not WC_WPFApplicationHelper.IsWorkspaceFormOpen(GetType(Belbenix.frmContactsBrowser)) Then
@@ -136,7 +136,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Invoice_FindInvoices()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             ' Only one invoice browser tab is kept; a repeat request selects the existing tab.
             If Not WC_WPFApplicationHelper.IsWorkspaceFormOpen(GetType(Belbenix.frmInvoiceBrowser)) Then
                 WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmInvoiceBrowser(), False, "", "")
@@ -149,7 +149,7 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Function Invoice_LookUpInvoice() As Integer
         Dim intInvoiceNum As Integer = 0
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim objfrmInvoiceLookUp As New Belbenix.frmInvoiceBrowser
             objfrmInvoiceLookUp.IsLookUpForm = True
             objfrmInvoiceLookUp.TabControl1.SelectedIndex = 2
@@ -164,7 +164,7 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Function Invoice_LookUpInvoices() As List(Of Integer)
         Dim lstInvoiceNums As New List(Of Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim objfrmInvoiceLookUp As New Belbenix.frmInvoiceBrowser
             objfrmInvoiceLookUp.TabControl1.SelectedIndex = 2
             objfrmInvoiceLookUp.IsLookUpForm = True
@@ -178,7 +178,7 @@ Partial Public Class WC_WPFCommands
     'US2356
     Public Shared Sub Invoice_LookUpInvoices(ByRef invoiceNums As List(Of Integer))
         Dim lstInvoiceNums As New List(Of Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim objfrmInvoiceLookUp As New Belbenix.frmInvoiceBrowser
             ' Unlike the other lookups, this one opens on the first tab, preloaded with the given
             ' invoice numbers.
@@ -195,7 +195,7 @@ Partial Public Class WC_WPFCommands
 
 
     Public Shared Sub Invoice_ViewInvoice(ByVal InvoiceNum As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             ' The permission is checked here and again inside Invoice_ViewInvoices.
             Invoice_ViewInvoices(WC_ListHelper.ConvertIntegerToListOfInteger(InvoiceNum))
         End If
@@ -203,7 +203,7 @@ Partial Public Class WC_WPFCommands
 
 
     Public Shared Sub Invoice_ViewInvoices(ByVal InvoiceNums As List(Of Integer))
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim frmInvoiceMain As New Belbenix.frmInvoicesMain()
             frmInvoiceMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.InvoiceSearchMode
             frmInvoiceMain.txtSQLText.Text = "Select * From Invoice Where InvoiceNum In " & "(" & WC_ListHelper.ConvertListOfIntegerToCSV(InvoiceNums) & ")"
@@ -212,7 +212,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Invoice_AutoGenerateInvoices()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim strTab As String = "Auto Generate Invoices"
             ' The tab title is the key for finding an open tab, so the literals below must stay
             ' equal to strTab or a second tab will open.
@@ -230,7 +230,7 @@ Partial Public Class WC_WPFCommands
 
     'US2757
     Public Shared Sub Invoice_ImportInvoices()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim ssoToken As String
 
             'Get token using current app instance values 
@@ -275,13 +275,13 @@ Partial Public Class WC_WPFCommands
 #Region "Payment Commands"
 
     Public Shared Sub Payment_NewPayment()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmPaymentInsert(), False, "", "")
         End If
     End Sub
 
     Public Shared Sub Payment_NewPayment(ByVal ProfileID As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim objNewPayment As Belbenix.frmPaymentInsert = New Belbenix.frmPaymentInsert
             objNewPayment.txtProfileID.Text = ProfileID.ToString
             WC_WPFApplicationHelper.AddWorkspaceTab(objNewPayment, False, "", "")
@@ -289,7 +289,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Payment_NewPaymentForInvoice(ByVal InvoiceNum As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim objNewPayment As Belbenix.frmPaymentInsert = New Belbenix.frmPaymentInsert
             objNewPayment.OpenPaymentsForInvoiceNumber = InvoiceNum
             ' The profile is looked up from the invoice, so the payment form opens on the
@@ -395,7 +395,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Payment_FindPayments()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             WC_WPFApplicationHelper.AddWorkspaceTab(New Belbenix.frmPaymentBrowser(), False, "", "")
         End If
     End Sub
@@ -432,7 +432,7 @@ Partial Public Class WC_WPFCommands
         ' The progress bar starts before the permission check, so the stop call at the end runs on
         ' both paths.
         WC_WPFApplicationHelper.ShowStatusProgressBar()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim viewModel As New WC_AdjustmentWizardViewModel
             Dim wizardControlContainer As New ucWizardContainer
 
@@ -456,7 +456,7 @@ Partial Public Class WC_WPFCommands
         ' The progress bar starts before the permission check and is stopped at the end whether or
         ' not the wizard opens.
         WC_WPFApplicationHelper.ShowStatusProgressBar()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             WC_WPFApplicationHelper.ShowStatusProgressBar()
             Dim viewModel As New WC_AdjustmentWizardViewModel
             viewModel.UnappliedPaymentId = UnappliedPaymentId
@@ -555,7 +555,7 @@ Partial Public Class WC_WPFCommands
 #Region "Credit Card Commands"
     'US5492 Display Credit Card Transactions for invoices
     Public Shared Sub CreditCard_ViewCreditCardTransactionsForInvoiceNums(ByVal InvoiceNums As List(Of Integer))
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.InvoicesMain, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim frmCreditCards As New Belbenix.frmCreditCardPayments
 
             Dim lstAllTransactions As List(Of WC_CreditCardTransaction) = New WC_CreditCardTransactionManager().GetCC_TransactionsForInvoiceNums(InvoiceNums)

@@ -37,7 +37,7 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Sub Transaction_PostTransactions()
         ' When the user lacks this permission, this method does nothing and shows nothing itself.
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Transaction_PostTransactions, False) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             ' Only one post-transactions tab is kept. If it is already open it is brought to the
             ' front instead of a second one being added.
             If WC_WPFApplicationHelper.IsWorkspaceUserControlOpen(GetType(ucPostTransactions)) = False Then
@@ -66,7 +66,7 @@ Partial Public Class WC_WPFCommands
     End Function
 
     Public Shared Sub RevenueItems_GoToPricingCalculationWeb()
-        If WC_WPFCommands.CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Transaction_PostTransactions, False) = True Then
+        If WC_WPFCommands.CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             WC_WPFCommands.WebBrowsing_ViewWebPageInBackOfficeSpaApp("/revenue/pricing-calculations")
         End If
     End Sub

@@ -829,7 +829,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Function MembershipLevel_CanMassAssignMembershipLevelToProfiles() As Boolean
 
         ' Besides the licence, only Delete access on Listings passes.
-        Return WC_WindowsFormApplication.GetProductLicenseManager().HasMembershipLevelManagement AndAlso WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.Listings, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
+        Return WC_WindowsFormApplication.GetProductLicenseManager().HasMembershipLevelManagement AndAlso WC_ApplicationManager.ApplicationInstance.SecurityManager.GetUserAccessType(WC_SecurityElement.WC_SecurityElementName.ProfileListings_Tab, WC_ApplicationManager.ApplicationInstance.WC_UserRoleID) = WC_UserSecurityElement.WC_SecurityElementAccessLevel.FullAccess
 
     End Function
 

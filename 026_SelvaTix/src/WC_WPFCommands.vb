@@ -139,7 +139,7 @@ Partial Public Class WC_WPFCommands
         WC_WPFApplicationHelper.ShowStatusProgressBar()
 
         ' The progress bar started above is stopped below whether or not access is granted.
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Billings) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ProfileBilling_Tab) = True Then
             Dim NewBillingForm As New Belbenix.frmBillingMain
             Dim sSQL As String
             sSQL = "Select * From Billing Where BillingID = " & BillindID.ToString
@@ -158,7 +158,7 @@ Partial Public Class WC_WPFCommands
 
         WC_WPFApplicationHelper.ShowStatusProgressBar()
 
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Billings) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.ProfileBilling_Tab) = True Then
             Dim NewBillingForm As New Belbenix.frmBillingMain
             Dim sSQL As String
             ' At least one ID is needed, since an empty list produces "IN ()". For example,
@@ -479,7 +479,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Profile_ViewProfiles(ProfileIDs As List(Of Integer))
 
         ' Read-only access is enough to view profiles.
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
 
             Dim ProfileForm As Belbenix.IG_Profile = New Belbenix.IG_Profile
 
@@ -494,7 +494,7 @@ Partial Public Class WC_WPFCommands
 
     End Sub
     Public Shared Sub Profile_ViewProfile(ProfileID As Integer)
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             ' The access check repeats inside Profile_ViewProfiles. A denied user sees the
             ' warning only once, because the inner call is then skipped.
             Profile_ViewProfiles(New List(Of Integer) From {ProfileID})
@@ -521,7 +521,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_FindProfiles()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             ' An open profile browser tab is reselected instead of a second one being opened.
             If WC_WPFApplicationHelper.IsWorkspaceFormOpen(GetType(Belbenix.frmProfilesBrowser)) = False Then
                 Dim objBrowser = New Belbenix.frmProfilesBrowser()
@@ -610,7 +610,7 @@ Partial Public Class WC_WPFCommands
     End Function
 
     Public Shared Sub Profile_FindMembers()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             ' Each call opens a new browser tab with a preset criterion, unlike
             ' Profile_FindProfiles, which reuses an open one.
             Dim ProfileBrowser As New Belbenix.frmProfilesBrowser
@@ -623,7 +623,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_FindProspects()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             Dim ProfileBrowser As New Belbenix.frmProfilesBrowser
             ProfileBrowser.ddProfileFields.SelectedIndex = 8
             ProfileBrowser.rdoTrue.Checked = True
@@ -634,7 +634,7 @@ Partial Public Class WC_WPFCommands
     End Sub
 
     Public Shared Sub Profile_FindIndividuals()
-        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles, True) = True Then
+        If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Profiles_Module, True) = True Then
             Dim ProfileBrowser As New Belbenix.frmProfilesBrowser
             ProfileBrowser.ddProfileFields.SelectedIndex = 10
             ' rdoTrue is cleared here, whereas the member and prospect searches check it.

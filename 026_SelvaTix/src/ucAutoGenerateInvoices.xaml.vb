@@ -4,7 +4,7 @@ Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
 Imports ElsaRo
-Imports Belbenix.ws_WCInternalService
+Imports BelreNo.ws_WCInternalService
 Imports System.Text
 Imports BeltaNo
 Imports BelreNo
@@ -331,7 +331,7 @@ Public Class ucAutoGenerateInvoices
             ' Random.Next(50) returns a value from 0 to 49. It is passed as the last service
             ' argument.
             Dim rndNumber As Integer = rand.Next(50)
-            AddHandler Belbenix.WC_WindowsFormApplication.ApplicationInstance.WCInternalService.AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
+            AddHandler WC_ApplicationManager.ApplicationInstance.WCInternalService.AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
             ' The arguments are positional and must stay in the order the service expects. The
             ' month and year are read from the view model, not from the text boxes.
             WC_ApplicationManager.ApplicationInstance.WCInternalService.AutoGenerateInvoicesAsync("evrator_request", ds, WC_ApplicationManager.ApplicationInstance.LicKey, WC_ApplicationManager.ApplicationInstance.InitialCatalog, vm.NotificationEmailAddress, WC_ApplicationManager.ApplicationInstance.WC_Username, WC_ApplicationManager.ApplicationInstance.ConnectionString, vm.CreationBatchNumber, vm.InvoiceDate, vm.SelectedRunMonth.MonthNumber, vm.ApplyYear, vm.Memo, vm.IncludeManualInvoicesInDuplicateCheck, rndNumber)
@@ -342,11 +342,11 @@ Public Class ucAutoGenerateInvoices
         End Try
 
     End Sub
-    Private Sub AutoGenerateInvoicesCompletedHandler(ByVal sender As System.Object, ByVal e As Belbenix.ws_WCInternalService.AutoGenerateInvoicesCompletedEventArgs)
+    Private Sub AutoGenerateInvoicesCompletedHandler(ByVal sender As System.Object, ByVal e As BelreNo.ws_WCInternalService.AutoGenerateInvoicesCompletedEventArgs)
         ' Errors whose message contains "Request timed out." are not shown. Any other error
         ' message is displayed.
         If Not e.Error Is Nothing AndAlso Not e.Error.Message.Contains("Request timed out.") = True Then MessageBox.Show(e.Error.Message, "Auto Generate Invoices Error", MessageBoxButton.OK, MessageBoxImage.Information)
-        RemoveHandler Belbenix.WC_WindowsFormApplication.ApplicationInstance.WCInternalService.AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
+        RemoveHandler WC_ApplicationManager.ApplicationInstance.WCInternalService.AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
     End Sub
     ''' <summary>
     ''' The order matters: confirm, then check the email, then check the apply year, and only then

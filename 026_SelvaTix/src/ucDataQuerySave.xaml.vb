@@ -32,7 +32,7 @@ Partial Public Class ucDataQuerySave
             Dim vm As WC_DataQueryViewModel = Me.DataContext
             vm.DataQuery.JobID = 0
             vm.DataQuery.HasJobID = False
-            vm.DataQuery.Job = New WC_Job
+            vm.DataQuery.Job = New TeltaTia.WC_Job
             Me.chkHasJobID.IsEnabled = False
             Me.lblJobSchedulerNoLicenseMessage.Visibility = Windows.Visibility.Visible
         Else

@@ -443,9 +443,9 @@ Partial Public Class ucMainTabContainer
 
         ' Okay, do the actual ScrollIntoView() work...
         If ScrollIndex < tcMainTabContainer.Items.Count Then
-            tcMainTabContainer.ScrollIntoView(tcMainTabContainer(ScrollIndex))
+            tcMainTabContainer.ScrollIntoView(tcMainTabContainer.Items(ScrollIndex))
         Else
-            tcMainTabContainer.ScrollIntoView(tcMainTabContainer(SelectedIndex))
+            tcMainTabContainer.ScrollIntoView(tcMainTabContainer.Items(SelectedIndex))
         End If
     End Sub
 

@@ -42,7 +42,7 @@ Public Class ucProductLicenseViewer
 
                     ' Licensed features are sorted by their key, so the grid order does not
                     ' depend on the order the license manager returns them.
-                    dgProductLicenses.ItemsSource = From licenseMethod In .GetLicenseMethods Order By licenseMethod.Key
+                    dgProductLicenses.ItemsSource = From licenseMethod In CType(.GetLicenseMethods, Dictionary(Of String, Boolean)) Order By licenseMethod.Key
 
                 End With
 

@@ -156,6 +156,16 @@ namespace CrystalDecisions.CrystalReports.Engine
         public string PrinterName => mobj_Printer.PrinterName;
     }
 
+    /// <summary>The report's summary information (document properties).</summary>
+    public class SummaryInfo
+    {
+        public string ReportAuthor { get; set; } = "";
+        public string ReportComments { get; set; } = "";
+        public string ReportSubject { get; set; } = "";
+        public string ReportTitle { get; set; } = "";
+        public string KeywordsInReport { get; set; } = "";
+    }
+
     public class ReportDocument : IDisposable
     {
         public ReportDocument() { }
@@ -169,6 +179,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         public ReportDefinition ReportDefinition { get; } = new ReportDefinition();
         public Subreports Subreports { get; } = new Subreports();
         public PrintOptions PrintOptions { get; } = new PrintOptions();
+        public SummaryInfo SummaryInfo { get; } = new SummaryInfo();
 
         public string RecordSelectionFormula
         {
@@ -239,6 +250,7 @@ namespace CrystalDecisions.CrystalReports.Engine
             sb.AppendLine("Report: " + Name);
             sb.AppendLine("File: " + FileName);
             sb.AppendLine("Format: " + formatType);
+            if (SummaryInfo.ReportTitle != "") sb.AppendLine("Title: " + SummaryInfo.ReportTitle);
             if (RecordSelectionFormula.Trim() != "") sb.AppendLine("Selection: " + RecordSelectionFormula);
             foreach (ParameterFieldDefinition p in DataDefinition.ParameterFields)
                 sb.AppendLine(p.Name + " = " + string.Join(", ", p.CurrentValues.Cast<ParameterValue>().Select(v => v.ToString())));
@@ -250,6 +262,19 @@ namespace CrystalDecisions.CrystalReports.Engine
         {
             if (!IsLoaded) throw new LoadSaveReportException("The report is not loaded.");
             PrintOptions.CopyFrom(printerSettings, pageSettings);
+        }
+
+        /// <summary>
+        /// Saves the loaded report under filename: the loaded file is copied there (nothing to do when it is the
+        /// same file). The .rpt format cannot be written here, so SummaryInfo stays on this document only.
+        /// </summary>
+        public void SaveAs(string filename, bool useReportDirectoryFormat)
+        {
+            if (!IsLoaded) throw new LoadSaveReportException("The report is not loaded.");
+            if (string.IsNullOrEmpty(filename)) throw new LoadSaveReportException("Save report failed: no file name.");
+            if (!string.Equals(Path.GetFullPath(filename), Path.GetFullPath(FileName), StringComparison.OrdinalIgnoreCase))
+                File.Copy(FileName, filename, true);
+            FileName = filename;
         }
 
         public void Close() { IsLoaded = false; }

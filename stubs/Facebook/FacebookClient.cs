@@ -59,11 +59,63 @@ namespace Facebook
                 using (var s = request.GetRequestStream()) s.Write(body, 0, body.Length);
             }
             string json;
-            using (var response = request.GetResponse())
-            using (var reader = new StreamReader(response.GetResponseStream()))
-                json = reader.ReadToEnd();
+            try
+            {
+                using (var response = request.GetResponse())
+                using (var reader = new StreamReader(response.GetResponseStream()))
+                    json = reader.ReadToEnd();
+            }
+            catch (WebException ex) when (ex.Response != null)
+            {
+                string body;
+                using (var reader = new StreamReader(ex.Response.GetResponseStream()))
+                    body = reader.ReadToEnd();
+                throw FacebookApiException.FromErrorJson(body, ex);
+            }
             return JsonObject.Wrap(new JavaScriptSerializer().DeserializeObject(json));
         }
+    }
+
+    /// <summary>An error answer of the Graph API: {"error": {"message", "type", "code"}}.</summary>
+    public class FacebookApiException : Exception
+    {
+        public FacebookApiException(string message, string errorType, int errorCode, Exception inner) : base(message, inner)
+        {
+            ErrorType = errorType;
+            ErrorCode = errorCode;
+        }
+
+        public string ErrorType { get; private set; }
+        public int ErrorCode { get; private set; }
+
+        /// <summary>The exception an error answer stands for: OAuthException errors (bad or expired token) as FacebookOAuthException.</summary>
+        internal static Exception FromErrorJson(string body, WebException inner)
+        {
+            IDictionary<string, object> error = null;
+            try
+            {
+                var root = new JavaScriptSerializer().DeserializeObject(body) as IDictionary<string, object>;
+                object e;
+                if (root != null && root.TryGetValue("error", out e)) error = e as IDictionary<string, object>;
+            }
+            catch (ArgumentException) { }
+            if (error == null) return inner;
+            object message, type, code;
+            error.TryGetValue("message", out message);
+            error.TryGetValue("type", out type);
+            error.TryGetValue("code", out code);
+            int errorCode = code == null ? 0 : Convert.ToInt32(code);
+            string errorType = Convert.ToString(type) ?? "";
+            if (errorType == "OAuthException")
+                return new FacebookOAuthException(Convert.ToString(message), errorType, errorCode, inner);
+            return new FacebookApiException(Convert.ToString(message), errorType, errorCode, inner);
+        }
+    }
+
+    /// <summary>An OAuthException answer (code 190: the access token is invalid or has expired).</summary>
+    public class FacebookOAuthException : FacebookApiException
+    {
+        public FacebookOAuthException(string message, string errorType, int errorCode, Exception inner) : base(message, errorType, errorCode, inner) { }
     }
 
     /// <summary>A JSON object whose members are read late-bound; a missing member reads as null.</summary>

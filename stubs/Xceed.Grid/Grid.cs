@@ -298,11 +298,14 @@ namespace Xceed.Grid
         public DataRow AddNew()
         {
             var r = _grid.DataRowTemplate.CloneTemplate(_grid);
+            foreach (var col in _grid.Columns)
+                if (r.Cells[col.FieldName] == null) { var c = new DataCell(); c.Initialize(col.FieldName); r.Cells.Add(c); }
             var list = _grid.SourceList;
             if (list is DataView dv) { var v = dv.AddNew(); r.SourceObject = v; }
             var e = new AddingDataRowEventArgs(r);
             _grid.OnAddingDataRow(e);
             Add(r);
+            _grid.OnDataRowsChanged();
             return r;
         }
         public new bool Remove(DataRow r)

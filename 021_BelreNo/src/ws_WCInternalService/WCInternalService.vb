@@ -343,6 +343,16 @@ Namespace ws_WCInternalService
         End Sub
 
         ''' <summary>
+        ''' The version of the installer file the server offers (the launcher compares it with the
+        ''' installed one).
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.internalservice.example/GetInstallerFileVersion", RequestNamespace:="http://www.internalservice.example/", ResponseNamespace:="http://www.internalservice.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetInstallerFileVersion(ByVal PassKey As String) As String
+            Dim results() As Object = Me.Invoke("GetInstallerFileVersion", New Object() {PassKey})
+            Return CType(results(0),String)
+        End Function
+
+        ''' <summary>
         ''' FileNameAndExtension is sent unchanged as one string element.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.internalservice.example/GetFileVersion", RequestNamespace:="http://www.internalservice.example/", ResponseNamespace:="http://www.internalservice.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
