@@ -270,7 +270,7 @@ Public Class WC_DataQueryViewModel
         For Each objView As WC_NameValue In mobj_DataQueryFieldManager.GetAllTableViews()
             Dim objName As TeltaTia.WC_DatabaseViewNames = FindViewName(objView.Value.ToString, "")
             If objName IsNot Nothing AndAlso objName.Hide Then Continue For
-            If objName IsNot Nothing AndAlso objName.ReplacementName.Trim <> "" Then objView.Name = objName.ReplacementName
+            If objName IsNot Nothing AndAlso If(objName.ReplacementName, "").Trim <> "" Then objView.Name = objName.ReplacementName
             mobj_AvailableTableViewCollection.Add(objView)
         Next
 
@@ -322,7 +322,7 @@ Public Class WC_DataQueryViewModel
     ''' </summary>
     Public Sub ResetAvailableFieldSelectorCollectionCommandMethod(OnlyListedFields As Boolean)
         mobj_AvailableFieldCollection.Clear()
-        If mobj_DataQuery.FromTableView.Trim = "" Then Exit Sub
+        If If(mobj_DataQuery.FromTableView, "").Trim = "" Then Exit Sub
 
         Dim objFields As New List(Of TeltaTia.WC_DataQueryField)
         For Each objField As WelviNo.WC_DataQueryField In mobj_DataQueryFieldManager.GetAllFieldsForTable(mobj_DataQuery.FromTableView)
@@ -345,9 +345,9 @@ Public Class WC_DataQueryViewModel
             If objName IsNot Nothing AndAlso objName.Hide Then Continue For
             If OnlyListedFields AndAlso objName Is Nothing Then Continue For
             If IsSelectedField(objField.FieldName) Then Continue For
-            If objName IsNot Nothing AndAlso objName.ReplacementName.Trim <> "" Then
+            If objName IsNot Nothing AndAlso If(objName.ReplacementName, "").Trim <> "" Then
                 objField.DisplayName = objName.ReplacementName
-            ElseIf objField.DisplayName.Trim = "" Then
+            ElseIf If(objField.DisplayName, "").Trim = "" Then
                 objField.DisplayName = objField.FieldName
             End If
             objList.Add(objField)
@@ -553,7 +553,7 @@ Public Class WC_DataQueryViewModel
     ''' </summary>
     Private Function CopyQuery(Source As TeltaTia.WC_DataQuery) As TeltaTia.WC_DataQuery
         Dim objQuery As New TeltaTia.WC_DataQuery
-        Dim str_XML As String = Source.XMLDefinition
+        Dim str_XML As String = If(Source.XMLDefinition, "")
         If str_XML.Trim = "" AndAlso Source.ID > 0 Then str_XML = WC_DataQueryManager.GetXMLDefinitionFromDatabase(Source.ID)
 
         If str_XML.Trim <> "" Then
@@ -565,7 +565,7 @@ Public Class WC_DataQueryViewModel
             objQuery.IsRawSQL = Source.IsRawSQL
             objQuery.SQL = Source.SQL
         End If
-        If objQuery.IsRawSQL OrElse objQuery.SQL.Trim = "" Then objQuery.SQL = Source.SQL
+        If objQuery.IsRawSQL OrElse If(objQuery.SQL, "").Trim = "" Then objQuery.SQL = Source.SQL
 
         If Source.ID > 0 Then objQuery.ID = Source.ID
         objQuery.Name = Source.Name
@@ -605,7 +605,7 @@ Public Class WC_DataQueryViewModel
     ''' </summary>
     Public Sub PopulateXMLDefinition(Query As TeltaTia.WC_DataQuery)
         If Query Is Nothing Then Exit Sub
-        If Query.XMLDefinition.Trim = "" AndAlso Query.ID > 0 AndAlso Query.SelectFields.Count = 0 Then
+        If If(Query.XMLDefinition, "").Trim = "" AndAlso Query.ID > 0 AndAlso Query.SelectFields.Count = 0 Then
             ' A saved query listed without its definition: the stored one is the definition.
             Query.XMLDefinition = WC_DataQueryManager.GetXMLDefinitionFromDatabase(Query.ID)
             Exit Sub
@@ -616,14 +616,53 @@ Public Class WC_DataQueryViewModel
     End Sub
 
     ''' <summary>
-    ''' Saves DataQuery (inserted when its ID is 0, else updated) and reloads the user's queries.
+    ''' Saves DataQuery (inserted when its ID is 0, else updated) and its schedule: with HasJobID a
+    ''' report scheduler job (JobType dataquerytabular) runs the query's SQL for it; without, a job
+    ''' it had is deleted. Then the user's queries are reloaded.
     ''' </summary>
     Public Sub SaveCommandMethod()
         If Not mobj_DataQuery.IsRawSQL Then mobj_DataQuery.SQL = WC_DataQueryManager.GetSQL(mobj_DataQuery)
+        ' The manager stores the definition of the query as it stands; an old definition left in it
+        ' would be stored inside the new one.
+        mobj_DataQuery.XMLDefinition = ""
         mobj_DataQuery.ObjectCollectionState = If(mobj_DataQuery.ID = 0, TeltaTia.WC_DataStructureBase.WC_ObjectCollectionState.Added, TeltaTia.WC_DataStructureBase.WC_ObjectCollectionState.Modified)
         Dim objList As New List(Of TeltaTia.WC_DataQuery)
         objList.Add(mobj_DataQuery)
         mobj_DataQueryManager.Save(objList)
+
+        Dim objJobManager As New WC_JobManager
+        If mobj_DataQuery.HasJobID Then
+            Dim objJob As WC_Job = WC_DataModelBridge.ConvertTo(Of WC_Job)(mobj_DataQuery.Job)
+            objJob.JobID = mobj_DataQuery.JobID
+            objJob.DataQueryID = mobj_DataQuery.ID
+            objJob.JobType = "dataquerytabular"
+            objJob.SQL = mobj_DataQuery.SQL
+            If objJob.UserNum = 0 Then objJob.UserNum = mobj_DataQuery.UserNum
+            If If(objJob.Title, "").Trim = "" Then objJob.Title = mobj_DataQuery.Name
+            If If(objJob.Subject, "").Trim = "" Then objJob.Subject = objJob.Title
+            If If(objJob.CronSecond, "").Trim = "" Then
+                objJob.CronSecond = objJobManager.GetDefaultCronSecond()
+                objJob.CronMinute = objJobManager.GetDefaultCronMinute()
+                objJob.CronHour = objJobManager.GetDefaultCronHour()
+                objJob.CronDayOfMonth = objJobManager.GetDefaultCronDayOfMonth()
+                objJob.CronMonth = objJobManager.GetDefaultCronMonth()
+                objJob.CronDayOfWeek = objJobManager.GetDefaultCronDayOfWeek()
+                objJob.CronYear = objJobManager.GetDefaultCronYear()
+            End If
+            If objJob.JobID > 0 AndAlso objJobManager.JobExists(objJob.JobID) Then
+                objJobManager.Update(objJob)
+            Else
+                objJob.JobID = 0
+                objJobManager.Insert(objJob)
+            End If
+            mobj_DataQuery.Job = WC_DataModelBridge.ConvertTo(Of TeltaTia.WC_Job)(objJob)
+            mobj_DataQuery.JobID = objJob.JobID
+        ElseIf mobj_DataQuery.JobID > 0 Then
+            objJobManager.DeleteFromJobID(mobj_DataQuery.JobID)
+            mobj_DataQuery.JobID = 0
+            mobj_DataQuery.Job = New TeltaTia.WC_Job
+        End If
+
         ViewSavedQueriesCommandMethod()
     End Sub
 
@@ -658,7 +697,7 @@ Public Class WC_DataQueryViewModel
     End Sub
 
     Private Function GetQueryData(Query As TeltaTia.WC_DataQuery) As DataTable
-        Dim str_SQL As String = If(Query.IsRawSQL, Query.SQL, WC_DataQueryManager.GetSQL(Query))
+        Dim str_SQL As String = If(If(Query.IsRawSQL, Query.SQL, WC_DataQueryManager.GetSQL(Query)), "")
         If str_SQL.Trim = "" Then Throw New Exception("The query has no fields selected.")
         Dim objDT As New DataTable("PreviewData")
         Dim objData As New WC_Data

@@ -154,14 +154,14 @@ Partial Public Class IG_ReportMeta
 
         Dim rptVM As WC_ReportViewModel = New WC_ReportViewModel(ReportFile.FullName)
         rptVM.LoadReport()
-        Dim rpt As ReportDocument = rptVM.Report
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = rptVM.Report
 
         Dim Parameters As New List(Of String)
-        For Each Parameter As ParameterFieldDefinition In rpt.DataDefinition.ParameterFields
+        For Each Parameter As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition In rpt.DataDefinition.ParameterFields
             Parameters.Add(Parameter.ParameterFieldName)
         Next
         Dim SourceTables As New List(Of String)
-        For Each SourceTable As Table In rpt.Database.Tables
+        For Each SourceTable As CrystalDecisions.CrystalReports.Engine.Table In rpt.Database.Tables
             SourceTables.Add(SourceTable.Name)
         Next
 

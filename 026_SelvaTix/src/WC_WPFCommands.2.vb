@@ -379,14 +379,14 @@ Partial Public Class WC_WPFCommands
 
     Public Shared Sub Task_TaskHoursAdd(TaskID As Integer)
         Dim form As New frmTaskUserTime
-        form.EditMode = frmTaskUserTime.TaskUserTimeEditMode.Add
+        form.EditMode = frmTaskUserTime.TaskUserTimeEditMode.Insert
         form.TaskID = TaskID
         form.ShowDialog()
     End Sub
 
     Public Shared Sub Task_TaskHoursEdit(TaskID As Integer, TaskUserTimeID As Integer)
         Dim form As New frmTaskUserTime
-        form.EditMode = frmTaskUserTime.TaskUserTimeEditMode.Edit
+        form.EditMode = frmTaskUserTime.TaskUserTimeEditMode.Update
         form.TaskID = TaskID
         form.ID = TaskUserTimeID
         form.ShowDialog()

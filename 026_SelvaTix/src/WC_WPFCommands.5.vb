@@ -122,7 +122,7 @@ Partial Public Class WC_WPFCommands
         ' The form is parented to the open window named "frmMain" before insert mode is set and
         ' the tab is added.
         objfrmInvoicesMain.MdiParent = Belbenix.WC_WindowsFormApplication.ApplicationInstance.OpenForms("frmMain")
-        objfrmInvoicesMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.InvoiceInsertMode
+        objfrmInvoicesMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.NewInvoice
         WC_WPFApplicationHelper.AddWorkspaceTab(objfrmInvoicesMain, False, "", "")
     End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class WC_WPFCommands
         Dim objfrmInvoicesMain As New Belbenix.frmInvoicesMain
         objfrmInvoicesMain.MdiParent = Belbenix.WC_WindowsFormApplication.ApplicationInstance.OpenForms("frmMain")
 
-        objfrmInvoicesMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.InvoiceInsertMode
+        objfrmInvoicesMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.NewInvoice
         objfrmInvoicesMain.txtProfileID.Text = ProfileID.ToString
         WC_WPFApplicationHelper.AddWorkspaceTab(objfrmInvoicesMain, False, "", "")
     End Sub
@@ -205,7 +205,7 @@ Partial Public Class WC_WPFCommands
     Public Shared Sub Invoice_ViewInvoices(ByVal InvoiceNums As List(Of Integer))
         If CanExecuteCommand(WC_SecurityElement.WC_SecurityElementName.Revenue_Module, False) = True Then
             Dim frmInvoiceMain As New Belbenix.frmInvoicesMain()
-            frmInvoiceMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.InvoiceSearchMode
+            frmInvoiceMain.InvoicesEditMode = Belbenix.frmInvoicesMain.EnumInvoicesEditMode.EditInvoice
             frmInvoiceMain.txtSQLText.Text = "Select * From Invoice Where InvoiceNum In " & "(" & WC_ListHelper.ConvertListOfIntegerToCSV(InvoiceNums) & ")"
             frmInvoiceMain.ShowInSelvaTix()
         End If
