@@ -474,4 +474,9 @@ Partial Public Class frmMain
         WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmUserRoleQuickTasks(), False, "", "")
     End Sub
 
+    Private Sub HTMLEditorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HTMLEditorToolStripMenuItem.Click
+        ' Opens the HTML editor on its own; the HTML written there is not placed anywhere.
+        WC_WindowsFormApplication.GetWPFCommandObject().HTMLEditor_EditHTML()
+    End Sub
+
 End Class
