@@ -97,7 +97,12 @@ Public Class WC_ObservableCollection(Of T)
 #End Region
 
 #Region " Properties for the member variables."
-  Public ReadOnly Property CollectionView As CollectionView
+  ''' <summary>
+  ''' Declared as the ICollectionView interface (WindowsBase) that the view implements, not as WPF's
+  ''' CollectionView class, so that the collection type can be reflected over and made by
+  ''' reflection (serializers, Activator) where PresentationFramework is absent (Mono).
+  ''' </summary>
+  Public ReadOnly Property CollectionView As System.ComponentModel.ICollectionView
     Get
       If mobj_CollectionViewSource Is Nothing Then mobj_CollectionViewSource = New CollectionViewSource
       Dim cvs As CollectionViewSource = CType(mobj_CollectionViewSource, CollectionViewSource)

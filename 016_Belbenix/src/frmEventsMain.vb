@@ -34,6 +34,18 @@ Public Class frmEventsMain
         GetEventChildRecords()
     End Sub
 
+    ''' <summary>
+    ''' Shows a part of the event: 2 is the sign-ups (the grid below the event, which gets the focus); the
+    ''' event itself is shown for any other number.
+    ''' </summary>
+    Public Sub SetSelectedTab(ByVal TabIndex As Integer)
+        If TabIndex = 2 Then
+            dgEventSignUps.Focus()
+        Else
+            txtEventName.Focus()
+        End If
+    End Sub
+
     Private Sub frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim fs As New FormSetUp
         fs.ApplyDefaults(Me)

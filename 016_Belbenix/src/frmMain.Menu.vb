@@ -479,4 +479,8 @@ Partial Public Class frmMain
         WC_WindowsFormApplication.GetWPFCommandObject().HTMLEditor_EditHTML()
     End Sub
 
+    Private Sub BusinessConnectRequestsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BusinessConnectRequestsToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmBusinessConnect)
+    End Sub
+
 End Class

@@ -14,7 +14,7 @@ Partial Public Class frmRevenueItemCodes
     ''' </summary>
     Private ReadOnly Property SelectedAccountingPackageIsIntacct As Boolean
         Get
-            Return mobj_SelectedAccountingPackage IsNot Nothing AndAlso mobj_SelectedAccountingPackage.PackageType = WC_AccountingIntegration.AccountingPackage.AccountingPackageTypeEnum.Intacct
+            Return mobj_SelectedAccountingPackage IsNot Nothing AndAlso mobj_SelectedAccountingPackage.PackageType = WelviNo.WC_AccountingPackage.AccountingPackageType.Intacct
         End Get
     End Property
 

@@ -14,15 +14,15 @@ Partial Class frmTaskClosed
         MyBase.Dispose(disposing)
     End Sub
     Private components As System.ComponentModel.IContainer
-    Friend WithEvents lblTaskID As System.Windows.Forms.Label
-    Friend WithEvents txtTO As System.Windows.Forms.TextBox
-    Friend WithEvents lblTO As System.Windows.Forms.Label
-    Friend WithEvents txtSubject As System.Windows.Forms.TextBox
-    Friend WithEvents lblSubject As System.Windows.Forms.Label
-    Friend WithEvents txtMessage As System.Windows.Forms.TextBox
-    Friend WithEvents lblMessage As System.Windows.Forms.Label
-    Friend WithEvents cmdCancel As System.Windows.Forms.Button
-    Friend WithEvents cmdSend As System.Windows.Forms.Button
+    Public WithEvents lblTaskID As System.Windows.Forms.Label
+    Public WithEvents txtTO As System.Windows.Forms.TextBox
+    Public WithEvents lblTO As System.Windows.Forms.Label
+    Public WithEvents txtSubject As System.Windows.Forms.TextBox
+    Public WithEvents lblSubject As System.Windows.Forms.Label
+    Public WithEvents txtMessage As System.Windows.Forms.TextBox
+    Public WithEvents lblMessage As System.Windows.Forms.Label
+    Public WithEvents cmdCancel As System.Windows.Forms.Button
+    Public WithEvents cmdSend As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.lblTaskID = New System.Windows.Forms.Label()
         Me.txtTO = New System.Windows.Forms.TextBox()

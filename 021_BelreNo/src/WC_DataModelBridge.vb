@@ -23,13 +23,20 @@ Public NotInheritable Class WC_DataModelBridge
     End Function
 
     ''' <param name="Converted">objects already copied in this call, so that a back-reference (a payment's line item) is not copied again</param>
-    Private Shared Function ConvertValue(ByVal Value As Object, ByVal TargetType As Type, ByVal Converted As List(Of KeyValuePair(Of Object, Object))) As Object
+    ''' <param name="Existing">the list the target object already holds in that property (made by its own constructor): filled
+    ''' in place rather than a new one made by reflection, which Mono cannot do for a collection type with WPF members</param>
+    Private Shared Function ConvertValue(ByVal Value As Object, ByVal TargetType As Type, ByVal Converted As List(Of KeyValuePair(Of Object, Object)), Optional ByVal Existing As Object = Nothing) As Object
         If Value Is Nothing OrElse TargetType.IsAssignableFrom(Value.GetType()) Then Return Value
         If TargetType.IsEnum Then Return [Enum].ToObject(TargetType, Convert.ToInt64(Value))
         ' An interface or abstract type can't be made here; such a property is left as it is.
         If TargetType.IsInterface OrElse TargetType.IsAbstract Then Return Nothing
         If TypeOf Value Is IEnumerable AndAlso Not TypeOf Value Is String AndAlso GetType(IList).IsAssignableFrom(TargetType) Then
-            Dim objList As IList = CType(Activator.CreateInstance(TargetType), IList)
+            Dim objList As IList = TryCast(Existing, IList)
+            If objList IsNot Nothing AndAlso TargetType.IsInstanceOfType(objList) AndAlso Not objList.IsReadOnly AndAlso Not objList.IsFixedSize Then
+                objList.Clear()
+            Else
+                objList = CType(Activator.CreateInstance(TargetType), IList)
+            End If
             Dim objItemType As Type = If(TargetType.IsGenericType, TargetType.GetGenericArguments()(0), GetType(Object))
             For Each objItem As Object In CType(Value, IEnumerable)
                 objList.Add(ConvertValue(objItem, objItemType, Converted))
@@ -48,7 +55,8 @@ Public NotInheritable Class WC_DataModelBridge
             If Not objTargetProperty.CanWrite OrElse objTargetProperty.GetIndexParameters().Length > 0 Then Continue For
             Dim objSourceProperty As PropertyInfo = Value.GetType().GetProperty(objTargetProperty.Name, BindingFlags.Public Or BindingFlags.Instance)
             If objSourceProperty Is Nothing OrElse Not objSourceProperty.CanRead OrElse objSourceProperty.GetIndexParameters().Length > 0 Then Continue For
-            objTargetProperty.SetValue(objTarget, ConvertValue(objSourceProperty.GetValue(Value, Nothing), objTargetProperty.PropertyType, Converted), Nothing)
+            Dim objExisting As Object = If(objTargetProperty.CanRead AndAlso GetType(IList).IsAssignableFrom(objTargetProperty.PropertyType), objTargetProperty.GetValue(objTarget, Nothing), Nothing)
+            objTargetProperty.SetValue(objTarget, ConvertValue(objSourceProperty.GetValue(Value, Nothing), objTargetProperty.PropertyType, Converted, objExisting), Nothing)
         Next
         Return objTarget
     End Function

@@ -428,7 +428,11 @@ Public Class WC_DataQueryManager
             Dim prev_FilterGroupID As Integer = -1
             Dim sortedCollection As New WelviNo.WC_ObservableCollection(Of WelviNo.WC_DataQueryField)
             Dim dqfManager As New WC_DataQueryFieldManager
-            sortedCollection = dqfManager.SortDataQueryFieldCollection(WC_DataModelBridge.ConvertTo(Of WelviNo.WC_ObservableCollection(Of WelviNo.WC_DataQueryField))(objQuery.FilterFields))
+            Dim filterFields As New WelviNo.WC_ObservableCollection(Of WelviNo.WC_DataQueryField)
+            For Each dqf As WelviNo.WC_DataQueryField In WC_DataModelBridge.ConvertListTo(Of WelviNo.WC_DataQueryField)(objQuery.FilterFields)
+                filterFields.Add(dqf)
+            Next
+            sortedCollection = dqfManager.SortDataQueryFieldCollection(filterFields)
 
             For Each dqf As WelviNo.WC_DataQueryField In sortedCollection
                 If bol_Continue = True Then

@@ -50,6 +50,15 @@ namespace SyvaLio.Revenue
             Put("Revenue/Invoices/" + invoice.InvoiceNum + "?updateLineItems=" + updateLineItems, invoice);
         }
 
+        /// <summary>
+        /// Schedules the optional revenue item modifications of the invoices; the service reports
+        /// completion by e-mail.
+        /// </summary>
+        public void ProcessOptionalRevenueItems(List<int> invoiceNumbers)
+        {
+            Post("Revenue/Invoices/OptionalRevenueItems/Process", invoiceNumbers);
+        }
+
         public void UpdateInvoiceAndPayments(WC_Invoice invoice)
         {
             Put("Revenue/Invoices/" + invoice.InvoiceNum + "/Payments", invoice);

@@ -28,6 +28,11 @@ namespace TeltaTia.QuickBooksOnline.Dto
     /// </summary>
     public class AccountDto
     {
+        public string Id { get; set; }
+        public string Name { get; set; }
+        public string AcctNum { get; set; }
+        public string FullyQualifiedName { get; set; }
+        public bool Active { get; set; }
     }
 
     /// <summary>
