@@ -2534,14 +2534,15 @@ CREATE TABLE [dbo].[VirtualURLs] (
 )
 GO
 CREATE TABLE [dbo].[WC_Session] (
+    [SessionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [UserNum] int NULL,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [ComputerName] nvarchar(max) NULL,
-    [OSVersion] datetime NULL,
-    [WPFVersion] datetime NULL,
-    [StartFileVersion] datetime NULL,
-    [SessionID] int NULL
+    [ComputerName] nvarchar(100) NULL,
+    [OSVersion] nvarchar(100) NULL,
+    [WPFVersion] nvarchar(50) NULL,
+    [StartFileVersion] nvarchar(50) NULL,
+    [DotNetVersion] nvarchar(50) NULL
 )
 GO
 CREATE TABLE [dbo].[WC_Session_Activity] (
@@ -2554,7 +2555,8 @@ CREATE TABLE [dbo].[WC_Session_Activity] (
     [FunctionName] nvarchar(max) NULL,
     [UniqueIDName] nvarchar(max) NULL,
     [UniqueIDValue] nvarchar(max) NULL,
-    [SessionActivityID] int NULL
+    [SessionActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ActivityEndDate] datetime NULL
 )
 GO
 CREATE TABLE [dbo].[WebContent] (
