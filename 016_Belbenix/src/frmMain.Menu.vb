@@ -414,7 +414,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
-
+        ' "Mailing Labels" only holds the label reports: a click opens its list.
+        ToolStripMenuItem1.ShowDropDown()
     End Sub
 
     Private Sub UpdateAddressInheritenceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateAddressInheritenceToolStripMenuItem.Click

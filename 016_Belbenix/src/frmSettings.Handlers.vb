@@ -184,24 +184,75 @@ Partial Public Class frmSettings
         End Using
     End Sub
 
-    ''' <summary>Picks the profile that anonymous web transactions are recorded under.</summary>
+    ''' <summary>
+    ''' Picks the profile that anonymous web transactions are recorded under: the profile browser writes the
+    ''' chosen ID into the hidden txtAnnonymousProfileReturn (CallingFormsControlToPopulate), which hands it on.
+    ''' </summary>
     Private Sub cmdLookUpAnnonymousProfileID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdLookUpAnnonymousProfileID.Click
+        Me.Cursor = Cursors.WaitCursor
         Dim frm As New frmProfilesBrowser
-        frm.IsLookUpForm = True
+        frm.CallingFormsName = Me.Name
+        frm.CallingFormsControlToPopulate = "txtAnnonymousProfileReturn"
         frm.MultipleProfilesToReturn = False
-        frm.ShowDialog()
-        If frm.ReturnProfileIDs IsNot Nothing AndAlso frm.ReturnProfileIDs.Count > 0 Then txtAnnonymousProfileID.Text = frm.ReturnProfileIDs(0).ToString
+        frm.ShowInSelvaTix()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>The profile ID returned by the lookup goes into the (read-only, bound) anonymous profile field.</summary>
+    Private Sub txtAnnonymousProfileReturn_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAnnonymousProfileReturn.TextChanged
+        If txtAnnonymousProfileReturn.Text.Trim = "" Then Exit Sub
+        txtAnnonymousProfileID.Text = txtAnnonymousProfileReturn.Text.Trim
+        Me.BindingContext(DsSettings1, "Settings").EndCurrentEdit()
     End Sub
 
     ''' <summary>Shows the name of the anonymous profile entered (or that no such profile exists).</summary>
     Private Sub txtAnnonymousProfileID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAnnonymousProfileID.TextChanged
         Dim iProfileID As Integer = 0
         If Not Integer.TryParse(txtAnnonymousProfileID.Text.Trim, iProfileID) OrElse iProfileID < 1 Then
-            txtAnnonymousProfileReturn.Text = ""
+            lblAnnonymousProfileName.Text = ""
             Exit Sub
         End If
         Dim objProfile As New IG_Profile
-        txtAnnonymousProfileReturn.Text = If(objProfile.IsProfileIDInDatabase(iProfileID), objProfile.GetProfileName(iProfileID), "No profile has this ID")
+        lblAnnonymousProfileName.Text = If(objProfile.IsProfileIDInDatabase(iProfileID), objProfile.GetProfileName(iProfileID), "No profile has this ID")
+    End Sub
+
+    ''' <summary>The PayPal IP address is passed with the PayPal user's transactions: it applies only once a user name is set.</summary>
+    Private Sub txtPayPalUsername_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayPalUsername.TextChanged
+        txtpayPalIPAddress.Enabled = (txtPayPalUsername.Text.Trim <> "")
+    End Sub
+
+    ''' <summary>Opens a QuickBooks session with the directory and company file entered, then closes it again.</summary>
+    Private Sub cmdConnectToQuickBooks_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdConnectToQuickBooks.Click
+        Me.Cursor = Cursors.WaitCursor
+        Dim objQB As New IG_QuickBooks
+        Try
+            ' ConnectToQuickBooks returns True or throws (with the steps for granting access).
+            If objQB.ConnectToQuickBooks(txtQBApplicationDirectory.Text, txtQBCompanyFile.Text) Then
+                objQB.CloseQuickBooksConnection()
+                MessageBox.Show("Connect to QuickBooks succeeded.", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ' The payment gateways' sign-up and vendor pages: the same addresses as frmCCGateways' links.
+    Private Sub lnkTPN_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkTPN.LinkClicked
+        System.Diagnostics.Process.Start("http://www.processing.net/")
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        System.Diagnostics.Process.Start("https://lestat.processing.net/cgi-bin/vendortools/menu")
+    End Sub
+
+    Private Sub lnkPayPal_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkPayPal.LinkClicked
+        System.Diagnostics.Process.Start("https://www.paypal.com/cgi-bin/webscr?cmd=_registration-run")
+    End Sub
+
+    ''' <summary>The fax service (InterFax, IG_Fax) account page, as frmFaxStatus opens it; a new account is made there.</summary>
+    Private Sub lnkFaxSignUp_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkFaxSignUp.LinkClicked
+        System.Diagnostics.Process.Start("https://secure.interfax.net/en/login.html")
     End Sub
 
 End Class
