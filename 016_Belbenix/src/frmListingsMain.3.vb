@@ -608,9 +608,9 @@ Partial Public Class frmListingsMain
                     ' Toggling active removes the profile, directory and facility system URL
                     ' entries for this profile and listing.
                     If dr("active", DataRowVersion.Original) <> dr("active", DataRowVersion.Current) Then
-                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingName, dr("profileid"), dr("ListingID"))
-                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategoryName, dr("profileid"), dr("ListingID"))
-                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategorySubcategoryName, dr("profileid"), dr("ListingID"))
+                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingName, dr("ListingID"), dr("profileid"))
+                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategoryName, dr("ListingID"), dr("profileid"))
+                        BelreNo.WC_SystemURLCacheManager.RemoveSystemUrlCache(WelviNo.WC_SystemURLCacheItem.SystemURLTypeEnum.ListingCategorySubcategoryName, dr("ListingID"), dr("profileid"))
                         If dr("OverrideProfileSettings") = True Then
                             keyname = txtDisplayName.Text
                         Else
