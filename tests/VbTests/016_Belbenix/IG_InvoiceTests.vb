@@ -26,10 +26,15 @@ Public Class IG_InvoiceTests
 
     ''' <summary>Saves an invoice with one line item per amount, in one transaction as frmInvoicesMain does; returns the invoice number.</summary>
     Private Function SaveInvoice(ParamArray amounts As Decimal()) As Integer
+        Return SaveInvoiceInBatch("", amounts)
+    End Function
+
+    Private Function SaveInvoiceInBatch(batch As String, ParamArray amounts As Decimal()) As Integer
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
             Dim tran As SqlTransaction = cn.BeginTransaction(IsolationLevel.ReadUncommitted)
             Dim invoice As New IG_Invoice
+            invoice.BatchCreation = batch
             invoice.ProfileID = 7
             invoice.BillToName = "O'Neil"
             invoice.DateCreated = Date.Now.ToString
@@ -58,6 +63,15 @@ Public Class IG_InvoiceTests
         End Using
     End Function
 
+    Private Sub Post(invoiceNum As Integer)
+        Dim poster As New IG_Invoice
+        poster.InvoiceNumber = invoiceNum
+        poster.Posted = 1
+        poster.DatePosted = Date.Today.ToString
+        poster.PostedBy = "tester"
+        poster.PostInvoice(FirstLineItem(invoiceNum))
+    End Sub
+
     Private Function FirstLineItem(invoiceNum As Integer) As Integer
         Return CInt(Scalar("Select Min(LineItemID) From InvoiceLineItem Where InvoiceNum = " & invoiceNum))
     End Function
@@ -80,15 +94,10 @@ Public Class IG_InvoiceTests
             Dim tran As SqlTransaction = cn.BeginTransaction()
             Dim payment As New IG_InvoicePayment With {.ProfileID = 7, .InvoiceNum = invoiceNum, .InvoiceLineItemID = lineItemID, .Amount = 150D, .PaymentDate = Date.Today.ToString}
             payment.InsertInvoicePayment(cn, tran)
-            ' The adjustments go in as rows: IG_Adjustment.InsertAdjustment writes a ReferenceNum column
-            ' that db/schema.sql's Adjustments table does not hold.
-            For Each sql As String In New String() {
-                "Insert Into Adjustments (ProfileID, InvoiceNum, InvoiceLineItemID, PaymentID, AdjustmentAmount) Values (7, " & invoiceNum & ", " & lineItemID & ", 0, -20)",
-                "Insert Into Adjustments (ProfileID, InvoiceNum, PaymentID, AdjustmentAmount) Values (7, " & invoiceNum & ", " & payment.PaymentID & ", 5)"}
-                Using cmd As New SqlCommand(sql, cn, tran)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
+            Dim lineItemAdjustment As New IG_Adjustment With {.ProfileID = 7, .InvoiceNum = invoiceNum, .InvoiceLineItemID = lineItemID, .AdjustmentAmount = -20D, .AdjustmentDate = Date.Today.ToString, .ApplyDate = Date.Today.ToString}
+            lineItemAdjustment.InsertAdjustment(cn, tran)
+            Dim paymentAdjustment As New IG_Adjustment With {.ProfileID = 7, .InvoiceNum = invoiceNum, .PaymentID = payment.PaymentID, .AdjustmentAmount = 5D, .AdjustmentDate = Date.Today.ToString, .ApplyDate = Date.Today.ToString}
+            paymentAdjustment.InsertAdjustment(cn, tran)
             Dim invoice As New IG_Invoice
             invoice.UpdateAmountPaidField(invoiceNum, cn, tran)
             tran.Commit()
@@ -137,12 +146,7 @@ Public Class IG_InvoiceTests
     <Fact>
     Public Sub A_posted_invoice_cannot_be_deleted()
         Dim invoiceNum As Integer = SaveInvoice(60D)
-        Dim poster As New IG_Invoice
-        poster.InvoiceNumber = invoiceNum
-        poster.Posted = 1
-        poster.DatePosted = Date.Today.ToString
-        poster.PostedBy = "tester"
-        poster.PostInvoice(FirstLineItem(invoiceNum))
+        Post(invoiceNum)
 
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -156,5 +160,36 @@ Public Class IG_InvoiceTests
 
         Assert.Equal(1, CInt(Scalar("Select Count(*) From Invoice Where InvoiceNum = " & invoiceNum)))
         Assert.Equal(1, CInt(Scalar("Select Count(*) From InvoiceLineItem Where InvoiceNum = " & invoiceNum & " And Posted = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub Deleting_a_creation_batch_removes_its_unposted_invoices()
+        Dim first As Integer = SaveInvoiceInBatch("B-17", 10D)
+        Dim second As Integer = SaveInvoiceInBatch("B-17", 20D, 5D)
+        Dim posted As Integer = SaveInvoiceInBatch("B-17", 30D)
+        Post(posted)
+        Dim otherBatch As Integer = SaveInvoiceInBatch("B-18", 40D)
+        Using cn As New SqlConnection(mstr_ConnectionString)
+            cn.Open()
+            Dim tran As SqlTransaction = cn.BeginTransaction(IsolationLevel.ReadUncommitted)
+            Call New IG_Invoice().DeleteInvoiceByCreationBatchNumber(" B-17 ", cn, tran)
+            tran.Commit()
+        End Using
+
+        Assert.Equal(0, CInt(Scalar("Select Count(*) From Invoice Where InvoiceNum In (" & first & ", " & second & ")")))
+        Assert.Equal(0, CInt(Scalar("Select Count(*) From InvoiceLineItem Where InvoiceNum In (" & first & ", " & second & ")")))
+        Assert.Equal(2, CInt(Scalar("Select Count(*) From Invoice Where InvoiceNum In (" & posted & ", " & otherBatch & ")")))
+    End Sub
+
+    <Fact>
+    Public Sub A_batch_without_unposted_invoices_is_refused()
+        Post(SaveInvoiceInBatch("B-19", 15D))
+        Using cn As New SqlConnection(mstr_ConnectionString)
+            cn.Open()
+            Dim tran As SqlTransaction = cn.BeginTransaction(IsolationLevel.ReadUncommitted)
+            Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Function() New IG_Invoice().DeleteInvoiceByCreationBatchNumber("B-19", cn, tran))
+            Assert.Equal("There are no unposted invoices with the creation batch number B-19", ex.Message)
+            tran.Rollback()
+        End Using
     End Sub
 End Class
