@@ -69,7 +69,7 @@ CREATE TABLE [dbo].[Committee] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [AssignedTo] int NULL,
+    [AssignedTo] nvarchar(50) NULL,
     [Notes] nvarchar(max) NULL,
     [IsPublic] bit NULL,
     [MeetAddress1] nvarchar(max) NULL,
@@ -273,6 +273,12 @@ CREATE TABLE [dbo].[PaymentHeader] (
     [PaymentHeaderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[ProfilePermission] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileId] int NULL,
+    [TargetProfileId] int NULL,
+    [ProfilePermissionTypeId] int NULL
+)
 CREATE TABLE [dbo].[ProfileHT] (
     [ResultCode] nvarchar(max) NULL,
     [PrimaryListingCategoryID] int NULL,
@@ -285,7 +291,49 @@ CREATE TABLE [dbo].[ProfileHT] (
     [SecondaryListingShortDescr] nvarchar(max) NULL,
     [ProfileHTID] int NULL,
     [profileid] int NULL,
-    [relprofileid] int NULL
+    [relprofileid] int NULL,
+    [ActionCode] nvarchar(max) NULL,
+    [SourceCode] nvarchar(max) NULL,
+    [DateSubmitted] datetime NULL,
+    [OrgName] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [FirstName] nvarchar(max) NULL,
+    [MI] nvarchar(max) NULL,
+    [LastName] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [ReportName] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [County] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [WorkPhone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [HomePhone] nvarchar(max) NULL,
+    [PhoneDefault] nvarchar(max) NULL,
+    [Fax] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Website] nvarchar(max) NULL,
+    [EmployeesFT] int NULL,
+    [EmployeesPT] int NULL,
+    [PreferedContact] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [ChangedByEmail] nvarchar(max) NULL,
+    [ChangedByPhone] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [RelationID] int NULL,
+    [InvRelationType] nvarchar(max) NULL,
+    [InvRelationTypeID] int NULL,
+    [Title] nvarchar(max) NULL,
+    [ReceivesCommunication] bit NULL,
+    [MainContact] bit NULL,
+    [RelationChange] nvarchar(max) NULL,
+    [InheritAddressFrom] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Tasks] (
@@ -371,20 +419,20 @@ CREATE TABLE [dbo].[Settings] (
     [Revenue_DefaultInvoiceReportPath_Browser] nvarchar(max) NULL,
     [Revenue_DefaultStatementPath_Tran] nvarchar(max) NULL,
     [Revenue_DefaultStatementPath_Menu] nvarchar(max) NULL,
-    [Sales_ProspectProtection] bit NULL,
+    [Sales_ProspectProtection] bit NOT NULL DEFAULT 0,
     [TPN_VendorCode] nvarchar(50) NULL,
     [Informz_Username] nvarchar(max) NULL,
     [Informz_Password] nvarchar(max) NULL,
     [Informz_BrandId] nvarchar(max) NULL,
     [Informz_ContactType] nvarchar(max) NULL,
-    [Informz_SyncMainContacts] bit NULL,
-    [Informz_SyncRelatedComProfiles] bit NULL,
+    [Informz_SyncMainContacts] bit NOT NULL DEFAULT 0,
+    [Informz_SyncRelatedComProfiles] bit NOT NULL DEFAULT 0,
     [TPN_Password] nvarchar(max) NULL,
     [TPN_EncryptionKey] nvarchar(max) NULL,
-    [CC_AcceptMC] bit NULL,
-    [CC_AcceptVisa] bit NULL,
-    [CC_AcceptDisc] bit NULL,
-    [CC_AcceptAmex] bit NULL,
+    [CC_AcceptMC] bit NOT NULL DEFAULT 0,
+    [CC_AcceptVisa] bit NOT NULL DEFAULT 0,
+    [CC_AcceptDisc] bit NOT NULL DEFAULT 0,
+    [CC_AcceptAmex] bit NOT NULL DEFAULT 0,
     [Event_CommunityRequestEmail] nvarchar(max) NULL,
     [COM_DefaultHTMLMessage] nvarchar(max) NULL,
     [COM_SMTPServer] nvarchar(max) NULL,
@@ -394,24 +442,24 @@ CREATE TABLE [dbo].[Settings] (
     [COM_SMTPPort] int NULL,
     [COM_SMTPDeliveryMethod] int NULL,
     [COM_SMTPPickUpLocation] nvarchar(max) NULL,
-    [COM_SMTPUseWindowsUserCredentials] bit NULL,
-    [COM_SMTPEnableSSL] bit NULL,
+    [COM_SMTPUseWindowsUserCredentials] bit NOT NULL DEFAULT 0,
+    [COM_SMTPEnableSSL] bit NOT NULL DEFAULT 0,
     [COM_SMTPTimeout] int NULL,
-    [COM_SMTPSendLocally] bit NULL,
-    [AUDIT_Profile] bit NULL,
-    [AUDIT_Billing] bit NULL,
-    [AUDIT_Invoice] bit NULL,
-    [AUDIT_Payment] bit NULL,
-    [AUDIT_Adjustment] bit NULL,
-    [AUDIT_SalesOpportunity] bit NULL,
-    [AUDIT_Tasks] bit NULL,
-    [AUDIT_Affiliation] bit NULL,
+    [COM_SMTPSendLocally] bit NOT NULL DEFAULT 0,
+    [AUDIT_Profile] bit NOT NULL DEFAULT 0,
+    [AUDIT_Billing] bit NOT NULL DEFAULT 0,
+    [AUDIT_Invoice] bit NOT NULL DEFAULT 0,
+    [AUDIT_Payment] bit NOT NULL DEFAULT 0,
+    [AUDIT_Adjustment] bit NOT NULL DEFAULT 0,
+    [AUDIT_SalesOpportunity] bit NOT NULL DEFAULT 0,
+    [AUDIT_Tasks] bit NOT NULL DEFAULT 0,
+    [AUDIT_Affiliation] bit NOT NULL DEFAULT 0,
     [QB_ApplicationDirectory] nvarchar(max) NULL,
     [QB_CompanyFile] nvarchar(max) NULL,
     [PayPal_Username] nvarchar(max) NULL,
     [PayPal_IPAddress] nvarchar(max) NULL,
     [WebContent_ApprovalRole] int NULL,
-    [WebContent_RequireApproval] bit NULL,
+    [WebContent_RequireApproval] bit NOT NULL DEFAULT 0,
     [Revenue_AnnonymousProfileID] int NULL,
     [Revenue_DefaultPaymentTypeID] int NULL,
     [Revenue_CCProcessMethod] int NULL,
@@ -430,12 +478,12 @@ CREATE TABLE [dbo].[Settings] (
     [AuthNet_TranKey] nvarchar(max) NULL,
     [MDGP_ConnectionString] nvarchar(max) NULL,
     [ZIP_EnableLookup] nvarchar(max) NULL,
-    [Revenue_DoNotPostInvoiceWithPaymentOnCashBasisTransactions] bit NULL,
-    [Revenue_LockOutTransactionDates] bit NULL,
+    [Revenue_DoNotPostInvoiceWithPaymentOnCashBasisTransactions] bit NOT NULL DEFAULT 0,
+    [Revenue_LockOutTransactionDates] bit NOT NULL DEFAULT 0,
     [Revenue_TransactionLockOutDate] datetime NULL,
-    [SEO_DisableLegacyURLRedirects] bit NULL,
-    [CC_HideCCNum] bit NULL,
-    [Revenue_IncludeServicePeriodStartDateAndDueDateInCloseOut] bit NULL,
+    [SEO_DisableLegacyURLRedirects] bit NOT NULL DEFAULT 0,
+    [CC_HideCCNum] bit NOT NULL DEFAULT 0,
+    [Revenue_IncludeServicePeriodStartDateAndDueDateInCloseOut] bit NOT NULL DEFAULT 0,
     [ConstantContact_Username] nvarchar(max) NULL,
     [ConstantContact_Password] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -458,7 +506,7 @@ CREATE TABLE [dbo].[AutoRevCalc] (
     [ChangedBy] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ArcID] int NULL
+    [ArcID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdjustmentType] (
@@ -477,7 +525,7 @@ CREATE TABLE [dbo].[AdjustmentType] (
 )
 GO
 CREATE TABLE [dbo].[Alerts] (
-    [AlertID] int NULL,
+    [AlertID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Descr] nvarchar(4000) NULL,
     [IsOpen] bit NULL,
     [DateCreated] datetime NULL,
@@ -485,7 +533,7 @@ CREATE TABLE [dbo].[Alerts] (
 )
 GO
 CREATE TABLE [dbo].[NewsArticles] (
-    [ArticleID] int NULL,
+    [ArticleID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ShortDescr] nvarchar(254) NULL,
     [LongDescr] varchar(max) NULL,
     [ArticleDate] datetime NULL,
@@ -530,7 +578,7 @@ CREATE TABLE [dbo].[ListingSubCategory] (
 )
 GO
 CREATE TABLE [dbo].[ListingCategory] (
-    [CategoryID] int NULL,
+    [CategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Category] nvarchar(254) NULL,
     [Descr] nvarchar(254) NULL,
     [Keywords] nvarchar(max) NULL,
@@ -630,6 +678,8 @@ CREATE TABLE [dbo].[Profile] (
     [EncryptedProfileID] nvarchar(max) NULL,
     [ProfileTypeId] int NULL,
     [MembershipLevelId] int NULL,
+    [ExternalId] nvarchar(150) NULL,
+    [PreferredBillingMethod] nvarchar(50) NULL,
     [Search_Operator] nvarchar(max) NULL,
     [ProfileChangeRequests] nvarchar(max) NULL,
     [AllTransactions] nvarchar(max) NULL,
@@ -698,7 +748,7 @@ CREATE TABLE [dbo].[Coupon] (
     [DateChanged] datetime NULL,
     [ChangedBY] nvarchar(max) NULL,
     [CouponTypeID] int NULL,
-    [CouponID] int NULL
+    [CouponID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PaymentTypes] (
@@ -913,7 +963,7 @@ CREATE TABLE [dbo].[Users] (
 )
 GO
 CREATE TABLE [dbo].[PledgeCampaign] (
-    [PledgeCampaignID] int NULL,
+    [PledgeCampaignID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CampaignName] nvarchar(100) NULL,
     [PledgeCampaignTypeID] int NULL,
     [Descr] nvarchar(4000) NULL,
@@ -967,7 +1017,7 @@ CREATE TABLE [dbo].[AffPro] (
 )
 GO
 CREATE TABLE [dbo].[ProfileAddress] (
-    [ID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ProfileID] int NULL,
     [Address1] nvarchar(150) NULL,
     [Address2] nvarchar(150) NULL,
@@ -994,7 +1044,7 @@ CREATE TABLE [dbo].[Entity] (
     [NationalID] nvarchar(max) NULL,
     [LogoURL] ntext NULL,
     [Descr] ntext NULL,
-    [EntityID] int NULL
+    [EntityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProfilePhone] (
@@ -1008,7 +1058,7 @@ CREATE TABLE [dbo].[ProfilePhone] (
 )
 GO
 CREATE TABLE [dbo].[MemberReferrals] (
-    [ReferralID] int NULL,
+    [ReferralID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ReferralType] nvarchar(100) NULL,
     [UserName] nvarchar(100) NULL,
     [ProfileID] int NULL,
@@ -1017,7 +1067,7 @@ CREATE TABLE [dbo].[MemberReferrals] (
 )
 GO
 CREATE TABLE [dbo].[ProjectType] (
-    [ProjectTypeID] int NULL,
+    [ProjectTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ProjectType] nvarchar(50) NULL,
     [Descr] nvarchar(254) NULL,
     [DateCreated] datetime NULL,
@@ -1032,7 +1082,7 @@ CREATE TABLE [dbo].[RevenueItemsOptional] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(50) NULL,
-    [ID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [IsOptional] bit NULL,
     [IsHidden] bit NULL,
     [IsCustomAmount] bit NULL,
@@ -1057,11 +1107,11 @@ CREATE TABLE [dbo].[SurveyQuestions] (
     [Question] ntext NULL,
     [AnswerUI] nvarchar(max) NULL,
     [AnswerOrder] int NULL,
-    [QuestionID] int NULL
+    [QuestionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[SurveyAnswers] (
-    [AnswerID] int NULL,
+    [AnswerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [SurveyID] int NULL,
     [QuestionID] int NULL,
     [ProfileID] int NULL,
@@ -1107,7 +1157,33 @@ CREATE TABLE [dbo].[COM_SentLog] (
     [MessageRead] nvarchar(max) NULL,
     [FirstRead] nvarchar(max) NULL,
     [LastRead] nvarchar(max) NULL,
-    [TotalRead] nvarchar(max) NULL
+    [TotalRead] nvarchar(max) NULL,
+    [SentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+)
+GO
+CREATE TABLE [dbo].[PaymentsHT] (
+    [InvoiceNumber] int NULL,
+    [InvoiceLineItemID] int NULL,
+    [ProfileID] int NULL,
+    [PaymentDate] datetime NULL,
+    [Amount] float NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [CC_CreditCardNum] nvarchar(max) NULL,
+    [CC_ValidThrough] nvarchar(max) NULL,
+    [CC_NameOncard] nvarchar(max) NULL,
+    [CC_BillingAddress1] nvarchar(max) NULL,
+    [CC_BillingAddress2] nvarchar(max) NULL,
+    [CC_BillingCity] nvarchar(max) NULL,
+    [CC_BillingState] nvarchar(max) NULL,
+    [CC_BillingZip] nvarchar(max) NULL,
+    [CC_BillingZipExt] nvarchar(max) NULL,
+    [CC_PIN] nvarchar(max) NULL,
+    [CC_PhoneNum] nvarchar(max) NULL,
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdAgreementYear] (
@@ -1191,7 +1267,7 @@ CREATE TABLE [dbo].[AccountingPackages] (
     [QboToken] nvarchar(max) NULL,
     [QboTokenSecret] nvarchar(max) NULL,
     [QboCompanyId] nvarchar(max) NULL,
-    [AcquiredDate] nvarchar(max) NULL,
+    [AcquiredDate] datetime NULL,
     [AccountingPackageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1614,7 +1690,7 @@ CREATE TABLE [dbo].[CommitteeMeeting] (
     [Title] nvarchar(max) NULL,
     [Purpose] nvarchar(max) NULL,
     [MeetingDate] datetime NULL,
-    [MeetingTime] datetime NULL,
+    [MeetingTime] nvarchar(50) NULL,
     [MeetingAgenda] nvarchar(max) NULL,
     [MeetingMinutes] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
@@ -1627,7 +1703,7 @@ CREATE TABLE [dbo].[CommitteeMeeting] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [MeetingID] int NULL
+    [MeetingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CommitteeMeetingAttendee] (
@@ -1685,8 +1761,8 @@ CREATE TABLE [dbo].[CUSTOMFIELDS] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [CustomFieldID] int NULL,
-    [AvailableOnWebsite] nvarchar(max) NULL
+    [CustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AvailableOnWebsite] bit NULL
 )
 GO
 CREATE TABLE [dbo].[CUSTOMFIELDVALUES] (
@@ -1780,9 +1856,16 @@ CREATE TABLE [dbo].[EVENTLISTHT] (
     [EndTime] nvarchar(max) NULL,
     [SpecialRegistrationURL] nvarchar(max) NULL,
     [RelatedWebsite] nvarchar(max) NULL,
-    [EventID] int NULL,
+    [EventID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Approved] bit NULL,
-    [Rejected] nvarchar(max) NULL
+    [Rejected] bit NULL,
+    [MaxAttendees] int NULL,
+    [SponsorMessage] nvarchar(max) NULL,
+    [SponsorLogoURL] nvarchar(max) NULL,
+    [SponsorWebsite] nvarchar(max) NULL,
+    [SponsorName] nvarchar(max) NULL,
+    [MapLink] nvarchar(max) NULL,
+    [WeatherLink] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[EventPriceAffCodes] (
@@ -2002,7 +2085,7 @@ CREATE TABLE [dbo].[ConversationDetails] (
 GO
 CREATE TABLE [dbo].[Member] (
     [ProfileID] int NULL,
-    [MemberID] int NULL,
+    [MemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [MemberSince] datetime NULL,
     [DuesType] nvarchar(max) NULL,
     [MemberType] nvarchar(max) NULL,
@@ -2138,7 +2221,7 @@ CREATE TABLE [dbo].[Pledge] (
     [Custom3] nvarchar(max) NULL,
     [Custom4] nvarchar(max) NULL,
     [Custom5] nvarchar(max) NULL,
-    [PledgeID] int NULL
+    [PledgeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PledgeCampaignType] (
@@ -2170,7 +2253,7 @@ GO
 CREATE TABLE [dbo].[ProfileNotes] (
     [ProfileID] int NULL,
     [Notes] nvarchar(max) NULL,
-    [noteid] int NULL
+    [noteid] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PROFILECUSTOMFIELDS] (
@@ -2759,6 +2842,9 @@ CREATE TABLE [dbo].[eCOM_Items] (
     [UnitOfMeasure] nvarchar(max) NULL,
     [MinOrder] int NULL,
     [ProfileID] int NULL,
+    [ShippingUnits] float NULL,
+    [ShippingAmount] float NULL,
+    [ShippingTypeID] int NULL,
     [ItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -2953,7 +3039,7 @@ CREATE TABLE [dbo].[WebMenuStyle] (
     [MenuStyleForeColor] nvarchar(max) NULL,
     [MenuStyleHeight] int NULL,
     [MenuStyleWidth] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[BenefitType] (
@@ -3852,6 +3938,167 @@ CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
+CREATE TABLE [dbo].[WebPreferences] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [GENHeader_ForeColor] nvarchar(max) NULL,
+    [GENHeader_BackColor] nvarchar(max) NULL,
+    [GENHeader_FontFamily] nvarchar(max) NULL,
+    [GENHeader_FontSize] nvarchar(max) NULL,
+    [GENHeader_FontStyle] nvarchar(max) NULL,
+    [GENHeader_FontWeight] nvarchar(max) NULL,
+    [GENHeader_FontVariant] nvarchar(max) NULL,
+    [GENHeader_TextAlign] nvarchar(max) NULL,
+    [GENHeader_TextTransformation] nvarchar(max) NULL,
+    [GENHeader_TextDecoration] nvarchar(max) NULL,
+    [GENHeader_BorderColor] nvarchar(max) NULL,
+    [GENHeader_BorderWidth] nvarchar(max) NULL,
+    [GENHeader_BorderStyle] nvarchar(max) NULL,
+    [GENBody_ForeColor] nvarchar(max) NULL,
+    [GENBody_BackColor] nvarchar(max) NULL,
+    [GENBody_FontFamily] nvarchar(max) NULL,
+    [GENBody_FontSize] nvarchar(max) NULL,
+    [GENBody_FontStyle] nvarchar(max) NULL,
+    [GENBody_FontWeight] nvarchar(max) NULL,
+    [GENBody_FontVariant] nvarchar(max) NULL,
+    [GENBody_TextAlign] nvarchar(max) NULL,
+    [GENBody_TextTransformation] nvarchar(max) NULL,
+    [GENBody_TextDecoration] nvarchar(max) NULL,
+    [GENBody_BorderColor] nvarchar(max) NULL,
+    [GENBody_BorderWidth] nvarchar(max) NULL,
+    [GENBody_BorderStyle] nvarchar(max) NULL,
+    [GENHyperlink_ForeColor] nvarchar(max) NULL,
+    [GENHyperlink_BackColor] nvarchar(max) NULL,
+    [GENHyperlink_FontFamily] nvarchar(max) NULL,
+    [GENHyperlink_FontSize] nvarchar(max) NULL,
+    [GENHyperlink_FontStyle] nvarchar(max) NULL,
+    [GENHyperlink_FontWeight] nvarchar(max) NULL,
+    [GENHyperlink_FontVariant] nvarchar(max) NULL,
+    [GENHyperlink_TextAlign] nvarchar(max) NULL,
+    [GENHyperlink_TextTransformation] nvarchar(max) NULL,
+    [GENHyperlink_TextDecoration] nvarchar(max) NULL,
+    [GENHyperlink_BorderColor] nvarchar(max) NULL,
+    [GENHyperlink_BorderWidth] nvarchar(max) NULL,
+    [GENHyperlink_BorderStyle] nvarchar(max) NULL,
+    [OverrideCSS] bit NULL,
+    [CSS] nvarchar(max) NULL,
+    [EVTLISTHeader_ForeColor] nvarchar(max) NULL,
+    [EVTLISTHeader_BackColor] nvarchar(max) NULL,
+    [EVTLISTHeader_FontFamily] nvarchar(max) NULL,
+    [EVTLISTHeader_FontSize] nvarchar(max) NULL,
+    [EVTLISTHeader_FontStyle] nvarchar(max) NULL,
+    [EVTLISTHeader_FontWeight] nvarchar(max) NULL,
+    [EVTLISTHeader_FontVariant] nvarchar(max) NULL,
+    [EVTLISTHeader_TextAlign] nvarchar(max) NULL,
+    [EVTLISTHeader_TextTransformation] nvarchar(max) NULL,
+    [EVTLISTHeader_TextDecoration] nvarchar(max) NULL,
+    [EVTLISTHeader_BorderColor] nvarchar(max) NULL,
+    [EVTLISTHeader_BorderWidth] nvarchar(max) NULL,
+    [EVTLISTHeader_BorderStyle] nvarchar(max) NULL,
+    [EVTLISTBody_ForeColor] nvarchar(max) NULL,
+    [EVTLISTBody_BackColor] nvarchar(max) NULL,
+    [EVTLISTBody_FontFamily] nvarchar(max) NULL,
+    [EVTLISTBody_FontSize] nvarchar(max) NULL,
+    [EVTLISTBody_FontStyle] nvarchar(max) NULL,
+    [EVTLISTBody_FontWeight] nvarchar(max) NULL,
+    [EVTLISTBody_FontVariant] nvarchar(max) NULL,
+    [EVTLISTBody_TextAlign] nvarchar(max) NULL,
+    [EVTLISTBody_TextTransformation] nvarchar(max) NULL,
+    [EVTLISTBody_TextDecoration] nvarchar(max) NULL,
+    [EVTLISTBody_BorderColor] nvarchar(max) NULL,
+    [EVTLISTBody_BorderWidth] nvarchar(max) NULL,
+    [EVTLISTBody_BorderStyle] nvarchar(max) NULL,
+    [CALTitle_ForeColor] nvarchar(max) NULL,
+    [CALTitle_BackColor] nvarchar(max) NULL,
+    [CALTitle_FontFamily] nvarchar(max) NULL,
+    [CALTitle_FontSize] nvarchar(max) NULL,
+    [CALTitle_FontStyle] nvarchar(max) NULL,
+    [CALTitle_FontWeight] nvarchar(max) NULL,
+    [CALTitle_FontVariant] nvarchar(max) NULL,
+    [CALTitle_TextAlign] nvarchar(max) NULL,
+    [CALTitle_TextTransformation] nvarchar(max) NULL,
+    [CALTitle_TextDecoration] nvarchar(max) NULL,
+    [CALTitle_BorderColor] nvarchar(max) NULL,
+    [CALTitle_BorderWidth] nvarchar(max) NULL,
+    [CALTitle_BorderStyle] nvarchar(max) NULL,
+    [CALDayHeader_ForeColor] nvarchar(max) NULL,
+    [CALDayHeader_BackColor] nvarchar(max) NULL,
+    [CALDayHeader_FontFamily] nvarchar(max) NULL,
+    [CALDayHeader_FontSize] nvarchar(max) NULL,
+    [CALDayHeader_FontStyle] nvarchar(max) NULL,
+    [CALDayHeader_FontWeight] nvarchar(max) NULL,
+    [CALDayHeader_FontVariant] nvarchar(max) NULL,
+    [CALDayHeader_TextAlign] nvarchar(max) NULL,
+    [CALDayHeader_TextTransformation] nvarchar(max) NULL,
+    [CALDayHeader_TextDecoration] nvarchar(max) NULL,
+    [CALDayHeader_BorderColor] nvarchar(max) NULL,
+    [CALDayHeader_BorderWidth] nvarchar(max) NULL,
+    [CALDayHeader_BorderStyle] nvarchar(max) NULL,
+    [CALDay_ForeColor] nvarchar(max) NULL,
+    [CALDay_BackColor] nvarchar(max) NULL,
+    [CALDay_FontFamily] nvarchar(max) NULL,
+    [CALDay_FontSize] nvarchar(max) NULL,
+    [CALDay_FontStyle] nvarchar(max) NULL,
+    [CALDay_FontWeight] nvarchar(max) NULL,
+    [CALDay_FontVariant] nvarchar(max) NULL,
+    [CALDay_TextAlign] nvarchar(max) NULL,
+    [CALDay_TextTransformation] nvarchar(max) NULL,
+    [CALDay_TextDecoration] nvarchar(max) NULL,
+    [CALDay_BorderColor] nvarchar(max) NULL,
+    [CALDay_BorderWidth] nvarchar(max) NULL,
+    [CALDay_BorderStyle] nvarchar(max) NULL,
+    [CALWeekendDay_ForeColor] nvarchar(max) NULL,
+    [CALWeekendDay_BackColor] nvarchar(max) NULL,
+    [CALWeekendDay_FontFamily] nvarchar(max) NULL,
+    [CALWeekendDay_FontSize] nvarchar(max) NULL,
+    [CALWeekendDay_FontStyle] nvarchar(max) NULL,
+    [CALWeekendDay_FontWeight] nvarchar(max) NULL,
+    [CALWeekendDay_FontVariant] nvarchar(max) NULL,
+    [CALWeekendDay_TextAlign] nvarchar(max) NULL,
+    [CALWeekendDay_TextTransformation] nvarchar(max) NULL,
+    [CALWeekendDay_TextDecoration] nvarchar(max) NULL,
+    [CALWeekendDay_BorderColor] nvarchar(max) NULL,
+    [CALWeekendDay_BorderWidth] nvarchar(max) NULL,
+    [CALWeekendDay_BorderStyle] nvarchar(max) NULL,
+    [CALOtherMonthDay_ForeColor] nvarchar(max) NULL,
+    [CALOtherMonthDay_BackColor] nvarchar(max) NULL,
+    [CALOtherMonthDay_FontFamily] nvarchar(max) NULL,
+    [CALOtherMonthDay_FontSize] nvarchar(max) NULL,
+    [CALOtherMonthDay_FontStyle] nvarchar(max) NULL,
+    [CALOtherMonthDay_FontWeight] nvarchar(max) NULL,
+    [CALOtherMonthDay_FontVariant] nvarchar(max) NULL,
+    [CALOtherMonthDay_TextAlign] nvarchar(max) NULL,
+    [CALOtherMonthDay_TextTransformation] nvarchar(max) NULL,
+    [CALOtherMonthDay_TextDecoration] nvarchar(max) NULL,
+    [CALOtherMonthDay_BorderColor] nvarchar(max) NULL,
+    [CALOtherMonthDay_BorderWidth] nvarchar(max) NULL,
+    [CALOtherMonthDay_BorderStyle] nvarchar(max) NULL,
+    [CALToday_ForeColor] nvarchar(max) NULL,
+    [CALToday_BackColor] nvarchar(max) NULL,
+    [CALToday_FontFamily] nvarchar(max) NULL,
+    [CALToday_FontSize] nvarchar(max) NULL,
+    [CALToday_FontStyle] nvarchar(max) NULL,
+    [CALToday_FontWeight] nvarchar(max) NULL,
+    [CALToday_FontVariant] nvarchar(max) NULL,
+    [CALToday_TextAlign] nvarchar(max) NULL,
+    [CALToday_TextTransformation] nvarchar(max) NULL,
+    [CALToday_TextDecoration] nvarchar(max) NULL,
+    [CALToday_BorderColor] nvarchar(max) NULL,
+    [CALToday_BorderWidth] nvarchar(max) NULL,
+    [CALToday_BorderStyle] nvarchar(max) NULL,
+    [CALSelectedDay_ForeColor] nvarchar(max) NULL,
+    [CALSelectedDay_BackColor] nvarchar(max) NULL,
+    [CALSelectedDay_FontFamily] nvarchar(max) NULL,
+    [CALSelectedDay_FontSize] nvarchar(max) NULL,
+    [CALSelectedDay_FontStyle] nvarchar(max) NULL,
+    [CALSelectedDay_FontWeight] nvarchar(max) NULL,
+    [CALSelectedDay_FontVariant] nvarchar(max) NULL,
+    [CALSelectedDay_TextAlign] nvarchar(max) NULL,
+    [CALSelectedDay_TextTransformation] nvarchar(max) NULL,
+    [CALSelectedDay_TextDecoration] nvarchar(max) NULL,
+    [CALSelectedDay_BorderColor] nvarchar(max) NULL,
+    [CALSelectedDay_BorderWidth] nvarchar(max) NULL,
+    [CALSelectedDay_BorderStyle] nvarchar(max) NULL
+)
 CREATE TABLE [dbo].[WebSettings] (
     [SettingsType] nvarchar(max) NULL,
     [DIR_HighlightBoxColor] nvarchar(max) NULL,
@@ -4054,8 +4301,8 @@ CREATE TABLE [dbo].[Community_UserMaster] (
 )
 GO
 CREATE TABLE [dbo].[ProfileUserCodes] (
-    [CodeID] int NULL,
-    [UserCode] bit NULL,
+    [CodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [UserCode] nvarchar(50) NULL,
     [Format] nvarchar(max) NULL,
     [UIType] nvarchar(max) NULL,
     [FieldName] nvarchar(max) NULL,
@@ -4463,7 +4710,42 @@ CREATE TABLE [dbo].[ProductLicenseCorpRevenueItem] (
 GO
 CREATE TABLE [dbo].[EventSignUpsHT] (
     [EventID] int NULL,
-    [EventPriceID] int NULL
+    [EventPriceID] int NULL,
+    [EventSignUpID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [FName] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Attendees] int NULL,
+    [Paid] bit NULL,
+    [Amount] float NULL,
+    [Quantity] float NULL,
+    [OrgInd] bit NULL,
+    [OrgName] nvarchar(max) NULL,
+    [PaymentType] nvarchar(max) NULL,
+    [CC_NameOnCard] nvarchar(max) NULL,
+    [CC_BillingAddress] nvarchar(max) NULL,
+    [CC_City] nvarchar(max) NULL,
+    [CC_State] nvarchar(max) NULL,
+    [CC_Zip] nvarchar(max) NULL,
+    [CC_CardNumber] nvarchar(max) NULL,
+    [CC_SecurityCode] nvarchar(max) NULL,
+    [CC_MonthExpire] int NULL,
+    [CC_YearExpire] int NULL,
+    [CC_TypeOfCard] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Tokens] (

@@ -9,7 +9,7 @@ Imports System.Xml.Serialization
 Namespace Global.TelviTo
     ''' <summary>
     ''' Client of the Intacct XML gateway for one company login: each call posts one request
-    ''' document (control, login, one get_list) to GatewayURL and reads the reply.
+    ''' document (control, login, one get_list or create_gltransaction) to GatewayURL and reads the reply.
     ''' </summary>
     Public Class WC_Intacct
         Private Const API_NAMESPACE As String = "http://tempuri.org/api.v2.1"
@@ -63,6 +63,13 @@ Namespace Global.TelviTo
         End Function
 
         ''' <summary>
+        ''' The company's GL journals (symbol, title); inactive ones only when IncludeInactive is True.
+        ''' </summary>
+        Public Function GetIntacctJournals(ByVal IncludeInactive As Boolean) As List(Of journal)
+            Return ReadList(Of journal)(get_listObject.journal).Where(Function(j) IncludeInactive OrElse j.status = "active").ToList()
+        End Function
+
+        ''' <summary>
         ''' The GL accounts of the company (AccountNum, Descr) whose number is not yet in the
         ''' SyvaTix Accounts table.
         ''' </summary>
@@ -91,6 +98,26 @@ Namespace Global.TelviTo
             Return dt
         End Function
 
+        ''' <summary>
+        ''' Creates one GL journal entry in the journal JournalID, dated DateCreated; the entries
+        ''' (debit and credit lines) must balance. Returns "" when Intacct recorded it, else the
+        ''' gateway's error text (refused login or function); a gateway that cannot be reached throws.
+        ''' </summary>
+        Public Function CreateGLTransaction(ByVal JournalID As String, ByVal DateCreated As Date, ByVal Description As String, ByVal ReferenceNo As String, ByVal Entries As List(Of glentry)) As String
+            Dim reply As XmlDocument = PostRequest(New create_gltransaction With {
+                .journalid = JournalID,
+                .datecreated = New datecreated With {.year = DateCreated.Year.ToString(), .month = DateCreated.Month.ToString(), .day = DateCreated.Day.ToString()},
+                .description = Description,
+                .referenceno = ReferenceNo,
+                .gltransactionentries = New gltransactionentries With {.glentry = Entries.ToArray()}})
+            Try
+                ResultData(reply, Namespaces(reply))
+                Return ""
+            Catch ex As Exception
+                Return ex.Message
+            End Try
+        End Function
+
         Private Function ReadList(Of T)(ByVal listObject As get_listObject) As List(Of T)
             Dim reply As XmlDocument = PostRequest(New get_list With {.object = listObject})
             Dim ns As XmlNamespaceManager = Namespaces(reply)
@@ -105,10 +132,11 @@ Namespace Global.TelviTo
         End Function
 
         ''' <summary>
-        ''' Posts the request for one get_list and returns the reply; a reply whose control block
-        ''' failed throws with the gateway's error text.
+        ''' Posts the request for one function (get_list or create_gltransaction) and returns the
+        ''' reply; a reply whose control block failed throws with the gateway's error text.
         ''' </summary>
-        Private Function PostRequest(ByVal listRequest As get_list) As XmlDocument
+        Private Function PostRequest(ByVal functionItem As Object) As XmlDocument
+            Dim listRequest As get_list = TryCast(functionItem, get_list)
             Dim req As New request With {
                 .control = New control With {
                     .senderid = ConfigurationManager.AppSettings("IntacctSenderID"),
@@ -118,7 +146,7 @@ Namespace Global.TelviTo
                     .dtdversion = "2.1"},
                 .operation = New operation With {
                     .authentication = New authentication With {.login = New login With {.userid = mstr_UserID, .companyid = mstr_CompanyID, .password = mstr_Password}},
-                    .content = New content With {.function = {New [function] With {.controlid = listRequest.object.ToString(), .Item = listRequest}}}}}
+                    .content = New content With {.function = {New [function] With {.controlid = If(listRequest Is Nothing, functionItem.GetType().Name, listRequest.object.ToString()), .Item = functionItem}}}}}
 
             Dim body As Byte()
             Using ms As New MemoryStream()

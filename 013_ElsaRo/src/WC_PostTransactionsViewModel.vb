@@ -107,7 +107,8 @@ Public Class WC_PostTransactionsViewModel
     End Property
 
     ''' <summary>
-    ''' Selecting a package loads its accounts.
+    ''' Selecting a package loads its accounts and, for an Intacct package, its journals,
+    ''' departments and locations.
     ''' </summary>
     Public Property SelectedAccountingPackage As WC_AccountingPackage
         Get
@@ -116,6 +117,7 @@ Public Class WC_PostTransactionsViewModel
         Set(value As WC_AccountingPackage)
             mobj_SelectedAccountingPackage = value
             LoadAccounts()
+            LoadIntacctLists()
             OnPropertyChanged("SelectedAccountingPackage")
             OnPropertyChanged("AccountingPackageTypeIsQuickbooksOnline")
         End Set
@@ -197,6 +199,7 @@ Public Class WC_PostTransactionsViewModel
         Set(value As Boolean)
             mbol_PostToJournal = value
             OnPropertyChanged("PostToJournal")
+            OnPropertyChanged("CanPost")
         End Set
     End Property
 
@@ -311,11 +314,13 @@ Public Class WC_PostTransactionsViewModel
     End Property
 
     ''' <summary>
-    ''' Posting is open while the loaded, not yet posted details all carry valid accounts.
+    ''' Posting is open while the loaded, not yet posted details all carry valid accounts and,
+    ''' when the journal entries go to Intacct, a journal is picked.
     ''' </summary>
     Public ReadOnly Property CanPost As Boolean
         Get
-            Return Not mbol_TransactionsPosted AndAlso mobj_TransactionDetailCollection.Count > 0 AndAlso AllTransactionsHaveValidAccountNumbers
+            Return Not mbol_TransactionsPosted AndAlso mobj_TransactionDetailCollection.Count > 0 AndAlso AllTransactionsHaveValidAccountNumbers AndAlso
+                   Not (PostsToIntacct(mobj_SelectedAccountingPackage) AndAlso mobj_SelectedJournal Is Nothing)
         End Get
     End Property
 
@@ -367,6 +372,35 @@ Public Class WC_PostTransactionsViewModel
             mobj_AccountCollection.Add(New ListItem(objAccount.AccountNum, objAccount.AccountNum & " - " & objAccount.Descr))
         Next
     End Sub
+
+    ''' <summary>
+    ''' The active journals, departments and locations of an Intacct package (EntityID: the
+    ''' Intacct ID); empty for other packages. The journal picked before is let go.
+    ''' </summary>
+    Private Sub LoadIntacctLists()
+        mobj_IntacctJournalCollection.Clear()
+        mobj_IntacctDepartments.Clear()
+        mobj_IntacctLocations.Clear()
+        If mobj_SelectedAccountingPackage IsNot Nothing AndAlso mobj_SelectedAccountingPackage.PackageType = WC_AccountingPackage.AccountingPackageType.Intacct Then
+            Dim objIntacct As New TelviTo.WC_Intacct(mobj_SelectedAccountingPackage.Intacct_CustomerID, mobj_SelectedAccountingPackage.Intacct_UserID, mobj_SelectedAccountingPackage.Intacct_Password)
+            For Each objJournal In objIntacct.GetIntacctJournals(False)
+                mobj_IntacctJournalCollection.Add(New ListItem(objJournal.symbol, objJournal.symbol & " - " & objJournal.title))
+            Next
+            For Each objDepartment In objIntacct.GetIntacctDepartments(False)
+                mobj_IntacctDepartments.Add(New ListItem(objDepartment.departmentid, objDepartment.departmentid & " - " & objDepartment.title))
+            Next
+            For Each objLocation In objIntacct.GetIntacctLocations(False)
+                mobj_IntacctLocations.Add(New ListItem(objLocation.locationid, objLocation.locationid & " - " & objLocation.name))
+            Next
+        End If
+        SelectedJournal = Nothing
+        OnPropertyChanged("IntacctDepartments")
+        OnPropertyChanged("IntacctLocations")
+    End Sub
+
+    Private Function PostsToIntacct(AccountingPackage As WC_AccountingPackage) As Boolean
+        Return mbol_PostToJournal AndAlso AccountingPackage IsNot Nothing AndAlso AccountingPackage.PackageType = WC_AccountingPackage.AccountingPackageType.Intacct
+    End Function
 
     ''' <summary>
     ''' Loads the unposted details applied from StartDate through EndDate (the whole day) of the
@@ -514,12 +548,15 @@ Public Class WC_PostTransactionsViewModel
     ''' <summary>
     ''' Posts the batch: in one database transaction the source records are marked posted and the
     ''' journal entry lines written under the batch number (WC_TransactionManager.PostTransactions,
-    ''' which also enforces the lockout date and the accounts). Runs on a background worker, so it
-    ''' touches no view.
+    ''' which also enforces the lockout date and the accounts). With Create Journal Entries on for an
+    ''' Intacct package, the lines then go to the picked journal (SendJournalEntriesToIntacct) before
+    ''' the commit; the lines of entries Intacct refused are left unposted, to post again. Runs on a
+    ''' background worker, so it touches no view.
     ''' </summary>
     Public Sub PostCommandMethod(AccountingPackage As WC_AccountingPackage)
         If mbol_TransactionsPosted Then Throw New Exception("These transactions have already been posted.")
         If Not TransactionsHavAssignedAccountNumbers() Then Throw New Exception("1 or more transactions do not have assigned account numbers.")
+        If PostsToIntacct(AccountingPackage) AndAlso mobj_SelectedJournal Is Nothing Then Throw New Exception("Select the Intacct journal for the journal entries.")
 
         mobj_FailedToPostTransactionSummaries.Clear()
         mobj_FailedToPostTransactions.Clear()
@@ -537,6 +574,13 @@ Public Class WC_PostTransactionsViewModel
         Dim objTransaction As SqlClient.SqlTransaction = objData.Connection.BeginTransaction()
         Try
             objTransactionManager.PostTransactions(objLines, mstr_BatchPostingNumber, WC_ApplicationManager.ApplicationInstance.WC_Username, Date.Now, objData.Connection, objTransaction)
+            Dim objRefused As List(Of WC_Transaction) = If(PostsToIntacct(AccountingPackage), SendJournalEntriesToIntacct(AccountingPackage, objLines), New List(Of WC_Transaction))
+            If objRefused.Count > 0 Then
+                objTransaction.Rollback()
+                objTransaction = objData.Connection.BeginTransaction()
+                Dim objSent As List(Of WC_Transaction) = objLines.Except(objRefused).ToList()
+                If objSent.Count > 0 Then objTransactionManager.PostTransactions(objSent, mstr_BatchPostingNumber, WC_ApplicationManager.ApplicationInstance.WC_Username, Date.Now, objData.Connection, objTransaction)
+            End If
             objTransaction.Commit()
             mbol_TransactionsPosted = True
         Catch ex As Exception
@@ -547,12 +591,47 @@ Public Class WC_PostTransactionsViewModel
     End Sub
 
     ''' <summary>
-    ''' After a post: the details show as posted under the batch, and the screen offers the posting
-    ''' report instead of the post.
+    ''' One balanced GL transaction for each apply date in the selected Intacct journal, its lines
+    ''' summed as SummarizeTransactions does (with their department and location), referenced by
+    ''' the batch number. A refused transaction's summary lines and details go to the
+    ''' FailedToPost lists with Intacct's error; its lines are returned.
+    ''' </summary>
+    Private Function SendJournalEntriesToIntacct(AccountingPackage As WC_AccountingPackage, Lines As List(Of WC_Transaction)) As List(Of WC_Transaction)
+        Dim objIntacct As New TelviTo.WC_Intacct(AccountingPackage.Intacct_CustomerID, AccountingPackage.Intacct_UserID, AccountingPackage.Intacct_Password)
+        Dim str_Memo As String = "SyvaTix Export Batch " & mstr_BatchPostingNumber
+        Dim objRefused As New List(Of WC_Transaction)
+        For Each objDay In Lines.GroupBy(Function(x) x.ApplyDate.Date)
+            Dim objSummary As List(Of WC_Transaction) = SummarizeTransactions(objDay)
+            Dim objEntries As New List(Of TelviTo.Intacct.API21.glentry)
+            For Each objSum In objSummary
+                For Each objSide In {New With {.Type = "debit", .Amount = objSum.DebitAmount}, New With {.Type = "credit", .Amount = objSum.CreditAmount}}
+                    If objSide.Amount = 0 Then Continue For
+                    objEntries.Add(New TelviTo.Intacct.API21.glentry With {.trtype = objSide.Type, .amount = objSide.Amount.ToString("0.00", Globalization.CultureInfo.InvariantCulture), .glaccountno = objSum.Account.Trim, .memo = str_Memo,
+                                   .departmentid = If(objSum.IntacctDepartmentID = "", Nothing, objSum.IntacctDepartmentID), .locationid = If(objSum.IntacctLocationID = "", Nothing, objSum.IntacctLocationID)})
+                Next
+            Next
+            If objEntries.Count = 0 Then Continue For
+            Dim str_Error As String = objIntacct.CreateGLTransaction(CStr(CType(mobj_SelectedJournal, ListItem).EntityID), objDay.Key, str_Memo, mstr_BatchPostingNumber, objEntries)
+            If str_Error = "" Then Continue For
+            objRefused.AddRange(objDay)
+            For Each objSum In objSummary
+                mobj_FailedToPostTransactionSummaries.Add(New WC_TransactionPostResponse With {.Transaction = objSum, .Message = str_Error})
+            Next
+            For Each objDetailLines In objDay.GroupBy(Function(x) x.OriginalTransactionDetail)
+                mobj_FailedToPostTransactions.Add(New WC_TransactionPostResponse With {.Transaction = objDetailLines.First, .Message = str_Error})
+            Next
+        Next
+        Return objRefused
+    End Function
+
+    ''' <summary>
+    ''' After a post: the details show as posted under the batch (but those the accounting package
+    ''' refused), and the screen offers the posting report instead of the post.
     ''' </summary>
     Public Sub ProcessAfterPosting()
         If Not mbol_TransactionsPosted Then Exit Sub
         For Each objDetail In mobj_TransactionDetailCollection
+            If mobj_FailedToPostTransactions.Any(Function(x) x.Transaction.OriginalTransactionDetail Is objDetail) Then Continue For
             objDetail.Posted = True
             objDetail.Batch_Posting = mstr_BatchPostingNumber
         Next
@@ -562,13 +641,17 @@ Public Class WC_PostTransactionsViewModel
     End Sub
 
     ''' <summary>
-    ''' QuickBooks Online classes to pick: the QBO class IDs the loaded details carry.
+    ''' QuickBooks Online classes to pick (the screen calls this once the package's connection is
+    ''' authorized): "-- None --", then the company's active classes by name, through the web API.
     ''' </summary>
     Public Sub PopulateQuickBooksOnlineFormElements()
         mobj_QboClassCollection.Clear()
-        For Each str_ID In mobj_TransactionDetailCollection.Select(Function(x) If(x.QboClassId, "").Trim).Where(Function(x) x <> "").Distinct()
-            mobj_QboClassCollection.Add(New ListItem(str_ID, str_ID))
-        Next
+        mobj_QboClassCollection.Add(New ListItem("", "-- None --"))
+        Using objClient As New SyvaLio.WebAPIClient()
+            For Each objClass In objClient.QuickBooksOnline.GetClasses(mobj_SelectedAccountingPackage.AccountingPackageID).Where(Function(x) x.Active).OrderBy(Function(x) x.FullyQualifiedName)
+                mobj_QboClassCollection.Add(New ListItem(objClass.Id, objClass.FullyQualifiedName))
+            Next
+        End Using
     End Sub
 
     Public Sub ClearQuickBooksOnlineFormElements()

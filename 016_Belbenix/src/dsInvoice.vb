@@ -86,7 +86,12 @@ Partial Public Class dsInvoice
             Me.Columns.Add("InvoiceSent", GetType(Boolean))
             Me.Columns.Add("DateSent", GetType(Date))
             Me.Columns.Add("SentBy", GetType(String))
-            Me.Columns.Add("CollectionRep", GetType(String))
+            Me.Columns.Add("CollectionRep", GetType(Integer))
+            Me.Columns.Add("ShowMessage", GetType(Boolean))
+            Me.Columns.Add("ShowPayLink", GetType(Boolean))
+            Me.Columns.Add("DisableAccess", GetType(Boolean))
+            Me.Columns.Add("NotificationMessage", GetType(String))
+            Me.Columns.Add("TrackingNumber", GetType(String))
         End Sub
 
         Public ReadOnly Property InvoiceNumColumn() As System.Data.DataColumn
@@ -375,7 +380,7 @@ Partial Public Class dsInvoice
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddInvoiceRow(ByVal InvoiceNum As Decimal, ByVal InvoiceDate As Date, ByVal AmountPaid As Decimal, ByVal ProfileID As Integer, ByVal BillToName As String, ByVal BillToAddress1 As String, ByVal BillToAddress2 As String, ByVal BillToCity As String, ByVal BillToState As String, ByVal BillToZip As String, ByVal BillToZipExt As String, ByVal ShipToName As String, ByVal ShipToAddress1 As String, ByVal ShipToAddress2 As String, ByVal ShipToCity As String, ByVal ShipToState As String, ByVal ShipToZip As String, ByVal ShipToZipExt As String, ByVal Attention As String, ByVal DateDue As Date, ByVal Terms As String, ByVal PO As String, ByVal Rep As String, ByVal ShipVia As String, ByVal DiscountType As String, ByVal DiscountAmount As Decimal, ByVal TaxType As String, ByVal TaxAmount As Decimal, ByVal ShippingCost As Decimal, ByVal TotalCost As Decimal, ByVal ReferenceNum As String, ByVal Memo As String, ByVal CustComments As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal Posted As Boolean, ByVal DatePosted As Date, ByVal Batch_Creation As String, ByVal Batch_Posting As String, ByVal InvoiceSent As Boolean, ByVal DateSent As Date, ByVal SentBy As String, ByVal CollectionRep As String) As InvoiceRow
+        Public Overloads Function AddInvoiceRow(ByVal InvoiceNum As Decimal, ByVal InvoiceDate As Date, ByVal AmountPaid As Decimal, ByVal ProfileID As Integer, ByVal BillToName As String, ByVal BillToAddress1 As String, ByVal BillToAddress2 As String, ByVal BillToCity As String, ByVal BillToState As String, ByVal BillToZip As String, ByVal BillToZipExt As String, ByVal ShipToName As String, ByVal ShipToAddress1 As String, ByVal ShipToAddress2 As String, ByVal ShipToCity As String, ByVal ShipToState As String, ByVal ShipToZip As String, ByVal ShipToZipExt As String, ByVal Attention As String, ByVal DateDue As Date, ByVal Terms As String, ByVal PO As String, ByVal Rep As String, ByVal ShipVia As String, ByVal DiscountType As String, ByVal DiscountAmount As Decimal, ByVal TaxType As String, ByVal TaxAmount As Decimal, ByVal ShippingCost As Decimal, ByVal TotalCost As Decimal, ByVal ReferenceNum As String, ByVal Memo As String, ByVal CustComments As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal Posted As Boolean, ByVal DatePosted As Date, ByVal Batch_Creation As String, ByVal Batch_Posting As String, ByVal InvoiceSent As Boolean, ByVal DateSent As Date, ByVal SentBy As String, ByVal CollectionRep As Integer) As InvoiceRow
             Dim row As InvoiceRow = CType(Me.NewRow, InvoiceRow)
             row.ItemArray = New Object() {InvoiceNum, InvoiceDate, AmountPaid, ProfileID, BillToName, BillToAddress1, BillToAddress2, BillToCity, BillToState, BillToZip, BillToZipExt, ShipToName, ShipToAddress1, ShipToAddress2, ShipToCity, ShipToState, ShipToZip, ShipToZipExt, Attention, DateDue, Terms, PO, Rep, ShipVia, DiscountType, DiscountAmount, TaxType, TaxAmount, ShippingCost, TotalCost, ReferenceNum, Memo, CustComments, DateCreated, DateChanged, ChangedBy, Posted, DatePosted, Batch_Creation, Batch_Posting, InvoiceSent, DateSent, SentBy, CollectionRep}
             Me.Rows.Add(row)
@@ -1168,11 +1173,11 @@ Partial Public Class dsInvoice
             Me(Me.tableInvoice.SentByColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property CollectionRep() As String
+        Public Property CollectionRep() As Integer
             Get
-                Return CType(Me(Me.tableInvoice.CollectionRepColumn), String)
+                Return CType(Me(Me.tableInvoice.CollectionRepColumn), Integer)
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableInvoice.CollectionRepColumn) = value
             End Set
         End Property

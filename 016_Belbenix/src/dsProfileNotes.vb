@@ -43,7 +43,15 @@ Partial Public Class dsProfileNotes
 
         Public Sub New()
             MyBase.New("ProfileNotes")
+            Me.Columns.Add("ProfileID", GetType(Integer))
             Me.Columns.Add("Notes", GetType(String))
+            ' noteid is the table's identity key (daProfileNotes reads it back after an insert).
+            Dim colNoteID As System.Data.DataColumn = Me.Columns.Add("noteid", GetType(Integer))
+            colNoteID.AutoIncrement = True
+            colNoteID.AutoIncrementSeed = -1
+            colNoteID.AutoIncrementStep = -1
+            colNoteID.AllowDBNull = False
+            Me.PrimaryKey = New System.Data.DataColumn() {colNoteID}
         End Sub
 
         Public ReadOnly Property NotesColumn() As System.Data.DataColumn
@@ -76,7 +84,7 @@ Partial Public Class dsProfileNotes
 
         Public Overloads Function AddProfileNotesRow(ByVal Notes As String) As ProfileNotesRow
             Dim row As ProfileNotesRow = CType(Me.NewRow, ProfileNotesRow)
-            row.ItemArray = New Object() {Notes}
+            row("Notes") = Notes
             Me.Rows.Add(row)
             Return row
         End Function

@@ -52,13 +52,13 @@ Partial Public Class dsWebContent
             Me.Columns.Add("HTML", GetType(String))
             Me.Columns.Add("ReferralType", GetType(String))
             Me.Columns.Add("ProfileID", GetType(Integer))
-            Me.Columns.Add("Expires", GetType(Date))
+            Me.Columns.Add("Expires", GetType(Boolean))
             Me.Columns.Add("DateExpires", GetType(Date))
             Me.Columns.Add("Approved", GetType(Boolean))
-            Me.Columns.Add("ApprovedBy", GetType(String))
+            Me.Columns.Add("ApprovedBy", GetType(Integer))
             Me.Columns.Add("ApprovedDate", GetType(Date))
             Me.Columns.Add("RestrictForMembersOnly", GetType(Boolean))
-            Me.Columns.Add("RestrictForAffiliations", GetType(String))
+            Me.Columns.Add("RestrictForAffiliations", GetType(Boolean))
             Me.Columns.Add("MenuText", GetType(String))
             Me.Columns.Add("MetaKeywords", GetType(String))
             Me.Columns.Add("MetaDescription", GetType(String))
@@ -527,11 +527,11 @@ Partial Public Class dsWebContent
             Me(Me.tableWebContent.ProfileIDColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property Expires() As Date
+        Public Property Expires() As Boolean
             Get
-                Return CType(Me(Me.tableWebContent.ExpiresColumn), Date)
+                Return CType(Me(Me.tableWebContent.ExpiresColumn), Boolean)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As Boolean)
                 Me(Me.tableWebContent.ExpiresColumn) = value
             End Set
         End Property
@@ -578,11 +578,11 @@ Partial Public Class dsWebContent
             Me(Me.tableWebContent.ApprovedColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property ApprovedBy() As String
+        Public Property ApprovedBy() As Integer
             Get
-                Return CType(Me(Me.tableWebContent.ApprovedByColumn), String)
+                Return CType(Me(Me.tableWebContent.ApprovedByColumn), Integer)
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableWebContent.ApprovedByColumn) = value
             End Set
         End Property
@@ -629,11 +629,11 @@ Partial Public Class dsWebContent
             Me(Me.tableWebContent.RestrictForMembersOnlyColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property RestrictForAffiliations() As String
+        Public Property RestrictForAffiliations() As Boolean
             Get
-                Return CType(Me(Me.tableWebContent.RestrictForAffiliationsColumn), String)
+                Return CType(Me(Me.tableWebContent.RestrictForAffiliationsColumn), Boolean)
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Boolean)
                 Me(Me.tableWebContent.RestrictForAffiliationsColumn) = value
             End Set
         End Property

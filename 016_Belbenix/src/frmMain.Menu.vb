@@ -314,6 +314,12 @@ Partial Public Class frmMain
         WC_WindowsFormApplication.GetWPFApplicationHelperObject().GetReport("Profiles_ProfileAddresses.rpt", "")
     End Sub
 
+    Private Sub ProfileAffiliationByRangeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfileAffiliationByRangeToolStripMenuItem.Click
+        ' No report of this name stands in the repository: the name follows its neighbours'; GetReport opens it from the
+        ' Reports folder once frmReportDownload has brought it down.
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().GetReport("Profile_AffiliationByRange.rpt", "")
+    End Sub
+
     Private Sub ProfileAffiliationTypeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfileAffiliationTypeToolStripMenuItem.Click
         WC_WindowsFormApplication.GetWPFApplicationHelperObject().GetReport("AffCode_AffiliationType.rpt", "")
     End Sub
@@ -462,7 +468,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub UpdateMailMergeTemplatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateMailMergeTemplatesToolStripMenuItem.Click
-
+        ' frmMailMergeDownload ("Mail Merge Templates To Download") is the screen this item names.
+        Dim frm As New frmMailMergeDownload
+        frm.ShowDialog()
     End Sub
 
     Private Sub UserDashboardReportsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserDashboardReportsToolStripMenuItem.Click

@@ -4,7 +4,7 @@ Imports WelviNo
 ''' <summary>
 ''' Posting for the Post Transactions screen: the rows left in the grid become transaction details and are
 ''' posted under the batch through WC_TransactionManager.PostTransactions (as 013 WC_PostTransactionsViewModel
-''' posts them); the summary journal entries then go to a Microsoft Dynamics GP or QuickBooks package.
+''' posts them); the summary journal entries then go to a Microsoft Dynamics GP, QuickBooks or Intacct package.
 ''' </summary>
 Partial Public Class frmPostTransactions
 
@@ -77,7 +77,9 @@ Partial Public Class frmPostTransactions
     ''' <summary>
     ''' Sends the summary journal entries to the package, one balanced entry for each apply date: Microsoft
     ''' Dynamics GP (PackageType 2) through IG_MicrosoftDynamics_GP, QuickBooks (PackageType 1) as a journal entry
-    ''' through IG_QuickBooks, both as frmGLEntry does for a single entry. Returns the line for the final message.
+    ''' through IG_QuickBooks, both as frmGLEntry does for a single entry, Intacct (PackageType 3) as a GL
+    ''' transaction in the journal mapped to the package (ExternalSystemMap: AccountingPackage to IntacctJournal)
+    ''' through TelviTo.WC_Intacct. Returns the line for the final message.
     ''' </summary>
     Private Function ExportJournalEntries(ByVal drAcctPackage As dsAccountingPackages.AccountingPackagesRow, ByVal strBatch As String) As String
         Dim alApplyDates As New ArrayList
@@ -134,8 +136,32 @@ Partial Public Class frmPostTransactions
                     objQB.CloseQuickBooksConnection()
                 End Try
                 Return " Journal entries were created in QuickBooks."
+            Case 3 ' Intacct
+                Dim objJournal As WelviNo.WC_ExternalSystemMap = New WC_ExternalSystemMapManager().GetWCSystemMapFromWCID(drAcctPackage.AccountingPackageID, WelviNo.WC_ExternalSystemMap.WCIDTypeEnum.AccountingPackage, WelviNo.WC_ExternalSystemMap.ExternalIDTypeEnum.IntacctJournal)
+                If objJournal Is Nothing OrElse String.IsNullOrEmpty(objJournal.ExternalID) Then
+                    Return " No Intacct journal is set for " & drAcctPackage.Name & ", so no journal entries were sent to Intacct."
+                End If
+                Dim objIntacct As New TelviTo.WC_Intacct(drAcctPackage.Intacct_CustomerID, drAcctPackage.Intacct_UserID, drAcctPackage.Intacct_Password)
+                Dim strErrors As String = ""
+                For Each dtApplyDate As Date In alApplyDates
+                    Dim objEntries As New List(Of TelviTo.Intacct.API21.glentry)
+                    For Each drJE As Xceed.Grid.DataRow In dgJournalEntries.DataRows
+                        If CDate(drJE.Cells("ApplyDate").Value).Date <> dtApplyDate Then Continue For
+                        Dim strAccount As String = drJE.Cells("Account").Value.ToString
+                        If Math.Round(CDbl(drJE.Cells("Debit").Value), 2) <> 0 Then
+                            objEntries.Add(New TelviTo.Intacct.API21.glentry With {.trtype = "debit", .amount = Math.Round(CDbl(drJE.Cells("Debit").Value), 2).ToString("0.00", Globalization.CultureInfo.InvariantCulture), .glaccountno = strAccount, .memo = strMemo})
+                        End If
+                        If Math.Round(CDbl(drJE.Cells("Credit").Value), 2) <> 0 Then
+                            objEntries.Add(New TelviTo.Intacct.API21.glentry With {.trtype = "credit", .amount = Math.Round(CDbl(drJE.Cells("Credit").Value), 2).ToString("0.00", Globalization.CultureInfo.InvariantCulture), .glaccountno = strAccount, .memo = strMemo})
+                        End If
+                    Next
+                    Dim strError As String = objIntacct.CreateGLTransaction(objJournal.ExternalID, dtApplyDate, strMemo, strBatch, objEntries)
+                    If strError <> "" Then strErrors &= " " & dtApplyDate.ToShortDateString & ": " & strError
+                Next
+                If strErrors <> "" Then Return " Intacct did not create every journal entry:" & strErrors
+                Return " Journal entries were created in Intacct."
             Case Else
-                Return " This screen sends journal entries only to Microsoft Dynamics GP and QuickBooks; none were sent to " & drAcctPackage.Name & "."
+                Return " This screen sends journal entries only to Microsoft Dynamics GP, QuickBooks and Intacct; none were sent to " & drAcctPackage.Name & "."
         End Select
     End Function
 

@@ -3,6 +3,11 @@
 Partial Class frmSettings
 
     Private Sub InitializeComponentPart2()
+        '
+        'SqlSelectCommand1
+        '
+        Me.SqlSelectCommand1.CommandText = "SELECT * FROM Settings"
+        Me.SqlSelectCommand1.Connection = Me.SqlConnection1
     End Sub
 
 

@@ -1,6 +1,7 @@
 ' Designer code for frmWebContentMain that no file holds: it creates the controls, components, adapters and commands that
 ' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
-' them (layout, captions, SQL text) is not in the repository.
+' them (layout, captions, SQL text) is not in the repository. The SQL of daWebContent (the adapter the save updates) is written from
+' the typed data sets' columns and the table's identity key.
 Partial Class frmWebContentMain
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -153,7 +154,77 @@ Partial Class frmWebContentMain
         Me.SqlInsertCommand1.Connection = Me.SqlConnection2
         Me.SqlUpdateCommand1.Connection = Me.SqlConnection2
         Me.SqlDeleteCommand1.Connection = Me.SqlConnection2
-        Me.daWebContent.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
+        '
+        'daWebContent
+        '
+        Me.daWebContent.DeleteCommand = Me.SqlDeleteCommand1
+        Me.daWebContent.InsertCommand = Me.SqlInsertCommand1
+        Me.daWebContent.SelectCommand = Me.SqlSelectCommand2
+        Me.daWebContent.TableMappings.AddRange(New System.Data.Common.DataTableMapping() {New System.Data.Common.DataTableMapping("Table", "WebContent", New System.Data.Common.DataColumnMapping() {New System.Data.Common.DataColumnMapping("ContentID", "ContentID"), New System.Data.Common.DataColumnMapping("ContentTitle", "ContentTitle"), New System.Data.Common.DataColumnMapping("ContentDescr", "ContentDescr"), New System.Data.Common.DataColumnMapping("ContentFormat", "ContentFormat"), New System.Data.Common.DataColumnMapping("FileType", "FileType"), New System.Data.Common.DataColumnMapping("ContentTypeID", "ContentTypeID"), New System.Data.Common.DataColumnMapping("HTML", "HTML"), New System.Data.Common.DataColumnMapping("ReferralType", "ReferralType"), New System.Data.Common.DataColumnMapping("ProfileID", "ProfileID"), New System.Data.Common.DataColumnMapping("Expires", "Expires"), New System.Data.Common.DataColumnMapping("DateExpires", "DateExpires"), New System.Data.Common.DataColumnMapping("Approved", "Approved"), New System.Data.Common.DataColumnMapping("ApprovedBy", "ApprovedBy"), New System.Data.Common.DataColumnMapping("ApprovedDate", "ApprovedDate"), New System.Data.Common.DataColumnMapping("RestrictForMembersOnly", "RestrictForMembersOnly"), New System.Data.Common.DataColumnMapping("RestrictForAffiliations", "RestrictForAffiliations"), New System.Data.Common.DataColumnMapping("MenuText", "MenuText"), New System.Data.Common.DataColumnMapping("MetaKeywords", "MetaKeywords"), New System.Data.Common.DataColumnMapping("MetaDescription", "MetaDescription"), New System.Data.Common.DataColumnMapping("PageTitle", "PageTitle"), New System.Data.Common.DataColumnMapping("ContentDate", "ContentDate"), New System.Data.Common.DataColumnMapping("ChangedBy", "ChangedBy"), New System.Data.Common.DataColumnMapping("DateCreated", "DateCreated"), New System.Data.Common.DataColumnMapping("DateChanged", "DateChanged"), New System.Data.Common.DataColumnMapping("RestrictedMessage", "RestrictedMessage"), New System.Data.Common.DataColumnMapping("ShowRestrictedAsTeaser", "ShowRestrictedAsTeaser"), New System.Data.Common.DataColumnMapping("ReportDirectExport", "ReportDirectExport"), New System.Data.Common.DataColumnMapping("ReportDirectExportType", "ReportDirectExportType"), New System.Data.Common.DataColumnMapping("NotifyEmail", "NotifyEmail"), New System.Data.Common.DataColumnMapping("Internal", "Internal"), New System.Data.Common.DataColumnMapping("StartDate", "StartDate"), New System.Data.Common.DataColumnMapping("SQl", "SQl"), New System.Data.Common.DataColumnMapping("SQLDirectExportType", "SQLDirectExportType"), New System.Data.Common.DataColumnMapping("RoleID", "RoleID")})})
+        Me.daWebContent.UpdateCommand = Me.SqlUpdateCommand1
+        '
+        'SqlSelectCommand2
+        '
+        Me.SqlSelectCommand2.CommandText = "SELECT ContentID, ContentTitle, ContentDescr, ContentFormat, FileType, ContentTy" &
+    "peID, HTML, ReferralType, ProfileID, Expires, DateExpires, Approved, ApprovedBy," &
+    " ApprovedDate, RestrictForMembersOnly, RestrictForAffiliations, MenuText, MetaKe" &
+    "ywords, MetaDescription, PageTitle, ContentDate, ChangedBy, DateCreated, DateCha" &
+    "nged, RestrictedMessage, ShowRestrictedAsTeaser, ReportDirectExport, ReportDirec" &
+    "tExportType, NotifyEmail, Internal, StartDate, SQl, SQLDirectExportType, RoleID " &
+    "FROM WebContent"
+        '
+        'SqlInsertCommand1
+        '
+        Me.SqlInsertCommand1.CommandText = "INSERT INTO WebContent (ContentTitle, ContentDescr, ContentFormat, FileType, Con" &
+    "tentTypeID, HTML, ReferralType, ProfileID, Expires, DateExpires, Approved, Appro" &
+    "vedBy, ApprovedDate, RestrictForMembersOnly, RestrictForAffiliations, MenuText, " &
+    "MetaKeywords, MetaDescription, PageTitle, ContentDate, ChangedBy, DateCreated, D" &
+    "ateChanged, RestrictedMessage, ShowRestrictedAsTeaser, ReportDirectExport, Repor" &
+    "tDirectExportType, NotifyEmail, Internal, StartDate, SQl, SQLDirectExportType, R" &
+    "oleID) VALUES (@ContentTitle, @ContentDescr, @ContentFormat, @FileType, @Content" &
+    "TypeID, @HTML, @ReferralType, @ProfileID, @Expires, @DateExpires, @Approved, @Ap" &
+    "provedBy, @ApprovedDate, @RestrictForMembersOnly, @RestrictForAffiliations, @Men" &
+    "uText, @MetaKeywords, @MetaDescription, @PageTitle, @ContentDate, @ChangedBy, @D" &
+    "ateCreated, @DateChanged, @RestrictedMessage, @ShowRestrictedAsTeaser, @ReportDi" &
+    "rectExport, @ReportDirectExportType, @NotifyEmail, @Internal, @StartDate, @SQl, " &
+    "@SQLDirectExportType, @RoleID); SELECT ContentID, ContentTitle, ContentDescr, Co" &
+    "ntentFormat, FileType, ContentTypeID, HTML, ReferralType, ProfileID, Expires, Da" &
+    "teExpires, Approved, ApprovedBy, ApprovedDate, RestrictForMembersOnly, RestrictF" &
+    "orAffiliations, MenuText, MetaKeywords, MetaDescription, PageTitle, ContentDate," &
+    " ChangedBy, DateCreated, DateChanged, RestrictedMessage, ShowRestrictedAsTeaser," &
+    " ReportDirectExport, ReportDirectExportType, NotifyEmail, Internal, StartDate, S" &
+    "Ql, SQLDirectExportType, RoleID FROM WebContent WHERE (ContentID = SCOPE_IDENTIT" &
+    "Y())"
+        Me.SqlInsertCommand1.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@ContentTitle", System.Data.SqlDbType.NVarChar, 0, "ContentTitle"), New System.Data.SqlClient.SqlParameter("@ContentDescr", System.Data.SqlDbType.NVarChar, 0, "ContentDescr"), New System.Data.SqlClient.SqlParameter("@ContentFormat", System.Data.SqlDbType.NVarChar, 0, "ContentFormat"), New System.Data.SqlClient.SqlParameter("@FileType", System.Data.SqlDbType.NVarChar, 0, "FileType"), New System.Data.SqlClient.SqlParameter("@ContentTypeID", System.Data.SqlDbType.Int, 4, "ContentTypeID"), New System.Data.SqlClient.SqlParameter("@HTML", System.Data.SqlDbType.NText, 0, "HTML"), New System.Data.SqlClient.SqlParameter("@ReferralType", System.Data.SqlDbType.NVarChar, 0, "ReferralType"), New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"), New System.Data.SqlClient.SqlParameter("@Expires", System.Data.SqlDbType.Bit, 1, "Expires"), New System.Data.SqlClient.SqlParameter("@DateExpires", System.Data.SqlDbType.DateTime, 8, "DateExpires"), New System.Data.SqlClient.SqlParameter("@Approved", System.Data.SqlDbType.Bit, 1, "Approved"), New System.Data.SqlClient.SqlParameter("@ApprovedBy", System.Data.SqlDbType.Int, 4, "ApprovedBy"), New System.Data.SqlClient.SqlParameter("@ApprovedDate", System.Data.SqlDbType.DateTime, 8, "ApprovedDate"), New System.Data.SqlClient.SqlParameter("@RestrictForMembersOnly", System.Data.SqlDbType.Bit, 1, "RestrictForMembersOnly"), New System.Data.SqlClient.SqlParameter("@RestrictForAffiliations", System.Data.SqlDbType.Bit, 1, "RestrictForAffiliations"), New System.Data.SqlClient.SqlParameter("@MenuText", System.Data.SqlDbType.NVarChar, 0, "MenuText"), New System.Data.SqlClient.SqlParameter("@MetaKeywords", System.Data.SqlDbType.NVarChar, 0, "MetaKeywords"), New System.Data.SqlClient.SqlParameter("@MetaDescription", System.Data.SqlDbType.NVarChar, 0, "MetaDescription"), New System.Data.SqlClient.SqlParameter("@PageTitle", System.Data.SqlDbType.NVarChar, 0, "PageTitle"), New System.Data.SqlClient.SqlParameter("@ContentDate", System.Data.SqlDbType.DateTime, 8, "ContentDate"), New System.Data.SqlClient.SqlParameter("@ChangedBy", System.Data.SqlDbType.NVarChar, 0, "ChangedBy"), New System.Data.SqlClient.SqlParameter("@DateCreated", System.Data.SqlDbType.DateTime, 8, "DateCreated"), New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"), New System.Data.SqlClient.SqlParameter("@RestrictedMessage", System.Data.SqlDbType.NVarChar, 0, "RestrictedMessage"), New System.Data.SqlClient.SqlParameter("@ShowRestrictedAsTeaser", System.Data.SqlDbType.Bit, 1, "ShowRestrictedAsTeaser"), New System.Data.SqlClient.SqlParameter("@ReportDirectExport", System.Data.SqlDbType.Bit, 1, "ReportDirectExport"), New System.Data.SqlClient.SqlParameter("@ReportDirectExportType", System.Data.SqlDbType.NVarChar, 0, "ReportDirectExportType"), New System.Data.SqlClient.SqlParameter("@NotifyEmail", System.Data.SqlDbType.NVarChar, 0, "NotifyEmail"), New System.Data.SqlClient.SqlParameter("@Internal", System.Data.SqlDbType.Bit, 1, "Internal"), New System.Data.SqlClient.SqlParameter("@StartDate", System.Data.SqlDbType.DateTime, 8, "StartDate"), New System.Data.SqlClient.SqlParameter("@SQl", System.Data.SqlDbType.NVarChar, 0, "SQl"), New System.Data.SqlClient.SqlParameter("@SQLDirectExportType", System.Data.SqlDbType.NVarChar, 0, "SQLDirectExportType"), New System.Data.SqlClient.SqlParameter("@RoleID", System.Data.SqlDbType.Int, 4, "RoleID")})
+        '
+        'SqlUpdateCommand1
+        '
+        Me.SqlUpdateCommand1.CommandText = "UPDATE WebContent SET ContentTitle = @ContentTitle, ContentDescr = @ContentDescr" &
+    ", ContentFormat = @ContentFormat, FileType = @FileType, ContentTypeID = @Content" &
+    "TypeID, HTML = @HTML, ReferralType = @ReferralType, ProfileID = @ProfileID, Expi" &
+    "res = @Expires, DateExpires = @DateExpires, Approved = @Approved, ApprovedBy = @" &
+    "ApprovedBy, ApprovedDate = @ApprovedDate, RestrictForMembersOnly = @RestrictForM" &
+    "embersOnly, RestrictForAffiliations = @RestrictForAffiliations, MenuText = @Menu" &
+    "Text, MetaKeywords = @MetaKeywords, MetaDescription = @MetaDescription, PageTitl" &
+    "e = @PageTitle, ContentDate = @ContentDate, ChangedBy = @ChangedBy, DateCreated " &
+    "= @DateCreated, DateChanged = @DateChanged, RestrictedMessage = @RestrictedMessa" &
+    "ge, ShowRestrictedAsTeaser = @ShowRestrictedAsTeaser, ReportDirectExport = @Repo" &
+    "rtDirectExport, ReportDirectExportType = @ReportDirectExportType, NotifyEmail = " &
+    "@NotifyEmail, Internal = @Internal, StartDate = @StartDate, SQl = @SQl, SQLDirec" &
+    "tExportType = @SQLDirectExportType, RoleID = @RoleID WHERE (ContentID = @Origina" &
+    "l_ContentID); SELECT ContentID, ContentTitle, ContentDescr, ContentFormat, FileT" &
+    "ype, ContentTypeID, HTML, ReferralType, ProfileID, Expires, DateExpires, Approve" &
+    "d, ApprovedBy, ApprovedDate, RestrictForMembersOnly, RestrictForAffiliations, Me" &
+    "nuText, MetaKeywords, MetaDescription, PageTitle, ContentDate, ChangedBy, DateCr" &
+    "eated, DateChanged, RestrictedMessage, ShowRestrictedAsTeaser, ReportDirectExpor" &
+    "t, ReportDirectExportType, NotifyEmail, Internal, StartDate, SQl, SQLDirectExpor" &
+    "tType, RoleID FROM WebContent WHERE (ContentID = @ContentID)"
+        Me.SqlUpdateCommand1.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@ContentTitle", System.Data.SqlDbType.NVarChar, 0, "ContentTitle"), New System.Data.SqlClient.SqlParameter("@ContentDescr", System.Data.SqlDbType.NVarChar, 0, "ContentDescr"), New System.Data.SqlClient.SqlParameter("@ContentFormat", System.Data.SqlDbType.NVarChar, 0, "ContentFormat"), New System.Data.SqlClient.SqlParameter("@FileType", System.Data.SqlDbType.NVarChar, 0, "FileType"), New System.Data.SqlClient.SqlParameter("@ContentTypeID", System.Data.SqlDbType.Int, 4, "ContentTypeID"), New System.Data.SqlClient.SqlParameter("@HTML", System.Data.SqlDbType.NText, 0, "HTML"), New System.Data.SqlClient.SqlParameter("@ReferralType", System.Data.SqlDbType.NVarChar, 0, "ReferralType"), New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"), New System.Data.SqlClient.SqlParameter("@Expires", System.Data.SqlDbType.Bit, 1, "Expires"), New System.Data.SqlClient.SqlParameter("@DateExpires", System.Data.SqlDbType.DateTime, 8, "DateExpires"), New System.Data.SqlClient.SqlParameter("@Approved", System.Data.SqlDbType.Bit, 1, "Approved"), New System.Data.SqlClient.SqlParameter("@ApprovedBy", System.Data.SqlDbType.Int, 4, "ApprovedBy"), New System.Data.SqlClient.SqlParameter("@ApprovedDate", System.Data.SqlDbType.DateTime, 8, "ApprovedDate"), New System.Data.SqlClient.SqlParameter("@RestrictForMembersOnly", System.Data.SqlDbType.Bit, 1, "RestrictForMembersOnly"), New System.Data.SqlClient.SqlParameter("@RestrictForAffiliations", System.Data.SqlDbType.Bit, 1, "RestrictForAffiliations"), New System.Data.SqlClient.SqlParameter("@MenuText", System.Data.SqlDbType.NVarChar, 0, "MenuText"), New System.Data.SqlClient.SqlParameter("@MetaKeywords", System.Data.SqlDbType.NVarChar, 0, "MetaKeywords"), New System.Data.SqlClient.SqlParameter("@MetaDescription", System.Data.SqlDbType.NVarChar, 0, "MetaDescription"), New System.Data.SqlClient.SqlParameter("@PageTitle", System.Data.SqlDbType.NVarChar, 0, "PageTitle"), New System.Data.SqlClient.SqlParameter("@ContentDate", System.Data.SqlDbType.DateTime, 8, "ContentDate"), New System.Data.SqlClient.SqlParameter("@ChangedBy", System.Data.SqlDbType.NVarChar, 0, "ChangedBy"), New System.Data.SqlClient.SqlParameter("@DateCreated", System.Data.SqlDbType.DateTime, 8, "DateCreated"), New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"), New System.Data.SqlClient.SqlParameter("@RestrictedMessage", System.Data.SqlDbType.NVarChar, 0, "RestrictedMessage"), New System.Data.SqlClient.SqlParameter("@ShowRestrictedAsTeaser", System.Data.SqlDbType.Bit, 1, "ShowRestrictedAsTeaser"), New System.Data.SqlClient.SqlParameter("@ReportDirectExport", System.Data.SqlDbType.Bit, 1, "ReportDirectExport"), New System.Data.SqlClient.SqlParameter("@ReportDirectExportType", System.Data.SqlDbType.NVarChar, 0, "ReportDirectExportType"), New System.Data.SqlClient.SqlParameter("@NotifyEmail", System.Data.SqlDbType.NVarChar, 0, "NotifyEmail"), New System.Data.SqlClient.SqlParameter("@Internal", System.Data.SqlDbType.Bit, 1, "Internal"), New System.Data.SqlClient.SqlParameter("@StartDate", System.Data.SqlDbType.DateTime, 8, "StartDate"), New System.Data.SqlClient.SqlParameter("@SQl", System.Data.SqlDbType.NVarChar, 0, "SQl"), New System.Data.SqlClient.SqlParameter("@SQLDirectExportType", System.Data.SqlDbType.NVarChar, 0, "SQLDirectExportType"), New System.Data.SqlClient.SqlParameter("@RoleID", System.Data.SqlDbType.Int, 4, "RoleID"), New System.Data.SqlClient.SqlParameter("@Original_ContentID", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ContentID", System.Data.DataRowVersion.Original, Nothing), New System.Data.SqlClient.SqlParameter("@ContentID", System.Data.SqlDbType.Int, 4, "ContentID")})
+        '
+        'SqlDeleteCommand1
+        '
+        Me.SqlDeleteCommand1.CommandText = "DELETE FROM WebContent WHERE (ContentID = @Original_ContentID)"
+        Me.SqlDeleteCommand1.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@Original_ContentID", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ContentID", System.Data.DataRowVersion.Original, Nothing)})
         Me.SqlSelectCommand3.Connection = Me.SqlConnection2
         Me.daWebContentAffCodes.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
         Me.SqlSelectCommand4.Connection = Me.SqlConnection2

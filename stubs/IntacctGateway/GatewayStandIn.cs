@@ -1,6 +1,7 @@
 // Stand-in for the Intacct XML gateway (a server that can't be had): an HttpListener on 127.0.0.1
 // that reads the posted request document, checks the company login against the one it
-// holds, and answers each get_list function with the records it holds for that object.
+// holds, answers each get_list function with the records it holds for that object, and keeps
+// each balanced create_gltransaction it is sent.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -23,6 +24,8 @@ namespace IntacctGateway
         /// <summary>Records by object name ("department", "location", "glaccount"): field name to value.</summary>
         public Dictionary<string, List<Dictionary<string, string>>> Records { get; } =
             new Dictionary<string, List<Dictionary<string, string>>>();
+        /// <summary>The create_gltransaction elements accepted, in the order they came.</summary>
+        public List<XElement> GLTransactions { get; } = new List<XElement>();
         public string Url { get; }
 
         readonly HttpListener _listener = new HttpListener();
@@ -87,9 +90,12 @@ namespace IntacctGateway
 
         XElement Result(XElement function)
         {
+            var item = function.Elements().FirstOrDefault();
             var result = new XElement(A + "result", new XElement(A + "status", "success"),
-                new XElement(A + "function", "get_list"),
+                new XElement(A + "function", item == null ? "" : item.Name.LocalName),
                 new XElement(A + "controlid", (string)function.Attribute("controlid")));
+            if (item != null && item.Name == A + "create_gltransaction")
+                return CreateGLTransaction(item, result);
             var getList = function.Element(A + "get_list");
             var name = getList == null ? null : (string)getList.Attribute("object");
             if (name == null || !Records.ContainsKey(name))
@@ -105,6 +111,30 @@ namespace IntacctGateway
                     new XAttribute("total", all.Count), name),
                 new XElement(A + "data", rows.Select(r => new XElement(A + name,
                     r.Select(f => new XElement(A + f.Key, f.Value))))));
+            return result;
+        }
+
+        XElement CreateGLTransaction(XElement transaction, XElement result)
+        {
+            var entries = transaction.Elements(A + "gltransactionentries").Elements(A + "glentry").ToList();
+            decimal debits = entries.Where(e => (string)e.Element(A + "trtype") == "debit").Sum(e => (decimal)e.Element(A + "amount"));
+            decimal credits = entries.Where(e => (string)e.Element(A + "trtype") == "credit").Sum(e => (decimal)e.Element(A + "amount"));
+            string error = null;
+            if (string.IsNullOrWhiteSpace((string)transaction.Element(A + "journalid")))
+                error = "A journal is required";
+            else if (entries.Count == 0)
+                error = "The transaction has no entries";
+            else if (debits != credits)
+                error = "The transaction is not balanced: debits " + debits + ", credits " + credits;
+            if (error != null)
+            {
+                result.Element(A + "status").Value = "failure";
+                result.Add(Error("BL03000018", error));
+                return result;
+            }
+            lock (GLTransactions)
+                GLTransactions.Add(transaction);
+            result.Add(new XElement(A + "key", GLTransactions.Count));
             return result;
         }
 

@@ -182,8 +182,10 @@ namespace Xceed.Grid
         IEnumerator IEnumerable.GetEnumerator() => _items.GetEnumerator();
     }
 
-    public class Row : GridElement
+    public class Row : GridElement, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public int Height { get; set; } = 18;
         public int MinHeight { get; set; }
         public int MaxHeight { get; set; }

@@ -67,12 +67,14 @@ Public Class lineitem
 End Class
 
 ''' <summary>
-''' Entries of a recurring GL transaction; nothing reads them, so no entry type is declared.
+''' Entries of a GL transaction, each written as a glentry element.
 ''' </summary>
 <System.SerializableAttribute(),  _
  System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://tempuri.org/api.v2.1"),  _
  System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://tempuri.org/api.v2.1", IsNullable:=false)>  _
 Public Class gltransactionentries
+    <System.Xml.Serialization.XmlElementAttribute("glentry")>  _
+    Public Property glentry As glentry()
 End Class
 
 ''' <summary>
@@ -184,6 +186,7 @@ Public Enum get_listObject
     [department]
     [location]
     [glaccount]
+    [journal]
 End Enum
 
 <System.SerializableAttribute(),  _

@@ -62,5 +62,35 @@ Namespace TelviToIntacct
             Assert.Equal("4000", dt.Rows(0)(0))
             Assert.Equal("Dues Revenue", dt.Rows(0)(1))
         End Sub
+
+        <Fact>
+        Public Sub CreateGLTransaction_BalancedEntryIsRecorded()
+            Dim intacct As New TelviTo.WC_Intacct("ACME", "xml_user", "secret")
+
+            Dim result As String = intacct.CreateGLTransaction("GJ", New Date(2026, 3, 5), "Export Batch B1", "B1", New List(Of TelviTo.Intacct.API21.glentry) From {
+                New TelviTo.Intacct.API21.glentry With {.trtype = "debit", .amount = "150.25", .glaccountno = "1000"},
+                New TelviTo.Intacct.API21.glentry With {.trtype = "credit", .amount = "150.25", .glaccountno = "4000"}})
+
+            Assert.Equal("", result)
+            Dim a As XNamespace = "http://tempuri.org/api.v2.1"
+            Dim recorded As XElement = Assert.Single(gateway.GLTransactions)
+            Assert.Equal("GJ", recorded.Element(a + "journalid").Value)
+            Assert.Equal("2026-3-5", String.Join("-", recorded.Element(a + "datecreated").Elements().Select(Function(x) x.Value)))
+            Assert.Equal("B1", recorded.Element(a + "referenceno").Value)
+            Assert.Equal({"debit 1000 150.25", "credit 4000 150.25"},
+                         recorded.Descendants(a + "glentry").Select(Function(x) x.Element(a + "trtype").Value & " " & x.Element(a + "glaccountno").Value & " " & x.Element(a + "amount").Value).ToArray())
+        End Sub
+
+        <Fact>
+        Public Sub CreateGLTransaction_UnbalancedEntryGivesTheGatewayError()
+            Dim intacct As New TelviTo.WC_Intacct("ACME", "xml_user", "secret")
+
+            Dim result As String = intacct.CreateGLTransaction("GJ", New Date(2026, 3, 5), "Export Batch B1", "B1", New List(Of TelviTo.Intacct.API21.glentry) From {
+                New TelviTo.Intacct.API21.glentry With {.trtype = "debit", .amount = "150.25", .glaccountno = "1000"},
+                New TelviTo.Intacct.API21.glentry With {.trtype = "credit", .amount = "150.00", .glaccountno = "4000"}})
+
+            Assert.Contains("not balanced", result)
+            Assert.Empty(gateway.GLTransactions)
+        End Sub
     End Class
 End Namespace
