@@ -41,7 +41,7 @@ Public Class IG_FTP
 
   Private mobj_WC_FTPManager As BelreNo.WC_FTPUtilities
 
-  Dim WithEvents mobj_FTPClient As Xceed.Ftp.FtpClient
+  Dim WithEvents mobj_FTPClient As New Xceed.Ftp.FtpClient
 
   Dim mbol_ExplicitlyLoggingOff As Boolean = False
 

@@ -4,6 +4,16 @@
 Partial Class frmTemplateManager2
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel("FTP Root:")
+        Me.lblFTPRoot = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel("Directory:")
+        Me.lblCurrentDirectory = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel("File:")
+        Me.lblCurrentFile = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.dgCodes = New System.Windows.Forms.DataGrid()
+        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
+        Me.BackgroundWorker2 = New System.ComponentModel.BackgroundWorker()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
@@ -464,7 +474,11 @@ Partial Class frmTemplateManager2
         Me.TabControl1.Controls.Add(Me.TabPage12)
         Me.TabPage13.Name = "TabPage13"
         Me.TabControl1.Controls.Add(Me.TabPage13)
+        Me.dgCodes.Name = "dgCodes"
+        pnlLayout.Controls.Add(Me.dgCodes)
         Me.Controls.Add(pnlLayout)
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.lblFTPRoot, Me.ToolStripStatusLabel2, Me.lblCurrentDirectory, Me.ToolStripStatusLabel1, Me.lblCurrentFile})
+        Me.Controls.Add(Me.StatusStrip1)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmTemplateManager2"
     End Sub
