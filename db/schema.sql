@@ -53,6 +53,8 @@ CREATE TABLE [dbo].[Billing] (
     [CommunicateWithProfileID] int NULL,
     [IsARB] bit NULL,
     [ARBID] int NULL,
+    [PreTaxAmount] float NULL,
+    [TaxAmount] float NULL,
     [BillingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [END] nvarchar(max) NULL
 )

@@ -75,6 +75,15 @@ Partial Public Class dsSalesOpportunity
             Me.Columns.Add("LastChangedBy", GetType(String))
             Me.Columns.Add("LastChangeDate", GetType(Date))
             Me.Columns.Add("InitialPayment", GetType(Decimal))
+            ' Columns of SalesOpportunity that the main screen binds, saves and copies to history (Select *), and the
+            ' navigator's DisplayName that GetDisplayName writes.
+            Me.Columns.Add("ProposalDescr", GetType(String))
+            Me.Columns.Add("AgreementDescr", GetType(String))
+            Me.Columns.Add("PaymentTerms", GetType(String))
+            Me.Columns.Add("ProjectID", GetType(Integer))
+            Me.Columns.Add("RenewalAmount", GetType(Decimal))
+            Me.Columns.Add("ActualRenewalAmount", GetType(Decimal))
+            Me.Columns.Add("DisplayName", GetType(String))
         End Sub
 
         Public ReadOnly Property ProfileNameColumn() As System.Data.DataColumn

@@ -3,6 +3,12 @@
 ' them (layout, captions, SQL text) is not in the repository.
 Partial Class frmBillingMain
 
+    ' The designer's constructor (lost with its code; no other piece has one): without it no control is created.
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label11 = New System.Windows.Forms.Label()
@@ -420,6 +426,87 @@ Partial Class frmBillingMain
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmBillingMain"
+        Me.InitializeComponentDataBindings()
+    End Sub
+
+    ''' <summary>
+    ''' The edit fields' data bindings (lost with the designer code): bsBilling, whose Position the form's code moves
+    ''' and reads (and whose EndEdit its save calls), runs over DsBilling21's Billing table; each field named after a
+    ''' Billing column is bound to it there. Fields the code fills by hand (txtProfileName, the ARB tab's
+    ''' txtSubscriptionKey/txtAccountNumber/txtPaymentType/rdoBank/rdoCC, ddAttention) stay unbound; the two date
+    ''' pickers too (DateInactive and BillingExpireDate may be NULL, which a picker's Value cannot show).
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentDataBindings()
+        Me.bsBilling.DataSource = Me.DsBilling21
+        Me.bsBilling.DataMember = "Billing"
+        '
+        ' the picker lists the code reads (SelectedValue as an item number / user number, the cycle texts of
+        ' GetAmountPerCycleAndYearlyAmount, the month and day numbers of ddAnchorMonth_SelectedIndexChanged/AddDays)
+        '
+        Me.ddRevenueItem.DataSource = Me.DsRevenueItemPickList1.RevenueItems
+        Me.ddRevenueItem.DisplayMember = "ItemName"
+        Me.ddRevenueItem.ValueMember = "ItemNum"
+        Me.ddSoldBy.DataSource = Me.DsUserPickList1.Users
+        Me.ddSoldBy.DisplayMember = "Username"
+        Me.ddSoldBy.ValueMember = "UserNum"
+        Me.ddBillingCycle.Items.AddRange(New Object() {"Every 12 Months", "Every 6 Months", "Every 3 Months", "Every Month"})
+        For intMonth As Integer = 1 To 12
+            Me.ddAnchorMonth.Items.Add(intMonth.ToString())
+        Next
+        For intDay As Integer = 1 To 31
+            Me.ddAnchorDay.Items.Add(intDay.ToString())
+        Next
+        ' the navigator lists the billing records in bsBilling's order (its index is used as bsBilling's Position)
+        Me.ddNavigator.DataSource = Me.bsBilling
+        Me.ddNavigator.DisplayMember = "RevenueItem"
+        '
+        ' the record's fields: ID and money fields first (the check boxes' handlers below recompute from them)
+        '
+        Me.txtBillingID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BillingID", True))
+        Me.txtProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "ProfileID", True))
+        Me.txtRevenueItem.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "RevenueItem", True))
+        Me.txtQuantity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "Quantity", True))
+        Me.txtUnitPrice.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "UnitPrice", True))
+        Me.txtBasePrice.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BasePrice", True))
+        Me.txtFlatFee.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "FlatFee", True))
+        Me.txtAmountPerCycle.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "AmountPerCycle", True))
+        Me.txtYearlyAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "YearlyAmount", True))
+        Me.txtTaxAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "TaxAmount", True))
+        Me.txtStartingYear.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "StartingYear", True))
+        Me.txtDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "Descr", True))
+        Me.txtOptions.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "Options", True))
+        Me.txtNotes.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "Notes", True))
+        Me.txtAttentionTo.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "Attention", True))
+        Me.txtContract.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "Contract", True))
+        Me.txtFairShare.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "FairShare", True))
+        Me.txtBTName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTName", True))
+        Me.txtBTAddress1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTAddress1", True))
+        Me.txtBTAddress2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTAddress2", True))
+        Me.txtBTCity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTCity", True))
+        Me.txtBTState.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTState", True))
+        Me.txtBTZip.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTZip", True))
+        Me.txtBTZipExt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BTZipExt", True))
+        Me.txtSTName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STName", True))
+        Me.txtSTAddress1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STAddress1", True))
+        Me.txtSTAddress2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STAddress2", True))
+        Me.txtSTCity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STCity", True))
+        Me.txtSTState.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STState", True))
+        Me.txtSTZip.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STZip", True))
+        Me.txtSTZipExt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STZipExt", True))
+        Me.ddRevenueItem.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsBilling, "ItemNum", True))
+        Me.ddSoldBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsBilling, "SoldBy", True))
+        Me.ddBillingCycle.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BillingCycle", True))
+        Me.ddAnchorMonth.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "AnchorMonth", True))
+        Me.ddAnchorDay.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "AnchorDay", True))
+        '
+        ' check boxes: a NULL bit shows unchecked (Mono's Binding throws on it otherwise) and unchecked saves as 0
+        '
+        Dim chkBoxes() As System.Windows.Forms.CheckBox = {Me.chkInvoiceSeparately, Me.chkBillManually, Me.chkExpires, Me.chkInactive, Me.chkARB, Me.chkTaxable}
+        Dim strColumns() As String = {"InvoiceSeparately", "BillManually", "BillingExpires", "Inactive", "IsARB", "Taxable"}
+        For intIndex As Integer = 0 To chkBoxes.Length - 1
+            chkBoxes(intIndex).DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsBilling, strColumns(intIndex), True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+            chkBoxes(intIndex).DataBindings("Checked").DataSourceNullValue = False
+        Next
     End Sub
 
 End Class

@@ -3,6 +3,12 @@
 ' them (layout, captions, SQL text) is not in the repository.
 Partial Class frmEventSignUpMain
 
+    ' The designer's constructor (lost with its code; no other piece has one): without it no control is created.
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.txtProfileName = New System.Windows.Forms.TextBox()
         Me.cmdProfileLookUp = New System.Windows.Forms.Button()
@@ -393,6 +399,53 @@ Partial Class frmEventSignUpMain
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmEventSignUpMain"
+        Me.InitializeComponentDataBindings()
+    End Sub
+
+    ''' <summary>
+    ''' The edit fields' data bindings (lost with the designer code): bsEventSignUp, whose Position the form's code
+    ''' moves and reads (and whose EndEdit its save calls), runs over DsEventSignUp1's EventSignUps table; each field
+    ''' named after one of its columns is bound to it there. The pick lists are the ones the code fills (GetPaymentTypes,
+    ''' GetEventItems); the event item list runs over DsEventItemPickList1 itself, as GetEventItemAmount reads the
+    ''' selected item at BindingContext(DsEventItemPickList1, "EventPrice").Position. Unbound: txtProfileName and
+    ''' ddRelatedProfiles (filled by hand), dteSignUpDate (SignUpDate may be NULL, which a picker's Value cannot show).
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentDataBindings()
+        Me.bsEventSignUp.DataSource = Me.DsEventSignUp1
+        Me.bsEventSignUp.DataMember = "EventSignUps"
+        Me.ddPaymentType.DataSource = Me.DsPaymentTypePickList1.Tables("PaymentTypes")
+        Me.ddPaymentType.DisplayMember = "PaymentType"
+        Me.ddPaymentType.ValueMember = "PaymentTypeID"
+        Me.ddEventItem.DataSource = Me.DsEventItemPickList1
+        Me.ddEventItem.DisplayMember = "EventPrice.Descr"
+        Me.ddEventItem.ValueMember = "EventPrice.EventPriceID"
+        '
+        ' text fields
+        '
+        Dim txtBoxes() As System.Windows.Forms.Control = {Me.txtEventSignUpID, Me.txtEventID, Me.txtProfileID, Me.txtPrefix, Me.txtFName, Me.txtLName, Me.txtSuffix,
+            Me.txtTitle, Me.txtOrgName, Me.txtOrgInd, Me.txtPhone, Me.txtExt, Me.txtEmail, Me.txtAddress1, Me.txtAddress2, Me.txtCity, Me.ddState, Me.txtZip,
+            Me.txtZipExt, Me.txtComments, Me.txtHeadCount, Me.txtQuantity, Me.txtAmount, Me.txtPaymentOption, Me.txtCheckNum, Me.txtRefno,
+            Me.txtCCNameOnCard, Me.txtCCAddress1, Me.txtCCCity, Me.ddCCState, Me.txtCCZip, Me.txtCCCreditCardNum, Me.txtCCPIN, Me.ddCCValidThroughMonth,
+            Me.txtCCValidThroughYear, Me.ddTypeOfCard}
+        Dim strTextColumns() As String = {"EventSignUpID", "EventID", "ProfileID", "Prefix", "FName", "LName", "Suffix",
+            "Title", "OrgName", "OrgInd", "Phone", "Ext", "Email", "Address1", "Address2", "City", "State", "Zip",
+            "ZipExt", "Comments", "Attendees", "Quantity", "Amount", "PaymentOption", "CheckNum", "RefNo",
+            "CC_NameOnCard", "CC_BillingAddress", "CC_City", "CC_State", "CC_Zip", "CC_CardNumber", "CC_SecurityCode", "CC_MonthExpire",
+            "CC_YearExpire", "CC_TypeOfCard"}
+        For intIndex As Integer = 0 To txtBoxes.Length - 1
+            txtBoxes(intIndex).DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsEventSignUp, strTextColumns(intIndex), True))
+        Next
+        Me.ddPaymentType.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsEventSignUp, "PaymentTypeID", True))
+        Me.ddEventItem.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsEventSignUp, "EventPriceID", True))
+        '
+        ' check boxes: a NULL bit shows unchecked (Mono's Binding throws on it otherwise) and unchecked saves as 0
+        '
+        Dim chkBoxes() As System.Windows.Forms.CheckBox = {Me.chkPaid, Me.chkAttended, Me.chkComp, Me.chkDoNotInvoice}
+        Dim strColumns() As String = {"Paid", "Attended", "Comp", "DoNotInvoice"}
+        For intIndex As Integer = 0 To chkBoxes.Length - 1
+            chkBoxes(intIndex).DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsEventSignUp, strColumns(intIndex), True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+            chkBoxes(intIndex).DataBindings("Checked").DataSourceNullValue = False
+        Next
     End Sub
 
 End Class

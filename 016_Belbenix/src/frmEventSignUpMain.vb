@@ -107,7 +107,7 @@ Partial Public Class frmEventSignUpMain : Inherits WC_WindowsForm
     ''' <summary>
     ''' Dim at class level declares a private field, the same as Private.
     ''' </summary>
-    Dim mdt_PaymentTypes As DataTable
+    Dim mdt_PaymentTypes As New DataTable
     ''' <summary>
     ''' Defaults to False until set, so the card controls start in their non-read-only state.
     ''' </summary>

@@ -1,6 +1,6 @@
 ' Designer code for frmListingsMain that no file holds: it creates the controls, components, adapters and commands that
 ' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
-' them (layout, captions, SQL text) is not in the repository.
+' them (layout, captions, SQL text) is not in the repository. InitializeComponentBindings: the save command and bindings.
 Partial Class frmListingsMain
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -470,6 +470,148 @@ Partial Class frmListingsMain
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmListingsMain"
+        InitializeComponentBindings()
+    End Sub
+
+    ''' <summary>
+    ''' The save command and data bindings the lost designer code held: the form moves BindingContext(DsListing1,
+    ''' "Listing").Position, ends its edit and saves through daListings.Update. Each edit box is bound to the Listing
+    ''' column its name and the code tie it to; ddEntity (the code selects it by hand), lblASF and the category name labels
+    ''' (filled by hand) and the date picker (NULL dates) stay unbound.
+    ''' </summary>
+    Private Sub InitializeComponentBindings()
+        Me.daListings.UpdateCommand = Me.SqlUpdateCommand12
+        Me.SqlUpdateCommand12.CommandText = "UPDATE Listing SET ProfileID = @ProfileID, CategoryID = @CategoryID, SubCategoryID = @SubCategoryID, Descr = @Descr, ShortDescr = @ShortDescr, Active = @Active, PrimaryListing = @PrimaryListing, Website = @Website, Email = @Email, Expires = @Expires, Keywords = @Keywords, WebListing = @WebListing, PrintListing = @PrintListing, Directions = @Directions, Address1 = @Address1, Address2 = @Address2, City = @City, State = @State, Zip = @Zip, ZipExt = @ZipExt, SoldBy = @SoldBy, WebsiteRedirect = @WebsiteRedirect, BusinessLogo = @BusinessLogo, DefaultAppearance = @DefaultAppearance, ColorHighLightBox = @ColorHighLightBox, ColorFont = @ColorFont, ColorBorder = @ColorBorder, BorderSize = @BorderSize, FontStyle = @FontStyle, FontSize = @FontSize, ShowMap = @ShowMap, ShowAddress = @ShowAddress, ShowPhone = @ShowPhone, ShowFax = @ShowFax, ShowBusDescr = @ShowBusDescr, ShowWebsite = @ShowWebsite, ShowEmail = @ShowEmail, Longitude = @Longitude, Latitude = @Latitude, MapURL = @MapURL, ListingNotes = @ListingNotes, HTMLOverride = @HTMLOverride, DisplayName = @DisplayName, Phone = @Phone, Phone2 = @Phone2, Fax = @Fax, Rep = @Rep, OverrideProfileSettings = @OverrideProfileSettings, OverrideSystemPreferences = @OverrideSystemPreferences, ListingTypeID = @ListingTypeID, ProductsAndServices = @ProductsAndServices, DetailsListingTypeID = @DetailsListingTypeID, RelatedProfileIdOverride = @RelatedProfileIdOverride, DateChanged = @DateChanged, ChangedBy = @ChangedBy WHERE (ListingID = @Original_ListingID)"
+        Me.SqlUpdateCommand12.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"), _
+            New System.Data.SqlClient.SqlParameter("@CategoryID", System.Data.SqlDbType.Int, 4, "CategoryID"), _
+            New System.Data.SqlClient.SqlParameter("@SubCategoryID", System.Data.SqlDbType.Int, 4, "SubCategoryID"), _
+            New System.Data.SqlClient.SqlParameter("@Descr", System.Data.SqlDbType.NVarChar, 2147483647, "Descr"), _
+            New System.Data.SqlClient.SqlParameter("@ShortDescr", System.Data.SqlDbType.NVarChar, 2147483647, "ShortDescr"), _
+            New System.Data.SqlClient.SqlParameter("@Active", System.Data.SqlDbType.Bit, 1, "Active"), _
+            New System.Data.SqlClient.SqlParameter("@PrimaryListing", System.Data.SqlDbType.NVarChar, 2147483647, "PrimaryListing"), _
+            New System.Data.SqlClient.SqlParameter("@Website", System.Data.SqlDbType.NVarChar, 2147483647, "Website"), _
+            New System.Data.SqlClient.SqlParameter("@Email", System.Data.SqlDbType.NVarChar, 2147483647, "Email"), _
+            New System.Data.SqlClient.SqlParameter("@Expires", System.Data.SqlDbType.Bit, 1, "Expires"), _
+            New System.Data.SqlClient.SqlParameter("@Keywords", System.Data.SqlDbType.NVarChar, 2147483647, "Keywords"), _
+            New System.Data.SqlClient.SqlParameter("@WebListing", System.Data.SqlDbType.NVarChar, 2147483647, "WebListing"), _
+            New System.Data.SqlClient.SqlParameter("@PrintListing", System.Data.SqlDbType.NVarChar, 2147483647, "PrintListing"), _
+            New System.Data.SqlClient.SqlParameter("@Directions", System.Data.SqlDbType.NVarChar, 2147483647, "Directions"), _
+            New System.Data.SqlClient.SqlParameter("@Address1", System.Data.SqlDbType.NVarChar, 2147483647, "Address1"), _
+            New System.Data.SqlClient.SqlParameter("@Address2", System.Data.SqlDbType.NVarChar, 2147483647, "Address2"), _
+            New System.Data.SqlClient.SqlParameter("@City", System.Data.SqlDbType.NVarChar, 2147483647, "City"), _
+            New System.Data.SqlClient.SqlParameter("@State", System.Data.SqlDbType.NVarChar, 2147483647, "State"), _
+            New System.Data.SqlClient.SqlParameter("@Zip", System.Data.SqlDbType.NVarChar, 2147483647, "Zip"), _
+            New System.Data.SqlClient.SqlParameter("@ZipExt", System.Data.SqlDbType.NVarChar, 2147483647, "ZipExt"), _
+            New System.Data.SqlClient.SqlParameter("@SoldBy", System.Data.SqlDbType.Int, 4, "SoldBy"), _
+            New System.Data.SqlClient.SqlParameter("@WebsiteRedirect", System.Data.SqlDbType.NVarChar, 2147483647, "WebsiteRedirect"), _
+            New System.Data.SqlClient.SqlParameter("@BusinessLogo", System.Data.SqlDbType.NVarChar, 2147483647, "BusinessLogo"), _
+            New System.Data.SqlClient.SqlParameter("@DefaultAppearance", System.Data.SqlDbType.NVarChar, 2147483647, "DefaultAppearance"), _
+            New System.Data.SqlClient.SqlParameter("@ColorHighLightBox", System.Data.SqlDbType.NVarChar, 2147483647, "ColorHighLightBox"), _
+            New System.Data.SqlClient.SqlParameter("@ColorFont", System.Data.SqlDbType.NVarChar, 2147483647, "ColorFont"), _
+            New System.Data.SqlClient.SqlParameter("@ColorBorder", System.Data.SqlDbType.NVarChar, 2147483647, "ColorBorder"), _
+            New System.Data.SqlClient.SqlParameter("@BorderSize", System.Data.SqlDbType.NVarChar, 2147483647, "BorderSize"), _
+            New System.Data.SqlClient.SqlParameter("@FontStyle", System.Data.SqlDbType.NVarChar, 2147483647, "FontStyle"), _
+            New System.Data.SqlClient.SqlParameter("@FontSize", System.Data.SqlDbType.NVarChar, 2147483647, "FontSize"), _
+            New System.Data.SqlClient.SqlParameter("@ShowMap", System.Data.SqlDbType.Bit, 1, "ShowMap"), _
+            New System.Data.SqlClient.SqlParameter("@ShowAddress", System.Data.SqlDbType.Bit, 1, "ShowAddress"), _
+            New System.Data.SqlClient.SqlParameter("@ShowPhone", System.Data.SqlDbType.Bit, 1, "ShowPhone"), _
+            New System.Data.SqlClient.SqlParameter("@ShowFax", System.Data.SqlDbType.Bit, 1, "ShowFax"), _
+            New System.Data.SqlClient.SqlParameter("@ShowBusDescr", System.Data.SqlDbType.Bit, 1, "ShowBusDescr"), _
+            New System.Data.SqlClient.SqlParameter("@ShowWebsite", System.Data.SqlDbType.Bit, 1, "ShowWebsite"), _
+            New System.Data.SqlClient.SqlParameter("@ShowEmail", System.Data.SqlDbType.Bit, 1, "ShowEmail"), _
+            New System.Data.SqlClient.SqlParameter("@Longitude", System.Data.SqlDbType.NVarChar, 2147483647, "Longitude"), _
+            New System.Data.SqlClient.SqlParameter("@Latitude", System.Data.SqlDbType.NVarChar, 2147483647, "Latitude"), _
+            New System.Data.SqlClient.SqlParameter("@MapURL", System.Data.SqlDbType.NVarChar, 2147483647, "MapURL"), _
+            New System.Data.SqlClient.SqlParameter("@ListingNotes", System.Data.SqlDbType.NVarChar, 2147483647, "ListingNotes"), _
+            New System.Data.SqlClient.SqlParameter("@HTMLOverride", System.Data.SqlDbType.NVarChar, 2147483647, "HTMLOverride"), _
+            New System.Data.SqlClient.SqlParameter("@DisplayName", System.Data.SqlDbType.NVarChar, 2147483647, "DisplayName"), _
+            New System.Data.SqlClient.SqlParameter("@Phone", System.Data.SqlDbType.NVarChar, 2147483647, "Phone"), _
+            New System.Data.SqlClient.SqlParameter("@Phone2", System.Data.SqlDbType.NVarChar, 2147483647, "Phone2"), _
+            New System.Data.SqlClient.SqlParameter("@Fax", System.Data.SqlDbType.NVarChar, 2147483647, "Fax"), _
+            New System.Data.SqlClient.SqlParameter("@Rep", System.Data.SqlDbType.NVarChar, 2147483647, "Rep"), _
+            New System.Data.SqlClient.SqlParameter("@OverrideProfileSettings", System.Data.SqlDbType.NVarChar, 2147483647, "OverrideProfileSettings"), _
+            New System.Data.SqlClient.SqlParameter("@OverrideSystemPreferences", System.Data.SqlDbType.NVarChar, 2147483647, "OverrideSystemPreferences"), _
+            New System.Data.SqlClient.SqlParameter("@ListingTypeID", System.Data.SqlDbType.Int, 4, "ListingTypeID"), _
+            New System.Data.SqlClient.SqlParameter("@ProductsAndServices", System.Data.SqlDbType.NVarChar, 2147483647, "ProductsAndServices"), _
+            New System.Data.SqlClient.SqlParameter("@DetailsListingTypeID", System.Data.SqlDbType.Int, 4, "DetailsListingTypeID"), _
+            New System.Data.SqlClient.SqlParameter("@RelatedProfileIdOverride", System.Data.SqlDbType.NVarChar, 2147483647, "RelatedProfileIdOverride"), _
+            New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"), _
+            New System.Data.SqlClient.SqlParameter("@ChangedBy", System.Data.SqlDbType.NVarChar, 2147483647, "ChangedBy"), _
+            New System.Data.SqlClient.SqlParameter("@Original_ListingID", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ListingID", System.Data.DataRowVersion.Original, Nothing)})
+        ' The sold-by list GetUsers fills, as the table itself (Mono's ComboBox resolves no "Table.Column" member on a DataSet).
+        Me.ddSoldBy.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddSoldBy.DisplayMember = "Username"
+        Me.ddSoldBy.ValueMember = "UserNum"
+        ' A check box shows a NULL flag unchecked and saves unchecked as False (Mono's binding throws on a NULL bit).
+        Me.lblListingID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ListingID", True))
+        Me.txtProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ProfileID", True))
+        Me.txtCategoryID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.CategoryID", True))
+        Me.txtSubCategoryID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.SubCategoryID", True))
+        Me.txtDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Descr", True))
+        Me.txtShortDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ShortDescr", True))
+        Me.chkActive.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.Active", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkActive.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkPrimaryListing.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.PrimaryListing", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkPrimaryListing.DataBindings("Checked").DataSourceNullValue = False
+        Me.txtWebsite.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Website", True))
+        Me.txtEmail.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Email", True))
+        Me.chkExpires.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.Expires", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkExpires.DataBindings("Checked").DataSourceNullValue = False
+        Me.txtKeywords.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Keywords", True))
+        Me.chkWebListing.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.WebListing", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkWebListing.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkPrintListing.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.PrintListing", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkPrintListing.DataBindings("Checked").DataSourceNullValue = False
+        Me.txtDirections.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Directions", True))
+        Me.txtAddress1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Address1", True))
+        Me.txtAddress2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Address2", True))
+        Me.txtCity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.City", True))
+        Me.ddState.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.State", True))
+        Me.txtZip.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Zip", True))
+        Me.txtZipExt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ZipExt", True))
+        Me.ddSoldBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsListing1, "Listing.SoldBy", True))
+        Me.txtURLRedirect.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.WebsiteRedirect", True))
+        Me.txtBusinessLogo.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.BusinessLogo", True))
+        Me.chkDefaultAppearance.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.DefaultAppearance", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkDefaultAppearance.DataBindings("Checked").DataSourceNullValue = False
+        Me.txtHighlightBoxColor.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ColorHighLightBox", True))
+        Me.txtListingFontColor.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ColorFont", True))
+        Me.txtListingBorderColor.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ColorBorder", True))
+        Me.ddListingBorderSize.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.BorderSize", True))
+        Me.txtListingFontStyle.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.FontStyle", True))
+        Me.txtListingFontSize.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.FontSize", True))
+        Me.chkShowMap.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowMap", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowMap.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkShowAddress.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowAddress", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowAddress.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkShowPhone.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowPhone", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowPhone.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkShowFax.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowFax", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowFax.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkShowBusinessDescription.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowBusDescr", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowBusinessDescription.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkShowWebsite.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowWebsite", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowWebsite.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkShowEmail.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.ShowEmail", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkShowEmail.DataBindings("Checked").DataSourceNullValue = False
+        Me.txtLongitude.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Longitude", True))
+        Me.txtLatitude.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Latitude", True))
+        Me.txtMapPage.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.MapURL", True))
+        Me.txtListingNotes.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ListingNotes", True))
+        Me.txtHTMLOverride.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.HTMLOverride", True))
+        Me.txtDisplayName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.DisplayName", True))
+        Me.txtPhone.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Phone", True))
+        Me.txtPhone2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Phone2", True))
+        Me.txtFax.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Fax", True))
+        Me.txtRep.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.Rep", True))
+        Me.chkOverrideProfile.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.OverrideProfileSettings", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkOverrideProfile.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkOverrideSystem.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsListing1, "Listing.OverrideSystemPreferences", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkOverrideSystem.DataBindings("Checked").DataSourceNullValue = False
+        Me.ddListingType.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsListing1, "Listing.ListingTypeID", True))
+        Me.txtProductsAndServices.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsListing1, "Listing.ProductsAndServices", True))
+        Me.ddDetailsListingType.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsListing1, "Listing.DetailsListingTypeID", True))
+        Me.ddRelatedProfileOverride.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsListing1, "Listing.RelatedProfileIdOverride", True))
     End Sub
 
 End Class

@@ -1,6 +1,7 @@
 ' Designer code for frmProjectMain that no file holds: it creates the controls, components, adapters and commands that
 ' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
-' them (layout, captions, SQL text) is not in the repository.
+' them (layout, captions, SQL text) is not in the repository. InitializeComponentProjectRecord: the project record's
+' adapter mapping and update, binding source, user lists and data bindings that the code relies on.
 Partial Class frmProjectMain
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -420,6 +421,79 @@ Partial Class frmProjectMain
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmProjectMain"
+        Me.InitializeComponentProjectRecord()
+    End Sub
+
+    ''' <summary>
+    ''' What the lost designer code set up for the project record: daProject fills DsProjects1's Project table (the code
+    ''' fills it without a table name and reads Tables("Project")) and saves the edited rows (UpdateProjectTable: rows are
+    ''' only modified here; new projects and deletes go through other screens and IG_Project); bsProjects, which the code
+    ''' navigates and ends edits on, shows that table; the user pick lists behind ddAssignedTo/ddSoldBy (GetUsers fills
+    ''' DsUserPickList1/2); the edit controls' bindings. Date pickers are bound through BindDatePicker. The code
+    ''' fills txtProfileName, txtBudget/txtActual (task totals) itself.
+    ''' </summary>
+    Private Sub InitializeComponentProjectRecord()
+        Me.daProject.TableMappings.Add("Table", "Project")
+        Me.SqlUpdateCommand1.CommandText = "UPDATE Project SET ProjectType = @ProjectType, ProfileID = @ProfileID, AssignedTo = @AssignedTo, SoldBy = @SoldBy, ProjectName = @ProjectName, Descr = @Descr, DateDue = @DateDue, Started = @Started, DateStarted = @DateStarted, Completed = @Completed, DateCompleted = @DateCompleted, NotesA = @NotesA, NotesB = @NotesB, NotesC = @NotesC, DateCreated = @DateCreated, DateChanged = @DateChanged, ChangedBy = @ChangedBy, Custom1 = @Custom1, Custom2 = @Custom2, Custom3 = @Custom3, Custom4 = @Custom4, Custom5 = @Custom5, Custom6 = @Custom6, Custom7 = @Custom7, Custom8 = @Custom8, Custom9 = @Custom9, Custom10 = @Custom10, EventID = @EventID, EstimatedStartDate = @EstimatedStartDate, OriginalDateDue = @OriginalDateDue, PublicStatus = @PublicStatus, MainContactProfileID = @MainContactProfileID, InternalStatus = @InternalStatus, ProjectStatusID = @ProjectStatusID WHERE (ProjectID = @Original_ProjectID)"
+        Me.SqlUpdateCommand1.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@ProjectType", System.Data.SqlDbType.NVarChar, 2147483647, "ProjectType"), New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"), New System.Data.SqlClient.SqlParameter("@AssignedTo", System.Data.SqlDbType.Int, 4, "AssignedTo"), New System.Data.SqlClient.SqlParameter("@SoldBy", System.Data.SqlDbType.Int, 4, "SoldBy"), New System.Data.SqlClient.SqlParameter("@ProjectName", System.Data.SqlDbType.NVarChar, 2147483647, "ProjectName"), New System.Data.SqlClient.SqlParameter("@Descr", System.Data.SqlDbType.NVarChar, 2147483647, "Descr"), New System.Data.SqlClient.SqlParameter("@DateDue", System.Data.SqlDbType.DateTime, 8, "DateDue"), New System.Data.SqlClient.SqlParameter("@Started", System.Data.SqlDbType.Bit, 1, "Started"), New System.Data.SqlClient.SqlParameter("@DateStarted", System.Data.SqlDbType.DateTime, 8, "DateStarted"), New System.Data.SqlClient.SqlParameter("@Completed", System.Data.SqlDbType.Bit, 1, "Completed"), New System.Data.SqlClient.SqlParameter("@DateCompleted", System.Data.SqlDbType.DateTime, 8, "DateCompleted"), New System.Data.SqlClient.SqlParameter("@NotesA", System.Data.SqlDbType.NVarChar, 2147483647, "NotesA"), New System.Data.SqlClient.SqlParameter("@NotesB", System.Data.SqlDbType.NVarChar, 2147483647, "NotesB"), New System.Data.SqlClient.SqlParameter("@NotesC", System.Data.SqlDbType.NVarChar, 2147483647, "NotesC"), New System.Data.SqlClient.SqlParameter("@DateCreated", System.Data.SqlDbType.DateTime, 8, "DateCreated"), New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"), New System.Data.SqlClient.SqlParameter("@ChangedBy", System.Data.SqlDbType.NVarChar, 2147483647, "ChangedBy"), New System.Data.SqlClient.SqlParameter("@Custom1", System.Data.SqlDbType.NVarChar, 2147483647, "Custom1"), New System.Data.SqlClient.SqlParameter("@Custom2", System.Data.SqlDbType.NVarChar, 2147483647, "Custom2"), New System.Data.SqlClient.SqlParameter("@Custom3", System.Data.SqlDbType.NVarChar, 2147483647, "Custom3"), New System.Data.SqlClient.SqlParameter("@Custom4", System.Data.SqlDbType.NVarChar, 2147483647, "Custom4"), New System.Data.SqlClient.SqlParameter("@Custom5", System.Data.SqlDbType.NVarChar, 2147483647, "Custom5"), New System.Data.SqlClient.SqlParameter("@Custom6", System.Data.SqlDbType.NVarChar, 2147483647, "Custom6"), New System.Data.SqlClient.SqlParameter("@Custom7", System.Data.SqlDbType.NVarChar, 2147483647, "Custom7"), New System.Data.SqlClient.SqlParameter("@Custom8", System.Data.SqlDbType.NVarChar, 2147483647, "Custom8"), New System.Data.SqlClient.SqlParameter("@Custom9", System.Data.SqlDbType.NVarChar, 2147483647, "Custom9"), New System.Data.SqlClient.SqlParameter("@Custom10", System.Data.SqlDbType.NVarChar, 2147483647, "Custom10"), New System.Data.SqlClient.SqlParameter("@EventID", System.Data.SqlDbType.Int, 4, "EventID"), New System.Data.SqlClient.SqlParameter("@EstimatedStartDate", System.Data.SqlDbType.DateTime, 8, "EstimatedStartDate"), New System.Data.SqlClient.SqlParameter("@OriginalDateDue", System.Data.SqlDbType.DateTime, 8, "OriginalDateDue"), New System.Data.SqlClient.SqlParameter("@PublicStatus", System.Data.SqlDbType.NVarChar, 2147483647, "PublicStatus"), New System.Data.SqlClient.SqlParameter("@MainContactProfileID", System.Data.SqlDbType.Int, 4, "MainContactProfileID"), New System.Data.SqlClient.SqlParameter("@InternalStatus", System.Data.SqlDbType.NVarChar, 2147483647, "InternalStatus"), New System.Data.SqlClient.SqlParameter("@ProjectStatusID", System.Data.SqlDbType.Int, 4, "ProjectStatusID"), New System.Data.SqlClient.SqlParameter("@Original_ProjectID", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ProjectID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.daProject.UpdateCommand = Me.SqlUpdateCommand1
+        Me.bsProjects.DataSource = Me.DsProjects1
+        Me.bsProjects.DataMember = "Project"
+        Me.ddAssignedTo.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddAssignedTo.DisplayMember = "UserName"
+        Me.ddAssignedTo.ValueMember = "UserNum"
+        Me.ddSoldBy.DataSource = Me.DsUserPickList2.Tables("Users")
+        Me.ddSoldBy.DisplayMember = "UserName"
+        Me.ddSoldBy.ValueMember = "UserNum"
+        Me.txtProjectID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "ProjectID", True))
+        Me.txtProjectName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "ProjectName", True))
+        Me.txtProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "ProfileID", True))
+        Me.txtDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Descr", True))
+        Me.txtNotesA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "NotesA", True))
+        Me.txtNotesB.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "NotesB", True))
+        Me.txtNotesC.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "NotesC", True))
+        Me.txtEventID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "EventID", True))
+        Me.txtPublicStatus.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "PublicStatus", True))
+        Me.txtInternalStatus.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "InternalStatus", True))
+        Me.txtCustom1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom1", True))
+        Me.txtCustom2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom2", True))
+        Me.txtCustom3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom3", True))
+        Me.txtCustom4.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom4", True))
+        Me.txtCustom5.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom5", True))
+        Me.txtCustom6.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom6", True))
+        Me.txtCustom7.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom7", True))
+        Me.txtCustom8.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom8", True))
+        Me.txtCustom9.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom9", True))
+        Me.txtCustom10.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "Custom10", True))
+        Me.ddProjectType.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsProjects, "ProjectType", True))
+        ' A check box shows a NULL bit unchecked and saves unchecked as 0 (Mono's binding throws on a NULL bit).
+        Me.chkStarted.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsProjects, "Started", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkStarted.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkCompleted.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsProjects, "Completed", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkCompleted.DataBindings("Checked").DataSourceNullValue = False
+        Me.ddAssignedTo.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsProjects, "AssignedTo", True))
+        Me.ddSoldBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsProjects, "SoldBy", True))
+        Me.ddProjectStatus.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsProjects, "ProjectStatusID", True))
+        Me.ddMainContact.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsProjects, "MainContactProfileID", True))
+        Me.BindDatePicker(Me.dteDateDue, Me.bsProjects, "DateDue")
+        Me.BindDatePicker(Me.dteEstimatedStartDate, Me.bsProjects, "EstimatedStartDate")
+        Me.BindDatePicker(Me.dteOriginalDateDue, Me.bsProjects, "OriginalDateDue")
+        Me.BindDatePicker(Me.dteDateCompleted, Me.bsProjects, "DateCompleted")
+        Me.BindDatePicker(Me.dteDateStarted, Me.bsProjects, "DateStarted")
+    End Sub
+
+    ''' <summary>
+    ''' Binds a date picker to a date column of the project. A picker can't show NULL: an empty date shows today, as an
+    ''' unbound picker would.
+    ''' </summary>
+    Private Sub BindDatePicker(ByVal Picker As System.Windows.Forms.DateTimePicker, ByVal DataSource As Object, ByVal DataMember As String)
+        Dim objBinding As New System.Windows.Forms.Binding("Value", DataSource, DataMember, True)
+        AddHandler objBinding.Format, AddressOf DatePickerNullAsToday
+        Picker.DataBindings.Add(objBinding)
+    End Sub
+
+    Private Sub DatePickerNullAsToday(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs)
+        If e.Value Is Nothing OrElse IsDBNull(e.Value) Then e.Value = Date.Today
     End Sub
 
 End Class

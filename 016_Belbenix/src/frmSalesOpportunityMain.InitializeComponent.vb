@@ -1,6 +1,6 @@
 ' Designer code for frmSalesOpportunityMain that no file holds: it creates the controls, components, adapters and commands that
 ' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
-' them (layout, captions, SQL text) is not in the repository.
+' them (layout, captions, SQL text) is not in the repository. InitializeComponentBindings: the save command and bindings.
 Partial Class frmSalesOpportunityMain
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -327,6 +327,87 @@ Partial Class frmSalesOpportunityMain
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmSalesOpportunityMain"
+        InitializeComponentBindings()
+    End Sub
+
+    ''' <summary>
+    ''' The save command and data bindings the lost designer code held: the form moves bsSalesOpportunity's Position,
+    ''' reads the row at it, ends its edit and saves through daSalesOpportunity.Update. Each edit box is bound to the
+    ''' SalesOpportunity column its name and the code tie it to; boxes the code fills by hand (txtProfileName,
+    ''' txtReferredByProfileName, txtDefault*Descr, ddWorkingWithProfileID) and the date pickers (NULL dates) stay unbound.
+    ''' </summary>
+    Private Sub InitializeComponentBindings()
+        Me.bsSalesOpportunity.DataSource = Me.DsSalesOpportunity1
+        Me.bsSalesOpportunity.DataMember = "SalesOpportunity"
+        Me.daSalesOpportunity.UpdateCommand = Me.SqlUpdateCommand1
+        Me.SqlUpdateCommand1.CommandText = "UPDATE SalesOpportunity SET ProfileID = @ProfileID, WorkingWithProfileID = @WorkingWithProfileID, ReferredByProfileID = @ReferredByProfileID, ItemNum = @ItemNum, Probability = @Probability, EsitmatedClose = @EsitmatedClose, EstimatedAmount = @EstimatedAmount, Descr = @Descr, AssignedTo = @AssignedTo, Closed = @Closed, ClosedDate = @ClosedDate, Expired = @Expired, ExpireDate = @ExpireDate, ActualAmount = @ActualAmount, Source = @Source, Lost = @Lost, LostDate = @LostDate, LostReason = @LostReason, Started = @Started, DateStarted = @DateStarted, DateChanged = @DateChanged, LastChangedBy = @LastChangedBy, LastChangeDate = @LastChangeDate, InitialPayment = @InitialPayment, ProposalDescr = @ProposalDescr, AgreementDescr = @AgreementDescr, PaymentTerms = @PaymentTerms, ProjectID = @ProjectID, ActualRenewalAmount = @ActualRenewalAmount WHERE (SalesID = @Original_SalesID)"
+        Me.SqlUpdateCommand1.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"), _
+            New System.Data.SqlClient.SqlParameter("@WorkingWithProfileID", System.Data.SqlDbType.Int, 4, "WorkingWithProfileID"), _
+            New System.Data.SqlClient.SqlParameter("@ReferredByProfileID", System.Data.SqlDbType.Int, 4, "ReferredByProfileID"), _
+            New System.Data.SqlClient.SqlParameter("@ItemNum", System.Data.SqlDbType.Int, 4, "ItemNum"), _
+            New System.Data.SqlClient.SqlParameter("@Probability", System.Data.SqlDbType.NVarChar, 2147483647, "Probability"), _
+            New System.Data.SqlClient.SqlParameter("@EsitmatedClose", System.Data.SqlDbType.DateTime, 8, "EsitmatedClose"), _
+            New System.Data.SqlClient.SqlParameter("@EstimatedAmount", System.Data.SqlDbType.Float, 8, "EstimatedAmount"), _
+            New System.Data.SqlClient.SqlParameter("@Descr", System.Data.SqlDbType.NVarChar, 2147483647, "Descr"), _
+            New System.Data.SqlClient.SqlParameter("@AssignedTo", System.Data.SqlDbType.Int, 4, "AssignedTo"), _
+            New System.Data.SqlClient.SqlParameter("@Closed", System.Data.SqlDbType.Bit, 1, "Closed"), _
+            New System.Data.SqlClient.SqlParameter("@ClosedDate", System.Data.SqlDbType.DateTime, 8, "ClosedDate"), _
+            New System.Data.SqlClient.SqlParameter("@Expired", System.Data.SqlDbType.Bit, 1, "Expired"), _
+            New System.Data.SqlClient.SqlParameter("@ExpireDate", System.Data.SqlDbType.DateTime, 8, "ExpireDate"), _
+            New System.Data.SqlClient.SqlParameter("@ActualAmount", System.Data.SqlDbType.Float, 8, "ActualAmount"), _
+            New System.Data.SqlClient.SqlParameter("@Source", System.Data.SqlDbType.NVarChar, 2147483647, "Source"), _
+            New System.Data.SqlClient.SqlParameter("@Lost", System.Data.SqlDbType.Bit, 1, "Lost"), _
+            New System.Data.SqlClient.SqlParameter("@LostDate", System.Data.SqlDbType.DateTime, 8, "LostDate"), _
+            New System.Data.SqlClient.SqlParameter("@LostReason", System.Data.SqlDbType.NVarChar, 2147483647, "LostReason"), _
+            New System.Data.SqlClient.SqlParameter("@Started", System.Data.SqlDbType.Bit, 1, "Started"), _
+            New System.Data.SqlClient.SqlParameter("@DateStarted", System.Data.SqlDbType.DateTime, 8, "DateStarted"), _
+            New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"), _
+            New System.Data.SqlClient.SqlParameter("@LastChangedBy", System.Data.SqlDbType.NVarChar, 2147483647, "LastChangedBy"), _
+            New System.Data.SqlClient.SqlParameter("@LastChangeDate", System.Data.SqlDbType.DateTime, 8, "LastChangeDate"), _
+            New System.Data.SqlClient.SqlParameter("@InitialPayment", System.Data.SqlDbType.Float, 8, "InitialPayment"), _
+            New System.Data.SqlClient.SqlParameter("@ProposalDescr", System.Data.SqlDbType.NVarChar, 2147483647, "ProposalDescr"), _
+            New System.Data.SqlClient.SqlParameter("@AgreementDescr", System.Data.SqlDbType.NVarChar, 2147483647, "AgreementDescr"), _
+            New System.Data.SqlClient.SqlParameter("@PaymentTerms", System.Data.SqlDbType.NVarChar, 2147483647, "PaymentTerms"), _
+            New System.Data.SqlClient.SqlParameter("@ProjectID", System.Data.SqlDbType.Int, 4, "ProjectID"), _
+            New System.Data.SqlClient.SqlParameter("@ActualRenewalAmount", System.Data.SqlDbType.Float, 8, "ActualRenewalAmount"), _
+            New System.Data.SqlClient.SqlParameter("@Original_SalesID", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SalesID", System.Data.DataRowVersion.Original, Nothing)})
+        ' The lists the code fills (GetRevenueItems, GetUsers), as the insert form shows them; the tables themselves
+        ' (Mono's ComboBox resolves no "Table.Column" member on a DataSet).
+        Me.ddRevenueItem.DataSource = Me.DsSaleOpportunityRevenueItems1.Tables("RevenueItems")
+        Me.ddRevenueItem.DisplayMember = "ItemName"
+        Me.ddRevenueItem.ValueMember = "ItemNum"
+        Me.ddAssignedTo.DataSource = Me.DsSalesOpportunityUsers1.Tables("Users")
+        Me.ddAssignedTo.DisplayMember = "UserName"
+        Me.ddAssignedTo.ValueMember = "UserNum"
+        ' The navigator lists the loaded opportunities by the names GetDisplayName writes, on the form's own position.
+        Me.ddProfileNavigator.DataSource = Me.bsSalesOpportunity
+        Me.ddProfileNavigator.DisplayMember = "DisplayName"
+        Me.lblSalesID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "SalesID", True))
+        Me.txtProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "ProfileID", True))
+        Me.txtReferredbyProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "ReferredByProfileID", True))
+        Me.ddRevenueItem.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsSalesOpportunity, "ItemNum", True))
+        Me.ddAssignedTo.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsSalesOpportunity, "AssignedTo", True))
+        Me.ddProject.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsSalesOpportunity, "ProjectID", True))
+        Me.ddProbability.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "Probability", True))
+        Me.ddSource.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "Source", True))
+        Me.ddLostReason.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "LostReason", True))
+        Me.txtDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "Descr", True))
+        Me.txtEstimatedAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "EstimatedAmount", True))
+        Me.txtActualAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "ActualAmount", True))
+        Me.txtInitialPayment.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "InitialPayment", True))
+        Me.txtActualRenewalAmount.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "ActualRenewalAmount", True))
+        Me.txtProposalDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "ProposalDescr", True))
+        Me.txtAgreementDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "AgreementDescr", True))
+        Me.txtPaymentTerms.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsSalesOpportunity, "PaymentTerms", True))
+        ' A check box shows a NULL bit unchecked and saves unchecked as 0 (Mono's binding throws on a NULL bit).
+        Me.chkClosed.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsSalesOpportunity, "Closed", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkClosed.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkExpired.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsSalesOpportunity, "Expired", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkExpired.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkLost.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsSalesOpportunity, "Lost", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkLost.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkStarted.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsSalesOpportunity, "Started", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkStarted.DataBindings("Checked").DataSourceNullValue = False
     End Sub
 
 End Class

@@ -1,6 +1,7 @@
 ' Designer code for frmTasksMain that no file holds: it creates the controls, components, adapters and commands that
 ' the form's code uses (the fields its other pieces declare and never create). What the original designer set on
-' them (layout, captions, SQL text) is not in the repository.
+' them (layout, captions, SQL text) is not in the repository. InitializeComponentTaskRecord: the task record's adapter
+' update, user lists and data bindings that the code relies on.
 Partial Class frmTasksMain
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -437,6 +438,122 @@ Partial Class frmTasksMain
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmTasksMain"
+        Me.InitializeComponentTaskRecord()
+    End Sub
+
+    ''' <summary>
+    ''' What the lost designer code set up for the task record: daTasks' UpdateCommand (UpdateTaskTable saves the edited
+    ''' rows with daTasks.Update; rows are only modified here: new tasks come from frmTasksInsert, deletes go through
+    ''' IG_Task), the user pick lists behind the five user combos (GetUsers fills DsUserPickList1-5) and the edit
+    ''' controls' bindings to DsTasks1's Tasks table, which the form navigates with BindingContext(DsTasks1, "Tasks").
+    ''' Date pickers are bound through BindDatePicker. The code fills txtProfileName itself.
+    ''' </summary>
+    Private Sub InitializeComponentTaskRecord()
+        Me.SqlUpdateCommand1.CommandText = "UPDATE Tasks SET ProfileID = @ProfileID, DateStarted = @DateStarted, DateChanged = @DateChanged, ChangedBy = @ChangedBy, DateDue = @DateDue, Closed = @Closed, DateClosed = @DateClosed, ClosedBy = @ClosedBy, UserNum = @UserNum, Descr = @Descr, Priority = @Priority, MustConfirm = @MustConfirm, Confirmed = @Confirmed, ConfirmedDate = @ConfirmedDate, ConfirmedBy = @ConfirmedBy, TaskType = @TaskType, DateCreated = @DateCreated, ReminderFlag = @ReminderFlag, Reminder = @Reminder, Started = @Started, StartedBy = @StartedBy, GlobalTask = @GlobalTask, ContactID = @ContactID, Notes = @Notes, ProjectID = @ProjectID, Hours = @Hours, IsPublic = @IsPublic, AssignedBy = @AssignedBy, DateAssigned = @DateAssigned, HoursProjected = @HoursProjected, NotifyWhenComplete = @NotifyWhenComplete, Budget = @Budget, Actual = @Actual, CreateContactOnClose = @CreateContactOnClose, PublicNotes = @PublicNotes, URL = @URL, ParentTaskID = @ParentTaskID, OriginalDateDue = @OriginalDateDue, EstimatedStartDate = @EstimatedStartDate, DaysDueFromParentTaskClosed = @DaysDueFromParentTaskClosed, Milestone = @Milestone, FirstResponse = @FirstResponse, InitialRequest = @InitialRequest, TaskIsError = @TaskIsError, PhoneCall = @PhoneCall, DidNotRespond = @DidNotRespond, FirstTimeResolution = @FirstTimeResolution, HowTo = @HowTo, Technical = @Technical, ContactProfileID = @ContactProfileID, PercentComplete = @PercentComplete, ClosedSurveyResponse = @ClosedSurveyResponse, ClosedSurveyResponseDate = @ClosedSurveyResponseDate, SalesID = @SalesID, Impact = @Impact, Severity = @Severity, LevelOfEffort = @LevelOfEffort, FYIOnly = @FYIOnly, Magnitude = @Magnitude, [Release] = @Release, NoAction = @NoAction, RelatedTaskID = @RelatedTaskID, Custom1 = @Custom1, Custom2 = @Custom2, Custom3 = @Custom3, Custom4 = @Custom4, Custom5 = @Custom5, UserName = @UserName WHERE (TaskId = @Original_TaskId)"
+        Me.SqlUpdateCommand1.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@ProfileID", System.Data.SqlDbType.Int, 4, "ProfileID"), New System.Data.SqlClient.SqlParameter("@DateStarted", System.Data.SqlDbType.DateTime, 8, "DateStarted"), New System.Data.SqlClient.SqlParameter("@DateChanged", System.Data.SqlDbType.DateTime, 8, "DateChanged"), New System.Data.SqlClient.SqlParameter("@ChangedBy", System.Data.SqlDbType.NVarChar, 2147483647, "ChangedBy"), New System.Data.SqlClient.SqlParameter("@DateDue", System.Data.SqlDbType.DateTime, 8, "DateDue"), New System.Data.SqlClient.SqlParameter("@Closed", System.Data.SqlDbType.Bit, 1, "Closed"), New System.Data.SqlClient.SqlParameter("@DateClosed", System.Data.SqlDbType.DateTime, 8, "DateClosed"), New System.Data.SqlClient.SqlParameter("@ClosedBy", System.Data.SqlDbType.Int, 4, "ClosedBy"), New System.Data.SqlClient.SqlParameter("@UserNum", System.Data.SqlDbType.Int, 4, "UserNum"), New System.Data.SqlClient.SqlParameter("@Descr", System.Data.SqlDbType.NVarChar, 2147483647, "Descr"), New System.Data.SqlClient.SqlParameter("@Priority", System.Data.SqlDbType.NVarChar, 2147483647, "Priority"), New System.Data.SqlClient.SqlParameter("@MustConfirm", System.Data.SqlDbType.Bit, 1, "MustConfirm"), New System.Data.SqlClient.SqlParameter("@Confirmed", System.Data.SqlDbType.Bit, 1, "Confirmed"), New System.Data.SqlClient.SqlParameter("@ConfirmedDate", System.Data.SqlDbType.DateTime, 8, "ConfirmedDate"), New System.Data.SqlClient.SqlParameter("@ConfirmedBy", System.Data.SqlDbType.Int, 4, "ConfirmedBy"), New System.Data.SqlClient.SqlParameter("@TaskType", System.Data.SqlDbType.NVarChar, 2147483647, "TaskType"), New System.Data.SqlClient.SqlParameter("@DateCreated", System.Data.SqlDbType.DateTime, 8, "DateCreated"), New System.Data.SqlClient.SqlParameter("@ReminderFlag", System.Data.SqlDbType.Bit, 1, "ReminderFlag"), New System.Data.SqlClient.SqlParameter("@Reminder", System.Data.SqlDbType.DateTime, 8, "Reminder"), New System.Data.SqlClient.SqlParameter("@Started", System.Data.SqlDbType.Bit, 1, "Started"), New System.Data.SqlClient.SqlParameter("@StartedBy", System.Data.SqlDbType.Int, 4, "StartedBy"), New System.Data.SqlClient.SqlParameter("@GlobalTask", System.Data.SqlDbType.Int, 4, "GlobalTask"), New System.Data.SqlClient.SqlParameter("@ContactID", System.Data.SqlDbType.Int, 4, "ContactID"), New System.Data.SqlClient.SqlParameter("@Notes", System.Data.SqlDbType.NVarChar, 2147483647, "Notes"), New System.Data.SqlClient.SqlParameter("@ProjectID", System.Data.SqlDbType.Int, 4, "ProjectID"), New System.Data.SqlClient.SqlParameter("@Hours", System.Data.SqlDbType.Float, 8, "Hours"), New System.Data.SqlClient.SqlParameter("@IsPublic", System.Data.SqlDbType.Bit, 1, "IsPublic"), New System.Data.SqlClient.SqlParameter("@AssignedBy", System.Data.SqlDbType.Int, 4, "AssignedBy"), New System.Data.SqlClient.SqlParameter("@DateAssigned", System.Data.SqlDbType.DateTime, 8, "DateAssigned"), New System.Data.SqlClient.SqlParameter("@HoursProjected", System.Data.SqlDbType.Float, 8, "HoursProjected"), New System.Data.SqlClient.SqlParameter("@NotifyWhenComplete", System.Data.SqlDbType.NVarChar, 2147483647, "NotifyWhenComplete"), New System.Data.SqlClient.SqlParameter("@Budget", System.Data.SqlDbType.Float, 8, "Budget"), New System.Data.SqlClient.SqlParameter("@Actual", System.Data.SqlDbType.Float, 8, "Actual"), New System.Data.SqlClient.SqlParameter("@CreateContactOnClose", System.Data.SqlDbType.Bit, 1, "CreateContactOnClose"), New System.Data.SqlClient.SqlParameter("@PublicNotes", System.Data.SqlDbType.NVarChar, 2147483647, "PublicNotes"), New System.Data.SqlClient.SqlParameter("@URL", System.Data.SqlDbType.NVarChar, 2147483647, "URL"), New System.Data.SqlClient.SqlParameter("@ParentTaskID", System.Data.SqlDbType.Int, 4, "ParentTaskID"), New System.Data.SqlClient.SqlParameter("@OriginalDateDue", System.Data.SqlDbType.DateTime, 8, "OriginalDateDue"), New System.Data.SqlClient.SqlParameter("@EstimatedStartDate", System.Data.SqlDbType.DateTime, 8, "EstimatedStartDate"), New System.Data.SqlClient.SqlParameter("@DaysDueFromParentTaskClosed", System.Data.SqlDbType.Int, 4, "DaysDueFromParentTaskClosed"), New System.Data.SqlClient.SqlParameter("@Milestone", System.Data.SqlDbType.Bit, 1, "Milestone"), New System.Data.SqlClient.SqlParameter("@FirstResponse", System.Data.SqlDbType.DateTime, 8, "FirstResponse"), New System.Data.SqlClient.SqlParameter("@InitialRequest", System.Data.SqlDbType.DateTime, 8, "InitialRequest"), New System.Data.SqlClient.SqlParameter("@TaskIsError", System.Data.SqlDbType.Bit, 1, "TaskIsError"), New System.Data.SqlClient.SqlParameter("@PhoneCall", System.Data.SqlDbType.Bit, 1, "PhoneCall"), New System.Data.SqlClient.SqlParameter("@DidNotRespond", System.Data.SqlDbType.Bit, 1, "DidNotRespond"), New System.Data.SqlClient.SqlParameter("@FirstTimeResolution", System.Data.SqlDbType.Bit, 1, "FirstTimeResolution"), New System.Data.SqlClient.SqlParameter("@HowTo", System.Data.SqlDbType.Bit, 1, "HowTo"), New System.Data.SqlClient.SqlParameter("@Technical", System.Data.SqlDbType.Bit, 1, "Technical"), New System.Data.SqlClient.SqlParameter("@ContactProfileID", System.Data.SqlDbType.Int, 4, "ContactProfileID"), New System.Data.SqlClient.SqlParameter("@PercentComplete", System.Data.SqlDbType.Int, 4, "PercentComplete"), New System.Data.SqlClient.SqlParameter("@ClosedSurveyResponse", System.Data.SqlDbType.Int, 4, "ClosedSurveyResponse"), New System.Data.SqlClient.SqlParameter("@ClosedSurveyResponseDate", System.Data.SqlDbType.DateTime, 8, "ClosedSurveyResponseDate"), New System.Data.SqlClient.SqlParameter("@SalesID", System.Data.SqlDbType.Int, 4, "SalesID"), New System.Data.SqlClient.SqlParameter("@Impact", System.Data.SqlDbType.NVarChar, 2147483647, "Impact"), New System.Data.SqlClient.SqlParameter("@Severity", System.Data.SqlDbType.NVarChar, 2147483647, "Severity"), New System.Data.SqlClient.SqlParameter("@LevelOfEffort", System.Data.SqlDbType.NVarChar, 2147483647, "LevelOfEffort"), New System.Data.SqlClient.SqlParameter("@FYIOnly", System.Data.SqlDbType.Bit, 1, "FYIOnly"), New System.Data.SqlClient.SqlParameter("@Magnitude", System.Data.SqlDbType.NVarChar, 2147483647, "Magnitude"), New System.Data.SqlClient.SqlParameter("@Release", System.Data.SqlDbType.NVarChar, 2147483647, "Release"), New System.Data.SqlClient.SqlParameter("@NoAction", System.Data.SqlDbType.Bit, 1, "NoAction"), New System.Data.SqlClient.SqlParameter("@RelatedTaskID", System.Data.SqlDbType.Int, 4, "RelatedTaskID"), New System.Data.SqlClient.SqlParameter("@Custom1", System.Data.SqlDbType.NVarChar, 2147483647, "Custom1"), New System.Data.SqlClient.SqlParameter("@Custom2", System.Data.SqlDbType.NVarChar, 2147483647, "Custom2"), New System.Data.SqlClient.SqlParameter("@Custom3", System.Data.SqlDbType.NVarChar, 2147483647, "Custom3"), New System.Data.SqlClient.SqlParameter("@Custom4", System.Data.SqlDbType.NVarChar, 2147483647, "Custom4"), New System.Data.SqlClient.SqlParameter("@Custom5", System.Data.SqlDbType.NVarChar, 2147483647, "Custom5"), New System.Data.SqlClient.SqlParameter("@UserName", System.Data.SqlDbType.NVarChar, 2147483647, "UserName"), New System.Data.SqlClient.SqlParameter("@Original_TaskId", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "TaskId", System.Data.DataRowVersion.Original, Nothing)})
+        Me.daTasks.UpdateCommand = Me.SqlUpdateCommand1
+        ' the user combos: each on its own pick list (GetUsers), the Users table itself (Mono resolves no "Users.UserName" member on a DataSet)
+        Me.ddUser.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddUser.DisplayMember = "UserName"
+        Me.ddUser.ValueMember = "UserNum"
+        Me.ddConfirmedBy.DataSource = Me.DsUserPickList2.Tables("Users")
+        Me.ddConfirmedBy.DisplayMember = "UserName"
+        Me.ddConfirmedBy.ValueMember = "UserNum"
+        Me.ddStartedBy.DataSource = Me.DsUserPickList3.Tables("Users")
+        Me.ddStartedBy.DisplayMember = "UserName"
+        Me.ddStartedBy.ValueMember = "UserNum"
+        Me.ddClosedBy.DataSource = Me.DsUserPickList4.Tables("Users")
+        Me.ddClosedBy.DisplayMember = "UserName"
+        Me.ddClosedBy.ValueMember = "UserNum"
+        Me.ddAssignedBy.DataSource = Me.DsUserPickList5.Tables("Users")
+        Me.ddAssignedBy.DisplayMember = "UserName"
+        Me.ddAssignedBy.ValueMember = "UserNum"
+        Me.txtTaskID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.TaskId", True))
+        Me.txtDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Descr", True))
+        Me.txtNotes.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Notes", True))
+        Me.txtExternalNotes.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.PublicNotes", True))
+        Me.txtProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.ProfileID", True))
+        Me.txtProjectID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.ProjectID", True))
+        Me.txtBudget.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Budget", True))
+        Me.txtActual.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Actual", True))
+        Me.txtURL.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.URL", True))
+        Me.txtEmail.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.NotifyWhenComplete", True))
+        Me.txtDaysDueFromParentTaskClosed.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.DaysDueFromParentTaskClosed", True))
+        Me.txtImpact.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Impact", True))
+        Me.txtSeverity.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Severity", True))
+        Me.txtLevelOfEffort.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.LevelOfEffort", True))
+        Me.txtClosedSurveyResponse.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.ClosedSurveyResponse", True))
+        Me.ddTaskType.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.TaskType", True))
+        Me.ddPriority.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Priority", True))
+        Me.ddHours.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.Hours", True))
+        Me.ddHoursProjected.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DsTasks1, "Tasks.HoursProjected", True))
+        ' A check box shows a NULL bit unchecked and saves unchecked as 0 (Mono's binding throws on a NULL bit and then
+        ' pushes none of the later bindings).
+        Me.chkIsPublic.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.IsPublic", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkIsPublic.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkMustConfirm.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.MustConfirm", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkMustConfirm.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkConfirmed.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.Confirmed", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkConfirmed.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkStarted.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.Started", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkStarted.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkClosed.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.Closed", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkClosed.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkReminder.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.ReminderFlag", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkReminder.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkGlobal.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.GlobalTask", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkGlobal.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkCreateContact.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.CreateContactOnClose", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkCreateContact.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkMilestone.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.Milestone", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkMilestone.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkPhoneCall.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.PhoneCall", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkPhoneCall.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkDidNotRespond.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.DidNotRespond", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkDidNotRespond.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkFirstTimeResolution.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.FirstTimeResolution", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkFirstTimeResolution.DataBindings("Checked").DataSourceNullValue = False
+        Me.chkFYIOnly.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.FYIOnly", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.chkFYIOnly.DataBindings("Checked").DataSourceNullValue = False
+        Me.rdoHowTo.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.HowTo", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.rdoHowTo.DataBindings("Checked").DataSourceNullValue = False
+        Me.rdoTechnical.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.Technical", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.rdoTechnical.DataBindings("Checked").DataSourceNullValue = False
+        Me.rdoError.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DsTasks1, "Tasks.TaskIsError", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
+        Me.rdoError.DataBindings("Checked").DataSourceNullValue = False
+        ' combos whose list the code or the lines above set (ValueMember = the column's key)
+        Me.ddUser.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.UserNum", True))
+        Me.ddAssignedBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.AssignedBy", True))
+        Me.ddConfirmedBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.ConfirmedBy", True))
+        Me.ddStartedBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.StartedBy", True))
+        Me.ddClosedBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.ClosedBy", True))
+        Me.ddProject.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.ProjectID", True))
+        Me.ddParentTask.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.ParentTaskID", True))
+        Me.ddProfileContact.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.ContactProfileID", True))
+        Me.ddSalesOpportunity.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DsTasks1, "Tasks.SalesID", True))
+        Me.BindDatePicker(Me.dteDateDue, Me.DsTasks1, "Tasks.DateDue")
+        Me.BindDatePicker(Me.dteReminderDate, Me.DsTasks1, "Tasks.Reminder")
+        Me.BindDatePicker(Me.dteDateConfirmed, Me.DsTasks1, "Tasks.ConfirmedDate")
+        Me.BindDatePicker(Me.dteDateStarted, Me.DsTasks1, "Tasks.DateStarted")
+        Me.BindDatePicker(Me.dteDateClosed, Me.DsTasks1, "Tasks.DateClosed")
+        Me.BindDatePicker(Me.dteEstimatedStartDate, Me.DsTasks1, "Tasks.EstimatedStartDate")
+        Me.BindDatePicker(Me.dteOriginalDateDue, Me.DsTasks1, "Tasks.OriginalDateDue")
+        Me.BindDatePicker(Me.dteInitialRequest, Me.DsTasks1, "Tasks.InitialRequest")
+        Me.BindDatePicker(Me.dteFirstResponse, Me.DsTasks1, "Tasks.FirstResponse")
+    End Sub
+
+    ''' <summary>
+    ''' Binds a date picker to a date column, as the lost designer code did (the Leave handlers' comments say the pickers
+    ''' were bound). A picker can't show NULL: an empty date shows today, as an unbound picker would.
+    ''' </summary>
+    Private Sub BindDatePicker(ByVal Picker As System.Windows.Forms.DateTimePicker, ByVal DataSource As Object, ByVal DataMember As String)
+        Dim objBinding As New System.Windows.Forms.Binding("Value", DataSource, DataMember, True)
+        AddHandler objBinding.Format, AddressOf DatePickerNullAsToday
+        Picker.DataBindings.Add(objBinding)
+    End Sub
+
+    Private Sub DatePickerNullAsToday(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs)
+        If e.Value Is Nothing OrElse IsDBNull(e.Value) Then e.Value = Date.Today
     End Sub
 
 End Class
