@@ -53,12 +53,12 @@ Partial Public Class dsSalesOpportunity
             Me.Columns.Add("WorkingWithProfileID", GetType(Integer))
             Me.Columns.Add("ReferredByProfileID", GetType(Integer))
             Me.Columns.Add("ItemNum", GetType(Integer))
-            Me.Columns.Add("Probability", GetType(Integer))
+            Me.Columns.Add("Probability", GetType(String))
             Me.Columns.Add("EsitmatedClose", GetType(Date))
             Me.Columns.Add("EstimatedAmount", GetType(Decimal))
             Me.Columns.Add("Descr", GetType(String))
-            Me.Columns.Add("AssignedTo", GetType(String))
-            Me.Columns.Add("Closed", GetType(Integer))
+            Me.Columns.Add("AssignedTo", GetType(Integer))
+            Me.Columns.Add("Closed", GetType(Boolean))
             Me.Columns.Add("ClosedDate", GetType(Date))
             Me.Columns.Add("Expired", GetType(Boolean))
             Me.Columns.Add("ExpireDate", GetType(Date))
@@ -300,7 +300,7 @@ Partial Public Class dsSalesOpportunity
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddSalesOpportunityRow(ByVal ProfileName As String, ByVal WorkingWithProfileName As String, ByVal ReferredByProfileName As String, ByVal RevenueItemName As String, ByVal AssignedToUserName As String, ByVal SalesID As Integer, ByVal ProfileID As Integer, ByVal WorkingWithProfileID As Integer, ByVal ReferredByProfileID As Integer, ByVal ItemNum As Integer, ByVal Probability As Integer, ByVal EsitmatedClose As Date, ByVal EstimatedAmount As Decimal, ByVal Descr As String, ByVal AssignedTo As String, ByVal Closed As Integer, ByVal ClosedDate As Date, ByVal Expired As Boolean, ByVal ExpireDate As Date, ByVal ActualAmount As Decimal, ByVal Source As String, ByVal Lost As Boolean, ByVal LostDate As Date, ByVal LostReason As String, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal CreatedBy As String, ByVal LastChangedBy As String, ByVal LastChangeDate As Date, ByVal InitialPayment As Decimal) As SalesOpportunityRow
+        Public Overloads Function AddSalesOpportunityRow(ByVal ProfileName As String, ByVal WorkingWithProfileName As String, ByVal ReferredByProfileName As String, ByVal RevenueItemName As String, ByVal AssignedToUserName As String, ByVal SalesID As Integer, ByVal ProfileID As Integer, ByVal WorkingWithProfileID As Integer, ByVal ReferredByProfileID As Integer, ByVal ItemNum As Integer, ByVal Probability As String, ByVal EsitmatedClose As Date, ByVal EstimatedAmount As Decimal, ByVal Descr As String, ByVal AssignedTo As Integer, ByVal Closed As Boolean, ByVal ClosedDate As Date, ByVal Expired As Boolean, ByVal ExpireDate As Date, ByVal ActualAmount As Decimal, ByVal Source As String, ByVal Lost As Boolean, ByVal LostDate As Date, ByVal LostReason As String, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal CreatedBy As String, ByVal LastChangedBy As String, ByVal LastChangeDate As Date, ByVal InitialPayment As Decimal) As SalesOpportunityRow
             Dim row As SalesOpportunityRow = CType(Me.NewRow, SalesOpportunityRow)
             row.ItemArray = New Object() {ProfileName, WorkingWithProfileName, ReferredByProfileName, RevenueItemName, AssignedToUserName, SalesID, ProfileID, WorkingWithProfileID, ReferredByProfileID, ItemNum, Probability, EsitmatedClose, EstimatedAmount, Descr, AssignedTo, Closed, ClosedDate, Expired, ExpireDate, ActualAmount, Source, Lost, LostDate, LostReason, Started, DateStarted, DateCreated, DateChanged, CreatedBy, LastChangedBy, LastChangeDate, InitialPayment}
             Me.Rows.Add(row)
@@ -532,11 +532,11 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.ItemNumColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property Probability() As Integer
+        Public Property Probability() As String
             Get
-                Return CType(Me(Me.tableSalesOpportunity.ProbabilityColumn), Integer)
+                Return CType(Me(Me.tableSalesOpportunity.ProbabilityColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableSalesOpportunity.ProbabilityColumn) = value
             End Set
         End Property
@@ -600,11 +600,11 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.DescrColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property AssignedTo() As String
+        Public Property AssignedTo() As Integer
             Get
-                Return CType(Me(Me.tableSalesOpportunity.AssignedToColumn), String)
+                Return CType(Me(Me.tableSalesOpportunity.AssignedToColumn), Integer)
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableSalesOpportunity.AssignedToColumn) = value
             End Set
         End Property
@@ -617,11 +617,11 @@ Partial Public Class dsSalesOpportunity
             Me(Me.tableSalesOpportunity.AssignedToColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property Closed() As Integer
+        Public Property Closed() As Boolean
             Get
-                Return CType(Me(Me.tableSalesOpportunity.ClosedColumn), Integer)
+                Return CType(Me(Me.tableSalesOpportunity.ClosedColumn), Boolean)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As Boolean)
                 Me(Me.tableSalesOpportunity.ClosedColumn) = value
             End Set
         End Property
