@@ -482,18 +482,4 @@ Partial Class frmProjectMain
         Me.BindDatePicker(Me.dteDateStarted, Me.bsProjects, "DateStarted")
     End Sub
 
-    ''' <summary>
-    ''' Binds a date picker to a date column of the project. A picker can't show NULL: an empty date shows today, as an
-    ''' unbound picker would.
-    ''' </summary>
-    Private Sub BindDatePicker(ByVal Picker As System.Windows.Forms.DateTimePicker, ByVal DataSource As Object, ByVal DataMember As String)
-        Dim objBinding As New System.Windows.Forms.Binding("Value", DataSource, DataMember, True)
-        AddHandler objBinding.Format, AddressOf DatePickerNullAsToday
-        Picker.DataBindings.Add(objBinding)
-    End Sub
-
-    Private Sub DatePickerNullAsToday(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs)
-        If e.Value Is Nothing OrElse IsDBNull(e.Value) Then e.Value = Date.Today
-    End Sub
-
 End Class
