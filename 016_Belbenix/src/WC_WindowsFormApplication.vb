@@ -183,12 +183,13 @@ Public Class WC_WindowsFormApplication
 
 
     ''' <summary>
-    ''' Unlike the other proxies, no Url is assigned here.
+    ''' The service address is the InterFaxURL app setting when it is set, else the proxy's own.
     ''' </summary>
     Public Function Interfax() As wsinterfax.InterFax
         If mobj_InterFax Is Nothing Then
+            Dim sInterFaxURL As String = System.Configuration.ConfigurationManager.AppSettings("InterFaxURL")
             mobj_InterFax = New wsinterfax.InterFax
-
+            If sInterFaxURL IsNot Nothing Then mobj_InterFax.Url = sInterFaxURL
         End If
 
         Return mobj_InterFax

@@ -96,7 +96,7 @@ Public Class frmFaxStatus
             ' block then logs it and re-enables the buttons disabled just above.
             iFaxCount = CInt(ddFaxItems.Text)
 
-            iFax = New BelreNo.wsinterfax.InterFax
+            iFax = BelreNo.WC_ApplicationManager.ApplicationInstance.Interfax
             ReDim iFaxStatus(iFaxCount)
             vText = ""
             iFaxStatus = iFax.FaxStatus(txtUsername.Text, txtPassword.Text, 99999999, iFaxCount, iTotalFaxStatuses, iStatusesReturned, CInt(iResult))

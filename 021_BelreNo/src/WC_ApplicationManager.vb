@@ -2378,11 +2378,13 @@ Public Class WC_ApplicationManager
     End Function
 
     ''' <summary>
-    ''' Created on first use and reused. No Url is assigned here.
+    ''' Created on first use and reused, at the InterFaxURL app setting when it is set.
     ''' </summary>
     Public Function Interfax() As wsinterfax.InterFax
         If mobj_Interfax Is Nothing Then
+            Dim sInterFaxURL As String = System.Configuration.ConfigurationManager.AppSettings("InterFaxURL")
             mobj_Interfax = New wsinterfax.InterFax
+            If sInterFaxURL IsNot Nothing Then mobj_Interfax.Url = sInterFaxURL
         End If
         Return mobj_Interfax
     End Function

@@ -59,9 +59,9 @@ Namespace WC_CommTests
                 Return obj.SendMessage(7)
             End Function
 
-            Public Function SendFax(ByVal FaxNumber As String, ByVal FilePath As String, ByVal Subject As String) As String
+            Public Function SendFax(ByVal ConnectionString As String, ByVal FaxNumber As String, ByVal FilePath As String, ByVal Subject As String) As String
                 Dim objFax As New WC_Comm.WC_Fax
-                Return objFax.SendFax("", FaxNumber, FilePath, New FileInfo(FilePath).Length.ToString(), Subject, False)
+                Return objFax.SendFax(ConnectionString, FaxNumber, FilePath, New FileInfo(FilePath).Length.ToString(), Subject, False)
             End Function
         End Class
 
@@ -146,61 +146,25 @@ Namespace WC_CommTests
     End Class
 
     ''' <summary>
-    ''' A fax web service on 127.0.0.1 that answers one SOAP request with a fixed transaction ID and
-    ''' keeps the request.
+    ''' The InterFax stand-in (stubs/InterFax) on a free port; the files of the faxes it takes are written to Outbox.
     ''' </summary>
-    Public NotInheritable Class TinyFaxService
+    Public NotInheritable Class InterFaxStandIn
         Implements IDisposable
 
-        Private ReadOnly mobj_Listener As HttpListener
-        Private ReadOnly mobj_Thread As Thread
-        Private ReadOnly mlng_TransactionID As Long
+        Private ReadOnly mobj_Process As Process
+        Public ReadOnly Outbox As String = Path.Combine(Path.GetTempPath(), "interfax-outbox-" & Guid.NewGuid().ToString("N"))
         Public ReadOnly Url As String
-        Public RequestSoapAction As String = ""
-        Public RequestBody As String = ""
 
-        Public Sub New(ByVal TransactionID As Long)
-            mlng_TransactionID = TransactionID
-            Dim probe As New TcpListener(IPAddress.Loopback, 0)
-            probe.Start()
-            Dim iPort As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-            probe.Stop()
-            Url = "http://127.0.0.1:" & iPort.ToString() & "/webservice/dfs.asmx"
-            mobj_Listener = New HttpListener()
-            mobj_Listener.Prefixes.Add("http://127.0.0.1:" & iPort.ToString() & "/")
-            mobj_Listener.Start()
-            mobj_Thread = New Thread(AddressOf Serve)
-            mobj_Thread.IsBackground = True
-            mobj_Thread.Start()
-        End Sub
-
-        Public Sub WaitForRequest(ByVal WaitMilliseconds As Integer)
-            mobj_Thread.Join(WaitMilliseconds)
-        End Sub
-
-        Private Sub Serve()
-            Try
-                Dim context As HttpListenerContext = mobj_Listener.GetContext()
-                RequestSoapAction = context.Request.Headers("SOAPAction")
-                Using reader As New StreamReader(context.Request.InputStream, Encoding.UTF8)
-                    RequestBody = reader.ReadToEnd()
-                End Using
-                Dim answer As Byte() = Encoding.UTF8.GetBytes(
-                    "<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body>" &
-                    "<SendfaxExResponse xmlns=""http://www.interfax.cc""><SendfaxExResult>" & mlng_TransactionID.ToString() & "</SendfaxExResult></SendfaxExResponse>" &
-                    "</soap:Body></soap:Envelope>")
-                context.Response.ContentType = "text/xml; charset=utf-8"
-                context.Response.ContentLength64 = answer.Length
-                context.Response.OutputStream.Write(answer, 0, answer.Length)
-                context.Response.Close()
-            Catch ex As HttpListenerException
-                ' Stopped before a request came.
-            Catch ex As ObjectDisposedException
-            End Try
+        Public Sub New()
+            Dim iPort As Integer = SqlServerFixture.FreePort()
+            mobj_Process = SqlServerFixture.StartStandIn("InterFax", iPort & " """ & Outbox & """")
+            Url = "http://127.0.0.1:" & iPort & "/dfs.asmx"
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            mobj_Listener.Close()
+            mobj_Process.Kill()
+            mobj_Process.WaitForExit(5000)
+            If Directory.Exists(Outbox) Then Directory.Delete(Outbox, True)
         End Sub
     End Class
 

@@ -17,25 +17,40 @@ Public Class SqlServerFixture
     Public ReadOnly ConnectionString As String
 
     Public Sub New()
+        Dim port As Integer = FreePort()
+        mstr_DbFile = Path.Combine(Path.GetTempPath(), "sqlserver-test-" & port & ".db")
+        mobj_Process = StartStandIn("SqlServer", port & " """ & Path.Combine(RepoRoot(), "db", "schema.sql") & """ """ & mstr_DbFile & """")
+        ConnectionString = "Data Source=127.0.0.1," & port & ";Initial Catalog=Association;User ID=sa;Password=standin"
+    End Sub
+
+    Private Shared Function RepoRoot() As String
         Dim root As String = AppDomain.CurrentDomain.BaseDirectory
         Do Until File.Exists(Path.Combine(root, "Association.slnx"))
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
         Loop
-        Dim dll As String = (From f In Directory.GetFiles(Path.Combine(root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories)
-                             Order By File.GetLastWriteTimeUtc(f) Descending).First()
+        Return root
+    End Function
+
+    Public Shared Function FreePort() As Integer
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
         listener.Stop()
-        mstr_DbFile = Path.Combine(Path.GetTempPath(), "sqlserver-test-" & port & ".db")
-        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & port & " """ & Path.Combine(root, "db", "schema.sql") & """ """ & mstr_DbFile & """")
+        Return port
+    End Function
+
+    ''' <summary>Starts the built stand-in stubs/Name with dotnet and these arguments, once it says "ready".</summary>
+    Public Shared Function StartStandIn(name As String, arguments As String) As Process
+        Dim dll As String = (From f In Directory.GetFiles(Path.Combine(RepoRoot(), "stubs", name, "bin"), name & ".dll", SearchOption.AllDirectories)
+                             Order By File.GetLastWriteTimeUtc(f) Descending).First()
+        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & arguments)
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
-        mobj_Process = Process.Start(info)
-        Dim line As String = mobj_Process.StandardOutput.ReadLine()
-        If line <> "ready" Then Throw New Exception("The SQL Server stand-in did not start: " & line)
-        ConnectionString = "Data Source=127.0.0.1," & port & ";Initial Catalog=Association;User ID=sa;Password=standin"
-    End Sub
+        Dim standIn As Process = Process.Start(info)
+        Dim line As String = standIn.StandardOutput.ReadLine()
+        If line <> "ready" Then Throw New Exception("The " & name & " stand-in did not start: " & line)
+        Return standIn
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlConnection.ClearAllPools()
