@@ -32,7 +32,12 @@ Namespace WC_CommTests
         End Sub
 
         Public Function CreateWorker() As Worker
-            Return CType(mobj_Domain.CreateInstanceAndUnwrap(GetType(Worker).Assembly.FullName, GetType(Worker).FullName), Worker)
+            Return Create(Of Worker)()
+        End Function
+
+        ''' <summary>An object of this test assembly that lives in the configured AppDomain.</summary>
+        Public Function Create(Of T As MarshalByRefObject)() As T
+            Return CType(mobj_Domain.CreateInstanceAndUnwrap(GetType(T).Assembly.FullName, GetType(T).FullName), T)
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
