@@ -1,7 +1,13 @@
-// Stand-in for the program's internal Web API and the sign-in server's token endpoint: an
-// HttpListener on 127.0.0.1 that keeps the entities posted to any route in memory. A route is
-// a collection ("ProfileRelations/Roles"); "route/{id}" is one of its entities. Errors come back
-// with the WC_API_Error header, as the real service sends them.
+// Stand-in for the program's internal Web API and the sign-in server's token and userinfo endpoints:
+// an HttpListener on 127.0.0.1 that keeps the entities posted to any route in memory. A route is
+// a collection ("ProfileRelations/Roles"); "route/{id}" is one of its entities, and a route's singular
+// and plural ("Certifications/Type", "Certifications/Types") name the same collection. A GET with
+// PageNumber/PageSize (the entity clients' search) answers a WC_SearchResult; one without, a bare list.
+// A posted entity gets its key: its first property named ...ID (or "ID"). Errors come back with the
+// WC_API_Error header, as the real service sends them. The sign-in server knows the users it is given:
+// /connect/token gives a token for a known user's name and password (password grant) or for the client
+// (client credentials), and /connect/userinfo answers the user's claims for a token it gave; it refuses
+// unknown users and tokens.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -16,15 +22,24 @@ namespace WebApi
 {
     public class WebApiStandIn : IDisposable
     {
-        public const string Token = "stand-in-token";
+        /// <summary>A user of the sign-in server: the program's user number is its pelnovel_usernum claim.</summary>
+        public class User
+        {
+            public string UserName, Password, Name;
+            public int UserNum;
+        }
+
         readonly HttpListener _listener = new HttpListener();
+        readonly User[] _users;
+        readonly Dictionary<string, User> _tokens = new Dictionary<string, User>();
         readonly Dictionary<string, SortedDictionary<int, JObject>> _routes = new Dictionary<string, SortedDictionary<int, JObject>>(StringComparer.OrdinalIgnoreCase);
         readonly Thread _thread;
 
         public string BaseUrl { get; }
 
-        public WebApiStandIn()
+        public WebApiStandIn(params User[] users)
         {
+            _users = users;
             var probe = new TcpListener(IPAddress.Loopback, 0);
             probe.Start();
             int port = ((IPEndPoint)probe.LocalEndpoint).Port;
@@ -55,12 +70,26 @@ namespace WebApi
 
             if (path.Equals("connect/token", StringComparison.OrdinalIgnoreCase))
             {
-                Reply(context.Response, 200, new JObject { ["access_token"] = Token, ["token_type"] = "Bearer" }.ToString(), null);
+                var form = System.Web.HttpUtility.ParseQueryString(body);
+                User user = _users.FirstOrDefault(u => u.UserName == form["username"] && u.Password == form["password"]);
+                if (form["grant_type"] == "password" && user == null) { Reply(context.Response, 400, new JObject { ["error"] = "invalid_grant" }.ToString(), null); return; }
+                string token = Guid.NewGuid().ToString("N");
+                lock (_tokens) _tokens[token] = user;
+                Reply(context.Response, 200, new JObject { ["access_token"] = token, ["token_type"] = "Bearer", ["expires_in"] = 3600 }.ToString(), null);
                 return;
             }
-            if (request.Headers["Authorization"] != "Bearer " + Token)
+            string bearer = (request.Headers["Authorization"] ?? "").Replace("Bearer ", "");
+            User caller;
+            bool known;
+            lock (_tokens) known = _tokens.TryGetValue(bearer, out caller);
+            if (!known || (caller == null && path.Equals("connect/userinfo", StringComparison.OrdinalIgnoreCase)))
             {
                 Reply(context.Response, 401, null, "Authorization has been denied for this request.");
+                return;
+            }
+            if (path.Equals("connect/userinfo", StringComparison.OrdinalIgnoreCase))
+            {
+                Reply(context.Response, 200, new JObject { ["sub"] = caller.UserName, ["name"] = caller.Name, ["pelnovel_username"] = caller.UserName, ["pelnovel_usernum"] = caller.UserNum.ToString() }.ToString(), null);
                 return;
             }
 
@@ -68,21 +97,30 @@ namespace WebApi
             string last = path.Split('/').Last();
             bool hasId = int.TryParse(last, out id);
             string route = hasId ? path.Substring(0, path.Length - last.Length).TrimEnd('/') : path;
+            string collection = route.EndsWith("ies") ? route.Substring(0, route.Length - 3) + "y" : route.TrimEnd('s');
             SortedDictionary<int, JObject> items;
             lock (_routes)
             {
-                if (!_routes.TryGetValue(route, out items)) _routes[route] = items = new SortedDictionary<int, JObject>();
+                if (!_routes.TryGetValue(collection, out items)) _routes[collection] = items = new SortedDictionary<int, JObject>();
                 JObject item;
                 switch (request.HttpMethod)
                 {
                     case "GET":
-                        if (!hasId) { Reply(context.Response, 200, new JArray(items.Values).ToString(), null); return; }
+                        var query = request.QueryString;
+                        if (!hasId && query["PageSize"] == null) { Reply(context.Response, 200, new JArray(items.Values).ToString(), null); return; }
+                        if (!hasId)
+                        {
+                            int size = int.Parse(query["PageSize"]), page = Math.Max(1, int.Parse(query["PageNumber"] ?? "1"));
+                            var result = size > 0 ? items.Values.Skip((page - 1) * size).Take(size) : items.Values;
+                            Reply(context.Response, 200, new JObject { ["Result"] = new JArray(result), ["TotalCount"] = items.Count, ["TotalPages"] = size > 0 ? (items.Count + size - 1) / size : 1, ["CurrentPageNumber"] = page, ["PageSize"] = size }.ToString(), null);
+                            return;
+                        }
                         if (items.TryGetValue(id, out item)) { Reply(context.Response, 200, item.ToString(), null); return; }
                         break;
                     case "POST":
                         item = JObject.Parse(body);
                         int newId = items.Count == 0 ? 1 : items.Keys.Max() + 1;
-                        item["ID"] = newId;
+                        item[item.Properties().Select(p => p.Name).FirstOrDefault(n => n.EndsWith("ID", StringComparison.OrdinalIgnoreCase)) ?? "ID"] = newId;
                         items[newId] = item;
                         Reply(context.Response, 200, newId.ToString(), null);
                         return;

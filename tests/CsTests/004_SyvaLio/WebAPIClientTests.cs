@@ -57,6 +57,26 @@ namespace CsTests.SyvaLio
         }
 
         [Fact]
+        public void ProfileCertifications_SavedAsTheCertificationsTabSavesThemAreListedForTheProfile()
+        {
+            using (var api = new WebAPIClient())
+            {
+                // SaveProfileCertification: a new certification is posted (plural route), an edited one put (singular route).
+                var cert = new WC_ProfileCertificationType { CertificationTypeID = 3, ProfileId = 42, CertificationNumber = "C-100" };
+                cert.ProfileCertificationTypeID = api.ProfileCertificationTypes.Post(cert);
+                api.ProfileCertificationTypes.Post(new WC_ProfileCertificationType { CertificationTypeID = 4, ProfileId = 77 });
+                cert.CertificationNumber = "C-101";
+                api.ProfileCertificationTypes.Put(cert.ProfileCertificationTypeID, cert);
+
+                // The tab's Reload: the search on the plural route, then the profile's own.
+                var listed = api.ProfileCertificationTypes.Get().Where(pc => pc.ProfileId == 42).ToList();
+
+                Assert.Equal(cert.ProfileCertificationTypeID, listed.Single().ProfileCertificationTypeID);
+                Assert.Equal("C-101", listed.Single().CertificationNumber);
+            }
+        }
+
+        [Fact]
         public void MissingEntity_ThrowsTheServiceErrorFromTheHeader()
         {
             using (var api = new WebAPIClient())
