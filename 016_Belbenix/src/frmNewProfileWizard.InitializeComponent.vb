@@ -379,6 +379,10 @@ Partial Class frmNewProfileWizard
         Me.lstMC_SelectedAffCodes.Name = "lstMC_SelectedAffCodes"
         pnlLayout.Controls.Add(Me.lstMC_SelectedAffCodes)
         Me.ddAssignedTo.Name = "ddAssignedTo"
+        ' the user lists, each on its own copy of the users GetUsersDropDownItems fills
+        Me.ddAssignedTo.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddAssignedTo.DisplayMember = "Username"
+        Me.ddAssignedTo.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddAssignedTo)
         Me.Label76.Name = "Label76"
         pnlLayout.Controls.Add(Me.Label76)
@@ -387,6 +391,9 @@ Partial Class frmNewProfileWizard
         Me.Label77.Name = "Label77"
         pnlLayout.Controls.Add(Me.Label77)
         Me.ddSoldBy.Name = "ddSoldBy"
+        Me.ddSoldBy.DataSource = Me.DsUserPickList2.Tables("Users")
+        Me.ddSoldBy.DisplayMember = "Username"
+        Me.ddSoldBy.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddSoldBy)
         Me.chkProspect.Name = "chkProspect"
         pnlLayout.Controls.Add(Me.chkProspect)
@@ -479,10 +486,17 @@ Partial Class frmNewProfileWizard
         Me.Label6.Name = "Label6"
         pnlLayout.Controls.Add(Me.Label6)
         Me.ddInvRelationType.Name = "ddInvRelationType"
+        ' the relation types, each list on its own copy of the rows the same query fills
+        Me.ddInvRelationType.DataSource = Me.DsInvRelationTypes1.Tables("RelationType")
+        Me.ddInvRelationType.DisplayMember = "RelationType"
+        Me.ddInvRelationType.ValueMember = "RelationTypeID"
         pnlLayout.Controls.Add(Me.ddInvRelationType)
         Me.txtMainContactTitle.Name = "txtMainContactTitle"
         pnlLayout.Controls.Add(Me.txtMainContactTitle)
         Me.ddRelationType.Name = "ddRelationType"
+        Me.ddRelationType.DataSource = Me.DsRelationTypes1.Tables("RelationType")
+        Me.ddRelationType.DisplayMember = "RelationType"
+        Me.ddRelationType.ValueMember = "RelationTypeID"
         pnlLayout.Controls.Add(Me.ddRelationType)
         Me.Label28.Name = "Label28"
         pnlLayout.Controls.Add(Me.Label28)

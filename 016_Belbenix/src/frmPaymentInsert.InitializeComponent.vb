@@ -107,6 +107,12 @@ Partial Class frmPaymentInsert
         Me.txtRefno.Name = "txtRefno"
         pnlLayout.Controls.Add(Me.txtRefno)
         Me.ddPaymentType.Name = "ddPaymentType"
+        ' the payment type list, as frmUnappliedPaymentInsert binds its own: GetPaymentTypes fills the table, the save reads
+        ' SelectedValue (PaymentTypeID) and the selected row's CCGatewayID and CreditCardType
+        Me.ddPaymentType.DataSource = Me.DsPaymentTypePickList1.Tables("PaymentTypes")
+        Me.ddPaymentType.DisplayMember = "PaymentType"
+        Me.ddPaymentType.ValueMember = "PaymentTypeID"
+        Me.ddPaymentType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         pnlLayout.Controls.Add(Me.ddPaymentType)
         Me.Label20.Name = "Label20"
         pnlLayout.Controls.Add(Me.Label20)

@@ -334,7 +334,7 @@ Partial Class frmSalesOpportunityMain
     ''' The save command and data bindings the lost designer code held: the form moves bsSalesOpportunity's Position,
     ''' reads the row at it, ends its edit and saves through daSalesOpportunity.Update. Each edit box is bound to the
     ''' SalesOpportunity column its name and the code tie it to; boxes the code fills by hand (txtProfileName,
-    ''' txtReferredByProfileName, txtDefault*Descr, ddWorkingWithProfileID) and the date pickers (NULL dates) stay unbound.
+    ''' txtReferredByProfileName, txtDefault*Descr) and the date pickers (NULL dates) stay unbound.
     ''' </summary>
     Private Sub InitializeComponentBindings()
         Me.bsSalesOpportunity.DataSource = Me.DsSalesOpportunity1
@@ -379,6 +379,10 @@ Partial Class frmSalesOpportunityMain
         Me.ddAssignedTo.DataSource = Me.DsSalesOpportunityUsers1.Tables("Users")
         Me.ddAssignedTo.DisplayMember = "UserName"
         Me.ddAssignedTo.ValueMember = "UserNum"
+        ' the profiles related to the opportunity's profile, as GetWorkingWithProfiles fills them (a "None" row first)
+        Me.ddWorkingWithProfileID.DataSource = Me.DsSalesOpportunityProfiles1.Tables("Profile")
+        Me.ddWorkingWithProfileID.DisplayMember = "ASF"
+        Me.ddWorkingWithProfileID.ValueMember = "ProfileID"
         ' The navigator lists the loaded opportunities by the names GetDisplayName writes, on the form's own position.
         Me.ddProfileNavigator.DataSource = Me.bsSalesOpportunity
         Me.ddProfileNavigator.DisplayMember = "DisplayName"

@@ -317,6 +317,10 @@ Partial Class frmTemplateManager2
         Me.rdoExistingContent.Name = "rdoExistingContent"
         pnlLayout.Controls.Add(Me.rdoExistingContent)
         Me.ddWebContent.Name = "ddWebContent"
+        ' the existing content to use for the page: GetWebContentRecordsThatARENOTImages fills DsWebContent1, the save reads SelectedValue
+        Me.ddWebContent.DataSource = Me.DsWebContent1.Tables("WebContent")
+        Me.ddWebContent.DisplayMember = "ContentTitle"
+        Me.ddWebContent.ValueMember = "ContentID"
         pnlLayout.Controls.Add(Me.ddWebContent)
         Me.Label11.Name = "Label11"
         pnlLayout.Controls.Add(Me.Label11)
@@ -361,8 +365,15 @@ Partial Class frmTemplateManager2
         Me.tvWebFiles.Name = "tvWebFiles"
         pnlLayout.Controls.Add(Me.tvWebFiles)
         Me.ddSubCategory.Name = "ddSubCategory"
+        ' the directory category lists GetCategories and GetSubCategories fill (as frmURLDialogPicker binds its own)
+        Me.ddSubCategory.DataSource = Me.DsSubCategoryPickList1.Tables("ListingSubCategory")
+        Me.ddSubCategory.DisplayMember = "SubCategory"
+        Me.ddSubCategory.ValueMember = "SubCategoryID"
         pnlLayout.Controls.Add(Me.ddSubCategory)
         Me.ddCategory.Name = "ddCategory"
+        Me.ddCategory.DataSource = Me.DsCategoryPickList1.Tables("ListingCategory")
+        Me.ddCategory.DisplayMember = "Category"
+        Me.ddCategory.ValueMember = "CategoryID"
         pnlLayout.Controls.Add(Me.ddCategory)
         Me.rdoSubCategoryDirectoryListing.Name = "rdoSubCategoryDirectoryListing"
         pnlLayout.Controls.Add(Me.rdoSubCategoryDirectoryListing)

@@ -276,6 +276,10 @@ Partial Class frmWebContentMain
         Me.ddContentFormat.Name = "ddContentFormat"
         pnlLayout.Controls.Add(Me.ddContentFormat)
         Me.ddContentType.Name = "ddContentType"
+        ' the content types and users the Load fills; their SelectedIndexChanged writes SelectedValue to the content row
+        Me.ddContentType.DataSource = Me.DsWebContentType1.Tables("WebContentType")
+        Me.ddContentType.DisplayMember = "ContentType"
+        Me.ddContentType.ValueMember = "ContentTypeID"
         pnlLayout.Controls.Add(Me.ddContentType)
         Me.ddReferralType.Name = "ddReferralType"
         pnlLayout.Controls.Add(Me.ddReferralType)
@@ -350,6 +354,9 @@ Partial Class frmWebContentMain
         Me.chkApproved.Name = "chkApproved"
         pnlLayout.Controls.Add(Me.chkApproved)
         Me.ddApprovedBy.Name = "ddApprovedBy"
+        Me.ddApprovedBy.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddApprovedBy.DisplayMember = "Username"
+        Me.ddApprovedBy.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddApprovedBy)
         Me.dteApprovedDate.Name = "dteApprovedDate"
         pnlLayout.Controls.Add(Me.dteApprovedDate)

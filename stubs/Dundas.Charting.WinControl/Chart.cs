@@ -6,6 +6,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.Drawing;
+using System.ComponentModel;
 using System.Linq;
 using System.Windows.Forms;
 
@@ -153,8 +154,10 @@ namespace Dundas.Charting.WinControl
     }
     public class Title { public string Name { get; set; } = ""; public string Text { get; set; } = ""; }
 
-    public class Chart : Control
+    public class Chart : Control, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         private static readonly Color[] Colors = { Color.SteelBlue, Color.Orange, Color.SeaGreen, Color.IndianRed, Color.MediumPurple, Color.Goldenrod, Color.CadetBlue, Color.Peru };
         public Chart() { DoubleBuffered = true; }
         public NamedList<Series> Series { get; } = new NamedList<Series>(s => s.Name);

@@ -79,7 +79,12 @@ namespace Xceed.Editors
 
     public class WinCheckBox : CheckBox { }
     /// <summary>Base of the text-area editors.</summary>
-    public class WinTextBoxBase : UserControl { public new EnhancedBorderStyle BorderStyle { get; set; } }
+    public class WinTextBoxBase : UserControl, ISupportInitialize
+    {
+        public new EnhancedBorderStyle BorderStyle { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
     public class WinTextBox : WinTextBoxBase
     {
         private readonly TextBox _box = new TextBox { Dock = DockStyle.Fill };

@@ -211,7 +211,8 @@ namespace Xceed.Grid
         public void CancelEdit() { IsBeingEdited = false; (GetSource() as DataRowView)?.CancelEdit(); }
         internal virtual object GetSource() => null;
         internal virtual void WriteBack(Cell cell) { }
-        internal void OnCellValueChanged(Cell cell) => CellValueChanged?.Invoke(cell, EventArgs.Empty);
+        /// <summary>Raised by the row (the sender), after one of its cells took a new value.</summary>
+        internal void OnCellValueChanged(Cell cell) => CellValueChanged?.Invoke(this, EventArgs.Empty);
     }
 
     public class DataRow : CellRow
