@@ -88,6 +88,15 @@ namespace WebApi
                         return;
                     case "PUT":
                         if (items.ContainsKey(id)) { items[id] = JObject.Parse(body); Reply(context.Response, 200, "", null); return; }
+                        if (!hasId)
+                        {
+                            // a change sent to an action route (e.g. a list of changes): kept as the route's entities
+                            JToken sent = JToken.Parse(body);
+                            foreach (JObject change in sent is JArray ? sent.Children<JObject>().ToList() : new List<JObject> { (JObject)sent })
+                                items[items.Count == 0 ? 1 : items.Keys.Max() + 1] = change;
+                            Reply(context.Response, 200, "", null);
+                            return;
+                        }
                         break;
                     case "DELETE":
                         if (items.Remove(id)) { Reply(context.Response, 200, "", null); return; }
