@@ -135,7 +135,7 @@ CREATE TABLE [dbo].[EventAttendees] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [SurveyResponseID] int NULL,
-    [AttendeeID] int NULL
+    [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventAttendeesHT] (
@@ -231,7 +231,7 @@ CREATE TABLE [dbo].[Listing] (
     [ProductsAndServices] nvarchar(max) NULL,
     [DetailsListingTypeID] int NULL,
     [RelatedProfileIdOverride] nvarchar(max) NULL,
-    [ListingID] int NULL,
+    [ListingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [PrimaryListingCategory] nvarchar(max) NULL,
     [PrimaryListingSubCategory] nvarchar(max) NULL,
     [PrimaryListingDescr] nvarchar(max) NULL,
@@ -937,7 +937,7 @@ CREATE TABLE [dbo].[RevenueItems] (
     [ClassTypeID] int NULL,
     [QboClassId] nvarchar(max) NULL,
     [DefaultServicePeriodDays] int NULL,
-    [itemNum] int NULL
+    [itemNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Users] (
@@ -1126,7 +1126,7 @@ GO
 CREATE TABLE [dbo].[UserRoles] (
     [Role] nvarchar(100) NULL,
     [Descr] nvarchar(254) NULL,
-    [RoleID] int NULL
+    [RoleID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[COM_CommunicationQueue] (
@@ -1143,7 +1143,7 @@ CREATE TABLE [dbo].[COM_CommunicationQueue] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] varchar(50) NULL,
-    [CommunicationID] int NULL
+    [CommunicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[COM_SentLog] (
@@ -1199,7 +1199,7 @@ CREATE TABLE [dbo].[AdAgreementYear] (
     [Breakeven] nvarchar(max) NULL,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [AdAgreementYearID] int NULL
+    [AdAgreementYearID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaign] (
@@ -1286,13 +1286,13 @@ GO
 CREATE TABLE [dbo].[AdAgreementClass] (
     [Class] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [ClassID] int NULL
+    [ClassID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdAgreementType] (
     [AgreementType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AgreementTypeID] int NULL
+    [AgreementTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignItem] (
@@ -1304,7 +1304,7 @@ CREATE TABLE [dbo].[AdCampaignItem] (
     [TaxPercent] float NULL,
     [TaxFlatFee] money NULL,
     [DefaultServicePeriodMonths] nvarchar(max) NULL,
-    [AdCampaignItemID] int NULL
+    [AdCampaignItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
@@ -1321,19 +1321,19 @@ CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
     [Notes] nvarchar(max) NULL,
     [OrderDetailsID] int NULL,
     [Completed] bit NULL,
-    [OrderImplementationID] int NULL
+    [OrderImplementationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignPhase] (
     [Phase] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [PhaseID] int NULL
+    [PhaseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignType] (
     [AdCampaignType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AdCampaignTypeID] int NULL
+    [AdCampaignTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdUnitType] (
@@ -1376,7 +1376,7 @@ CREATE TABLE [dbo].[Affiliation_Related] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AffinityMemberType] (
@@ -1388,7 +1388,7 @@ GO
 CREATE TABLE [dbo].[AffinityType] (
     [AffinityType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AffinityTypeID] int NULL
+    [AffinityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AlertAffCodes] (
@@ -1431,7 +1431,7 @@ CREATE TABLE [dbo].[AssociationInfo] (
     [TwitterURL] nvarchar(max) NULL,
     [TimeZoneID] int NULL,
     [AssociationVerticalTypeId] int NULL,
-    [AssociationID] int NULL
+    [AssociationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Audit] (
@@ -1443,7 +1443,7 @@ CREATE TABLE [dbo].[Audit] (
     [UserNum] int NULL,
     [Notes] nvarchar(max) NULL,
     [ProfileHTID] int NULL,
-    [AuditID] int NULL
+    [AuditID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AuditDetails] (
@@ -1451,7 +1451,7 @@ CREATE TABLE [dbo].[AuditDetails] (
     [FieldName] nvarchar(max) NULL,
     [OldValue] nvarchar(max) NULL,
     [NewValue] nvarchar(max) NULL,
-    [AuditDetailID] int NULL
+    [AuditDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[BannerType] (
@@ -1536,7 +1536,7 @@ CREATE TABLE [dbo].[CC_Payment] (
     [ChangedBy] nvarchar(max) NULL,
     [TransactionResult] nvarchar(max) NULL,
     [Processed] bit NULL,
-    [CC_PaymentID] int NULL
+    [CC_PaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CC_RefundContactInfo] (
@@ -1554,7 +1554,7 @@ CREATE TABLE [dbo].[CC_RefundContactInfo] (
     [Email] nvarchar(max) NULL,
     [IsCCAddress] bit NULL,
     [CC_TransactionID] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CC_Transaction] (
@@ -1595,7 +1595,7 @@ CREATE TABLE [dbo].[COM_MessageAttachement] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [ContentID] int NULL,
-    [AttachementID] int NULL
+    [AttachementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[COM_MessageQueue] (
@@ -1653,7 +1653,7 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [ALT_ProfileType] nvarchar(max) NULL,
     [ALT_ManagementCompany] nvarchar(max) NULL,
     [ALT_Owner] nvarchar(max) NULL,
-    [MessageID] int NULL
+    [MessageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CapWiz_ProfileReps] (
@@ -1752,7 +1752,7 @@ CREATE TABLE [dbo].[CouponType] (
     [AdminEmailAdd] nvarchar(max) NULL,
     [ShowInDirectory] bit NULL,
     [MaxCouponsPerProfile] nvarchar(max) NULL,
-    [CouponTypeID] int NULL
+    [CouponTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CUSTOMFIELDS] (
@@ -1834,7 +1834,7 @@ GO
 CREATE TABLE [dbo].[EntityType] (
     [EntityType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [EntityTypeID] int NULL
+    [EntityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EVENTLISTHT] (
@@ -1873,7 +1873,7 @@ GO
 CREATE TABLE [dbo].[EventPriceAffCodes] (
     [EventPriceID] int NULL,
     [AffCode] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventPriceType] (
@@ -1945,7 +1945,7 @@ CREATE TABLE [dbo].[EventSponsors] (
     [SponsorLogoURL] nvarchar(max) NULL,
     [SponsorWebsite] nvarchar(max) NULL,
     [SponsorName] nvarchar(max) NULL,
-    [SponsorID] int NULL
+    [SponsorID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventTypes] (
@@ -1961,7 +1961,7 @@ CREATE TABLE [dbo].[HTMLTemplates] (
     [HTML] nvarchar(max) NULL,
     [Title] nvarchar(max) NULL,
     [Usernum] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[InvoiceLineItem] (
@@ -2054,8 +2054,7 @@ CREATE TABLE [dbo].[Jobs] (
     [CronMonth] nvarchar(max) NULL,
     [CronDayOfWeek] nvarchar(max) NULL,
     [CronYear] nvarchar(max) NULL,
-    [mint_JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [JobID] int NULL
+    [JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ListingType] (
@@ -2066,7 +2065,7 @@ CREATE TABLE [dbo].[ListingType] (
     [ChangedBy] nvarchar(max) NULL,
     [CssClass_Listing] nvarchar(max) NULL,
     [CssClass_Detail] nvarchar(max) NULL,
-    [ListingTypeID] int NULL
+    [ListingTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ConversationHeader] (
@@ -2075,7 +2074,7 @@ CREATE TABLE [dbo].[ConversationHeader] (
     [Descr] nvarchar(max) NULL,
     [LicenseKey] nvarchar(max) NULL,
     [Closed] bit NULL,
-    [ConversationID] int NULL
+    [ConversationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ConversationDetails] (
@@ -2338,7 +2337,7 @@ CREATE TABLE [dbo].[Project] (
     [MainContactProfileID] int NULL,
     [InternalStatus] nvarchar(max) NULL,
     [ProjectStatusID] int NULL,
-    [ProjectID] int NULL
+    [ProjectID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProjectStatus] (
@@ -2372,7 +2371,7 @@ CREATE TABLE [dbo].[ProjectTemplate] (
     [ParentTaskTemplateID] int NULL,
     [DaysDueFromParentTaskClosed] int NULL,
     [NotifyEmail] nvarchar(max) NULL,
-    [TemplateID] int NULL
+    [TemplateID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[RelationType] (
@@ -2615,7 +2614,7 @@ CREATE TABLE [dbo].[VirtualURLs] (
     [EntityID] int NULL,
     [Issue301Redirect] bit NULL,
     [StandardVirtualURL] nvarchar(max) NULL,
-    [URLID] int NULL
+    [URLID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WC_Session] (
@@ -2776,7 +2775,7 @@ GO
 CREATE TABLE [dbo].[ECOM_ItemAffCodes] (
     [ECOM_itemid] int NULL,
     [AffCode] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemOptionTypes] (
@@ -2805,7 +2804,7 @@ CREATE TABLE [dbo].[eCom_ItemType] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ECOM_ItemTypeID] int NULL
+    [ECOM_ItemTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCOM_Items] (
@@ -2853,20 +2852,20 @@ GO
 CREATE TABLE [dbo].[eCom_OptionType] (
     [OptionType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [OptionTypeID] int NULL
+    [OptionTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCOM_ShippingType] (
     [ShippingType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [ItemNum] int NULL,
-    [ShippingTypeID] int NULL
+    [ShippingTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemInventory] (
     [ItemID] int NULL,
     [Quantity] float NULL,
-    [InventoryID] int NULL
+    [InventoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ReferralSummary] (
@@ -3077,7 +3076,7 @@ CREATE TABLE [dbo].[ARB] (
     [Inactive] bit NULL,
     [CC_ContactInfoID] int NULL,
     [AmountPerCycle] float NULL,
-    [ARBID] int NULL
+    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
@@ -3155,7 +3154,7 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [Status] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
     [AssignedTo] int NULL,
-    [OrderID] int NULL
+    [OrderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
@@ -3165,7 +3164,7 @@ CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
     [HomePage] nvarchar(max) NULL,
     [Industry] nvarchar(max) NULL,
     [Category] nvarchar(max) NULL,
-    [AdCampaignOrderPackageTemplateID] int NULL
+    [AdCampaignOrderPackageTemplateID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
@@ -3391,7 +3390,7 @@ CREATE TABLE [dbo].[EventCustomRegFieldAvailValuesCreditType] (
     [CECreditTypeID] int NULL,
     [Credits] float NULL,
     [IRSProgramNumber] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventCustomRegField] (
@@ -3434,7 +3433,7 @@ CREATE TABLE [dbo].[GatewayType] (
     [GatewayTypeName] nvarchar(max) NULL,
     [GatewayTypeNumber] int NULL,
     [Inactive] bit NULL,
-    [GatewayTypeID] int NULL
+    [GatewayTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[GridState] (
@@ -3641,7 +3640,7 @@ CREATE TABLE [dbo].[PDITActionBoard] (
     [DateUpdated] datetime NULL,
     [ParentActionBoardID] int NULL,
     [Action] datetime NULL,
-    [PDITActionBoardID] int NULL
+    [PDITActionBoardID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PE_ControlProperties] (
@@ -3694,12 +3693,12 @@ CREATE TABLE [dbo].[PE_LayoutContainers] (
     [ChangedBy] nvarchar(max) NULL,
     [DateChanged] datetime NULL,
     [DateApproved] datetime NULL,
-    [LayoutContainerID] int NULL
+    [LayoutContainerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PE_Pages] (
     [VirtualPath] nvarchar(max) NULL,
-    [PageID] int NULL
+    [PageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProfileEmailAddress] (
@@ -3763,7 +3762,7 @@ CREATE TABLE [dbo].[Reports] (
     [HideForSyvaTixCore] bit NULL,
     [HideForSyvaTixUnify] bit NULL,
     [HideForSyvaTixAccelerate] bit NULL,
-    [ReportID] int NULL
+    [ReportID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ReportTag] (
@@ -3831,7 +3830,8 @@ CREATE TABLE [dbo].[Adjustments] (
     [UnappliedPaymentID] int NULL,
     [ProfileID] int NULL,
     [Batch_Creation] nvarchar(max) NULL,
-    [InvoiceLineItemID] int NULL
+    [InvoiceLineItemID] int NULL,
+    [GLAccount] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[UserData] (
@@ -3892,7 +3892,7 @@ CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Owner] (
     [TotalUnitsInPortfolio] int NULL,
     [TotalUnitsInPortfolioOverridden] bit NULL,
     [VELVETIXId] nvarchar(max) NULL,
-    [Id] int NULL
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
@@ -4236,7 +4236,7 @@ GO
 CREATE TABLE [dbo].[eCom_ItemCategory] (
     [ItemID] int NULL,
     [CategoryID] int NULL,
-    [ItemCategoryID] int NULL
+    [ItemCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemShippingOption] (
@@ -4256,7 +4256,10 @@ CREATE TABLE [dbo].[eCom_ItemTypeItemTypeCustomField] (
 GO
 CREATE TABLE [dbo].[SocialMediaSettings] (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [SettingName] nvarchar(max) NULL
+    [SettingName] nvarchar(max) NULL,
+    [SettingValue] nvarchar(254) NULL,
+    [SettingValue_Large] nvarchar(max) NULL,
+    [SettingType] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [dbo].[Customer] (
@@ -4267,7 +4270,7 @@ CREATE TABLE [dbo].[Customer] (
 )
 GO
 CREATE TABLE [dbo].[Banks] (
-    [BankID] int NULL,
+    [BankID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [BankName] nvarchar(max) NULL
 )
 GO
@@ -4757,7 +4760,15 @@ CREATE TABLE [dbo].[Tokens] (
 )
 GO
 CREATE TABLE [dbo].[MembershipLevel] (
-    [Name] nvarchar(max) NULL
+    [MembershipLevelId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Name] nvarchar(max) NULL,
+    [OverrideListingOptions] bit NULL DEFAULT 0,
+    [ListingResultsTypeOverride] int NULL,
+    [ListingDetailTypeOverride] int NULL,
+    [ListingPositionOverride] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunity_View] (
@@ -4815,6 +4826,106 @@ GO
 CREATE TABLE [dbo].[SerializedSettings] (
     [Dto] nvarchar(max) NULL,
     [Name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventPromoCode] (
+    [EventPromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [PromoCodeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegFieldResponses] (
+    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventCustomRegFieldID] int NULL,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [SignUpID] int NULL,
+    [AttendeeID] int NULL,
+    [Response] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [EventCustomRegFieldAvailValuesID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpNotifications] (
+    [EventSignUpNotificationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [FirstName] nvarchar(max) NULL,
+    [LastName] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [UserNum] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[HelpVideo] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Title] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [URL] nvarchar(max) NULL,
+    [ThumbnailURL] nvarchar(max) NULL,
+    [Keyword] nvarchar(max) NULL,
+    [KBURL] nvarchar(max) NULL,
+    [Active] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[EventAttendeeHeader] (
+    [AttendeeHeaderId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [OrgProfileID] int NULL,
+    [CommunicateWithProfileID] int NULL,
+    [OrgName] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [FName] nvarchar(max) NULL,
+    [MI] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [NameForBadge] nvarchar(max) NULL,
+    [RegistrationHeaderId] int NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ExternalSystemMap] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WCID] int NULL,
+    [ExternalID] nvarchar(max) NULL,
+    [WCIDType] int NULL,
+    [ExternalIDType] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[eCom_ItemTypeCustomFieldItemValue] (
+    [ItemTypeCustomFieldValueID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ItemID] int NULL,
+    [ItemTypeID] int NULL,
+    [ItemTypeCustomFieldID] int NULL,
+    [Value] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[StandardCategory] (
+    [StandardCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [StandardCategory] nvarchar(max) NULL
 )
 GO
 CREATE VIEW [dbo].[Profile_View] AS
@@ -4913,8 +5024,40 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    MCRelation.[Title] AS [MC_RelationTitle],
+    MC.[ProfileID] AS [MC_ProfileID],
+    MC.[ReportName] AS [MC_ReportName],
+    MC.[ASF] AS [MC_ASF],
+    MC.[FirstName] AS [MC_FirstName],
+    MC.[LastName] AS [MC_LastName],
+    MC.[MI] AS [MC_MI],
+    MC.[Prefix] AS [MC_Prefix],
+    MC.[Suffix] AS [MC_Suffix],
+    MC.[Address1] AS [MC_Address1],
+    MC.[Address2] AS [MC_Address2],
+    MC.[City] AS [MC_City],
+    MC.[State] AS [MC_State],
+    MC.[Zip] AS [MC_Zip],
+    MC.[ZipExt] AS [MC_ZipExt],
+    MC.[County] AS [MC_County],
+    MC.[Country] AS [MC_Country],
+    MC.[Title] AS [MC_PersonalTitle],
+    MC.[WorkPhone] AS [MC_WorkPhone],
+    MC.[HomePhone] AS [MC_HomePhone],
+    MC.[CellPhone] AS [MC_CellPhone],
+    MC.[Ext] AS [MC_Ext],
+    MC.[Fax] AS [MC_Fax],
+    MC.[Email] AS [MC_Email],
+    MC.[Website] AS [MC_Website],
+    MC.[Member] AS [MC_Member],
+    MC.[Prospect] AS [MC_Prospect],
+    MC.[PhoneDefault] AS [MC_PhoneDefault],
+    MC.[OrgInd] AS [MC_OrgInd],
+    MC.[DateChanged] AS [MC_DateChanged]
 FROM [dbo].[Profile]
+    LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Profile.ProfileID AND r.MainContact = 1)
+    LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
 GO
 CREATE VIEW [dbo].[Listing_View] AS
 SELECT
@@ -5106,11 +5249,33 @@ SELECT
     ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
     ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
     ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
-    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires],
+    CASE WHEN ISNULL(Listing.[DisplayName], '') <> '' THEN Listing.[DisplayName] ELSE Profile.[ReportName] END AS [ProperDisplayName],
+    CASE WHEN ISNULL(Listing.[Address1], '') <> '' THEN Listing.[Address1] ELSE Profile.[Address1] END AS [ProperAddress1],
+    CASE WHEN ISNULL(Listing.[Address2], '') <> '' THEN Listing.[Address2] ELSE Profile.[Address2] END AS [ProperAddress2],
+    CASE WHEN ISNULL(Listing.[City], '') <> '' THEN Listing.[City] ELSE Profile.[City] END AS [ProperCity],
+    CASE WHEN ISNULL(Listing.[State], '') <> '' THEN Listing.[State] ELSE Profile.[State] END AS [ProperState],
+    CASE WHEN ISNULL(Listing.[Zip], '') <> '' THEN Listing.[Zip] ELSE Profile.[Zip] END AS [ProperZip],
+    CASE WHEN ISNULL(Listing.[ZipExt], '') <> '' THEN Listing.[ZipExt] ELSE Profile.[ZipExt] END AS [ProperZipExt],
+    CASE WHEN ISNULL(Listing.[Phone], '') <> '' THEN Listing.[Phone] ELSE Profile.[WorkPhone] END AS [ProperWorkPhone],
+    CASE WHEN ISNULL(Listing.[Fax], '') <> '' THEN Listing.[Fax] ELSE Profile.[Fax] END AS [ProperFax],
+    CASE WHEN ISNULL(Listing.[Website], '') <> '' THEN Listing.[Website] ELSE Profile.[Website] END AS [ProperWebsite],
+    CASE WHEN ISNULL(Listing.[Email], '') <> '' THEN Listing.[Email] ELSE Profile.[Email] END AS [ProperEmail],
+    Listing.[Descr] AS [ProperDescr],
+    Listing.[ShortDescr] AS [ProperShortDescr],
+    ListingType.[ListingType] AS [ListingType_ListingType],
+    StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory],
+    Member.[MemberSince] AS [Member_MemberSince],
+    MC.[ReportName] AS [MC_ReportName]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
     LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.SubCategoryID = Listing.SubCategoryID
+    LEFT JOIN [dbo].[ListingType] ON ListingType.ListingTypeID = Listing.ListingTypeID
+    LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
+    LEFT JOIN [dbo].[Member] ON Member.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Listing.ProfileID)
+    LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
+    LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
@@ -5647,7 +5812,8 @@ AS
 EXEC WC_GetTransactionsPosted_WithCashBasisAccountDataAndAcctPackageID_LineItemPostingDetail__TranTypeParam2 @StartDate = @StartDate, @EndDate = @EndDate, @Posted = @Posted
 GO
 
--- One profile's transactions of a period (016's profile transactions screen), posted or not.
+-- One profile's transactions of a period (016's profile transactions screen), posted or not; the end day is taken whole
+-- (the screen passes its picker's date).
 CREATE PROCEDURE [dbo].[WC_GetProfileTransactions]
     @ProfileID int,
     @StartDate datetime,
@@ -5662,7 +5828,7 @@ BEGIN
     FROM InvoiceLineItem li
         JOIN Invoice i ON i.InvoiceNum = li.InvoiceNum
         LEFT JOIN RevenueItems r ON r.ItemNum = li.ItemNum
-    WHERE i.ProfileID = @ProfileID AND li.ApplyDate >= @StartDate AND li.ApplyDate < @EndDate
+    WHERE i.ProfileID = @ProfileID AND li.ApplyDate >= @StartDate AND li.ApplyDate < DATEADD(day, 1, @EndDate)
     UNION ALL
     SELECT 'Invoice Payment', ip.PaymentID, ip.InvoiceNumber, ip.ApplyDate, i.DateDue, ip.Amount,
         'Invoice Payment', ip.CheckNum, ip.Refno, pt.GLAccountNum, pt.DebitAccount, pt.CreditAccount, ip.Notes,
@@ -5672,7 +5838,28 @@ BEGIN
     FROM InvoicePayments ip
         LEFT JOIN Invoice i ON i.InvoiceNum = ip.InvoiceNumber
         LEFT JOIN PaymentTypes pt ON pt.PaymentTypeID = ip.PaymentTypeID
-    WHERE ip.ProfileID = @ProfileID AND ip.ApplyDate >= @StartDate AND ip.ApplyDate < @EndDate
+    WHERE ip.ProfileID = @ProfileID AND ip.ApplyDate >= @StartDate AND ip.ApplyDate < DATEADD(day, 1, @EndDate)
+END
+GO
+
+-- The tax lines of a new invoice line item (016 frmInvoicesMain, after the line items are saved): one line for each active
+-- tax revenue item linked to the line's item (RevenueItemTaxItems), that the line does not have yet, for TaxPercent
+-- percent of the line's amount or the tax item's TaxFlatAmount, pointing back at the line (TaxAppliedToLineItemID).
+CREATE PROCEDURE [dbo].[WC_Invoice_InsertRelatedTaxLineItems]
+    @LineItemID int
+AS
+BEGIN
+    INSERT INTO InvoiceLineItem (InvoiceNum, Item, ItemNum, Descr, Quantity, UnitPrice, Amount, Taxable, ApplyDate, ServicePeriod_StartPeriod,
+        ServicePeriod_EndPeriod, SoldBy, DateCreated, DateChanged, ChangedBy, Posted, TaxAppliedToLineItemID)
+    SELECT li.InvoiceNum, t.ItemName, t.ItemNum, CASE WHEN ISNULL(t.Descr, '') <> '' THEN t.Descr ELSE t.ItemName END, 1,
+        CASE WHEN ISNULL(t.TaxPercent, 0) <> 0 THEN ROUND(li.Amount * t.TaxPercent / 100, 2) ELSE ROUND(ISNULL(t.TaxFlatAmount, 0), 2) END,
+        CASE WHEN ISNULL(t.TaxPercent, 0) <> 0 THEN ROUND(li.Amount * t.TaxPercent / 100, 2) ELSE ROUND(ISNULL(t.TaxFlatAmount, 0), 2) END,
+        0, li.ApplyDate, li.ServicePeriod_StartPeriod, li.ServicePeriod_EndPeriod, li.SoldBy, li.DateCreated, li.DateChanged, li.ChangedBy, 0, li.LineItemID
+    FROM InvoiceLineItem li
+        JOIN RevenueItemTaxItems rt ON rt.ItemNum = li.ItemNum
+        JOIN RevenueItems t ON t.ItemNum = rt.TaxItemNum
+    WHERE li.LineItemID = @LineItemID AND ISNULL(li.Taxable, 0) = 1 AND ISNULL(t.Inactive, 0) = 0 AND ISNULL(t.TaxType, 0) = 1
+        AND NOT EXISTS (SELECT 1 FROM InvoiceLineItem x WHERE x.TaxAppliedToLineItemID = li.LineItemID AND x.ItemNum = t.ItemNum)
 END
 GO
 
