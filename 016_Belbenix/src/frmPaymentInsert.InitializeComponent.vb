@@ -69,6 +69,9 @@ Partial Class frmPaymentInsert
         pnlLayout.AutoScroll = True
         pnlLayout.Name = "pnlLayout"
         Me.txtProfileID.Name = "txtProfileID"
+        ' the numbers the code reads before anything is typed (GetSetUp's CInt/CDec, TryParse of the invoice number,
+        ' SavePayment's maximum unapplied amount), as the other payment screens' designers give them; "0" is no profile
+        Me.txtProfileID.Text = "0"
         pnlLayout.Controls.Add(Me.txtProfileID)
         Me.Label19.Name = "Label19"
         pnlLayout.Controls.Add(Me.Label19)
@@ -103,6 +106,7 @@ Partial Class frmPaymentInsert
         Me.txtNotes.Name = "txtNotes"
         pnlLayout.Controls.Add(Me.txtNotes)
         Me.txtAmount.Name = "txtAmount"
+        Me.txtAmount.Text = "0.00"
         pnlLayout.Controls.Add(Me.txtAmount)
         Me.txtRefno.Name = "txtRefno"
         pnlLayout.Controls.Add(Me.txtRefno)
@@ -127,10 +131,12 @@ Partial Class frmPaymentInsert
         Me.cmdViewReceipt.Name = "cmdViewReceipt"
         pnlLayout.Controls.Add(Me.cmdViewReceipt)
         Me.txtMaxUnappliedPaymentAmount.Name = "txtMaxUnappliedPaymentAmount"
+        Me.txtMaxUnappliedPaymentAmount.Text = "0"
         pnlLayout.Controls.Add(Me.txtMaxUnappliedPaymentAmount)
         Me.lblMaxUnappliedPaymentAmount.Name = "lblMaxUnappliedPaymentAmount"
         pnlLayout.Controls.Add(Me.lblMaxUnappliedPaymentAmount)
         Me.txtInvoiceNum.Name = "txtInvoiceNum"
+        Me.txtInvoiceNum.Text = "0"
         pnlLayout.Controls.Add(Me.txtInvoiceNum)
         Me.chkViewReceipt.Name = "chkViewReceipt"
         pnlLayout.Controls.Add(Me.chkViewReceipt)

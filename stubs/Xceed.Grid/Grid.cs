@@ -224,6 +224,11 @@ namespace Xceed.Grid
         public object this[int index] { get => Cells[index].Value; set => Cells[index].Value = value; }
         internal override void WriteBack(Cell cell)
         {
+            if (GridControl != null) GridControl.OwnChanges++;
+            try { WriteToSource(cell); } finally { if (GridControl != null) GridControl.OwnChanges--; }
+        }
+        private void WriteToSource(Cell cell)
+        {
             switch (SourceObject)
             {
                 case DataRowView v when v.Row.Table.Columns.Contains(cell.FieldName):
@@ -304,7 +309,7 @@ namespace Xceed.Grid
             foreach (var col in _grid.Columns)
                 if (r.Cells[col.FieldName] == null) { var c = new DataCell(); c.Initialize(col.FieldName); r.Cells.Add(c); }
             var list = _grid.SourceList;
-            if (list is DataView dv) { var v = dv.AddNew(); r.SourceObject = v; }
+            if (list is DataView dv) { _grid.OwnChanges++; try { r.SourceObject = dv.AddNew(); } finally { _grid.OwnChanges--; } }
             var e = new AddingDataRowEventArgs(r);
             _grid.OnAddingDataRow(e);
             Add(r);
@@ -314,7 +319,7 @@ namespace Xceed.Grid
         public new bool Remove(DataRow r)
         {
             if (r == null || !base.Remove(r)) return false;
-            (r.SourceObject as DataRowView)?.Delete();
+            _grid.OwnChanges++; try { (r.SourceObject as DataRowView)?.Delete(); } finally { _grid.OwnChanges--; }
             _grid.SelectedRows.Remove(r);
             _grid.OnDataRowsChanged();
             return true;
@@ -393,6 +398,12 @@ namespace Xceed.Grid
         {
             DataRows.Clear(); _selected.Reset(); CurrentCell = null; CurrentRow = null;
             SourceList = ResolveList();
+            if (!ReferenceEquals(_watched, SourceList))
+            {
+                if (_watched != null) _watched.ListChanged -= OnSourceListChanged;
+                _watched = SourceList as IBindingList;
+                if (_watched != null) _watched.ListChanged += OnSourceListChanged;
+            }
             if (SourceList == null) { OnDataRowsChanged(); return; }
             var props = SourceList is ITypedList tl ? tl.GetItemProperties(null) : (SourceList.Count > 0 ? TypeDescriptor.GetProperties(SourceList[0]) : null);
             if (Columns.Count == 0 && props != null)
@@ -413,6 +424,36 @@ namespace Xceed.Grid
             }
             ApplySort();
             OnDataRowsChanged();
+        }
+
+        private IBindingList _watched;
+        /// <summary>Above 0 while the grid itself writes to its source (a cell's value, a row added or removed).</summary>
+        internal int OwnChanges;
+
+        /// <summary>
+        /// The grid follows its source as the bound grid does: rows added, deleted or reloaded there (a Fill after
+        /// binding, a Clear) rebuild the data rows; a changed row shows its new values.
+        /// </summary>
+        private void OnSourceListChanged(object sender, ListChangedEventArgs e)
+        {
+            if (OwnChanges > 0 || _initializing || SourceList == null) return;
+            object item = e.NewIndex >= 0 && e.NewIndex < SourceList.Count ? SourceList[e.NewIndex] : null;
+            switch (e.ListChangedType)
+            {
+                case ListChangedType.ItemChanged:
+                case ListChangedType.ItemMoved:
+                    var row = item == null ? null : DataRows.FirstOrDefault(r => Equals(r.SourceObject, item));
+                    if (row == null) return;
+                    var props = SourceList is ITypedList tl ? tl.GetItemProperties(null) : TypeDescriptor.GetProperties(item);
+                    foreach (var cell in row.Cells) { var p = props.Find(cell.FieldName, true); if (p != null) cell.SetValueSilently(p.GetValue(item)); }
+                    return;
+                case ListChangedType.ItemAdded:
+                    if (item != null && DataRows.Any(r => Equals(r.SourceObject, item))) return;
+                    Bind(); return;
+                case ListChangedType.ItemDeleted:
+                case ListChangedType.Reset:
+                    Bind(); return;
+            }
         }
 
         internal void ApplySort()

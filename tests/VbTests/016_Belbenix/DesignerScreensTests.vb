@@ -139,4 +139,130 @@ Public Class DesignerScreensTests
         Assert.Equal("Are you sure you want to create this new relation?", messages.First())
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM ProfileRelations WHERE ProfileID = @ID AND RelProfileID = " & person & " AND RelationType = 'Employee' AND InvRelationTypeID = " & employer, company)))
     End Sub
+
+    <Fact>
+    Public Sub APaymentOfTwoInvoicesIsSavedWithItsPaymentType()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim profile As Integer = NewProfile("Bolt Supply")
+        Dim itemNum As Integer = 7301
+        Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Descr, UnitPrice, Taxable, Inactive, DuesType) VALUES (@ID, 'Dues', 'Annual dues', 100, 0, 0, 1)", itemNum)
+        Dim check As Integer = CInt(Scalar("INSERT INTO PaymentTypes (PaymentType, Descr, CCGatewayID, CreditCardType) VALUES ('Check', 'Check', 0, 0); SELECT SCOPE_IDENTITY()"))
+        Dim invoices As New List(Of Integer)
+        For Each amount As Integer In {100, 60}
+            Dim invoiceNum As Integer = CInt(Scalar("INSERT INTO Invoice (ProfileID, InvoiceDate, DateDue, AmountPaid, TotalCost, DateCreated) VALUES (@ID, GETDATE(), GETDATE(), 0, " & amount & ", GETDATE()); SELECT SCOPE_IDENTITY()", profile))
+            Scalar("INSERT INTO InvoiceLineItem (InvoiceNum, ItemNum, Item, Descr, Quantity, UnitPrice, Amount, DateCreated) VALUES (@ID, " & itemNum & ", 'Dues', 'Annual dues', 1, " & amount & ", " & amount & ", GETDATE())", invoiceNum)
+            invoices.Add(invoiceNum)
+        Next
+
+        ' What the profile's "new invoice payment" does: the screen for the profile, then its opening.
+        Dim form As Object = Create("frmPaymentInsert")
+        Member(Of Object)(form, "txtProfileID").Text = profile.ToString()
+        ' Its opening (the Load handler's GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono).
+        ' (Mono connects a list to its data source once its binding context is asked for, as showing the form does.)
+        Dim context As Object = Member(Of Object)(form, "ddPaymentType").BindingContext
+        Invoke(form, "GetPaymentTypes")
+        Invoke(form, "GetPaymentSources")
+        Invoke(form, "GetOpenInvoiceLineItems", profile, 0)
+        Member(Of Object)(form, "txtBatchNumber").Text = New IG_Batch().GetBatchNumber(Date.Now.Year)
+        Assert.Equal("Check", CStr(Member(Of Object)(form, "ddPaymentType").Text))
+        Assert.Equal(2, CInt(Member(Of Object)(form, "dgOpenLineItems").DataRows.Count))
+        ' The amount typed in is spread over the open lines as the box is left.
+        Member(Of Object)(form, "txtAmount").Text = "160"
+        Invoke(form, "txtAmount_leave", form, EventArgs.Empty)
+        Invoke(form, "cmdSave_Click", form, EventArgs.Empty)
+        watcher.Abort()
+
+        Assert.Contains("Are you sure you want to save this Payment?", messages)
+        Dim paymentID As Integer = CInt(Scalar("SELECT PaymentHeaderID FROM PaymentHeader WHERE ProfileID = @ID", profile))
+        Assert.Equal(check, CInt(Scalar("SELECT PaymentTypeID FROM PaymentHeader WHERE PaymentHeaderID = @ID", paymentID)))
+        Assert.Equal(160.0, CDbl(Scalar("SELECT SUM(Amount) FROM InvoicePayments WHERE PaymentTypeID = " & check & " AND InvoiceNum IN (" & String.Join(",", invoices) & ")")))
+    End Sub
+
+    <Fact>
+    Public Sub TwoCouponsAreApprovedAndSaved()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim profile As Integer = NewProfile("Corner Cafe")
+        Dim coupons As New List(Of Integer)
+        For Each title As String In {"Free coffee", "Half-price lunch"}
+            coupons.Add(CInt(Scalar("INSERT INTO Coupon (ProfileID, Title, Approved, CouponTypeID, DateCreated, DateChanged) VALUES (@ID, '" & title & "', 0, 0, GETDATE(), GETDATE()); SELECT SCOPE_IDENTITY()", profile)))
+        Next
+
+        Dim form As Object = Create("frmCoupons")
+        Dim window As IntPtr = form.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
+        ' The screen's opening (its Load handler) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the
+        ' profiles and the unapproved coupons.
+        Invoke(form, "GetCouponProfiles")
+        Invoke(form, "GetCoupons", True)
+        Dim rows As IEnumerable(Of Object) = CType(Member(Of Object)(form, "dgCoupons").DataRows, IEnumerable).Cast(Of Object)().ToList()
+        Assert.Equal({"Free coffee", "Half-price lunch"}, rows.Select(Function(r) CStr(r.Cells("Title").Value)).ToArray())
+        ' Both selected, "Approve", then "Save All Changes".
+        For Each row As Object In rows
+            row.IsSelected = True
+        Next
+        Invoke(form, "MenuItem3_Click", form, EventArgs.Empty)
+        Invoke(form, "MenuItem1_Click", form, EventArgs.Empty)
+        watcher.Abort()
+
+        Assert.Contains("Changes Saved", messages)
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM Coupon WHERE Approved = 1 AND ProfileID = @ID", profile)))
+    End Sub
+
+    <Fact>
+    Public Sub TheMembershipDistributionDashboardCountsTwoMembers()
+        Dim small As Integer = NewProfile("Small Shop")
+        Dim large As Integer = NewProfile("Large Works")
+        Scalar("UPDATE Profile SET Member = 1, Inactive = 0, EmployeesFT = 10 WHERE ProfileID = @ID", small)
+        Scalar("UPDATE Profile SET Member = 1, Inactive = 0, EmployeesFT = 400 WHERE ProfileID = @ID", large)
+
+        Dim form As Object = Create("frmMembershipDistributionDashboard")
+        ' The background worker's work and its completion, as the Load starts them.
+        Invoke(form, "BackgroundWorker1_DoWork", form, New System.ComponentModel.DoWorkEventArgs(Nothing))
+        Invoke(form, "BackgroundWorker1_RunWorkerCompleted", form, New System.ComponentModel.RunWorkerCompletedEventArgs(Nothing, Nothing, False))
+
+        Assert.Equal("2", CStr(Member(Of Object)(form, "lblTotalMembers").Text))
+        Dim points As IEnumerable(Of Object) = CType(Member(Of Object)(form, "chartMembershipDistribution").Series(0).Points, IEnumerable).Cast(Of Object)().ToList()
+        Assert.Equal(2.0, points.Sum(Function(p) CDbl(p.YValues(0))))
+        Assert.Equal(1.0, CDbl(points.First().YValues(0)))
+    End Sub
+
+    <Fact>
+    Public Sub TheMainWindowAndTheWebContentBrowserAreCreated()
+        Dim form As Object = Create("frmMain")
+        Assert.Equal(2, CInt(Member(Of Object)(form, "ImageList2").Images.Count))
+        Scalar("INSERT INTO WebContentType (ContentType) VALUES ('Pages')")
+        Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, Approved, Expires, Internal, ContentDate, DateCreated) VALUES ('About us', 'HTML', '', (SELECT MAX(ContentTypeID) FROM WebContentType), 1, 0, 0, GETDATE(), GETDATE())")
+
+        Dim browser As Object = Create("frmWebContentBrowser")
+        Dim window As IntPtr = browser.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
+        ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono), then its first search.
+        Invoke(browser, "GetReferralTypes")
+        Invoke(browser, "GetContentTypes")
+        Invoke(browser, "GetContentFormat")
+        Invoke(browser, "GetWebContent", True)
+        Dim tree As Object = Member(Of Object)(browser, "tvWebContent")
+        Assert.Equal("Pages", CStr(tree.Nodes(0).Text))
+        Assert.Equal("About us", CStr(tree.Nodes(0).Nodes(0).Text))
+    End Sub
+
+    <Fact>
+    Public Sub AOneTimeInvoiceLineTakesItsAmountFromItsRevenueItem()
+        Dim itemNum As Integer = 7401
+        Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Descr, UnitPrice, Taxable, Inactive) VALUES (@ID, 'Booth', 'Trade show booth', 125, 0, 0)", itemNum)
+
+        Dim form As Object = Create("frmInvoicesInsert")
+        Dim window As IntPtr = form.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
+        ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the new invoice and its line.
+        Invoke(form, "GetNewInvoiceRow")
+        Invoke(form, "GetNewLineItemRow")
+        Dim line As Object = CType(Member(Of Object)(form, "dgLineItems").DataRows, IEnumerable).Cast(Of Object)().Single()
+        ' The revenue item picked in the line's item cell.
+        line.Cells("ItemNum").Value = itemNum
+
+        Assert.Equal("Trade show booth", CStr(line.Cells("Descr").Value))
+        Assert.Equal(125.0, CDbl(line.Cells("UnitPrice").Value))
+        Assert.Equal(125.0, CDbl(line.Cells("Amount").Value))
+        Assert.Equal(125.0, CDbl(Member(Of DataSet)(form, "DsOneTimeInvoice1").Tables("InvoiceLineItem").Rows(0)("Amount")))
+    End Sub
 End Class
