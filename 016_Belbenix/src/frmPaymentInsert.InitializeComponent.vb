@@ -125,6 +125,11 @@ Partial Class frmPaymentInsert
         Me.cmdClose.Name = "cmdClose"
         pnlLayout.Controls.Add(Me.cmdClose)
         Me.dgOpenLineItems.Name = "dgOpenLineItems"
+        ' the open line items GetOpenInvoiceLineItems fills, and the unbound column of what is applied to each, which
+        ' PopulatePaymentToApplyValues writes and the save reads
+        Me.dgOpenLineItems.DataSource = Me.DsOpenInvoiceLineItems1
+        Me.dgOpenLineItems.DataMember = "Invoice"
+        Me.dgOpenLineItems.Columns.Add(New Xceed.Grid.Column("PaymentToApply", GetType(Decimal)))
         pnlLayout.Controls.Add(Me.dgOpenLineItems)
         Me.cmdProfileLookUp.Name = "cmdProfileLookUp"
         pnlLayout.Controls.Add(Me.cmdProfileLookUp)

@@ -232,7 +232,7 @@ Public Class DesignerScreensTests
         Dim form As Object = Create("frmMain")
         Assert.Equal(2, CInt(Member(Of Object)(form, "ImageList2").Images.Count))
         Scalar("INSERT INTO WebContentType (ContentType) VALUES ('Pages')")
-        Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, Approved, Expires, Internal, ContentDate, DateCreated) VALUES ('About us', 'HTML', '', (SELECT MAX(ContentTypeID) FROM WebContentType), 1, 0, 0, GETDATE(), GETDATE())")
+        Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, Approved, Expires, Internal, RoleID, ContentDate, DateCreated) VALUES ('About us', 'HTML', '', (SELECT MAX(ContentTypeID) FROM WebContentType), 1, 0, 0, 0, GETDATE(), GETDATE())")
 
         Dim browser As Object = Create("frmWebContentBrowser")
         Dim window As IntPtr = browser.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
