@@ -89,6 +89,8 @@ namespace SqlServer
             if (computed)
             {
                 if (vals.Count == 0) b = b == "" || b == "blob" ? "nvarchar" : b;
+                // ISNULL(number, '') and the like: SQL Server gives the number's type, '' converted to 0.
+                if (vals.Any(v => v is long) && vals.All(v => v is long || (v is string e && e == ""))) { for (int k = 0; k < rows.Count; k++) if (rows[k][i] is string) rows[k][i] = 0L; vals = rows.Select(r => r[i]).Where(v => v != null && !(v is DBNull)).ToList(); }
                 if (vals.Count > 0 && vals.All(v => v is long)) b = vals.All(v => (long)v >= int.MinValue && (long)v <= int.MaxValue) ? "int" : "bigint";
                 else if (vals.Count > 0 && vals.All(v => v is long || v is double)) b = "float";
                 else if (vals.Count > 0 && vals.All(v => v is string s && Tsql.IsIsoDate(s))) b = "datetime";
@@ -124,10 +126,15 @@ namespace SqlServer
 
         public void WriteMeta(Tds w)
         {
-            w.Write(0); w.Write((ushort)(Identity ? 0x0019 : 0x0009)); w.Write(Type);
+            w.Write(0); w.Write((ushort)(Identity ? 0x0019 : 0x0009)); WriteTypeInfo(w);
+            w.BStr(Name);
+        }
+
+        public void WriteTypeInfo(Tds w)
+        {
+            w.Write(Type);
             if (Type == 0xE7 || Type == 0xA5) { w.Write((ushort)(Plp ? 0xFFFF : 8000)); if (Type == 0xE7) w.Write(Tds.Collation); }
             else { w.Write((byte)Len); if (Type == 0x6A) { w.Write(Prec); w.Write(Scale); } }
-            w.BStr(Name);
         }
 
         static string Str(object v) => v is string s ? s : v is double f ? f.ToString("R", Tsql.Inv) : v is byte[] b ? Encoding.UTF8.GetString(b) : Convert.ToString(v, Tsql.Inv);
@@ -148,12 +155,12 @@ namespace SqlServer
             switch (Type)
             {
                 case 0x26:
-                    long l = Convert.ToInt64(v is string s0 ? decimal.Parse(s0, Tsql.Inv) : v, Tsql.Inv);
+                    long l = Convert.ToInt64(Tsql.Convert_("bigint", v is double dd ? Math.Truncate(dd) : v, null), Tsql.Inv);
                     w.Write((byte)Len);
                     if (Len == 1) w.Write((byte)l); else if (Len == 2) w.Write((short)l); else if (Len == 4) w.Write(checked((int)l)); else w.Write(l);
                     break;
-                case 0x68: w.Write((byte)1); w.Write((byte)(Tsql.ToBool(v) ? 1 : 0)); break;
-                case 0x6D: w.Write((byte)8); w.Write(Convert.ToDouble(v, Tsql.Inv)); break;
+                case 0x68: w.Write((byte)1); w.Write((byte)((long)Tsql.Convert_("bit", v, null) != 0 ? 1 : 0)); break;
+                case 0x6D: w.Write((byte)8); w.Write(Convert.ToDouble(Tsql.Convert_("float", v, null), Tsql.Inv)); break;
                 case 0x6E:
                     long mv = (long)Math.Round(Tsql.ToDecimal(v) * 10000m);
                     w.Write((byte)8); w.Write((int)(mv >> 32)); w.Write((uint)mv); break;
@@ -188,7 +195,14 @@ namespace SqlServer
             Db = new SqliteConnection("Data Source=" + Program.DbPath + ";Pooling=False;Default Timeout=60");
             Db.Open();
             Tsql.Register(Db);
+            Tsql.Db = Db;
+            Db.CreateFunction("TSQL_IDENTITY", () => LastIdentity);
+            Db.CreateFunction("TSQL_ROWCOUNT", () => RowCount);
+            Db.CreateFunction("ERROR_MESSAGE", () => LastError.msg);
+            Db.CreateFunction("ERROR_NUMBER", () => (long)LastError.num);
         }
+
+        public object LastIdentity; public long RowCount; public (int num, string msg) LastError;
 
         public void Dispose() { Db.Dispose(); client?.Close(); }
 
@@ -336,29 +350,47 @@ namespace SqlServer
                 int nl = r.ReadUInt16(); string name; int procId = 0;
                 if (nl == 0xFFFF) { procId = r.ReadUInt16(); name = null; } else name = Encoding.Unicode.GetString(r.ReadBytes(nl * 2));
                 r.ReadUInt16();
-                var ps = new List<KeyValuePair<string, object>>();
+                var ps = new List<KeyValuePair<string, object>>(); var outs = new List<(int, string, TypeInfo)>();
                 while (r.BaseStream.Position < d.Length)
                 {
                     byte peek = d[r.BaseStream.Position];
                     if (peek == 0x80 || peek == 0xFF) { r.ReadByte(); break; }
-                    string pn = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2)); r.ReadByte();
-                    ps.Add(new KeyValuePair<string, object>(pn, ParamValue(r)));
+                    string pn = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2)); byte flags = r.ReadByte();
+                    var ti = ReadTypeInfo(r);
+                    if ((flags & 1) != 0) outs.Add((ps.Count, pn, ti));
+                    ps.Add(new KeyValuePair<string, object>(pn, ReadValue(r, ti)));
                 }
                 if (procId == 10 || (name != null && name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase)))
                 {
                     var args = ps.Skip(2).ToDictionary(kv => kv.Key.ToLowerInvariant(), kv => kv.Value);
-                    Tsql.RunBatch(this, w, Convert.ToString(ps[0].Value), args, true);
+                    Tsql.RunBatch(this, w, Convert.ToString(ps[0].Value), args, true, outs);
                 }
                 else if (name != null)
-                    Tsql.RunProc(this, w, name, ps.ToDictionary(kv => kv.Key.ToLowerInvariant(), kv => kv.Value));
+                    Tsql.RunProc(this, w, name, ps.ToDictionary(kv => kv.Key.ToLowerInvariant(), kv => kv.Value), outs);
                 else throw new Exception("Unsupported RPC procedure id " + procId);
             }
         }
 
-        // Reads TYPE_INFO and a value of an RPC parameter (or a bulk-load row), and gives it as SQLite stores it.
-        static object ParamValue(BinaryReader r) => ReadValue(r, ReadTypeInfo(r));
+        // TYPE_INFO of an RPC parameter (or a bulk-load column); its value is given as SQLite stores it.
+        public class TypeInfo { public byte Type; public int Max; public byte Prec, Scale; }
 
-        public class TypeInfo { public byte Type; public int Max; public byte Scale; }
+        // The declared type that an OUTPUT parameter's value goes back in.
+        public static string DeclOf(TypeInfo t)
+        {
+            switch (t.Type)
+            {
+                case 0x26: return t.Max == 8 ? "bigint" : t.Max == 2 ? "smallint" : t.Max == 1 ? "tinyint" : "int";
+                case 0x38: return "int"; case 0x7F: return "bigint"; case 0x34: return "smallint"; case 0x30: return "tinyint";
+                case 0x68: case 0x32: return "bit";
+                case 0x6A: case 0x6C: case 0x37: case 0x3F: return "decimal(" + t.Prec + "," + t.Scale + ")";
+                case 0x6D: case 0x3E: case 0x3B: return "float";
+                case 0x6E: case 0x3C: case 0x7A: return "money";
+                case 0x6F: case 0x3D: case 0x3A: case 0x28: case 0x29: case 0x2A: case 0x2B: return "datetime";
+                case 0x24: return "uniqueidentifier";
+                case 0xA5: case 0xAD: case 0x22: return "varbinary";
+                default: return "nvarchar";
+            }
+        }
 
         public static TypeInfo ReadTypeInfo(BinaryReader r)
         {
@@ -369,7 +401,7 @@ namespace SqlServer
                 case 0x3A: t.Max = 4; break; case 0x3B: t.Max = 4; break; case 0x3C: t.Max = 8; break; case 0x3D: t.Max = 8; break;
                 case 0x3E: t.Max = 8; break; case 0x7A: t.Max = 4; break; case 0x7F: t.Max = 8; break; case 0x1F: t.Max = 0; break;
                 case 0x24: case 0x26: case 0x68: case 0x6D: case 0x6E: case 0x6F: t.Max = r.ReadByte(); break;
-                case 0x6A: case 0x6C: case 0x37: case 0x3F: t.Max = r.ReadByte(); r.ReadByte(); t.Scale = r.ReadByte(); break;
+                case 0x6A: case 0x6C: case 0x37: case 0x3F: t.Max = r.ReadByte(); t.Prec = r.ReadByte(); t.Scale = r.ReadByte(); break;
                 case 0x28: break;
                 case 0x29: case 0x2A: case 0x2B: t.Scale = r.ReadByte(); break;
                 case 0xA5: case 0xAD: t.Max = r.ReadUInt16(); break;

@@ -11,21 +11,22 @@ using Microsoft.Data.Sqlite;
 
 namespace SqlServer
 {
-    static class Tsql
+    static partial class Tsql
     {
         public static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
         public static readonly HashSet<string> StringCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
-        static readonly Dictionary<string, (List<(string name, string def)> ps, string body)> Procs = new Dictionary<string, (List<(string, string)>, string)>(StringComparer.OrdinalIgnoreCase);
+        static readonly Dictionary<string, (List<(string name, string type, string def)> ps, string body)> Procs = new Dictionary<string, (List<(string, string, string)>, string)>(StringComparer.OrdinalIgnoreCase);
 
         public static string Iso(DateTime d) => d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv);
         public static bool IsIsoDate(string s) => Regex.IsMatch(s, @"^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d\.\d{3}$");
         public static bool ToBool(object v) => v is string s ? (s.Equals("true", StringComparison.OrdinalIgnoreCase) || s.Trim() == "1") : Convert.ToDouble(v, Inv) != 0;
-        public static decimal ToDecimal(object v) => v is string s ? decimal.Parse(s, NumberStyles.Float, Inv) : v is double d ? (decimal)d : Convert.ToDecimal(v, Inv);
+        public static decimal ToDecimal(object v) => v is string s ? s.Trim() == "" ? 0m : decimal.Parse(s, NumberStyles.Float, Inv) : v is double d ? (decimal)d : Convert.ToDecimal(v, Inv);
 
         public static DateTime ToDate(object v)
         {
             if (v is long || v is double) return new DateTime(1900, 1, 1).AddDays(Convert.ToDouble(v, Inv));
             string s = Convert.ToString(v, Inv).Trim();
+            if (s == "") return new DateTime(1900, 1, 1);
             if (DateTime.TryParseExact(s, new[] { "yyyy-MM-dd HH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd", "yyyyMMdd", "yyyyMMdd HH:mm:ss.fff", "yyyy-MM-ddTHH:mm:ss.fff", "yyyy-MM-ddTHH:mm:ss" }, Inv, DateTimeStyles.None, out var d)) return d;
             return DateTime.Parse(s, new CultureInfo("en-US"));
         }
@@ -57,6 +58,7 @@ namespace SqlServer
             c.CreateFunction("FLOOR", (object v) => v is null ? null : (object)Math.Floor(Convert.ToDouble(v, Inv)));
             c.CreateFunction("CEILING", (object v) => v is null ? null : (object)Math.Ceiling(Convert.ToDouble(v, Inv)));
             c.CreateFunction("TSQL_CONVERT", (string t, object v) => Convert_(t, v, null));
+            c.CreateFunction("TSQL_STORE", (string t, object v) => Store(t, v));
             c.CreateFunction("TSQL_CONVERT", (string t, object v, object style) => Convert_(t, v, style));
         }
 
@@ -142,23 +144,29 @@ namespace SqlServer
         }
 
         // CONVERT(type, value[, style]) and CAST(value AS type).
-        static object Convert_(string type, object v, object style)
+        // store: a value going into a column or variable of the type, where '' gives 0 (1900-01-01 for dates).
+        public static object Convert_(string type, object v, object style, bool store = false)
         {
             if (v is null) return null;
+            if (v is string e && e.Trim() == "" && Regex.IsMatch(type, @"^\s*(integer|int|bigint|smallint|tinyint|bit|decimal|numeric|money|smallmoney|float|real|datetime|smalldatetime|date|datetime2)\b", RegexOptions.IgnoreCase))
+                return Regex.IsMatch(type, "date", RegexOptions.IgnoreCase) ? Iso(new DateTime(1900, 1, 1)) : (object)0L;
+            if (store && v is string && Regex.IsMatch(type, @"^\s*(n?(var)?char|n?text|sysname|xml|uniqueidentifier)\b", RegexOptions.IgnoreCase)) return v;
             var m = Regex.Match(type.ToLowerInvariant(), @"^\s*(\w+)\s*(?:\(\s*(\w+)\s*(?:,\s*(\d+))?\s*\))?");
             string t = m.Groups[1].Value; string size = m.Groups[2].Value;
             try
             {
                 switch (t)
                 {
-                    case "int": case "bigint": case "smallint": case "tinyint":
+                    case "int": case "integer": case "bigint": case "smallint": case "tinyint":
                         if (v is string s1) return (long)decimal.Truncate(decimal.Parse(s1.Trim(), NumberStyles.Float, Inv));
                         return (long)Math.Truncate(Convert.ToDouble(v, Inv));
-                    case "bit": return ToBool(v) ? 1L : 0L;
+                    case "bit":
+                        if (v is string b1 && !Regex.IsMatch(b1.Trim(), @"^(true|false|[-+]?\d+(\.\d*)?)$", RegexOptions.IgnoreCase)) throw new FormatException();
+                        return ToBool(v) ? 1L : 0L;
                     case "decimal": case "numeric": case "money": case "smallmoney":
                         int sc = t.StartsWith("dec") || t.StartsWith("num") ? (m.Groups[3].Success ? int.Parse(m.Groups[3].Value) : 0) : 4;
                         return (double)Math.Round(ToDecimal(v), sc, MidpointRounding.AwayFromZero);
-                    case "float": case "real": return v is string s2 ? double.Parse(s2, Inv) : Convert.ToDouble(v, Inv);
+                    case "float": case "real": return v is string s2 ? double.Parse(s2, NumberStyles.Float, Inv) : Convert.ToDouble(v, Inv);
                     case "datetime": case "smalldatetime": case "datetime2": return Iso(ToDate(v));
                     case "date": return Iso(ToDate(v).Date);
                     case "uniqueidentifier": return Guid.Parse(Convert.ToString(v, Inv)).ToString();
@@ -171,7 +179,7 @@ namespace SqlServer
                         return r.Length > n ? r.Substring(0, n) : r;
                 }
             }
-            catch (FormatException) { throw new Exception("Conversion failed when converting the value '" + v + "' to data type " + t + "."); }
+            catch (Exception ex) when (ex is FormatException || ex is OverflowException) { throw new Exception("Conversion failed when converting the value '" + v + "' to data type " + t + "."); }
         }
 
         static string FormatDate(DateTime d, int style)
@@ -202,13 +210,23 @@ namespace SqlServer
                 if (c == '\'') { i++; while (i < n) { if (sql[i] == '\'') { if (i + 1 < n && sql[i + 1] == '\'') i += 2; else break; } else i++; } i++; }
                 else if (c == '[') { i = sql.IndexOf(']', i); i = i < 0 ? n : i + 1; }
                 else if (c == '"') { i = sql.IndexOf('"', i + 1); i = i < 0 ? n : i + 1; }
+                else if (c == '0' && i + 1 < n && (sql[i + 1] == 'x' || sql[i + 1] == 'X'))
+                { i += 2; while (i < n && Uri.IsHexDigit(sql[i])) i++; }
                 else if (char.IsDigit(c) || (c == '.' && i + 1 < n && char.IsDigit(sql[i + 1])))
-                { while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '.')) i++; }
+                {
+                    // T-SQL ends a number where a letter follows (1INSERT is 1 then INSERT), but for an exponent.
+                    while (i < n && (char.IsDigit(sql[i]) || sql[i] == '.')) i++;
+                    if (i + 1 < n && (sql[i] == 'e' || sql[i] == 'E') && (char.IsDigit(sql[i + 1]) || ((sql[i + 1] == '+' || sql[i + 1] == '-') && i + 2 < n && char.IsDigit(sql[i + 2]))))
+                    { i += 2; while (i < n && char.IsDigit(sql[i])) i++; }
+                }
                 else if (char.IsLetter(c) || c == '_' || c == '@' || c == '#' || c == '$')
                 { i++; while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '_' || sql[i] == '@' || sql[i] == '#' || sql[i] == '$')) i++; }
                 else if (i + 1 < n && new[] { "<=", ">=", "<>", "!=", "||", "!<", "!>" }.Contains(sql.Substring(i, 2))) i += 2;
                 else i++;
-                t.Add(sql.Substring(s, Math.Min(i, n) - s));
+                string tok = sql.Substring(s, Math.Min(i, n) - s);
+                // SQL Server reads "> =", "< =", "< >" and "! =" written with blanks as one operator.
+                if (t.Count > 0 && ((tok == "=" && (t[^1] == ">" || t[^1] == "<" || t[^1] == "!")) || (tok == ">" && t[^1] == "<"))) t[^1] += tok;
+                else t.Add(tok);
             }
             return t;
         }
@@ -220,39 +238,6 @@ namespace SqlServer
             int d = 0;
             for (int i = open; i < t.Count; i++) { if (t[i] == "(") d++; else if (t[i] == ")" && --d == 0) return i; }
             return t.Count - 1;
-        }
-
-        // Splits a token list into statements: at ';' and where a new statement keyword starts at depth 0.
-        public static List<List<string>> Split(List<string> t)
-        {
-            var res = new List<List<string>>(); var cur = new List<string>(); int depth = 0;
-            for (int i = 0; i < t.Count; i++)
-            {
-                string k = t[i];
-                if (k == "(") depth++; else if (k == ")") depth--;
-                if (k == ";" && depth == 0) { if (cur.Count > 0) res.Add(cur); cur = new List<string>(); continue; }
-                if (depth == 0 && cur.Count > 0 && StartsStatement(cur, k, t[i - 1])) { res.Add(cur); cur = new List<string>(); }
-                cur.Add(k);
-            }
-            if (cur.Count > 0) res.Add(cur);
-            return res;
-        }
-
-        static bool StartsStatement(List<string> cur, string k, string prev)
-        {
-            string first = cur[0];
-            if (Is(first, "CREATE", "ALTER") && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
-            if (Is(prev, "ON", "FOR", "INSTEAD", "OF") && Is(k, "DELETE", "UPDATE", "INSERT")) return false;
-            if (Is(k, "INSERT", "UPDATE", "DELETE", "DECLARE", "IF", "EXEC", "EXECUTE", "CREATE", "DROP", "ALTER", "TRUNCATE", "PRINT", "COMMIT", "ROLLBACK")) return true;
-            if (Is(k, "BEGIN")) return !Is(first, "BEGIN");
-            if (Is(k, "SET")) return !Is(first, "UPDATE");
-            if (Is(k, "SELECT"))
-            {
-                if (Is(prev, "UNION", "ALL", "EXCEPT", "INTERSECT", "AS")) return false;
-                if (Is(first, "INSERT") && !cur.Any(x => Is(x, "VALUES"))) return false;
-                return true;
-            }
-            return false;
         }
 
         // Rewrites one T-SQL statement into SQLite.
@@ -268,11 +253,14 @@ namespace SqlServer
                 { t[i] = k + "_" + t[i + 2]; t.RemoveRange(i + 1, 2); continue; }
                 if (Is(k, "OBJECT_ID") && nx == "(")
                 { int c = Close(t, i + 1); t.Insert(c, "COLLATE NOCASE"); t.RemoveAt(i + 1); t[i] = "(SELECT id FROM sysobjects WHERE name ="; continue; }
-                if (Is(k, "@@IDENTITY")) { t[i] = "last_insert_rowid()"; continue; }
-                if (Is(k, "@@ROWCOUNT")) { t[i] = "changes()"; continue; }
-                if (Is(k, "@@TRANCOUNT")) { t[i] = "0"; continue; }
-                if (Is(k, "SCOPE_IDENTITY") && nx == "(") { t[i] = "last_insert_rowid"; continue; }
-                if (Is(k, "ISNULL") && nx == "(") { t[i] = "IFNULL"; continue; }
+                if (Is(k, "@@IDENTITY")) { t[i] = "TSQL_IDENTITY()"; continue; }
+                if (Is(k, "@@ROWCOUNT")) { t[i] = "TSQL_ROWCOUNT()"; continue; }
+                if (Is(k, "@@TRANCOUNT", "@@ERROR")) { t[i] = "0"; continue; }
+                if (Is(k, "SCOPE_IDENTITY") && nx == "(") { t[i] = "TSQL_IDENTITY"; continue; }
+                if (Is(k, "IDENT_CURRENT") && nx == "(") { int c = Close(t, i + 1); t.Insert(c, "COLLATE NOCASE"); t.RemoveAt(i + 1); t[i] = "(SELECT seq FROM sqlite_sequence WHERE name ="; continue; }
+                if (k.StartsWith("0x", StringComparison.OrdinalIgnoreCase) && k.Length > 1 && char.IsDigit(k[0])) { t[i] = "X'" + k.Substring(2) + (k.Length % 2 == 1 ? "0" : "") + "'"; continue; }
+                if (Is(k, "ISNULL") && nx == "(") { t[i] = "IFNULL"; IsNullType(t, i + 1); continue; }
+                if (Is(k, "SELECT")) Aliases(t, i + 1);
                 if (Is(k, "LEFT", "RIGHT") && nx == "(") { t[i] = "TSQL_" + k.ToUpperInvariant(); continue; }
                 if (Is(k, "DATEADD", "DATEDIFF", "DATEPART", "DATENAME") && nx == "(" && i + 2 < t.Count && !t[i + 2].StartsWith("'")) { t[i + 2] = "'" + t[i + 2] + "'"; continue; }
                 if (k.StartsWith("'") && Regex.IsMatch(k, @"^'(\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d\d(:\d\d(\.\d+)?)?( ?[AP]M)?)?|\d{4}-\d\d-\d\d|\d{8} \d\d:\d\d:\d\d\.\d{3})'$", RegexOptions.IgnoreCase))
@@ -303,6 +291,66 @@ namespace SqlServer
             Top(t);
             Concat(t, args);
             return string.Join(" ", t);
+        }
+
+        [ThreadStatic] public static SqliteConnection Db;
+
+        // SELECT Alias = expression: the select list's T-SQL alias form becomes expression AS Alias.
+        static void Aliases(List<string> t, int j)
+        {
+            if (j < t.Count && Is(t[j], "DISTINCT", "ALL")) j++;
+            if (j < t.Count && Is(t[j], "TOP")) { j = j + 1 < t.Count && t[j + 1] == "(" ? Close(t, j + 1) + 1 : j + 2; if (j < t.Count && Is(t[j], "PERCENT")) j++; if (j + 1 < t.Count && Is(t[j], "WITH") && Is(t[j + 1], "TIES")) j += 2; }
+            int start = j, d = 0;
+            for (; j <= t.Count; j++)
+            {
+                bool end = j == t.Count || (d == 0 && (t[j] == "," || t[j] == ")" || Is(t[j], "FROM", "INTO", "WHERE", "GROUP", "ORDER", "HAVING", "UNION", "EXCEPT", "INTERSECT")));
+                if (end)
+                {
+                    if (j - start > 2 && t[start + 1] == "=" && Regex.IsMatch(t[start], @"^([A-Za-z_][\w$#]*|\[.*\])$") && !Is(t[start], "CASE", "NOT", "EXISTS", "NULL"))
+                    { t.Insert(j, t[start]); t.Insert(j, "AS"); t.RemoveRange(start, 2); j += 0; }
+                    if (j >= t.Count || t[j] != ",") return;
+                    start = j + 1; continue;
+                }
+                if (t[j] == "(") d++; else if (t[j] == ")") d--;
+            }
+        }
+
+        // ISNULL(x, '') takes x's type, as SQL Server does: where x is a column (or a subquery of one column) of a
+        // number or date type, the replacement is converted to it ('' gives 0 or 1900-01-01).
+        static void IsNullType(List<string> t, int open)
+        {
+            int close = Close(t, open), comma = -1, d = 0;
+            for (int j = open + 1; j < close; j++) { if (t[j] == "(") d++; else if (t[j] == ")") d--; else if (d == 0 && t[j] == ",") { comma = j; break; } }
+            if (comma < 0 || comma + 2 != close || !t[comma + 1].StartsWith("'") || Db == null) return;
+            var x = t.GetRange(open + 1, comma - open - 1);
+            if (x.Count > 2 && x[0] == "(" && Is(x[1], "SELECT") && x[^1] == ")")
+            {
+                x = x.GetRange(2, x.Count - 3);
+                if (x.Count > 1 && Is(x[0], "TOP")) x.RemoveRange(0, x[1] == "(" ? Close(x, 1) + 1 : 2);
+            }
+            int f = x.FindIndex(y => Is(y, "FROM"));
+            var col = f < 0 ? x : x.Take(f).ToList();
+            if (!(col.Count == 1 || (col.Count == 3 && col[1] == "."))) return;
+            var scope = f < 0 ? t : x;
+            string alias = col.Count == 3 ? Bare(col[0]) : null, name = Bare(col[^1]);
+            var tables = new List<string>();
+            for (int j = 0; j + 1 < scope.Count; j++)
+                if (Is(scope[j], "FROM", "JOIN") && Regex.IsMatch(scope[j + 1], @"^[\w\[]"))
+                {
+                    int k = j + 1; while (k + 2 < scope.Count && scope[k + 1] == ".") k += 2;
+                    string tb = Bare(scope[k]); string al = k + 1 < scope.Count && Is(scope[k + 1], "AS") ? scope[k + 2] : k + 1 < scope.Count ? scope[k + 1] : "";
+                    if (alias == null || Is(alias, tb) || Is(alias, Bare(al))) tables.Add(tb);
+                }
+            foreach (var tb in tables)
+            {
+                using var c = Db.CreateCommand();
+                c.CommandText = "SELECT lower(type) FROM pragma_table_info($t) WHERE name = $c COLLATE NOCASE";
+                c.Parameters.AddWithValue("$t", tb); c.Parameters.AddWithValue("$c", name);
+                if (!(c.ExecuteScalar() is string type)) continue;
+                if (Regex.IsMatch(type, @"^(integer|int|bigint|smallint|tinyint|bit|decimal|numeric|money|smallmoney|float|real|datetime|smalldatetime|date|datetime2)\b"))
+                { t.InsertRange(comma + 1, new[] { "TSQL_CONVERT", "(", "'" + type + "'", "," }); t.Insert(comma + 6, ")"); }
+                return;
+            }
         }
 
         // SELECT [DISTINCT] TOP n ... becomes ... LIMIT n at the end of its query.
@@ -390,78 +438,6 @@ namespace SqlServer
             return false;
         }
 
-        // ---- running ----
-        static ushort CmdOf(string first) =>
-            Is(first, "SELECT") ? (ushort)0xC1 : Is(first, "INSERT") ? (ushort)0xC3 : Is(first, "DELETE") ? (ushort)0xC4 : Is(first, "UPDATE") ? (ushort)0xC5 : (ushort)0;
-
-        public static void RunBatch(Session s, Tds w, string sql, IDictionary<string, object> args, bool inProc)
-        {
-            bool fmtOnly = false, browse = false;
-            var stmts = Split(Tokens(sql));
-            byte doneTok = inProc ? (byte)0xFF : (byte)0xFD;
-            int n = 0;
-            foreach (var st in stmts)
-            {
-                n++;
-                try
-                {
-                    string first = st[0];
-                    if (Is(first, "SET"))
-                    {
-                        if (st.Count > 2 && Is(st[1], "FMTONLY")) fmtOnly = Is(st[2], "ON");
-                        if (st.Count > 2 && Is(st[1], "NO_BROWSETABLE")) browse = Is(st[2], "ON");
-                        continue;
-                    }
-                    if (Is(first, "BEGIN") && st.Count > 1 && Is(st[1], "TRAN", "TRANSACTION")) { s.BeginTran(w); w.Done(doneTok, 1, 0, 0); continue; }
-                    if (Is(first, "COMMIT", "ROLLBACK")) { s.EndTran(w, Is(first, "COMMIT")); w.Done(doneTok, 1, 0, 0); continue; }
-                    if (Is(first, "CREATE") && st.Count > 1 && Is(st[1], "PROC", "PROCEDURE")) { StoreProc(st, sql); w.Done(doneTok, 1, 0, 0); continue; }
-                    if (Is(first, "EXEC", "EXECUTE"))
-                    {
-                        string name = Bare(st.Skip(1).TakeWhile(x => x == "." || Regex.IsMatch(x, @"^[\w\[]")).LastOrDefault(x => x != ".") ?? "");
-                        if (name.StartsWith("sp_tablecollations", StringComparison.OrdinalIgnoreCase)) { Collations(s, w, st); continue; }
-                        var pa = new Dictionary<string, object>();
-                        for (int i = 2; i + 2 < st.Count + 1; )
-                        {
-                            if (st[i].StartsWith("@") && i + 2 < st.Count && st[i + 1] == "=") { pa[st[i].ToLowerInvariant()] = Literal(st[i + 2], args); i += 3; }
-                            else break;
-                            if (i < st.Count && st[i] == ",") i++;
-                        }
-                        RunProc(s, w, name, pa); w.Done(doneTok, 1, 0, 0); continue;
-                    }
-                    if (Is(first, "INSERT") && st.Count > 1 && Is(st[1], "BULK")) { s.StartBulk(st); w.Done(doneTok, 1, 0, 0); continue; }
-                    string text = Is(first, "CREATE", "ALTER", "DROP") ? Ddl(st) : Rewrite(st, args);
-                    if (text == null) continue;
-                    using var cmd = s.Db.CreateCommand();
-                    cmd.CommandText = text;
-                    foreach (var a in args) if (text.Contains(a.Key, StringComparison.Ordinal)) cmd.Parameters.AddWithValue(a.Key, a.Value ?? DBNull.Value);
-                    using var rd = cmd.ExecuteReader();
-                    ushort code = CmdOf(first);
-                    if (rd.FieldCount > 0)
-                    {
-                        long rows = Session.WriteResult(w, rd, fmtOnly, s.Db, browse);
-                        w.Done(doneTok, 0x11, 0xC1, rows);
-                    }
-                    else
-                    {
-                        while (rd.Read()) { }
-                        rd.Close();
-                        if (code != 0) w.Done(doneTok, 0x11, code, rd.RecordsAffected);
-                        else w.Done(doneTok, 1, 0, 0);
-                    }
-                }
-                catch (Exception ex)
-                {
-                    var (num, msg) = Map(ex);
-                    w.Message(0xAA, num, 16, msg);
-                    if (inProc) { w.Done(0xFF, 0x03, 0, 0); w.Write((byte)0x79); w.Write(0); w.Done(0xFE, 0x02, 0, 0); }
-                    else w.Done(0xFD, 0x02, 0, 0);
-                    return;
-                }
-            }
-            if (inProc) { w.Write((byte)0x79); w.Write(0); w.Done(0xFE, 0, 0xE0, 0); }
-            else w.Done(0xFD, 0, 0, 0);
-        }
-
         static object Literal(string tok, IDictionary<string, object> args)
         {
             if (tok.StartsWith("'")) return tok.Substring(1, tok.Length - 2).Replace("''", "'");
@@ -481,8 +457,10 @@ namespace SqlServer
                 if (m.Contains("no such table")) return (208, "Invalid object name. " + m);
                 if (m.Contains("no such column")) return (207, "Invalid column name. " + m);
                 if (m.Contains("syntax error")) return (102, "Incorrect syntax. " + m);
+                if (m.Contains("Conversion failed")) return (245, m);
                 return (50000, m);
             }
+            if (ex is SqlError e) return (e.Number, m);
             if (ex.InnerException != null && ex is System.Reflection.TargetInvocationException) m = ex.InnerException.Message;
             if (m.Contains("Conversion failed")) return (245, m);
             return (50000, m);
@@ -579,26 +557,21 @@ namespace SqlServer
         {
             int a = st.FindIndex(x => Is(x, "AS"));
             string name = Bare(st[2] == "dbo" || Is(st[2], "[dbo]") ? st[4] : st[2]);
-            var ps = new List<(string, string)>();
+            var ps = new List<(string, string, string)>();
             for (int i = 3; i < a; i++)
                 if (st[i].StartsWith("@"))
                 {
-                    string def = null; int j = i + 1, d = 0;
-                    while (j < a && !(d == 0 && st[j] == ",")) { if (st[j] == "(") d++; else if (st[j] == ")") d--; if (st[j] == "=" && d == 0) def = st[j + 1]; j++; }
-                    ps.Add((st[i].ToLowerInvariant(), def)); i = j;
+                    string def = null; int j = i + 1, d = 0; var type = new List<string>();
+                    while (j < a && !(d == 0 && st[j] == ","))
+                    {
+                        if (st[j] == "(") d++; else if (st[j] == ")") d--;
+                        if (st[j] == "=" && d == 0) def = st[j + 1];
+                        if (def == null && d >= 0 && !Is(st[j], "AS", "OUTPUT", "OUT", "READONLY")) type.Add(st[j]);
+                        j++;
+                    }
+                    ps.Add((st[i].ToLowerInvariant(), string.Join("", type), def)); i = j;
                 }
-            var body = st.Skip(a + 1).ToList();
-            if (body.Count > 1 && Is(body[0], "BEGIN") && Is(body.Last(), "END")) body = body.Skip(1).Take(body.Count - 2).ToList();
-            Procs[name] = (ps, string.Join(" ", body));
-        }
-
-        public static void RunProc(Session s, Tds w, string name, IDictionary<string, object> args)
-        {
-            name = Bare(name.Split('.').Last());
-            if (!Procs.TryGetValue(name, out var p)) throw new Exception("Could not find stored procedure '" + name + "'.");
-            var a = new Dictionary<string, object>();
-            foreach (var (pn, def) in p.ps) a[pn] = args.TryGetValue(pn, out var v) ? v : def == null ? null : Literal(def, args);
-            RunBatch(s, w, p.body, a, true);
+            Procs[name] = (ps, string.Join(" ", st.Skip(a + 1)));
         }
 
         // SQL Server's catalog (sysobjects, syscolumns, systypes, sys.objects/columns/types/tables, INFORMATION_SCHEMA) as views.
@@ -606,7 +579,7 @@ namespace SqlServer
         const string Size = "CAST(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, instr(p.type, '(') + 1) END AS INTEGER)";
         static readonly string[] Catalog = {
             "CREATE VIEW IF NOT EXISTS systypes AS SELECT column1 AS name, column2 AS xtype, column2 AS system_type_id, column2 AS user_type_id, column3 AS length FROM (VALUES ('int',56,4),('bigint',127,8),('smallint',52,2),('tinyint',48,1),('bit',104,1),('decimal',106,17),('numeric',108,17),('money',60,8),('smallmoney',122,4),('float',62,8),('real',59,4),('datetime',61,8),('smalldatetime',58,4),('date',40,3),('datetime2',42,8),('nvarchar',231,8000),('nchar',239,8000),('ntext',99,16),('varchar',167,8000),('char',175,8000),('text',35,16),('uniqueidentifier',36,16),('varbinary',165,8000),('binary',173,8000),('image',34,16),('xml',241,-1),('timestamp',189,8))",
-            "CREATE VIEW IF NOT EXISTS sysobjects AS SELECT m.name AS name, m.rowid AS id, CASE m.type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype, m.rowid AS object_id, CASE m.type WHEN 'table' THEN 'U ' ELSE 'V ' END AS type, CASE m.type WHEN 'table' THEN 'USER_TABLE' ELSE 'VIEW' END AS type_desc FROM sqlite_master m WHERE m.type IN ('table', 'view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE 'sys%' AND m.name NOT LIKE 'INFORMATION_SCHEMA%'",
+            "CREATE VIEW IF NOT EXISTS sysobjects AS SELECT m.name AS name, m.rowid AS id, CASE m.type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype, m.rowid AS object_id, CASE m.type WHEN 'table' THEN 'U ' ELSE 'V ' END COLLATE RTRIM AS type, CASE m.type WHEN 'table' THEN 'USER_TABLE' ELSE 'VIEW' END AS type_desc FROM sqlite_master m WHERE m.type IN ('table', 'view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE 'sys%' AND m.name NOT LIKE 'INFORMATION_SCHEMA%'",
             "CREATE VIEW IF NOT EXISTS syscolumns AS SELECT o.id AS id, o.id AS object_id, p.name AS name, p.cid + 1 AS colid, p.cid + 1 AS column_id, t.xtype AS xtype, t.xtype AS system_type_id, t.xtype AS user_type_id, "
                 + "CASE WHEN " + BaseType + " IN ('nvarchar', 'nchar') THEN IFNULL(2 * " + Size + ", -1) WHEN " + BaseType + " IN ('varchar', 'char', 'varbinary', 'binary') THEN IFNULL(" + Size + ", -1) ELSE t.length END AS length, "
                 + "CASE WHEN " + BaseType + " IN ('nvarchar', 'nchar') THEN IFNULL(2 * " + Size + ", -1) WHEN " + BaseType + " IN ('varchar', 'char', 'varbinary', 'binary') THEN IFNULL(" + Size + ", -1) ELSE t.length END AS max_length, "
@@ -636,12 +609,50 @@ namespace SqlServer
                 }
             }
             foreach (var v in Catalog) s.Exec(v);
+            Conversions(s);
             using var cmd = s.Db.CreateCommand();
             cmd.CommandText = "SELECT p.name, lower(p.type) FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
             var text_ = new HashSet<string>(StringComparer.OrdinalIgnoreCase); var other = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
             using (var rd = cmd.ExecuteReader())
                 while (rd.Read()) (Regex.IsMatch(rd.GetString(1), "char|text|sysname") ? text_ : other).Add(rd.GetString(0));
             StringCols.UnionWith(text_.Except(other));
+        }
+    }
+
+    static partial class Tsql
+    {
+        // SQL Server converts a value to its column's type as it stores it ('' into an int, bit or decimal column is 0,
+        // into a datetime column 1900-01-01; '12' is 12; 'abc' is refused): after each insert and update, triggers
+        // convert what SQLite kept as text in the number and date columns of each table.
+        static void Conversions(Session s)
+        {
+            var cols = new List<(string table, string col, string type)>();
+            using (var cmd = s.Db.CreateCommand())
+            {
+                cmd.CommandText = "SELECT m.name, p.name, lower(p.type) FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name NOT LIKE 'sqlite%'";
+                using var rd = cmd.ExecuteReader();
+                while (rd.Read())
+                    if (Regex.IsMatch(rd.GetString(2), @"^(int|bigint|smallint|tinyint|bit|decimal|numeric|money|smallmoney|float|real|datetime|smalldatetime|date|datetime2)\b"))
+                        cols.Add((rd.GetString(0), rd.GetString(1), rd.GetString(2)));
+            }
+            const string iso = "'[0-9][0-9][0-9][0-9]-[0-9][0-9]-[0-9][0-9] [0-9][0-9]:[0-9][0-9]:[0-9][0-9].[0-9][0-9][0-9]'";
+            foreach (var g in cols.GroupBy(c => c.table))
+            {
+                string q(string x) => "\"" + x.Replace("\"", "\"\"") + "\"";
+                string when = string.Join(" OR ", g.Select(c => c.type.Contains("date")
+                    ? "(NEW." + q(c.col) + " IS NOT NULL AND (typeof(NEW." + q(c.col) + ") <> 'text' OR NEW." + q(c.col) + " NOT GLOB " + iso + "))"
+                    : "typeof(NEW." + q(c.col) + ") = 'text'"));
+                string set = string.Join(", ", g.Select(c => q(c.col) + " = TSQL_STORE('" + c.type + "', " + q(c.col) + ")"));
+                foreach (var ev in new[] { "INSERT", "UPDATE" })
+                    s.Exec("CREATE TRIGGER " + q("tsql_" + ev + "_" + g.Key) + " AFTER " + ev + " ON " + q(g.Key) + " WHEN " + when + " BEGIN UPDATE " + q(g.Key) + " SET " + set + " WHERE rowid = NEW.rowid; END");
+            }
+        }
+
+        static object Store(string type, object v)
+        {
+            if (v is null) return null;
+            if (type.Contains("date")) return v is string d && IsIsoDate(d) ? v : Iso(ToDate(v));
+            return v is string ? Convert_(type, v, null, true) : v;
         }
     }
 
