@@ -3706,7 +3706,8 @@ CREATE TABLE [dbo].[ProfileEmailAddress] (
     [ProfileID] int NULL,
     [EmailAddress] nvarchar(max) NULL,
     [EmailAddressTypeID] int NULL,
-    [IsPrimary] int NULL
+    [IsPrimary] int NULL,
+    [ProfileEmailAddressID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CGIGoCast] (

@@ -358,7 +358,8 @@ namespace SqlServer
                     string pn = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2)); byte flags = r.ReadByte();
                     var ti = ReadTypeInfo(r);
                     if ((flags & 1) != 0) outs.Add((ps.Count, pn, ti));
-                    ps.Add(new KeyValuePair<string, object>(pn, ReadValue(r, ti)));
+                    var v = ReadValue(r, ti);
+                    ps.Add(new KeyValuePair<string, object>(pn, v is DBNull ? null : v));
                 }
                 if (procId == 10 || (name != null && name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase)))
                 {

@@ -109,7 +109,8 @@ namespace SqlServer
         static bool StartsStatement(List<string> cur, List<string> t, int p)
         {
             string first = cur[0], k = t[p], prev = t[p - 1];
-            if (Is(first, "CREATE", "ALTER") && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
+            bool table = Is(first, "CREATE") && cur.Count > 1 && Is(cur[1], "TABLE", "INDEX", "UNIQUE", "CLUSTERED", "NONCLUSTERED");
+            if (Is(first, "CREATE", "ALTER") && !table && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
             if (Is(prev, "ON", "FOR", "INSTEAD", "OF") && Is(k, "DELETE", "UPDATE", "INSERT")) return false;
             if (Is(k, "WITH")) return p + 2 < t.Count && Regex.IsMatch(t[p + 1], @"^[\w\[]") && (Is(t[p + 2], "AS") || t[p + 2] == "(") && !Is(t[p + 1], "TIES", "ROLLUP", "CUBE");
             if (Is(first, "WITH") && Is(k, "SELECT", "INSERT", "UPDATE", "DELETE"))

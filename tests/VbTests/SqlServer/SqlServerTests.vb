@@ -143,4 +143,28 @@ Public Class SqlServerTests
         Assert.Equal(ConnectionState.Closed, da.Connection.State)
         da.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub TsqlFormsOfTheProgramRun()
+        Dim da As New WC_Data(mstr_ConnectionString)
+        da.ExecuteUpdateCommand("CREATE PROCEDURE TestDouble @N int, @Label nvarchar(20) = 'n' AS SELECT @Label + ':' + CAST(@N * 2 AS nvarchar(10)) AS Doubled")
+        ' positional arguments, SELECT Alias = expression, "> =" with a blank
+        Assert.Equal("n:42", da.ExecuteScalarCommand("Execute TestDouble 21", WC_Data.ExpectedType.StringType))
+        Assert.Equal(7, da.ExecuteScalarCommand("SELECT Seven = 3 + 4 WHERE 2 > = 1", WC_Data.ExpectedType.NumberType))
+        da.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ValueThatDoesNotFitItsColumnGivesSqlErrorAndConnectionStaysUsable()
+        Using cn As New SqlConnection(mstr_ConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("CREATE TABLE NotFitting (N int) INSERT INTO NotFitting VALUES ('abc')", cn)
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "SELECT N FROM NotFitting"
+            Dim ex As SqlException = Assert.Throws(Of SqlException)(Sub() cmd.ExecuteScalar())
+            Assert.Contains("Conversion failed", ex.Message)
+            cmd.CommandText = "SELECT 5"
+            Assert.Equal(5, cmd.ExecuteScalar())
+        End Using
+    End Sub
 End Class
