@@ -176,7 +176,11 @@ Public Class DesignerScreensTests
         Assert.Contains("Are you sure you want to save this Payment?", messages)
         Dim paymentID As Integer = CInt(Scalar("SELECT PaymentHeaderID FROM PaymentHeader WHERE ProfileID = @ID", profile))
         Assert.Equal(check, CInt(Scalar("SELECT PaymentTypeID FROM PaymentHeader WHERE PaymentHeaderID = @ID", paymentID)))
-        Assert.Equal(160.0, CDbl(Scalar("SELECT SUM(Amount) FROM InvoicePayments WHERE PaymentTypeID = " & check & " AND InvoiceNum IN (" & String.Join(",", invoices) & ")")))
+        ' Each invoice's line paid in full, under the payment and its type.
+        For Each invoiceNum As Integer In invoices
+            Assert.Equal(CDbl(Scalar("SELECT Amount FROM InvoiceLineItem WHERE InvoiceNum = @ID", invoiceNum)),
+                         CDbl(Scalar("SELECT SUM(Amount) FROM InvoicePayments WHERE PaymentHeaderID = " & paymentID & " AND PaymentTypeID = " & check & " AND InvoiceNumber = @ID", invoiceNum)))
+        Next
     End Sub
 
     <Fact>
@@ -243,7 +247,7 @@ Public Class DesignerScreensTests
         Invoke(browser, "GetWebContent", True)
         Dim tree As Object = Member(Of Object)(browser, "tvWebContent")
         Assert.Equal("Pages", CStr(tree.Nodes(0).Text))
-        Assert.Equal("About us", CStr(tree.Nodes(0).Nodes(0).Text))
+        Assert.StartsWith("About us (", CStr(tree.Nodes(0).Nodes(0).Text)) ' its title and content ID
     End Sub
 
     <Fact>
