@@ -188,13 +188,11 @@ Public Class DesignerScreensTests
         Dim messages As New List(Of String)
         Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
         Dim profile As Integer = NewProfile("Corner Cafe")
-        Dim coupons As New List(Of Integer)
         For Each title As String In {"Free coffee", "Half-price lunch"}
-            coupons.Add(CInt(Scalar("INSERT INTO Coupon (ProfileID, Title, Approved, CouponTypeID, DateCreated, DateChanged) VALUES (@ID, '" & title & "', 0, 0, GETDATE(), GETDATE()); SELECT SCOPE_IDENTITY()", profile)))
+            Scalar("INSERT INTO Coupon (ProfileID, Title, Approved, CouponTypeID, DateCreated, DateChanged) VALUES (@ID, '" & title & "', 0, 0, GETDATE(), GETDATE())", profile)
         Next
 
         Dim form As Object = Create("frmCoupons")
-        Dim window As IntPtr = form.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
         ' The screen's opening (its Load handler) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the
         ' profiles and the unapproved coupons.
         Invoke(form, "GetCouponProfiles")
@@ -239,7 +237,6 @@ Public Class DesignerScreensTests
         Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, Approved, Expires, Internal, RoleID, ContentDate, DateCreated) VALUES ('About us', 'HTML', '', (SELECT MAX(ContentTypeID) FROM WebContentType), 1, 0, 0, 0, GETDATE(), GETDATE())")
 
         Dim browser As Object = Create("frmWebContentBrowser")
-        Dim window As IntPtr = browser.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
         ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono), then its first search.
         Invoke(browser, "GetReferralTypes")
         Invoke(browser, "GetContentTypes")
@@ -252,17 +249,21 @@ Public Class DesignerScreensTests
 
     <Fact>
     Public Sub AOneTimeInvoiceLineTakesItsAmountFromItsRevenueItem()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
         Dim itemNum As Integer = 7401
         Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Descr, UnitPrice, Taxable, Inactive) VALUES (@ID, 'Booth', 'Trade show booth', 125, 0, 0)", itemNum)
 
         Dim form As Object = Create("frmInvoicesInsert")
-        Dim window As IntPtr = form.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
         ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the new invoice and its line.
         Invoke(form, "GetNewInvoiceRow")
         Invoke(form, "GetNewLineItemRow")
         Dim line As Object = CType(Member(Of Object)(form, "dgLineItems").DataRows, IEnumerable).Cast(Of Object)().Single()
         ' The revenue item picked in the line's item cell.
         line.Cells("ItemNum").Value = itemNum
+        watcher.Abort()
+
+        Assert.Empty(messages)
 
         Assert.Equal("Trade show booth", CStr(line.Cells("Descr").Value))
         Assert.Equal(125.0, CDbl(line.Cells("UnitPrice").Value))
