@@ -45,6 +45,7 @@ Partial Public Class dsEventsPaymentTypePickList
             MyBase.New("PaymentTypes")
             Me.Columns.Add("PaymentType", GetType(String))
             Me.Columns.Add("PaymentTypeID", GetType(Integer))
+            Me.Columns.Add("CreditCardType", GetType(String))
         End Sub
 
         Public ReadOnly Property PaymentTypeColumn() As System.Data.DataColumn
@@ -56,6 +57,12 @@ Partial Public Class dsEventsPaymentTypePickList
         Public ReadOnly Property PaymentTypeIDColumn() As System.Data.DataColumn
             Get
                 Return Me.Columns("PaymentTypeID")
+            End Get
+        End Property
+
+        Public ReadOnly Property CreditCardTypeColumn() As System.Data.DataColumn
+            Get
+                Return Me.Columns("CreditCardType")
             End Get
         End Property
 
@@ -176,6 +183,19 @@ Partial Public Class dsEventsPaymentTypePickList
         Public Sub SetPaymentTypeIDNull()
             Me(Me.tablePaymentTypes.PaymentTypeIDColumn) = System.Convert.DBNull
         End Sub
+
+        Public Property CreditCardType() As String
+            Get
+                Return CType(Me(Me.tablePaymentTypes.CreditCardTypeColumn), String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tablePaymentTypes.CreditCardTypeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsCreditCardTypeNull() As Boolean
+            Return Me.IsNull(Me.tablePaymentTypes.CreditCardTypeColumn)
+        End Function
     End Class
 
     Public Class PaymentTypesRowChangeEvent

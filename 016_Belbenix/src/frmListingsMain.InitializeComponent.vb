@@ -187,6 +187,18 @@ Partial Class frmListingsMain
         Me.SqlSelectCommand2.Connection = Me.SqlConnection1
         Me.SqlSelectCommand1.Connection = Me.SqlConnection1
         '
+        ' the sort positions that GetListingPrefixValues lists (a caption and its listing prefix, read by index)
+        '
+        Me.DataColumn1.ColumnName = "Column1"
+        Me.DataColumn2.ColumnName = "Column2"
+        Me.DataTable1.TableName = "Table1"
+        Me.DataTable1.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn1, Me.DataColumn2})
+        Me.dsListingPrefix.DataSetName = "NewDataSet"
+        Me.dsListingPrefix.Tables.Add(Me.DataTable1)
+        Me.ddSortPosition.DataSource = Me.dsListingPrefix
+        Me.ddSortPosition.DisplayMember = "Table1.Column1"
+        Me.ddSortPosition.ValueMember = "Table1.Column2"
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()

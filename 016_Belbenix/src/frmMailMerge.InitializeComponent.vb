@@ -31,6 +31,15 @@ Partial Class frmMailMerge
         Me.SqlUpdateCommand1.Connection = Me.SqlConnection1
         Me.daProfilesAndInvoiceData.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
         Me.SqlSelectCommand2.Connection = Me.SqlConnection1
+        ' both adapters fill the profile table of their typed data sets (the merge data file reads Tables(0))
+        Me.daProfiles.TableMappings.Add("Table", "Profile")
+        Me.daProfilesAndInvoiceData.TableMappings.Add("Table", "Profile")
+        ' the profiles picked for the merge
+        Me.dgProfiles.DataSource = Me.DsProfiles1
+        Me.dgProfiles.DataMember = "Profile"
+        ' the defined selects, in the order of GetDefinedProfileSelectSQL
+        Me.ddDefinedProfileSelect.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ddDefinedProfileSelect.Items.AddRange(New Object() {"Any Unpaid Balance", "31 - 60 Days Past Due", "61 - 90 Days Past Due", "91 - 120 Days Past Due", "Over 120 Days Past Due"})
         '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '

@@ -370,6 +370,34 @@ Partial Class frmNewProfileWizard
         Me.daRelationTypes.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
         Me.daRelationTypes.TableMappings.Add("Table", "RelationType")
         '
+        ' the wizard's own tables: the new profile's row, and the affiliation codes picked for the organization and for
+        ' its main contact (cmdAdd_Click, cmdMC_Add_Click and SaveData read ProfileID and AffCode)
+        '
+        Me.DataTable1.TableName = "NewProfileWizard"
+        Me.dsNewProfileWizard.DataSetName = "dsNewProfileWizard"
+        Me.dsNewProfileWizard.Tables.Add(Me.DataTable1)
+        Me.DataColumn69.ColumnName = "ProfileID"
+        Me.DataColumn69.DataType = GetType(Integer)
+        Me.DataColumn70.ColumnName = "AffCode"
+        Me.DataTable2.TableName = "AffCodes"
+        Me.DataTable2.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn69, Me.DataColumn70})
+        Me.dsAffCodes.DataSetName = "dsAffCodes"
+        Me.dsAffCodes.Tables.Add(Me.DataTable2)
+        Me.DataColumn71.ColumnName = "ProfileID"
+        Me.DataColumn71.DataType = GetType(Integer)
+        Me.DataColumn72.ColumnName = "AffCode"
+        Me.DataTable3.TableName = "MC_AffCodes"
+        Me.DataTable3.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn71, Me.DataColumn72})
+        Me.dsMC_AffCodes.DataSetName = "dsMC_AffCodes"
+        Me.dsMC_AffCodes.Tables.Add(Me.DataTable3)
+        ' the picked codes are listed from those tables (cmdRemove_Click and cmdMC_Remove_Click read SelectedValue)
+        Me.lstSelectedAffCodes.DataSource = Me.dsAffCodes
+        Me.lstSelectedAffCodes.DisplayMember = "AffCodes.AffCode"
+        Me.lstSelectedAffCodes.ValueMember = "AffCodes.AffCode"
+        Me.lstMC_SelectedAffCodes.DataSource = Me.dsMC_AffCodes
+        Me.lstMC_SelectedAffCodes.DisplayMember = "MC_AffCodes.AffCode"
+        Me.lstMC_SelectedAffCodes.ValueMember = "MC_AffCodes.AffCode"
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
@@ -814,34 +842,35 @@ Partial Class frmNewProfileWizard
         pnlLayout.Controls.Add(Me.ddAttention)
         Me.Label50.Name = "Label50"
         pnlLayout.Controls.Add(Me.Label50)
-        Me.tp5.Name = "tp5"
-        Me.TabControl1.Controls.Add(Me.tp5)
-        Me.tp6.Name = "tp6"
-        Me.TabControl1.Controls.Add(Me.tp6)
-        Me.tp7.Name = "tp7"
-        Me.TabControl1.Controls.Add(Me.tp7)
-        Me.tp10.Name = "tp10"
-        Me.TabControl1.Controls.Add(Me.tp10)
-        Me.tp11.Name = "tp11"
-        Me.TabControl1.Controls.Add(Me.tp11)
-        Me.tp4.Name = "tp4"
-        Me.TabControl1.Controls.Add(Me.tp4)
-        Me.tp12.Name = "tp12"
-        Me.TabControl1.Controls.Add(Me.tp12)
-        Me.tp8.Name = "tp8"
-        Me.TabControl1.Controls.Add(Me.tp8)
-        Me.tp9.Name = "tp9"
-        Me.TabControl1.Controls.Add(Me.tp9)
-        Me.tp13.Name = "tp13"
-        Me.TabControl1.Controls.Add(Me.tp13)
-        Me.tp14.Name = "tp14"
-        Me.TabControl1.Controls.Add(Me.tp14)
+        ' the wizard's pages in the order it walks them: SetUpTabControl takes the first and the last
         Me.tp1.Name = "tp1"
         Me.TabControl1.Controls.Add(Me.tp1)
         Me.tp2.Name = "tp2"
         Me.TabControl1.Controls.Add(Me.tp2)
         Me.tp3.Name = "tp3"
         Me.TabControl1.Controls.Add(Me.tp3)
+        Me.tp4.Name = "tp4"
+        Me.TabControl1.Controls.Add(Me.tp4)
+        Me.tp5.Name = "tp5"
+        Me.TabControl1.Controls.Add(Me.tp5)
+        Me.tp6.Name = "tp6"
+        Me.TabControl1.Controls.Add(Me.tp6)
+        Me.tp7.Name = "tp7"
+        Me.TabControl1.Controls.Add(Me.tp7)
+        Me.tp8.Name = "tp8"
+        Me.TabControl1.Controls.Add(Me.tp8)
+        Me.tp9.Name = "tp9"
+        Me.TabControl1.Controls.Add(Me.tp9)
+        Me.tp10.Name = "tp10"
+        Me.TabControl1.Controls.Add(Me.tp10)
+        Me.tp11.Name = "tp11"
+        Me.TabControl1.Controls.Add(Me.tp11)
+        Me.tp12.Name = "tp12"
+        Me.TabControl1.Controls.Add(Me.tp12)
+        Me.tp13.Name = "tp13"
+        Me.TabControl1.Controls.Add(Me.tp13)
+        Me.tp14.Name = "tp14"
+        Me.TabControl1.Controls.Add(Me.tp14)
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmNewProfileWizard"

@@ -252,6 +252,51 @@ Partial Class frmTemplateManager2
         Me.daCodes.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
         Me.SqlCommand2.Connection = Me.SqlConnection1
         '
+        ' the menu items' content records (AddContentRecordsOnWebMenuURLDataSetRecord fills them by these names)
+        '
+        Me.DataColumn5.ColumnName = "MenuID"
+        Me.DataColumn5.DataType = GetType(Integer)
+        Me.DataColumn6.ColumnName = "ContentID"
+        Me.DataColumn6.DataType = GetType(Integer)
+        Me.DataColumn7.ColumnName = "ContentType"
+        Me.DataColumn8.ColumnName = "ContentFormat"
+        Me.DataColumn10.ColumnName = "ContentTitle"
+        Me.DataColumn11.ColumnName = "ChangedBy"
+        Me.DataColumn12.ColumnName = "DateChanged"
+        Me.DataColumn12.DataType = GetType(Date)
+        Me.DataColumn13.ColumnName = "Approved"
+        Me.DataColumn14.ColumnName = "ApprovedBy"
+        Me.DataColumn15.ColumnName = "Status"
+        Me.DataColumn16.ColumnName = "MenuText"
+        Me.DataColumn1.ColumnName = "NavigateURL"
+        Me.DataTable2.TableName = "WebMenu"
+        Me.DataTable2.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn5, Me.DataColumn6, Me.DataColumn7, Me.DataColumn8, Me.DataColumn10, Me.DataColumn11, Me.DataColumn12, Me.DataColumn13, Me.DataColumn14, Me.DataColumn15, Me.DataColumn16, Me.DataColumn1})
+        Me.dsWebMenu.DataSetName = "dsWebMenu"
+        Me.dsWebMenu.Tables.Add(Me.DataTable2)
+        '
+        ' the watchers of the downloaded files in the temp folder (LoadWebFile turns FileSystemWatcher1 off before each
+        ' download), wired as the watcher of an edited page in frmTemplateManager2.6.vb; the image list and the table panels
+        '
+        Me.components = New System.ComponentModel.Container()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
+        Me.FileSystemWatcher1 = New System.IO.FileSystemWatcher()
+        Me.FileSystemWatcher1.Path = System.IO.Path.GetTempPath()
+        Me.FileSystemWatcher1.EnableRaisingEvents = False
+        Me.FileSystemWatcher1.SynchronizingObject = Me
+        AddHandler Me.FileSystemWatcher1.Changed, AddressOf FileSystemWatcher1_Changed
+        AddHandler Me.FileSystemWatcher1.Created, AddressOf FileSystemWatcher1_Changed
+        AddHandler Me.FileSystemWatcher1.Deleted, AddressOf FileSystemWatcher1_Changed
+        Me.FileSystemWatcher2 = New System.IO.FileSystemWatcher()
+        Me.FileSystemWatcher2.EnableRaisingEvents = False
+        Me.FileSystemWatcher2.SynchronizingObject = Me
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
+        Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+        Me.TableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
+        Me.TableLayoutPanel3.Name = "TableLayoutPanel3"
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
@@ -476,6 +521,9 @@ Partial Class frmTemplateManager2
         Me.TabControl1.Controls.Add(Me.TabPage13)
         Me.dgCodes.Name = "dgCodes"
         pnlLayout.Controls.Add(Me.dgCodes)
+        pnlLayout.Controls.Add(Me.TableLayoutPanel1)
+        pnlLayout.Controls.Add(Me.TableLayoutPanel2)
+        pnlLayout.Controls.Add(Me.TableLayoutPanel3)
         Me.Controls.Add(pnlLayout)
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.lblFTPRoot, Me.ToolStripStatusLabel2, Me.lblCurrentDirectory, Me.ToolStripStatusLabel1, Me.lblCurrentFile})
         Me.Controls.Add(Me.StatusStrip1)

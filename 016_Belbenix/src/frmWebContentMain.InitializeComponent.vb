@@ -235,6 +235,14 @@ Partial Class frmWebContentMain
         Me.SqlDeleteCommand2.Connection = Me.SqlConnection2
         Me.daWebContentReportParameters.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
         '
+        ' the interest types that the content's anonymous web interests pick from (filled by name into Tables(0))
+        '
+        Me.DataColumn5.ColumnName = "InterestType"
+        Me.DataTable2.TableName = "AnnonymousWebInterestType"
+        Me.DataTable2.Columns.Add(Me.DataColumn5)
+        Me.dsWebContentAnnonymousWebInterestTypesDropDown.DataSetName = "NewDataSet"
+        Me.dsWebContentAnnonymousWebInterestTypesDropDown.Tables.Add(Me.DataTable2)
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()

@@ -1365,6 +1365,19 @@ Partial Class frmWebPreferences
         Me.SqlDeleteCommand5.CommandText = "DELETE FROM WebMenuStyle WHERE (ID = @Original_ID)"
         Me.SqlDeleteCommand5.Parameters.AddRange(New System.Data.SqlClient.SqlParameter() {New System.Data.SqlClient.SqlParameter("@Original_ID", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ID", System.Data.DataRowVersion.Original, Nothing)})
         '
+        ' the directory formats that GetDirectoryFormats lists (a caption and its number, read by index)
+        '
+        Me.DataColumn1.ColumnName = "Column1"
+        Me.DataColumn2.ColumnName = "Column2"
+        Me.DataColumn2.DataType = GetType(Integer)
+        Me.DataTable1.TableName = "Table1"
+        Me.DataTable1.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn1, Me.DataColumn2})
+        Me.dsDirectoryFormats.DataSetName = "NewDataSet"
+        Me.dsDirectoryFormats.Tables.Add(Me.DataTable1)
+        Me.ddDirectoryFormat.DataSource = Me.dsDirectoryFormats
+        Me.ddDirectoryFormat.DisplayMember = "Table1.Column1"
+        Me.ddDirectoryFormat.ValueMember = "Table1.Column2"
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
