@@ -390,6 +390,9 @@ Partial Class frmNewProfileWizard
         Me.DataTable3.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn71, Me.DataColumn72})
         Me.dsMC_AffCodes.DataSetName = "dsMC_AffCodes"
         Me.dsMC_AffCodes.Tables.Add(Me.DataTable3)
+        ' a new profile has no ID yet: the codes picked are rows of profile 0 until SaveData inserts them
+        Me.txtProfileID.Text = "0"
+        Me.txtMC_ProfileID.Text = "0"
         ' the picked codes are listed from those tables (cmdRemove_Click and cmdMC_Remove_Click read SelectedValue)
         Me.lstSelectedAffCodes.DataSource = Me.dsAffCodes
         Me.lstSelectedAffCodes.DisplayMember = "AffCodes.AffCode"

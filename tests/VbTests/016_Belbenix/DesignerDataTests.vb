@@ -1,0 +1,143 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports BelreNo
+Imports Belbenix
+Imports Xunit
+
+''' <summary>
+''' Screens whose designer data sets, lists, components and typed DataSets were written back, each doing its job
+''' through its own handlers against the SQL Server stand-in: the new profile wizard, the template manager, the pledge
+''' screen, the invoice auto-generation preview, the event sign-up screen and the mail merge.
+''' </summary>
+Public Class DesignerDataTests
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
+
+    Private ReadOnly mstr_ConnectionString As String
+    Private ReadOnly mstr_OldConnectionString As String
+    Private ReadOnly mobj_OldLicenseContext As System.ComponentModel.LicenseContext
+
+    Public Sub New(fixture As SqlServerFixture)
+        mstr_ConnectionString = fixture.ConnectionString
+        mstr_OldConnectionString = WC_ApplicationManager.ApplicationInstance.ConnectionString
+        WC_ApplicationManager.ApplicationInstance.ConnectionString = fixture.ConnectionString
+        ' WC_WindowsForm reads its session ID from the WPF main window, which does not run here;
+        ' in design-time mode it takes 0 instead, as when the designer builds the form.
+        mobj_OldLicenseContext = System.ComponentModel.LicenseManager.CurrentContext
+        System.ComponentModel.LicenseManager.CurrentContext = New System.ComponentModel.Design.DesigntimeLicenseContext()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        System.ComponentModel.LicenseManager.CurrentContext = mobj_OldLicenseContext
+        WC_ApplicationManager.ApplicationInstance.ConnectionString = mstr_OldConnectionString
+    End Sub
+
+    Private Shared Function NewForm(name As String) As Object
+        Return Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix." & name, True))
+    End Function
+
+    ''' <summary>The form's Friend designer members (controls, data sets).</summary>
+    Private Shared Function Member(Of T)(form As Object, name As String) As T
+        Return CType(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form, Nothing), T)
+    End Function
+
+    ''' <summary>The form's own methods and handlers.</summary>
+    Private Shared Function Invoke(form As Object, name As String, ParamArray args() As Object) As Object
+        Try
+            Return form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(form, args)
+        Catch ex As TargetInvocationException
+            System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The forms report errors and notices in message boxes; under test nobody clicks them, so this closes each one
+    ''' and keeps its text for the test to check.
+    ''' </summary>
+    Private Shared Function CloseMessageBoxes(messages As List(Of String)) As System.Threading.Thread
+        Dim watcher As New System.Threading.Thread(
+            Sub()
+                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
+                Do
+                    System.Threading.Thread.Sleep(500)
+                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
+                        If f.GetType().Name = "MessageBoxForm" Then
+                            Dim box As Object = f
+                            SyncLock messages
+                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                            End SyncLock
+                            box.BeginInvoke(New Action(Sub() box.Close()))
+                        End If
+                    Next
+                Loop
+            End Sub)
+        watcher.IsBackground = True
+        watcher.Start()
+        Return watcher
+    End Function
+
+    Private Function Scalar(sql As String, Optional id As Integer = 0) As Object
+        Using cn As New SqlConnection(mstr_ConnectionString)
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                cmd.Parameters.AddWithValue("@ID", id)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub AnOrganizationAndItsMainContactAreMadeThroughTheWizardsPages()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim employer As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, InvRelationType) VALUES ('Employer', 'Employee'); SELECT SCOPE_IDENTITY()"))
+        Dim employee As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, InvRelationType, InvRelationTypeID) VALUES ('Employee', 'Employer', @ID); SELECT SCOPE_IDENTITY()", employer))
+        Scalar("UPDATE RelationType SET InvRelationTypeID = @ID WHERE RelationTypeID = " & employer, employee)
+        Scalar("INSERT INTO Affiliation (AffCode, Descr, IsAffinity) VALUES ('WIZCODE', 'Wizard code', 0)")
+        ' the association's own address, which the wizard offers as the new profile's
+        Scalar("UPDATE AssociationInfo SET State = 'DE', County = 'Kent', Zip = '19901', ZipExt = '', Country = 'USA'")
+
+        Dim form As Object = NewForm("frmNewProfileWizard")
+        ' The wizard's opening (its Load handler) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono).
+        For Each stepName As String In {"GetRelationsTypes", "GetStateDropDown", "GetUsersDropDownItems", "GetContactTypes", "GetAffiliationCodeList", "SetProspectCheckBoxSecurity", "CreateNewProfileWizardDataRow"}
+            Invoke(form, stepName)
+        Next
+        Invoke(form, "ShowTabControl", "tp1")
+
+        Dim pages As New List(Of String)
+        Dim tabs As Object = Member(Of Object)(form, "TabControl1")
+        pages.Add(CStr(tabs.SelectedTab.Name))
+        Do While CBool(Member(Of Object)(form, "cmdNext").Enabled)
+            Select Case CStr(tabs.SelectedTab.Name)
+                Case "tp3"
+                    Member(Of Object)(form, "txtOrgName").Text = "Wizard Works"
+                    ' an affiliation code picked for the organization
+                    Dim tree As Object = Member(Of Object)(form, "trvAffCodes")
+                    tree.SelectedNode = tree.Nodes(0).Nodes(0)
+                    Invoke(form, "cmdAdd_Click", Nothing, EventArgs.Empty)
+                    Assert.Equal("WIZCODE", CStr(Member(Of DataSet)(form, "dsAffCodes").Tables(0).Rows(0)("AffCode")))
+                Case "tp4"
+                    Member(Of Object)(form, "txtFName").Text = "Wanda"
+                    Member(Of Object)(form, "txtLName").Text = "Walker"
+                    Member(Of Object)(form, "txtTitle").Text = "Director"
+                    Member(Of Object)(form, "txtMC_Email").Text = "wanda@example.org"
+            End Select
+            Invoke(form, "cmdNext_Click", Nothing, EventArgs.Empty)
+            pages.Add(CStr(tabs.SelectedTab.Name))
+        Loop
+        ' the pages in the order GetNextTabPage walks them, ending on the last with Finish enabled
+        Assert.Equal({"tp1", "tp3", "tp4", "tp5", "tp6", "tp11", "tp12", "tp13", "tp14"}, pages.ToArray())
+        Assert.True(CBool(Member(Of Object)(form, "cmdFinish").Enabled))
+
+        ' What Finish does once its question is answered Yes.
+        Invoke(form, "SaveData")
+        watcher.Abort()
+        IO.File.WriteAllText("/tmp/h5/msg.txt", String.Join(vbLf, messages))
+        Assert.Equal({"Profile Saved"}, messages.Select(Function(m) m.Replace(vbCr, " ").Replace(vbLf, " ")).ToArray())
+
+        Dim orgID As Integer = CInt(Scalar("SELECT ProfileID FROM Profile WHERE OrgName = 'Wizard Works' AND OrgInd = 1"))
+        Dim contactID As Integer = CInt(Scalar("SELECT ProfileID FROM Profile WHERE LastName = 'Walker' AND FirstName = 'Wanda' AND OrgInd = 0"))
+        Assert.Equal(contactID, CInt(Scalar("SELECT RelProfileID FROM ProfileRelations WHERE ProfileID = @ID AND MainContact = 1", orgID)))
+        Assert.Equal("WIZCODE", CStr(Scalar("SELECT AffCode FROM AffPro WHERE ProfileID = @ID", orgID)))
+    End Sub
+End Class
