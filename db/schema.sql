@@ -135,7 +135,9 @@ CREATE TABLE [dbo].[EventAttendees] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [SurveyResponseID] int NULL,
-    [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [NameForBadge] nvarchar(max) NULL,
+    [AttendeeHeaderId] int NULL
 )
 GO
 CREATE TABLE [dbo].[EventAttendeesHT] (
@@ -987,7 +989,7 @@ CREATE TABLE [dbo].[PhoneType] (
 )
 GO
 CREATE TABLE [dbo].[DataView] (
-    [DataViewID] int NULL,
+    [DataViewID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [SQLText] nvarchar(max) NULL,
     [Descr] nvarchar(254) NULL,
     [Path] nvarchar(max) NULL,
@@ -995,7 +997,10 @@ CREATE TABLE [dbo].[DataView] (
     [UserNum] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [DefaultView] bit NULL
+    [DefaultView] bit NULL,
+    [Version] int NULL,
+    [AllUsers] bit NULL DEFAULT 0,
+    [SearchParamDto] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Affiliation] (
@@ -3114,7 +3119,7 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [SoldBy] int NULL,
     [OrgName] nvarchar(max) NULL,
     [BusinessCategory] nvarchar(max) NULL,
-    [ContactPerson] datetime NULL,
+    [ContactPerson] nvarchar(max) NULL,
     [Title] nvarchar(max) NULL,
     [Address1] nvarchar(max) NULL,
     [Address2] nvarchar(max) NULL,
@@ -3147,7 +3152,7 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [Tax] money NULL,
     [InitialPayment] float NULL,
     [OrderDate] datetime NULL,
-    [AdContactPerson] datetime NULL,
+    [AdContactPerson] nvarchar(max) NULL,
     [AdContactTitle] nvarchar(max) NULL,
     [AdContactPhone] nvarchar(max) NULL,
     [AdContactEmail] nvarchar(max) NULL,
@@ -4271,7 +4276,10 @@ CREATE TABLE [dbo].[Customer] (
 GO
 CREATE TABLE [dbo].[Banks] (
     [BankID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [BankName] nvarchar(max) NULL
+    [BankName] nvarchar(max) NULL,
+    [RoutingNumber] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [MDGPBankID] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[CC_Authorizations] (
@@ -4288,12 +4296,14 @@ CREATE TABLE [dbo].[WebInput] (
     [WC_ProfileID1] nvarchar(max) NULL,
     [WC_InvoiceNum] int NULL,
     [WC_PaymentHeaderID] int NULL,
-    [ResponseID] int NULL,
+    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CreditCardNumber] nvarchar(max) NULL,
     [PageName] nvarchar(max) NULL,
     [Question] nvarchar(max) NULL,
     [ResponseDate] datetime NULL,
-    [Response] nvarchar(max) NULL
+    [Response] nvarchar(max) NULL,
+    [Approved] bit NULL DEFAULT 0,
+    [Inactive] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
