@@ -18,8 +18,6 @@ Public Class DataQueryViewModelDbTests
         Using cn As New SqlConnection(fixture.ConnectionString)
             cn.Open()
             For Each sql As String In New String() {
-                "Drop Table DataQuery",
-                "Create Table DataQuery (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, UserNum int, Name nvarchar(150), Descr nvarchar(500), SQL nvarchar(max), DateCreated datetime, DateChanged datetime, ChangedBy nvarchar(50), XMLDefinition nvarchar(max), IsRawSQL bit)",
                 "Create Table QueryMembers (ProfileID int, MemberName nvarchar(100))",
                 "Insert Into QueryMembers (ProfileID, MemberName) Values (3, 'Avery')",
                 "Insert Into QueryMembers (ProfileID, MemberName) Values (4, 'Blake')",

@@ -53,7 +53,7 @@ Public Class PostTransactionsViewModelIntacctTests
 
     Public Sub New(fixture As SqlServerFixture)
         mstr_ConnectionString = fixture.ConnectionString
-        Execute("Delete From Settings", "Delete From AccountingPackages", "Delete From Adjustments", "Delete From Transactions",
+        Execute("Delete From AccountingPackages", "Delete From Adjustments", "Delete From Transactions",
                 "Insert Into AccountingPackages (Name, PackageType, Intacct_CustomerID, Intacct_UserID, Intacct_Password, AcquiredDate) Values ('Intacct Books', 3, 'ACME', 'xml_user', 'secret', '2026-01-01')",
                 "Insert Into Adjustments (descr, Posted, AdjustmentAmount) Values ('A1', 0, 100)",
                 "Insert Into Adjustments (descr, Posted, AdjustmentAmount) Values ('A2', 0, 50)")
