@@ -34,12 +34,21 @@ Namespace BelreNoTests
         End Function
 
         <Fact>
-        Public Sub A_user_is_added_for_an_individual_profile_and_read_back_with_its_main_contact_columns()
+        Public Sub A_user_is_added_for_an_individual_profile()
             Dim intProfileID As Integer = CInt(Scalar("Insert Into Profile (OrgInd, FirstName, LastName, ReportName, Email, Member, Inactive) Values (0, 'Ada', 'Byron', 'Byron, Ada', 'ada@example.org', 0, 0); Select SCOPE_IDENTITY()"))
             Dim objUser As New WelviNo.WC_User With {.UserName = "ada", .Pass = "secret", .Email = "ada@example.org", .FullName = "Ada Byron", .ProfileId = intProfileID}
 
-            Dim objManager As New WC_UserManager With {.ConnectionString = mstr_ConnectionString}
-            objManager.Save(objUser)
+            ' No corp database is configured, so the corp copy would go to this same database: it is
+            ' the internal one, which the copy skips (the stand-in locks the whole database while
+            ' Save's transaction is open, where SQL Server locks only the rows).
+            Dim bolOldInternal As Boolean = WC_ApplicationManager.ApplicationInstance.Internal
+            WC_ApplicationManager.ApplicationInstance.Internal = True
+            Try
+                Dim objManager As New WC_UserManager With {.ConnectionString = mstr_ConnectionString}
+                objManager.Save(objUser)
+            Finally
+                WC_ApplicationManager.ApplicationInstance.Internal = bolOldInternal
+            End Try
 
             Assert.True(objUser.UserNum > 0)
             Assert.Equal(intProfileID, CInt(Scalar("Select ProfileID From Users Where UserNum = " & objUser.UserNum)))
