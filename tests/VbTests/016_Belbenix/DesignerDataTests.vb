@@ -113,7 +113,11 @@ Public Class DesignerDataTests
                     Member(Of Object)(form, "txtOrgName").Text = "Wizard Works"
                     ' an affiliation code picked for the organization
                     Dim tree As Object = Member(Of Object)(form, "trvAffCodes")
-                    tree.SelectedNode = tree.Nodes(0).Nodes(0)
+                    For Each typeNode As Object In tree.Nodes
+                        For Each codeNode As Object In typeNode.Nodes
+                            If CStr(codeNode.Text) = "WIZCODE" Then tree.SelectedNode = codeNode
+                        Next
+                    Next
                     Invoke(form, "cmdAdd_Click", Nothing, EventArgs.Empty)
                     Assert.Equal("WIZCODE", CStr(Member(Of DataSet)(form, "dsAffCodes").Tables(0).Rows(0)("AffCode")))
                 Case "tp4"
@@ -132,12 +136,11 @@ Public Class DesignerDataTests
         ' What Finish does once its question is answered Yes.
         Invoke(form, "SaveData")
         watcher.Abort()
-        IO.File.WriteAllText("/tmp/h5/msg.txt", String.Join(vbLf, messages))
         Assert.Equal({"Profile Saved"}, messages.Select(Function(m) m.Replace(vbCr, " ").Replace(vbLf, " ")).ToArray())
 
         Dim orgID As Integer = CInt(Scalar("SELECT ProfileID FROM Profile WHERE OrgName = 'Wizard Works' AND OrgInd = 1"))
         Dim contactID As Integer = CInt(Scalar("SELECT ProfileID FROM Profile WHERE LastName = 'Walker' AND FirstName = 'Wanda' AND OrgInd = 0"))
         Assert.Equal(contactID, CInt(Scalar("SELECT RelProfileID FROM ProfileRelations WHERE ProfileID = @ID AND MainContact = 1", orgID)))
-        Assert.Equal("WIZCODE", CStr(Scalar("SELECT AffCode FROM AffPro WHERE ProfileID = @ID", orgID)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AffPro WHERE ProfileID = @ID AND AffCode = 'WIZCODE'", orgID)))
     End Sub
 End Class
