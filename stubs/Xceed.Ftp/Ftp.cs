@@ -32,7 +32,13 @@ namespace Xceed.Ftp
         public string ServerFolderSeparator { get; set; } = "/";
         public bool Connected => _client != null && _client.IsConnected;
 
-        public void Connect(string hostName) => Connect(hostName, 21);
+        /// <summary>A host setting may name its port ("127.0.0.1:2121"), as the program's FTP URLs do.</summary>
+        public void Connect(string hostName)
+        {
+            int colon = hostName == null ? -1 : hostName.LastIndexOf(':');
+            if (colon > 0 && int.TryParse(hostName.Substring(colon + 1), out int port)) Connect(hostName.Substring(0, colon), port);
+            else Connect(hostName, 21);
+        }
         public void Connect(string hostName, int port)
         {
             if (_client != null) throw new FtpInvalidStateException("Already connected.");

@@ -143,4 +143,42 @@ Public Class DesignerDataTests
         Assert.Equal(contactID, CInt(Scalar("SELECT RelProfileID FROM ProfileRelations WHERE ProfileID = @ID AND MainContact = 1", orgID)))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AffPro WHERE ProfileID = @ID AND AffCode = 'WIZCODE'", orgID)))
     End Sub
+
+    <Fact>
+    Public Sub APageIsOpenedInTheTemplateManagerFromTheFtpServer()
+        Dim app As WC_ApplicationManager = WC_ApplicationManager.ApplicationInstance
+        Dim old As String() = {app.FTPRoot, app.FTPUsername, app.FTPPassword, app.FTPRoot2}
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Using server As New FtpTestServer()
+            server.PutFile("site/about.html", "<html><body>About the association</body></html>")
+            app.FTPRoot = "127.0.0.1:" & server.Port
+            app.FTPUsername = server.UserName
+            app.FTPPassword = server.Password
+            app.FTPRoot2 = ""
+            Try
+                Dim form As Object = NewForm("frmTemplateManager2")
+                ' The screen's opening (GetSetUp) takes the FTP root from the settings and logs in.
+                Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+                form.GetType().GetField("mstr_FTPRoot", flags).SetValue(form, app.FTPRoot)
+                Invoke(form, "ConnectToFTP")
+                ' The Web Files tab (TabControl1_SelectedIndexChanged) puts the screen in web file mode.
+                Dim mode As FieldInfo = form.GetType().GetField("mobj_TemplateManagerMode", flags)
+                mode.SetValue(form, [Enum].Parse(mode.FieldType, "WebFile"))
+                ' The page picked in the server's file tree, then Get Web File.
+                Dim tree As Object = Member(Of Object)(form, "tvWebFiles2")
+                Dim folder As Object = tree.Nodes.Add("site")
+                tree.SelectedNode = folder.Nodes.Add("about.html")
+                Invoke(form, "mnuGetWebFile_Click", Nothing, EventArgs.Empty)
+                watcher.Abort()
+
+                Assert.Empty(messages)
+                Assert.Equal("<html><body>About the association</body></html>", CStr(Member(Of Object)(form, "txtSource").Text))
+                Assert.Equal("site", CStr(Member(Of Object)(form, "lblCurrentDirectory").Text))
+                Assert.Equal("about.html", CStr(Member(Of Object)(form, "lblCurrentFile").Text))
+            Finally
+                app.FTPRoot = old(0) : app.FTPUsername = old(1) : app.FTPPassword = old(2) : app.FTPRoot2 = old(3)
+            End Try
+        End Using
+    End Sub
 End Class
