@@ -423,6 +423,11 @@ Partial Class frmWebContentMain
         Me.Label14.Name = "Label14"
         pnlLayout.Controls.Add(Me.Label14)
         Me.ddAnnonymousWebInterestType.Name = "ddAnnonymousWebInterestType"
+        ' the interest types the Load fills (InterestType, InterestTypeID); adding one saves SelectedValue, the type's ID
+        Me.DataTable2.Columns.Add("InterestTypeID", GetType(Integer))
+        Me.ddAnnonymousWebInterestType.DataSource = Me.DataTable2
+        Me.ddAnnonymousWebInterestType.DisplayMember = "InterestType"
+        Me.ddAnnonymousWebInterestType.ValueMember = "InterestTypeID"
         pnlLayout.Controls.Add(Me.ddAnnonymousWebInterestType)
         Me.TabPage12.Name = "TabPage12"
         Me.TabControl1.Controls.Add(Me.TabPage12)
