@@ -61,6 +61,9 @@ Partial Class frmInvoiceAddTax
         pnlLayout.AutoScroll = True
         pnlLayout.Name = "pnlLayout"
         Me.dgInvoices.Name = "dgInvoices"
+        ' the invoices the invoice browser hands over (DsInvoicesAndProfiles1), which AddTax walks
+        Me.dgInvoices.DataSource = Me.DsInvoicesAndProfiles1
+        Me.dgInvoices.DataMember = "Table"
         pnlLayout.Controls.Add(Me.dgInvoices)
         Me.cmdCancel.Name = "cmdCancel"
         pnlLayout.Controls.Add(Me.cmdCancel)

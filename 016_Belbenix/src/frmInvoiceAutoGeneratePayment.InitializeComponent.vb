@@ -66,6 +66,9 @@ Partial Class frmInvoiceAutoGeneratePayment
         Me.chklstPaymentType.Name = "chklstPaymentType"
         pnlLayout.Controls.Add(Me.chklstPaymentType)
         Me.dgInvoices.Name = "dgInvoices"
+        ' the invoices the invoice browser hands over (DsInvoicesAndProfiles1), which the payment walks
+        Me.dgInvoices.DataSource = Me.DsInvoicesAndProfiles1
+        Me.dgInvoices.DataMember = "Table"
         pnlLayout.Controls.Add(Me.dgInvoices)
         Me.cmdSubmit.Name = "cmdSubmit"
         pnlLayout.Controls.Add(Me.cmdSubmit)

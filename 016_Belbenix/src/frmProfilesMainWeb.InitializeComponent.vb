@@ -197,12 +197,24 @@ Partial Class frmProfilesMainWeb
         Me.GroupBox7.Name = "GroupBox7"
         pnlLayout.Controls.Add(Me.GroupBox7)
         Me.dgCoupons.Name = "dgCoupons"
+        ' the profile's coupons, as the code fills them and reads the grid's rows
+        Me.dgCoupons.DataSource = Me.DsCoupon1
+        Me.dgCoupons.DataMember = "Coupon"
         pnlLayout.Controls.Add(Me.dgCoupons)
         Me.dgBannerAds.Name = "dgBannerAds"
+        ' the profile's banner ads, as the code fills them and reads the grid's rows
+        Me.dgBannerAds.DataSource = Me.DsBanners1
+        Me.dgBannerAds.DataMember = "Banners"
         pnlLayout.Controls.Add(Me.dgBannerAds)
         Me.dgProfileURLs.Name = "dgProfileURLs"
+        ' the profile's URLs, as the code fills them and reads the grid's rows
+        Me.dgProfileURLs.DataSource = Me.DsProfileURLs1
+        Me.dgProfileURLs.DataMember = "ProfileURL"
         pnlLayout.Controls.Add(Me.dgProfileURLs)
         Me.dgProfileWidgets.Name = "dgProfileWidgets"
+        ' the profile's widgets, as the code fills them and reads the grid's rows
+        Me.dgProfileWidgets.DataSource = Me.DsProfileWidget1
+        Me.dgProfileWidgets.DataMember = "ProfileWidgets"
         pnlLayout.Controls.Add(Me.dgProfileWidgets)
         Me.rdoNewWidget.Name = "rdoNewWidget"
         pnlLayout.Controls.Add(Me.rdoNewWidget)
@@ -225,6 +237,9 @@ Partial Class frmProfilesMainWeb
         Me.wbSocialNetworks.Name = "wbSocialNetworks"
         pnlLayout.Controls.Add(Me.wbSocialNetworks)
         Me.dgWebContent.Name = "dgWebContent"
+        ' the profile's web content, as the code fills them and reads the grid's rows
+        Me.dgWebContent.DataSource = Me.DsWebContent1
+        Me.dgWebContent.DataMember = "WebContent"
         pnlLayout.Controls.Add(Me.dgWebContent)
         Me.btnImageUpload.Name = "btnImageUpload"
         pnlLayout.Controls.Add(Me.btnImageUpload)

@@ -359,6 +359,9 @@ Partial Class frmProjectMain
         Me.dgParticipants.Name = "dgParticipants"
         pnlLayout.Controls.Add(Me.dgParticipants)
         Me.dgTasks.Name = "dgTasks"
+        ' the project's tasks the Tasks tab fills, as the code fills them and reads the grid's rows
+        Me.dgTasks.DataSource = Me.DsProjectTasks1
+        Me.dgTasks.DataMember = "Tasks"
         pnlLayout.Controls.Add(Me.dgTasks)
         Me.ddContactType.Name = "ddContactType"
         pnlLayout.Controls.Add(Me.ddContactType)

@@ -161,6 +161,9 @@ Partial Class frmSalesOpportunityMain
         Me.TabControl1.Name = "TabControl1"
         pnlLayout.Controls.Add(Me.TabControl1)
         Me.dgContacts.Name = "dgContacts"
+        ' the opportunity's contacts FillContactsDataset fills
+        Me.dgContacts.DataSource = Me.DsContactsAndProfiles1
+        Me.dgContacts.DataMember = "Profile"
         pnlLayout.Controls.Add(Me.dgContacts)
         Me.lnkProfileID.Name = "lnkProfileID"
         pnlLayout.Controls.Add(Me.lnkProfileID)

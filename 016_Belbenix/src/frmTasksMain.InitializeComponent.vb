@@ -280,6 +280,9 @@ Partial Class frmTasksMain
         Me.lnkURL.Name = "lnkURL"
         pnlLayout.Controls.Add(Me.lnkURL)
         Me.dgTasksUserTime.Name = "dgTasksUserTime"
+        ' the task's time entries GetTasksUserTime fills, as the code fills them and reads the grid's rows
+        Me.dgTasksUserTime.DataSource = Me.DsTasksUserTime1
+        Me.dgTasksUserTime.DataMember = "TasksUserTime"
         pnlLayout.Controls.Add(Me.dgTasksUserTime)
         Me.dteEstimatedStartDate.Name = "dteEstimatedStartDate"
         pnlLayout.Controls.Add(Me.dteEstimatedStartDate)
@@ -420,6 +423,9 @@ Partial Class frmTasksMain
         Me.lblReminderDate.Name = "lblReminderDate"
         pnlLayout.Controls.Add(Me.lblReminderDate)
         Me.dgContacts.Name = "dgContacts"
+        ' the task's contacts GetContacts fills, as the code fills them and reads the grid's rows
+        Me.dgContacts.DataSource = Me.DsContactsAndProfiles1
+        Me.dgContacts.DataMember = "Profile"
         pnlLayout.Controls.Add(Me.dgContacts)
         Me.TabPage4.Name = "TabPage4"
         Me.TabControl1.Controls.Add(Me.TabPage4)

@@ -254,10 +254,19 @@ Partial Class frmWebContentMain
         Me.ddUserRole.Name = "ddUserRole"
         pnlLayout.Controls.Add(Me.ddUserRole)
         Me.dgContentViews.Name = "dgContentViews"
+        ' the content's views, as the code fills them and reads the grid's rows
+        Me.dgContentViews.DataSource = Me.DsWebContentViews1
+        Me.dgContentViews.DataMember = "WebContentViews"
         pnlLayout.Controls.Add(Me.dgContentViews)
         Me.dgReportParameters.Name = "dgReportParameters"
+        ' the report's parameters, as the code fills them and reads the grid's rows
+        Me.dgReportParameters.DataSource = Me.DsWebContentReportParameters1
+        Me.dgReportParameters.DataMember = "WebContentReportParameters"
         pnlLayout.Controls.Add(Me.dgReportParameters)
         Me.dgDataExport.Name = "dgDataExport"
+        ' the data export's parameters, as the code fills them and reads the grid's rows
+        Me.dgDataExport.DataSource = Me.DsWebContentDataExportParameters1
+        Me.dgDataExport.DataMember = "WebContentDataExportParameters"
         pnlLayout.Controls.Add(Me.dgDataExport)
         Me.dgAnnonymousWebInterestTypes.Name = "dgAnnonymousWebInterestTypes"
         pnlLayout.Controls.Add(Me.dgAnnonymousWebInterestTypes)
@@ -354,6 +363,9 @@ Partial Class frmWebContentMain
         Me.chkShowRestrictedAsTeaser.Name = "chkShowRestrictedAsTeaser"
         pnlLayout.Controls.Add(Me.chkShowRestrictedAsTeaser)
         Me.dgAffCodes.Name = "dgAffCodes"
+        ' the content's affiliation codes, as the code fills them and reads the grid's rows
+        Me.dgAffCodes.DataSource = Me.DsWebContentAffCodes1
+        Me.dgAffCodes.DataMember = "WebContentAffCodes"
         pnlLayout.Controls.Add(Me.dgAffCodes)
         Me.lnkOpenFile.Name = "lnkOpenFile"
         pnlLayout.Controls.Add(Me.lnkOpenFile)
