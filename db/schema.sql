@@ -34,7 +34,7 @@ CREATE TABLE [dbo].[Billing] (
     [BillingExpireDate] datetime NULL,
     [Attention] nvarchar(max) NULL,
     [Contract] nvarchar(max) NULL,
-    [FairShare] nvarchar(max) NULL,
+    [FairShare] float NULL DEFAULT 0,
     [PledgeID] int NULL,
     [BTName] nvarchar(max) NULL,
     [BTAddress1] nvarchar(max) NULL,
@@ -135,7 +135,9 @@ CREATE TABLE [dbo].[EventAttendees] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [SurveyResponseID] int NULL,
-    [AttendeeID] int NULL
+    [AttendeeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [NameForBadge] nvarchar(max) NULL,
+    [AttendeeHeaderId] int NULL
 )
 GO
 CREATE TABLE [dbo].[EventAttendeesHT] (
@@ -178,14 +180,14 @@ CREATE TABLE [dbo].[Listing] (
     [Descr] nvarchar(max) NULL,
     [ShortDescr] nvarchar(max) NULL,
     [Active] bit NULL,
-    [PrimaryListing] nvarchar(max) NULL,
+    [PrimaryListing] bit NULL DEFAULT 0,
     [Website] nvarchar(max) NULL,
     [Email] nvarchar(max) NULL,
     [DateExpires] datetime NULL,
     [Expires] bit NULL,
     [Keywords] nvarchar(max) NULL,
-    [WebListing] nvarchar(max) NULL,
-    [PrintListing] nvarchar(max) NULL,
+    [WebListing] bit NULL DEFAULT 0,
+    [PrintListing] bit NULL DEFAULT 0,
     [Directions] nvarchar(max) NULL,
     [Address1] nvarchar(max) NULL,
     [Address2] nvarchar(max) NULL,
@@ -200,11 +202,11 @@ CREATE TABLE [dbo].[Listing] (
     [WebsiteRedirect] nvarchar(max) NULL,
     [BusinessLogo] nvarchar(max) NULL,
     [ListingPrefix] nvarchar(max) NULL,
-    [DefaultAppearance] nvarchar(max) NULL,
+    [DefaultAppearance] bit NULL DEFAULT 0,
     [ColorHighLightBox] nvarchar(max) NULL,
     [ColorFont] nvarchar(max) NULL,
     [ColorBorder] int NULL,
-    [BorderSize] nvarchar(max) NULL,
+    [BorderSize] int NULL DEFAULT 0,
     [FontStyle] nvarchar(max) NULL,
     [FontSize] int NULL,
     [ShowMap] bit NULL,
@@ -224,20 +226,20 @@ CREATE TABLE [dbo].[Listing] (
     [Phone2] nvarchar(max) NULL,
     [Fax] nvarchar(max) NULL,
     [Rep] nvarchar(max) NULL,
-    [OverrideProfileSettings] nvarchar(max) NULL,
-    [OverrideSystemPreferences] nvarchar(max) NULL,
+    [OverrideProfileSettings] bit NULL DEFAULT 0,
+    [OverrideSystemPreferences] bit NULL DEFAULT 0,
     [EntityID] int NULL,
     [ListingTypeID] int NULL,
     [ProductsAndServices] nvarchar(max) NULL,
     [DetailsListingTypeID] int NULL,
     [RelatedProfileIdOverride] nvarchar(max) NULL,
-    [ListingID] int NULL,
+    [ListingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [PrimaryListingCategory] nvarchar(max) NULL,
     [PrimaryListingSubCategory] nvarchar(max) NULL,
     [PrimaryListingDescr] nvarchar(max) NULL,
     [PrimaryListingID] int NULL,
     [Header] nvarchar(max) NULL,
-    [RotateOrder] nvarchar(max) NULL,
+    [RotateOrder] int NULL DEFAULT 0,
     [MobileAppListingTypeID] int NULL,
     [FacebookURL] nvarchar(max) NULL
 )
@@ -411,42 +413,42 @@ CREATE TABLE [dbo].[Tasks] (
 )
 GO
 CREATE TABLE [dbo].[Settings] (
-    [TaskOverDueFontColor] nvarchar(50) NULL,
-    [TaskOverDueBackColor] nvarchar(50) NULL,
-    [TaskMustConfirmFontColor] nvarchar(50) NULL,
-    [TaskMustConfirmBackColor] nvarchar(50) NULL,
-    [Fax_Username] nvarchar(50) NULL,
-    [Fax_Password] nvarchar(50) NULL,
-    [Revenue_DefaultInvoiceReportPath_Menu] nvarchar(max) NULL,
-    [Revenue_DefaultInvoiceReportPath_Browser] nvarchar(max) NULL,
-    [Revenue_DefaultStatementPath_Tran] nvarchar(max) NULL,
-    [Revenue_DefaultStatementPath_Menu] nvarchar(max) NULL,
+    [TaskOverDueFontColor] nvarchar(50) NULL DEFAULT '',
+    [TaskOverDueBackColor] nvarchar(50) NULL DEFAULT '',
+    [TaskMustConfirmFontColor] nvarchar(50) NULL DEFAULT '',
+    [TaskMustConfirmBackColor] nvarchar(50) NULL DEFAULT '',
+    [Fax_Username] nvarchar(50) NULL DEFAULT '',
+    [Fax_Password] nvarchar(50) NULL DEFAULT '',
+    [Revenue_DefaultInvoiceReportPath_Menu] nvarchar(max) NULL DEFAULT '',
+    [Revenue_DefaultInvoiceReportPath_Browser] nvarchar(max) NULL DEFAULT '',
+    [Revenue_DefaultStatementPath_Tran] nvarchar(max) NULL DEFAULT '',
+    [Revenue_DefaultStatementPath_Menu] nvarchar(max) NULL DEFAULT '',
     [Sales_ProspectProtection] bit NOT NULL DEFAULT 0,
-    [TPN_VendorCode] nvarchar(50) NULL,
-    [Informz_Username] nvarchar(max) NULL,
-    [Informz_Password] nvarchar(max) NULL,
-    [Informz_BrandId] nvarchar(max) NULL,
-    [Informz_ContactType] nvarchar(max) NULL,
+    [TPN_VendorCode] nvarchar(50) NULL DEFAULT '',
+    [Informz_Username] nvarchar(max) NULL DEFAULT '',
+    [Informz_Password] nvarchar(max) NULL DEFAULT '',
+    [Informz_BrandId] nvarchar(max) NULL DEFAULT '',
+    [Informz_ContactType] nvarchar(max) NULL DEFAULT '',
     [Informz_SyncMainContacts] bit NOT NULL DEFAULT 0,
     [Informz_SyncRelatedComProfiles] bit NOT NULL DEFAULT 0,
-    [TPN_Password] nvarchar(max) NULL,
-    [TPN_EncryptionKey] nvarchar(max) NULL,
+    [TPN_Password] nvarchar(max) NULL DEFAULT '',
+    [TPN_EncryptionKey] nvarchar(max) NULL DEFAULT '',
     [CC_AcceptMC] bit NOT NULL DEFAULT 0,
     [CC_AcceptVisa] bit NOT NULL DEFAULT 0,
     [CC_AcceptDisc] bit NOT NULL DEFAULT 0,
     [CC_AcceptAmex] bit NOT NULL DEFAULT 0,
-    [Event_CommunityRequestEmail] nvarchar(max) NULL,
-    [COM_DefaultHTMLMessage] nvarchar(max) NULL,
-    [COM_SMTPServer] nvarchar(max) NULL,
-    [COM_SMTPUsername] nvarchar(max) NULL,
-    [COM_SMTPPassword] nvarchar(max) NULL,
-    [COM_SMTPDomain] nvarchar(max) NULL,
-    [COM_SMTPPort] int NULL,
-    [COM_SMTPDeliveryMethod] int NULL,
-    [COM_SMTPPickUpLocation] nvarchar(max) NULL,
+    [Event_CommunityRequestEmail] nvarchar(max) NULL DEFAULT '',
+    [COM_DefaultHTMLMessage] nvarchar(max) NULL DEFAULT '',
+    [COM_SMTPServer] nvarchar(max) NULL DEFAULT '',
+    [COM_SMTPUsername] nvarchar(max) NULL DEFAULT '',
+    [COM_SMTPPassword] nvarchar(max) NULL DEFAULT '',
+    [COM_SMTPDomain] nvarchar(max) NULL DEFAULT '',
+    [COM_SMTPPort] int NULL DEFAULT 0,
+    [COM_SMTPDeliveryMethod] int NULL DEFAULT 0,
+    [COM_SMTPPickUpLocation] nvarchar(max) NULL DEFAULT '',
     [COM_SMTPUseWindowsUserCredentials] bit NOT NULL DEFAULT 0,
     [COM_SMTPEnableSSL] bit NOT NULL DEFAULT 0,
-    [COM_SMTPTimeout] int NULL,
+    [COM_SMTPTimeout] int NULL DEFAULT 0,
     [COM_SMTPSendLocally] bit NOT NULL DEFAULT 0,
     [AUDIT_Profile] bit NOT NULL DEFAULT 0,
     [AUDIT_Billing] bit NOT NULL DEFAULT 0,
@@ -456,38 +458,48 @@ CREATE TABLE [dbo].[Settings] (
     [AUDIT_SalesOpportunity] bit NOT NULL DEFAULT 0,
     [AUDIT_Tasks] bit NOT NULL DEFAULT 0,
     [AUDIT_Affiliation] bit NOT NULL DEFAULT 0,
-    [QB_ApplicationDirectory] nvarchar(max) NULL,
-    [QB_CompanyFile] nvarchar(max) NULL,
-    [PayPal_Username] nvarchar(max) NULL,
-    [PayPal_IPAddress] nvarchar(max) NULL,
-    [WebContent_ApprovalRole] int NULL,
+    [QB_ApplicationDirectory] nvarchar(max) NULL DEFAULT '',
+    [QB_CompanyFile] nvarchar(max) NULL DEFAULT '',
+    [PayPal_Username] nvarchar(max) NULL DEFAULT '',
+    [PayPal_IPAddress] nvarchar(max) NULL DEFAULT '',
+    [WebContent_ApprovalRole] int NULL DEFAULT 0,
     [WebContent_RequireApproval] bit NOT NULL DEFAULT 0,
-    [Revenue_AnnonymousProfileID] int NULL,
-    [Revenue_DefaultPaymentTypeID] int NULL,
-    [Revenue_CCProcessMethod] int NULL,
-    [ET_Username] nvarchar(max) NULL,
-    [ET_Password] nvarchar(max) NULL,
-    [ET_EntityID] int NULL,
-    [ET_FTPUsername] nvarchar(max) NULL,
-    [ET_FTPPassword] nvarchar(max) NULL,
-    [AFFINITY_AffCodeTypeID] int NULL,
-    [Affinity_ContentTypeID] int NULL,
-    [CapWiz_Username] nvarchar(max) NULL,
-    [CapWiz_Password] nvarchar(max) NULL,
-    [CapWiz_ClientID] nvarchar(max) NULL,
-    [AuthNet_Username] nvarchar(max) NULL,
-    [AuthNet_Password] nvarchar(max) NULL,
-    [AuthNet_TranKey] nvarchar(max) NULL,
-    [MDGP_ConnectionString] nvarchar(max) NULL,
-    [ZIP_EnableLookup] nvarchar(max) NULL,
+    [Revenue_AnnonymousProfileID] int NULL DEFAULT 0,
+    [Revenue_DefaultPaymentTypeID] int NULL DEFAULT 0,
+    [Revenue_CCProcessMethod] int NULL DEFAULT 0,
+    [ET_Username] nvarchar(max) NULL DEFAULT '',
+    [ET_Password] nvarchar(max) NULL DEFAULT '',
+    [ET_EntityID] int NULL DEFAULT 0,
+    [ET_FTPUsername] nvarchar(max) NULL DEFAULT '',
+    [ET_FTPPassword] nvarchar(max) NULL DEFAULT '',
+    [AFFINITY_AffCodeTypeID] int NULL DEFAULT 0,
+    [Affinity_ContentTypeID] int NULL DEFAULT 0,
+    [CapWiz_Username] nvarchar(max) NULL DEFAULT '',
+    [CapWiz_Password] nvarchar(max) NULL DEFAULT '',
+    [CapWiz_ClientID] nvarchar(max) NULL DEFAULT '',
+    [AuthNet_Username] nvarchar(max) NULL DEFAULT '',
+    [AuthNet_Password] nvarchar(max) NULL DEFAULT '',
+    [AuthNet_TranKey] nvarchar(max) NULL DEFAULT '',
+    [MDGP_ConnectionString] nvarchar(max) NULL DEFAULT '',
+    [ZIP_EnableLookup] bit NOT NULL DEFAULT 0,
     [Revenue_DoNotPostInvoiceWithPaymentOnCashBasisTransactions] bit NOT NULL DEFAULT 0,
     [Revenue_LockOutTransactionDates] bit NOT NULL DEFAULT 0,
-    [Revenue_TransactionLockOutDate] datetime NULL,
+    [Revenue_TransactionLockOutDate] datetime NULL DEFAULT '1900-01-01',
     [SEO_DisableLegacyURLRedirects] bit NOT NULL DEFAULT 0,
     [CC_HideCCNum] bit NOT NULL DEFAULT 0,
     [Revenue_IncludeServicePeriodStartDateAndDueDateInCloseOut] bit NOT NULL DEFAULT 0,
-    [ConstantContact_Username] nvarchar(max) NULL,
-    [ConstantContact_Password] nvarchar(max) NULL,
+    [ConstantContact_Username] nvarchar(max) NULL DEFAULT '',
+    [ConstantContact_Password] nvarchar(max) NULL DEFAULT '',
+    [ARBEnabled] bit NOT NULL DEFAULT 0,
+    [AUDIT_EventRegistration] bit NOT NULL DEFAULT 0,
+    [CardOnFileEnabled] bit NOT NULL DEFAULT 0,
+    [MailChimp_Username] nvarchar(max) NULL DEFAULT '',
+    [MailChimp_APIKey] nvarchar(max) NULL DEFAULT '',
+    [MailChimp_ContactType] nvarchar(max) NULL DEFAULT '',
+    [MailChimp_SyncMainContacts] bit NOT NULL DEFAULT 0,
+    [MailChimp_SyncRelatedComProfiles] bit NOT NULL DEFAULT 0,
+    [MailChimp_AutoSyncEnabled] bit NOT NULL DEFAULT 0,
+    [MailChimp_AutoSyncNotifyEmail] nvarchar(max) NULL DEFAULT '',
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -521,9 +533,9 @@ CREATE TABLE [dbo].[AdjustmentType] (
     [DateChanged] datetime NULL,
     [DebitAccount] nvarchar(max) NULL,
     [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
+    [CashBasis] bit NULL DEFAULT 0,
     [AccountingPackageID] int NULL,
-    [ReversingEntry] nvarchar(max) NULL
+    [ReversingEntry] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Alerts] (
@@ -763,7 +775,7 @@ CREATE TABLE [dbo].[PaymentTypes] (
     [DebitAccount] nvarchar(max) NULL,
     [CreditAccount] nvarchar(max) NULL,
     [CashBasis] bit NULL,
-    [CreditCardType] nvarchar(max) NULL,
+    [CreditCardType] bit NULL DEFAULT 0,
     [AccountingPackageID] int NULL,
     [CCGatewayID] int NULL,
     [CheckType] nvarchar(max) NULL,
@@ -937,7 +949,7 @@ CREATE TABLE [dbo].[RevenueItems] (
     [ClassTypeID] int NULL,
     [QboClassId] nvarchar(max) NULL,
     [DefaultServicePeriodDays] int NULL,
-    [itemNum] int NULL
+    [itemNum] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Users] (
@@ -958,9 +970,9 @@ CREATE TABLE [dbo].[Users] (
     [DateInactive] datetime NULL,
     [DepartmentID] int NULL,
     [SubDepartmentID] int NULL,
-    [PELNOVELContact] nvarchar(max) NULL,
+    [PELNOVELContact] bit NULL DEFAULT 0,
     [ContactType] nvarchar(max) NULL,
-    [iPadUser] nvarchar(max) NULL,
+    [iPadUser] bit NULL DEFAULT 0,
     [ShowPasswords] bit NULL
 )
 GO
@@ -987,7 +999,7 @@ CREATE TABLE [dbo].[PhoneType] (
 )
 GO
 CREATE TABLE [dbo].[DataView] (
-    [DataViewID] int NULL,
+    [DataViewID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [SQLText] nvarchar(max) NULL,
     [Descr] nvarchar(254) NULL,
     [Path] nvarchar(max) NULL,
@@ -995,7 +1007,10 @@ CREATE TABLE [dbo].[DataView] (
     [UserNum] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [DefaultView] bit NULL
+    [DefaultView] bit NULL,
+    [Version] int NULL,
+    [AllUsers] bit NULL DEFAULT 0,
+    [SearchParamDto] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Affiliation] (
@@ -1126,7 +1141,7 @@ GO
 CREATE TABLE [dbo].[UserRoles] (
     [Role] nvarchar(100) NULL,
     [Descr] nvarchar(254) NULL,
-    [RoleID] int NULL
+    [RoleID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[COM_CommunicationQueue] (
@@ -1143,7 +1158,7 @@ CREATE TABLE [dbo].[COM_CommunicationQueue] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] varchar(50) NULL,
-    [CommunicationID] int NULL
+    [CommunicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[COM_SentLog] (
@@ -1199,7 +1214,7 @@ CREATE TABLE [dbo].[AdAgreementYear] (
     [Breakeven] nvarchar(max) NULL,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [AdAgreementYearID] int NULL
+    [AdAgreementYearID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaign] (
@@ -1286,13 +1301,13 @@ GO
 CREATE TABLE [dbo].[AdAgreementClass] (
     [Class] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [ClassID] int NULL
+    [ClassID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdAgreementType] (
     [AgreementType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AgreementTypeID] int NULL
+    [AgreementTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignItem] (
@@ -1304,7 +1319,7 @@ CREATE TABLE [dbo].[AdCampaignItem] (
     [TaxPercent] float NULL,
     [TaxFlatFee] money NULL,
     [DefaultServicePeriodMonths] nvarchar(max) NULL,
-    [AdCampaignItemID] int NULL
+    [AdCampaignItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
@@ -1321,19 +1336,19 @@ CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
     [Notes] nvarchar(max) NULL,
     [OrderDetailsID] int NULL,
     [Completed] bit NULL,
-    [OrderImplementationID] int NULL
+    [OrderImplementationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignPhase] (
     [Phase] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [PhaseID] int NULL
+    [PhaseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignType] (
     [AdCampaignType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AdCampaignTypeID] int NULL
+    [AdCampaignTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdUnitType] (
@@ -1376,7 +1391,7 @@ CREATE TABLE [dbo].[Affiliation_Related] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AffinityMemberType] (
@@ -1388,7 +1403,7 @@ GO
 CREATE TABLE [dbo].[AffinityType] (
     [AffinityType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AffinityTypeID] int NULL
+    [AffinityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AlertAffCodes] (
@@ -1408,42 +1423,42 @@ CREATE TABLE [dbo].[ArticleType] (
 )
 GO
 CREATE TABLE [dbo].[AssociationInfo] (
-    [OrgName] nvarchar(max) NULL,
-    [Address1] nvarchar(max) NULL,
-    [Address2] nvarchar(max) NULL,
-    [City] nvarchar(max) NULL,
-    [State] nvarchar(max) NULL,
-    [Zip] nvarchar(max) NULL,
-    [ZipExt] nvarchar(max) NULL,
-    [LogoPath] nvarchar(max) NULL,
-    [Mission] datetime NULL,
-    [PayPalEmail] nvarchar(max) NULL,
-    [Phone] nvarchar(max) NULL,
-    [County] nvarchar(max) NULL,
-    [Email] nvarchar(max) NULL,
-    [Fax] nvarchar(max) NULL,
-    [TPNCode] nvarchar(max) NULL,
-    [Website] nvarchar(max) NULL,
-    [ReportLogoPath] nvarchar(max) NULL,
-    [Country] nvarchar(max) NULL,
-    [AreasServed] nvarchar(max) NULL,
-    [FacebookURL] nvarchar(max) NULL,
-    [TwitterURL] nvarchar(max) NULL,
+    [OrgName] nvarchar(max) NULL DEFAULT '',
+    [Address1] nvarchar(max) NULL DEFAULT '',
+    [Address2] nvarchar(max) NULL DEFAULT '',
+    [City] nvarchar(max) NULL DEFAULT '',
+    [State] nvarchar(max) NULL DEFAULT '',
+    [Zip] nvarchar(max) NULL DEFAULT '',
+    [ZipExt] nvarchar(max) NULL DEFAULT '',
+    [LogoPath] nvarchar(max) NULL DEFAULT '',
+    [Mission] nvarchar(max) NULL DEFAULT '',
+    [PayPalEmail] nvarchar(max) NULL DEFAULT '',
+    [Phone] nvarchar(max) NULL DEFAULT '',
+    [County] nvarchar(max) NULL DEFAULT '',
+    [Email] nvarchar(max) NULL DEFAULT '',
+    [Fax] nvarchar(max) NULL DEFAULT '',
+    [TPNCode] nvarchar(max) NULL DEFAULT '',
+    [Website] nvarchar(max) NULL DEFAULT '',
+    [ReportLogoPath] nvarchar(max) NULL DEFAULT '',
+    [Country] nvarchar(max) NULL DEFAULT '',
+    [AreasServed] nvarchar(max) NULL DEFAULT '',
+    [FacebookURL] nvarchar(max) NULL DEFAULT '',
+    [TwitterURL] nvarchar(max) NULL DEFAULT '',
     [TimeZoneID] int NULL,
     [AssociationVerticalTypeId] int NULL,
-    [AssociationID] int NULL
+    [AssociationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Audit] (
     [TableName] nvarchar(max) NULL,
     [KeyValue] nvarchar(max) NULL,
     [KeyName] nvarchar(max) NULL,
-    [AuditAction] datetime NULL,
+    [AuditAction] nvarchar(max) NULL,
     [AuditDate] datetime NULL,
     [UserNum] int NULL,
     [Notes] nvarchar(max) NULL,
     [ProfileHTID] int NULL,
-    [AuditID] int NULL
+    [AuditID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AuditDetails] (
@@ -1451,7 +1466,7 @@ CREATE TABLE [dbo].[AuditDetails] (
     [FieldName] nvarchar(max) NULL,
     [OldValue] nvarchar(max) NULL,
     [NewValue] nvarchar(max) NULL,
-    [AuditDetailID] int NULL
+    [AuditDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[BannerType] (
@@ -1536,7 +1551,7 @@ CREATE TABLE [dbo].[CC_Payment] (
     [ChangedBy] nvarchar(max) NULL,
     [TransactionResult] nvarchar(max) NULL,
     [Processed] bit NULL,
-    [CC_PaymentID] int NULL
+    [CC_PaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CC_RefundContactInfo] (
@@ -1554,7 +1569,7 @@ CREATE TABLE [dbo].[CC_RefundContactInfo] (
     [Email] nvarchar(max) NULL,
     [IsCCAddress] bit NULL,
     [CC_TransactionID] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CC_Transaction] (
@@ -1562,28 +1577,28 @@ CREATE TABLE [dbo].[CC_Transaction] (
     [CardType] nvarchar(max) NULL,
     [ProcessMethod] nvarchar(max) NULL,
     [Amount] float NULL,
-    [Succeeded] nvarchar(max) NULL,
+    [Succeeded] bit NULL DEFAULT 0,
     [Result] nvarchar(max) NULL,
     [CardNumLast4Digits] nvarchar(max) NULL,
     [IPAddress] nvarchar(max) NULL,
     [ProcessedBy] nvarchar(max) NULL,
     [CCGatewayID] int NULL,
-    [TransactionID] int NULL,
+    [TransactionID] nvarchar(max) NULL,
     [AuthorizationCode] nvarchar(max) NULL,
-    [RefundRequired] nvarchar(max) NULL,
-    [RefundReason] datetime NULL,
-    [PaymentTransactionID] int NULL,
+    [RefundRequired] bit NULL DEFAULT 0,
+    [RefundReason] nvarchar(max) NULL,
+    [PaymentTransactionID] nvarchar(max) NULL,
     [PurchaseDescr] nvarchar(max) NULL,
     [EventSignUpID] int NULL,
     [WebInputResponseID] int NULL,
-    [ManuallyProcessed] nvarchar(max) NULL,
-    [RefundAttempts] nvarchar(max) NULL,
+    [ManuallyProcessed] bit NULL DEFAULT 0,
+    [RefundAttempts] int NULL DEFAULT 0,
     [ProfileID] int NULL,
-    [Void] int NULL,
+    [Void] bit NULL DEFAULT 0,
     [BelbenixTransactionResponse] nvarchar(max) NULL,
     [SubscriptionKey] nvarchar(max) NULL,
-    [CustomerProfileID] int NULL,
-    [CustomerPaymentProfileID] int NULL,
+    [CustomerProfileID] nvarchar(max) NULL,
+    [CustomerPaymentProfileID] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1595,7 +1610,7 @@ CREATE TABLE [dbo].[COM_MessageAttachement] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [ContentID] int NULL,
-    [AttachementID] int NULL
+    [AttachementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[COM_MessageQueue] (
@@ -1643,7 +1658,7 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [ReplaceGeneralInfoAndMainContactInfo] nvarchar(max) NULL,
     [EliminateDupEmails] nvarchar(max) NULL,
     [SendLocally] bit NULL,
-    [SendFromDisplayName] bit NULL,
+    [SendFromDisplayName] nvarchar(max) NULL,
     [ALT_ExternalID] int NULL,
     [ALT_CustomField] nvarchar(max) NULL,
     [ALT_DuesAnchorMonth] int NULL,
@@ -1653,7 +1668,7 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [ALT_ProfileType] nvarchar(max) NULL,
     [ALT_ManagementCompany] nvarchar(max) NULL,
     [ALT_Owner] nvarchar(max) NULL,
-    [MessageID] int NULL
+    [MessageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CapWiz_ProfileReps] (
@@ -1724,7 +1739,7 @@ CREATE TABLE [dbo].[CommitteeType] (
 )
 GO
 CREATE TABLE [dbo].[ContactType] (
-    [ContactType] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ContactType] nvarchar(50) NOT NULL PRIMARY KEY,
     [Descr] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL
@@ -1752,7 +1767,7 @@ CREATE TABLE [dbo].[CouponType] (
     [AdminEmailAdd] nvarchar(max) NULL,
     [ShowInDirectory] bit NULL,
     [MaxCouponsPerProfile] nvarchar(max) NULL,
-    [CouponTypeID] int NULL
+    [CouponTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CUSTOMFIELDS] (
@@ -1775,12 +1790,12 @@ GO
 CREATE TABLE [dbo].[DashboardReports] (
     [UserNum] int NULL,
     [TabName] nvarchar(max) NULL,
-    [TabPosition] datetime NULL,
+    [TabPosition] int NULL,
     [ReportPath] nvarchar(max) NULL,
     [IsWebPage] bit NULL,
     [PassuserNum] int NULL,
-    [OpenInBrowser] nvarchar(max) NULL,
-    [ID] int NULL
+    [OpenInBrowser] bit NULL,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[dashboardSettings] (
@@ -1808,7 +1823,7 @@ CREATE TABLE [dbo].[dashboardSettings] (
 GO
 CREATE TABLE [dbo].[EmailAddressType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [EmailAddressTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1834,7 +1849,7 @@ GO
 CREATE TABLE [dbo].[EntityType] (
     [EntityType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [EntityTypeID] int NULL
+    [EntityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EVENTLISTHT] (
@@ -1873,7 +1888,7 @@ GO
 CREATE TABLE [dbo].[EventPriceAffCodes] (
     [EventPriceID] int NULL,
     [AffCode] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventPriceType] (
@@ -1945,7 +1960,7 @@ CREATE TABLE [dbo].[EventSponsors] (
     [SponsorLogoURL] nvarchar(max) NULL,
     [SponsorWebsite] nvarchar(max) NULL,
     [SponsorName] nvarchar(max) NULL,
-    [SponsorID] int NULL
+    [SponsorID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventTypes] (
@@ -1961,7 +1976,7 @@ CREATE TABLE [dbo].[HTMLTemplates] (
     [HTML] nvarchar(max) NULL,
     [Title] nvarchar(max) NULL,
     [Usernum] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[InvoiceLineItem] (
@@ -2054,8 +2069,7 @@ CREATE TABLE [dbo].[Jobs] (
     [CronMonth] nvarchar(max) NULL,
     [CronDayOfWeek] nvarchar(max) NULL,
     [CronYear] nvarchar(max) NULL,
-    [mint_JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [JobID] int NULL
+    [JobID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ListingType] (
@@ -2066,7 +2080,7 @@ CREATE TABLE [dbo].[ListingType] (
     [ChangedBy] nvarchar(max) NULL,
     [CssClass_Listing] nvarchar(max) NULL,
     [CssClass_Detail] nvarchar(max) NULL,
-    [ListingTypeID] int NULL
+    [ListingTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ConversationHeader] (
@@ -2075,7 +2089,7 @@ CREATE TABLE [dbo].[ConversationHeader] (
     [Descr] nvarchar(max) NULL,
     [LicenseKey] nvarchar(max) NULL,
     [Closed] bit NULL,
-    [ConversationID] int NULL
+    [ConversationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ConversationDetails] (
@@ -2135,9 +2149,9 @@ GO
 CREATE TABLE [dbo].[MemberActivityType] (
     [ActivityType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AddCode] nvarchar(max) NULL,
-    [DropCode] nvarchar(max) NULL,
-    [ChangeCode] nvarchar(max) NULL,
+    [AddCode] bit NULL DEFAULT 0,
+    [DropCode] bit NULL DEFAULT 0,
+    [ChangeCode] bit NULL DEFAULT 0,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ActivityTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -2186,10 +2200,10 @@ GO
 CREATE TABLE [dbo].[MemberType] (
     [MemberType] nvarchar(max) NULL,
     [MemberTypeDescr] nvarchar(max) NULL,
-    [MemberIconBlue] nvarchar(max) NULL,
-    [MemberIconGreen] nvarchar(max) NULL,
-    [MemberIconPurple] nvarchar(max) NULL,
-    [MemberIconYellow] nvarchar(max) NULL,
+    [MemberIconBlue] bit NULL DEFAULT 0,
+    [MemberIconGreen] bit NULL DEFAULT 0,
+    [MemberIconPurple] bit NULL DEFAULT 0,
+    [MemberIconYellow] bit NULL DEFAULT 0,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -2338,7 +2352,7 @@ CREATE TABLE [dbo].[Project] (
     [MainContactProfileID] int NULL,
     [InternalStatus] nvarchar(max) NULL,
     [ProjectStatusID] int NULL,
-    [ProjectID] int NULL
+    [ProjectID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProjectStatus] (
@@ -2356,8 +2370,8 @@ CREATE TABLE [dbo].[ProjectTemplate] (
     [TaskType] nvarchar(max) NULL,
     [MustConfirm] bit NULL,
     [Priority] int NULL,
-    [DateDueDays] datetime NULL,
-    [ReminderDateDays] datetime NULL,
+    [DateDueDays] int NULL DEFAULT 0,
+    [ReminderDateDays] int NULL DEFAULT 0,
     [Descr] nvarchar(max) NULL,
     [GlobalTask] int NULL,
     [IsPublic] bit NULL,
@@ -2372,7 +2386,7 @@ CREATE TABLE [dbo].[ProjectTemplate] (
     [ParentTaskTemplateID] int NULL,
     [DaysDueFromParentTaskClosed] int NULL,
     [NotifyEmail] nvarchar(max) NULL,
-    [TemplateID] int NULL
+    [TemplateID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[RelationType] (
@@ -2382,9 +2396,9 @@ CREATE TABLE [dbo].[RelationType] (
     [InvRelationDescr] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [PrimaryRelation] datetime NULL,
+    [PrimaryRelation] bit NULL DEFAULT 0,
     [InvRelationTypeID] int NULL,
-    [ViewMembersOnly] nvarchar(max) NULL,
+    [ViewMembersOnly] bit NULL DEFAULT 0,
     [IsPublic] bit NULL,
     [RelationTypeId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -2615,7 +2629,7 @@ CREATE TABLE [dbo].[VirtualURLs] (
     [EntityID] int NULL,
     [Issue301Redirect] bit NULL,
     [StandardVirtualURL] nvarchar(max) NULL,
-    [URLID] int NULL
+    [URLID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WC_Session] (
@@ -2726,12 +2740,12 @@ CREATE TABLE [dbo].[WebMenu] (
     [SeperatorImageURL] nvarchar(max) NULL,
     [Hide] bit NULL,
     [AutoCreateSubMenusFromContentTypeID] int NULL,
-    [SortIndex] nvarchar(max) NULL,
+    [SortIndex] int NULL DEFAULT 0,
     [NavigateURLTarget] nvarchar(max) NULL,
     [ActualURL] nvarchar(max) NULL,
     [Domain] nvarchar(max) NULL,
-    [ExternalLink] nvarchar(max) NULL,
-    [AdvancedCMS] nvarchar(max) NULL,
+    [ExternalLink] bit NULL DEFAULT 0,
+    [AdvancedCMS] bit NULL DEFAULT 0,
     [VirtualPath] nvarchar(max) NULL,
     [EntityID] int NULL,
     [PageID] int NULL,
@@ -2776,7 +2790,7 @@ GO
 CREATE TABLE [dbo].[ECOM_ItemAffCodes] (
     [ECOM_itemid] int NULL,
     [AffCode] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemOptionTypes] (
@@ -2805,7 +2819,7 @@ CREATE TABLE [dbo].[eCom_ItemType] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ECOM_ItemTypeID] int NULL
+    [ECOM_ItemTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCOM_Items] (
@@ -2853,20 +2867,20 @@ GO
 CREATE TABLE [dbo].[eCom_OptionType] (
     [OptionType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [OptionTypeID] int NULL
+    [OptionTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCOM_ShippingType] (
     [ShippingType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [ItemNum] int NULL,
-    [ShippingTypeID] int NULL
+    [ShippingTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemInventory] (
     [ItemID] int NULL,
     [Quantity] float NULL,
-    [InventoryID] int NULL
+    [InventoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ReferralSummary] (
@@ -3077,7 +3091,7 @@ CREATE TABLE [dbo].[ARB] (
     [Inactive] bit NULL,
     [CC_ContactInfoID] int NULL,
     [AmountPerCycle] float NULL,
-    [ARBID] int NULL
+    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
@@ -3115,7 +3129,7 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [SoldBy] int NULL,
     [OrgName] nvarchar(max) NULL,
     [BusinessCategory] nvarchar(max) NULL,
-    [ContactPerson] datetime NULL,
+    [ContactPerson] nvarchar(max) NULL,
     [Title] nvarchar(max) NULL,
     [Address1] nvarchar(max) NULL,
     [Address2] nvarchar(max) NULL,
@@ -3148,14 +3162,14 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [Tax] money NULL,
     [InitialPayment] float NULL,
     [OrderDate] datetime NULL,
-    [AdContactPerson] datetime NULL,
+    [AdContactPerson] nvarchar(max) NULL,
     [AdContactTitle] nvarchar(max) NULL,
     [AdContactPhone] nvarchar(max) NULL,
     [AdContactEmail] nvarchar(max) NULL,
     [Status] nvarchar(max) NULL,
     [Notes] nvarchar(max) NULL,
     [AssignedTo] int NULL,
-    [OrderID] int NULL
+    [OrderID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
@@ -3165,7 +3179,7 @@ CREATE TABLE [dbo].[AdCampaignOrderPackageTemplate] (
     [HomePage] nvarchar(max) NULL,
     [Industry] nvarchar(max) NULL,
     [Category] nvarchar(max) NULL,
-    [AdCampaignOrderPackageTemplateID] int NULL
+    [AdCampaignOrderPackageTemplateID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
@@ -3210,7 +3224,7 @@ GO
 CREATE TABLE [dbo].[CE_CreditType] (
     [CECreditType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AccreditationCycleMonths] nvarchar(max) NULL,
+    [AccreditationCycleMonths] int NULL DEFAULT 0,
     [DateChanged] datetime NULL,
     [DateCreated] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
@@ -3273,10 +3287,10 @@ GO
 CREATE TABLE [dbo].[CertificationActivity] (
     [ProfileCertificationTypeID] int NULL,
     [ProfileId] int NULL,
-    [ActivityType] nvarchar(max) NULL,
+    [ActivityType] int NULL DEFAULT 0,
     [ActivityDate] datetime NULL,
     [CECreditTypeID] int NULL,
-    [CEUs] nvarchar(max) NULL,
+    [CEUs] decimal(18,2) NULL DEFAULT 0,
     [CertificationActivitySourceID] int NULL,
     [EventAttendeeID] int NULL,
     [IRSProgramNumber] nvarchar(max) NULL,
@@ -3326,7 +3340,7 @@ CREATE TABLE [dbo].[DataQuery] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [XMLDefinition] datetime NULL,
+    [XMLDefinition] nvarchar(max) NULL,
     [IsRawSQL] bit NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -3391,7 +3405,7 @@ CREATE TABLE [dbo].[EventCustomRegFieldAvailValuesCreditType] (
     [CECreditTypeID] int NULL,
     [Credits] float NULL,
     [IRSProgramNumber] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventCustomRegField] (
@@ -3434,7 +3448,7 @@ CREATE TABLE [dbo].[GatewayType] (
     [GatewayTypeName] nvarchar(max) NULL,
     [GatewayTypeNumber] int NULL,
     [Inactive] bit NULL,
-    [GatewayTypeID] int NULL
+    [GatewayTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[GridState] (
@@ -3561,7 +3575,7 @@ GO
 CREATE TABLE [dbo].[JobApplication] (
     [JobListingID] int NULL,
     [ProfileID] int NULL,
-    [ReferringProfileID] nvarchar(max) NULL,
+    [ReferringProfileID] int NULL DEFAULT 0,
     [ResumeContentID] int NULL,
     [ResumeURL] nvarchar(max) NULL,
     [Experience] nvarchar(max) NULL,
@@ -3613,12 +3627,12 @@ CREATE TABLE [dbo].[Jobs_ReportParamValues] (
     [JobID] int NULL,
     [ParameterName] nvarchar(max) NULL,
     [ParameterType] nvarchar(max) NULL,
-    [DiscreteOrRangeType] nvarchar(max) NULL,
+    [DiscreteOrRangeType] int NULL DEFAULT 0,
     [ParameterValueDiscrete] nvarchar(max) NULL,
     [ParameterValueRangeStart] nvarchar(max) NULL,
     [ParameterValueRangeEnd] nvarchar(max) NULL,
     [AnchorDate] datetime NULL,
-    [UseRelativeDates] datetime NULL,
+    [UseRelativeDates] bit NULL DEFAULT 0,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3641,7 +3655,7 @@ CREATE TABLE [dbo].[PDITActionBoard] (
     [DateUpdated] datetime NULL,
     [ParentActionBoardID] int NULL,
     [Action] datetime NULL,
-    [PDITActionBoardID] int NULL
+    [PDITActionBoardID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PE_ControlProperties] (
@@ -3694,19 +3708,20 @@ CREATE TABLE [dbo].[PE_LayoutContainers] (
     [ChangedBy] nvarchar(max) NULL,
     [DateChanged] datetime NULL,
     [DateApproved] datetime NULL,
-    [LayoutContainerID] int NULL
+    [LayoutContainerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[PE_Pages] (
     [VirtualPath] nvarchar(max) NULL,
-    [PageID] int NULL
+    [PageID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProfileEmailAddress] (
     [ProfileID] int NULL,
     [EmailAddress] nvarchar(max) NULL,
     [EmailAddressTypeID] int NULL,
-    [IsPrimary] int NULL
+    [IsPrimary] int NULL,
+    [ProfileEmailAddressID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CGIGoCast] (
@@ -3716,7 +3731,7 @@ CREATE TABLE [dbo].[CGIGoCast] (
 GO
 CREATE TABLE [dbo].[ProfileType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [IsLocked] bit NULL,
     [AssociationVerticalId] int NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -3763,7 +3778,7 @@ CREATE TABLE [dbo].[Reports] (
     [HideForSyvaTixCore] bit NULL,
     [HideForSyvaTixUnify] bit NULL,
     [HideForSyvaTixAccelerate] bit NULL,
-    [ReportID] int NULL
+    [ReportID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ReportTag] (
@@ -3831,7 +3846,8 @@ CREATE TABLE [dbo].[Adjustments] (
     [UnappliedPaymentID] int NULL,
     [ProfileID] int NULL,
     [Batch_Creation] nvarchar(max) NULL,
-    [InvoiceLineItemID] int NULL
+    [InvoiceLineItemID] int NULL,
+    [GLAccount] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[UserData] (
@@ -3867,7 +3883,7 @@ CREATE TABLE [dbo].[VertAptAssoc_LocationClassType] (
 GO
 CREATE TABLE [dbo].[VertAptAssoc_OwnerStatusType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3892,7 +3908,7 @@ CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Owner] (
     [TotalUnitsInPortfolio] int NULL,
     [TotalUnitsInPortfolioOverridden] bit NULL,
     [VELVETIXId] nvarchar(max) NULL,
-    [Id] int NULL
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
@@ -4102,110 +4118,110 @@ CREATE TABLE [dbo].[WebPreferences] (
     [CALSelectedDay_BorderStyle] nvarchar(max) NULL
 )
 CREATE TABLE [dbo].[WebSettings] (
-    [SettingsType] nvarchar(max) NULL,
-    [DIR_HighlightBoxColor] nvarchar(max) NULL,
-    [DIR_Format] nvarchar(max) NULL,
-    [DIR_MessageFont] nvarchar(max) NULL,
-    [DIR_IRReportCode] nvarchar(max) NULL,
-    [DIR_GenericAdBanner] nvarchar(max) NULL,
-    [DIR_Border] int NULL,
-    [DIR_EmailFooter] nvarchar(max) NULL,
-    [DIR_MessagFontSize] nvarchar(max) NULL,
-    [DIR_ShowURL] nvarchar(max) NULL,
-    [DIR_ShowMessage] nvarchar(max) NULL,
-    [DIR_ShowEmail] nvarchar(max) NULL,
-    [DIR_ShowFax] nvarchar(max) NULL,
-    [DIR_ShowAllRep] nvarchar(max) NULL,
-    [DIR_ShowRepPersonalEmail] nvarchar(max) NULL,
-    [DIR_ShowMapLink] nvarchar(max) NULL,
-    [DIR_ShowMemberSince] nvarchar(max) NULL,
-    [DIR_ShowNewMemIconDays] nvarchar(max) NULL,
-    [DIR_RotateMembers] nvarchar(max) NULL,
-    [DIR_ShowPhone] nvarchar(max) NULL,
-    [DIR_ShowPhone2] nvarchar(max) NULL,
-    [DIR_ShowAllCategories] nvarchar(max) NULL,
-    [DIR_ShowMainRepOnly] nvarchar(max) NULL,
-    [DIR_HyperlinkMainRepEmail] nvarchar(max) NULL,
-    [DIR_NewForDays] nvarchar(max) NULL,
-    [DIR_NewIconURL] nvarchar(max) NULL,
-    [DIR_NewIconImageName] nvarchar(max) NULL,
-    [DIR_EmailImage] nvarchar(max) NULL,
-    [DIR_MemberWebSiteTarget] nvarchar(max) NULL,
-    [DIR_MapImage] nvarchar(max) NULL,
-    [DIR_MapFormat] nvarchar(max) NULL,
-    [DIR_MapFormatLegacyCode] nvarchar(max) NULL,
-    [DIR_MinReferralsForReport] nvarchar(max) NULL,
-    [DIR_DefaultReferralReportDays] nvarchar(max) NULL,
-    [DIR_EmailForm] nvarchar(max) NULL,
-    [DIR_IncludeListingDescrInSearch] nvarchar(max) NULL,
-    [DIR_AllowAnyActiveListingInDirectory] nvarchar(max) NULL,
-    [DIR_IncludeBusinessListingInCategoryKeywordSearch] nvarchar(max) NULL,
-    [MO_AdminEmail] nvarchar(max) NULL,
-    [MO_AdminPhone] nvarchar(max) NULL,
-    [MO_InfoURL] nvarchar(max) NULL,
-    [MO_PaymentNotifyEmail] nvarchar(max) NULL,
-    [MO_LogoURLGoodMembers] nvarchar(max) NULL,
-    [MO_LogoURLBadMembers] nvarchar(max) NULL,
-    [MO_KeepLoginCookieDays] nvarchar(max) NULL,
-    [MO_EnableWhosWho] nvarchar(max) NULL,
-    [MO_EnableMOCalendar] nvarchar(max) NULL,
-    [MO_EnableNews] nvarchar(max) NULL,
-    [MO_AllowProfileUpdate] datetime NULL,
-    [MO_AllowCouponUpdate] datetime NULL,
-    [MO_AllowDuesPayOnline] nvarchar(max) NULL,
-    [MO_PortalMessage] nvarchar(max) NULL,
-    [CPN_ModuleName] nvarchar(max) NULL,
-    [CPN_AdminEmail] nvarchar(max) NULL,
-    [CPN_AdminPhone] nvarchar(max) NULL,
-    [CPN_InfoURL] nvarchar(max) NULL,
-    [CPN_ApprovalRequired] nvarchar(max) NULL,
-    [CPN_Icon] datetime NULL,
-    [CPN_ShowCategory] nvarchar(max) NULL,
-    [COMCAL_AdminEmail] nvarchar(max) NULL,
-    [COMCAL_AdminPhone] nvarchar(max) NULL,
-    [COMCAL_InfoURL] nvarchar(max) NULL,
-    [COMCAL_AllowEventCategorySelect] nvarchar(max) NULL,
-    [COMCAL_AllowEventSponsorSelect] nvarchar(max) NULL,
-    [COMCAL_AllowUsersToAcceptReg] nvarchar(max) NULL,
-    [COMCAL_AllowUsersToSetRelLink] nvarchar(max) NULL,
-    [COMCAL_SendUserEventApprovalEmail] nvarchar(max) NULL,
-    [COMCAL_NotifyCalAdminOnSubmit] nvarchar(max) NULL,
-    [COMCAL_SubmitLoginsForApproval] nvarchar(max) NULL,
-    [ECOM_AdminEmail] nvarchar(max) NULL,
-    [ECOM_AdminPhone] nvarchar(max) NULL,
-    [ECOM_InfoURL] nvarchar(max) NULL,
-    [ECOM_Password] nvarchar(max) NULL,
-    [ECOM_CCEmail] nvarchar(max) NULL,
-    [ECOM_AllowMemberPricing] nvarchar(max) NULL,
-    [ECOM_AllowChangeQuantity] int NULL,
-    [ECOM_AllowCanadaShipping] nvarchar(max) NULL,
-    [ECOM_AllowUSMBShipping] nvarchar(max) NULL,
-    [ECOM_AcceptVisa] nvarchar(max) NULL,
-    [ECOM_AcceptMastercard] nvarchar(max) NULL,
-    [ECOM_AcceptAmex] nvarchar(max) NULL,
-    [ECOM_AcceptJapaneseCC] nvarchar(max) NULL,
-    [ECOM_AcceptDiscover] nvarchar(max) NULL,
-    [ECOM_StartOrderNumber] nvarchar(max) NULL,
-    [ECOM_SalesTax] money NULL,
-    [ECOM_DisplayFormat] nvarchar(max) NULL,
-    [ECOM_TPNClientCode] nvarchar(max) NULL,
-    [BC_AdminEmail] nvarchar(max) NULL,
-    [BC_AdminPhone] nvarchar(max) NULL,
-    [BC_InfoURL] nvarchar(max) NULL,
-    [BC_ModuleName] nvarchar(max) NULL,
-    [BC_RequireApprovalOnSubmit] nvarchar(max) NULL,
-    [BC_RequireApprovalOnAllResponses] nvarchar(max) NULL,
-    [BC_AllowDocUpload] nvarchar(max) NULL,
-    [BC_CategoryFreeForm] nvarchar(max) NULL,
-    [BC_URL] nvarchar(max) NULL,
-    [EMAIL_UnsubscribeEmail] nvarchar(max) NULL,
-    [FD_EmailMessage] nvarchar(max) NULL,
-    [FD_MemberEmailMessage] nvarchar(max) NULL,
-    [BANNER_EnableRandomRotate] nvarchar(max) NULL,
-    [DIR_ShowActualURL] nvarchar(max) NULL,
-    [ECOM_EnableGlobalSH] nvarchar(max) NULL,
-    [ECOM_GlobalSHFormula] nvarchar(max) NULL,
-    [ECOM_GlobalSHItemNum] int NULL,
+    [SettingsType] nvarchar(max) NULL DEFAULT '',
+    [DIR_HighlightBoxColor] nvarchar(max) NULL DEFAULT '',
+    [DIR_Format] int NULL DEFAULT 0,
+    [DIR_MessageFont] nvarchar(max) NULL DEFAULT '',
+    [DIR_IRReportCode] nvarchar(max) NULL DEFAULT '',
+    [DIR_GenericAdBanner] nvarchar(max) NULL DEFAULT '',
+    [DIR_Border] int NULL DEFAULT 0,
+    [DIR_EmailFooter] nvarchar(max) NULL DEFAULT '',
+    [DIR_MessagFontSize] int NULL DEFAULT 0,
+    [DIR_ShowURL] bit NULL DEFAULT 0,
+    [DIR_ShowMessage] bit NULL DEFAULT 0,
+    [DIR_ShowEmail] bit NULL DEFAULT 0,
+    [DIR_ShowFax] bit NULL DEFAULT 0,
+    [DIR_ShowAllRep] bit NULL DEFAULT 0,
+    [DIR_ShowRepPersonalEmail] bit NULL DEFAULT 0,
+    [DIR_ShowMapLink] bit NULL DEFAULT 0,
+    [DIR_ShowMemberSince] bit NULL DEFAULT 0,
+    [DIR_ShowNewMemIconDays] int NULL DEFAULT 0,
+    [DIR_RotateMembers] bit NULL DEFAULT 0,
+    [DIR_ShowPhone] bit NULL DEFAULT 0,
+    [DIR_ShowPhone2] bit NULL DEFAULT 0,
+    [DIR_ShowAllCategories] bit NULL DEFAULT 0,
+    [DIR_ShowMainRepOnly] bit NULL DEFAULT 0,
+    [DIR_HyperlinkMainRepEmail] bit NULL DEFAULT 0,
+    [DIR_NewForDays] int NULL DEFAULT 0,
+    [DIR_NewIconURL] nvarchar(max) NULL DEFAULT '',
+    [DIR_NewIconImageName] nvarchar(max) NULL DEFAULT '',
+    [DIR_EmailImage] nvarchar(max) NULL DEFAULT '',
+    [DIR_MemberWebSiteTarget] bit NULL DEFAULT 0,
+    [DIR_MapImage] nvarchar(max) NULL DEFAULT '',
+    [DIR_MapFormat] int NULL DEFAULT 0,
+    [DIR_MapFormatLegacyCode] nvarchar(max) NULL DEFAULT '',
+    [DIR_MinReferralsForReport] int NULL DEFAULT 0,
+    [DIR_DefaultReferralReportDays] int NULL DEFAULT 0,
+    [DIR_EmailForm] bit NULL DEFAULT 0,
+    [DIR_IncludeListingDescrInSearch] bit NULL DEFAULT 0,
+    [DIR_AllowAnyActiveListingInDirectory] bit NULL DEFAULT 0,
+    [DIR_IncludeBusinessListingInCategoryKeywordSearch] bit NULL DEFAULT 0,
+    [MO_AdminEmail] nvarchar(max) NULL DEFAULT '',
+    [MO_AdminPhone] nvarchar(max) NULL DEFAULT '',
+    [MO_InfoURL] nvarchar(max) NULL DEFAULT '',
+    [MO_PaymentNotifyEmail] nvarchar(max) NULL DEFAULT '',
+    [MO_LogoURLGoodMembers] nvarchar(max) NULL DEFAULT '',
+    [MO_LogoURLBadMembers] nvarchar(max) NULL DEFAULT '',
+    [MO_KeepLoginCookieDays] int NULL DEFAULT 0,
+    [MO_EnableWhosWho] bit NULL DEFAULT 0,
+    [MO_EnableMOCalendar] bit NULL DEFAULT 0,
+    [MO_EnableNews] bit NULL DEFAULT 0,
+    [MO_AllowProfileUpdate] bit NULL DEFAULT 0,
+    [MO_AllowCouponUpdate] bit NULL DEFAULT 0,
+    [MO_AllowDuesPayOnline] bit NULL DEFAULT 0,
+    [MO_PortalMessage] nvarchar(max) NULL DEFAULT '',
+    [CPN_ModuleName] nvarchar(max) NULL DEFAULT '',
+    [CPN_AdminEmail] nvarchar(max) NULL DEFAULT '',
+    [CPN_AdminPhone] nvarchar(max) NULL DEFAULT '',
+    [CPN_InfoURL] nvarchar(max) NULL DEFAULT '',
+    [CPN_ApprovalRequired] bit NULL DEFAULT 0,
+    [CPN_Icon] nvarchar(max) NULL DEFAULT '',
+    [CPN_ShowCategory] bit NULL DEFAULT 0,
+    [COMCAL_AdminEmail] nvarchar(max) NULL DEFAULT '',
+    [COMCAL_AdminPhone] nvarchar(max) NULL DEFAULT '',
+    [COMCAL_InfoURL] nvarchar(max) NULL DEFAULT '',
+    [COMCAL_AllowEventCategorySelect] bit NULL DEFAULT 0,
+    [COMCAL_AllowEventSponsorSelect] bit NULL DEFAULT 0,
+    [COMCAL_AllowUsersToAcceptReg] bit NULL DEFAULT 0,
+    [COMCAL_AllowUsersToSetRelLink] bit NULL DEFAULT 0,
+    [COMCAL_SendUserEventApprovalEmail] bit NULL DEFAULT 0,
+    [COMCAL_NotifyCalAdminOnSubmit] bit NULL DEFAULT 0,
+    [COMCAL_SubmitLoginsForApproval] bit NULL DEFAULT 0,
+    [ECOM_AdminEmail] nvarchar(max) NULL DEFAULT '',
+    [ECOM_AdminPhone] nvarchar(max) NULL DEFAULT '',
+    [ECOM_InfoURL] nvarchar(max) NULL DEFAULT '',
+    [ECOM_Password] nvarchar(max) NULL DEFAULT '',
+    [ECOM_CCEmail] nvarchar(max) NULL DEFAULT '',
+    [ECOM_AllowMemberPricing] bit NULL DEFAULT 0,
+    [ECOM_AllowChangeQuantity] bit NULL DEFAULT 0,
+    [ECOM_AllowCanadaShipping] bit NULL DEFAULT 0,
+    [ECOM_AllowUSMBShipping] bit NULL DEFAULT 0,
+    [ECOM_AcceptVisa] bit NULL DEFAULT 0,
+    [ECOM_AcceptMastercard] bit NULL DEFAULT 0,
+    [ECOM_AcceptAmex] bit NULL DEFAULT 0,
+    [ECOM_AcceptJapaneseCC] bit NULL DEFAULT 0,
+    [ECOM_AcceptDiscover] bit NULL DEFAULT 0,
+    [ECOM_StartOrderNumber] int NULL DEFAULT 0,
+    [ECOM_SalesTax] money NULL DEFAULT 0,
+    [ECOM_DisplayFormat] tinyint NULL DEFAULT 0,
+    [ECOM_TPNClientCode] nvarchar(max) NULL DEFAULT '',
+    [BC_AdminEmail] nvarchar(max) NULL DEFAULT '',
+    [BC_AdminPhone] nvarchar(max) NULL DEFAULT '',
+    [BC_InfoURL] nvarchar(max) NULL DEFAULT '',
+    [BC_ModuleName] nvarchar(max) NULL DEFAULT '',
+    [BC_RequireApprovalOnSubmit] bit NULL DEFAULT 0,
+    [BC_RequireApprovalOnAllResponses] bit NULL DEFAULT 0,
+    [BC_AllowDocUpload] bit NULL DEFAULT 0,
+    [BC_CategoryFreeForm] bit NULL DEFAULT 0,
+    [BC_URL] nvarchar(max) NULL DEFAULT '',
+    [EMAIL_UnsubscribeEmail] nvarchar(max) NULL DEFAULT '',
+    [FD_EmailMessage] nvarchar(max) NULL DEFAULT '',
+    [FD_MemberEmailMessage] nvarchar(max) NULL DEFAULT '',
+    [BANNER_EnableRandomRotate] bit NULL DEFAULT 0,
+    [DIR_ShowActualURL] bit NULL DEFAULT 0,
+    [ECOM_EnableGlobalSH] bit NULL DEFAULT 0,
+    [ECOM_GlobalSHFormula] nvarchar(max) NULL DEFAULT '',
+    [ECOM_GlobalSHItemNum] int NULL DEFAULT 0,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -4236,7 +4252,7 @@ GO
 CREATE TABLE [dbo].[eCom_ItemCategory] (
     [ItemID] int NULL,
     [CategoryID] int NULL,
-    [ItemCategoryID] int NULL
+    [ItemCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemShippingOption] (
@@ -4256,7 +4272,10 @@ CREATE TABLE [dbo].[eCom_ItemTypeItemTypeCustomField] (
 GO
 CREATE TABLE [dbo].[SocialMediaSettings] (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [SettingName] nvarchar(max) NULL
+    [SettingName] nvarchar(max) NULL,
+    [SettingValue] nvarchar(254) NULL,
+    [SettingValue_Large] nvarchar(max) NULL,
+    [SettingType] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [dbo].[Customer] (
@@ -4267,8 +4286,11 @@ CREATE TABLE [dbo].[Customer] (
 )
 GO
 CREATE TABLE [dbo].[Banks] (
-    [BankID] int NULL,
-    [BankName] nvarchar(max) NULL
+    [BankID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [BankName] nvarchar(max) NULL,
+    [RoutingNumber] nvarchar(max) NULL,
+    [ProfileID] int NULL,
+    [MDGPBankID] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[CC_Authorizations] (
@@ -4285,12 +4307,14 @@ CREATE TABLE [dbo].[WebInput] (
     [WC_ProfileID1] nvarchar(max) NULL,
     [WC_InvoiceNum] int NULL,
     [WC_PaymentHeaderID] int NULL,
-    [ResponseID] int NULL,
+    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CreditCardNumber] nvarchar(max) NULL,
     [PageName] nvarchar(max) NULL,
     [Question] nvarchar(max) NULL,
     [ResponseDate] datetime NULL,
-    [Response] nvarchar(max) NULL
+    [Response] nvarchar(max) NULL,
+    [Approved] bit NULL DEFAULT 0,
+    [Inactive] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
@@ -4757,7 +4781,15 @@ CREATE TABLE [dbo].[Tokens] (
 )
 GO
 CREATE TABLE [dbo].[MembershipLevel] (
-    [Name] nvarchar(max) NULL
+    [MembershipLevelId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Name] nvarchar(max) NULL,
+    [OverrideListingOptions] bit NULL DEFAULT 0,
+    [ListingResultsTypeOverride] int NULL,
+    [ListingDetailTypeOverride] int NULL,
+    [ListingPositionOverride] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunity_View] (
@@ -4815,6 +4847,106 @@ GO
 CREATE TABLE [dbo].[SerializedSettings] (
     [Dto] nvarchar(max) NULL,
     [Name] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventPromoCode] (
+    [EventPromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [PromoCodeID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventCustomRegFieldResponses] (
+    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventCustomRegFieldID] int NULL,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [SignUpID] int NULL,
+    [AttendeeID] int NULL,
+    [Response] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [EventCustomRegFieldAvailValuesID] int NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpNotifications] (
+    [EventSignUpNotificationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [FirstName] nvarchar(max) NULL,
+    [LastName] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [UserNum] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[HelpVideo] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Title] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL,
+    [URL] nvarchar(max) NULL,
+    [ThumbnailURL] nvarchar(max) NULL,
+    [Keyword] nvarchar(max) NULL,
+    [KBURL] nvarchar(max) NULL,
+    [Active] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[EventAttendeeHeader] (
+    [AttendeeHeaderId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [OrgProfileID] int NULL,
+    [CommunicateWithProfileID] int NULL,
+    [OrgName] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [FName] nvarchar(max) NULL,
+    [MI] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Notes] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL,
+    [NameForBadge] nvarchar(max) NULL,
+    [RegistrationHeaderId] int NULL,
+    [Custom1] nvarchar(max) NULL,
+    [Custom2] nvarchar(max) NULL,
+    [Custom3] nvarchar(max) NULL,
+    [Custom4] nvarchar(max) NULL,
+    [Custom5] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ExternalSystemMap] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WCID] int NULL,
+    [ExternalID] nvarchar(max) NULL,
+    [WCIDType] int NULL,
+    [ExternalIDType] int NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ChangedBy] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[eCom_ItemTypeCustomFieldItemValue] (
+    [ItemTypeCustomFieldValueID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ItemID] int NULL,
+    [ItemTypeID] int NULL,
+    [ItemTypeCustomFieldID] int NULL,
+    [Value] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[StandardCategory] (
+    [StandardCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [StandardCategory] nvarchar(max) NULL
 )
 GO
 CREATE VIEW [dbo].[Profile_View] AS
@@ -4913,8 +5045,40 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    MCRelation.[Title] AS [MC_RelationTitle],
+    MC.[ProfileID] AS [MC_ProfileID],
+    MC.[ReportName] AS [MC_ReportName],
+    MC.[ASF] AS [MC_ASF],
+    MC.[FirstName] AS [MC_FirstName],
+    MC.[LastName] AS [MC_LastName],
+    MC.[MI] AS [MC_MI],
+    MC.[Prefix] AS [MC_Prefix],
+    MC.[Suffix] AS [MC_Suffix],
+    MC.[Address1] AS [MC_Address1],
+    MC.[Address2] AS [MC_Address2],
+    MC.[City] AS [MC_City],
+    MC.[State] AS [MC_State],
+    MC.[Zip] AS [MC_Zip],
+    MC.[ZipExt] AS [MC_ZipExt],
+    MC.[County] AS [MC_County],
+    MC.[Country] AS [MC_Country],
+    MC.[Title] AS [MC_PersonalTitle],
+    MC.[WorkPhone] AS [MC_WorkPhone],
+    MC.[HomePhone] AS [MC_HomePhone],
+    MC.[CellPhone] AS [MC_CellPhone],
+    MC.[Ext] AS [MC_Ext],
+    MC.[Fax] AS [MC_Fax],
+    MC.[Email] AS [MC_Email],
+    MC.[Website] AS [MC_Website],
+    MC.[Member] AS [MC_Member],
+    MC.[Prospect] AS [MC_Prospect],
+    MC.[PhoneDefault] AS [MC_PhoneDefault],
+    MC.[OrgInd] AS [MC_OrgInd],
+    MC.[DateChanged] AS [MC_DateChanged]
 FROM [dbo].[Profile]
+    LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Profile.ProfileID AND r.MainContact = 1)
+    LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
 GO
 CREATE VIEW [dbo].[Listing_View] AS
 SELECT
@@ -5106,11 +5270,33 @@ SELECT
     ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
     ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
     ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
-    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires],
+    CASE WHEN ISNULL(Listing.[DisplayName], '') <> '' THEN Listing.[DisplayName] ELSE Profile.[ReportName] END AS [ProperDisplayName],
+    CASE WHEN ISNULL(Listing.[Address1], '') <> '' THEN Listing.[Address1] ELSE Profile.[Address1] END AS [ProperAddress1],
+    CASE WHEN ISNULL(Listing.[Address2], '') <> '' THEN Listing.[Address2] ELSE Profile.[Address2] END AS [ProperAddress2],
+    CASE WHEN ISNULL(Listing.[City], '') <> '' THEN Listing.[City] ELSE Profile.[City] END AS [ProperCity],
+    CASE WHEN ISNULL(Listing.[State], '') <> '' THEN Listing.[State] ELSE Profile.[State] END AS [ProperState],
+    CASE WHEN ISNULL(Listing.[Zip], '') <> '' THEN Listing.[Zip] ELSE Profile.[Zip] END AS [ProperZip],
+    CASE WHEN ISNULL(Listing.[ZipExt], '') <> '' THEN Listing.[ZipExt] ELSE Profile.[ZipExt] END AS [ProperZipExt],
+    CASE WHEN ISNULL(Listing.[Phone], '') <> '' THEN Listing.[Phone] ELSE Profile.[WorkPhone] END AS [ProperWorkPhone],
+    CASE WHEN ISNULL(Listing.[Fax], '') <> '' THEN Listing.[Fax] ELSE Profile.[Fax] END AS [ProperFax],
+    CASE WHEN ISNULL(Listing.[Website], '') <> '' THEN Listing.[Website] ELSE Profile.[Website] END AS [ProperWebsite],
+    CASE WHEN ISNULL(Listing.[Email], '') <> '' THEN Listing.[Email] ELSE Profile.[Email] END AS [ProperEmail],
+    Listing.[Descr] AS [ProperDescr],
+    Listing.[ShortDescr] AS [ProperShortDescr],
+    ListingType.[ListingType] AS [ListingType_ListingType],
+    StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory],
+    Member.[MemberSince] AS [Member_MemberSince],
+    MC.[ReportName] AS [MC_ReportName]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
     LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.SubCategoryID = Listing.SubCategoryID
+    LEFT JOIN [dbo].[ListingType] ON ListingType.ListingTypeID = Listing.ListingTypeID
+    LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
+    LEFT JOIN [dbo].[Member] ON Member.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Listing.ProfileID)
+    LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
+    LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
@@ -5647,7 +5833,8 @@ AS
 EXEC WC_GetTransactionsPosted_WithCashBasisAccountDataAndAcctPackageID_LineItemPostingDetail__TranTypeParam2 @StartDate = @StartDate, @EndDate = @EndDate, @Posted = @Posted
 GO
 
--- One profile's transactions of a period (016's profile transactions screen), posted or not.
+-- One profile's transactions of a period (016's profile transactions screen), posted or not; the end day is taken whole
+-- (the screen passes its picker's date).
 CREATE PROCEDURE [dbo].[WC_GetProfileTransactions]
     @ProfileID int,
     @StartDate datetime,
@@ -5662,7 +5849,7 @@ BEGIN
     FROM InvoiceLineItem li
         JOIN Invoice i ON i.InvoiceNum = li.InvoiceNum
         LEFT JOIN RevenueItems r ON r.ItemNum = li.ItemNum
-    WHERE i.ProfileID = @ProfileID AND li.ApplyDate >= @StartDate AND li.ApplyDate < @EndDate
+    WHERE i.ProfileID = @ProfileID AND li.ApplyDate >= @StartDate AND li.ApplyDate < DATEADD(day, 1, @EndDate)
     UNION ALL
     SELECT 'Invoice Payment', ip.PaymentID, ip.InvoiceNumber, ip.ApplyDate, i.DateDue, ip.Amount,
         'Invoice Payment', ip.CheckNum, ip.Refno, pt.GLAccountNum, pt.DebitAccount, pt.CreditAccount, ip.Notes,
@@ -5672,12 +5859,47 @@ BEGIN
     FROM InvoicePayments ip
         LEFT JOIN Invoice i ON i.InvoiceNum = ip.InvoiceNumber
         LEFT JOIN PaymentTypes pt ON pt.PaymentTypeID = ip.PaymentTypeID
-    WHERE ip.ProfileID = @ProfileID AND ip.ApplyDate >= @StartDate AND ip.ApplyDate < @EndDate
+    WHERE ip.ProfileID = @ProfileID AND ip.ApplyDate >= @StartDate AND ip.ApplyDate < DATEADD(day, 1, @EndDate)
+END
+GO
+
+-- The tax lines of a new invoice line item (016 frmInvoicesMain, after the line items are saved): one line for each active
+-- tax revenue item linked to the line's item (RevenueItemTaxItems), that the line does not have yet, for TaxPercent
+-- percent of the line's amount or the tax item's TaxFlatAmount, pointing back at the line (TaxAppliedToLineItemID).
+CREATE PROCEDURE [dbo].[WC_Invoice_InsertRelatedTaxLineItems]
+    @LineItemID int
+AS
+BEGIN
+    INSERT INTO InvoiceLineItem (InvoiceNum, Item, ItemNum, Descr, Quantity, UnitPrice, Amount, Taxable, ApplyDate, ServicePeriod_StartPeriod,
+        ServicePeriod_EndPeriod, SoldBy, DateCreated, DateChanged, ChangedBy, Posted, TaxAppliedToLineItemID)
+    SELECT li.InvoiceNum, t.ItemName, t.ItemNum, CASE WHEN ISNULL(t.Descr, '') <> '' THEN t.Descr ELSE t.ItemName END, 1,
+        CASE WHEN ISNULL(t.TaxPercent, 0) <> 0 THEN ROUND(li.Amount * t.TaxPercent / 100, 2) ELSE ROUND(ISNULL(t.TaxFlatAmount, 0), 2) END,
+        CASE WHEN ISNULL(t.TaxPercent, 0) <> 0 THEN ROUND(li.Amount * t.TaxPercent / 100, 2) ELSE ROUND(ISNULL(t.TaxFlatAmount, 0), 2) END,
+        0, li.ApplyDate, li.ServicePeriod_StartPeriod, li.ServicePeriod_EndPeriod, li.SoldBy, li.DateCreated, li.DateChanged, li.ChangedBy, 0, li.LineItemID
+    FROM InvoiceLineItem li
+        JOIN RevenueItemTaxItems rt ON rt.ItemNum = li.ItemNum
+        JOIN RevenueItems t ON t.ItemNum = rt.TaxItemNum
+    WHERE li.LineItemID = @LineItemID AND ISNULL(li.Taxable, 0) = 1 AND ISNULL(t.Inactive, 0) = 0 AND ISNULL(t.TaxType, 0) = 1
+        AND NOT EXISTS (SELECT 1 FROM InvoiceLineItem x WHERE x.TaxAppliedToLineItemID = li.LineItemID AND x.ItemNum = t.ItemNum)
 END
 GO
 
 -- The one row of the program's settings tables, which it reads at start and edits on its settings screens.
 INSERT INTO Settings DEFAULT VALUES
+INSERT INTO WebSettings DEFAULT VALUES
 INSERT INTO AssociationInfo DEFAULT VALUES
+-- Config settings that the program reads as Boolean (or as an enum) and that no group builder gives a default,
+-- so an empty value would stop their readers. The group is stored under the name that WC_ConfigSettingManager reads
+-- it by (Enum.GetName of the group's number: SmartClientSettings for 27, CVENT for 29, ProfileUpdateFormSettings for 31).
+INSERT INTO ConfigSettings (SettingGroup, SettingName, SettingValue, SettingBatch, SettingSubBatch, SettingValue_Large, SettingSubGroup) VALUES
+    ('SmartClientSettings', 'UseExternalId', 'False', '', '', '', ''),
+    ('SmartClientSettings', 'ProfileDisplayExternalIdField', 'False', '', '', '', ''),
+    ('CVENT', 'CVENT_IsActive', 'False', '', '', '', ''),
+    ('Login', 'EnableMemberAreaSignOnToAdminArea', 'False', '', '', '', ''),
+    ('WebClient', 'WebClientEnabled', 'False', '', '', '', ''),
+    ('ProfileUpdateFormSettings', 'UseLegacyChangeRequests', 'False', '', '', '', ''),
+    ('ProfileUpdateFormSettings', 'UseNewProfileUpdateForm', 'False', '', '', '', ''),
+    ('ProfilePortal', 'CanProfileLoginIfNotRelatedToMember', 'False', '', '', '', ''),
+    ('ProfilePortal', 'AccountLoginRestrictionType', '0', '', '', '', '')
 GO
 

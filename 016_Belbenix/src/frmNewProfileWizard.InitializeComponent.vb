@@ -370,6 +370,37 @@ Partial Class frmNewProfileWizard
         Me.daRelationTypes.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection1)
         Me.daRelationTypes.TableMappings.Add("Table", "RelationType")
         '
+        ' the wizard's own tables: the new profile's row, and the affiliation codes picked for the organization and for
+        ' its main contact (cmdAdd_Click, cmdMC_Add_Click and SaveData read ProfileID and AffCode)
+        '
+        Me.DataTable1.TableName = "NewProfileWizard"
+        Me.dsNewProfileWizard.DataSetName = "dsNewProfileWizard"
+        Me.dsNewProfileWizard.Tables.Add(Me.DataTable1)
+        Me.DataColumn69.ColumnName = "ProfileID"
+        Me.DataColumn69.DataType = GetType(Integer)
+        Me.DataColumn70.ColumnName = "AffCode"
+        Me.DataTable2.TableName = "AffCodes"
+        Me.DataTable2.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn69, Me.DataColumn70})
+        Me.dsAffCodes.DataSetName = "dsAffCodes"
+        Me.dsAffCodes.Tables.Add(Me.DataTable2)
+        Me.DataColumn71.ColumnName = "ProfileID"
+        Me.DataColumn71.DataType = GetType(Integer)
+        Me.DataColumn72.ColumnName = "AffCode"
+        Me.DataTable3.TableName = "MC_AffCodes"
+        Me.DataTable3.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn71, Me.DataColumn72})
+        Me.dsMC_AffCodes.DataSetName = "dsMC_AffCodes"
+        Me.dsMC_AffCodes.Tables.Add(Me.DataTable3)
+        ' a new profile has no ID yet: the codes picked are rows of profile 0 until SaveData inserts them
+        Me.txtProfileID.Text = "0"
+        Me.txtMC_ProfileID.Text = "0"
+        ' the picked codes are listed from those tables (cmdRemove_Click and cmdMC_Remove_Click read SelectedValue)
+        Me.lstSelectedAffCodes.DataSource = Me.dsAffCodes
+        Me.lstSelectedAffCodes.DisplayMember = "AffCodes.AffCode"
+        Me.lstSelectedAffCodes.ValueMember = "AffCodes.AffCode"
+        Me.lstMC_SelectedAffCodes.DataSource = Me.dsMC_AffCodes
+        Me.lstMC_SelectedAffCodes.DisplayMember = "MC_AffCodes.AffCode"
+        Me.lstMC_SelectedAffCodes.ValueMember = "MC_AffCodes.AffCode"
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
@@ -379,6 +410,10 @@ Partial Class frmNewProfileWizard
         Me.lstMC_SelectedAffCodes.Name = "lstMC_SelectedAffCodes"
         pnlLayout.Controls.Add(Me.lstMC_SelectedAffCodes)
         Me.ddAssignedTo.Name = "ddAssignedTo"
+        ' the user lists, each on its own copy of the users GetUsersDropDownItems fills
+        Me.ddAssignedTo.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddAssignedTo.DisplayMember = "Username"
+        Me.ddAssignedTo.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddAssignedTo)
         Me.Label76.Name = "Label76"
         pnlLayout.Controls.Add(Me.Label76)
@@ -387,6 +422,9 @@ Partial Class frmNewProfileWizard
         Me.Label77.Name = "Label77"
         pnlLayout.Controls.Add(Me.Label77)
         Me.ddSoldBy.Name = "ddSoldBy"
+        Me.ddSoldBy.DataSource = Me.DsUserPickList2.Tables("Users")
+        Me.ddSoldBy.DisplayMember = "Username"
+        Me.ddSoldBy.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddSoldBy)
         Me.chkProspect.Name = "chkProspect"
         pnlLayout.Controls.Add(Me.chkProspect)
@@ -479,10 +517,17 @@ Partial Class frmNewProfileWizard
         Me.Label6.Name = "Label6"
         pnlLayout.Controls.Add(Me.Label6)
         Me.ddInvRelationType.Name = "ddInvRelationType"
+        ' the relation types, each list on its own copy of the rows the same query fills
+        Me.ddInvRelationType.DataSource = Me.DsInvRelationTypes1.Tables("RelationType")
+        Me.ddInvRelationType.DisplayMember = "RelationType"
+        Me.ddInvRelationType.ValueMember = "RelationTypeID"
         pnlLayout.Controls.Add(Me.ddInvRelationType)
         Me.txtMainContactTitle.Name = "txtMainContactTitle"
         pnlLayout.Controls.Add(Me.txtMainContactTitle)
         Me.ddRelationType.Name = "ddRelationType"
+        Me.ddRelationType.DataSource = Me.DsRelationTypes1.Tables("RelationType")
+        Me.ddRelationType.DisplayMember = "RelationType"
+        Me.ddRelationType.ValueMember = "RelationTypeID"
         pnlLayout.Controls.Add(Me.ddRelationType)
         Me.Label28.Name = "Label28"
         pnlLayout.Controls.Add(Me.Label28)
@@ -814,34 +859,35 @@ Partial Class frmNewProfileWizard
         pnlLayout.Controls.Add(Me.ddAttention)
         Me.Label50.Name = "Label50"
         pnlLayout.Controls.Add(Me.Label50)
-        Me.tp5.Name = "tp5"
-        Me.TabControl1.Controls.Add(Me.tp5)
-        Me.tp6.Name = "tp6"
-        Me.TabControl1.Controls.Add(Me.tp6)
-        Me.tp7.Name = "tp7"
-        Me.TabControl1.Controls.Add(Me.tp7)
-        Me.tp10.Name = "tp10"
-        Me.TabControl1.Controls.Add(Me.tp10)
-        Me.tp11.Name = "tp11"
-        Me.TabControl1.Controls.Add(Me.tp11)
-        Me.tp4.Name = "tp4"
-        Me.TabControl1.Controls.Add(Me.tp4)
-        Me.tp12.Name = "tp12"
-        Me.TabControl1.Controls.Add(Me.tp12)
-        Me.tp8.Name = "tp8"
-        Me.TabControl1.Controls.Add(Me.tp8)
-        Me.tp9.Name = "tp9"
-        Me.TabControl1.Controls.Add(Me.tp9)
-        Me.tp13.Name = "tp13"
-        Me.TabControl1.Controls.Add(Me.tp13)
-        Me.tp14.Name = "tp14"
-        Me.TabControl1.Controls.Add(Me.tp14)
+        ' the wizard's pages in the order it walks them: SetUpTabControl takes the first and the last
         Me.tp1.Name = "tp1"
         Me.TabControl1.Controls.Add(Me.tp1)
         Me.tp2.Name = "tp2"
         Me.TabControl1.Controls.Add(Me.tp2)
         Me.tp3.Name = "tp3"
         Me.TabControl1.Controls.Add(Me.tp3)
+        Me.tp4.Name = "tp4"
+        Me.TabControl1.Controls.Add(Me.tp4)
+        Me.tp5.Name = "tp5"
+        Me.TabControl1.Controls.Add(Me.tp5)
+        Me.tp6.Name = "tp6"
+        Me.TabControl1.Controls.Add(Me.tp6)
+        Me.tp7.Name = "tp7"
+        Me.TabControl1.Controls.Add(Me.tp7)
+        Me.tp8.Name = "tp8"
+        Me.TabControl1.Controls.Add(Me.tp8)
+        Me.tp9.Name = "tp9"
+        Me.TabControl1.Controls.Add(Me.tp9)
+        Me.tp10.Name = "tp10"
+        Me.TabControl1.Controls.Add(Me.tp10)
+        Me.tp11.Name = "tp11"
+        Me.TabControl1.Controls.Add(Me.tp11)
+        Me.tp12.Name = "tp12"
+        Me.TabControl1.Controls.Add(Me.tp12)
+        Me.tp13.Name = "tp13"
+        Me.TabControl1.Controls.Add(Me.tp13)
+        Me.tp14.Name = "tp14"
+        Me.TabControl1.Controls.Add(Me.tp14)
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmNewProfileWizard"
