@@ -45,7 +45,7 @@ Partial Public Class dsEventsPaymentTypePickList
             MyBase.New("PaymentTypes")
             Me.Columns.Add("PaymentType", GetType(String))
             Me.Columns.Add("PaymentTypeID", GetType(Integer))
-            Me.Columns.Add("CreditCardType", GetType(String))
+            Me.Columns.Add("CreditCardType", GetType(Boolean))
         End Sub
 
         Public ReadOnly Property PaymentTypeColumn() As System.Data.DataColumn
@@ -184,11 +184,11 @@ Partial Public Class dsEventsPaymentTypePickList
             Me(Me.tablePaymentTypes.PaymentTypeIDColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property CreditCardType() As String
+        Public Property CreditCardType() As Boolean
             Get
-                Return CType(Me(Me.tablePaymentTypes.CreditCardTypeColumn), String)
+                Return CType(Me(Me.tablePaymentTypes.CreditCardTypeColumn), Boolean)
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Boolean)
                 Me(Me.tablePaymentTypes.CreditCardTypeColumn) = value
             End Set
         End Property

@@ -241,4 +241,39 @@ Public Class DesignerDataTests
         Assert.Equal(15, CInt(preview.Rows(0)("ApplyDateDay")))
         Assert.True(CBool(Member(Of Object)(form, "cmdGenerate").Enabled))
     End Sub
+
+    <Fact>
+    Public Sub TheEventSignUpScreenIsSetUpAndPayingInAdvanceByCardPicksTheCardType()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Scalar("INSERT INTO PaymentTypes (PaymentType, CreditCardType) VALUES ('Check (sign-up)', 0)")
+        Dim cardType As Integer = CInt(Scalar("INSERT INTO PaymentTypes (PaymentType, CreditCardType) VALUES ('Visa (sign-up)', 1); SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO EventPrice (EventID, Descr, AttendeesForItem, UnitPrice, BasePrice, FlatFee, ItemNum, Taxable) VALUES (@ID, 'Dinner', 1, 40, 0, 0, 0, 0)", 8101)
+
+        Dim form As Object = NewForm("frmEventSignUpInsert")
+        ' Mono's ComboBox does not list or select through a DataSet's "Table.Column" members as Windows does: the lists
+        ' show the same tables directly (the related profiles as GetProfileRelations shows them).
+        For Each list As String() In {New String() {"ddRelatedProfiles", "DsRelatedProfilesPickList1", "ProfileID", "ASF"},
+                                      New String() {"ddPaymentType", "DsEventsPaymentTypePickList1", "PaymentTypeID", "PaymentType"}}
+            Dim box As Object = Member(Of Object)(form, list(0))
+            box.DataSource = Member(Of DataSet)(form, list(1)).Tables(0)
+            box.ValueMember = list(2) : box.DisplayMember = list(3)
+        Next
+        Member(Of Object)(form, "txtEventID").Text = "8101"
+        ' The screen's opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF.
+        Invoke(form, "GetPaymentTypes")
+        Invoke(form, "GetEventItems")
+        Dim types As DataTable = Member(Of DataSet)(form, "DsEventsPaymentTypePickList1").Tables(0)
+        Assert.Equal(0, CInt(types.Rows(0)("PaymentTypeID")))
+        Assert.True(types.Rows.Cast(Of DataRow)().Any(Function(r) CInt(r("PaymentTypeID")) = cardType AndAlso CBool(r("CreditCardType"))))
+        Assert.Equal(1, Member(Of DataSet)(form, "DsEventItemPickList1").Tables(0).Rows.Count)
+
+        ' Paying in advance by card picks the card type and makes the sign-up invoiced.
+        Member(Of Object)(form, "rdoPayAdvanceCreditCard").Checked = True
+        watcher.Abort()
+        Assert.Empty(messages)
+        Assert.Equal(cardType, CInt(Member(Of Object)(form, "ddPaymentType").SelectedValue))
+        Assert.True(CBool(Member(Of Object)(form, "chkCreateInvoice").Checked))
+        Assert.False(CBool(Member(Of Object)(form, "chkDoNotInvoice").Enabled))
+    End Sub
 End Class
