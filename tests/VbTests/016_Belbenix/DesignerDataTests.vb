@@ -276,4 +276,38 @@ Public Class DesignerDataTests
         Assert.True(CBool(Member(Of Object)(form, "chkCreateInvoice").Checked))
         Assert.False(CBool(Member(Of Object)(form, "chkDoNotInvoice").Enabled))
     End Sub
+
+    <Fact>
+    Public Sub AMailMergeDataFileOfTwoProfilesIsWritten()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim first As Integer = InsertProfile("Merge One")
+        Dim second As Integer = InsertProfile("Merge Two")
+        Scalar("UPDATE Profile SET City = 'Dover', Address1 = '1 Main St, Suite 2' WHERE ProfileID = @ID", first)
+
+        Dim form As Object = NewForm("frmMailMerge")
+        ' The screen's opening starts on the first defined select (the rest of GetSetUp needs WPF).
+        Dim defined As Object = Member(Of Object)(form, "ddDefinedProfileSelect")
+        defined.SelectedIndex = 0
+        Assert.Equal(5, CInt(defined.Items.Count))
+        ' What the profile browser does with the profiles picked: their IDs into the list, which loads them.
+        Dim list As Object = Member(Of Object)(form, "lstTOProfileIDs")
+        list.Items.Add(first.ToString())
+        list.Items.Add(second.ToString())
+        list.SelectedIndex = 1
+        Invoke(form, "cmdCreateDataFile_Click", Nothing, EventArgs.Empty)
+        watcher.Abort()
+
+        Dim notice As String = messages.Single()
+        Assert.StartsWith("Merge Data located in ", notice)
+        Dim dataFile As String = notice.Substring("Merge Data located in ".Length).Replace("\"c, IO.Path.DirectorySeparatorChar)
+        Dim lines As String() = IO.File.ReadAllLines(dataFile)
+        IO.File.Delete(dataFile)
+        Assert.Equal(3, lines.Length)
+        Dim headers As List(Of String) = lines(0).ToUpperInvariant().Split(","c).ToList()
+        Dim rows = lines.Skip(1).Select(Function(l) l.Split(","c)).ToArray()
+        Assert.Equal({"Merge One", "Merge Two"}, rows.Select(Function(r) r(headers.IndexOf("ASF"))).ToArray())
+        Assert.Equal("1 Main St; Suite 2", rows(0)(headers.IndexOf("ADDRESS1")))
+        Assert.Equal(first.ToString(), rows(0)(headers.IndexOf("PROFILEID")))
+    End Sub
 End Class
