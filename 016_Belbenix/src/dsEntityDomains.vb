@@ -49,7 +49,7 @@ Partial Public Class dsEntityDomains
             Me.Columns.Add("PathFromRootToEntityPagesFolder", GetType(String))
             Me.Columns.Add("DomainTypeID", GetType(Integer))
             Me.Columns.Add("RedirectToDomain", GetType(String))
-            Me.Columns.Add("AdvancedCMS", GetType(Boolean))
+            Me.Columns.Add("AdvancedCMS", GetType(Integer))
             Me.Columns.Add("SettingBatch", GetType(String))
             Me.Columns.Add("ReportName", GetType(String))
         End Sub
@@ -130,7 +130,7 @@ Partial Public Class dsEntityDomains
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddEntityDomainsRow(ByVal Domain As String, ByVal EntityDomainID As Integer, ByVal EntityID As Integer, ByVal PathFromRootToEntityPagesFolder As String, ByVal DomainTypeID As Integer, ByVal RedirectToDomain As String, ByVal AdvancedCMS As Boolean, ByVal SettingBatch As String, ByVal ReportName As String) As EntityDomainsRow
+        Public Overloads Function AddEntityDomainsRow(ByVal Domain As String, ByVal EntityDomainID As Integer, ByVal EntityID As Integer, ByVal PathFromRootToEntityPagesFolder As String, ByVal DomainTypeID As Integer, ByVal RedirectToDomain As String, ByVal AdvancedCMS As Integer, ByVal SettingBatch As String, ByVal ReportName As String) As EntityDomainsRow
             Dim row As EntityDomainsRow = CType(Me.NewRow, EntityDomainsRow)
             row.ItemArray = New Object() {Domain, EntityDomainID, EntityID, PathFromRootToEntityPagesFolder, DomainTypeID, RedirectToDomain, AdvancedCMS, SettingBatch, ReportName}
             Me.Rows.Add(row)
@@ -294,11 +294,11 @@ Partial Public Class dsEntityDomains
             Me(Me.tableEntityDomains.RedirectToDomainColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property AdvancedCMS() As Boolean
+        Public Property AdvancedCMS() As Integer
             Get
-                Return CType(Me(Me.tableEntityDomains.AdvancedCMSColumn), Boolean)
+                Return CType(Me(Me.tableEntityDomains.AdvancedCMSColumn), Integer)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableEntityDomains.AdvancedCMSColumn) = value
             End Set
         End Property

@@ -710,7 +710,7 @@ Public Class dsMessageQueue
                     ByVal CommunicationRecordsCreated As Boolean,  _
                     ByVal DateAndTimeActuallySent As Date,  _
                     ByVal SendConfirmationTo As String,  _
-                    ByVal HTML As Boolean,  _
+                    ByVal HTML As Integer,  _
                     ByVal Text As Boolean,  _
                     ByVal Priority As Integer,  _
                     ByVal QuantityOfMessagesSent As Integer,  _
@@ -827,7 +827,7 @@ Public Class dsMessageQueue
             MyBase.Columns.Add(Me.columnDateAndTimeActuallySent)
             Me.columnSendConfirmationTo = New Global.System.Data.DataColumn("SendConfirmationTo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSendConfirmationTo)
-            Me.columnHTML = New Global.System.Data.DataColumn("HTML", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnHTML = New Global.System.Data.DataColumn("HTML", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHTML)
             Me.columnText = New Global.System.Data.DataColumn("Text", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnText)
@@ -1172,10 +1172,10 @@ Public Class dsMessageQueue
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property HTML() As Boolean
+        Public Property HTML() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableCOM_MessageQueue.HTMLColumn),Boolean)
+                    Return CType(Me(Me.tableCOM_MessageQueue.HTMLColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'HTML' in table 'COM_MessageQueue' is DBNull.", e)
                 End Try

@@ -57,7 +57,7 @@ Partial Public Class dsProfileSalesOpportunity
             Me.Columns.Add("WorkingWithProfileID", GetType(Integer))
             Me.Columns.Add("ReferredByProfileID", GetType(Integer))
             Me.Columns.Add("ItemNum", GetType(Integer))
-            Me.Columns.Add("Probability", GetType(Integer))
+            Me.Columns.Add("Probability", GetType(String))
             Me.Columns.Add("EsitmatedClose", GetType(Date))
             Me.Columns.Add("EstimatedAmount", GetType(Decimal))
             Me.Columns.Add("Descr", GetType(String))
@@ -319,7 +319,7 @@ Partial Public Class dsProfileSalesOpportunity
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddSalesOpportunityRow(ByVal ItemName As String, ByVal WorkingWithASF As String, ByVal ReferredByASF As String, ByVal UserName As String, ByVal SalesID As Integer, ByVal ProfileName As String, ByVal WorkingWithProfileName As String, ByVal ReferredByProfileName As String, ByVal RevenueItemName As String, ByVal AssignedToUserName As String, ByVal ProfileID As Integer, ByVal WorkingWithProfileID As Integer, ByVal ReferredByProfileID As Integer, ByVal ItemNum As Integer, ByVal Probability As Integer, ByVal EsitmatedClose As Date, ByVal EstimatedAmount As Decimal, ByVal Descr As String, ByVal AssignedTo As String, ByVal Closed As Integer, ByVal ClosedDate As Date, ByVal Expired As Boolean, ByVal ExpireDate As Date, ByVal ActualAmount As Decimal, ByVal Source As String, ByVal Lost As Boolean, ByVal LostDate As Date, ByVal LostReason As String, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal CreatedBy As String, ByVal LastChangedBy As String, ByVal LastChangeDate As Date, ByVal InitialPayment As Decimal) As SalesOpportunityRow
+        Public Overloads Function AddSalesOpportunityRow(ByVal ItemName As String, ByVal WorkingWithASF As String, ByVal ReferredByASF As String, ByVal UserName As String, ByVal SalesID As Integer, ByVal ProfileName As String, ByVal WorkingWithProfileName As String, ByVal ReferredByProfileName As String, ByVal RevenueItemName As String, ByVal AssignedToUserName As String, ByVal ProfileID As Integer, ByVal WorkingWithProfileID As Integer, ByVal ReferredByProfileID As Integer, ByVal ItemNum As Integer, ByVal Probability As String, ByVal EsitmatedClose As Date, ByVal EstimatedAmount As Decimal, ByVal Descr As String, ByVal AssignedTo As String, ByVal Closed As Integer, ByVal ClosedDate As Date, ByVal Expired As Boolean, ByVal ExpireDate As Date, ByVal ActualAmount As Decimal, ByVal Source As String, ByVal Lost As Boolean, ByVal LostDate As Date, ByVal LostReason As String, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal CreatedBy As String, ByVal LastChangedBy As String, ByVal LastChangeDate As Date, ByVal InitialPayment As Decimal) As SalesOpportunityRow
             Dim row As SalesOpportunityRow = CType(Me.NewRow, SalesOpportunityRow)
             row.ItemArray = New Object() {ItemName, WorkingWithASF, ReferredByASF, UserName, SalesID, ProfileName, WorkingWithProfileName, ReferredByProfileName, RevenueItemName, AssignedToUserName, ProfileID, WorkingWithProfileID, ReferredByProfileID, ItemNum, Probability, EsitmatedClose, EstimatedAmount, Descr, AssignedTo, Closed, ClosedDate, Expired, ExpireDate, ActualAmount, Source, Lost, LostDate, LostReason, Started, DateStarted, DateCreated, DateChanged, CreatedBy, LastChangedBy, LastChangeDate, InitialPayment}
             Me.Rows.Add(row)
@@ -619,11 +619,11 @@ Partial Public Class dsProfileSalesOpportunity
             Me(Me.tableSalesOpportunity.ItemNumColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property Probability() As Integer
+        Public Property Probability() As String
             Get
-                Return CType(Me(Me.tableSalesOpportunity.ProbabilityColumn), Integer)
+                Return CType(Me(Me.tableSalesOpportunity.ProbabilityColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableSalesOpportunity.ProbabilityColumn) = value
             End Set
         End Property

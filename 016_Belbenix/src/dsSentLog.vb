@@ -51,12 +51,12 @@ Partial Public Class dsSentLog
             Me.Columns.Add("ExpandedMessage", GetType(String))
             Me.Columns.Add("FaxTransactionID", GetType(Integer))
             Me.Columns.Add("EmailResponse", GetType(String))
-            Me.Columns.Add("FaxReceived", GetType(Boolean))
-            Me.Columns.Add("EmailReceived", GetType(Boolean))
-            Me.Columns.Add("MessageRead", GetType(Boolean))
-            Me.Columns.Add("FirstRead", GetType(Date))
-            Me.Columns.Add("LastRead", GetType(Date))
-            Me.Columns.Add("TotalRead", GetType(Decimal))
+            Me.Columns.Add("FaxReceived", GetType(Integer))
+            Me.Columns.Add("EmailReceived", GetType(Integer))
+            Me.Columns.Add("MessageRead", GetType(Integer))
+            Me.Columns.Add("FirstRead", GetType(String))
+            Me.Columns.Add("LastRead", GetType(String))
+            Me.Columns.Add("TotalRead", GetType(Integer))
         End Sub
 
         Public ReadOnly Property SentIDColumn() As System.Data.DataColumn
@@ -165,7 +165,7 @@ Partial Public Class dsSentLog
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddCOM_SentLogRow(ByVal SentID As Integer, ByVal CommunicationID As Integer, ByVal MessageID As Integer, ByVal ProfileID As Integer, ByVal ContactID As Integer, ByVal ExpandedMessage As String, ByVal FaxTransactionID As Integer, ByVal EmailResponse As String, ByVal FaxReceived As Boolean, ByVal EmailReceived As Boolean, ByVal MessageRead As Boolean, ByVal FirstRead As Date, ByVal LastRead As Date, ByVal TotalRead As Decimal) As COM_SentLogRow
+        Public Overloads Function AddCOM_SentLogRow(ByVal SentID As Integer, ByVal CommunicationID As Integer, ByVal MessageID As Integer, ByVal ProfileID As Integer, ByVal ContactID As Integer, ByVal ExpandedMessage As String, ByVal FaxTransactionID As Integer, ByVal EmailResponse As String, ByVal FaxReceived As Integer, ByVal EmailReceived As Integer, ByVal MessageRead As Integer, ByVal FirstRead As String, ByVal LastRead As String, ByVal TotalRead As Integer) As COM_SentLogRow
             Dim row As COM_SentLogRow = CType(Me.NewRow, COM_SentLogRow)
             row.ItemArray = New Object() {SentID, CommunicationID, MessageID, ProfileID, ContactID, ExpandedMessage, FaxTransactionID, EmailResponse, FaxReceived, EmailReceived, MessageRead, FirstRead, LastRead, TotalRead}
             Me.Rows.Add(row)
@@ -363,11 +363,11 @@ Partial Public Class dsSentLog
             Me(Me.tableCOM_SentLog.EmailResponseColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property FaxReceived() As Boolean
+        Public Property FaxReceived() As Integer
             Get
-                Return CType(Me(Me.tableCOM_SentLog.FaxReceivedColumn), Boolean)
+                Return CType(Me(Me.tableCOM_SentLog.FaxReceivedColumn), Integer)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableCOM_SentLog.FaxReceivedColumn) = value
             End Set
         End Property
@@ -380,11 +380,11 @@ Partial Public Class dsSentLog
             Me(Me.tableCOM_SentLog.FaxReceivedColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property EmailReceived() As Boolean
+        Public Property EmailReceived() As Integer
             Get
-                Return CType(Me(Me.tableCOM_SentLog.EmailReceivedColumn), Boolean)
+                Return CType(Me(Me.tableCOM_SentLog.EmailReceivedColumn), Integer)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableCOM_SentLog.EmailReceivedColumn) = value
             End Set
         End Property
@@ -397,11 +397,11 @@ Partial Public Class dsSentLog
             Me(Me.tableCOM_SentLog.EmailReceivedColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property MessageRead() As Boolean
+        Public Property MessageRead() As Integer
             Get
-                Return CType(Me(Me.tableCOM_SentLog.MessageReadColumn), Boolean)
+                Return CType(Me(Me.tableCOM_SentLog.MessageReadColumn), Integer)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableCOM_SentLog.MessageReadColumn) = value
             End Set
         End Property
@@ -414,11 +414,11 @@ Partial Public Class dsSentLog
             Me(Me.tableCOM_SentLog.MessageReadColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property FirstRead() As Date
+        Public Property FirstRead() As String
             Get
-                Return CType(Me(Me.tableCOM_SentLog.FirstReadColumn), Date)
+                Return CType(Me(Me.tableCOM_SentLog.FirstReadColumn), String)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As String)
                 Me(Me.tableCOM_SentLog.FirstReadColumn) = value
             End Set
         End Property
@@ -431,11 +431,11 @@ Partial Public Class dsSentLog
             Me(Me.tableCOM_SentLog.FirstReadColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property LastRead() As Date
+        Public Property LastRead() As String
             Get
-                Return CType(Me(Me.tableCOM_SentLog.LastReadColumn), Date)
+                Return CType(Me(Me.tableCOM_SentLog.LastReadColumn), String)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As String)
                 Me(Me.tableCOM_SentLog.LastReadColumn) = value
             End Set
         End Property
@@ -448,11 +448,11 @@ Partial Public Class dsSentLog
             Me(Me.tableCOM_SentLog.LastReadColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property TotalRead() As Decimal
+        Public Property TotalRead() As Integer
             Get
-                Return CType(Me(Me.tableCOM_SentLog.TotalReadColumn), Decimal)
+                Return CType(Me(Me.tableCOM_SentLog.TotalReadColumn), Integer)
             End Get
-            Set(ByVal value As Decimal)
+            Set(ByVal value As Integer)
                 Me(Me.tableCOM_SentLog.TotalReadColumn) = value
             End Set
         End Property
