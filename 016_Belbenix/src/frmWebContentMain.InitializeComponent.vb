@@ -284,6 +284,10 @@ Partial Class frmWebContentMain
         Me.ddContentFormat.Name = "ddContentFormat"
         pnlLayout.Controls.Add(Me.ddContentFormat)
         Me.ddContentType.Name = "ddContentType"
+        ' the content types and users the Load fills; their SelectedIndexChanged writes SelectedValue to the content row
+        Me.ddContentType.DataSource = Me.DsWebContentType1.Tables("WebContentType")
+        Me.ddContentType.DisplayMember = "ContentType"
+        Me.ddContentType.ValueMember = "ContentTypeID"
         pnlLayout.Controls.Add(Me.ddContentType)
         Me.ddReferralType.Name = "ddReferralType"
         pnlLayout.Controls.Add(Me.ddReferralType)
@@ -358,6 +362,9 @@ Partial Class frmWebContentMain
         Me.chkApproved.Name = "chkApproved"
         pnlLayout.Controls.Add(Me.chkApproved)
         Me.ddApprovedBy.Name = "ddApprovedBy"
+        Me.ddApprovedBy.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddApprovedBy.DisplayMember = "Username"
+        Me.ddApprovedBy.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddApprovedBy)
         Me.dteApprovedDate.Name = "dteApprovedDate"
         pnlLayout.Controls.Add(Me.dteApprovedDate)
@@ -416,6 +423,11 @@ Partial Class frmWebContentMain
         Me.Label14.Name = "Label14"
         pnlLayout.Controls.Add(Me.Label14)
         Me.ddAnnonymousWebInterestType.Name = "ddAnnonymousWebInterestType"
+        ' the interest types the Load fills (InterestType, InterestTypeID); adding one saves SelectedValue, the type's ID
+        Me.DataTable2.Columns.Add("InterestTypeID", GetType(Integer))
+        Me.ddAnnonymousWebInterestType.DataSource = Me.DataTable2
+        Me.ddAnnonymousWebInterestType.DisplayMember = "InterestType"
+        Me.ddAnnonymousWebInterestType.ValueMember = "InterestTypeID"
         pnlLayout.Controls.Add(Me.ddAnnonymousWebInterestType)
         Me.TabPage12.Name = "TabPage12"
         Me.TabControl1.Controls.Add(Me.TabPage12)
