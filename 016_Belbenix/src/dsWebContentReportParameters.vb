@@ -43,6 +43,11 @@ Partial Public Class dsWebContentReportParameters
 
         Public Sub New()
             MyBase.New("WebContentReportParameters")
+            ' the report's parameters are listed before any are saved (frmWebContentMain writes these by name)
+            Me.Columns.Add("ID", GetType(Integer))
+            Me.Columns.Add("ContentID", GetType(Integer))
+            Me.Columns.Add("ParameterName", GetType(String))
+            Me.Columns.Add("ParameterValues", GetType(String))
         End Sub
 
         <System.ComponentModel.Browsable(False)>
