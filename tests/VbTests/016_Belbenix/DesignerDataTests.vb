@@ -241,4 +241,73 @@ Public Class DesignerDataTests
         Assert.Equal(15, CInt(preview.Rows(0)("ApplyDateDay")))
         Assert.True(CBool(Member(Of Object)(form, "cmdGenerate").Enabled))
     End Sub
+
+    <Fact>
+    Public Sub TheEventSignUpScreenIsSetUpAndPayingInAdvanceByCardPicksTheCardType()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Scalar("INSERT INTO PaymentTypes (PaymentType, CreditCardType) VALUES ('Check (sign-up)', 0)")
+        Dim cardType As Integer = CInt(Scalar("INSERT INTO PaymentTypes (PaymentType, CreditCardType) VALUES ('Visa (sign-up)', 1); SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO EventPrice (EventID, Descr, AttendeesForItem, UnitPrice, BasePrice, FlatFee, ItemNum, Taxable) VALUES (@ID, 'Dinner', 1, 40, 0, 0, 0, 0)", 8101)
+
+        Dim form As Object = NewForm("frmEventSignUpInsert")
+        ' Mono's ComboBox does not list or select through a DataSet's "Table.Column" members as Windows does: the lists
+        ' show the same tables directly (the related profiles as GetProfileRelations shows them).
+        For Each list As String() In {New String() {"ddRelatedProfiles", "DsRelatedProfilesPickList1", "ProfileID", "ASF"},
+                                      New String() {"ddPaymentType", "DsEventsPaymentTypePickList1", "PaymentTypeID", "PaymentType"}}
+            Dim box As Object = Member(Of Object)(form, list(0))
+            box.DataSource = Member(Of DataSet)(form, list(1)).Tables(0)
+            box.ValueMember = list(2) : box.DisplayMember = list(3)
+        Next
+        Member(Of Object)(form, "txtEventID").Text = "8101"
+        ' The screen's opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF.
+        Invoke(form, "GetPaymentTypes")
+        Invoke(form, "GetEventItems")
+        Dim types As DataTable = Member(Of DataSet)(form, "DsEventsPaymentTypePickList1").Tables(0)
+        Assert.Equal(0, CInt(types.Rows(0)("PaymentTypeID")))
+        Assert.True(types.Rows.Cast(Of DataRow)().Any(Function(r) CInt(r("PaymentTypeID")) = cardType AndAlso CBool(r("CreditCardType"))))
+        Assert.Equal(1, Member(Of DataSet)(form, "DsEventItemPickList1").Tables(0).Rows.Count)
+
+        ' Paying in advance by card picks the card type and makes the sign-up invoiced.
+        Member(Of Object)(form, "rdoPayAdvanceCreditCard").Checked = True
+        watcher.Abort()
+        Assert.Empty(messages)
+        Assert.Equal(cardType, CInt(Member(Of Object)(form, "ddPaymentType").SelectedValue))
+        Assert.True(CBool(Member(Of Object)(form, "chkCreateInvoice").Checked))
+        Assert.False(CBool(Member(Of Object)(form, "chkDoNotInvoice").Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub AMailMergeDataFileOfTwoProfilesIsWritten()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim first As Integer = InsertProfile("Merge One")
+        Dim second As Integer = InsertProfile("Merge Two")
+        Scalar("UPDATE Profile SET City = 'Dover', Address1 = '1 Main St, Suite 2' WHERE ProfileID = @ID", first)
+
+        Dim form As Object = NewForm("frmMailMerge")
+        ' The screen's opening starts on the first defined select (the rest of GetSetUp needs WPF).
+        Dim defined As Object = Member(Of Object)(form, "ddDefinedProfileSelect")
+        defined.SelectedIndex = 0
+        Assert.Equal(5, CInt(defined.Items.Count))
+        ' What the profile browser does with the profiles picked: their IDs into the list, which loads them.
+        Dim list As Object = Member(Of Object)(form, "lstTOProfileIDs")
+        list.Items.Add(first.ToString())
+        list.Items.Add(second.ToString())
+        list.SelectedIndex = 1
+        Invoke(form, "cmdCreateDataFile_Click", Nothing, EventArgs.Empty)
+        watcher.Abort()
+
+        Dim notice As String = messages.Single()
+        Assert.StartsWith("Merge Data located in ", notice)
+        Dim dataFile As String = notice.Substring("Merge Data located in ".Length).Replace("\"c, IO.Path.DirectorySeparatorChar)
+        Dim lines As String() = IO.File.ReadAllLines(dataFile)
+        IO.File.Delete(dataFile)
+        Assert.Equal(3, lines.Length)
+        Dim headers As List(Of String) = lines(0).ToUpperInvariant().Split(","c).ToList()
+        Dim rows = lines.Skip(1).Select(Function(l) l.Split(","c)).ToArray()
+        Assert.Equal({"Merge One", "Merge Two"}, rows.Select(Function(r) r(headers.IndexOf("ASF"))).ToArray())
+        Assert.Equal("1 Main St; Suite 2", rows(0)(headers.IndexOf("ADDRESS1")))
+        Assert.Equal(first.ToString(), rows(0)(headers.IndexOf("PROFILEID")))
+    End Sub
 End Class
