@@ -48,6 +48,8 @@ Partial Public Class dsDashboardReports
             Me.Columns.Add("TabName", GetType(String))
             Me.Columns.Add("TabPosition", GetType(Integer))
             Me.Columns.Add("ReportPath", GetType(String))
+            ' ID is the table's IDENTITY key: the form finds its rows by it (Rows.Find).
+            Me.PrimaryKey = New System.Data.DataColumn() {Me.Columns("ID")}
         End Sub
 
         Public ReadOnly Property IDColumn() As System.Data.DataColumn
