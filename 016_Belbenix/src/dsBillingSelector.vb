@@ -72,13 +72,13 @@ Partial Public Class dsBillingSelector
             Me.Columns.Add("BillManually", GetType(Boolean))
             Me.Columns.Add("ServicePeriod_StartPeriodDay", GetType(Integer))
             Me.Columns.Add("ServicePeriod_EndPeriodDay", GetType(Integer))
-            Me.Columns.Add("ApplyDateDay", GetType(Date))
+            Me.Columns.Add("ApplyDateDay", GetType(Integer))
             Me.Columns.Add("Inactive", GetType(Boolean))
             Me.Columns.Add("DateInactive", GetType(Date))
             Me.Columns.Add("BillingExpires", GetType(Boolean))
             Me.Columns.Add("BillingExpireDate", GetType(Date))
-            Me.Columns.Add("Contract", GetType(Boolean))
-            Me.Columns.Add("FairShare", GetType(Boolean))
+            Me.Columns.Add("Contract", GetType(String))
+            Me.Columns.Add("FairShare", GetType(Double))
         End Sub
 
         Public ReadOnly Property ASFColumn() As System.Data.DataColumn
@@ -319,7 +319,7 @@ Partial Public Class dsBillingSelector
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddBillingRow(ByVal ASF As String, ByVal ItemName As String, ByVal BillingID As Integer, ByVal ProfileID As Integer, ByVal AnchorMonth As Integer, ByVal AnchorDay As Integer, ByVal StartingYear As Integer, ByVal RevenueItem As String, ByVal ItemNum As Integer, ByVal Quantity As Double, ByVal UnitPrice As Double, ByVal BasePrice As Double, ByVal FlatFee As Double, ByVal BillingCycle As String, ByVal AmountPerCycle As Decimal, ByVal YearlyAmount As Double, ByVal Notes As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal SoldBy As Integer, ByVal Taxable As Boolean, ByVal Descr As String, ByVal Options As String, ByVal Attention As String, ByVal InvoiceSeparately As Boolean, ByVal BillManually As Boolean, ByVal ServicePeriod_StartPeriodDay As Integer, ByVal ServicePeriod_EndPeriodDay As Integer, ByVal ApplyDateDay As Date, ByVal Inactive As Boolean, ByVal DateInactive As Date, ByVal BillingExpires As Boolean, ByVal BillingExpireDate As Date, ByVal Contract As Boolean, ByVal FairShare As Boolean) As BillingRow
+        Public Overloads Function AddBillingRow(ByVal ASF As String, ByVal ItemName As String, ByVal BillingID As Integer, ByVal ProfileID As Integer, ByVal AnchorMonth As Integer, ByVal AnchorDay As Integer, ByVal StartingYear As Integer, ByVal RevenueItem As String, ByVal ItemNum As Integer, ByVal Quantity As Double, ByVal UnitPrice As Double, ByVal BasePrice As Double, ByVal FlatFee As Double, ByVal BillingCycle As String, ByVal AmountPerCycle As Decimal, ByVal YearlyAmount As Double, ByVal Notes As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal SoldBy As Integer, ByVal Taxable As Boolean, ByVal Descr As String, ByVal Options As String, ByVal Attention As String, ByVal InvoiceSeparately As Boolean, ByVal BillManually As Boolean, ByVal ServicePeriod_StartPeriodDay As Integer, ByVal ServicePeriod_EndPeriodDay As Integer, ByVal ApplyDateDay As Integer, ByVal Inactive As Boolean, ByVal DateInactive As Date, ByVal BillingExpires As Boolean, ByVal BillingExpireDate As Date, ByVal Contract As String, ByVal FairShare As Double) As BillingRow
             Dim row As BillingRow = CType(Me.NewRow, BillingRow)
             row.ItemArray = New Object() {ASF, ItemName, BillingID, ProfileID, AnchorMonth, AnchorDay, StartingYear, RevenueItem, ItemNum, Quantity, UnitPrice, BasePrice, FlatFee, BillingCycle, AmountPerCycle, YearlyAmount, Notes, DateCreated, DateChanged, ChangedBy, SoldBy, Taxable, Descr, Options, Attention, InvoiceSeparately, BillManually, ServicePeriod_StartPeriodDay, ServicePeriod_EndPeriodDay, ApplyDateDay, Inactive, DateInactive, BillingExpires, BillingExpireDate, Contract, FairShare}
             Me.Rows.Add(row)
@@ -874,11 +874,11 @@ Partial Public Class dsBillingSelector
             Me(Me.tableBilling.ServicePeriod_EndPeriodDayColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property ApplyDateDay() As Date
+        Public Property ApplyDateDay() As Integer
             Get
-                Return CType(Me(Me.tableBilling.ApplyDateDayColumn), Date)
+                Return CType(Me(Me.tableBilling.ApplyDateDayColumn), Integer)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As Integer)
                 Me(Me.tableBilling.ApplyDateDayColumn) = value
             End Set
         End Property
@@ -959,11 +959,11 @@ Partial Public Class dsBillingSelector
             Me(Me.tableBilling.BillingExpireDateColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property Contract() As Boolean
+        Public Property Contract() As String
             Get
-                Return CType(Me(Me.tableBilling.ContractColumn), Boolean)
+                Return CType(Me(Me.tableBilling.ContractColumn), String)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As String)
                 Me(Me.tableBilling.ContractColumn) = value
             End Set
         End Property
@@ -976,11 +976,11 @@ Partial Public Class dsBillingSelector
             Me(Me.tableBilling.ContractColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property FairShare() As Boolean
+        Public Property FairShare() As Double
             Get
-                Return CType(Me(Me.tableBilling.FairShareColumn), Boolean)
+                Return CType(Me(Me.tableBilling.FairShareColumn), Double)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Double)
                 Me(Me.tableBilling.FairShareColumn) = value
             End Set
         End Property

@@ -80,7 +80,7 @@ Partial Public Class dsTaskSelector
             Me.Columns.Add("AssignedBy", GetType(String))
             Me.Columns.Add("DateAssigned", GetType(Date))
             Me.Columns.Add("HoursProjected", GetType(Decimal))
-            Me.Columns.Add("NotifyWhenComplete", GetType(Boolean))
+            Me.Columns.Add("NotifyWhenComplete", GetType(String))
         End Sub
 
         Public ReadOnly Property AssignedByUserNumColumn() As System.Data.DataColumn
@@ -333,7 +333,7 @@ Partial Public Class dsTaskSelector
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddTasksRow(ByVal AssignedByUserNum As Integer, ByVal AssignedByUsername As String, ByVal AssignedToUserNum As Integer, ByVal AssignedToUsername As String, ByVal ProfileName As String, ByVal ProjectName As String, ByVal TaskId As Integer, ByVal Descr As String, ByVal UserNum As Integer, ByVal Priority As Integer, ByVal MustConfirm As Boolean, ByVal Confirmed As Boolean, ByVal ConfirmedDate As Date, ByVal ConfirmedBy As String, ByVal TaskType As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal DateDue As Date, ByVal ReminderFlag As Boolean, ByVal Reminder As Date, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal StartedBy As String, ByVal Closed As Integer, ByVal DateClosed As Date, ByVal ClosedBy As String, ByVal GlobalTask As Integer, ByVal ContactID As Integer, ByVal ProfileID As Integer, ByVal Notes As String, ByVal ProjectID As Integer, ByVal Hours As Double, ByVal IsPublic As Boolean, ByVal AssignedBy As String, ByVal DateAssigned As Date, ByVal HoursProjected As Decimal, ByVal NotifyWhenComplete As Boolean) As TasksRow
+        Public Overloads Function AddTasksRow(ByVal AssignedByUserNum As Integer, ByVal AssignedByUsername As String, ByVal AssignedToUserNum As Integer, ByVal AssignedToUsername As String, ByVal ProfileName As String, ByVal ProjectName As String, ByVal TaskId As Integer, ByVal Descr As String, ByVal UserNum As Integer, ByVal Priority As Integer, ByVal MustConfirm As Boolean, ByVal Confirmed As Boolean, ByVal ConfirmedDate As Date, ByVal ConfirmedBy As String, ByVal TaskType As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal DateDue As Date, ByVal ReminderFlag As Boolean, ByVal Reminder As Date, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal StartedBy As String, ByVal Closed As Integer, ByVal DateClosed As Date, ByVal ClosedBy As String, ByVal GlobalTask As Integer, ByVal ContactID As Integer, ByVal ProfileID As Integer, ByVal Notes As String, ByVal ProjectID As Integer, ByVal Hours As Double, ByVal IsPublic As Boolean, ByVal AssignedBy As String, ByVal DateAssigned As Date, ByVal HoursProjected As Decimal, ByVal NotifyWhenComplete As String) As TasksRow
             Dim row As TasksRow = CType(Me.NewRow, TasksRow)
             row.ItemArray = New Object() {AssignedByUserNum, AssignedByUsername, AssignedToUserNum, AssignedToUsername, ProfileName, ProjectName, TaskId, Descr, UserNum, Priority, MustConfirm, Confirmed, ConfirmedDate, ConfirmedBy, TaskType, DateCreated, DateChanged, ChangedBy, DateDue, ReminderFlag, Reminder, Started, DateStarted, StartedBy, Closed, DateClosed, ClosedBy, GlobalTask, ContactID, ProfileID, Notes, ProjectID, Hours, IsPublic, AssignedBy, DateAssigned, HoursProjected, NotifyWhenComplete}
             Me.Rows.Add(row)
@@ -1024,11 +1024,11 @@ Partial Public Class dsTaskSelector
             Me(Me.tableTasks.HoursProjectedColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property NotifyWhenComplete() As Boolean
+        Public Property NotifyWhenComplete() As String
             Get
-                Return CType(Me(Me.tableTasks.NotifyWhenCompleteColumn), Boolean)
+                Return CType(Me(Me.tableTasks.NotifyWhenCompleteColumn), String)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As String)
                 Me(Me.tableTasks.NotifyWhenCompleteColumn) = value
             End Set
         End Property

@@ -87,7 +87,7 @@ Partial Public Class dsTaskStartUp
             Me.Columns.Add("UserName", GetType(String))
             Me.Columns.Add("AssignedToUserNum", GetType(Integer))
             Me.Columns.Add("AssignedToUsername", GetType(String))
-            Me.Columns.Add("NotifyWhenComplete", GetType(Boolean))
+            Me.Columns.Add("NotifyWhenComplete", GetType(String))
             Me.Columns.Add("CustStatus", GetType(String))
             Me.Columns.Add("ContactProfileName", GetType(String))
         End Sub
@@ -396,7 +396,7 @@ Partial Public Class dsTaskStartUp
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddTasksRow(ByVal AssignedByUserNum As Integer, ByVal AssignedByUsername As String, ByVal ProfileName As String, ByVal ProjectName As String, ByVal TaskId As Integer, ByVal Descr As String, ByVal UserNum As Integer, ByVal Priority As Integer, ByVal MustConfirm As Boolean, ByVal Confirmed As Boolean, ByVal ConfirmedDate As Date, ByVal ConfirmedBy As String, ByVal TaskType As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal DateDue As Date, ByVal ReminderFlag As Boolean, ByVal Reminder As Date, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal StartedBy As String, ByVal Closed As Integer, ByVal DateClosed As Date, ByVal ClosedBy As String, ByVal GlobalTask As Integer, ByVal ContactID As Integer, ByVal ProfileID As Integer, ByVal Notes As String, ByVal ProjectID As Integer, ByVal Hours As Double, ByVal IsPublic As Boolean, ByVal AssignedBy As String, ByVal DateAssigned As Date, ByVal HoursProjected As Decimal, ByVal Expr1 As String, ByVal Expr2 As String, ByVal Expr3 As String, ByVal Expr4 As String, ByVal FontColor As String, ByVal BackColor As String, ByVal UserName As String, ByVal AssignedToUserNum As Integer, ByVal AssignedToUsername As String, ByVal NotifyWhenComplete As Boolean, ByVal CustStatus As String, ByVal ContactProfileName As String) As TasksRow
+        Public Overloads Function AddTasksRow(ByVal AssignedByUserNum As Integer, ByVal AssignedByUsername As String, ByVal ProfileName As String, ByVal ProjectName As String, ByVal TaskId As Integer, ByVal Descr As String, ByVal UserNum As Integer, ByVal Priority As Integer, ByVal MustConfirm As Boolean, ByVal Confirmed As Boolean, ByVal ConfirmedDate As Date, ByVal ConfirmedBy As String, ByVal TaskType As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal DateDue As Date, ByVal ReminderFlag As Boolean, ByVal Reminder As Date, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal StartedBy As String, ByVal Closed As Integer, ByVal DateClosed As Date, ByVal ClosedBy As String, ByVal GlobalTask As Integer, ByVal ContactID As Integer, ByVal ProfileID As Integer, ByVal Notes As String, ByVal ProjectID As Integer, ByVal Hours As Double, ByVal IsPublic As Boolean, ByVal AssignedBy As String, ByVal DateAssigned As Date, ByVal HoursProjected As Decimal, ByVal Expr1 As String, ByVal Expr2 As String, ByVal Expr3 As String, ByVal Expr4 As String, ByVal FontColor As String, ByVal BackColor As String, ByVal UserName As String, ByVal AssignedToUserNum As Integer, ByVal AssignedToUsername As String, ByVal NotifyWhenComplete As String, ByVal CustStatus As String, ByVal ContactProfileName As String) As TasksRow
             Dim row As TasksRow = CType(Me.NewRow, TasksRow)
             row.ItemArray = New Object() {AssignedByUserNum, AssignedByUsername, ProfileName, ProjectName, TaskId, Descr, UserNum, Priority, MustConfirm, Confirmed, ConfirmedDate, ConfirmedBy, TaskType, DateCreated, DateChanged, ChangedBy, DateDue, ReminderFlag, Reminder, Started, DateStarted, StartedBy, Closed, DateClosed, ClosedBy, GlobalTask, ContactID, ProfileID, Notes, ProjectID, Hours, IsPublic, AssignedBy, DateAssigned, HoursProjected, Expr1, Expr2, Expr3, Expr4, FontColor, BackColor, UserName, AssignedToUserNum, AssignedToUsername, NotifyWhenComplete, CustStatus, ContactProfileName}
             Me.Rows.Add(row)
@@ -1206,11 +1206,11 @@ Partial Public Class dsTaskStartUp
             Me(Me.tableTasks.AssignedToUsernameColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property NotifyWhenComplete() As Boolean
+        Public Property NotifyWhenComplete() As String
             Get
-                Return CType(Me(Me.tableTasks.NotifyWhenCompleteColumn), Boolean)
+                Return CType(Me(Me.tableTasks.NotifyWhenCompleteColumn), String)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As String)
                 Me(Me.tableTasks.NotifyWhenCompleteColumn) = value
             End Set
         End Property

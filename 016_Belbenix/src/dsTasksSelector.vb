@@ -87,7 +87,7 @@ Partial Public Class dsTasksSelector
             Me.Columns.Add("BackColor", GetType(String))
             Me.Columns.Add("AssignedToUserNum", GetType(Integer))
             Me.Columns.Add("AssignedToUsername", GetType(String))
-            Me.Columns.Add("NotifyWhenComplete", GetType(Boolean))
+            Me.Columns.Add("NotifyWhenComplete", GetType(String))
         End Sub
 
         Public ReadOnly Property TaskIdColumn() As System.Data.DataColumn
@@ -382,7 +382,7 @@ Partial Public Class dsTasksSelector
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddTasksRow(ByVal TaskId As Integer, ByVal Descr As String, ByVal UserName As String, ByVal UserNum As Integer, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal DateDue As Date, ByVal Reminder As Date, ByVal Closed As Integer, ByVal GlobalTask As Integer, ByVal ContactID As Integer, ByVal ProfileID As Integer, ByVal AssignedByUserNum As Integer, ByVal AssignedByUsername As String, ByVal ProfileName As String, ByVal ProjectName As String, ByVal Priority As Integer, ByVal MustConfirm As Boolean, ByVal Confirmed As Boolean, ByVal ConfirmedDate As Date, ByVal ConfirmedBy As String, ByVal TaskType As String, ByVal ChangedBy As String, ByVal ReminderFlag As Boolean, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal StartedBy As String, ByVal DateClosed As Date, ByVal ClosedBy As String, ByVal Notes As String, ByVal ProjectID As Integer, ByVal Hours As Double, ByVal IsPublic As Boolean, ByVal AssignedBy As String, ByVal DateAssigned As Date, ByVal HoursProjected As Decimal, ByVal Expr1 As String, ByVal Expr2 As String, ByVal Expr3 As String, ByVal Expr4 As String, ByVal FontColor As String, ByVal BackColor As String, ByVal AssignedToUserNum As Integer, ByVal AssignedToUsername As String, ByVal NotifyWhenComplete As Boolean) As TasksRow
+        Public Overloads Function AddTasksRow(ByVal TaskId As Integer, ByVal Descr As String, ByVal UserName As String, ByVal UserNum As Integer, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal DateDue As Date, ByVal Reminder As Date, ByVal Closed As Integer, ByVal GlobalTask As Integer, ByVal ContactID As Integer, ByVal ProfileID As Integer, ByVal AssignedByUserNum As Integer, ByVal AssignedByUsername As String, ByVal ProfileName As String, ByVal ProjectName As String, ByVal Priority As Integer, ByVal MustConfirm As Boolean, ByVal Confirmed As Boolean, ByVal ConfirmedDate As Date, ByVal ConfirmedBy As String, ByVal TaskType As String, ByVal ChangedBy As String, ByVal ReminderFlag As Boolean, ByVal Started As Boolean, ByVal DateStarted As Date, ByVal StartedBy As String, ByVal DateClosed As Date, ByVal ClosedBy As String, ByVal Notes As String, ByVal ProjectID As Integer, ByVal Hours As Double, ByVal IsPublic As Boolean, ByVal AssignedBy As String, ByVal DateAssigned As Date, ByVal HoursProjected As Decimal, ByVal Expr1 As String, ByVal Expr2 As String, ByVal Expr3 As String, ByVal Expr4 As String, ByVal FontColor As String, ByVal BackColor As String, ByVal AssignedToUserNum As Integer, ByVal AssignedToUsername As String, ByVal NotifyWhenComplete As String) As TasksRow
             Dim row As TasksRow = CType(Me.NewRow, TasksRow)
             row.ItemArray = New Object() {TaskId, Descr, UserName, UserNum, DateCreated, DateChanged, DateDue, Reminder, Closed, GlobalTask, ContactID, ProfileID, AssignedByUserNum, AssignedByUsername, ProfileName, ProjectName, Priority, MustConfirm, Confirmed, ConfirmedDate, ConfirmedBy, TaskType, ChangedBy, ReminderFlag, Started, DateStarted, StartedBy, DateClosed, ClosedBy, Notes, ProjectID, Hours, IsPublic, AssignedBy, DateAssigned, HoursProjected, Expr1, Expr2, Expr3, Expr4, FontColor, BackColor, AssignedToUserNum, AssignedToUsername, NotifyWhenComplete}
             Me.Rows.Add(row)
@@ -1192,11 +1192,11 @@ Partial Public Class dsTasksSelector
             Me(Me.tableTasks.AssignedToUsernameColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property NotifyWhenComplete() As Boolean
+        Public Property NotifyWhenComplete() As String
             Get
-                Return CType(Me(Me.tableTasks.NotifyWhenCompleteColumn), Boolean)
+                Return CType(Me(Me.tableTasks.NotifyWhenCompleteColumn), String)
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As String)
                 Me(Me.tableTasks.NotifyWhenCompleteColumn) = value
             End Set
         End Property
