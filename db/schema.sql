@@ -776,9 +776,9 @@ CREATE TABLE [dbo].[PaymentTypes] (
     [CreditCardType] bit NULL DEFAULT 0,
     [AccountingPackageID] int NULL,
     [CCGatewayID] int NULL,
-    [CheckType] nvarchar(max) NULL,
-    [CashType] nvarchar(max) NULL,
-    [ACHType] nvarchar(max) NULL,
+    [CheckType] bit NULL DEFAULT 0,
+    [CashType] bit NULL DEFAULT 0,
+    [ACHType] bit NULL DEFAULT 0,
     [PaymentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1288,7 +1288,7 @@ CREATE TABLE [dbo].[Accounts] (
     [Descr] nvarchar(max) NULL,
     [AccountingPackageID] int NULL,
     [CheckBookID] int NULL,
-    [ExternalAccountId] int NULL,
+    [ExternalAccountId] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Active] bit NULL
 )
@@ -1361,8 +1361,8 @@ GO
 CREATE TABLE [dbo].[AddressType] (
     [AddressType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [BillingDefault] nvarchar(max) NULL,
-    [MailingDefault] nvarchar(max) NULL,
+    [BillingDefault] bit NULL DEFAULT 0,
+    [MailingDefault] bit NULL DEFAULT 0,
     [Public] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
@@ -3125,7 +3125,7 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [SoldBy] int NULL,
     [OrgName] nvarchar(max) NULL,
     [BusinessCategory] nvarchar(max) NULL,
-    [ContactPerson] datetime NULL,
+    [ContactPerson] nvarchar(max) NULL,
     [Title] nvarchar(max) NULL,
     [Address1] nvarchar(max) NULL,
     [Address2] nvarchar(max) NULL,
@@ -3158,7 +3158,7 @@ CREATE TABLE [dbo].[AdCampaignOrder] (
     [Tax] money NULL,
     [InitialPayment] float NULL,
     [OrderDate] datetime NULL,
-    [AdContactPerson] datetime NULL,
+    [AdContactPerson] nvarchar(max) NULL,
     [AdContactTitle] nvarchar(max) NULL,
     [AdContactPhone] nvarchar(max) NULL,
     [AdContactEmail] nvarchar(max) NULL,
@@ -3181,7 +3181,7 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
     [Notes] nvarchar(max) NULL,
     [StatusID] int NULL,
-    [Action] datetime NULL,
+    [Action] nvarchar(max) NULL,
     [OrderID] int NULL,
     [RenewalOrderID] int NULL,
     [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3190,8 +3190,8 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderStatus] (
     [OrderStatusName] nvarchar(max) NULL,
     [OrderStatusDescr] nvarchar(max) NULL,
-    [Orders] nvarchar(max) NULL,
-    [Renewals] nvarchar(max) NULL,
+    [Orders] bit NULL DEFAULT 0,
+    [Renewals] bit NULL DEFAULT 0,
     [Inactive] bit NULL,
     [SortOrder] int NULL,
     [OrderStatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3199,7 +3199,7 @@ CREATE TABLE [dbo].[AdCampaignOrderStatus] (
 GO
 CREATE TABLE [dbo].[AdProfileAttributes] (
     [Status] nvarchar(max) NULL,
-    [Hot] nvarchar(max) NULL,
+    [Hot] bit NULL DEFAULT 0,
     [Notes] nvarchar(max) NULL,
     [ProfileID] int NULL,
     [AdProfileAttributesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3455,7 +3455,7 @@ CREATE TABLE [dbo].[GridState] (
     [VisibleIndex] nvarchar(max) NULL,
     [Height] int NULL,
     [Width] int NULL,
-    [SortColumn] nvarchar(max) NULL,
+    [SortColumn] bit NULL DEFAULT 0,
     [SortDirection] datetime NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -3604,7 +3604,7 @@ CREATE TABLE [dbo].[JobListing] (
     [WageSalary] nvarchar(max) NULL,
     [WageSalaryFrequency] nvarchar(max) NULL,
     [Commitment] nvarchar(max) NULL,
-    [Hours] float NULL,
+    [Hours] nvarchar(max) NULL,
     [HowToApply] nvarchar(max) NULL,
     [CustomRegistrationURL] nvarchar(max) NULL,
     [Directions] nvarchar(max) NULL,
@@ -3650,7 +3650,7 @@ CREATE TABLE [dbo].[PDITActionBoard] (
     [DateCreated] datetime NULL,
     [DateUpdated] datetime NULL,
     [ParentActionBoardID] int NULL,
-    [Action] datetime NULL,
+    [Action] nvarchar(max) NULL,
     [PDITActionBoardID] int NULL
 )
 GO
@@ -3851,9 +3851,9 @@ CREATE TABLE [dbo].[UserData] (
     [WCVersionCurrent] nvarchar(max) NULL,
     [WCVersionNew] nvarchar(max) NULL,
     [DaysUntilAbsoluteUpdate] datetime NULL,
-    [SelectedUpdateNow] datetime NULL,
-    [SelectedUpdateLater] datetime NULL,
-    [ReceivedMustUpdateNotice] datetime NULL,
+    [SelectedUpdateNow] bit NULL DEFAULT 0,
+    [SelectedUpdateLater] bit NULL DEFAULT 0,
+    [ReceivedMustUpdateNotice] bit NULL DEFAULT 0,
     [UserDataID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3940,13 +3940,13 @@ CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyClassType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -4762,7 +4762,7 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
 GO
 CREATE TABLE [dbo].[Tokens] (
     [Id] int NULL,
-    [Expires] bit NULL,
+    [Expires] datetime NULL,
     [Token] nvarchar(max) NULL
 )
 GO

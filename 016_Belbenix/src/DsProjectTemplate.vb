@@ -48,8 +48,8 @@ Partial Public Class DsProjectTemplate
             Me.Columns.Add("ProjectTypeID", GetType(Integer))
             Me.Columns.Add("MustConfirm", GetType(Boolean))
             Me.Columns.Add("Priority", GetType(Integer))
-            Me.Columns.Add("DateDueDays", GetType(Date))
-            Me.Columns.Add("ReminderDateDays", GetType(Date))
+            Me.Columns.Add("DateDueDays", GetType(Integer))
+            Me.Columns.Add("ReminderDateDays", GetType(Integer))
             Me.Columns.Add("Descr", GetType(String))
             Me.Columns.Add("ProjectTypeID1", GetType(Integer))
             Me.Columns.Add("ProjectType1", GetType(String))
@@ -158,7 +158,7 @@ Partial Public Class DsProjectTemplate
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddProjectTemplateRow(ByVal TemplateID As Integer, ByVal ProjectType As String, ByVal ProjectTypeID As Integer, ByVal MustConfirm As Boolean, ByVal Priority As Integer, ByVal DateDueDays As Date, ByVal ReminderDateDays As Date, ByVal Descr As String, ByVal ProjectTypeID1 As Integer, ByVal ProjectType1 As String, ByVal Descr1 As String, ByVal DateCreated As Date, ByVal DateChanged As Date) As ProjectTemplateRow
+        Public Overloads Function AddProjectTemplateRow(ByVal TemplateID As Integer, ByVal ProjectType As String, ByVal ProjectTypeID As Integer, ByVal MustConfirm As Boolean, ByVal Priority As Integer, ByVal DateDueDays As Integer, ByVal ReminderDateDays As Integer, ByVal Descr As String, ByVal ProjectTypeID1 As Integer, ByVal ProjectType1 As String, ByVal Descr1 As String, ByVal DateCreated As Date, ByVal DateChanged As Date) As ProjectTemplateRow
             Dim row As ProjectTemplateRow = CType(Me.NewRow, ProjectTemplateRow)
             row.ItemArray = New Object() {TemplateID, ProjectType, ProjectTypeID, MustConfirm, Priority, DateDueDays, ReminderDateDays, Descr, ProjectTypeID1, ProjectType1, Descr1, DateCreated, DateChanged}
             Me.Rows.Add(row)
@@ -305,11 +305,11 @@ Partial Public Class DsProjectTemplate
             Me(Me.tableProjectTemplate.PriorityColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property DateDueDays() As Date
+        Public Property DateDueDays() As Integer
             Get
-                Return CType(Me(Me.tableProjectTemplate.DateDueDaysColumn), Date)
+                Return CType(Me(Me.tableProjectTemplate.DateDueDaysColumn), Integer)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As Integer)
                 Me(Me.tableProjectTemplate.DateDueDaysColumn) = value
             End Set
         End Property
@@ -322,11 +322,11 @@ Partial Public Class DsProjectTemplate
             Me(Me.tableProjectTemplate.DateDueDaysColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property ReminderDateDays() As Date
+        Public Property ReminderDateDays() As Integer
             Get
-                Return CType(Me(Me.tableProjectTemplate.ReminderDateDaysColumn), Date)
+                Return CType(Me(Me.tableProjectTemplate.ReminderDateDaysColumn), Integer)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As Integer)
                 Me(Me.tableProjectTemplate.ReminderDateDaysColumn) = value
             End Set
         End Property

@@ -110,7 +110,7 @@ Partial Public Class dsProfileLookup
             Me.Columns.Add("SoldBy", GetType(Integer))
             Me.Columns.Add("AssignedTo", GetType(String))
             Me.Columns.Add("BillManually", GetType(Boolean))
-            Me.Columns.Add("PreferredPaymentMethod", GetType(Decimal))
+            Me.Columns.Add("PreferredPaymentMethod", GetType(String))
             Me.Columns.Add("CreditRating", GetType(String))
             Me.Columns.Add("DBA", GetType(String))
             Me.Columns.Add("NoEmail", GetType(Boolean))
@@ -132,7 +132,7 @@ Partial Public Class dsProfileLookup
             Me.Columns.Add("NextContactDate", GetType(Date))
             Me.Columns.Add("FD_RotateOrder", GetType(String))
             Me.Columns.Add("Customers", GetType(Boolean))
-            Me.Columns.Add("EncryptedProfileID", GetType(Integer))
+            Me.Columns.Add("EncryptedProfileID", GetType(String))
             Me.Columns.Add("ProfileTypeId", GetType(Integer))
             Me.Columns.Add("ExternalId", GetType(String))
             Me.Columns.Add("PreferredBillingMethod", GetType(String))
@@ -781,7 +781,7 @@ Partial Public Class dsProfileLookup
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddProfileRow(ByVal ASF As String, ByVal ProfileId As Integer, ByVal OrgInd As Boolean, ByVal OrgName As String, ByVal FirstName As String, ByVal LastName As String, ByVal Mi As String, ByVal Prefix As String, ByVal Suffix As String, ByVal Title As String, ByVal Address1 As String, ByVal Address2 As String, ByVal City As String, ByVal State As String, ByVal Zip As String, ByVal ZipExt As String, ByVal County As String, ByVal Country As String, ByVal WorkPhone As String, ByVal PhoneDefault As String, ByVal HomePhone As String, ByVal CellPhone As String, ByVal Ext As String, ByVal Fax As String, ByVal Email As String, ByVal Website As String, ByVal Member As Boolean, ByVal Prospect As Boolean, ByVal Employee As Boolean, ByVal Vendor As Boolean, ByVal ReportName As String, ByVal EmployeesFT As Integer, ByVal EmployeesPT As Integer, ByVal NAICSCode As String, ByVal SicCode As String, ByVal Referredby As String, ByVal SalFormal As String, ByVal SalInformal As String, ByVal SalMailLabel As String, ByVal Sal4 As String, ByVal Sal5 As String, ByVal Sal6 As String, ByVal Gender As String, ByVal SSN As String, ByVal TaxID As String, ByVal BirthDate As Date, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal UC1 As String, ByVal UC2 As String, ByVal UC3 As String, ByVal UC4 As String, ByVal UC5 As String, ByVal UC6 As String, ByVal UC7 As String, ByVal UC8 As String, ByVal UC9 As String, ByVal UC10 As String, ByVal UserName As String, ByVal Password As String, ByVal PreferedContact As String, ByVal Inactive As Boolean, ByVal DateInactive As Date, ByVal CustStatus As String, ByVal SoldBy As Integer, ByVal AssignedTo As String, ByVal BillManually As Boolean, ByVal PreferredPaymentMethod As Decimal, ByVal CreditRating As String, ByVal DBA As String, ByVal NoEmail As Boolean, ByVal ImageURL As String, ByVal NoFax As Boolean, ByVal RelationID As Integer, ByVal Expr1 As String, ByVal RelProfileID As Integer, ByVal RelationType As String, ByVal InvRelationType As String, ByVal Expr2 As String, ByVal Expr3 As String, ByVal MainContact As Boolean, ByVal ReceivesCommunication As Boolean, ByVal Expr4 As String, ByVal InheritAddressFrom As String, ByVal PreferredEmailType As String, ByVal InheritPhoneFrom As String, ByVal NextContactDate As Date, ByVal FD_RotateOrder As String, ByVal Customers As Boolean, ByVal EncryptedProfileID As Integer, ByVal ProfileTypeId As Integer, ByVal ExternalId As String, ByVal PreferredBillingMethod As String, ByVal MembershipLevelId As Integer, ByVal AssignToUserNum As Integer, ByVal AssignedToUsername As String, ByVal SoldByUserNum As Integer, ByVal SoldByUsername As String, ByVal MainContactName As String, ByVal MainContactWorkPhone As String, ByVal MainContactHomePhone As String, ByVal MainContactEmail As String) As ProfileRow
+        Public Overloads Function AddProfileRow(ByVal ASF As String, ByVal ProfileId As Integer, ByVal OrgInd As Boolean, ByVal OrgName As String, ByVal FirstName As String, ByVal LastName As String, ByVal Mi As String, ByVal Prefix As String, ByVal Suffix As String, ByVal Title As String, ByVal Address1 As String, ByVal Address2 As String, ByVal City As String, ByVal State As String, ByVal Zip As String, ByVal ZipExt As String, ByVal County As String, ByVal Country As String, ByVal WorkPhone As String, ByVal PhoneDefault As String, ByVal HomePhone As String, ByVal CellPhone As String, ByVal Ext As String, ByVal Fax As String, ByVal Email As String, ByVal Website As String, ByVal Member As Boolean, ByVal Prospect As Boolean, ByVal Employee As Boolean, ByVal Vendor As Boolean, ByVal ReportName As String, ByVal EmployeesFT As Integer, ByVal EmployeesPT As Integer, ByVal NAICSCode As String, ByVal SicCode As String, ByVal Referredby As String, ByVal SalFormal As String, ByVal SalInformal As String, ByVal SalMailLabel As String, ByVal Sal4 As String, ByVal Sal5 As String, ByVal Sal6 As String, ByVal Gender As String, ByVal SSN As String, ByVal TaxID As String, ByVal BirthDate As Date, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal UC1 As String, ByVal UC2 As String, ByVal UC3 As String, ByVal UC4 As String, ByVal UC5 As String, ByVal UC6 As String, ByVal UC7 As String, ByVal UC8 As String, ByVal UC9 As String, ByVal UC10 As String, ByVal UserName As String, ByVal Password As String, ByVal PreferedContact As String, ByVal Inactive As Boolean, ByVal DateInactive As Date, ByVal CustStatus As String, ByVal SoldBy As Integer, ByVal AssignedTo As String, ByVal BillManually As Boolean, ByVal PreferredPaymentMethod As String, ByVal CreditRating As String, ByVal DBA As String, ByVal NoEmail As Boolean, ByVal ImageURL As String, ByVal NoFax As Boolean, ByVal RelationID As Integer, ByVal Expr1 As String, ByVal RelProfileID As Integer, ByVal RelationType As String, ByVal InvRelationType As String, ByVal Expr2 As String, ByVal Expr3 As String, ByVal MainContact As Boolean, ByVal ReceivesCommunication As Boolean, ByVal Expr4 As String, ByVal InheritAddressFrom As String, ByVal PreferredEmailType As String, ByVal InheritPhoneFrom As String, ByVal NextContactDate As Date, ByVal FD_RotateOrder As String, ByVal Customers As Boolean, ByVal EncryptedProfileID As String, ByVal ProfileTypeId As Integer, ByVal ExternalId As String, ByVal PreferredBillingMethod As String, ByVal MembershipLevelId As Integer, ByVal AssignToUserNum As Integer, ByVal AssignedToUsername As String, ByVal SoldByUserNum As Integer, ByVal SoldByUsername As String, ByVal MainContactName As String, ByVal MainContactWorkPhone As String, ByVal MainContactHomePhone As String, ByVal MainContactEmail As String) As ProfileRow
             Dim row As ProfileRow = CType(Me.NewRow, ProfileRow)
             row.ItemArray = New Object() {ASF, ProfileId, OrgInd, OrgName, FirstName, LastName, Mi, Prefix, Suffix, Title, Address1, Address2, City, State, Zip, ZipExt, County, Country, WorkPhone, PhoneDefault, HomePhone, CellPhone, Ext, Fax, Email, Website, Member, Prospect, Employee, Vendor, ReportName, EmployeesFT, EmployeesPT, NAICSCode, SicCode, Referredby, SalFormal, SalInformal, SalMailLabel, Sal4, Sal5, Sal6, Gender, SSN, TaxID, BirthDate, DateCreated, DateChanged, UC1, UC2, UC3, UC4, UC5, UC6, UC7, UC8, UC9, UC10, UserName, Password, PreferedContact, Inactive, DateInactive, CustStatus, SoldBy, AssignedTo, BillManually, PreferredPaymentMethod, CreditRating, DBA, NoEmail, ImageURL, NoFax, RelationID, Expr1, RelProfileID, RelationType, InvRelationType, Expr2, Expr3, MainContact, ReceivesCommunication, Expr4, InheritAddressFrom, PreferredEmailType, InheritPhoneFrom, NextContactDate, FD_RotateOrder, Customers, EncryptedProfileID, ProfileTypeId, ExternalId, PreferredBillingMethod, MembershipLevelId, AssignToUserNum, AssignedToUsername, SoldByUserNum, SoldByUsername, MainContactName, MainContactWorkPhone, MainContactHomePhone, MainContactEmail}
             Me.Rows.Add(row)
@@ -1982,11 +1982,11 @@ Partial Public Class dsProfileLookup
             Me(Me.tableProfile.BillManuallyColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property PreferredPaymentMethod() As Decimal
+        Public Property PreferredPaymentMethod() As String
             Get
-                Return CType(Me(Me.tableProfile.PreferredPaymentMethodColumn), Decimal)
+                Return CType(Me(Me.tableProfile.PreferredPaymentMethodColumn), String)
             End Get
-            Set(ByVal value As Decimal)
+            Set(ByVal value As String)
                 Me(Me.tableProfile.PreferredPaymentMethodColumn) = value
             End Set
         End Property
@@ -2356,11 +2356,11 @@ Partial Public Class dsProfileLookup
             Me(Me.tableProfile.CustomersColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property EncryptedProfileID() As Integer
+        Public Property EncryptedProfileID() As String
             Get
-                Return CType(Me(Me.tableProfile.EncryptedProfileIDColumn), Integer)
+                Return CType(Me(Me.tableProfile.EncryptedProfileIDColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableProfile.EncryptedProfileIDColumn) = value
             End Set
         End Property
