@@ -106,4 +106,19 @@ Public Class SettingsSaveTests
         Assert.False(saved.ARBEnabled)
     End Sub
 
+    ''' <summary>
+    ''' The listing screen's setup (frmListingInsert.GetSetup) reads the WebSettings row and sets its map
+    ''' box from DIR_ShowMapLink, a Boolean.
+    ''' </summary>
+    <Fact>
+    Public Sub TheWebSettingsRowOfAFreshDatabaseGivesTheMapSetting()
+        Dim settings As New IG_Settings
+        settings.GetWebSettingsData()
+        Dim showMap As Boolean = settings.GetWebSettingsValue("DIR_ShowMapLink")
+        Assert.False(showMap)
+        Scalar("UPDATE WebSettings SET DIR_ShowMapLink = 1")
+        showMap = settings.GetWebSettingsValue("DIR_ShowMapLink")
+        Assert.True(showMap)
+    End Sub
+
 End Class
