@@ -47,8 +47,8 @@ Partial Public Class dsAdjustmentTypeCodes
             Me.Columns.Add("Descr", GetType(String))
             Me.Columns.Add("GLAccountNum", GetType(String))
             Me.Columns.Add("NormalBalance", GetType(String))
-            Me.Columns.Add("DebitAccount", GetType(Integer))
-            Me.Columns.Add("CreditAccount", GetType(Integer))
+            Me.Columns.Add("DebitAccount", GetType(String))
+            Me.Columns.Add("CreditAccount", GetType(String))
             Me.Columns.Add("CashBasis", GetType(Boolean))
             Me.Columns.Add("AdjustmentTypeID", GetType(Integer))
         End Sub
@@ -123,7 +123,7 @@ Partial Public Class dsAdjustmentTypeCodes
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddAdjustmentTypeRow(ByVal AdjustmentType As String, ByVal Descr As String, ByVal GLAccountNum As String, ByVal NormalBalance As String, ByVal DebitAccount As Integer, ByVal CreditAccount As Integer, ByVal CashBasis As Boolean, ByVal AdjustmentTypeID As Integer) As AdjustmentTypeRow
+        Public Overloads Function AddAdjustmentTypeRow(ByVal AdjustmentType As String, ByVal Descr As String, ByVal GLAccountNum As String, ByVal NormalBalance As String, ByVal DebitAccount As String, ByVal CreditAccount As String, ByVal CashBasis As Boolean, ByVal AdjustmentTypeID As Integer) As AdjustmentTypeRow
             Dim row As AdjustmentTypeRow = CType(Me.NewRow, AdjustmentTypeRow)
             row.ItemArray = New Object() {AdjustmentType, Descr, GLAccountNum, NormalBalance, DebitAccount, CreditAccount, CashBasis, AdjustmentTypeID}
             Me.Rows.Add(row)
@@ -253,11 +253,11 @@ Partial Public Class dsAdjustmentTypeCodes
             Me(Me.tableAdjustmentType.NormalBalanceColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property DebitAccount() As Integer
+        Public Property DebitAccount() As String
             Get
-                Return CType(Me(Me.tableAdjustmentType.DebitAccountColumn), Integer)
+                Return CType(Me(Me.tableAdjustmentType.DebitAccountColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableAdjustmentType.DebitAccountColumn) = value
             End Set
         End Property
@@ -270,11 +270,11 @@ Partial Public Class dsAdjustmentTypeCodes
             Me(Me.tableAdjustmentType.DebitAccountColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property CreditAccount() As Integer
+        Public Property CreditAccount() As String
             Get
-                Return CType(Me(Me.tableAdjustmentType.CreditAccountColumn), Integer)
+                Return CType(Me(Me.tableAdjustmentType.CreditAccountColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableAdjustmentType.CreditAccountColumn) = value
             End Set
         End Property

@@ -48,8 +48,8 @@ Partial Public Class dsPaymentTypeCodes
             Me.Columns.Add("GLAccountNum", GetType(String))
             Me.Columns.Add("NormalBalance", GetType(String))
             Me.Columns.Add("PaymentTypeID", GetType(Integer))
-            Me.Columns.Add("DebitAccount", GetType(Integer))
-            Me.Columns.Add("CreditAccount", GetType(Integer))
+            Me.Columns.Add("DebitAccount", GetType(String))
+            Me.Columns.Add("CreditAccount", GetType(String))
             Me.Columns.Add("CashBasis", GetType(Boolean))
             Me.Columns.Add("CreditCardType", GetType(String))
         End Sub
@@ -130,7 +130,7 @@ Partial Public Class dsPaymentTypeCodes
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddPaymentTypesRow(ByVal PaymentType As String, ByVal Descr As String, ByVal GLAccountNum As String, ByVal NormalBalance As String, ByVal PaymentTypeID As Integer, ByVal DebitAccount As Integer, ByVal CreditAccount As Integer, ByVal CashBasis As Boolean, ByVal CreditCardType As String) As PaymentTypesRow
+        Public Overloads Function AddPaymentTypesRow(ByVal PaymentType As String, ByVal Descr As String, ByVal GLAccountNum As String, ByVal NormalBalance As String, ByVal PaymentTypeID As Integer, ByVal DebitAccount As String, ByVal CreditAccount As String, ByVal CashBasis As Boolean, ByVal CreditCardType As String) As PaymentTypesRow
             Dim row As PaymentTypesRow = CType(Me.NewRow, PaymentTypesRow)
             row.ItemArray = New Object() {PaymentType, Descr, GLAccountNum, NormalBalance, PaymentTypeID, DebitAccount, CreditAccount, CashBasis, CreditCardType}
             Me.Rows.Add(row)
@@ -277,11 +277,11 @@ Partial Public Class dsPaymentTypeCodes
             Me(Me.tablePaymentTypes.PaymentTypeIDColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property DebitAccount() As Integer
+        Public Property DebitAccount() As String
             Get
-                Return CType(Me(Me.tablePaymentTypes.DebitAccountColumn), Integer)
+                Return CType(Me(Me.tablePaymentTypes.DebitAccountColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tablePaymentTypes.DebitAccountColumn) = value
             End Set
         End Property
@@ -294,11 +294,11 @@ Partial Public Class dsPaymentTypeCodes
             Me(Me.tablePaymentTypes.DebitAccountColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property CreditAccount() As Integer
+        Public Property CreditAccount() As String
             Get
-                Return CType(Me(Me.tablePaymentTypes.CreditAccountColumn), Integer)
+                Return CType(Me(Me.tablePaymentTypes.CreditAccountColumn), String)
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tablePaymentTypes.CreditAccountColumn) = value
             End Set
         End Property
