@@ -1788,7 +1788,7 @@ CREATE TABLE [dbo].[DashboardReports] (
     [TabPosition] int NULL,
     [ReportPath] nvarchar(max) NULL,
     [IsWebPage] bit NULL,
-    [PassuserNum] int NULL,
+    [PassuserNum] bit NULL DEFAULT 0,
     [OpenInBrowser] bit NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -2413,7 +2413,7 @@ CREATE TABLE [dbo].[RevenueItemTaxItems] (
 GO
 CREATE TABLE [dbo].[RoleSecurity] (
     [UserRoleID] int NULL,
-    [AccessType] nvarchar(max) NULL,
+    [AccessType] int NULL DEFAULT 0,
     [SecurityElement] nvarchar(max) NULL,
     [RoleSecurityID] int NULL
 )
@@ -3452,11 +3452,11 @@ CREATE TABLE [dbo].[GridState] (
     [FormName] nvarchar(max) NULL,
     [GridName] nvarchar(max) NULL,
     [FieldName] nvarchar(max) NULL,
-    [VisibleIndex] nvarchar(max) NULL,
+    [VisibleIndex] int NULL,
     [Height] int NULL,
     [Width] int NULL,
     [SortColumn] bit NULL DEFAULT 0,
-    [SortDirection] datetime NULL,
+    [SortDirection] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3817,7 +3817,7 @@ CREATE TABLE [dbo].[TaskType] (
     [BackColor] nvarchar(max) NULL,
     [CostCenterID] int NULL,
     [Inactive] bit NULL,
-    [TaskType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [TaskType] nvarchar(50) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Adjustments] (
@@ -4292,7 +4292,7 @@ CREATE TABLE [dbo].[ProfileAffCodeHt] (
 )
 GO
 CREATE TABLE [dbo].[WebInput] (
-    [WC_ProfileID1] nvarchar(max) NULL,
+    [WC_ProfileID1] int NULL,
     [WC_InvoiceNum] int NULL,
     [WC_PaymentHeaderID] int NULL,
     [ResponseID] int NULL,
