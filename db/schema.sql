@@ -1451,7 +1451,7 @@ CREATE TABLE [dbo].[AssociationInfo] (
 GO
 CREATE TABLE [dbo].[Audit] (
     [TableName] nvarchar(max) NULL,
-    [KeyValue] nvarchar(max) NULL,
+    [KeyValue] int NULL,
     [KeyName] nvarchar(max) NULL,
     [AuditAction] nvarchar(max) NULL,
     [AuditDate] datetime NULL,
@@ -4730,7 +4730,7 @@ CREATE TABLE [dbo].[ServerConfig] (
 )
 GO
 CREATE TABLE [dbo].[ProductLicenseCorpRevenueItem] (
-    [ProductLicenseNumber] nvarchar(max) NULL,
+    [ProductLicenseNumber] int NULL,
     [CorpRevenueItemNum] int NULL
 )
 GO

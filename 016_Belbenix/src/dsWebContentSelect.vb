@@ -55,7 +55,7 @@ Partial Public Class dsWebContentSelect
             Me.Columns.Add("HTML", GetType(String))
             Me.Columns.Add("ReferralType", GetType(String))
             Me.Columns.Add("ProfileID", GetType(Integer))
-            Me.Columns.Add("Expires", GetType(Date))
+            Me.Columns.Add("Expires", GetType(Boolean))
             Me.Columns.Add("DateExpires", GetType(Date))
             Me.Columns.Add("Approved", GetType(Boolean))
             Me.Columns.Add("ApprovedBy", GetType(String))
@@ -235,7 +235,7 @@ Partial Public Class dsWebContentSelect
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddWebContentRow(ByVal ProfileName As String, ByVal ApprovedByName As String, ByVal ContentID As Integer, ByVal ContentTitle As String, ByVal ContentDescr As String, ByVal ContentFormat As String, ByVal FileType As String, ByVal ContentTypeID As Integer, ByVal ContentFile As String, ByVal HTML As String, ByVal ReferralType As String, ByVal ProfileID As Integer, ByVal Expires As Date, ByVal DateExpires As Date, ByVal Approved As Boolean, ByVal ApprovedBy As String, ByVal ApprovedDate As Date, ByVal RestrictForMembersOnly As Boolean, ByVal RestrcitForAffiliations As String, ByVal MenuText As String, ByVal MetaKeywords As String, ByVal MetaDescription As String, ByVal PageTitle As String, ByVal ReportName As String) As WebContentRow
+        Public Overloads Function AddWebContentRow(ByVal ProfileName As String, ByVal ApprovedByName As String, ByVal ContentID As Integer, ByVal ContentTitle As String, ByVal ContentDescr As String, ByVal ContentFormat As String, ByVal FileType As String, ByVal ContentTypeID As Integer, ByVal ContentFile As String, ByVal HTML As String, ByVal ReferralType As String, ByVal ProfileID As Integer, ByVal Expires As Boolean, ByVal DateExpires As Date, ByVal Approved As Boolean, ByVal ApprovedBy As String, ByVal ApprovedDate As Date, ByVal RestrictForMembersOnly As Boolean, ByVal RestrcitForAffiliations As String, ByVal MenuText As String, ByVal MetaKeywords As String, ByVal MetaDescription As String, ByVal PageTitle As String, ByVal ReportName As String) As WebContentRow
             Dim row As WebContentRow = CType(Me.NewRow, WebContentRow)
             row.ItemArray = New Object() {ProfileName, ApprovedByName, ContentID, ContentTitle, ContentDescr, ContentFormat, FileType, ContentTypeID, ContentFile, HTML, ReferralType, ProfileID, Expires, DateExpires, Approved, ApprovedBy, ApprovedDate, RestrictForMembersOnly, RestrcitForAffiliations, MenuText, MetaKeywords, MetaDescription, PageTitle, ReportName}
             Me.Rows.Add(row)
@@ -501,11 +501,11 @@ Partial Public Class dsWebContentSelect
             Me(Me.tableWebContent.ProfileIDColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property Expires() As Date
+        Public Property Expires() As Boolean
             Get
-                Return CType(Me(Me.tableWebContent.ExpiresColumn), Date)
+                Return CType(Me(Me.tableWebContent.ExpiresColumn), Boolean)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As Boolean)
                 Me(Me.tableWebContent.ExpiresColumn) = value
             End Set
         End Property
