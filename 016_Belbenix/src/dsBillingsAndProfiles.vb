@@ -72,7 +72,7 @@ Partial Public Class dsBillingsAndProfiles
             Me.Columns.Add("BillManually", GetType(Boolean))
             Me.Columns.Add("ServicePeriod_StartPeriodDay", GetType(Integer))
             Me.Columns.Add("ServicePeriod_EndPeriodDay", GetType(Integer))
-            Me.Columns.Add("ApplyDateDay", GetType(Date))
+            Me.Columns.Add("ApplyDateDay", GetType(Integer))
             Me.Columns.Add("Inactive", GetType(Boolean))
             Me.Columns.Add("DateInactive", GetType(Date))
             Me.Columns.Add("BillingExpires", GetType(Boolean))
@@ -424,7 +424,7 @@ Partial Public Class dsBillingsAndProfiles
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddBillingRow(ByVal ItemName As String, ByVal ASF As String, ByVal BillingID As Integer, ByVal ProfileID As Integer, ByVal AnchorMonth As Integer, ByVal AnchorDay As Integer, ByVal StartingYear As Integer, ByVal RevenueItem As String, ByVal ItemNum As Integer, ByVal Quantity As Double, ByVal UnitPrice As Double, ByVal BasePrice As Double, ByVal FlatFee As Double, ByVal BillingCycle As String, ByVal AmountPerCycle As Decimal, ByVal YearlyAmount As Double, ByVal Notes As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal SoldBy As Integer, ByVal Taxable As Boolean, ByVal Descr As String, ByVal Options As String, ByVal Attention As String, ByVal InvoiceSeparately As Boolean, ByVal BillManually As Boolean, ByVal ServicePeriod_StartPeriodDay As Integer, ByVal ServicePeriod_EndPeriodDay As Integer, ByVal ApplyDateDay As Date, ByVal Inactive As Boolean, ByVal DateInactive As Date, ByVal BillingExpires As Boolean, ByVal BillingExpireDate As Date, ByVal Contract As Boolean, ByVal FairShare As Boolean, ByVal PledgeID As Integer, ByVal BTName As String, ByVal BTAddress1 As String, ByVal BTAddress2 As String, ByVal BTCity As String, ByVal BTState As String, ByVal BTZip As String, ByVal BTZipExt As String, ByVal STName As String, ByVal STAddress1 As String, ByVal STAddress2 As String, ByVal STCity As String, ByVal STState As String, ByVal STZip As String, ByVal STZipExt As String) As BillingRow
+        Public Overloads Function AddBillingRow(ByVal ItemName As String, ByVal ASF As String, ByVal BillingID As Integer, ByVal ProfileID As Integer, ByVal AnchorMonth As Integer, ByVal AnchorDay As Integer, ByVal StartingYear As Integer, ByVal RevenueItem As String, ByVal ItemNum As Integer, ByVal Quantity As Double, ByVal UnitPrice As Double, ByVal BasePrice As Double, ByVal FlatFee As Double, ByVal BillingCycle As String, ByVal AmountPerCycle As Decimal, ByVal YearlyAmount As Double, ByVal Notes As String, ByVal DateCreated As Date, ByVal DateChanged As Date, ByVal ChangedBy As String, ByVal SoldBy As Integer, ByVal Taxable As Boolean, ByVal Descr As String, ByVal Options As String, ByVal Attention As String, ByVal InvoiceSeparately As Boolean, ByVal BillManually As Boolean, ByVal ServicePeriod_StartPeriodDay As Integer, ByVal ServicePeriod_EndPeriodDay As Integer, ByVal ApplyDateDay As Integer, ByVal Inactive As Boolean, ByVal DateInactive As Date, ByVal BillingExpires As Boolean, ByVal BillingExpireDate As Date, ByVal Contract As Boolean, ByVal FairShare As Boolean, ByVal PledgeID As Integer, ByVal BTName As String, ByVal BTAddress1 As String, ByVal BTAddress2 As String, ByVal BTCity As String, ByVal BTState As String, ByVal BTZip As String, ByVal BTZipExt As String, ByVal STName As String, ByVal STAddress1 As String, ByVal STAddress2 As String, ByVal STCity As String, ByVal STState As String, ByVal STZip As String, ByVal STZipExt As String) As BillingRow
             Dim row As BillingRow = CType(Me.NewRow, BillingRow)
             row.ItemArray = New Object() {ItemName, ASF, BillingID, ProfileID, AnchorMonth, AnchorDay, StartingYear, RevenueItem, ItemNum, Quantity, UnitPrice, BasePrice, FlatFee, BillingCycle, AmountPerCycle, YearlyAmount, Notes, DateCreated, DateChanged, ChangedBy, SoldBy, Taxable, Descr, Options, Attention, InvoiceSeparately, BillManually, ServicePeriod_StartPeriodDay, ServicePeriod_EndPeriodDay, ApplyDateDay, Inactive, DateInactive, BillingExpires, BillingExpireDate, Contract, FairShare, PledgeID, BTName, BTAddress1, BTAddress2, BTCity, BTState, BTZip, BTZipExt, STName, STAddress1, STAddress2, STCity, STState, STZip, STZipExt}
             Me.Rows.Add(row)
@@ -979,11 +979,11 @@ Partial Public Class dsBillingsAndProfiles
             Me(Me.tableBilling.ServicePeriod_EndPeriodDayColumn) = System.Convert.DBNull
         End Sub
 
-        Public Property ApplyDateDay() As Date
+        Public Property ApplyDateDay() As Integer
             Get
-                Return CType(Me(Me.tableBilling.ApplyDateDayColumn), Date)
+                Return CType(Me(Me.tableBilling.ApplyDateDayColumn), Integer)
             End Get
-            Set(ByVal value As Date)
+            Set(ByVal value As Integer)
                 Me(Me.tableBilling.ApplyDateDayColumn) = value
             End Set
         End Property

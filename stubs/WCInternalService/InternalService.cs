@@ -164,9 +164,12 @@ namespace WCInternalService
         }
 
         /// <summary>
-        /// Invoices the billings sent (dsBillingsAndProfiles' Billing rows) for the run month and year: billings marked
-        /// to bill manually and billings already invoiced for the period (WC_BillingManager.IsBillingItemAlreadyRun)
-        /// are left out; a profile's billings share one invoice unless a billing is to be invoiced separately.
+        /// Invoices the billings sent (dsBillingsAndProfiles' Billing rows, in their order) for the run month and year,
+        /// by the rules of the program's own generation (016 frmInvoicesAutoGenerate.GenerateReacurringInvoices): bill-to
+        /// and ship-to from the profile; a billing that has expired by its service period, that is billed manually (or
+        /// whose profile is), or that was already invoiced for the period (WC_BillingManager.IsBillingItemAlreadyRun) is
+        /// left out; a billing's line joins the invoice of the row before when it is the same profile and neither is
+        /// invoiced separately. All the invoices are written in one transaction; the answer is the run's summary.
         /// </summary>
         public string AutoGenerateInvoices(string PassKey, DataSet ds, string LicenseKey, string DatabaseName, string EmailtoNotify, string UserName, string ConnectionString, string BatchNumber, DateTime InvoiceDate, int AnchorMonth, int ApplyYear, string memo, bool IncludeManualInvoicesInDuplicateChecker)
         {
@@ -174,24 +177,44 @@ namespace WCInternalService
             {
                 var report = new List<string>();
                 var invoices = new List<TeltaTia.WC_Invoice>();
-                var shared = new Dictionary<int, TeltaTia.WC_Invoice>();
+                TeltaTia.WC_Invoice last = null;
+                bool lastSeparately = false;
                 foreach (DataRow row in ds.Tables["Billing"].Rows)
                 {
                     var billing = Fill(new WelviNo.WC_Billing(), row);
-                    if (billing.BillManually) { report.Add("Bill manually: profile " + billing.ProfileID + ", " + billing.RevenueItem); continue; }
-                    var applyDate = new DateTime(ApplyYear, AnchorMonth, Math.Min(Math.Max(billing.AnchorDay, 1), DateTime.DaysInMonth(ApplyYear, AnchorMonth)));
-                    if (new WC_BillingManager().IsBillingItemAlreadyRun(ref billing, ref applyDate, ref IncludeManualInvoicesInDuplicateChecker))
-                    { report.Add("Already invoiced for the period: profile " + billing.ProfileID + ", " + billing.RevenueItem); continue; }
-
-                    TeltaTia.WC_Invoice invoice;
-                    if (billing.InvoiceSeparately || !shared.TryGetValue(billing.ProfileID, out invoice))
+                    var profile = WC_ProfileManager.GetProfile(billing.ProfileID, "");
+                    var applyDate = new DateTime(ApplyYear, AnchorMonth, billing.AnchorDay);
+                    DateTime start = applyDate, end;
+                    if (billing.ServicePeriod_EndPeriodDay > 0) { start = applyDate.AddDays(billing.ServicePeriod_StartPeriodDay); end = applyDate.AddDays(billing.ServicePeriod_EndPeriodDay); }
+                    else
                     {
-                        invoice = NewInvoice(billing.ProfileID, InvoiceDate, applyDate, BatchNumber, memo);
-                        SetAddress(invoice, billing);
-                        invoices.Add(invoice);
-                        if (!billing.InvoiceSeparately) shared[billing.ProfileID] = invoice;
+                        int months = billing.BillingCycle == "Every 12 Months" ? 12 : billing.BillingCycle == "Every 6 Months" ? 6 : billing.BillingCycle == "Every 3 Months" ? 3 : billing.BillingCycle == "Every Month" ? 1 : 0;
+                        end = months == 0 ? start : start.AddDays(-1).AddMonths(months);
                     }
-                    AddLines(invoice, billing, applyDate);
+                    string item = profile.ReportName + ", " + billing.RevenueItem + " (profile " + billing.ProfileID + ")";
+                    if (billing.BillingExpires && start >= Convert.ToDateTime(billing.BillingExpireDate).Date) { report.Add("Not created, service period: " + item); continue; }
+                    if (profile.BillManually || billing.BillManually) { report.Add("Not created, bill manually: " + item); continue; }
+                    if (new WC_BillingManager().IsBillingItemAlreadyRun(ref billing, ref applyDate, ref IncludeManualInvoicesInDuplicateChecker)) { report.Add("Not created, service period: " + item); continue; }
+
+                    if (billing.InvoiceSeparately || last == null || last.ProfileID != billing.ProfileID || lastSeparately)
+                    {
+                        last = WC_InvoiceManager.GetNewInvoiceFromProfileID(billing.ProfileID);
+                        last.InvoiceDate = InvoiceDate.Date;
+                        last.DateDue = applyDate;
+                        last.Batch_Creation = BatchNumber ?? "";
+                        last.Batch_Posting = "";
+                        last.Memo = memo ?? "";
+                        last.Attention = billing.Attention ?? "";
+                        invoices.Add(last);
+                    }
+                    lastSeparately = billing.InvoiceSeparately;
+                    last.InvoiceLineItems.Add(new TeltaTia.WC_InvoiceLineItem
+                    {
+                        Amount = billing.AmountPerCycle, BasePrice = billing.BasePrice, FlatFee = billing.FlatFee, Quantity = billing.Quantity, UnitPrice = billing.UnitPrice,
+                        ItemNum = billing.ItemNum, Item = billing.RevenueItem, Descr = billing.Descr, Options = billing.Options, Taxable = billing.Taxable, SoldBy = billing.SoldBy,
+                        ApplyDate = applyDate, ServicePeriod_StartPeriod = start, ServicePeriod_EndPeriod = end, BillingID = billing.BillingID, PledgeID = billing.PledgeID
+                    });
+                    report.Add("Created: " + item + ", " + billing.AmountPerCycle.ToString("0.00"));
                 }
                 return Write(invoices, report);
             });
@@ -199,7 +222,7 @@ namespace WCInternalService
 
         /// <summary>
         /// One invoice for each profile sent (dsOneTimeInvoice: its Invoice row is the header, its InvoiceLineItem rows
-        /// the lines), billed to the profile.
+        /// the lines), billed and shipped to the profile; all in one transaction.
         /// </summary>
         public string AutoGenerateOneTimeInvoices(string PassKey, DataSet ds, string LicenseKey, string DatabaseName, string EmailtoNotify, string UserName, string ConnectionString)
         {
@@ -210,7 +233,8 @@ namespace WCInternalService
                 foreach (DataRow profile in ds.Tables["Profile"].Rows)
                 {
                     var invoice = WC_InvoiceManager.GetNewInvoiceFromProfileID(Convert.ToInt32(profile["ProfileID"]));
-                    Fill(invoice, header, "ProfileID", "InvoiceNum", "AmountPaid", "TotalCost");
+                    Fill(invoice, header, "ProfileID", "InvoiceNum", "AmountPaid", "TotalCost", "BillToName", "BillToAddress1", "BillToAddress2", "BillToCity", "BillToState", "BillToZip", "BillToZipExt",
+                         "ShipToName", "ShipToAddress1", "ShipToAddress2", "ShipToCity", "ShipToState", "ShipToZip", "ShipToZipExt");
                     foreach (DataRow line in ds.Tables["InvoiceLineItem"].Rows)
                         invoice.InvoiceLineItems.Add(Fill(new TeltaTia.WC_InvoiceLineItem(), line, "LineItemID", "InvoiceNum"));
                     invoices.Add(invoice);
@@ -231,72 +255,29 @@ namespace WCInternalService
             }
         }
 
-        static TeltaTia.WC_Invoice NewInvoice(int profileID, DateTime invoiceDate, DateTime dateDue, string batchNumber, string memo)
-        {
-            var invoice = WC_InvoiceManager.GetNewInvoiceFromProfileID(profileID);
-            invoice.InvoiceDate = invoiceDate;
-            invoice.DateDue = dateDue;
-            invoice.Batch_Creation = batchNumber ?? "";
-            invoice.Batch_Posting = "";
-            invoice.Memo = memo ?? "";
-            return invoice;
-        }
-
-        /// <summary>The billing's own bill-to and ship-to address and attention replace the profile's where it has them.</summary>
-        static void SetAddress(TeltaTia.WC_Invoice invoice, WelviNo.WC_Billing billing)
-        {
-            foreach (string part in new[] { "Name", "Address1", "Address2", "City", "State", "Zip", "ZipExt" })
-            {
-                string billTo = (string)typeof(WelviNo.WC_Billing).GetProperty("BT" + part).GetValue(billing, null);
-                string shipTo = (string)typeof(WelviNo.WC_Billing).GetProperty("ST" + part).GetValue(billing, null);
-                if (!string.IsNullOrWhiteSpace(billTo)) typeof(TeltaTia.WC_Invoice).GetProperty("BillTo" + part).SetValue(invoice, billTo, null);
-                if (!string.IsNullOrWhiteSpace(shipTo)) typeof(TeltaTia.WC_Invoice).GetProperty("ShipTo" + part).SetValue(invoice, shipTo, null);
-            }
-            if (!string.IsNullOrWhiteSpace(billing.Attention)) invoice.Attention = billing.Attention;
-            if (billing.CommunicateWithProfileID > 0) invoice.CommunicateWithProfileID = billing.CommunicateWithProfileID;
-        }
-
         /// <summary>
-        /// The billing's line for one cycle from the apply date (the service period ends the day before the next
-        /// cycle, moved by the billing's period-day offsets), and its sales tax lines when it is taxable.
+        /// All the invoices with their lines (WC_RevenueManager.InsertInvoiceWithLineItems) in one transaction: a failure
+        /// writes none of them and is the answer's fault.
         /// </summary>
-        static void AddLines(TeltaTia.WC_Invoice invoice, WelviNo.WC_Billing billing, DateTime applyDate)
-        {
-            int months = billing.BillingCycle == "Every 12 Months" ? 12 : billing.BillingCycle == "Every 6 Months" ? 6 : billing.BillingCycle == "Every 3 Months" ? 3 : 1;
-            DateTime start = applyDate, end = applyDate.AddMonths(months).AddDays(-1);
-            if (billing.ServicePeriod_EndPeriodDay > 0) { start = start.AddDays(billing.ServicePeriod_StartPeriodDay); end = end.AddDays(billing.ServicePeriod_EndPeriodDay); }
-            var line = new TeltaTia.WC_InvoiceLineItem
-            {
-                Amount = billing.AmountPerCycle, BasePrice = billing.BasePrice, FlatFee = billing.FlatFee,
-                Quantity = billing.Quantity, UnitPrice = billing.UnitPrice, ItemNum = billing.ItemNum, Item = billing.RevenueItem,
-                Descr = billing.Descr, Options = billing.Options, Taxable = billing.Taxable, SoldBy = billing.SoldBy, ApplyDate = applyDate,
-                ServicePeriod_StartPeriod = start, ServicePeriod_EndPeriod = end, BillingID = billing.BillingID, PledgeID = billing.PledgeID
-            };
-            invoice.InvoiceLineItems.Add(line);
-            if (!billing.Taxable) return;
-            foreach (var tax in new WC_RevenueItemManager().GetTaxRevenueItemsForTaxableRevenueItem(billing.ItemNum, ""))
-            {
-                double amount = tax.TaxFlatAmount > 0 ? (double)tax.TaxFlatAmount : Math.Round(line.Amount * (double)tax.TaxPercent / 100, 2);
-                invoice.InvoiceLineItems.Add(new TeltaTia.WC_InvoiceLineItem
-                {
-                    Amount = amount, UnitPrice = amount, Quantity = 1, BasePrice = tax.BasePrice, FlatFee = tax.FlatFee, ItemNum = tax.ItemNum,
-                    Item = tax.ItemName, Descr = tax.Descr, Options = billing.Options, Taxable = tax.Taxable, SoldBy = billing.SoldBy, ApplyDate = applyDate,
-                    ServicePeriod_StartPeriod = start, ServicePeriod_EndPeriod = end, BillingID = billing.BillingID, PledgeID = billing.PledgeID
-                });
-            }
-        }
-
-        /// <summary>Each invoice with its lines in a transaction of its own (WC_RevenueManager.CreateInvoiceAndPayment); the summary is the answer.</summary>
         static string Write(List<TeltaTia.WC_Invoice> invoices, List<string> report)
         {
-            var created = new List<int>();
-            foreach (var invoice in invoices)
+            using (var conn = new SqlConnection(WC_ApplicationManager.ApplicationInstance.ConnectionString))
             {
-                var result = new WC_RevenueManager().CreateInvoiceAndPayment(invoice, null, null, null);
-                if (result.Value) created.Add(invoice.InvoiceNum);
-                else report.Add("Profile " + invoice.ProfileID + ": " + result.Message);
+                conn.Open();
+                SqlTransaction tran = conn.BeginTransaction(IsolationLevel.ReadUncommitted);
+                try
+                {
+                    var revenue = new WC_RevenueManager();
+                    foreach (var invoice in invoices) revenue.InsertInvoiceWithLineItems(invoice, conn, tran);
+                    tran.Commit();
+                }
+                catch
+                {
+                    tran.Rollback();
+                    throw;
+                }
             }
-            report.Insert(0, created.Count + " invoices created" + (created.Count > 0 ? ": " + string.Join(", ", created) : "") + ".");
+            report.Insert(0, invoices.Count + " invoices created" + (invoices.Count > 0 ? ": " + string.Join(", ", invoices.Select(i => i.InvoiceNum)) : "") + ".");
             return string.Join(Environment.NewLine, report);
         }
 

@@ -134,6 +134,7 @@ namespace WCInternalService
             {
                 Exception inner = ex is TargetInvocationException && ex.InnerException != null ? ex.InnerException : ex;
                 status = 500;
+                Console.Error.WriteLine(inner);
                 reply = "<?xml version=\"1.0\" encoding=\"utf-8\"?><soap:Envelope xmlns:soap=\"" + SoapNs + "\"><soap:Body><soap:Fault><faultcode>soap:Server</faultcode><faultstring>"
                     + System.Security.SecurityElement.Escape(inner.Message) + "</faultstring></soap:Fault></soap:Body></soap:Envelope>";
             }
