@@ -267,7 +267,8 @@ namespace WCInternalService
                 SqlTransaction tran = conn.BeginTransaction(IsolationLevel.ReadUncommitted);
                 try
                 {
-                    var revenue = new WC_RevenueManager();
+                    // Run on the server, as the scheduled jobs are: audit records are written here, not posted to the web site.
+                    var revenue = new WC_RevenueManager { IsOfflineProcess = true };
                     foreach (var invoice in invoices) revenue.InsertInvoiceWithLineItems(invoice, conn, tran);
                     tran.Commit();
                 }
