@@ -1,10 +1,12 @@
 // Stand-in for the program's internal SOAP web service: the operations that the built parts call, each with the
 // signature of 021's ws_WCInternalService proxy. File versions and download addresses come from the files of the
-// folder it serves (client/NAME, client/release|beta|alpha/SelvaTix.exe and selvatix.zip, client/release/setup.exe);
+// folder it serves (client/NAME, client/release|beta|alpha/SelvaTix.exe and selvatix.zip, client/release/setup.exe,
+// and the vendor's lists: standardcategories.xml, zipcodes.xml, the data query view names NAME.xml);
 // settings from a settings file (the program's own WC_App.xml form, answered for the key its LicKey setting holds)
 // or else from the AppManager database that the environment file names (WC_AppManager_CustomerManager, as
 // WC_ApplicationManager.PopulateApplicationSettingsFromAppManager reads it); invoices are written with the
-// program's own invoice code into the database that each call names. Version access checks always refuse.
+// program's own invoice code into the database that each call names; URL rules from the program's own
+// WC_URLRewriteManager2; mail through the SMTP server of the environment file. Version access checks always refuse.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -162,6 +164,58 @@ namespace WCInternalService
             Console.WriteLine("User data: " + ComputerName + " " + ComputerUsername + " " + WCVersionCurrent + " -> " + WCVersionNew);
             return true;
         }
+
+        /// <summary>URL rules of the program's own (WC_URLRewriteManager2), which 016's virtual URL screens ask the service for.</summary>
+        public string[] GetRestrictedURLCharacters(string PassKey) => WC_URLRewriteManager2.GetRestrictedURLCharacters(false).Cast<string>().ToArray();
+
+        public string GetCharacterToReplaceSpacesWithInURLPath(string PassKey) => WC_URLRewriteManager2.GetCharacterToReplaceSpacesWithInURLPath();
+
+        public string GetURLSafeStringWithSpaceCharacterReplacement(string PassKey, string URLString) => WC_URLRewriteManager2.GetURLSafeStringWithSpaceCharacterReplacement(URLString);
+
+        /// <summary>The address of the view names file of that name in the served folder (NAME.xml), which the caller reads.</summary>
+        public string DataQuery_GetViewNamesXML(string PassKey, string FileName, bool GetAnyway)
+        {
+            if (FindFile(_folder, FileName + ".xml") == null) throw new FileNotFoundException("The file " + FileName + ".xml is not on the server.");
+            return _sharedUrl + "/" + FileName + ".xml";
+        }
+
+        /// <summary>The standard category list: the data set file standardcategories.xml of the served folder.</summary>
+        public DataSet GetStandardCategories(string PassKey) => ReadDataSet(new DataSet(), "standardcategories.xml");
+
+        /// <summary>The city, state and county of a ZIP code, from the served folder's zipcodes.xml (a dsZipCodes file).</summary>
+        public dsZipCodes GetZipCodeData(string PassKey, string ZipCode)
+        {
+            var all = ReadDataSet(new dsZipCodes(), "zipcodes.xml");
+            var found = new dsZipCodes();
+            foreach (DataRow row in all.Tables[0].Select("ZipCode = '" + (ZipCode ?? "").Trim().Replace("'", "''") + "'")) found.Tables[0].ImportRow(row);
+            return found;
+        }
+
+        T ReadDataSet<T>(T ds, string name) where T : DataSet
+        {
+            string file = FindFile(_folder, name);
+            if (file == null) throw new FileNotFoundException("The file " + name + " is not on the server.");
+            ds.ReadXml(file);
+            return ds;
+        }
+
+        /// <summary>Sends the message through the SMTP server that the environment file names (SMTPServer, SMTPPort, SMTPUsername, SMTPPassword).</summary>
+        public bool SendMail(string PassKey, string EmailTo, string EmailToDisplayName, string EmailFrom, string EmailFromDisplayName, string Message, string Subject, bool IsHTML, bool HasAttachments, byte[] AttachmentFileBinaryArray, string AttachmentFileNameWithExtension)
+        {
+            var config = new WC_EnvironmentManager().GetEnvironmentConfig();
+            if (string.IsNullOrWhiteSpace(config.SMTPServer)) throw new Exception("No SMTP server is configured for the service.");
+            using (var mail = new System.Net.Mail.MailMessage(new System.Net.Mail.MailAddress(EmailFrom, EmailFromDisplayName), new System.Net.Mail.MailAddress(EmailTo, EmailToDisplayName)) { Subject = Subject, Body = Message, IsBodyHtml = IsHTML })
+            using (var smtp = new System.Net.Mail.SmtpClient(config.SMTPServer, string.IsNullOrWhiteSpace(config.SMTPPort) ? 25 : int.Parse(config.SMTPPort)))
+            {
+                if (HasAttachments && AttachmentFileBinaryArray != null) mail.Attachments.Add(new System.Net.Mail.Attachment(new MemoryStream(AttachmentFileBinaryArray), AttachmentFileNameWithExtension));
+                if (!string.IsNullOrWhiteSpace(config.SMTPUsername)) smtp.Credentials = new System.Net.NetworkCredential(config.SMTPUsername, config.SMTPPassword);
+                smtp.Send(mail);
+            }
+            return true;
+        }
+
+        public bool SendMailBasic(string PassKey, string EmailTo, string EmailToDisplayName, string EmailFrom, string EmailFromDisplayName, string Message, string Subject, bool IsHTML) =>
+            SendMail(PassKey, EmailTo, EmailToDisplayName, EmailFrom, EmailFromDisplayName, Message, Subject, IsHTML, false, null, "");
 
         /// <summary>
         /// Invoices the billings sent (dsBillingsAndProfiles' Billing rows, in their order) for the run month and year,
