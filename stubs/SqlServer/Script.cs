@@ -255,6 +255,8 @@ namespace SqlServer
 
         static void Statement(Ctx ctx, List<string> st)
         {
+            // #table: a temporary table of the session
+            if (st.Any(x => x.StartsWith("#"))) st = st.Select(x => x.StartsWith("#") ? "\"" + x + "\"" : x).ToList();
             var s = ctx.S; var w = ctx.W; string first = st[0];
             if (Is(first, "SET"))
             {
@@ -420,6 +422,7 @@ namespace SqlServer
                 foreach (var g in given.Skip(2).Where(x => x.outVar != null && x.pname != null)) Assign(ctx, g.outVar, child.Vars.TryGetValue(g.pname, out var ov) ? ov : null);
                 return;
             }
+            if (SystemProc(ctx, name, given.Select(g => g.v).ToList())) return;
             if (!Procs.TryGetValue(name, out var p)) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
             var named = given.Where(g => g.pname != null).ToDictionary(g => g.pname, g => g.v);
             var positional = given.Where(g => g.pname == null).ToList();
@@ -433,6 +436,40 @@ namespace SqlServer
                 Assign(ctx, g.outVar, proc.Vars.TryGetValue(pn, out var ov) ? ov : null);
             }
             if (statusVar != null) Assign(ctx, statusVar, proc.Status);
+        }
+
+        // SQL Server's own procedures that the program calls: sp_helpfile (the database's files and their sizes) and
+        // sp_MStablespace 'table' (its rows and the space they take).
+        static bool SystemProc(Ctx ctx, string name, List<object> args)
+        {
+            string sql;
+            if (Is(name, "sp_helpfile"))
+            {
+                long kb(string f) => System.IO.File.Exists(f) ? new System.IO.FileInfo(f).Length / 1024 : 0;
+                sql = "SELECT 'data' AS name, 1 AS fileid, $f AS filename, 'PRIMARY' AS filegroup, $d || ' KB' AS size, 'Unlimited' AS maxsize, '10%' AS growth, 'data only' AS usage "
+                    + "UNION ALL SELECT 'log', 2, $f || '-wal', NULL, $l || ' KB', 'Unlimited', '10%', 'log only'";
+                using var c = ctx.S.Db.CreateCommand(); c.CommandText = sql;
+                c.Parameters.AddWithValue("$f", Program.DbPath); c.Parameters.AddWithValue("$d", kb(Program.DbPath)); c.Parameters.AddWithValue("$l", kb(Program.DbPath + "-wal"));
+                Result(ctx, c); return true;
+            }
+            if (Is(name, "sp_MStablespace") && args.Count > 0)
+            {
+                string table = Bare(Convert.ToString(args[0], Inv).Split('.').Last());
+                using var n = ctx.S.Db.CreateCommand(); n.CommandText = "SELECT COUNT(*) FROM \"" + table.Replace("\"", "\"\"") + "\"";
+                long rows = Convert.ToInt64(n.ExecuteScalar());
+                using var c = ctx.S.Db.CreateCommand();
+                c.CommandText = "SELECT $r AS Rows, (SELECT page_size FROM pragma_page_size()) * (1 + $r / 20) AS DataSpaceUsed, 0 AS IndexSpaceUsed";
+                c.Parameters.AddWithValue("$r", rows);
+                Result(ctx, c); return true;
+            }
+            return false;
+        }
+
+        static void Result(Ctx ctx, SqliteCommand c)
+        {
+            var sw = new Tds();
+            using (var rd = c.ExecuteReader()) { long rows = Session.WriteResult(sw, rd, false, ctx.S.Db); sw.Done(ctx.DoneTok, 0x11, 0xC1, rows); }
+            ctx.W.Write(sw.Bytes);
         }
 
         // Runs a stored procedure of the schema with the given arguments (lower-case names); its variables stay in the result.
@@ -458,8 +495,12 @@ namespace SqlServer
             Ctx ctx = null; var body = new Tds();
             try
             {
-                if (!Procs.ContainsKey(name)) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
-                ctx = CallProc(s, body, name, args, 0xFF, 1);
+                if (!Procs.ContainsKey(name))
+                {
+                    ctx = new Ctx { S = s, W = body, DoneTok = 0xFF, Vars = new Dictionary<string, object>(args) };
+                    if (!SystemProc(ctx, name, args.Values.ToList())) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
+                }
+                else ctx = CallProc(s, body, name, args, 0xFF, 1);
             }
             catch (Exception ex) when (!(ex is System.IO.IOException))
             {

@@ -244,6 +244,8 @@ namespace SqlServer
         public static string Rewrite(List<string> src, IDictionary<string, object> args)
         {
             var t = new List<string>(src);
+            for (int i = 0; i + 1 < t.Count; i++) if (Is(t[i], "dbo", "[dbo]") && t[i + 1] == ".") t.RemoveRange(i, 2);
+            Dml(t); SelectInto(t); Apply(t); ForXml(t);
             for (int i = 0; i < t.Count; i++)
             {
                 string k = t[i]; string nx = i + 1 < t.Count ? t[i + 1] : "";
@@ -294,6 +296,154 @@ namespace SqlServer
         }
 
         [ThreadStatic] public static SqliteConnection Db;
+
+        // SELECT ... INTO table FROM ... creates the table from the query (a #table is a temporary table).
+        static void SelectInto(List<string> t)
+        {
+            if (t.Count < 4 || !Is(t[0], "SELECT", "WITH")) return;
+            int d = 0;
+            for (int i = 1; i + 1 < t.Count; i++)
+            {
+                if (t[i] == "(") d++; else if (t[i] == ")") d--;
+                else if (d == 0 && Is(t[i], "INTO"))
+                {
+                    string name = t[i + 1]; t.RemoveRange(i, 2);
+                    t.InsertRange(0, new[] { "CREATE", name.StartsWith("\"#") ? "TEMP" : "", "TABLE", name, "AS" });
+                    return;
+                }
+            }
+        }
+
+        // OUTER APPLY (SELECT TOP 1 a, b FROM ... WHERE <correlated>) AS x: each x.a of the query becomes the
+        // subquery of that one column, which is what the apply gives for each row.
+        static void Apply(List<string> t)
+        {
+            for (int i = 0; i + 3 < t.Count; i++)
+            {
+                if (!(Is(t[i], "OUTER", "CROSS") && Is(t[i + 1], "APPLY") && t[i + 2] == "(" && Is(t[i + 3], "SELECT"))) continue;
+                int close = Close(t, i + 2), a = close + 1;
+                if (a < t.Count && Is(t[a], "AS")) a++;
+                if (a >= t.Count) return;
+                string alias = Bare(t[a]);
+                var sub = t.GetRange(i + 4, close - i - 4);
+                t.RemoveRange(i, a - i + 1);
+                var head = new List<string>();
+                if (sub.Count > 1 && Is(sub[0], "TOP")) { int e = sub[1] == "(" ? Close(sub, 1) : 1; head.AddRange(sub.GetRange(0, e + 1)); sub.RemoveRange(0, e + 1); }
+                int d = 0, from = sub.Count;
+                for (int j = 0; j < sub.Count; j++) { if (sub[j] == "(") d++; else if (sub[j] == ")") d--; else if (d == 0 && Is(sub[j], "FROM")) { from = j; break; } }
+                var cols = new Dictionary<string, List<string>>(StringComparer.OrdinalIgnoreCase);
+                foreach (var item in Items(sub, 0, from))
+                {
+                    if (item.Count == 0) continue;
+                    string name; var expr = item;
+                    if (item.Count > 2 && Is(item[^2], "AS")) { name = Bare(item[^1]); expr = item.Take(item.Count - 2).ToList(); }
+                    else if (item.Count > 2 && item[1] == "=") { name = Bare(item[0]); expr = item.Skip(2).ToList(); }
+                    else name = Bare(item[^1]);
+                    var q = new List<string> { "(", "SELECT" }; q.AddRange(head); q.AddRange(expr); q.AddRange(sub.Skip(from)); q.Add(")");
+                    cols[name] = q;
+                }
+                for (int j = 0; j + 2 < t.Count; j++)
+                    if (Is(Bare(t[j]), alias) && t[j + 1] == "." && (j == 0 || t[j - 1] != "."))
+                    {
+                        if (t[j + 2] == "*") { var all = new List<string>(); foreach (var c in cols) { if (all.Count > 0) all.Add(","); all.AddRange(c.Value); all.AddRange(new[] { "AS", c.Key }); } t.RemoveRange(j, 3); t.InsertRange(j, all); j += all.Count - 1; }
+                        else if (cols.TryGetValue(Bare(t[j + 2]), out var q))
+                        {
+                            string col = Bare(t[j + 2]); bool named = j + 3 < t.Count && Is(t[j + 3], "AS");
+                            t.RemoveRange(j, 3); t.InsertRange(j, q);
+                            if (!named && SelectItem(t, j, j + q.Count)) t.InsertRange(j + q.Count, new[] { "AS", "[" + col + "]" });
+                            j += q.Count - 1;
+                        }
+                    }
+                i--;
+            }
+        }
+
+        // Whether tokens s..e-1 are a whole item of a select list (so keep the column's name).
+        static bool SelectItem(List<string> t, int s, int e)
+        {
+            if (e < t.Count && t[e] != "," && !Is(t[e], "FROM", "INTO")) return false;
+            int d = 0;
+            for (int k = s - 1; k >= 0; k--)
+            {
+                if (t[k] == ")") d++;
+                else if (t[k] == "(") { if (d-- == 0) return false; }
+                else if (d == 0 && Is(t[k], "SELECT", "DISTINCT")) return k == s - 1 || t[s - 1] == "," || Is(t[s - 1], "DISTINCT");
+                else if (d == 0 && t[k] != "," && k == s - 1) return false;
+                else if (d == 0 && Is(t[k], "WHERE", "ON", "HAVING", "BY", "SET", "VALUES", "FROM", "JOIN", "IN", "WHEN", "THEN", "ELSE", "AND", "OR", "=")) return false;
+            }
+            return false;
+        }
+
+        // (SELECT ', ' + x FROM ... FOR XML PATH('')) joins the rows' values into one string.
+        static void ForXml(List<string> t)
+        {
+            for (int i = 0; i + 5 < t.Count; i++)
+            {
+                if (!(Is(t[i], "FOR") && Is(t[i + 1], "XML") && Is(t[i + 2], "PATH") && t[i + 3] == "(")) continue;
+                int end = Close(t, i + 3), open = i, d = 0;
+                for (; open >= 0; open--) { if (t[open] == ")") d++; else if (t[open] == "(" && d-- == 0) break; }
+                if (open < 0 || !Is(t[open + 1], "SELECT")) return;
+                if (end + 2 < t.Count && t[end + 1] == "," && Is(t[end + 2], "TYPE")) end += 2;
+                var sub = t.GetRange(open + 2, i - open - 2);
+                int from = sub.FindIndex(x => Is(x, "FROM")); if (from < 0) from = sub.Count;
+                var items = Items(sub, 0, from).Where(x => x.Count > 0).Select(x => x.Count > 2 && Is(x[^2], "AS") ? x.Take(x.Count - 2).ToList() : x).ToList();
+                var rep = new List<string> { "SELECT", "group_concat", "(", "tsql_x", ",", "''", ")", "FROM", "(", "SELECT" };
+                for (int k = 0; k < items.Count; k++) { if (k > 0) rep.Add("||"); rep.Add("("); rep.AddRange(items[k]); rep.Add(")"); }
+                rep.AddRange(new[] { "AS", "tsql_x" }); rep.AddRange(sub.Skip(from)); rep.Add(")");
+                t.RemoveRange(open + 1, end - open); t.InsertRange(open + 1, rep);
+                i = open;
+            }
+        }
+
+        // T-SQL's TRUNCATE TABLE, and UPDATE / DELETE with a FROM clause of joins, in SQLite's terms: the rows of the
+        // target (a table or the alias of one in the FROM clause) are found by rowid through the joins.
+        static void Dml(List<string> t)
+        {
+            if (t.Count == 3 && Is(t[0], "TRUNCATE") && Is(t[1], "TABLE"))
+            {
+                string tb = t[2]; t.Clear(); t.AddRange(new[] { "DELETE", "FROM", tb, ";", "DELETE", "FROM", "sqlite_sequence", "WHERE", "name", "=", "'" + Bare(tb) + "'", "COLLATE", "NOCASE" });
+                return;
+            }
+            if (t.Count < 4 || !Is(t[0], "UPDATE", "DELETE")) return;
+            var top = new List<int>(); int d = 0;
+            for (int i = 0; i < t.Count; i++) { if (t[i] == "(") d++; else if (t[i] == ")") d--; else if (d == 0) top.Add(i); }
+            int set = Is(t[0], "UPDATE") ? top.FirstOrDefault(i => Is(t[i], "SET")) : 0;
+            int ti = Is(t[0], "DELETE") && Is(t[1], "FROM") ? 2 : 1;
+            string target = Bare(t[ti]);
+            int from = top.FirstOrDefault(i => i > Math.Max(set, ti) && Is(t[i], "FROM"));
+            int where = top.FirstOrDefault(i => i > from && Is(t[i], "WHERE"));
+            if (set > 0) // SET a.col = ...: SQLite names the column alone
+                for (int i = set + 1; i + 3 < t.Count && (from == 0 || i < from); i++)
+                    if ((t[i - 1] == "," || i == set + 1) && t[i + 1] == "." && t[i + 3] == "=" && top.Contains(i)) { t.RemoveRange(i, 2); if (from > 0) from -= 2; if (where > 0) where -= 2; top = top.Select(x => x > i ? x - 2 : x).ToList(); }
+            if (from == 0) return;
+            // the target among the FROM clause's tables: "table alias", "table AS alias" or the table itself
+            string table = null;
+            int end = where > 0 ? where : t.Count;
+            for (int i = from; i + 1 < end; i++)
+                if ((i == from || Is(t[i], "JOIN") || t[i] == ",") && top.Contains(i))
+                {
+                    string tb = Bare(t[i + 1]); int k = i + 2; if (k < end && Is(t[k], "AS")) k++;
+                    string al = k < end && Regex.IsMatch(t[k], @"^[\w\[]") && !Is(t[k], "INNER", "LEFT", "RIGHT", "FULL", "CROSS", "JOIN", "ON", "WHERE", "OUTER") ? Bare(t[k]) : null;
+                    if (Is(al ?? tb, target) || Is(tb, target)) { table = tb; target = al ?? tb; break; }
+                }
+            if (table == null) return; // UPDATE t SET ... FROM other tables: SQLite's own UPDATE ... FROM
+            var fromPart = t.GetRange(from, t.Count - from);
+            var cond = where > 0 ? t.GetRange(where + 1, t.Count - where - 1) : new List<string>();
+            var rows = new List<string> { "rowid", "IN", "(", "SELECT", target, ".", "rowid" }; rows.AddRange(fromPart); rows.Add(")");
+            if (Is(t[0], "DELETE")) { t.Clear(); t.AddRange(new[] { "DELETE", "FROM", table, "WHERE" }); t.AddRange(rows); return; }
+            var res = new List<string> { "UPDATE", table, "AS", "tsql_target", "SET" };
+            foreach (var a in Items(t, set + 1, from))
+            {
+                int eq = a.IndexOf("="); if (eq < 0) continue;
+                if (res.Count > 5) res.Add(",");
+                res.AddRange(a.Take(eq)); res.AddRange(new[] { "=", "(", "SELECT" }); res.AddRange(a.Skip(eq + 1));
+                res.AddRange(t.GetRange(from, end - from)); res.AddRange(new[] { "WHERE", target, ".", "rowid", "=", "tsql_target", ".", "rowid" });
+                if (cond.Count > 0) { res.AddRange(new[] { "AND", "(" }); res.AddRange(cond); res.Add(")"); }
+                res.AddRange(new[] { "LIMIT", "1", ")" });
+            }
+            res.Add("WHERE"); res.AddRange(new[] { "tsql_target", "." }); res.AddRange(rows);
+            t.Clear(); t.AddRange(res);
+        }
 
         // SELECT Alias = expression: the select list's T-SQL alias form becomes expression AS Alias.
         static void Aliases(List<string> t, int j)
@@ -519,7 +669,7 @@ namespace SqlServer
                 if (pk && ident != null && cols.Count == 3 && Is(Bare(cols[1]), ident)) continue;
                 outp.Add((pk && ident == null ? "PRIMARY KEY " : "UNIQUE ") + string.Join(" ", cols));
             }
-            return "CREATE TABLE " + t[open - 1] + " (" + string.Join(", ", outp) + ")";
+            return "CREATE " + (t[open - 1].StartsWith("\"#") ? "TEMP " : "") + "TABLE " + t[open - 1] + " (" + string.Join(", ", outp) + ")";
         }
 
         static List<string> Column(List<string> p, out bool ident)
