@@ -262,6 +262,20 @@ namespace SqlServer
                 if (Is(k, "IDENT_CURRENT") && nx == "(") { int c = Close(t, i + 1); t.Insert(c, "COLLATE NOCASE"); t.RemoveAt(i + 1); t[i] = "(SELECT seq FROM sqlite_sequence WHERE name ="; continue; }
                 if (k.StartsWith("0x", StringComparison.OrdinalIgnoreCase) && k.Length > 1 && char.IsDigit(k[0])) { t[i] = "X'" + k.Substring(2) + (k.Length % 2 == 1 ? "0" : "") + "'"; continue; }
                 if (Is(k, "ISNULL") && nx == "(") { t[i] = "IFNULL"; IsNullType(t, i + 1); continue; }
+                // bit column = 'true' / 'false': SQL Server converts the string to the bit
+                if (Regex.IsMatch(k, "^'(true|false)'$", RegexOptions.IgnoreCase) && ((i >= 2 && Is(t[i - 1], "=", "<>", "!=") && Regex.IsMatch(t[i - 2], @"^[\w\[]") && !StringCols.Contains(Bare(t[i - 2])))
+                    || (i + 2 < t.Count && Is(nx, "=", "<>", "!=") && Regex.IsMatch(t[i + 2], @"^[\w\[]") && !StringCols.Contains(Bare(t[i + 2])) && !(i + 3 < t.Count && t[i + 3] == "."))))
+                { t[i] = Is(k, "'true'") ? "1" : "0"; continue; }
+                // GETDATE() - 1: a date less or plus days
+                if (Is(k, "GETDATE", "GETUTCDATE") && nx == "(" && i + 4 < t.Count && t[i + 2] == ")" && (t[i + 3] == "-" || t[i + 3] == "+") && Regex.IsMatch(t[i + 4], @"^[\d.]+$"))
+                { var rep = new[] { "DATEADD", "(", "'day'", ",", t[i + 3] + t[i + 4], ",", k, "(", ")", ")" }; t.RemoveRange(i, 5); t.InsertRange(i, rep); i += rep.Length - 1; continue; }
+                // ORDER BY ... OFFSET n ROWS [FETCH NEXT m ROWS ONLY]
+                if (Is(k, "OFFSET") && i + 2 < t.Count && Is(t[i + 2], "ROWS", "ROW"))
+                {
+                    string off = t[i + 1], lim = "-1"; int e = i + 2;
+                    if (e + 5 < t.Count && Is(t[e + 1], "FETCH") && Is(t[e + 2], "NEXT", "FIRST") && Is(t[e + 4], "ROWS", "ROW") && Is(t[e + 5], "ONLY")) { lim = t[e + 3]; e += 5; }
+                    t.RemoveRange(i, e - i + 1); t.InsertRange(i, new[] { "LIMIT", lim, "OFFSET", off }); i += 3; continue;
+                }
                 if (Is(k, "SELECT")) Aliases(t, i + 1);
                 if (Is(k, "LEFT", "RIGHT") && nx == "(") { t[i] = "TSQL_" + k.ToUpperInvariant(); continue; }
                 if (Is(k, "DATEADD", "DATEDIFF", "DATEPART", "DATENAME") && nx == "(" && i + 2 < t.Count && !t[i + 2].StartsWith("'")) { t[i + 2] = "'" + t[i + 2] + "'"; continue; }
