@@ -113,12 +113,13 @@ namespace SqlServer
             if (Is(first, "CREATE", "ALTER") && !table && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
             if (Is(prev, "ON", "FOR", "INSTEAD", "OF") && Is(k, "DELETE", "UPDATE", "INSERT")) return false;
             if (Is(k, "WITH")) return p + 2 < t.Count && Regex.IsMatch(t[p + 1], @"^[\w\[]") && (Is(t[p + 2], "AS") || t[p + 2] == "(") && !Is(t[p + 1], "TIES", "ROLLUP", "CUBE");
-            if (Is(first, "WITH") && Is(k, "SELECT", "INSERT", "UPDATE", "DELETE"))
+            if (Is(first, "WITH"))
             {
                 // the statement that the common table expressions are for
-                int d = 0; bool main = false;
-                foreach (var x in cur) { if (x == "(") d++; else if (x == ")") d--; else if (d == 0 && Is(x, "SELECT", "INSERT", "UPDATE", "DELETE")) main = true; }
-                if (!main) return false;
+                int d = 0; string main = null;
+                foreach (var x in cur) { if (x == "(") d++; else if (x == ")") d--; else if (d == 0 && main == null && Is(x, "SELECT", "INSERT", "UPDATE", "DELETE")) main = x; }
+                if (main == null && Is(k, "SELECT", "INSERT", "UPDATE", "DELETE")) return false;
+                if (main != null) first = main;
             }
             if (Is(k, "INSERT", "UPDATE", "DELETE", "DECLARE", "IF", "WHILE", "EXEC", "EXECUTE", "CREATE", "DROP", "ALTER", "TRUNCATE", "PRINT", "COMMIT", "ROLLBACK", "RETURN", "BREAK", "CONTINUE", "RAISERROR", "THROW")) return true;
             if (Is(k, "BEGIN")) return !Is(first, "BEGIN");

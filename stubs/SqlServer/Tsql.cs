@@ -315,11 +315,12 @@ namespace SqlServer
         static void SelectInto(List<string> t)
         {
             if (t.Count < 4 || !Is(t[0], "SELECT", "WITH")) return;
-            int d = 0;
+            int d = 0; string verb = null;
             for (int i = 1; i + 1 < t.Count; i++)
             {
                 if (t[i] == "(") d++; else if (t[i] == ")") d--;
-                else if (d == 0 && Is(t[i], "INTO"))
+                else if (d == 0 && Is(t[i], "SELECT", "INSERT", "UPDATE", "DELETE")) verb = t[i];
+                else if (d == 0 && Is(t[i], "INTO") && (Is(t[0], "SELECT") ? verb == null : Is(verb, "SELECT")))
                 {
                     string name = t[i + 1]; t.RemoveRange(i, 2);
                     t.InsertRange(0, new[] { "CREATE", name.StartsWith("\"#") ? "TEMP" : "", "TABLE", name, "AS" });
