@@ -245,7 +245,7 @@ namespace SqlServer
         {
             var t = new List<string>(src);
             for (int i = 0; i + 1 < t.Count; i++) if (Is(t[i], "dbo", "[dbo]") && t[i + 1] == ".") t.RemoveRange(i, 2);
-            Dml(t); SelectInto(t); Apply(t); ForXml(t);
+            Dml(t); SelectInto(t); Apply(t); ForXml(t); ValuesAlias(t);
             for (int i = 0; i < t.Count; i++)
             {
                 string k = t[i]; string nx = i + 1 < t.Count ? t[i + 1] : "";
@@ -387,6 +387,27 @@ namespace SqlServer
                 else if (d == 0 && Is(t[k], "WHERE", "ON", "HAVING", "BY", "SET", "VALUES", "FROM", "JOIN", "IN", "WHEN", "THEN", "ELSE", "AND", "OR", "=")) return false;
             }
             return false;
+        }
+
+        // (VALUES (...), ...) AS name(a, b): SQLite names VALUES' columns column1, column2, ...
+        static void ValuesAlias(List<string> t)
+        {
+            for (int i = 0; i + 1 < t.Count; i++)
+            {
+                if (!(t[i] == "(" && Is(t[i + 1], "VALUES"))) continue;
+                int close = Close(t, i), a = close + 1;
+                if (a < t.Count && Is(t[a], "AS")) a++;
+                if (a + 1 >= t.Count || t[a + 1] != "(") continue;
+                int ce = Close(t, a + 1);
+                var names = Items(t, a + 2, ce).Where(x => x.Count > 0).Select(x => x[0]).ToList();
+                var sel = new List<string> { "(", "SELECT" };
+                for (int k = 0; k < names.Count; k++) { if (k > 0) sel.Add(","); sel.AddRange(new[] { "column" + (k + 1), "AS", names[k] }); }
+                sel.Add("FROM");
+                t.RemoveRange(a + 1, ce - a); // the column list
+                t.Insert(close, ")");
+                t.InsertRange(i, sel);
+                i += sel.Count;
+            }
         }
 
         // (SELECT ', ' + x FROM ... FOR XML PATH('')) joins the rows' values into one string.
