@@ -8,7 +8,8 @@ Imports Xunit
 ''' The program's own T-SQL through its callers, against the SQL Server stand-in: scalar variables
 ''' (the payment save's profile check), IF EXISTS ... ELSE IF (a new profile's primary e-mail), a
 ''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages), '' stored into number and date columns (card transactions),
-''' the catalog views of the data query screen and a GP procedure's OUTPUT parameters.
+''' the catalog views of the data query screen, a GP procedure's OUTPUT parameters, a recursive CTE (menu editor),
+''' and UPDATE ... FROM a join (inherited addresses).
 ''' </summary>
 Public Class ProgramTsqlTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -108,6 +109,18 @@ Public Class ProgramTsqlTests
         Assert.Equal("4242", read.CardNumLast4Digits)
         Assert.Equal(40.5, read.Amount)
         Assert.Equal(New Date(2031, 5, 6, 7, 8, 9), read.TranDate)
+    End Sub
+
+    <Fact>
+    Public Sub InheritedAddressIsCopiedFromTheProfileItComesFrom()
+        Dim org As Integer = NewProfile("Main office", "")
+        Dim member As Integer = NewProfile("Branch", "")
+        Scalar("UPDATE Profile SET Address1 = '1 Main St', City = 'Macon' WHERE ProfileID = " & org)
+        Scalar("UPDATE Profile SET Address1 = 'old', InheritAddressFrom = " & org & " WHERE ProfileID = " & member)
+        WC_ProfileAddressManager.UpdateAddressInherency()
+        Assert.Equal("1 Main St", Scalar("SELECT Address1 FROM Profile WHERE ProfileID = " & member))
+        Assert.Equal("Macon", Scalar("SELECT City FROM Profile WHERE ProfileID = " & member))
+        Assert.Equal("1 Main St", Scalar("SELECT Address1 FROM Profile WHERE ProfileID = " & org))
     End Sub
 
     <Fact>
