@@ -15,6 +15,8 @@ namespace SqlServer
     {
         public static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
         public static readonly HashSet<string> StringCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+        // column names that are of one kind in every table: bit, number or date
+        static readonly HashSet<string> BitCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase), NumberCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase), DateCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         static readonly Dictionary<string, (List<(string name, string type, string def)> ps, string body)> Procs = new Dictionary<string, (List<(string, string, string)>, string)>(StringComparer.OrdinalIgnoreCase);
 
         public static string Iso(DateTime d) => d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv);
@@ -263,9 +265,8 @@ namespace SqlServer
                 if (k.StartsWith("0x", StringComparison.OrdinalIgnoreCase) && k.Length > 1 && char.IsDigit(k[0])) { t[i] = "X'" + k.Substring(2) + (k.Length % 2 == 1 ? "0" : "") + "'"; continue; }
                 if (Is(k, "ISNULL") && nx == "(") { t[i] = "IFNULL"; IsNullType(t, i + 1); continue; }
                 // bit column = 'true' / 'false': SQL Server converts the string to the bit
-                if (Regex.IsMatch(k, "^'(true|false)'$", RegexOptions.IgnoreCase) && ((i >= 2 && Is(t[i - 1], "=", "<>", "!=") && Regex.IsMatch(t[i - 2], @"^[\w\[]") && !StringCols.Contains(Bare(t[i - 2])))
-                    || (i + 2 < t.Count && Is(nx, "=", "<>", "!=") && Regex.IsMatch(t[i + 2], @"^[\w\[]") && !StringCols.Contains(Bare(t[i + 2])) && !(i + 3 < t.Count && t[i + 3] == "."))))
-                { t[i] = Is(k, "'true'") ? "1" : "0"; continue; }
+                // and '' compared with a number or date column is 0 or 1900-01-01
+                if (Regex.IsMatch(k, "^'(true|false|)'$", RegexOptions.IgnoreCase) && i >= 2 && Is(t[i - 1], "=", "<>", "!=", "<", ">", "<=", ">=") && Compared(t, i, k) is string r1) { t[i] = r1; continue; }
                 // GETDATE() - 1: a date less or plus days
                 if (Is(k, "GETDATE", "GETUTCDATE") && nx == "(" && i + 4 < t.Count && t[i + 2] == ")" && (t[i + 3] == "-" || t[i + 3] == "+") && Regex.IsMatch(t[i + 4], @"^[\d.]+$"))
                 { var rep = new[] { "DATEADD", "(", "'day'", ",", t[i + 3] + t[i + 4], ",", k, "(", ")", ")" }; t.RemoveRange(i, 5); t.InsertRange(i, rep); i += rep.Length - 1; continue; }
@@ -479,6 +480,14 @@ namespace SqlServer
             }
             res.Add("WHERE"); res.AddRange(new[] { "tsql_target", "." }); res.AddRange(rows);
             t.Clear(); t.AddRange(res);
+        }
+
+        static string Compared(List<string> t, int i, string lit)
+        {
+            string col = Bare(t[i - 2]);
+            if (i >= 4 && t[i - 3] == "." ) { } else if (!Regex.IsMatch(t[i - 2], @"^[\w\[]")) return null;
+            if (lit == "''") return NumberCols.Contains(col) || BitCols.Contains(col) ? "0" : DateCols.Contains(col) ? "'1900-01-01 00:00:00.000'" : null;
+            return BitCols.Contains(col) && Is(t[i - 1], "=", "<>", "!=") ? (Is(lit, "'true'") ? "1" : "0") : null;
         }
 
         // SELECT Alias = expression: the select list's T-SQL alias form becomes expression AS Alias.
@@ -798,10 +807,17 @@ namespace SqlServer
             Conversions(s);
             using var cmd = s.Db.CreateCommand();
             cmd.CommandText = "SELECT p.name, lower(p.type) FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
-            var text_ = new HashSet<string>(StringComparer.OrdinalIgnoreCase); var other = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+            var kinds = new Dictionary<string, HashSet<string>>(StringComparer.OrdinalIgnoreCase);
             using (var rd = cmd.ExecuteReader())
-                while (rd.Read()) (Regex.IsMatch(rd.GetString(1), "char|text|sysname") ? text_ : other).Add(rd.GetString(0));
-            StringCols.UnionWith(text_.Except(other));
+                while (rd.Read())
+                {
+                    string ty = rd.GetString(1), kind = Regex.IsMatch(ty, "char|text|sysname") ? "text" : ty.StartsWith("bit") ? "bit" : ty.Contains("date") ? "date"
+                        : Regex.IsMatch(ty, @"^(int|integer|bigint|smallint|tinyint|decimal|numeric|money|smallmoney|float|real)\b") ? "number" : "other";
+                    if (!kinds.TryGetValue(rd.GetString(0), out var set)) kinds[rd.GetString(0)] = set = new HashSet<string>();
+                    set.Add(kind);
+                }
+            foreach (var kv in kinds)
+                if (kv.Value.Count == 1) (kv.Value.First() switch { "text" => StringCols, "bit" => BitCols, "date" => DateCols, "number" => NumberCols, _ => new HashSet<string>() }).Add(kv.Key);
         }
     }
 
