@@ -353,14 +353,22 @@ namespace SqlServer
         }
 
         // SELECT @a = expr, @b = expr [FROM ...]: the values of the last row go into the variables.
-        static bool AssignsVars(List<string> st) => st.Count > 2 && st[1].StartsWith("@") && !st[1].StartsWith("@@") && st[2] == "=";
+        static int ListStart(List<string> st)
+        {
+            int j = 1;
+            if (j < st.Count && Is(st[j], "DISTINCT", "ALL")) j++;
+            if (j + 1 < st.Count && Is(st[j], "TOP")) j = st[j + 1] == "(" ? Close(st, j + 1) + 1 : j + 2;
+            return j;
+        }
+
+        static bool AssignsVars(List<string> st) { int j = ListStart(st); return st.Count > j + 2 && st[j].StartsWith("@") && !st[j].StartsWith("@@") && st[j + 1] == "="; }
 
         static void SelectInto(Ctx ctx, List<string> st)
         {
-            int end = 1, d = 0;
+            int start = ListStart(st), end = start, d = 0;
             for (; end < st.Count; end++) { if (st[end] == "(") d++; else if (st[end] == ")") d--; else if (d == 0 && Is(st[end], "FROM", "WHERE", "GROUP", "ORDER", "HAVING", "UNION")) break; }
-            var names = new List<string>(); var t = new List<string> { "SELECT" };
-            foreach (var item in Items(st, 1, end))
+            var names = new List<string>(); var t = st.Take(start).ToList();
+            foreach (var item in Items(st, start, end))
             {
                 if (item.Count < 3 || !item[0].StartsWith("@") || item[1] != "=") throw new SqlError(141, "A SELECT statement that assigns a value to a variable must not be combined with data-retrieval operations.");
                 if (names.Count > 0) t.Add(",");

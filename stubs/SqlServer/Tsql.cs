@@ -1,6 +1,8 @@
-// Part of the SQL Server stand-in: splits T-SQL batches into statements, rewrites the T-SQL forms the
-// program uses into SQLite (TOP, ISNULL, SCOPE_IDENTITY/@@IDENTITY, + on strings, CONVERT/CAST, DATEADD/
-// DATEDIFF, N'' literals, dbo., table hints, CREATE TABLE with IDENTITY), runs them and writes the TDS tokens.
+// Part of the SQL Server stand-in: splits T-SQL into tokens, rewrites the T-SQL forms the program uses into SQLite
+// (TOP / OFFSET, ISNULL with its first argument's type, SCOPE_IDENTITY/@@IDENTITY, + on strings, CONVERT/CAST,
+// DATEADD/DATEDIFF, N'' literals, dbo., table hints, SELECT Alias = expr, UPDATE/DELETE with a joined FROM, TRUNCATE,
+// SELECT INTO, OUTER APPLY, FOR XML PATH(''), CREATE TABLE with IDENTITY), loads the schema and converts stored values
+// to their columns' types as SQL Server does.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
