@@ -778,9 +778,9 @@ CREATE TABLE [dbo].[PaymentTypes] (
     [CreditCardType] bit NULL DEFAULT 0,
     [AccountingPackageID] int NULL,
     [CCGatewayID] int NULL,
-    [CheckType] nvarchar(max) NULL,
-    [CashType] nvarchar(max) NULL,
-    [ACHType] nvarchar(max) NULL,
+    [CheckType] bit NULL DEFAULT 0,
+    [CashType] bit NULL DEFAULT 0,
+    [ACHType] bit NULL DEFAULT 0,
     [PaymentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1169,12 +1169,12 @@ CREATE TABLE [dbo].[COM_SentLog] (
     [ProfileID] int NULL,
     [ContactID] int NULL,
     [ExpandedMessage] nvarchar(max) NULL,
-    [FaxReceived] nvarchar(max) NULL,
-    [EmailReceived] nvarchar(max) NULL,
-    [MessageRead] nvarchar(max) NULL,
-    [FirstRead] nvarchar(max) NULL,
-    [LastRead] nvarchar(max) NULL,
-    [TotalRead] nvarchar(max) NULL,
+    [FaxReceived] bit NULL DEFAULT 0,
+    [EmailReceived] bit NULL DEFAULT 0,
+    [MessageRead] bit NULL DEFAULT 0,
+    [FirstRead] datetime NULL,
+    [LastRead] datetime NULL,
+    [TotalRead] int NULL DEFAULT 0,
     [SentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1293,7 +1293,7 @@ CREATE TABLE [dbo].[Accounts] (
     [Descr] nvarchar(max) NULL,
     [AccountingPackageID] int NULL,
     [CheckBookID] int NULL,
-    [ExternalAccountId] int NULL,
+    [ExternalAccountId] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Active] bit NULL
 )
@@ -1318,7 +1318,7 @@ CREATE TABLE [dbo].[AdCampaignItem] (
     [Rate] money NULL,
     [TaxPercent] float NULL,
     [TaxFlatFee] money NULL,
-    [DefaultServicePeriodMonths] nvarchar(max) NULL,
+    [DefaultServicePeriodMonths] int NULL DEFAULT 0,
     [AdCampaignItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1366,8 +1366,8 @@ GO
 CREATE TABLE [dbo].[AddressType] (
     [AddressType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [BillingDefault] nvarchar(max) NULL,
-    [MailingDefault] nvarchar(max) NULL,
+    [BillingDefault] bit NULL DEFAULT 0,
+    [MailingDefault] bit NULL DEFAULT 0,
     [Public] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
@@ -1622,7 +1622,7 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [MessageSent] bit NULL,
     [DateAndTimeActuallySent] datetime NULL,
     [SendConfirmationTo] nvarchar(max) NULL,
-    [HTML] nvarchar(max) NULL,
+    [HTML] bit NULL DEFAULT 0,
     [Text] bit NULL,
     [Priority] int NULL,
     [QuantityOfMessagesSent] int NULL,
@@ -1649,22 +1649,22 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [ALT_OpenInvoicesLink] nvarchar(max) NULL,
     [ALT_PortalLoginLink] nvarchar(max) NULL,
     [CommunicationRecordsCreated] bit NULL,
-    [CreateContact] nvarchar(max) NULL,
+    [CreateContact] bit NULL DEFAULT 0,
     [ContactType] nvarchar(max) NULL,
     [Contactee] nvarchar(max) NULL,
     [SMTPServer] nvarchar(max) NULL,
     [SelectSQL] nvarchar(max) NULL,
-    [IgnoreDoNotEmail] nvarchar(max) NULL,
-    [ReplaceGeneralInfoAndMainContactInfo] nvarchar(max) NULL,
-    [EliminateDupEmails] nvarchar(max) NULL,
+    [IgnoreDoNotEmail] bit NULL DEFAULT 0,
+    [ReplaceGeneralInfoAndMainContactInfo] bit NULL DEFAULT 0,
+    [EliminateDupEmails] bit NULL DEFAULT 0,
     [SendLocally] bit NULL,
     [SendFromDisplayName] nvarchar(max) NULL,
-    [ALT_ExternalID] int NULL,
+    [ALT_ExternalID] nvarchar(max) NULL,
     [ALT_CustomField] nvarchar(max) NULL,
     [ALT_DuesAnchorMonth] int NULL,
     [ALT_DuesAmount] money NULL,
     [ALT_MembershipLevel] nvarchar(max) NULL,
-    [ALT_NoOfUnits] nvarchar(max) NULL,
+    [ALT_NoOfUnits] int NULL,
     [ALT_ProfileType] nvarchar(max) NULL,
     [ALT_ManagementCompany] nvarchar(max) NULL,
     [ALT_Owner] nvarchar(max) NULL,
@@ -1833,7 +1833,7 @@ CREATE TABLE [dbo].[EntityDomains] (
     [PathFromRootToEntityPagesFolder] nvarchar(max) NULL,
     [DomainTypeID] int NULL,
     [RedirectToDomain] nvarchar(max) NULL,
-    [AdvancedCMS] nvarchar(max) NULL,
+    [AdvancedCMS] bit NULL DEFAULT 0,
     [SettingBatch] nvarchar(max) NULL,
     [EntityDomainID] int NULL
 )
@@ -2228,7 +2228,7 @@ CREATE TABLE [dbo].[Pledge] (
     [PledgeLevel] nvarchar(max) NULL,
     [AssignedTo] int NULL,
     [PledgeTotal] money NULL,
-    [PledgeYears] nvarchar(max) NULL,
+    [PledgeYears] float NULL DEFAULT 0,
     [Notes] nvarchar(max) NULL,
     [ItemNum] int NULL,
     [BillingCycle] nvarchar(max) NULL,
@@ -3185,7 +3185,7 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
     [Notes] nvarchar(max) NULL,
     [StatusID] int NULL,
-    [Action] datetime NULL,
+    [Action] nvarchar(max) NULL,
     [OrderID] int NULL,
     [RenewalOrderID] int NULL,
     [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3194,8 +3194,8 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderStatus] (
     [OrderStatusName] nvarchar(max) NULL,
     [OrderStatusDescr] nvarchar(max) NULL,
-    [Orders] nvarchar(max) NULL,
-    [Renewals] nvarchar(max) NULL,
+    [Orders] bit NULL DEFAULT 0,
+    [Renewals] bit NULL DEFAULT 0,
     [Inactive] bit NULL,
     [SortOrder] int NULL,
     [OrderStatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3203,7 +3203,7 @@ CREATE TABLE [dbo].[AdCampaignOrderStatus] (
 GO
 CREATE TABLE [dbo].[AdProfileAttributes] (
     [Status] nvarchar(max) NULL,
-    [Hot] nvarchar(max) NULL,
+    [Hot] bit NULL DEFAULT 0,
     [Notes] nvarchar(max) NULL,
     [ProfileID] int NULL,
     [AdProfileAttributesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3459,7 +3459,7 @@ CREATE TABLE [dbo].[GridState] (
     [VisibleIndex] nvarchar(max) NULL,
     [Height] int NULL,
     [Width] int NULL,
-    [SortColumn] nvarchar(max) NULL,
+    [SortColumn] bit NULL DEFAULT 0,
     [SortDirection] datetime NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -3608,7 +3608,7 @@ CREATE TABLE [dbo].[JobListing] (
     [WageSalary] nvarchar(max) NULL,
     [WageSalaryFrequency] nvarchar(max) NULL,
     [Commitment] nvarchar(max) NULL,
-    [Hours] float NULL,
+    [Hours] nvarchar(max) NULL,
     [HowToApply] nvarchar(max) NULL,
     [CustomRegistrationURL] nvarchar(max) NULL,
     [Directions] nvarchar(max) NULL,
@@ -3654,7 +3654,7 @@ CREATE TABLE [dbo].[PDITActionBoard] (
     [DateCreated] datetime NULL,
     [DateUpdated] datetime NULL,
     [ParentActionBoardID] int NULL,
-    [Action] datetime NULL,
+    [Action] nvarchar(max) NULL,
     [PDITActionBoardID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3857,9 +3857,9 @@ CREATE TABLE [dbo].[UserData] (
     [WCVersionCurrent] nvarchar(max) NULL,
     [WCVersionNew] nvarchar(max) NULL,
     [DaysUntilAbsoluteUpdate] datetime NULL,
-    [SelectedUpdateNow] datetime NULL,
-    [SelectedUpdateLater] datetime NULL,
-    [ReceivedMustUpdateNotice] datetime NULL,
+    [SelectedUpdateNow] bit NULL DEFAULT 0,
+    [SelectedUpdateLater] bit NULL DEFAULT 0,
+    [ReceivedMustUpdateNotice] bit NULL DEFAULT 0,
     [UserDataID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3946,13 +3946,13 @@ CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyClassType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -4776,7 +4776,7 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
 GO
 CREATE TABLE [dbo].[Tokens] (
     [Id] int NULL,
-    [Expires] bit NULL,
+    [Expires] datetime NULL,
     [Token] nvarchar(max) NULL
 )
 GO
