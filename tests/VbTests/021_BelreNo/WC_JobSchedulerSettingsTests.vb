@@ -41,6 +41,7 @@ Namespace BelreNoTests
         Private ReadOnly mobj_Service As WCInternalServiceStandIn
         Private ReadOnly mstr_EnvironmentConfig As String = Path.Combine(Path.GetTempPath(), "WCInternalService_EnvironmentConfig_" & Guid.NewGuid().ToString("N") & ".json")
         Private ReadOnly mstr_OldConnectionString As String = WC_ApplicationManager.ApplicationInstance.ConnectionString
+        Private ReadOnly mstr_OldEnvironmentConfig As String = Environment.GetEnvironmentVariable("WC_ENVIRONMENT_CONFIG")
         Private ReadOnly mstr_ConnectionString As String
 
         Public Sub New(fixture As SqlServerFixture)
@@ -49,6 +50,8 @@ Namespace BelreNoTests
             mstr_PreparedFor = fixture.ConnectionString
             File.WriteAllText(mstr_EnvironmentConfig, Newtonsoft.Json.JsonConvert.SerializeObject(New With {.AppManagerDbProviderConnectionString = fixture.ConnectionString}))
             mobj_Service = New WCInternalServiceStandIn(environmentConfigFile:=mstr_EnvironmentConfig)
+            ' The program finds the AppManager database (its licence map) through the same environment file.
+            Environment.SetEnvironmentVariable("WC_ENVIRONMENT_CONFIG", mstr_EnvironmentConfig)
             WC_ApplicationManager.ApplicationInstance.ConnectionString = ""
             WC_ApplicationManager.ApplicationInstance.CustomerID = 0
         End Sub
@@ -82,6 +85,7 @@ Namespace BelreNoTests
 
         Public Sub Dispose() Implements IDisposable.Dispose
             mobj_Service.Dispose()
+            Environment.SetEnvironmentVariable("WC_ENVIRONMENT_CONFIG", mstr_OldEnvironmentConfig)
             File.Delete(mstr_EnvironmentConfig)
             WC_ApplicationManager.ApplicationInstance.ConnectionString = mstr_OldConnectionString
         End Sub
