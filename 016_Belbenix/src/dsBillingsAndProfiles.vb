@@ -94,6 +94,8 @@ Partial Public Class dsBillingsAndProfiles
             Me.Columns.Add("STState", GetType(String))
             Me.Columns.Add("STZip", GetType(String))
             Me.Columns.Add("STZipExt", GetType(String))
+            ' frmInvoicesAutoGenerate finds the billings to leave out by their ID (Rows.Find).
+            Me.PrimaryKey = New System.Data.DataColumn() {Me.Columns("BillingID")}
         End Sub
 
         Public ReadOnly Property ItemNameColumn() As System.Data.DataColumn

@@ -235,6 +235,14 @@ Partial Class frmWebContentMain
         Me.SqlDeleteCommand2.Connection = Me.SqlConnection2
         Me.daWebContentReportParameters.SelectCommand = New System.Data.SqlClient.SqlCommand("", Me.SqlConnection2)
         '
+        ' the interest types that the content's anonymous web interests pick from (filled by name into Tables(0))
+        '
+        Me.DataColumn5.ColumnName = "InterestType"
+        Me.DataTable2.TableName = "AnnonymousWebInterestType"
+        Me.DataTable2.Columns.Add(Me.DataColumn5)
+        Me.dsWebContentAnnonymousWebInterestTypesDropDown.DataSetName = "NewDataSet"
+        Me.dsWebContentAnnonymousWebInterestTypesDropDown.Tables.Add(Me.DataTable2)
+        '
         ' the controls, laid out in one scrolling flow: their positions and containers are not in the repository
         '
         Dim pnlLayout As New System.Windows.Forms.FlowLayoutPanel()
@@ -246,10 +254,19 @@ Partial Class frmWebContentMain
         Me.ddUserRole.Name = "ddUserRole"
         pnlLayout.Controls.Add(Me.ddUserRole)
         Me.dgContentViews.Name = "dgContentViews"
+        ' the content's views, as the code fills them and reads the grid's rows
+        Me.dgContentViews.DataSource = Me.DsWebContentViews1
+        Me.dgContentViews.DataMember = "WebContentViews"
         pnlLayout.Controls.Add(Me.dgContentViews)
         Me.dgReportParameters.Name = "dgReportParameters"
+        ' the report's parameters, as the code fills them and reads the grid's rows
+        Me.dgReportParameters.DataSource = Me.DsWebContentReportParameters1
+        Me.dgReportParameters.DataMember = "WebContentReportParameters"
         pnlLayout.Controls.Add(Me.dgReportParameters)
         Me.dgDataExport.Name = "dgDataExport"
+        ' the data export's parameters, as the code fills them and reads the grid's rows
+        Me.dgDataExport.DataSource = Me.DsWebContentDataExportParameters1
+        Me.dgDataExport.DataMember = "WebContentDataExportParameters"
         pnlLayout.Controls.Add(Me.dgDataExport)
         Me.dgAnnonymousWebInterestTypes.Name = "dgAnnonymousWebInterestTypes"
         pnlLayout.Controls.Add(Me.dgAnnonymousWebInterestTypes)
@@ -276,6 +293,10 @@ Partial Class frmWebContentMain
         Me.ddContentFormat.Name = "ddContentFormat"
         pnlLayout.Controls.Add(Me.ddContentFormat)
         Me.ddContentType.Name = "ddContentType"
+        ' the content types and users the Load fills; their SelectedIndexChanged writes SelectedValue to the content row
+        Me.ddContentType.DataSource = Me.DsWebContentType1.Tables("WebContentType")
+        Me.ddContentType.DisplayMember = "ContentType"
+        Me.ddContentType.ValueMember = "ContentTypeID"
         pnlLayout.Controls.Add(Me.ddContentType)
         Me.ddReferralType.Name = "ddReferralType"
         pnlLayout.Controls.Add(Me.ddReferralType)
@@ -342,6 +363,9 @@ Partial Class frmWebContentMain
         Me.chkShowRestrictedAsTeaser.Name = "chkShowRestrictedAsTeaser"
         pnlLayout.Controls.Add(Me.chkShowRestrictedAsTeaser)
         Me.dgAffCodes.Name = "dgAffCodes"
+        ' the content's affiliation codes, as the code fills them and reads the grid's rows
+        Me.dgAffCodes.DataSource = Me.DsWebContentAffCodes1
+        Me.dgAffCodes.DataMember = "WebContentAffCodes"
         pnlLayout.Controls.Add(Me.dgAffCodes)
         Me.lnkOpenFile.Name = "lnkOpenFile"
         pnlLayout.Controls.Add(Me.lnkOpenFile)
@@ -350,6 +374,9 @@ Partial Class frmWebContentMain
         Me.chkApproved.Name = "chkApproved"
         pnlLayout.Controls.Add(Me.chkApproved)
         Me.ddApprovedBy.Name = "ddApprovedBy"
+        Me.ddApprovedBy.DataSource = Me.DsUserPickList1.Tables("Users")
+        Me.ddApprovedBy.DisplayMember = "Username"
+        Me.ddApprovedBy.ValueMember = "UserNum"
         pnlLayout.Controls.Add(Me.ddApprovedBy)
         Me.dteApprovedDate.Name = "dteApprovedDate"
         pnlLayout.Controls.Add(Me.dteApprovedDate)
@@ -408,6 +435,11 @@ Partial Class frmWebContentMain
         Me.Label14.Name = "Label14"
         pnlLayout.Controls.Add(Me.Label14)
         Me.ddAnnonymousWebInterestType.Name = "ddAnnonymousWebInterestType"
+        ' the interest types the Load fills (InterestType, InterestTypeID); adding one saves SelectedValue, the type's ID
+        Me.DataTable2.Columns.Add("InterestTypeID", GetType(Integer))
+        Me.ddAnnonymousWebInterestType.DataSource = Me.DataTable2
+        Me.ddAnnonymousWebInterestType.DisplayMember = "InterestType"
+        Me.ddAnnonymousWebInterestType.ValueMember = "InterestTypeID"
         pnlLayout.Controls.Add(Me.ddAnnonymousWebInterestType)
         Me.TabPage12.Name = "TabPage12"
         Me.TabControl1.Controls.Add(Me.TabPage12)
