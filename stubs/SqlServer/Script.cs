@@ -113,12 +113,13 @@ namespace SqlServer
             if (Is(first, "CREATE", "ALTER") && !table && !Is(k, "CREATE", "ALTER", "DROP")) return Is(first, "ALTER") && Is(k, "INSERT", "UPDATE", "DELETE", "SELECT");
             if (Is(prev, "ON", "FOR", "INSTEAD", "OF") && Is(k, "DELETE", "UPDATE", "INSERT")) return false;
             if (Is(k, "WITH")) return p + 2 < t.Count && Regex.IsMatch(t[p + 1], @"^[\w\[]") && (Is(t[p + 2], "AS") || t[p + 2] == "(") && !Is(t[p + 1], "TIES", "ROLLUP", "CUBE");
-            if (Is(first, "WITH") && Is(k, "SELECT", "INSERT", "UPDATE", "DELETE"))
+            if (Is(first, "WITH"))
             {
                 // the statement that the common table expressions are for
-                int d = 0; bool main = false;
-                foreach (var x in cur) { if (x == "(") d++; else if (x == ")") d--; else if (d == 0 && Is(x, "SELECT", "INSERT", "UPDATE", "DELETE")) main = true; }
-                if (!main) return false;
+                int d = 0; string main = null;
+                foreach (var x in cur) { if (x == "(") d++; else if (x == ")") d--; else if (d == 0 && main == null && Is(x, "SELECT", "INSERT", "UPDATE", "DELETE")) main = x; }
+                if (main == null && Is(k, "SELECT", "INSERT", "UPDATE", "DELETE")) return false;
+                if (main != null) first = main;
             }
             if (Is(k, "INSERT", "UPDATE", "DELETE", "DECLARE", "IF", "WHILE", "EXEC", "EXECUTE", "CREATE", "DROP", "ALTER", "TRUNCATE", "PRINT", "COMMIT", "ROLLBACK", "RETURN", "BREAK", "CONTINUE", "RAISERROR", "THROW")) return true;
             if (Is(k, "BEGIN")) return !Is(first, "BEGIN");
@@ -255,6 +256,8 @@ namespace SqlServer
 
         static void Statement(Ctx ctx, List<string> st)
         {
+            // #table: a temporary table of the session
+            if (st.Any(x => x.StartsWith("#"))) st = st.Select(x => x.StartsWith("#") ? "\"" + x + "\"" : x).ToList();
             var s = ctx.S; var w = ctx.W; string first = st[0];
             if (Is(first, "SET"))
             {
@@ -350,14 +353,22 @@ namespace SqlServer
         }
 
         // SELECT @a = expr, @b = expr [FROM ...]: the values of the last row go into the variables.
-        static bool AssignsVars(List<string> st) => st.Count > 2 && st[1].StartsWith("@") && !st[1].StartsWith("@@") && st[2] == "=";
+        static int ListStart(List<string> st)
+        {
+            int j = 1;
+            if (j < st.Count && Is(st[j], "DISTINCT", "ALL")) j++;
+            if (j + 1 < st.Count && Is(st[j], "TOP")) j = st[j + 1] == "(" ? Close(st, j + 1) + 1 : j + 2;
+            return j;
+        }
+
+        static bool AssignsVars(List<string> st) { int j = ListStart(st); return st.Count > j + 2 && st[j].StartsWith("@") && !st[j].StartsWith("@@") && st[j + 1] == "="; }
 
         static void SelectInto(Ctx ctx, List<string> st)
         {
-            int end = 1, d = 0;
+            int start = ListStart(st), end = start, d = 0;
             for (; end < st.Count; end++) { if (st[end] == "(") d++; else if (st[end] == ")") d--; else if (d == 0 && Is(st[end], "FROM", "WHERE", "GROUP", "ORDER", "HAVING", "UNION")) break; }
-            var names = new List<string>(); var t = new List<string> { "SELECT" };
-            foreach (var item in Items(st, 1, end))
+            var names = new List<string>(); var t = st.Take(start).ToList();
+            foreach (var item in Items(st, start, end))
             {
                 if (item.Count < 3 || !item[0].StartsWith("@") || item[1] != "=") throw new SqlError(141, "A SELECT statement that assigns a value to a variable must not be combined with data-retrieval operations.");
                 if (names.Count > 0) t.Add(",");
@@ -420,6 +431,7 @@ namespace SqlServer
                 foreach (var g in given.Skip(2).Where(x => x.outVar != null && x.pname != null)) Assign(ctx, g.outVar, child.Vars.TryGetValue(g.pname, out var ov) ? ov : null);
                 return;
             }
+            if (SystemProc(ctx, name, given.Select(g => g.v).ToList())) return;
             if (!Procs.TryGetValue(name, out var p)) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
             var named = given.Where(g => g.pname != null).ToDictionary(g => g.pname, g => g.v);
             var positional = given.Where(g => g.pname == null).ToList();
@@ -433,6 +445,40 @@ namespace SqlServer
                 Assign(ctx, g.outVar, proc.Vars.TryGetValue(pn, out var ov) ? ov : null);
             }
             if (statusVar != null) Assign(ctx, statusVar, proc.Status);
+        }
+
+        // SQL Server's own procedures that the program calls: sp_helpfile (the database's files and their sizes) and
+        // sp_MStablespace 'table' (its rows and the space they take).
+        static bool SystemProc(Ctx ctx, string name, List<object> args)
+        {
+            string sql;
+            if (Is(name, "sp_helpfile"))
+            {
+                long kb(string f) => System.IO.File.Exists(f) ? new System.IO.FileInfo(f).Length / 1024 : 0;
+                sql = "SELECT 'data' AS name, 1 AS fileid, $f AS filename, 'PRIMARY' AS filegroup, $d || ' KB' AS size, 'Unlimited' AS maxsize, '10%' AS growth, 'data only' AS usage "
+                    + "UNION ALL SELECT 'log', 2, $f || '-wal', NULL, $l || ' KB', 'Unlimited', '10%', 'log only'";
+                using var c = ctx.S.Db.CreateCommand(); c.CommandText = sql;
+                c.Parameters.AddWithValue("$f", Program.DbPath); c.Parameters.AddWithValue("$d", kb(Program.DbPath)); c.Parameters.AddWithValue("$l", kb(Program.DbPath + "-wal"));
+                Result(ctx, c); return true;
+            }
+            if (Is(name, "sp_MStablespace") && args.Count > 0)
+            {
+                string table = Bare(Convert.ToString(args[0], Inv).Split('.').Last());
+                using var n = ctx.S.Db.CreateCommand(); n.CommandText = "SELECT COUNT(*) FROM \"" + table.Replace("\"", "\"\"") + "\"";
+                long rows = Convert.ToInt64(n.ExecuteScalar());
+                using var c = ctx.S.Db.CreateCommand();
+                c.CommandText = "SELECT $r AS Rows, (SELECT page_size FROM pragma_page_size()) * (1 + $r / 20) AS DataSpaceUsed, 0 AS IndexSpaceUsed";
+                c.Parameters.AddWithValue("$r", rows);
+                Result(ctx, c); return true;
+            }
+            return false;
+        }
+
+        static void Result(Ctx ctx, SqliteCommand c)
+        {
+            var sw = new Tds();
+            using (var rd = c.ExecuteReader()) { long rows = Session.WriteResult(sw, rd, false, ctx.S.Db); sw.Done(ctx.DoneTok, 0x11, 0xC1, rows); }
+            ctx.W.Write(sw.Bytes);
         }
 
         // Runs a stored procedure of the schema with the given arguments (lower-case names); its variables stay in the result.
@@ -458,8 +504,12 @@ namespace SqlServer
             Ctx ctx = null; var body = new Tds();
             try
             {
-                if (!Procs.ContainsKey(name)) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
-                ctx = CallProc(s, body, name, args, 0xFF, 1);
+                if (!Procs.ContainsKey(name))
+                {
+                    ctx = new Ctx { S = s, W = body, DoneTok = 0xFF, Vars = new Dictionary<string, object>(args) };
+                    if (!SystemProc(ctx, name, args.Values.ToList())) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
+                }
+                else ctx = CallProc(s, body, name, args, 0xFF, 1);
             }
             catch (Exception ex) when (!(ex is System.IO.IOException))
             {
