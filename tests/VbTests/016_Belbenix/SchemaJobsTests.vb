@@ -1,0 +1,133 @@
+Imports System.ComponentModel
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports BelreNo
+Imports Belbenix
+Imports Xunit
+
+''' <summary>
+''' Jobs of 016 that stopped on db/schema.sql (the MembershipLevel key of the profile browser's join,
+''' the tax lines procedure, keys that the code reads back but that were no IDENTITY), run through the
+''' screens' own code or the IG_ classes they call, against the SQL Server stand-in.
+''' </summary>
+Public Class SchemaJobsTests
+    Implements IClassFixture(Of SqlServerFixture), IDisposable
+
+    Private ReadOnly mstr_ConnectionString As String
+    Private ReadOnly mstr_OldConnectionString As String
+    Private ReadOnly mobj_OldLicenseContext As LicenseContext
+
+    Public Sub New(fixture As SqlServerFixture)
+        mstr_ConnectionString = fixture.ConnectionString
+        mstr_OldConnectionString = WC_ApplicationManager.ApplicationInstance.ConnectionString
+        WC_ApplicationManager.ApplicationInstance.ConnectionString = fixture.ConnectionString
+        ' Design time: WC_WindowsForm's constructor then does not ask the WPF main window (none under Mono) for the session ID.
+        mobj_OldLicenseContext = LicenseManager.CurrentContext
+        LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WC_ApplicationManager.ApplicationInstance.ConnectionString = mstr_OldConnectionString
+        LicenseManager.CurrentContext = mobj_OldLicenseContext
+    End Sub
+
+    Private Function Scalar(sql As String) As Object
+        Using cn As New SqlConnection(mstr_ConnectionString)
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Function Table(sql As String) As DataTable
+        Dim dt As New DataTable
+        Using da As New SqlDataAdapter(sql, mstr_ConnectionString)
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub The_all_members_view_finds_a_member_with_its_level_and_main_contact()
+        Dim intLevel As Integer = CInt(Scalar("Insert Into MembershipLevel (Name) Values ('Gold'); Select SCOPE_IDENTITY()"))
+        Dim intOrg As Integer = CInt(Scalar("Insert Into Profile (OrgInd, OrgName, ReportName, ASF, Member, Inactive, MembershipLevelId) Values (1, 'Acme Supply', 'Acme Supply', 'ACME', 1, 0, " & intLevel & "); Select SCOPE_IDENTITY()"))
+        Dim intContact As Integer = CInt(Scalar("Insert Into Profile (OrgInd, FirstName, LastName, ReportName, ASF, Member, Inactive) Values (0, 'Ada', 'Byron', 'Byron, Ada', 'Ada Byron', 0, 0); Select SCOPE_IDENTITY()"))
+        Scalar("Insert Into ProfileRelations (ProfileID, RelProfileID, MainContact) Values (" & intOrg & ", " & intContact & ", 1)")
+
+        Dim dt As DataTable = Table(New IG_CommonDataViews().GetCommonDataView_AllMembers())
+
+        Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) CInt(r("ProfileID")) = intOrg)
+        Assert.Equal("Gold", row("MembershipLevelName").ToString())
+        Assert.Equal("Ada Byron", row("MainContactName").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub A_new_invoice_gets_a_tax_line_for_its_taxable_item()
+        Scalar("Insert Into RevenueItems (ItemNum, ItemName, Taxable, TaxType, Inactive) Values (8001, 'Widget', 1, 0, 0)")
+        Scalar("Insert Into RevenueItems (ItemNum, ItemName, Descr, TaxType, TaxPercent, Inactive) Values (8002, 'State tax', 'State sales tax', 1, 6, 0)")
+        Scalar("Insert Into RevenueItemTaxItems (ItemNum, TaxItemNum) Values (8001, 8002)")
+        ' The invoice insert validates the payment gateway against the first active user.
+        Scalar("Insert Into Users (UserName, Inactive) Values ('clerk', 0)")
+
+        Using frm As IDisposable = CType(Activator.CreateInstance(GetType(dsInvoice).Assembly.GetType("Belbenix.frmInvoicesMain")), IDisposable)
+            Dim t As Type = frm.GetType()
+            CallByName(t.GetProperty("txtProfileID", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm, Nothing), "Text", CallType.Let, "42")
+            Dim tbl As DataTable = CType(t.GetField("mtbl_InvoiceLineItems", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm), DataTable)
+            Dim li As DataRow = tbl.NewRow()
+            For Each kv In New Dictionary(Of String, Object) From {{"ItemName", "Widget"}, {"ItemNum", 8001}, {"Descr", "Widget"}, {"Options", ""}, {"Quantity", 2}, {"UnitPrice", 50}, {"Amount", 100},
+                    {"BasePrice", 0}, {"FlatFee", 0}, {"Taxable", True}, {"SoldBy", 0}, {"CommissionAmount", 0}, {"CommissionPercent", 0}, {"PledgeID", 0}, {"EventSignUpID", 0},
+                    {"ApplyDate", New Date(2026, 4, 1)}, {"ServicePeriod_StartPeriod", New Date(2026, 4, 1)}, {"ServicePeriod_EndPeriod", New Date(2027, 3, 31)}}
+                li(kv.Key) = kv.Value
+            Next
+            tbl.Rows.Add(li)
+
+            t.GetMethod("bw_SaveNewInvoiceAndLineItems_DoWork", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, New DoWorkEventArgs(Nothing)})
+
+            Dim intInvoiceNum As Integer = CInt(t.GetField("mint_InvoiceNum", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm))
+            Dim dt As DataTable = Table("Select LineItemID, ItemNum, Amount, TaxAppliedToLineItemID From InvoiceLineItem Where InvoiceNum = " & intInvoiceNum & " Order By LineItemID")
+            Assert.Equal(2, dt.Rows.Count)
+            Assert.Equal(8002, CInt(dt.Rows(1)("ItemNum")))
+            Assert.Equal(6.0, CDbl(dt.Rows(1)("Amount")))
+            Assert.Equal(CInt(dt.Rows(0)("LineItemID")), CInt(dt.Rows(1)("TaxAppliedToLineItemID")))
+            Assert.Equal(106.0, CDbl(Scalar("Select TotalCost From Invoice Where InvoiceNum = " & intInvoiceNum)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_deleted_template_is_found_by_the_id_its_insert_gave()
+        Dim objFirst As New IG_HTMLTemplates With {.Title = "Welcome", .HTML = "<p>Hi</p>"}
+        objFirst.InsertHTMLTemplates()
+        Dim objSecond As New IG_HTMLTemplates With {.Title = "Renewal", .HTML = "<p>Renew</p>"}
+        objSecond.InsertHTMLTemplates()
+        Assert.NotEqual(objFirst.ID, objSecond.ID)
+
+        Call New IG_HTMLTemplates With {.ID = objFirst.ID}.DeleteHTMLTemplates()
+
+        Assert.Equal("Renewal", Scalar("Select Title From HTMLTemplates Where Title In ('Welcome', 'Renewal')"))
+        Assert.Equal(objSecond.ID, CInt(Scalar("Select ID From HTMLTemplates Where Title = 'Renewal'")))
+    End Sub
+
+    <Fact>
+    Public Sub A_project_of_a_type_with_template_tasks_gets_them_under_its_new_id()
+        Const TemplateColumns As String = "ProjectTypeID, TaskType, MustConfirm, Priority, DateDueDays, ReminderDateDays, Descr, GlobalTask, IsPublic, AssignedTo, AssignedBy, Notes, Hours, HoursProjected, Budget, Actual, MileStone, ParentTaskTemplateID, DaysDueFromParentTaskClosed, NotifyEmail"
+        Dim intParent As Integer = CInt(Scalar("Insert Into ProjectTemplate (" & TemplateColumns & ") Values (9, 'Call', 0, 1, 10, 0, 'Kick-off', 0, 0, 0, 0, '', 1, 1, 0, 0, 1, 0, 0, ''); Select SCOPE_IDENTITY()"))
+        Scalar("Insert Into ProjectTemplate (" & TemplateColumns & ") Values (9, 'Call', 0, 1, 0, 0, 'Follow-up', 0, 0, 0, 0, '', 1, 1, 0, 0, 0, " & intParent & ", 3, '')")
+
+        ' As frmProjectInsert's save: insert the project, read its ID from the message, create the type's tasks.
+        Dim CP As New IG_Project With {.ProjectType = "Onboarding", .ProfileID = 42, .ProjectName = "Acme onboarding", .Descr = "", .NotesA = "", .NotesB = "", .NotesC = "",
+            .DateDue = "5/1/2026", .DateStarted = "4/1/2026", .DateCompleted = "4/1/2026", .DateChanged = "4/1/2026", .ChangedBy = "test", .OriginalDateDue = "5/1/2026", .EstimatedStartDate = "4/1/2026",
+            .PublicStatus = "", .InternalStatus = "", .Custom1 = "", .Custom2 = "", .Custom3 = "", .Custom4 = "", .Custom5 = "", .Custom6 = "", .Custom7 = "", .Custom8 = "", .Custom9 = "", .Custom10 = ""}
+        Dim resultMessage As String = CP.InsertProject
+        Dim ProjectID As String = Mid(resultMessage, (InStr(resultMessage, "ID ") + 3))
+        Dim tp As New IG_ProjectTemplate
+        Assert.True(tp.ProjectTypeHasTemplateTasks(9))
+        tp.CreateTasksForProjectType(New Date(2026, 4, 1), 9, 42, CInt(ProjectID))
+
+        Assert.Equal("Acme onboarding", Scalar("Select ProjectName From Project Where ProjectID = " & ProjectID))
+        Dim dt As DataTable = Table("Select TaskID, Descr, ParentTaskID From Tasks Where ProjectID = " & ProjectID & " Order By TaskID")
+        Assert.Equal({"Kick-off", "Follow-up"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("Descr").ToString()).ToArray())
+        Assert.Equal(CInt(dt.Rows(0)("TaskID")), CInt(dt.Rows(1)("ParentTaskID")))
+    End Sub
+
+End Class
