@@ -4944,6 +4944,145 @@ CREATE TABLE [dbo].[eCom_ItemTypeCustomFieldItemValue] (
     [Value] nvarchar(max) NULL
 )
 GO
+CREATE TABLE [dbo].[EventPriceCreditType] (
+    [EventPriceCreditTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CECreditTypeID] int NULL,
+    [EventPriceID] int NULL,
+    [Credits] float NULL,
+    [IRSProgramNumber] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpEventPricePromoCode] (
+    [EventSignUpEventPricePromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventSignupID] int NULL,
+    [EventPricePromoCodeID] int NULL,
+    [AdjustmentID] int NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_OtherAssociation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Association] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileDesignation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Designation] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual_Designation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [DesignationID] int NULL,
+    [IndividualID] int NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual_OtherAssociation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [IndividualID] int NULL,
+    [OtherAssociationID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileCertificationType] (
+    [ProfileCertificationTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CertificationTypeID] int NULL,
+    [ProfileId] int NULL,
+    [CertificationNumber] nvarchar(max) NULL,
+    [CertificationDate] datetime NULL,
+    [ReinstatedDate] datetime NULL,
+    [ExpirationDate] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[EventRegistrationHeader] (
+    [RegistrationHeaderId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [OrgProfileID] int NULL,
+    [OrgName] nvarchar(max) NULL,
+    [CommunicateWithProfileID] int NULL,
+    [FName] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ReminderType] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [RefNo] nvarchar(max) NULL,
+    [SignUpDate] datetime NULL,
+    [Reviewed] bit NULL DEFAULT 0,
+    [PaymentOption] int NULL,
+    [PaymentTypeId] int NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [Comp] bit NULL DEFAULT 0,
+    [DoNotInvoice] bit NULL DEFAULT 0,
+    [CCTranID] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [ForceMemberPricing] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[CertificationRequirement] (
+    [CertificationRequirementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CertificationTypeID] int NULL,
+    [CECreditTypeID] int NULL,
+    [NumberOfUnitsRequired] money NULL
+)
+GO
+CREATE TABLE [dbo].[SystemURLCache] (
+    [SystemURLCacheID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [SystemURLType] int NULL,
+    [ObjectID] int NULL,
+    [ProfileID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [RedirectURL] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileBenefit] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileBenefitActivity] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileBenefitId] int NULL
+)
+GO
+CREATE TABLE [dbo].[VoterVoiceProfile] (
+    [ProfileID] int NULL,
+    [OfficeUniqueId] nvarchar(max) NULL,
+    [OfficialUniqueId] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[OrderDetailBannerAdMapping] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [OrderDetailID] int NULL,
+    [BannerAdID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileUpdateHT] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [ApprovalState] int NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[MassCommPerformance] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CustomerID] int NULL,
+    [ActivityDate] datetime NULL,
+    [MessagesPending] int NULL
+)
+GO
 CREATE TABLE [dbo].[StandardCategory] (
     [StandardCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [StandardCategory] nvarchar(max) NULL
