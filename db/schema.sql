@@ -5083,6 +5083,55 @@ CREATE TABLE [dbo].[MassCommPerformance] (
     [MessagesPending] int NULL
 )
 GO
+CREATE TABLE [dbo].[ZipCodes] (
+    [ZipCode] nvarchar(10) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(10) NULL,
+    [County] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[TwitterSettings] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Twitter_Token] nvarchar(max) NULL,
+    [Twitter_TokenSecret] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentViews] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ContentID] int NULL,
+    [DateAndTime] datetime NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CivicProfileReps] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RepOffice] nvarchar(max) NULL,
+    [RepParty] nvarchar(max) NULL,
+    [RepDisplayName] nvarchar(max) NULL,
+    [RepPhone] nvarchar(max) NULL,
+    [RepAddress1] nvarchar(max) NULL,
+    [RepAddress2] nvarchar(max) NULL,
+    [RepCity] nvarchar(max) NULL,
+    [RepState] nvarchar(max) NULL,
+    [RepZip] nvarchar(max) NULL,
+    [RepZipExt] nvarchar(max) NULL,
+    [Ocid] nvarchar(max) NULL,
+    [OcidDescr] nvarchar(max) NULL,
+    [RepFirstName] nvarchar(max) NULL,
+    [RepLastName] nvarchar(max) NULL,
+    [RepUrl] nvarchar(max) NULL,
+    [RepPhotoUrl] nvarchar(max) NULL,
+    [RepFacebook] nvarchar(max) NULL,
+    [RepTwitter] nvarchar(max) NULL,
+    [RepType] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[CivicProfiles] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileId] int NULL,
+    [CivicProfileRepId] int NULL
+)
+GO
 CREATE TABLE [dbo].[StandardCategory] (
     [StandardCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [StandardCategory] nvarchar(max) NULL
@@ -5436,6 +5485,79 @@ FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Member] ON Member.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Listing.ProfileID)
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
+GO
+CREATE VIEW [dbo].[Task_View] AS
+SELECT
+    Tasks.[ProfileID] AS [Tasks_ProfileID],
+    Tasks.[DateStarted] AS [Tasks_DateStarted],
+    Tasks.[DateChanged] AS [Tasks_DateChanged],
+    Tasks.[ChangedBy] AS [Tasks_ChangedBy],
+    Tasks.[DateDue] AS [Tasks_DateDue],
+    Tasks.[Closed] AS [Tasks_Closed],
+    Tasks.[DateClosed] AS [Tasks_DateClosed],
+    Tasks.[ClosedBy] AS [Tasks_ClosedBy],
+    Tasks.[UserNum] AS [Tasks_UserNum],
+    Tasks.[Descr] AS [Tasks_Descr],
+    Tasks.[Priority] AS [Tasks_Priority],
+    Tasks.[MustConfirm] AS [Tasks_MustConfirm],
+    Tasks.[Confirmed] AS [Tasks_Confirmed],
+    Tasks.[ConfirmedDate] AS [Tasks_ConfirmedDate],
+    Tasks.[ConfirmedBy] AS [Tasks_ConfirmedBy],
+    Tasks.[TaskType] AS [Tasks_TaskType],
+    Tasks.[DateCreated] AS [Tasks_DateCreated],
+    Tasks.[ReminderFlag] AS [Tasks_ReminderFlag],
+    Tasks.[Reminder] AS [Tasks_Reminder],
+    Tasks.[Started] AS [Tasks_Started],
+    Tasks.[StartedBy] AS [Tasks_StartedBy],
+    Tasks.[GlobalTask] AS [Tasks_GlobalTask],
+    Tasks.[ContactID] AS [Tasks_ContactID],
+    Tasks.[Notes] AS [Tasks_Notes],
+    Tasks.[ProjectID] AS [Tasks_ProjectID],
+    Tasks.[Hours] AS [Tasks_Hours],
+    Tasks.[IsPublic] AS [Tasks_IsPublic],
+    Tasks.[AssignedBy] AS [Tasks_AssignedBy],
+    Tasks.[DateAssigned] AS [Tasks_DateAssigned],
+    Tasks.[HoursProjected] AS [Tasks_HoursProjected],
+    Tasks.[NotifyWhenComplete] AS [Tasks_NotifyWhenComplete],
+    Tasks.[Budget] AS [Tasks_Budget],
+    Tasks.[Actual] AS [Tasks_Actual],
+    Tasks.[CreateContactOnClose] AS [Tasks_CreateContactOnClose],
+    Tasks.[PublicNotes] AS [Tasks_PublicNotes],
+    Tasks.[URL] AS [Tasks_URL],
+    Tasks.[ParentTaskID] AS [Tasks_ParentTaskID],
+    Tasks.[OriginalDateDue] AS [Tasks_OriginalDateDue],
+    Tasks.[EstimatedStartDate] AS [Tasks_EstimatedStartDate],
+    Tasks.[DaysDueFromParentTaskClosed] AS [Tasks_DaysDueFromParentTaskClosed],
+    Tasks.[Milestone] AS [Tasks_Milestone],
+    Tasks.[FirstResponse] AS [Tasks_FirstResponse],
+    Tasks.[InitialRequest] AS [Tasks_InitialRequest],
+    Tasks.[TaskIsError] AS [Tasks_TaskIsError],
+    Tasks.[PhoneCall] AS [Tasks_PhoneCall],
+    Tasks.[DidNotRespond] AS [Tasks_DidNotRespond],
+    Tasks.[FirstTimeResolution] AS [Tasks_FirstTimeResolution],
+    Tasks.[HowTo] AS [Tasks_HowTo],
+    Tasks.[Technical] AS [Tasks_Technical],
+    Tasks.[ContactProfileID] AS [Tasks_ContactProfileID],
+    Tasks.[PercentComplete] AS [Tasks_PercentComplete],
+    Tasks.[ClosedSurveyResponse] AS [Tasks_ClosedSurveyResponse],
+    Tasks.[ClosedSurveyResponseDate] AS [Tasks_ClosedSurveyResponseDate],
+    Tasks.[SalesID] AS [Tasks_SalesID],
+    Tasks.[Impact] AS [Tasks_Impact],
+    Tasks.[Severity] AS [Tasks_Severity],
+    Tasks.[LevelOfEffort] AS [Tasks_LevelOfEffort],
+    Tasks.[FYIOnly] AS [Tasks_FYIOnly],
+    Tasks.[Magnitude] AS [Tasks_Magnitude],
+    Tasks.[Release] AS [Tasks_Release],
+    Tasks.[NoAction] AS [Tasks_NoAction],
+    Tasks.[RelatedTaskID] AS [Tasks_RelatedTaskID],
+    Tasks.[Custom1] AS [Tasks_Custom1],
+    Tasks.[Custom2] AS [Tasks_Custom2],
+    Tasks.[Custom3] AS [Tasks_Custom3],
+    Tasks.[Custom4] AS [Tasks_Custom4],
+    Tasks.[Custom5] AS [Tasks_Custom5],
+    Tasks.[TaskId] AS [Tasks_TaskId],
+    Tasks.[UserName] AS [Tasks_UserName]
+FROM [dbo].[Tasks]
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
