@@ -4771,7 +4771,8 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
     [CC_SecurityCode] nvarchar(max) NULL,
     [CC_MonthExpire] int NULL,
     [CC_YearExpire] int NULL,
-    [CC_TypeOfCard] nvarchar(max) NULL
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [SurveyResponseID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Tokens] (
@@ -5475,12 +5476,14 @@ SELECT
     ListingType.[ListingType] AS [ListingType_ListingType],
     StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory],
     Member.[MemberSince] AS [Member_MemberSince],
-    MC.[ReportName] AS [MC_ReportName]
+    MC.[ReportName] AS [MC_ReportName],
+    ListingTypeDetails.[ListingType] AS [ListingTypeDetails_ListingType]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
     LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.SubCategoryID = Listing.SubCategoryID
     LEFT JOIN [dbo].[ListingType] ON ListingType.ListingTypeID = Listing.ListingTypeID
+    LEFT JOIN [dbo].[ListingType] ListingTypeDetails ON ListingTypeDetails.ListingTypeID = Listing.DetailsListingTypeID
     LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
     LEFT JOIN [dbo].[Member] ON Member.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Listing.ProfileID)
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
@@ -6025,10 +6028,20 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[ReportName] AS [Profile_View_Profile_ReportName],
+    PaymentHeader.[CC_TypeOfCard] AS [PaymentHeader_CC_TypeOfCard],
+    PaymentTypes.[PaymentType] AS [PaymentTypes_PaymentType],
+    PaymentTypes.[CreditCardType] AS [PaymentTypes_CreditCardType],
+    InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
+    RevenueItems.[ItemName] AS [RevenueItems_ItemName]
 FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
+    LEFT JOIN [dbo].[PaymentHeader] ON PaymentHeader.PaymentHeaderID = InvoicePayments.PaymentHeaderID
+    LEFT JOIN [dbo].[PaymentTypes] ON PaymentTypes.PaymentTypeID = InvoicePayments.PaymentTypeID
+    LEFT JOIN [dbo].[InvoiceLineItem] ON InvoiceLineItem.LineItemID = InvoicePayments.InvoiceLineItemID
+    LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.itemNum = InvoiceLineItem.ItemNum
 GO
 -- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions,
 -- frmProfilesMainTransactions).
