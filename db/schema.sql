@@ -4307,14 +4307,15 @@ CREATE TABLE [dbo].[WebInput] (
     [WC_ProfileID1] nvarchar(max) NULL,
     [WC_InvoiceNum] int NULL,
     [WC_PaymentHeaderID] int NULL,
-    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ResponseID] int NULL,
     [CreditCardNumber] nvarchar(max) NULL,
     [PageName] nvarchar(max) NULL,
     [Question] nvarchar(max) NULL,
     [ResponseDate] datetime NULL,
     [Response] nvarchar(max) NULL,
     [Approved] bit NULL DEFAULT 0,
-    [Inactive] bit NULL DEFAULT 0
+    [Inactive] bit NULL DEFAULT 0,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
