@@ -913,7 +913,9 @@ CREATE TABLE [dbo].[EventList] (
     [RegTitleRequired] int NULL,
     [ShareEnabled] bit NULL,
     [ShareInstructions] nvarchar(max) NULL,
-    [SpecialDetailsPageURL] nvarchar(max) NULL
+    [SpecialDetailsPageURL] nvarchar(max) NULL,
+    [Instructor] nvarchar(max) NULL,
+    [CourseNum] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[RevenueItems] (
@@ -1843,7 +1845,8 @@ CREATE TABLE [dbo].[EntityRelation] (
     [ProfileID] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
+    [ChangedBy] nvarchar(max) NULL,
+    [EntityMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EntityType] (
@@ -2419,7 +2422,8 @@ CREATE TABLE [dbo].[RoleSecurity] (
     [UserRoleID] int NULL,
     [AccessType] nvarchar(max) NULL,
     [SecurityElement] nvarchar(max) NULL,
-    [RoleSecurityID] int NULL
+    [RoleSecurityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RoleID] int NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunity] (
@@ -2533,7 +2537,8 @@ CREATE TABLE [dbo].[SurveyQuestionPickList] (
     [SurveyID] int NULL,
     [QuestionID] int NULL,
     [Sequence] int NULL,
-    [Response] nvarchar(max) NULL
+    [Response] nvarchar(max) NULL,
+    [PickListID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[TasksUserTime] (
@@ -2774,7 +2779,8 @@ CREATE TABLE [dbo].[eCom_ItemOptions] (
     [AddToShippingPrice] float NULL,
     [SortOrder] int NULL,
     [ItemOptionTypeID] int NULL,
-    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [OptionTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_Categories] (
@@ -3091,7 +3097,9 @@ CREATE TABLE [dbo].[ARB] (
     [Inactive] bit NULL,
     [CC_ContactInfoID] int NULL,
     [AmountPerCycle] float NULL,
-    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ExpireMonth] int NULL,
+    [ExpireYear] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
@@ -3441,7 +3449,8 @@ GO
 CREATE TABLE [dbo].[EventPricePromoCode] (
     [EventPriceID] int NULL,
     [EventPromoCodeID] int NULL,
-    [Enabled] bit NULL
+    [Enabled] bit NULL,
+    [EventPricePromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[GatewayType] (
@@ -4222,7 +4231,8 @@ CREATE TABLE [dbo].[WebSettings] (
     [ECOM_EnableGlobalSH] bit NULL DEFAULT 0,
     [ECOM_GlobalSHFormula] nvarchar(max) NULL DEFAULT '',
     [ECOM_GlobalSHItemNum] int NULL DEFAULT 0,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ECOM_EnableAdvancedDetailPage] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[eCom_CartItem] (
@@ -4282,7 +4292,14 @@ CREATE TABLE [dbo].[Customer] (
     [UserLicenses] bit NULL,
     [CustomerID] int NULL,
     [WC_Corp_ProfileID] int NULL,
-    [LicKey] nvarchar(max) NULL
+    [LicKey] nvarchar(max) NULL,
+    [CustomerName] nvarchar(max) NULL,
+    [Inactive] bit NULL DEFAULT 0,
+    [DatabaseServer] nvarchar(max) NULL,
+    [InitialCatalog] nvarchar(max) NULL,
+    [Username] nvarchar(max) NULL,
+    [Pass] nvarchar(max) NULL,
+    [SQLServerIP] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Banks] (
@@ -4315,7 +4332,8 @@ CREATE TABLE [dbo].[WebInput] (
     [Response] nvarchar(max) NULL,
     [Approved] bit NULL DEFAULT 0,
     [Inactive] bit NULL DEFAULT 0,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WC_ProfileID2] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
@@ -4773,7 +4791,8 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
     [CC_MonthExpire] int NULL,
     [CC_YearExpire] int NULL,
     [CC_TypeOfCard] nvarchar(max) NULL,
-    [SurveyResponseID] int NULL
+    [SurveyResponseID] int NULL,
+    [PaymentTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Tokens] (
@@ -4848,7 +4867,8 @@ CREATE TABLE [dbo].[TaskHours_View] (
 GO
 CREATE TABLE [dbo].[SerializedSettings] (
     [Dto] nvarchar(max) NULL,
-    [Name] nvarchar(max) NULL
+    [Name] nvarchar(max) NULL,
+    [SettingBatch] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[EventPromoCode] (
@@ -5134,6 +5154,12 @@ CREATE TABLE [dbo].[CivicProfiles] (
     [CivicProfileRepId] int NULL
 )
 GO
+CREATE TABLE [dbo].[Servers] (
+    [ServerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [DB_AdminDataSourceName] nvarchar(max) NULL,
+    [DataCenter] nvarchar(max) NULL
+)
+GO
 CREATE TABLE [dbo].[StandardCategory] (
     [StandardCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [StandardCategory] nvarchar(max) NULL
@@ -5265,10 +5291,12 @@ SELECT
     MC.[Prospect] AS [MC_Prospect],
     MC.[PhoneDefault] AS [MC_PhoneDefault],
     MC.[OrgInd] AS [MC_OrgInd],
-    MC.[DateChanged] AS [MC_DateChanged]
+    MC.[DateChanged] AS [MC_DateChanged],
+    ProfileMember.[MemberSince] AS [Member_MemberSince]
 FROM [dbo].[Profile]
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Profile.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
+    LEFT JOIN [dbo].[Member] ProfileMember ON ProfileMember.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Profile.ProfileID)
 GO
 CREATE VIEW [dbo].[Listing_View] AS
 SELECT
@@ -5478,7 +5506,8 @@ SELECT
     StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory],
     Member.[MemberSince] AS [Member_MemberSince],
     MC.[ReportName] AS [MC_ReportName],
-    ListingTypeDetails.[ListingType] AS [ListingTypeDetails_ListingType]
+    ListingTypeDetails.[ListingType] AS [ListingTypeDetails_ListingType],
+    (SELECT MAX(ma.ActivityDate) FROM MemberActivity ma WHERE ma.ProfileID = Listing.ProfileID) AS [MemberActivity_LastActivityDate]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
     LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
@@ -5560,8 +5589,10 @@ SELECT
     Tasks.[Custom4] AS [Tasks_Custom4],
     Tasks.[Custom5] AS [Tasks_Custom5],
     Tasks.[TaskId] AS [Tasks_TaskId],
-    Tasks.[UserName] AS [Tasks_UserName]
+    Tasks.[UserName] AS [Tasks_UserName],
+    Project.[ProjectName] AS [Project_ProjectName]
 FROM [dbo].[Tasks]
+    LEFT JOIN [dbo].[Project] ON Project.ProjectID = Tasks.ProjectID
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
@@ -5590,9 +5621,11 @@ SELECT
     ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
     ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
     ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
-    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires],
+    StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory]
 FROM [dbo].[ListingCategory]
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.CategoryID = ListingCategory.CategoryID
+    LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
 GO
 CREATE VIEW [dbo].[Invoice_View] AS
 SELECT
@@ -5836,7 +5869,10 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedLineItemAmount],
+    (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedPaymentAmount],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) - (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedAmountDue]
 FROM [dbo].[InvoiceLineItem]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoiceLineItem.InvoiceNum
     LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.ItemNum = InvoiceLineItem.ItemNum
@@ -6035,7 +6071,9 @@ SELECT
     PaymentTypes.[PaymentType] AS [PaymentTypes_PaymentType],
     PaymentTypes.[CreditCardType] AS [PaymentTypes_CreditCardType],
     InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
-    RevenueItems.[ItemName] AS [RevenueItems_ItemName]
+    RevenueItems.[ItemName] AS [RevenueItems_ItemName],
+    PaymentTypes.[Descr] AS [PaymentTypes_Descr],
+    ISNULL(InvoicePayments.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = InvoicePayments.PaymentID) AS [AdjustedInvoicePaymentAmount]
 FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
