@@ -4292,14 +4292,7 @@ CREATE TABLE [dbo].[Customer] (
     [UserLicenses] bit NULL,
     [CustomerID] int NULL,
     [WC_Corp_ProfileID] int NULL,
-    [LicKey] nvarchar(max) NULL,
-    [CustomerName] nvarchar(max) NULL,
-    [Inactive] bit NULL DEFAULT 0,
-    [DatabaseServer] nvarchar(max) NULL,
-    [InitialCatalog] nvarchar(max) NULL,
-    [Username] nvarchar(max) NULL,
-    [Pass] nvarchar(max) NULL,
-    [SQLServerIP] nvarchar(max) NULL
+    [LicKey] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[Banks] (
@@ -5098,13 +5091,6 @@ CREATE TABLE [dbo].[ProfileUpdateHT] (
     [ApprovalState] int NULL DEFAULT 0
 )
 GO
-CREATE TABLE [dbo].[MassCommPerformance] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [CustomerID] int NULL,
-    [ActivityDate] datetime NULL,
-    [MessagesPending] int NULL
-)
-GO
 CREATE TABLE [dbo].[ZipCodes] (
     [ZipCode] nvarchar(10) NULL,
     [City] nvarchar(max) NULL,
@@ -5152,12 +5138,6 @@ CREATE TABLE [dbo].[CivicProfiles] (
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ProfileId] int NULL,
     [CivicProfileRepId] int NULL
-)
-GO
-CREATE TABLE [dbo].[Servers] (
-    [ServerID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [DB_AdminDataSourceName] nvarchar(max) NULL,
-    [DataCenter] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[StandardCategory] (
