@@ -4326,7 +4326,8 @@ CREATE TABLE [dbo].[WebInput] (
     [Approved] bit NULL DEFAULT 0,
     [Inactive] bit NULL DEFAULT 0,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [WC_ProfileID2] nvarchar(max) NULL
+    [WC_ProfileID2] nvarchar(max) NULL,
+    [Encrypted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
@@ -6174,6 +6175,16 @@ BEGIN
         JOIN RevenueItems t ON t.ItemNum = rt.TaxItemNum
     WHERE li.LineItemID = @LineItemID AND ISNULL(li.Taxable, 0) = 1 AND ISNULL(t.Inactive, 0) = 0 AND ISNULL(t.TaxType, 0) = 1
         AND NOT EXISTS (SELECT 1 FROM InvoiceLineItem x WHERE x.TaxAppliedToLineItemID = li.LineItemID AND x.ItemNum = t.ItemNum)
+END
+GO
+
+-- The rows of the web responses that a filter picks (016 frmWebInputBrowser, frmCreditCardRefunds): the caller passes the
+-- WHERE clause as text; one row per question of a response, in response order.
+CREATE PROCEDURE [dbo].[WC_WebInput2]
+    @Where nvarchar(max)
+AS
+BEGIN
+    EXEC ('SELECT * FROM WebInput WHERE ' + @Where + ' ORDER BY ResponseID, ID')
 END
 GO
 
