@@ -130,4 +130,24 @@ Public Class SchemaJobsTests
         Assert.Equal(CInt(dt.Rows(0)("TaskID")), CInt(dt.Rows(1)("ParentTaskID")))
     End Sub
 
+    <Fact>
+    Public Sub The_transactions_tab_shows_the_items_of_its_end_day()
+        Dim dteToday As Date = Date.Today
+        Dim intInvoiceNum As Integer = CInt(Scalar("Insert Into Invoice (ProfileID, InvoiceDate, TotalCost, AmountPaid) Values (77, '" & dteToday.ToString("yyyy-MM-dd") & "', 40, 0); Select SCOPE_IDENTITY()"))
+        Scalar("Insert Into InvoiceLineItem (InvoiceNum, Item, Amount, ApplyDate) Values (" & intInvoiceNum & ", 'Dues', 40, '" & dteToday.ToString("yyyy-MM-dd") & " 10:30:00')")
+
+        ' As the tab's GetProfileChildRecords calls it (its form does not build under Mono): both pickers on today.
+        Dim tbl As New DataTable
+        Using cn As New SqlConnection(mstr_ConnectionString)
+            Using cmd As New SqlCommand("[WC_GetProfileTransactions]", cn) With {.CommandType = CommandType.StoredProcedure}
+                cmd.Parameters.AddWithValue("@ProfileID", 77)
+                cmd.Parameters.AddWithValue("@StartDate", dteToday)
+                cmd.Parameters.AddWithValue("@EndDate", dteToday)
+                Call New SqlDataAdapter(cmd).Fill(tbl)
+            End Using
+        End Using
+        Assert.Equal(1, tbl.Rows.Count)
+        Assert.Equal(intInvoiceNum, CInt(tbl.Rows(0)("InvoiceNum")))
+    End Sub
+
 End Class
