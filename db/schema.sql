@@ -4331,7 +4331,9 @@ CREATE TABLE [dbo].[WebInput] (
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
-    [Profile_ProfileID] int NULL
+    [Profile_ProfileID] int NULL,
+    [AnnualDuesBilling] float NULL,
+    [FTE] float NULL
 )
 GO
 CREATE TABLE [dbo].[Community_UserMaster] (
@@ -5139,6 +5141,43 @@ CREATE TABLE [dbo].[CivicProfiles] (
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [ProfileId] int NULL,
     [CivicProfileRepId] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileRelationRole] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Role] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityGroup] (
+    [AffinityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffCode] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityInvitationBatchHeader] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityInvitations] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityMember] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityWorkGroup] (
+    [WorkGroupID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityWorkGroupMembers] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WorkGroupID] int NULL
 )
 GO
 CREATE TABLE [dbo].[StandardCategory] (
