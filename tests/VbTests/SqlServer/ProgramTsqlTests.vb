@@ -7,9 +7,10 @@ Imports Xunit
 ''' <summary>
 ''' The program's own T-SQL through its callers, against the SQL Server stand-in: scalar variables
 ''' (the payment save's profile check), IF EXISTS ... ELSE IF (a new profile's primary e-mail), a
-''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages), '' stored into number and date columns (card transactions),
-''' the catalog views of the data query screen, a GP procedure's OUTPUT parameters, a recursive CTE (menu editor),
-''' and UPDATE ... FROM a join (inherited addresses).
+''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages),
+''' '' stored into a number column (a mail's sent log), a card transaction read back in its columns'
+''' types (refunds), the catalog views of the data query screen, a GP procedure's OUTPUT parameters,
+''' a recursive CTE (menu editor) and UPDATE ... FROM a join (inherited addresses).
 ''' </summary>
 Public Class ProgramTsqlTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -97,18 +98,24 @@ Public Class ProgramTsqlTests
     End Sub
 
     <Fact>
-    Public Sub CardTransactionWithBlankNumbersIsStoredAndReadForRefund()
+    Public Sub CardTransactionIsStoredAndReadForRefund()
         Dim tran As New WC_CreditCardTransaction With {.TranDate = New Date(2031, 5, 6, 7, 8, 9), .Amount = 40.5, .Succeeded = True, .TransactionID = "",
             .PaymentTransactionID = "", .CardNumLast4Digits = "4242", .CreditCardContactInfo = New WC_CreditCardContactInfo()}
         Dim manager As New WC_CreditCardTransactionManager With {.ConnectionString = mstr_ConnectionString}
         manager.Insert(tran)
-        Assert.Equal(0, Scalar("SELECT PaymentTransactionID FROM CC_Transaction WHERE ID = " & tran.ID))
 
         Dim read As WC_CreditCardTransaction = manager.GetCC_Transaction(tran.ID)
         Assert.Equal(tran.ID, read.ID)
         Assert.Equal("4242", read.CardNumLast4Digits)
         Assert.Equal(40.5, read.Amount)
         Assert.Equal(New Date(2031, 5, 6, 7, 8, 9), read.TranDate)
+    End Sub
+
+    <Fact>
+    Public Sub MailsSentLogEntryStoresNoFaxTransactionAsZero()
+        Dim log As New WC_Comm.WC_SentLog With {.ConnectionString = mstr_ConnectionString, .MessageID = 78, .ProfileID = 3, .FaxTransactionID = "", .ExpandedMessage = "Hello"}
+        Assert.Equal("Sent Log Saved", log.InsertSentLog())
+        Assert.Equal(0, Scalar("SELECT FaxTransactionID FROM COM_SentLog WHERE MessageID = 78"))
     End Sub
 
     <Fact>
