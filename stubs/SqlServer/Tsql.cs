@@ -254,6 +254,16 @@ namespace SqlServer
             {
                 string k = t[i]; string nx = i + 1 < t.Count ? t[i + 1] : "";
                 if (Is(k, "dbo", "[dbo]") && nx == ".") { t.RemoveRange(i, 2); i--; continue; }
+                // @date - n, datecolumn + n: a date less or plus days
+                if ((t[i].StartsWith("@") && args != null && args.TryGetValue(t[i].ToLowerInvariant(), out var dv) && dv is string ds && IsIsoDate(ds)) || (DateCols.Contains(Bare(k)) && (i == 0 || t[i - 1] != ".") && !(i + 1 < t.Count && t[i + 1] == ".")) || (DateCols.Contains(Bare(k)) && i >= 2 && t[i - 1] == "."))
+                    if (i + 2 < t.Count && (nx == "+" || nx == "-") && !t[i + 2].StartsWith("'") && (t[i + 2] == "(" || Regex.IsMatch(t[i + 2], @"^[\d.]+$") || Regex.IsMatch(t[i + 2], @"^(DATEPART|DAY|MONTH|YEAR|DATEDIFF)$", RegexOptions.IgnoreCase)))
+                    {
+                        if (t[i].StartsWith("@")) t[i] = t[i].ToLowerInvariant();
+                        int s0 = i >= 2 && t[i - 1] == "." ? i - 2 : i, e = OperandEnd(t, i + 2);
+                        var rep = new List<string> { "DATEADD", "(", "'day'", ",", nx, "(" }; rep.AddRange(t.GetRange(i + 2, e - i - 1)); rep.AddRange(new[] { ")", "," });
+                        rep.AddRange(t.GetRange(s0, i - s0 + 1)); rep.Add(")");
+                        t.RemoveRange(s0, e - s0 + 1); t.InsertRange(s0, rep); i = s0 + 5; continue;
+                    }
                 if (k.StartsWith("@") && !k.StartsWith("@@")) { t[i] = k.ToLowerInvariant(); continue; }
                 if (Is(k, "sys", "INFORMATION_SCHEMA") && nx == "." && i + 2 < t.Count && Is(t[i + 2], "objects", "columns", "types", "tables"))
                 { t[i] = k + "_" + t[i + 2]; t.RemoveRange(i + 1, 2); continue; }
