@@ -10,7 +10,8 @@ Imports Xunit
 ''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages),
 ''' '' stored into a number column (a mail's sent log), a card transaction read back in its columns'
 ''' types (refunds), the catalog views of the data query screen, a GP procedure's OUTPUT parameters,
-''' a recursive CTE (menu editor) and UPDATE ... FROM a join (inherited addresses).
+''' a recursive CTE (menu editor), UPDATE ... FROM a join (inherited addresses) and "> =" written with
+''' a blank (the invoice search by dates).
 ''' </summary>
 Public Class ProgramTsqlTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -163,6 +164,32 @@ Public Class ProgramTsqlTests
             Dim parents As DataTable = CType(form.GetType().GetProperty("dsParentMenus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form, Nothing), DataSet).Tables(0)
             Dim texts As String() = parents.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("MenuText"))).ToArray()
             Assert.Equal(New String() {"No Parent Menu (This is a root menu)", "Root", "Sibling"}, texts)
+            CType(form, IDisposable).Dispose()
+        Finally
+            System.ComponentModel.LicenseManager.CurrentContext = oldContext
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceSearchByDateRangeFindsTheInvoicesOfThoseDays()
+        Dim id As Integer = NewProfile("Gus", "")
+        Scalar("INSERT INTO Invoice (ProfileID, InvoiceDate, BillToName) VALUES (" & id & ", '2031-03-31 16:00:00', 'in range')")
+        Scalar("INSERT INTO Invoice (ProfileID, InvoiceDate, BillToName) VALUES (" & id & ", '2031-04-01 00:00:00', 'after')")
+        Dim oldContext As System.ComponentModel.LicenseContext = System.ComponentModel.LicenseManager.CurrentContext
+        System.ComponentModel.LicenseManager.CurrentContext = New System.ComponentModel.Design.DesigntimeLicenseContext()
+        Try
+            Dim form As Object = Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix.frmInvoiceBrowser", True))
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+            Dim member As Func(Of String, Object) = Function(name) form.GetType().GetProperty(name, flags).GetValue(form, Nothing)
+            member("dteStartDate").GetType().GetProperty("Value").SetValue(member("dteStartDate"), New Date(2031, 3, 1), Nothing)
+            member("dteEndDate").GetType().GetProperty("Value").SetValue(member("dteEndDate"), New Date(2031, 3, 31), Nothing)
+            ' GetInvoices' own steps (it shows a message box on an error, which nobody could close here).
+            Dim adapter As SqlDataAdapter = CType(member("daInvoicesAndProfiles"), SqlDataAdapter)
+            adapter.SelectCommand.CommandText = CStr(form.GetType().GetMethod("GetInvoiceSQLText", flags).Invoke(form, Nothing))
+            Dim invoices As DataSet = CType(member("DsInvoicesAndProfiles1"), DataSet)
+            adapter.Fill(invoices)
+            Dim names As String() = invoices.Tables(0).Rows.Cast(Of DataRow)().Where(Function(r) CInt(r("ProfileID")) = id).Select(Function(r) CStr(r("BillToName"))).ToArray()
+            Assert.Equal(New String() {"in range"}, names)
             CType(form, IDisposable).Dispose()
         Finally
             System.ComponentModel.LicenseManager.CurrentContext = oldContext

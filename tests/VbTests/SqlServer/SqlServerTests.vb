@@ -148,9 +148,9 @@ Public Class SqlServerTests
     Public Sub TsqlFormsOfTheProgramRun()
         Dim da As New WC_Data(mstr_ConnectionString)
         da.ExecuteUpdateCommand("CREATE PROCEDURE TestDouble @N int, @Label nvarchar(20) = 'n' AS SELECT @Label + ':' + CAST(@N * 2 AS nvarchar(10)) AS Doubled")
-        ' positional arguments, SELECT Alias = expression, "> =" with a blank
+        ' positional arguments (frmInvoicesMain's Execute of a tax procedure) and SELECT Alias = expression (WC_ProfileManager's lists)
         Assert.Equal("n:42", da.ExecuteScalarCommand("Execute TestDouble 21", WC_Data.ExpectedType.StringType))
-        Assert.Equal(7, da.ExecuteScalarCommand("SELECT Seven = 3 + 4 WHERE 2 > = 1", WC_Data.ExpectedType.NumberType))
+        Assert.Equal(7, da.ExecuteScalarCommand("SELECT Seven = 3 + 4", WC_Data.ExpectedType.NumberType))
         da.Dispose()
     End Sub
 
