@@ -8,6 +8,7 @@ Imports Xunit
 ''' The program's own T-SQL through its callers, against the SQL Server stand-in: scalar variables
 ''' (the payment save's profile check), IF EXISTS ... ELSE IF (a new profile's primary e-mail), a
 ''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages),
+''' SELECT Alias = expression (the profile list that ARB subscriptions read),
 ''' '' stored into a number column (a mail's sent log), a card transaction read back in its columns'
 ''' types (refunds), the catalog views of the data query screen, a GP procedure's OUTPUT parameters,
 ''' a recursive CTE (menu editor), UPDATE ... FROM a join (inherited addresses) and "> =" written with
@@ -96,6 +97,19 @@ Public Class ProgramTsqlTests
         Assert.Equal("Dear Eli", comm.GetPersonalizationDynamicText("Dear [[FIRSTNAME]]", alone, row, "", False))
         row.ReplaceGeneralInfoAndMainContactInfo = True
         Assert.Equal("Dear Dana", comm.GetPersonalizationDynamicText("Dear [[FIRSTNAME]]", org, row, "", False))
+    End Sub
+
+    <Fact>
+    Public Sub ProfileListGivesThePrimaryRelatedOrganization()
+        Dim person As Integer = NewProfile("Fay", "")
+        Dim org As Integer = NewProfile("", "")
+        Scalar("UPDATE Profile SET OrgInd = 1, ReportName = 'Acme Supply' WHERE ProfileID = " & org)
+        Dim relationType As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, PrimaryRelation) VALUES ('Employer', 1) SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO ProfileRelations (ProfileID, RelProfileID, RelationTypeID) VALUES (" & person & ", " & org & ", " & relationType & ")")
+        Dim list As List(Of WC_Profile) = New WC_ProfileManager().GetProfileList(New List(Of Integer) From {person})
+        Assert.Equal(1, list.Count)
+        Assert.Equal("Fay", list(0).FirstName)
+        Assert.Equal("Acme Supply", list(0).PrimaryRelatedOrganizationReportName)
     End Sub
 
     <Fact>

@@ -145,12 +145,11 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
-    Public Sub TsqlFormsOfTheProgramRun()
+    Public Sub ProcedureTakesPositionalArguments()
+        ' as frmInvoicesMain executes its tax line procedure (which the schema does not hold yet)
         Dim da As New WC_Data(mstr_ConnectionString)
         da.ExecuteUpdateCommand("CREATE PROCEDURE TestDouble @N int, @Label nvarchar(20) = 'n' AS SELECT @Label + ':' + CAST(@N * 2 AS nvarchar(10)) AS Doubled")
-        ' positional arguments (frmInvoicesMain's Execute of a tax procedure) and SELECT Alias = expression (WC_ProfileManager's lists)
         Assert.Equal("n:42", da.ExecuteScalarCommand("Execute TestDouble 21", WC_Data.ExpectedType.StringType))
-        Assert.Equal(7, da.ExecuteScalarCommand("SELECT Seven = 3 + 4", WC_Data.ExpectedType.NumberType))
         da.Dispose()
     End Sub
 
