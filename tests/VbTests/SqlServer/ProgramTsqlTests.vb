@@ -12,7 +12,7 @@ Imports Xunit
 ''' '' stored into a number column (a mail's sent log), a card transaction read back in its columns'
 ''' types (refunds), the catalog views of the data query screen, a GP procedure's OUTPUT parameters,
 ''' a recursive CTE (menu editor), UPDATE ... FROM a join (inherited addresses) and "> =" written with
-''' a blank (the invoice search by dates).
+''' a blank (the invoice search by dates) and EXEC with a positional argument (a new invoice's tax line).
 ''' </summary>
 Public Class ProgramTsqlTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -204,6 +204,50 @@ Public Class ProgramTsqlTests
             adapter.Fill(invoices)
             Dim names As String() = invoices.Tables(0).Rows.Cast(Of DataRow)().Where(Function(r) CInt(r("ProfileID")) = id).Select(Function(r) CStr(r("BillToName"))).ToArray()
             Assert.Equal(New String() {"in range"}, names)
+            CType(form, IDisposable).Dispose()
+        Finally
+            System.ComponentModel.LicenseManager.CurrentContext = oldContext
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewInvoiceWithATaxableItemGetsItsTaxLine()
+        Dim id As Integer = NewProfile("Hal", "")
+        Dim dues As Integer = CInt(Scalar("INSERT INTO RevenueItems (ItemName, Taxable, TaxType, Inactive) VALUES ('Dues', 1, 0, 0) SELECT SCOPE_IDENTITY()"))
+        Dim tax As Integer = CInt(Scalar("INSERT INTO RevenueItems (ItemName, TaxType, TaxPercent, Inactive) VALUES ('Sales tax', 1, 7, 0) SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO RevenueItemTaxItems (ItemNum, TaxItemNum) VALUES (" & dues & ", " & tax & ")")
+        Scalar("INSERT INTO Users (UserName, Inactive) VALUES ('clerk', 0)") ' the invoice's gateway check reads an active user
+        Dim oldContext As System.ComponentModel.LicenseContext = System.ComponentModel.LicenseManager.CurrentContext
+        System.ComponentModel.LicenseManager.CurrentContext = New System.ComponentModel.Design.DesigntimeLicenseContext()
+        Try
+            Dim form As Object = Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix.frmInvoicesMain", True))
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+            Dim txtProfileID As Object = form.GetType().GetProperty("txtProfileID", flags).GetValue(form, Nothing)
+            txtProfileID.GetType().GetProperty("Text").SetValue(txtProfileID, id.ToString, Nothing)
+            Dim items As DataTable = CType(form.GetType().GetField("mtbl_InvoiceLineItems", flags).GetValue(form), DataTable)
+            Dim row As DataRow = items.NewRow()
+            For Each column As DataColumn In items.Columns
+                If column.DataType Is GetType(Date) Then row(column) = Date.Today Else If column.DataType Is GetType(String) Then row(column) = "" Else If column.DataType.IsValueType Then row(column) = Activator.CreateInstance(column.DataType)
+            Next
+            row("ItemNum") = dues : row("ItemName") = "Dues" : row("Quantity") = 1 : row("UnitPrice") = 100 : row("BasePrice") = 100 : row("Amount") = 100 : row("Taxable") = True
+            items.Rows.Add(row)
+            ' The save's background work, as SaveNewLineItemsAndNewInvoice starts it. On an error the save shows a
+            ' message box that nobody closes here, so the work runs on a thread of its own and is given a minute.
+            Dim failure As Exception = Nothing
+            Dim worker As New Threading.Thread(
+                Sub()
+                    Try
+                        form.GetType().GetMethod("bw_SaveNewInvoiceAndLineItems_DoWork", flags).Invoke(form, New Object() {Nothing, Nothing})
+                    Catch ex As Reflection.TargetInvocationException
+                        failure = ex.InnerException
+                    End Try
+                End Sub) With {.IsBackground = True}
+            worker.Start()
+            Assert.True(worker.Join(60000), "The save did not end: it shows an error.")
+            If failure IsNot Nothing Then System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+            Dim invoiceNum As Integer = CInt(form.GetType().GetField("mint_InvoiceNum", flags).GetValue(form))
+            Assert.Equal(7.0, CDbl(Scalar("SELECT Amount FROM InvoiceLineItem WHERE InvoiceNum = " & invoiceNum & " AND ItemNum = " & tax)))
+            Assert.Equal(2, Scalar("SELECT COUNT(*) FROM InvoiceLineItem WHERE InvoiceNum = " & invoiceNum))
             CType(form, IDisposable).Dispose()
         Finally
             System.ComponentModel.LicenseManager.CurrentContext = oldContext

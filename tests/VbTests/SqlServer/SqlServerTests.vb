@@ -145,15 +145,6 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
-    Public Sub ProcedureTakesPositionalArguments()
-        ' as frmInvoicesMain executes its tax line procedure (which the schema does not hold yet)
-        Dim da As New WC_Data(mstr_ConnectionString)
-        da.ExecuteUpdateCommand("CREATE PROCEDURE TestDouble @N int, @Label nvarchar(20) = 'n' AS SELECT @Label + ':' + CAST(@N * 2 AS nvarchar(10)) AS Doubled")
-        Assert.Equal("n:42", da.ExecuteScalarCommand("Execute TestDouble 21", WC_Data.ExpectedType.StringType))
-        da.Dispose()
-    End Sub
-
-    <Fact>
     Public Sub ValueThatDoesNotFitItsColumnGivesSqlErrorAndConnectionStaysUsable()
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
