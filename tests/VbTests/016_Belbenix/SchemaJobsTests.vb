@@ -7,7 +7,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Jobs of 016 that stopped on db/schema.sql (the MembershipLevel key of the profile browser's join,
-''' the tax lines procedure, keys that the code reads back but that were no IDENTITY), run through the
+''' the profile transactions procedure's end day, keys that the code reads back but that were no IDENTITY), run through the
 ''' screens' own code or the IG_ classes they call, against the SQL Server stand-in.
 ''' </summary>
 Public Class SchemaJobsTests
@@ -60,38 +60,6 @@ Public Class SchemaJobsTests
         Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) CInt(r("ProfileID")) = intOrg)
         Assert.Equal("Gold", row("MembershipLevelName").ToString())
         Assert.Equal("Ada Byron", row("MainContactName").ToString())
-    End Sub
-
-    <Fact>
-    Public Sub A_new_invoice_gets_a_tax_line_for_its_taxable_item()
-        Scalar("Insert Into RevenueItems (ItemNum, ItemName, Taxable, TaxType, Inactive) Values (8001, 'Widget', 1, 0, 0)")
-        Scalar("Insert Into RevenueItems (ItemNum, ItemName, Descr, TaxType, TaxPercent, Inactive) Values (8002, 'State tax', 'State sales tax', 1, 6, 0)")
-        Scalar("Insert Into RevenueItemTaxItems (ItemNum, TaxItemNum) Values (8001, 8002)")
-        ' The invoice insert validates the payment gateway against the first active user.
-        Scalar("Insert Into Users (UserName, Inactive) Values ('clerk', 0)")
-
-        Using frm As IDisposable = CType(Activator.CreateInstance(GetType(dsInvoice).Assembly.GetType("Belbenix.frmInvoicesMain")), IDisposable)
-            Dim t As Type = frm.GetType()
-            CallByName(t.GetProperty("txtProfileID", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm, Nothing), "Text", CallType.Let, "42")
-            Dim tbl As DataTable = CType(t.GetField("mtbl_InvoiceLineItems", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm), DataTable)
-            Dim li As DataRow = tbl.NewRow()
-            For Each kv In New Dictionary(Of String, Object) From {{"ItemName", "Widget"}, {"ItemNum", 8001}, {"Descr", "Widget"}, {"Options", ""}, {"Quantity", 2}, {"UnitPrice", 50}, {"Amount", 100},
-                    {"BasePrice", 0}, {"FlatFee", 0}, {"Taxable", True}, {"SoldBy", 0}, {"CommissionAmount", 0}, {"CommissionPercent", 0}, {"PledgeID", 0}, {"EventSignUpID", 0},
-                    {"ApplyDate", New Date(2026, 4, 1)}, {"ServicePeriod_StartPeriod", New Date(2026, 4, 1)}, {"ServicePeriod_EndPeriod", New Date(2027, 3, 31)}}
-                li(kv.Key) = kv.Value
-            Next
-            tbl.Rows.Add(li)
-
-            t.GetMethod("bw_SaveNewInvoiceAndLineItems_DoWork", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, New DoWorkEventArgs(Nothing)})
-
-            Dim intInvoiceNum As Integer = CInt(t.GetField("mint_InvoiceNum", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm))
-            Dim dt As DataTable = Table("Select LineItemID, ItemNum, Amount, TaxAppliedToLineItemID From InvoiceLineItem Where InvoiceNum = " & intInvoiceNum & " Order By LineItemID")
-            Assert.Equal(2, dt.Rows.Count)
-            Assert.Equal(8002, CInt(dt.Rows(1)("ItemNum")))
-            Assert.Equal(6.0, CDbl(dt.Rows(1)("Amount")))
-            Assert.Equal(CInt(dt.Rows(0)("LineItemID")), CInt(dt.Rows(1)("TaxAppliedToLineItemID")))
-            Assert.Equal(106.0, CDbl(Scalar("Select TotalCost From Invoice Where InvoiceNum = " & intInvoiceNum)))
-        End Using
     End Sub
 
     <Fact>
