@@ -5180,6 +5180,14 @@ CREATE TABLE [dbo].[AffinityWorkGroupMembers] (
     [WorkGroupID] int NULL
 )
 GO
+CREATE TABLE [dbo].[PageModule] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WebMenuID] int NULL,
+    [PageModuleID] int NULL,
+    [PageRegionID] int NULL,
+    [Active] bit NULL DEFAULT 0
+)
+GO
 CREATE TABLE [dbo].[StandardCategory] (
     [StandardCategoryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [StandardCategory] nvarchar(max) NULL
@@ -5613,6 +5621,18 @@ SELECT
     Project.[ProjectName] AS [Project_ProjectName]
 FROM [dbo].[Tasks]
     LEFT JOIN [dbo].[Project] ON Project.ProjectID = Tasks.ProjectID
+GO
+CREATE VIEW [dbo].[ProfileAffiliation_View] AS
+SELECT
+    Profile.[ProfileID] AS [Profile_ProfileID],
+    Profile.[ReportName] AS [Profile_ReportName],
+    AffPro.[AffProID] AS [AffPro_AffProID],
+    AffPro.[AffCode] AS [AffPro_AffCode],
+    Affiliation.[AffCode] AS [Affiliation_AffCode],
+    Affiliation.[Descr] AS [Affiliation_Descr]
+FROM [dbo].[AffPro]
+    JOIN [dbo].[Profile] ON Profile.ProfileID = AffPro.ProfileID
+    LEFT JOIN [dbo].[Affiliation] ON Affiliation.AffCode = AffPro.AffCode
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
