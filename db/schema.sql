@@ -913,7 +913,9 @@ CREATE TABLE [dbo].[EventList] (
     [RegTitleRequired] int NULL,
     [ShareEnabled] bit NULL DEFAULT 0,
     [ShareInstructions] nvarchar(max) NULL,
-    [SpecialDetailsPageURL] nvarchar(max) NULL
+    [SpecialDetailsPageURL] nvarchar(max) NULL,
+    [Instructor] nvarchar(max) NULL,
+    [CourseNum] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[RevenueItems] (
@@ -1843,7 +1845,8 @@ CREATE TABLE [dbo].[EntityRelation] (
     [ProfileID] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
+    [ChangedBy] nvarchar(max) NULL,
+    [EntityMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EntityType] (
@@ -2419,7 +2422,8 @@ CREATE TABLE [dbo].[RoleSecurity] (
     [UserRoleID] int NULL,
     [AccessType] int NULL DEFAULT 0,
     [SecurityElement] nvarchar(max) NULL,
-    [RoleSecurityID] int NULL
+    [RoleSecurityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RoleID] int NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunity] (
@@ -2533,7 +2537,8 @@ CREATE TABLE [dbo].[SurveyQuestionPickList] (
     [SurveyID] int NULL,
     [QuestionID] int NULL,
     [Sequence] int NULL,
-    [Response] nvarchar(max) NULL
+    [Response] nvarchar(max) NULL,
+    [PickListID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[TasksUserTime] (
@@ -2774,7 +2779,8 @@ CREATE TABLE [dbo].[eCom_ItemOptions] (
     [AddToShippingPrice] float NULL,
     [SortOrder] int NULL,
     [ItemOptionTypeID] int NULL,
-    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [OptionTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_Categories] (
@@ -3091,7 +3097,9 @@ CREATE TABLE [dbo].[ARB] (
     [Inactive] bit NULL DEFAULT 0,
     [CC_ContactInfoID] int NULL,
     [AmountPerCycle] float NULL,
-    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ExpireMonth] int NULL,
+    [ExpireYear] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
@@ -3441,7 +3449,8 @@ GO
 CREATE TABLE [dbo].[EventPricePromoCode] (
     [EventPriceID] int NULL,
     [EventPromoCodeID] int NULL,
-    [Enabled] bit NULL DEFAULT 0
+    [Enabled] bit NULL DEFAULT 0,
+    [EventPricePromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[GatewayType] (
@@ -4222,7 +4231,8 @@ CREATE TABLE [dbo].[WebSettings] (
     [ECOM_EnableGlobalSH] bit NULL DEFAULT 0,
     [ECOM_GlobalSHFormula] nvarchar(max) NULL DEFAULT '',
     [ECOM_GlobalSHItemNum] int NULL DEFAULT 0,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ECOM_EnableAdvancedDetailPage] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[eCom_CartItem] (
@@ -4307,18 +4317,23 @@ CREATE TABLE [dbo].[WebInput] (
     [WC_ProfileID1] int NULL,
     [WC_InvoiceNum] int NULL,
     [WC_PaymentHeaderID] int NULL,
-    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ResponseID] int NULL,
     [CreditCardNumber] nvarchar(max) NULL,
     [PageName] nvarchar(max) NULL,
     [Question] nvarchar(max) NULL,
     [ResponseDate] datetime NULL,
     [Response] nvarchar(max) NULL,
     [Approved] bit NULL DEFAULT 0,
-    [Inactive] bit NULL DEFAULT 0
+    [Inactive] bit NULL DEFAULT 0,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WC_ProfileID2] nvarchar(max) NULL,
+    [Encrypted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
-    [Profile_ProfileID] int NULL
+    [Profile_ProfileID] int NULL,
+    [AnnualDuesBilling] float NULL,
+    [FTE] float NULL
 )
 GO
 CREATE TABLE [dbo].[Community_UserMaster] (
@@ -4771,7 +4786,9 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
     [CC_SecurityCode] nvarchar(max) NULL,
     [CC_MonthExpire] int NULL,
     [CC_YearExpire] int NULL,
-    [CC_TypeOfCard] nvarchar(max) NULL
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [SurveyResponseID] int NULL,
+    [PaymentTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Tokens] (
@@ -4846,7 +4863,8 @@ CREATE TABLE [dbo].[TaskHours_View] (
 GO
 CREATE TABLE [dbo].[SerializedSettings] (
     [Dto] nvarchar(max) NULL,
-    [Name] nvarchar(max) NULL
+    [Name] nvarchar(max) NULL,
+    [SettingBatch] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[EventPromoCode] (
@@ -4942,6 +4960,232 @@ CREATE TABLE [dbo].[eCom_ItemTypeCustomFieldItemValue] (
     [ItemTypeID] int NULL,
     [ItemTypeCustomFieldID] int NULL,
     [Value] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventPriceCreditType] (
+    [EventPriceCreditTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CECreditTypeID] int NULL,
+    [EventPriceID] int NULL,
+    [Credits] float NULL,
+    [IRSProgramNumber] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpEventPricePromoCode] (
+    [EventSignUpEventPricePromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventSignupID] int NULL,
+    [EventPricePromoCodeID] int NULL,
+    [AdjustmentID] int NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_OtherAssociation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Association] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileDesignation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Designation] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual_Designation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [DesignationID] int NULL,
+    [IndividualID] int NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual_OtherAssociation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [IndividualID] int NULL,
+    [OtherAssociationID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileCertificationType] (
+    [ProfileCertificationTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CertificationTypeID] int NULL,
+    [ProfileId] int NULL,
+    [CertificationNumber] nvarchar(max) NULL,
+    [CertificationDate] datetime NULL,
+    [ReinstatedDate] datetime NULL,
+    [ExpirationDate] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[EventRegistrationHeader] (
+    [RegistrationHeaderId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [OrgProfileID] int NULL,
+    [OrgName] nvarchar(max) NULL,
+    [CommunicateWithProfileID] int NULL,
+    [FName] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ReminderType] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [RefNo] nvarchar(max) NULL,
+    [SignUpDate] datetime NULL,
+    [Reviewed] bit NULL DEFAULT 0,
+    [PaymentOption] int NULL,
+    [PaymentTypeId] int NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [Comp] bit NULL DEFAULT 0,
+    [DoNotInvoice] bit NULL DEFAULT 0,
+    [CCTranID] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [ForceMemberPricing] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[CertificationRequirement] (
+    [CertificationRequirementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CertificationTypeID] int NULL,
+    [CECreditTypeID] int NULL,
+    [NumberOfUnitsRequired] money NULL
+)
+GO
+CREATE TABLE [dbo].[SystemURLCache] (
+    [SystemURLCacheID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [SystemURLType] int NULL,
+    [ObjectID] int NULL,
+    [ProfileID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [RedirectURL] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileBenefit] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileBenefitActivity] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileBenefitId] int NULL
+)
+GO
+CREATE TABLE [dbo].[VoterVoiceProfile] (
+    [ProfileID] int NULL,
+    [OfficeUniqueId] nvarchar(max) NULL,
+    [OfficialUniqueId] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[OrderDetailBannerAdMapping] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [OrderDetailID] int NULL,
+    [BannerAdID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileUpdateHT] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [ApprovalState] int NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[ZipCodes] (
+    [ZipCode] nvarchar(10) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(10) NULL,
+    [County] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[TwitterSettings] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Twitter_Token] nvarchar(max) NULL,
+    [Twitter_TokenSecret] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentViews] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ContentID] int NULL,
+    [DateAndTime] datetime NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CivicProfileReps] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RepOffice] nvarchar(max) NULL,
+    [RepParty] nvarchar(max) NULL,
+    [RepDisplayName] nvarchar(max) NULL,
+    [RepPhone] nvarchar(max) NULL,
+    [RepAddress1] nvarchar(max) NULL,
+    [RepAddress2] nvarchar(max) NULL,
+    [RepCity] nvarchar(max) NULL,
+    [RepState] nvarchar(max) NULL,
+    [RepZip] nvarchar(max) NULL,
+    [RepZipExt] nvarchar(max) NULL,
+    [Ocid] nvarchar(max) NULL,
+    [OcidDescr] nvarchar(max) NULL,
+    [RepFirstName] nvarchar(max) NULL,
+    [RepLastName] nvarchar(max) NULL,
+    [RepUrl] nvarchar(max) NULL,
+    [RepPhotoUrl] nvarchar(max) NULL,
+    [RepFacebook] nvarchar(max) NULL,
+    [RepTwitter] nvarchar(max) NULL,
+    [RepType] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[CivicProfiles] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileId] int NULL,
+    [CivicProfileRepId] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileRelationRole] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Role] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityGroup] (
+    [AffinityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffCode] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityInvitationBatchHeader] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityInvitations] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityMember] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityWorkGroup] (
+    [WorkGroupID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityWorkGroupMembers] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WorkGroupID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PageModule] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WebMenuID] int NULL,
+    [PageModuleID] int NULL,
+    [PageRegionID] int NULL,
+    [Active] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[StandardCategory] (
@@ -5075,10 +5319,12 @@ SELECT
     MC.[Prospect] AS [MC_Prospect],
     MC.[PhoneDefault] AS [MC_PhoneDefault],
     MC.[OrgInd] AS [MC_OrgInd],
-    MC.[DateChanged] AS [MC_DateChanged]
+    MC.[DateChanged] AS [MC_DateChanged],
+    ProfileMember.[MemberSince] AS [Member_MemberSince]
 FROM [dbo].[Profile]
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Profile.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
+    LEFT JOIN [dbo].[Member] ProfileMember ON ProfileMember.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Profile.ProfileID)
 GO
 CREATE VIEW [dbo].[Listing_View] AS
 SELECT
@@ -5287,16 +5533,106 @@ SELECT
     ListingType.[ListingType] AS [ListingType_ListingType],
     StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory],
     Member.[MemberSince] AS [Member_MemberSince],
-    MC.[ReportName] AS [MC_ReportName]
+    MC.[ReportName] AS [MC_ReportName],
+    ListingTypeDetails.[ListingType] AS [ListingTypeDetails_ListingType],
+    (SELECT MAX(ma.ActivityDate) FROM MemberActivity ma WHERE ma.ProfileID = Listing.ProfileID) AS [MemberActivity_LastActivityDate]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
     LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.SubCategoryID = Listing.SubCategoryID
     LEFT JOIN [dbo].[ListingType] ON ListingType.ListingTypeID = Listing.ListingTypeID
+    LEFT JOIN [dbo].[ListingType] ListingTypeDetails ON ListingTypeDetails.ListingTypeID = Listing.DetailsListingTypeID
     LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
     LEFT JOIN [dbo].[Member] ON Member.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Listing.ProfileID)
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
+GO
+CREATE VIEW [dbo].[Task_View] AS
+SELECT
+    Tasks.[ProfileID] AS [Tasks_ProfileID],
+    Tasks.[DateStarted] AS [Tasks_DateStarted],
+    Tasks.[DateChanged] AS [Tasks_DateChanged],
+    Tasks.[ChangedBy] AS [Tasks_ChangedBy],
+    Tasks.[DateDue] AS [Tasks_DateDue],
+    Tasks.[Closed] AS [Tasks_Closed],
+    Tasks.[DateClosed] AS [Tasks_DateClosed],
+    Tasks.[ClosedBy] AS [Tasks_ClosedBy],
+    Tasks.[UserNum] AS [Tasks_UserNum],
+    Tasks.[Descr] AS [Tasks_Descr],
+    Tasks.[Priority] AS [Tasks_Priority],
+    Tasks.[MustConfirm] AS [Tasks_MustConfirm],
+    Tasks.[Confirmed] AS [Tasks_Confirmed],
+    Tasks.[ConfirmedDate] AS [Tasks_ConfirmedDate],
+    Tasks.[ConfirmedBy] AS [Tasks_ConfirmedBy],
+    Tasks.[TaskType] AS [Tasks_TaskType],
+    Tasks.[DateCreated] AS [Tasks_DateCreated],
+    Tasks.[ReminderFlag] AS [Tasks_ReminderFlag],
+    Tasks.[Reminder] AS [Tasks_Reminder],
+    Tasks.[Started] AS [Tasks_Started],
+    Tasks.[StartedBy] AS [Tasks_StartedBy],
+    Tasks.[GlobalTask] AS [Tasks_GlobalTask],
+    Tasks.[ContactID] AS [Tasks_ContactID],
+    Tasks.[Notes] AS [Tasks_Notes],
+    Tasks.[ProjectID] AS [Tasks_ProjectID],
+    Tasks.[Hours] AS [Tasks_Hours],
+    Tasks.[IsPublic] AS [Tasks_IsPublic],
+    Tasks.[AssignedBy] AS [Tasks_AssignedBy],
+    Tasks.[DateAssigned] AS [Tasks_DateAssigned],
+    Tasks.[HoursProjected] AS [Tasks_HoursProjected],
+    Tasks.[NotifyWhenComplete] AS [Tasks_NotifyWhenComplete],
+    Tasks.[Budget] AS [Tasks_Budget],
+    Tasks.[Actual] AS [Tasks_Actual],
+    Tasks.[CreateContactOnClose] AS [Tasks_CreateContactOnClose],
+    Tasks.[PublicNotes] AS [Tasks_PublicNotes],
+    Tasks.[URL] AS [Tasks_URL],
+    Tasks.[ParentTaskID] AS [Tasks_ParentTaskID],
+    Tasks.[OriginalDateDue] AS [Tasks_OriginalDateDue],
+    Tasks.[EstimatedStartDate] AS [Tasks_EstimatedStartDate],
+    Tasks.[DaysDueFromParentTaskClosed] AS [Tasks_DaysDueFromParentTaskClosed],
+    Tasks.[Milestone] AS [Tasks_Milestone],
+    Tasks.[FirstResponse] AS [Tasks_FirstResponse],
+    Tasks.[InitialRequest] AS [Tasks_InitialRequest],
+    Tasks.[TaskIsError] AS [Tasks_TaskIsError],
+    Tasks.[PhoneCall] AS [Tasks_PhoneCall],
+    Tasks.[DidNotRespond] AS [Tasks_DidNotRespond],
+    Tasks.[FirstTimeResolution] AS [Tasks_FirstTimeResolution],
+    Tasks.[HowTo] AS [Tasks_HowTo],
+    Tasks.[Technical] AS [Tasks_Technical],
+    Tasks.[ContactProfileID] AS [Tasks_ContactProfileID],
+    Tasks.[PercentComplete] AS [Tasks_PercentComplete],
+    Tasks.[ClosedSurveyResponse] AS [Tasks_ClosedSurveyResponse],
+    Tasks.[ClosedSurveyResponseDate] AS [Tasks_ClosedSurveyResponseDate],
+    Tasks.[SalesID] AS [Tasks_SalesID],
+    Tasks.[Impact] AS [Tasks_Impact],
+    Tasks.[Severity] AS [Tasks_Severity],
+    Tasks.[LevelOfEffort] AS [Tasks_LevelOfEffort],
+    Tasks.[FYIOnly] AS [Tasks_FYIOnly],
+    Tasks.[Magnitude] AS [Tasks_Magnitude],
+    Tasks.[Release] AS [Tasks_Release],
+    Tasks.[NoAction] AS [Tasks_NoAction],
+    Tasks.[RelatedTaskID] AS [Tasks_RelatedTaskID],
+    Tasks.[Custom1] AS [Tasks_Custom1],
+    Tasks.[Custom2] AS [Tasks_Custom2],
+    Tasks.[Custom3] AS [Tasks_Custom3],
+    Tasks.[Custom4] AS [Tasks_Custom4],
+    Tasks.[Custom5] AS [Tasks_Custom5],
+    Tasks.[TaskId] AS [Tasks_TaskId],
+    Tasks.[UserName] AS [Tasks_UserName],
+    Project.[ProjectName] AS [Project_ProjectName]
+FROM [dbo].[Tasks]
+    LEFT JOIN [dbo].[Project] ON Project.ProjectID = Tasks.ProjectID
+GO
+CREATE VIEW [dbo].[ProfileAffiliation_View] AS
+SELECT
+    Profile.[ProfileID] AS [Profile_ProfileID],
+    Profile.[ReportName] AS [Profile_ReportName],
+    AffPro.[AffProID] AS [AffPro_AffProID],
+    AffPro.[AffCode] AS [AffPro_AffCode],
+    Affiliation.[AffCode] AS [Affiliation_AffCode],
+    Affiliation.[Descr] AS [Affiliation_Descr]
+FROM [dbo].[AffPro]
+    JOIN [dbo].[Profile] ON Profile.ProfileID = AffPro.ProfileID
+    LEFT JOIN [dbo].[Affiliation] ON Affiliation.AffCode = AffPro.AffCode
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
@@ -5325,9 +5661,11 @@ SELECT
     ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
     ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
     ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
-    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires],
+    StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory]
 FROM [dbo].[ListingCategory]
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.CategoryID = ListingCategory.CategoryID
+    LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
 GO
 CREATE VIEW [dbo].[Invoice_View] AS
 SELECT
@@ -5571,7 +5909,10 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedLineItemAmount],
+    (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedPaymentAmount],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) - (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedAmountDue]
 FROM [dbo].[InvoiceLineItem]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoiceLineItem.InvoiceNum
     LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.ItemNum = InvoiceLineItem.ItemNum
@@ -5764,10 +6105,22 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[ReportName] AS [Profile_View_Profile_ReportName],
+    PaymentHeader.[CC_TypeOfCard] AS [PaymentHeader_CC_TypeOfCard],
+    PaymentTypes.[PaymentType] AS [PaymentTypes_PaymentType],
+    PaymentTypes.[CreditCardType] AS [PaymentTypes_CreditCardType],
+    InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
+    RevenueItems.[ItemName] AS [RevenueItems_ItemName],
+    PaymentTypes.[Descr] AS [PaymentTypes_Descr],
+    ISNULL(InvoicePayments.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = InvoicePayments.PaymentID) AS [AdjustedInvoicePaymentAmount]
 FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
+    LEFT JOIN [dbo].[PaymentHeader] ON PaymentHeader.PaymentHeaderID = InvoicePayments.PaymentHeaderID
+    LEFT JOIN [dbo].[PaymentTypes] ON PaymentTypes.PaymentTypeID = InvoicePayments.PaymentTypeID
+    LEFT JOIN [dbo].[InvoiceLineItem] ON InvoiceLineItem.LineItemID = InvoicePayments.InvoiceLineItemID
+    LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.itemNum = InvoiceLineItem.ItemNum
 GO
 -- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions,
 -- frmProfilesMainTransactions).
@@ -5881,6 +6234,16 @@ BEGIN
         JOIN RevenueItems t ON t.ItemNum = rt.TaxItemNum
     WHERE li.LineItemID = @LineItemID AND ISNULL(li.Taxable, 0) = 1 AND ISNULL(t.Inactive, 0) = 0 AND ISNULL(t.TaxType, 0) = 1
         AND NOT EXISTS (SELECT 1 FROM InvoiceLineItem x WHERE x.TaxAppliedToLineItemID = li.LineItemID AND x.ItemNum = t.ItemNum)
+END
+GO
+
+-- The rows of the web responses that a filter picks (016 frmWebInputBrowser, frmCreditCardRefunds): the caller passes the
+-- WHERE clause as text; one row per question of a response, in response order.
+CREATE PROCEDURE [dbo].[WC_WebInput2]
+    @Where nvarchar(max)
+AS
+BEGIN
+    EXEC ('SELECT * FROM WebInput WHERE ' + @Where + ' ORDER BY ResponseID, ID')
 END
 GO
 

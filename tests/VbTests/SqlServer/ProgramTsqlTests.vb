@@ -7,9 +7,12 @@ Imports Xunit
 ''' <summary>
 ''' The program's own T-SQL through its callers, against the SQL Server stand-in: scalar variables
 ''' (the payment save's profile check), IF EXISTS ... ELSE IF (a new profile's primary e-mail), a
-''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages), '' stored into number and date columns (card transactions),
-''' the catalog views of the data query screen, a GP procedure's OUTPUT parameters, a recursive CTE (menu editor),
-''' and UPDATE ... FROM a join (inherited addresses).
+''' number run into a keyword (custom field values), ISNULL(number, '') (personalised messages),
+''' SELECT Alias = expression (the profile list that ARB subscriptions read),
+''' '' stored into a number column (a mail's sent log), a card transaction read back in its columns'
+''' types (refunds), the catalog views of the data query screen, a GP procedure's OUTPUT parameters,
+''' a recursive CTE (menu editor), UPDATE ... FROM a join (inherited addresses) and "> =" written with
+''' a blank (the invoice search by dates) and EXEC with a positional argument (a new invoice's tax line).
 ''' </summary>
 Public Class ProgramTsqlTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
@@ -97,18 +100,37 @@ Public Class ProgramTsqlTests
     End Sub
 
     <Fact>
-    Public Sub CardTransactionWithBlankNumbersIsStoredAndReadForRefund()
+    Public Sub ProfileListGivesThePrimaryRelatedOrganization()
+        Dim person As Integer = NewProfile("Fay", "")
+        Dim org As Integer = NewProfile("", "")
+        Scalar("UPDATE Profile SET OrgInd = 1, ReportName = 'Acme Supply' WHERE ProfileID = " & org)
+        Dim relationType As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, PrimaryRelation) VALUES ('Employer', 1) SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO ProfileRelations (ProfileID, RelProfileID, RelationTypeID) VALUES (" & person & ", " & org & ", " & relationType & ")")
+        Dim list As List(Of WC_Profile) = New WC_ProfileManager().GetProfileList(New List(Of Integer) From {person})
+        Assert.Equal(1, list.Count)
+        Assert.Equal("Fay", list(0).FirstName)
+        Assert.Equal("Acme Supply", list(0).PrimaryRelatedOrganizationReportName)
+    End Sub
+
+    <Fact>
+    Public Sub CardTransactionIsStoredAndReadForRefund()
         Dim tran As New WC_CreditCardTransaction With {.TranDate = New Date(2031, 5, 6, 7, 8, 9), .Amount = 40.5, .Succeeded = True, .TransactionID = "",
             .PaymentTransactionID = "", .CardNumLast4Digits = "4242", .CreditCardContactInfo = New WC_CreditCardContactInfo()}
         Dim manager As New WC_CreditCardTransactionManager With {.ConnectionString = mstr_ConnectionString}
         manager.Insert(tran)
-        Assert.Equal(0, Scalar("SELECT PaymentTransactionID FROM CC_Transaction WHERE ID = " & tran.ID))
 
         Dim read As WC_CreditCardTransaction = manager.GetCC_Transaction(tran.ID)
         Assert.Equal(tran.ID, read.ID)
         Assert.Equal("4242", read.CardNumLast4Digits)
         Assert.Equal(40.5, read.Amount)
         Assert.Equal(New Date(2031, 5, 6, 7, 8, 9), read.TranDate)
+    End Sub
+
+    <Fact>
+    Public Sub MailsSentLogEntryStoresNoFaxTransactionAsZero()
+        Dim log As New WC_Comm.WC_SentLog With {.ConnectionString = mstr_ConnectionString, .MessageID = 78, .ProfileID = 3, .FaxTransactionID = "", .ExpandedMessage = "Hello"}
+        Assert.Equal("Sent Log Saved", log.InsertSentLog())
+        Assert.Equal(0, Scalar("SELECT FaxTransactionID FROM COM_SentLog WHERE MessageID = 78"))
     End Sub
 
     <Fact>
@@ -156,6 +178,76 @@ Public Class ProgramTsqlTests
             Dim parents As DataTable = CType(form.GetType().GetProperty("dsParentMenus", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form, Nothing), DataSet).Tables(0)
             Dim texts As String() = parents.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("MenuText"))).ToArray()
             Assert.Equal(New String() {"No Parent Menu (This is a root menu)", "Root", "Sibling"}, texts)
+            CType(form, IDisposable).Dispose()
+        Finally
+            System.ComponentModel.LicenseManager.CurrentContext = oldContext
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceSearchByDateRangeFindsTheInvoicesOfThoseDays()
+        Dim id As Integer = NewProfile("Gus", "")
+        Scalar("INSERT INTO Invoice (ProfileID, InvoiceDate, BillToName) VALUES (" & id & ", '2031-03-31 16:00:00', 'in range')")
+        Scalar("INSERT INTO Invoice (ProfileID, InvoiceDate, BillToName) VALUES (" & id & ", '2031-04-01 00:00:00', 'after')")
+        Dim oldContext As System.ComponentModel.LicenseContext = System.ComponentModel.LicenseManager.CurrentContext
+        System.ComponentModel.LicenseManager.CurrentContext = New System.ComponentModel.Design.DesigntimeLicenseContext()
+        Try
+            Dim form As Object = Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix.frmInvoiceBrowser", True))
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+            Dim member As Func(Of String, Object) = Function(name) form.GetType().GetProperty(name, flags).GetValue(form, Nothing)
+            member("dteStartDate").GetType().GetProperty("Value").SetValue(member("dteStartDate"), New Date(2031, 3, 1), Nothing)
+            member("dteEndDate").GetType().GetProperty("Value").SetValue(member("dteEndDate"), New Date(2031, 3, 31), Nothing)
+            ' GetInvoices' own steps (it shows a message box on an error, which nobody could close here).
+            Dim adapter As SqlDataAdapter = CType(member("daInvoicesAndProfiles"), SqlDataAdapter)
+            adapter.SelectCommand.CommandText = CStr(form.GetType().GetMethod("GetInvoiceSQLText", flags).Invoke(form, Nothing))
+            Dim invoices As DataSet = CType(member("DsInvoicesAndProfiles1"), DataSet)
+            adapter.Fill(invoices)
+            Dim names As String() = invoices.Tables(0).Rows.Cast(Of DataRow)().Where(Function(r) CInt(r("ProfileID")) = id).Select(Function(r) CStr(r("BillToName"))).ToArray()
+            Assert.Equal(New String() {"in range"}, names)
+            CType(form, IDisposable).Dispose()
+        Finally
+            System.ComponentModel.LicenseManager.CurrentContext = oldContext
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewInvoiceWithATaxableItemGetsItsTaxLine()
+        Dim id As Integer = NewProfile("Hal", "")
+        Dim dues As Integer = CInt(Scalar("INSERT INTO RevenueItems (ItemName, Taxable, TaxType, Inactive) VALUES ('Dues', 1, 0, 0) SELECT SCOPE_IDENTITY()"))
+        Dim tax As Integer = CInt(Scalar("INSERT INTO RevenueItems (ItemName, TaxType, TaxPercent, Inactive) VALUES ('Sales tax', 1, 7, 0) SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO RevenueItemTaxItems (ItemNum, TaxItemNum) VALUES (" & dues & ", " & tax & ")")
+        Scalar("INSERT INTO Users (UserName, Inactive) VALUES ('clerk', 0)") ' the invoice's gateway check reads an active user
+        Dim oldContext As System.ComponentModel.LicenseContext = System.ComponentModel.LicenseManager.CurrentContext
+        System.ComponentModel.LicenseManager.CurrentContext = New System.ComponentModel.Design.DesigntimeLicenseContext()
+        Try
+            Dim form As Object = Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix.frmInvoicesMain", True))
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+            Dim txtProfileID As Object = form.GetType().GetProperty("txtProfileID", flags).GetValue(form, Nothing)
+            txtProfileID.GetType().GetProperty("Text").SetValue(txtProfileID, id.ToString, Nothing)
+            Dim items As DataTable = CType(form.GetType().GetField("mtbl_InvoiceLineItems", flags).GetValue(form), DataTable)
+            Dim row As DataRow = items.NewRow()
+            For Each column As DataColumn In items.Columns
+                If column.DataType Is GetType(Date) Then row(column) = Date.Today Else If column.DataType Is GetType(String) Then row(column) = "" Else If column.DataType.IsValueType Then row(column) = Activator.CreateInstance(column.DataType)
+            Next
+            row("ItemNum") = dues : row("ItemName") = "Dues" : row("Quantity") = 1 : row("UnitPrice") = 100 : row("BasePrice") = 100 : row("Amount") = 100 : row("Taxable") = True
+            items.Rows.Add(row)
+            ' The save's background work, as SaveNewLineItemsAndNewInvoice starts it. On an error the save shows a
+            ' message box that nobody closes here, so the work runs on a thread of its own and is given a minute.
+            Dim failure As Exception = Nothing
+            Dim worker As New Threading.Thread(
+                Sub()
+                    Try
+                        form.GetType().GetMethod("bw_SaveNewInvoiceAndLineItems_DoWork", flags).Invoke(form, New Object() {Nothing, Nothing})
+                    Catch ex As Reflection.TargetInvocationException
+                        failure = ex.InnerException
+                    End Try
+                End Sub) With {.IsBackground = True}
+            worker.Start()
+            Assert.True(worker.Join(60000), "The save did not end: it shows an error.")
+            If failure IsNot Nothing Then System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+            Dim invoiceNum As Integer = CInt(form.GetType().GetField("mint_InvoiceNum", flags).GetValue(form))
+            Assert.Equal(7.0, CDbl(Scalar("SELECT Amount FROM InvoiceLineItem WHERE InvoiceNum = " & invoiceNum & " AND ItemNum = " & tax)))
+            Assert.Equal(2, Scalar("SELECT COUNT(*) FROM InvoiceLineItem WHERE InvoiceNum = " & invoiceNum))
             CType(form, IDisposable).Dispose()
         Finally
             System.ComponentModel.LicenseManager.CurrentContext = oldContext
