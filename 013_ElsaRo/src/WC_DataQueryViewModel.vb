@@ -697,6 +697,7 @@ Public Class WC_DataQueryViewModel
     End Sub
 
     Private Function GetQueryData(Query As TeltaTia.WC_DataQuery) As DataTable
+        If Not Query.IsRawSQL AndAlso Query.SelectFields.Count = 0 Then Throw New Exception("The query has no fields selected.")
         Dim str_SQL As String = If(If(Query.IsRawSQL, Query.SQL, WC_DataQueryManager.GetSQL(Query)), "")
         If str_SQL.Trim = "" Then Throw New Exception("The query has no fields selected.")
         Dim objDT As New DataTable("PreviewData")

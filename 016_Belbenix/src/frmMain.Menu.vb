@@ -298,7 +298,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub PostTransactionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PostTransactionsToolStripMenuItem.Click
-        WC_WindowsFormApplication.GetWPFCommandObject().Transaction_PostTransactions()
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmPostTransactions, False, "", "")
     End Sub
 
     Private Sub PostUnappliedPaymentsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PostUnappliedPaymentsToolStripMenuItem.Click

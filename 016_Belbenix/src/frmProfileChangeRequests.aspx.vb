@@ -37,7 +37,7 @@ Partial Public Class frmProfileChangeRequests
                                 If row.Cells("OrgName").Value.ToString.Trim <> "" Then
                                     strName = row.Cells("OrgName").Value.ToString
                                 Else
-                                    strName = row.Cells("First Name").Value.ToString & " " & row.Cells("LastName").Value.ToString
+                                    strName = row.Cells("FirstName").Value.ToString & " " & row.Cells("LastName").Value.ToString
                                 End If
                                 MessageBox.Show("The Profile Change Request for " & strName & " has already been processed.  It cannot be processed again.", "Message", MessageBoxButtons.OK)
                             Else                                                            'process only if result code is null - otherwise continue to next record

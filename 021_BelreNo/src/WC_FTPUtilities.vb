@@ -204,7 +204,6 @@ Public Class WC_FTPUtilities
         Dim LocalFileReader As IO.FileStream = Nothing
 
         Try
-            response = CType(FTPWebRequest.GetResponse, System.Net.FtpWebResponse)
             responseStream = FTPWebRequest.GetRequestStream()
 
             LocalFileReader = New IO.FileStream(LocalFileFullPath, IO.FileMode.Open)
@@ -217,6 +216,10 @@ Public Class WC_FTPUtilities
                 responseStream.Write(buffer, 0, bytesRead)
                 bytesRead = LocalFileReader.Read(buffer, 0, bufferSize)
             End While
+            ' The file is sent once the request stream is closed; the response then tells how the upload went.
+            responseStream.Close()
+            responseStream = Nothing
+            response = CType(FTPWebRequest.GetResponse, System.Net.FtpWebResponse)
 
         Catch wex As WebException
             If wex.Response IsNot Nothing Then

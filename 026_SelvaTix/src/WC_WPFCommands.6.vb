@@ -387,7 +387,18 @@ Partial Public Class WC_WPFCommands
 
 
     Public Shared Sub Report_ViewReport(ReportPath As String, SelectParameter As ArrayList, ParameterPickListValues As Array, Optional ReportUsesSQLCommandInsteadOfATable As Boolean = False, Optional ProfileID As Integer = 0, Optional PrintDirectly As Boolean = False, Optional ShowInTab As Boolean = False, Optional IgnoreCustomDirectoryLocation As Boolean = False)
-        Report_ViewReport(ReportPath, SelectParameter, ParameterPickListValues, ReportUsesSQLCommandInsteadOfATable, ProfileID, PrintDirectly, ShowInTab, IgnoreCustomDirectoryLocation)
+        ' The array holds name/value pairs in order (frmProfilesMainContacts): a parameter name, then the list of its
+        ' values; each pair becomes a pick list of the overload below.
+        Dim PickLists As New List(Of WC_ReportParameterPickList)
+        For i As Integer = 0 To ParameterPickListValues.Length - 2 Step 2
+            Dim PickList As New WC_ReportParameterPickList
+            PickList.ParameterName = ParameterPickListValues(i).ToString
+            For Each Value In ParameterPickListValues(i + 1)
+                PickList.ParameterPickListValues.Add(Value.ToString)
+            Next
+            PickLists.Add(PickList)
+        Next
+        Report_ViewReport(ReportPath, SelectParameter, PickLists, ReportUsesSQLCommandInsteadOfATable, ProfileID, PrintDirectly, ShowInTab, IgnoreCustomDirectoryLocation)
     End Sub
 
     Public Shared Sub Report_ViewReport(ReportPath As String, SelectParameter As ArrayList, ParameterPickListValues As List(Of WC_ReportParameterPickList), Optional ReportUsesSQLCommandInsteadOfATable As Boolean = False, Optional ProfileID As Integer = 0, Optional PrintDirectly As Boolean = False, Optional ShowInTab As Boolean = False, Optional IgnoreCustomDirectoryLocation As Boolean = False)
