@@ -38,6 +38,8 @@ Partial Class frmEventsMain
     Friend WithEvents cmdFirst As System.Windows.Forms.Button
     Friend WithEvents DsEvents1 As Belbenix.dsEventsMain
     Friend WithEvents DsEventSignUps1 As Belbenix.dsEventSignUps
+    Friend WithEvents cmdAddItem As System.Windows.Forms.Button
+    Friend WithEvents cmdAddSponsor As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.txtEventID = New System.Windows.Forms.TextBox()
         Me.lblEventID = New System.Windows.Forms.Label()
@@ -61,6 +63,8 @@ Partial Class frmEventsMain
         Me.cmdNext = New System.Windows.Forms.Button()
         Me.cmdPrevious = New System.Windows.Forms.Button()
         Me.cmdFirst = New System.Windows.Forms.Button()
+        Me.cmdAddItem = New System.Windows.Forms.Button()
+        Me.cmdAddSponsor = New System.Windows.Forms.Button()
         Me.DsEvents1 = New Belbenix.dsEventsMain()
         Me.DsEventSignUps1 = New Belbenix.dsEventSignUps()
         Me.SuspendLayout()
@@ -217,6 +221,20 @@ Partial Class frmEventsMain
         Me.cmdFirst.Size = New System.Drawing.Size(80, 24)
         Me.cmdFirst.Text = "<<"
         '
+        'cmdAddItem
+        '
+        Me.cmdAddItem.Location = New System.Drawing.Point(12, 452)
+        Me.cmdAddItem.Name = "cmdAddItem"
+        Me.cmdAddItem.Size = New System.Drawing.Size(80, 24)
+        Me.cmdAddItem.Text = "Add Item"
+        '
+        'cmdAddSponsor
+        '
+        Me.cmdAddSponsor.Location = New System.Drawing.Point(99, 452)
+        Me.cmdAddSponsor.Name = "cmdAddSponsor"
+        Me.cmdAddSponsor.Size = New System.Drawing.Size(80, 24)
+        Me.cmdAddSponsor.Text = "Add Sponsor"
+        '
         'frmEventsMain
         '
         Me.ClientSize = New System.Drawing.Size(720, 488)
@@ -242,6 +260,8 @@ Partial Class frmEventsMain
         Me.Controls.Add(Me.cmdNext)
         Me.Controls.Add(Me.cmdPrevious)
         Me.Controls.Add(Me.cmdFirst)
+        Me.Controls.Add(Me.cmdAddItem)
+        Me.Controls.Add(Me.cmdAddSponsor)
         Me.Name = "frmEventsMain"
         Me.Text = "Events"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent

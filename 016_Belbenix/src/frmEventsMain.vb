@@ -190,6 +190,43 @@ Public Class frmEventsMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A sign-up double-clicked in the list opens in the sign-up screen (frmEventSignUpMain), which refreshes this
+    ''' screen's sign-ups when it closes.
+    ''' </summary>
+    Private Sub dgEventSignUps_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgEventSignUps.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim drv As DataRowView = TryCast(dgEventSignUps.Rows(e.RowIndex).DataBoundItem, DataRowView)
+        If drv Is Nothing OrElse IsDBNull(drv("EventSignUpID")) Then Exit Sub
+        Dim frm As New frmEventSignUpMain
+        frm.EventID = CurrentEventID
+        frm.SQL = "Select * From EventSignUps Where EventSignUpID = " & CInt(drv("EventSignUpID")).ToString
+        ShowChildScreen(frm)
+    End Sub
+
+    ''' <summary>Adds an item (an event price) to the current event in frmEventsItemInsert.</summary>
+    Private Sub cmdAddItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddItem.Click
+        If CurrentEventID = 0 Then Exit Sub
+        Dim frm As New frmEventsItemInsert
+        frm.txtEventID.Text = CurrentEventID.ToString
+        ShowChildScreen(frm)
+    End Sub
+
+    ''' <summary>Adds a sponsor to the current event in frmEventSponsorInsert.</summary>
+    Private Sub cmdAddSponsor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddSponsor.Click
+        If CurrentEventID = 0 Then Exit Sub
+        Dim frm As New frmEventSponsorInsert
+        frm.txtEventID.Text = CurrentEventID.ToString
+        frm.txtEventName.Text = txtEventName.Text
+        ShowChildScreen(frm)
+    End Sub
+
+    Private Sub ShowChildScreen(ByVal frm As WC_WindowsForm)
+        frm.MdiParent = Me.MdiParent
+        frm.WindowState = FormWindowState.Maximized
+        frm.ShowInSelvaTix()
+    End Sub
+
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
