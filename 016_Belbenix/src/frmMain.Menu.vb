@@ -492,4 +492,59 @@ Partial Public Class frmMain
         WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmBusinessConnect)
     End Sub
 
+    ' Items that the WPF main menu handles and that had no handler here: each runs the WPF menu's command for it.
+    Private Sub ApplicationSettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ApplicationSettingsToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmSettings, False, "", "")
+    End Sub
+
+    Private Sub WebPreferencesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WebPreferencesToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmWebPreferences, False, "", "")
+    End Sub
+
+    Private Sub CommitteeTypesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CommitteeTypesToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmCommitteeTypeCodes, False, "", "")
+    End Sub
+
+    Private Sub ContactTypeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContactTypeToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmContactTypeCodes, False, "", "")
+    End Sub
+
+    Private Sub MemberActivityCodesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MemberActivityCodesToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmActivityTypeCodes, False, "", "")
+    End Sub
+
+    Private Sub ProjectTypeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProjectTypeToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmProjectTypeCodes, False, "", "")
+    End Sub
+
+    Private Sub TaskTypeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TaskTypeToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmTaskTypeCodes, False, "", "")
+    End Sub
+
+    Private Sub NewCustomFieldToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewCustomFieldToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmCustomFieldInsert, False, "", "")
+    End Sub
+
+    Private Sub ModifyCustomFieldsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModifyCustomFieldsToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().AddWorkspaceTab(New frmCustomFieldsMain, False, "", "")
+    End Sub
+
+    Private Sub OpenQuickReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenQuickReportToolStripMenuItem.Click
+        Dim objQuickReports As New IG_QuickReports
+        objQuickReports.OpenQuickReport(WC_WindowsFormApplication.GetWPFApplicationHelperObject().GetSelectedWorkspaceWindowsForm(), BelreNo.WC_ApplicationManager.ApplicationInstance.WC_Username)
+    End Sub
+
+    Private Sub ViewMyDashboardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewMyDashboardToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFCommandObject().Dashboard_ViewDashboard()
+    End Sub
+
+    Private Sub CloseAllWindowsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseAllWindowsToolStripMenuItem.Click
+        WC_WindowsFormApplication.GetWPFApplicationHelperObject().RemoveAllWorkSpaceTabs()
+    End Sub
+
+    Private Sub ChangeYourPasswordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeYourPasswordToolStripMenuItem.Click
+        Dim frm As New frmChangeUserPassword
+        frm.ShowDialog()
+    End Sub
+
 End Class
