@@ -200,7 +200,8 @@ Public Class frmEventsMain
         If drv Is Nothing OrElse IsDBNull(drv("EventSignUpID")) Then Exit Sub
         Dim frm As New frmEventSignUpMain
         frm.EventID = CurrentEventID
-        frm.SQL = "Select * From EventSignUps Where EventSignUpID = " & CInt(drv("EventSignUpID")).ToString
+        ' The sign-up list's DisplayName refuses nulls; the screen fills it in after the load.
+        frm.SQL = "Select *, '' As DisplayName From EventSignUps Where EventSignUpID = " & CInt(drv("EventSignUpID")).ToString
         ShowChildScreen(frm)
     End Sub
 
