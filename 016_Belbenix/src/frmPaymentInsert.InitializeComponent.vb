@@ -69,6 +69,9 @@ Partial Class frmPaymentInsert
         pnlLayout.AutoScroll = True
         pnlLayout.Name = "pnlLayout"
         Me.txtProfileID.Name = "txtProfileID"
+        ' the numbers the code reads before anything is typed (GetSetUp's CInt/CDec, TryParse of the invoice number,
+        ' SavePayment's maximum unapplied amount), as the other payment screens' designers give them; "0" is no profile
+        Me.txtProfileID.Text = "0"
         pnlLayout.Controls.Add(Me.txtProfileID)
         Me.Label19.Name = "Label19"
         pnlLayout.Controls.Add(Me.Label19)
@@ -103,10 +106,17 @@ Partial Class frmPaymentInsert
         Me.txtNotes.Name = "txtNotes"
         pnlLayout.Controls.Add(Me.txtNotes)
         Me.txtAmount.Name = "txtAmount"
+        Me.txtAmount.Text = "0.00"
         pnlLayout.Controls.Add(Me.txtAmount)
         Me.txtRefno.Name = "txtRefno"
         pnlLayout.Controls.Add(Me.txtRefno)
         Me.ddPaymentType.Name = "ddPaymentType"
+        ' the payment type list, as frmUnappliedPaymentInsert binds its own: GetPaymentTypes fills the table, the save reads
+        ' SelectedValue (PaymentTypeID) and the selected row's CCGatewayID and CreditCardType
+        Me.ddPaymentType.DataSource = Me.DsPaymentTypePickList1.Tables("PaymentTypes")
+        Me.ddPaymentType.DisplayMember = "PaymentType"
+        Me.ddPaymentType.ValueMember = "PaymentTypeID"
+        Me.ddPaymentType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         pnlLayout.Controls.Add(Me.ddPaymentType)
         Me.Label20.Name = "Label20"
         pnlLayout.Controls.Add(Me.Label20)
@@ -115,16 +125,23 @@ Partial Class frmPaymentInsert
         Me.cmdClose.Name = "cmdClose"
         pnlLayout.Controls.Add(Me.cmdClose)
         Me.dgOpenLineItems.Name = "dgOpenLineItems"
+        ' the open line items GetOpenInvoiceLineItems fills, and the unbound column of what is applied to each, which
+        ' PopulatePaymentToApplyValues writes and the save reads
+        Me.dgOpenLineItems.DataSource = Me.DsOpenInvoiceLineItems1
+        Me.dgOpenLineItems.DataMember = "Invoice"
+        Me.dgOpenLineItems.Columns.Add(New Xceed.Grid.Column("PaymentToApply", GetType(Decimal)))
         pnlLayout.Controls.Add(Me.dgOpenLineItems)
         Me.cmdProfileLookUp.Name = "cmdProfileLookUp"
         pnlLayout.Controls.Add(Me.cmdProfileLookUp)
         Me.cmdViewReceipt.Name = "cmdViewReceipt"
         pnlLayout.Controls.Add(Me.cmdViewReceipt)
         Me.txtMaxUnappliedPaymentAmount.Name = "txtMaxUnappliedPaymentAmount"
+        Me.txtMaxUnappliedPaymentAmount.Text = "0"
         pnlLayout.Controls.Add(Me.txtMaxUnappliedPaymentAmount)
         Me.lblMaxUnappliedPaymentAmount.Name = "lblMaxUnappliedPaymentAmount"
         pnlLayout.Controls.Add(Me.lblMaxUnappliedPaymentAmount)
         Me.txtInvoiceNum.Name = "txtInvoiceNum"
+        Me.txtInvoiceNum.Text = "0"
         pnlLayout.Controls.Add(Me.txtInvoiceNum)
         Me.chkViewReceipt.Name = "chkViewReceipt"
         pnlLayout.Controls.Add(Me.chkViewReceipt)
