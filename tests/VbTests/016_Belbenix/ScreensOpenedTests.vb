@@ -66,6 +66,10 @@ Public Class ScreensOpenedTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The screens opened here are closed with the test, as closing their tabs would.
+        For Each screen As Object In mobj_Window.Tabs
+            screen.Dispose()
+        Next
         mobj_Window.Close()
         System.ComponentModel.LicenseManager.CurrentContext = mobj_OldLicenseContext
         WC_ApplicationManager.ApplicationInstance.ConnectionString = mstr_OldConnectionString
@@ -101,6 +105,7 @@ Public Class ScreensOpenedTests
         Dim main As Object = Screen("frmMain")
         Member(main, "PostTransactionsToolStripMenuItem").PerformClick()
 
+        main.Dispose()
         Dim opened As Object = Assert.Single(mobj_Window.Tabs)
         Assert.Equal("Belbenix.frmPostTransactions", opened.GetType().FullName)
     End Sub
@@ -125,6 +130,7 @@ Public Class ScreensOpenedTests
         ' A double click on the sign-up's row.
         Dim cellArgs As Object = Activator.CreateInstance(signUps.GetType().Assembly.GetType("System.Windows.Forms.DataGridViewCellEventArgs", True), 1, 0)
         Invoke(events, "dgEventSignUps_CellDoubleClick", signUps, cellArgs)
+        events.Dispose()
 
         Dim signUpScreen As Object = Assert.Single(mobj_Window.Tabs)
         Assert.Equal("Belbenix.frmEventSignUpMain", signUpScreen.GetType().FullName)
