@@ -176,7 +176,11 @@ Public Class DesignerScreensTests
         Assert.Contains("Are you sure you want to save this Payment?", messages)
         Dim paymentID As Integer = CInt(Scalar("SELECT PaymentHeaderID FROM PaymentHeader WHERE ProfileID = @ID", profile))
         Assert.Equal(check, CInt(Scalar("SELECT PaymentTypeID FROM PaymentHeader WHERE PaymentHeaderID = @ID", paymentID)))
-        Assert.Equal(160.0, CDbl(Scalar("SELECT SUM(Amount) FROM InvoicePayments WHERE PaymentTypeID = " & check & " AND InvoiceNum IN (" & String.Join(",", invoices) & ")")))
+        ' Each invoice's line paid in full, under the payment and its type.
+        For Each invoiceNum As Integer In invoices
+            Assert.Equal(CDbl(Scalar("SELECT Amount FROM InvoiceLineItem WHERE InvoiceNum = @ID", invoiceNum)),
+                         CDbl(Scalar("SELECT SUM(Amount) FROM InvoicePayments WHERE PaymentHeaderID = " & paymentID & " AND PaymentTypeID = " & check & " AND InvoiceNumber = @ID", invoiceNum)))
+        Next
     End Sub
 
     <Fact>
@@ -184,13 +188,11 @@ Public Class DesignerScreensTests
         Dim messages As New List(Of String)
         Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
         Dim profile As Integer = NewProfile("Corner Cafe")
-        Dim coupons As New List(Of Integer)
         For Each title As String In {"Free coffee", "Half-price lunch"}
-            coupons.Add(CInt(Scalar("INSERT INTO Coupon (ProfileID, Title, Approved, CouponTypeID, DateCreated, DateChanged) VALUES (@ID, '" & title & "', 0, 0, GETDATE(), GETDATE()); SELECT SCOPE_IDENTITY()", profile)))
+            Scalar("INSERT INTO Coupon (ProfileID, Title, Approved, CouponTypeID, DateCreated, DateChanged) VALUES (@ID, '" & title & "', 0, 0, GETDATE(), GETDATE())", profile)
         Next
 
         Dim form As Object = Create("frmCoupons")
-        Dim window As IntPtr = form.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
         ' The screen's opening (its Load handler) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the
         ' profiles and the unapproved coupons.
         Invoke(form, "GetCouponProfiles")
@@ -235,7 +237,6 @@ Public Class DesignerScreensTests
         Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, Approved, Expires, Internal, RoleID, ContentDate, DateCreated) VALUES ('About us', 'HTML', '', (SELECT MAX(ContentTypeID) FROM WebContentType), 1, 0, 0, 0, GETDATE(), GETDATE())")
 
         Dim browser As Object = Create("frmWebContentBrowser")
-        Dim window As IntPtr = browser.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
         ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono), then its first search.
         Invoke(browser, "GetReferralTypes")
         Invoke(browser, "GetContentTypes")
@@ -243,22 +244,26 @@ Public Class DesignerScreensTests
         Invoke(browser, "GetWebContent", True)
         Dim tree As Object = Member(Of Object)(browser, "tvWebContent")
         Assert.Equal("Pages", CStr(tree.Nodes(0).Text))
-        Assert.Equal("About us", CStr(tree.Nodes(0).Nodes(0).Text))
+        Assert.StartsWith("About us (", CStr(tree.Nodes(0).Nodes(0).Text)) ' its title and content ID
     End Sub
 
     <Fact>
     Public Sub AOneTimeInvoiceLineTakesItsAmountFromItsRevenueItem()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
         Dim itemNum As Integer = 7401
         Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Descr, UnitPrice, Taxable, Inactive) VALUES (@ID, 'Booth', 'Trade show booth', 125, 0, 0)", itemNum)
 
         Dim form As Object = Create("frmInvoicesInsert")
-        Dim window As IntPtr = form.Handle ' (Mono binds the lists and grids once the window exists, as on screen)
         ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the new invoice and its line.
         Invoke(form, "GetNewInvoiceRow")
         Invoke(form, "GetNewLineItemRow")
         Dim line As Object = CType(Member(Of Object)(form, "dgLineItems").DataRows, IEnumerable).Cast(Of Object)().Single()
         ' The revenue item picked in the line's item cell.
         line.Cells("ItemNum").Value = itemNum
+        watcher.Abort()
+
+        Assert.Empty(messages)
 
         Assert.Equal("Trade show booth", CStr(line.Cells("Descr").Value))
         Assert.Equal(125.0, CDbl(line.Cells("UnitPrice").Value))
