@@ -547,4 +547,31 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
+    Private Sub TraceRouteTroubleshooterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TraceRouteTroubleshooterToolStripMenuItem.Click
+        ' As the WPF top navigation's item: a console that traces the route to the application's host.
+        Dim myProcess As New ProcessStartInfo()
+        myProcess.FileName = """" + Environment.SystemDirectory + "\cmd.exe" + """"
+        Try
+            myProcess.UseShellExecute = True
+            myProcess.ErrorDialog = True
+            myProcess.Arguments = "/k tracert """ & Replace(BelreNo.WC_ApplicationManager.ApplicationInstance.Host, """", "") & """"
+            Process.Start(myProcess)
+        Catch ex As Exception
+            MessageBox.Show("File:  " + myProcess.FileName & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ' Window > Window Layout: the main window is an MDI container (frmMain.15.designer.vb).
+    Private Sub CascadeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CascadeToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.Cascade)
+    End Sub
+
+    Private Sub TileHorizontalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TileHorizontalToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.TileHorizontal)
+    End Sub
+
+    Private Sub TileVerticalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TileVerticalToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.TileVertical)
+    End Sub
+
 End Class
