@@ -123,7 +123,6 @@ Public Class ScreensOpenedTests
         Dim signUps As Object = Member(events, "dgEventSignUps")
         signUps.DataSource = Member(events, "DsEventSignUps1")
         signUps.DataMember = "EventSignUps"
-        Dim gridWindow As IntPtr = signUps.Handle
         events.GetEvents()
         Assert.Equal(1, CInt(signUps.Rows.Count))
 
