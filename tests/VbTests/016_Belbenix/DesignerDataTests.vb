@@ -58,10 +58,11 @@ Public Class DesignerDataTests
         Dim watcher As New System.Threading.Thread(
             Sub()
                 Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
+                Dim seen As New HashSet(Of Object)
                 Do
                     System.Threading.Thread.Sleep(500)
                     For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" Then
+                        If f.GetType().Name = "MessageBoxForm" AndAlso seen.Add(f) Then
                             Dim box As Object = f
                             SyncLock messages
                                 messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
