@@ -69,10 +69,12 @@ Public Class FaxTests
             Open(ConnectionString)
             Using fax As IDisposable = CType(Activator.CreateInstance(GetType(IG_Fax).Assembly.GetType("Belbenix.frmFax", True)), IDisposable)
                 ' Opening the screen (GetSetup) puts the account from Settings in its hidden boxes and lists the contact
-                ' types; its last step, ApplyDefaults, reaches the WPF host, which does not run under Mono.
+                ' types; its last step, ApplyDefaults, reaches the WPF host, which does not run under Mono (tests/WpfHost
+                ' gives no main window here).
                 Try
                     Invoke(fax, "GetSetup")
-                Catch ex As TargetInvocationException When ex.InnerException.Message.Contains("PresentationFramework")
+                Catch ex As TargetInvocationException When ex.InnerException.Message.Contains("PresentationFramework") OrElse
+                        ex.InnerException.StackTrace.Contains("FormSetUp.ApplyDefaults")
                 End Try
                 For Each sFile As String In FilePaths
                     Member(fax, "txtFaxNumber").Text = "5550100"
