@@ -248,7 +248,7 @@ namespace SqlServer
                 while (true)
                 {
                     var (type, status, data) = ReadMessage();
-                    if ((status & 0x08) != 0 && InTran) { Exec("ROLLBACK"); InTran = false; }
+                    if ((status & 0x08) != 0) ResetConnection();
                     var w = new Tds();
                     try
                     {
@@ -273,6 +273,15 @@ namespace SqlServer
             }
             catch (IOException) { }
             catch (ObjectDisposedException) { }
+        }
+
+        // A pooled connection taken again: its transaction is rolled back and its #temp tables dropped.
+        void ResetConnection()
+        {
+            if (InTran) { Exec("ROLLBACK"); InTran = false; }
+            var temps = new List<string>();
+            using (var c = Db.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table'"; using var rd = c.ExecuteReader(); while (rd.Read()) temps.Add(rd.GetString(0)); }
+            foreach (var t in temps) Exec("DROP TABLE temp.\"" + t.Replace("\"", "\"\"") + "\"");
         }
 
         static int SkipHeaders(byte[] d) => d.Length >= 4 ? BitConverter.ToInt32(d, 0) : 0;
