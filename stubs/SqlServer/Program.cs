@@ -515,7 +515,8 @@ namespace SqlServer
                     var (type, pk) = DeclType(db, bt, bc);
                     if (type != null) { decl[i] = type; tables[i] = bt; baseCols[i] = bc; keys[i] = pk > 0; }
                 }
-                if (names[i].IndexOfAny("(|+'*/".ToCharArray()) >= 0) names[i] = "";
+                // an expression without a name: SQL Server gives it none (SQLite names it after its text)
+                if (names[i].IndexOfAny("(|+'*/".ToCharArray()) >= 0 || System.Text.RegularExpressions.Regex.IsMatch(names[i], @"^(-?[\d.]+|NULL)$", System.Text.RegularExpressions.RegexOptions.IgnoreCase)) names[i] = "";
             }
             var rows = new List<object[]>();
             while (!metaOnly && rd.Read()) { var row = new object[n]; rd.GetValues(row); rows.Add(row); }

@@ -447,8 +447,8 @@ namespace SqlServer
             if (statusVar != null) Assign(ctx, statusVar, proc.Status);
         }
 
-        // SQL Server's own procedures that the program calls: sp_helpfile (the database's files and their sizes) and
-        // sp_MStablespace 'table' (its rows and the space they take).
+        // SQL Server's own procedures that the program calls: sp_helpfile (the database's files and their sizes),
+        // sp_MStablespace 'table' (its rows and the space they take) and sp_msforeachtable 'command with ?'.
         static bool SystemProc(Ctx ctx, string name, List<object> args)
         {
             string sql;
@@ -460,6 +460,14 @@ namespace SqlServer
                 using var c = ctx.S.Db.CreateCommand(); c.CommandText = sql;
                 c.Parameters.AddWithValue("$f", Program.DbPath); c.Parameters.AddWithValue("$d", kb(Program.DbPath)); c.Parameters.AddWithValue("$l", kb(Program.DbPath + "-wal"));
                 Result(ctx, c); return true;
+            }
+            if (Is(name, "sp_msforeachtable") && args.Count > 0)
+            {
+                var tables = new List<string>();
+                using (var c = ctx.S.Db.CreateCommand()) { c.CommandText = "SELECT name FROM sysobjects WHERE xtype = 'U'"; using var rd = c.ExecuteReader(); while (rd.Read()) tables.Add(rd.GetString(0)); }
+                foreach (var tb in tables)
+                    ExecAll(new Ctx { S = ctx.S, W = ctx.W, DoneTok = ctx.DoneTok, Vars = new Dictionary<string, object>(), Depth = ctx.Depth + 1 }, Parse(Tokens(Convert.ToString(args[0], Inv).Replace("?", "[dbo].[" + tb + "]"))));
+                return true;
             }
             if (Is(name, "sp_MStablespace") && args.Count > 0)
             {

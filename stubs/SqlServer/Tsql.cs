@@ -249,7 +249,7 @@ namespace SqlServer
         {
             var t = new List<string>(src);
             for (int i = 0; i + 1 < t.Count; i++) if (Is(t[i], "dbo", "[dbo]") && t[i + 1] == ".") t.RemoveRange(i, 2);
-            Dml(t); SelectInto(t); Apply(t); ForXml(t); ValuesAlias(t);
+            Dml(t); SelectInto(t); Apply(t); ForXml(t); ValuesAlias(t); InsertColumns(t);
             for (int i = 0; i < t.Count; i++)
             {
                 string k = t[i]; string nx = i + 1 < t.Count ? t[i + 1] : "";
@@ -289,7 +289,7 @@ namespace SqlServer
                     if (e + 5 < t.Count && Is(t[e + 1], "FETCH") && Is(t[e + 2], "NEXT", "FIRST") && Is(t[e + 4], "ROWS", "ROW") && Is(t[e + 5], "ONLY")) { lim = t[e + 3]; e += 5; }
                     t.RemoveRange(i, e - i + 1); t.InsertRange(i, new[] { "LIMIT", lim, "OFFSET", off }); i += 3; continue;
                 }
-                if (Is(k, "SELECT")) Aliases(t, i + 1);
+                if (Is(k, "SELECT")) { Aliases(t, i + 1); OrderByList(t, i); }
                 if (Is(k, "LEFT", "RIGHT") && nx == "(") { t[i] = "TSQL_" + k.ToUpperInvariant(); continue; }
                 if (Is(k, "DATEADD", "DATEDIFF", "DATEPART", "DATENAME") && nx == "(" && i + 2 < t.Count && !t[i + 2].StartsWith("'")) { t[i + 2] = "'" + t[i + 2] + "'"; continue; }
                 if (k.StartsWith("'") && Regex.IsMatch(k, @"^'(\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d\d(:\d\d(\.\d+)?)?( ?[AP]M)?)?|\d{4}-\d\d-\d\d|\d{8} \d\d:\d\d:\d\d\.\d{3})'$", RegexOptions.IgnoreCase))
@@ -519,6 +519,58 @@ namespace SqlServer
                     start = j + 1; continue;
                 }
                 if (t[j] == "(") d++; else if (t[j] == ")") d--;
+            }
+        }
+
+        // INSERT INTO t SELECT / VALUES without a column list: SQL Server leaves out the IDENTITY column.
+        static void InsertColumns(List<string> t)
+        {
+            if (t.Count < 4 || !Is(t[0], "INSERT") || Db == null) return;
+            int k = Is(t[1], "INTO") ? 2 : 1;
+            if (k + 1 >= t.Count || !Is(t[k + 1], "SELECT", "VALUES", "EXEC", "EXECUTE")) return;
+            var cols = new List<string>(); bool ident = false;
+            using (var c = Db.CreateCommand())
+            {
+                c.CommandText = "SELECT p.name, p.pk = 1 AND upper(p.type) = 'INTEGER' AND m.sql LIKE '%AUTOINCREMENT%' FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name = $t COLLATE NOCASE ORDER BY p.cid";
+                c.Parameters.AddWithValue("$t", Bare(t[k]));
+                using var rd = c.ExecuteReader();
+                while (rd.Read()) { if (rd.GetInt64(1) == 1) ident = true; else cols.Add("[" + rd.GetString(0) + "]"); }
+            }
+            if (!ident) return;
+            var list = new List<string> { "(" };
+            for (int i = 0; i < cols.Count; i++) { if (i > 0) list.Add(","); list.Add(cols[i]); }
+            list.Add(")");
+            t.InsertRange(k + 1, list);
+        }
+
+        // ORDER BY name, where name is a select-list column t.name: SQL Server takes the select list's column (SQLite
+        // would find the name in more than one joined table).
+        static void OrderByList(List<string> t, int sel)
+        {
+            var cols = new Dictionary<string, (string q, string n)>(StringComparer.OrdinalIgnoreCase);
+            int d = 0, start = sel + 1, order = -1;
+            if (start < t.Count && Is(t[start], "DISTINCT", "ALL")) start++;
+            if (start + 1 < t.Count && Is(t[start], "TOP")) start = t[start + 1] == "(" ? Close(t, start + 1) + 1 : start + 2;
+            for (int j = start; j < t.Count; j++)
+            {
+                if (t[j] == "(") d++;
+                else if (t[j] == ")") { if (d-- == 0) break; }
+                else if (d == 0 && (t[j] == "," || Is(t[j], "FROM")) && start >= 0)
+                {
+                    if (j - start == 3 && t[start + 1] == "." && Regex.IsMatch(t[start], @"^[\w\[]")) cols[Bare(t[start + 2])] = (t[start], t[start + 2]);
+                    start = Is(t[j], "FROM") ? -1 : j + 1;
+                }
+                else if (d == 0 && Is(t[j], "UNION", "EXCEPT", "INTERSECT")) return;
+                else if (d == 0 && Is(t[j], "ORDER") && j + 1 < t.Count && Is(t[j + 1], "BY")) { order = j + 2; break; }
+            }
+            if (order < 0 || cols.Count == 0) return;
+            d = 0;
+            for (int j = order; j < t.Count; j++)
+            {
+                if (t[j] == "(") d++;
+                else if (t[j] == ")") { if (d-- == 0) return; }
+                else if (d == 0 && (j == order || t[j - 1] == ",") && (j + 1 >= t.Count || t[j + 1] != ".") && cols.TryGetValue(Bare(t[j]), out var c))
+                { t[j] = c.n; t.Insert(j, "."); t.Insert(j, c.q); j += 2; }
             }
         }
 
