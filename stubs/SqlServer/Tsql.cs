@@ -19,7 +19,7 @@ namespace SqlServer
         public static readonly HashSet<string> StringCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         // column names that are of one kind in every table: bit, number or date
         static readonly HashSet<string> BitCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase), NumberCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase), DateCols = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
-        static readonly Dictionary<string, (List<(string name, string type, string def)> ps, string body)> Procs = new Dictionary<string, (List<(string, string, string)>, string)>(StringComparer.OrdinalIgnoreCase);
+        static readonly System.Collections.Concurrent.ConcurrentDictionary<string, (List<(string name, string type, string def)> ps, string body)> Procs = new System.Collections.Concurrent.ConcurrentDictionary<string, (List<(string, string, string)>, string)>(StringComparer.OrdinalIgnoreCase);
 
         public static string Iso(DateTime d) => d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv);
         public static bool IsIsoDate(string s) => Regex.IsMatch(s, @"^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d\.\d{3}$");
