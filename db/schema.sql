@@ -2,7 +2,7 @@
 -- database at start. Tables and columns are those that the code's SQL, its data adapters and its managers name.
 
 CREATE TABLE [dbo].[Billing] (
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [DateInactive] datetime NULL,
@@ -22,15 +22,15 @@ CREATE TABLE [dbo].[Billing] (
     [SoldBy] int NULL,
     [Descr] nvarchar(max) NULL,
     [Options] nvarchar(max) NULL,
-    [Taxable] bit NULL,
-    [InvoiceSeparately] bit NULL,
+    [Taxable] bit NULL DEFAULT 0,
+    [InvoiceSeparately] bit NULL DEFAULT 0,
     [ItemNum] int NULL,
-    [BillManually] bit NULL,
+    [BillManually] bit NULL DEFAULT 0,
     [AnchorDay] int NULL,
     [ServicePeriod_StartPeriodDay] int NULL,
     [ServicePeriod_EndPeriodDay] int NULL,
     [ApplyDateDay] int NULL,
-    [BillingExpires] bit NULL,
+    [BillingExpires] bit NULL DEFAULT 0,
     [BillingExpireDate] datetime NULL,
     [Attention] nvarchar(max) NULL,
     [Contract] nvarchar(max) NULL,
@@ -51,7 +51,7 @@ CREATE TABLE [dbo].[Billing] (
     [STZip] nvarchar(max) NULL,
     [STZipExt] nvarchar(max) NULL,
     [CommunicateWithProfileID] int NULL,
-    [IsARB] bit NULL,
+    [IsARB] bit NULL DEFAULT 0,
     [ARBID] int NULL,
     [PreTaxAmount] float NULL,
     [TaxAmount] float NULL,
@@ -64,8 +64,8 @@ CREATE TABLE [dbo].[Committee] (
     [CommitteeType] nvarchar(max) NULL,
     [Name] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [Active] bit NULL,
-    [OnGoing] bit NULL,
+    [Active] bit NULL DEFAULT 0,
+    [OnGoing] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
     [DateCreated] datetime NULL,
@@ -73,7 +73,7 @@ CREATE TABLE [dbo].[Committee] (
     [ChangedBy] nvarchar(max) NULL,
     [AssignedTo] nvarchar(50) NULL,
     [Notes] nvarchar(max) NULL,
-    [IsPublic] bit NULL,
+    [IsPublic] bit NULL DEFAULT 0,
     [MeetAddress1] nvarchar(max) NULL,
     [MeetAddress2] nvarchar(max) NULL,
     [MeetCity] nvarchar(max) NULL,
@@ -81,7 +81,7 @@ CREATE TABLE [dbo].[Committee] (
     [MeetZip] nvarchar(max) NULL,
     [MeetZipExt] nvarchar(max) NULL,
     [CommitteeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [IsAffinity] bit NULL
+    [IsAffinity] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[CommitteeMember] (
@@ -90,7 +90,7 @@ CREATE TABLE [dbo].[CommitteeMember] (
     [OrgProfileID] int NULL,
     [Title] nvarchar(max) NULL,
     [MemberSince] datetime NULL,
-    [Active] bit NULL,
+    [Active] bit NULL DEFAULT 0,
     [DateInactive] datetime NULL,
     [Notes] ntext NULL,
     [DateCreated] datetime NULL,
@@ -118,7 +118,7 @@ CREATE TABLE [dbo].[EventAttendees] (
     [State] nvarchar(max) NULL,
     [Zip] nvarchar(max) NULL,
     [ZipExt] nvarchar(max) NULL,
-    [Attended] bit NULL,
+    [Attended] bit NULL DEFAULT 0,
     [OrgName] nvarchar(max) NULL,
     [EventSignUpID] int NULL,
     [EventID] int NULL,
@@ -159,7 +159,7 @@ CREATE TABLE [dbo].[EventAttendeesHT] (
     [Title] nvarchar(max) NULL,
     [Email] nvarchar(max) NULL,
     [Phone] nvarchar(max) NULL,
-    [Attended] bit NULL,
+    [Attended] bit NULL DEFAULT 0,
     [Custom1] nvarchar(max) NULL,
     [Custom2] nvarchar(max) NULL,
     [Custom3] nvarchar(max) NULL,
@@ -179,12 +179,12 @@ CREATE TABLE [dbo].[Listing] (
     [SubCategoryID] int NULL,
     [Descr] nvarchar(max) NULL,
     [ShortDescr] nvarchar(max) NULL,
-    [Active] bit NULL,
+    [Active] bit NULL DEFAULT 0,
     [PrimaryListing] bit NULL DEFAULT 0,
     [Website] nvarchar(max) NULL,
     [Email] nvarchar(max) NULL,
     [DateExpires] datetime NULL,
-    [Expires] bit NULL,
+    [Expires] bit NULL DEFAULT 0,
     [Keywords] nvarchar(max) NULL,
     [WebListing] bit NULL DEFAULT 0,
     [PrintListing] bit NULL DEFAULT 0,
@@ -209,13 +209,13 @@ CREATE TABLE [dbo].[Listing] (
     [BorderSize] int NULL DEFAULT 0,
     [FontStyle] nvarchar(max) NULL,
     [FontSize] int NULL,
-    [ShowMap] bit NULL,
-    [ShowAddress] bit NULL,
-    [ShowPhone] bit NULL,
-    [ShowFax] bit NULL,
-    [ShowBusDescr] bit NULL,
-    [ShowWebsite] bit NULL,
-    [ShowEmail] bit NULL,
+    [ShowMap] bit NULL DEFAULT 0,
+    [ShowAddress] bit NULL DEFAULT 0,
+    [ShowPhone] bit NULL DEFAULT 0,
+    [ShowFax] bit NULL DEFAULT 0,
+    [ShowBusDescr] bit NULL DEFAULT 0,
+    [ShowWebsite] bit NULL DEFAULT 0,
+    [ShowEmail] bit NULL DEFAULT 0,
     [Longitude] nvarchar(max) NULL,
     [Latitude] nvarchar(max) NULL,
     [MapURL] nvarchar(max) NULL,
@@ -245,7 +245,7 @@ CREATE TABLE [dbo].[Listing] (
 )
 GO
 CREATE TABLE [dbo].[PaymentHeader] (
-    [Posted] bit NULL,
+    [Posted] bit NULL DEFAULT 0,
     [DatePosted] datetime NULL,
     [PostedBy] nvarchar(max) NULL,
     [Batch_Posting] nvarchar(max) NULL,
@@ -334,8 +334,8 @@ CREATE TABLE [dbo].[ProfileHT] (
     [InvRelationType] nvarchar(max) NULL,
     [InvRelationTypeID] int NULL,
     [Title] nvarchar(max) NULL,
-    [ReceivesCommunication] bit NULL,
-    [MainContact] bit NULL,
+    [ReceivesCommunication] bit NULL DEFAULT 0,
+    [MainContact] bit NULL DEFAULT 0,
     [RelationChange] nvarchar(max) NULL,
     [InheritAddressFrom] nvarchar(max) NULL
 )
@@ -346,50 +346,50 @@ CREATE TABLE [dbo].[Tasks] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [DateDue] datetime NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [DateClosed] datetime NULL,
     [ClosedBy] int NULL,
     [UserNum] int NULL,
     [Descr] nvarchar(max) NULL,
     [Priority] nvarchar(max) NULL,
-    [MustConfirm] bit NULL,
-    [Confirmed] bit NULL,
+    [MustConfirm] bit NULL DEFAULT 0,
+    [Confirmed] bit NULL DEFAULT 0,
     [ConfirmedDate] datetime NULL,
     [ConfirmedBy] int NULL,
     [TaskType] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
-    [ReminderFlag] bit NULL,
+    [ReminderFlag] bit NULL DEFAULT 0,
     [Reminder] datetime NULL,
-    [Started] bit NULL,
+    [Started] bit NULL DEFAULT 0,
     [StartedBy] int NULL,
     [GlobalTask] int NULL,
     [ContactID] int NULL,
     [Notes] nvarchar(max) NULL,
     [ProjectID] int NULL,
     [Hours] float NULL,
-    [IsPublic] bit NULL,
+    [IsPublic] bit NULL DEFAULT 0,
     [AssignedBy] int NULL,
     [DateAssigned] datetime NULL,
     [HoursProjected] float NULL,
     [NotifyWhenComplete] nvarchar(max) NULL,
     [Budget] float NULL,
     [Actual] float NULL,
-    [CreateContactOnClose] bit NULL,
+    [CreateContactOnClose] bit NULL DEFAULT 0,
     [PublicNotes] nvarchar(max) NULL,
     [URL] nvarchar(max) NULL,
     [ParentTaskID] int NULL,
     [OriginalDateDue] datetime NULL,
     [EstimatedStartDate] datetime NULL,
     [DaysDueFromParentTaskClosed] int NULL,
-    [Milestone] bit NULL,
+    [Milestone] bit NULL DEFAULT 0,
     [FirstResponse] datetime NULL,
     [InitialRequest] datetime NULL,
-    [TaskIsError] bit NULL,
-    [PhoneCall] bit NULL,
-    [DidNotRespond] bit NULL,
-    [FirstTimeResolution] bit NULL,
-    [HowTo] bit NULL,
-    [Technical] bit NULL,
+    [TaskIsError] bit NULL DEFAULT 0,
+    [PhoneCall] bit NULL DEFAULT 0,
+    [DidNotRespond] bit NULL DEFAULT 0,
+    [FirstTimeResolution] bit NULL DEFAULT 0,
+    [HowTo] bit NULL DEFAULT 0,
+    [Technical] bit NULL DEFAULT 0,
     [ContactProfileID] int NULL,
     [PercentComplete] int NULL,
     [ClosedSurveyResponse] int NULL,
@@ -398,10 +398,10 @@ CREATE TABLE [dbo].[Tasks] (
     [Impact] nvarchar(max) NULL,
     [Severity] nvarchar(max) NULL,
     [LevelOfEffort] nvarchar(max) NULL,
-    [FYIOnly] bit NULL,
+    [FYIOnly] bit NULL DEFAULT 0,
     [Magnitude] nvarchar(max) NULL,
     [Release] nvarchar(max) NULL,
-    [NoAction] bit NULL,
+    [NoAction] bit NULL DEFAULT 0,
     [RelatedTaskID] int NULL,
     [Custom1] nvarchar(max) NULL,
     [Custom2] nvarchar(max) NULL,
@@ -507,7 +507,7 @@ CREATE TABLE [dbo].[WebServiceExternalUsers] (
     [Username] nvarchar(max) NULL,
     [PassKey] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Inactive] bit NULL
+    [Inactive] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[AutoRevCalc] (
@@ -515,7 +515,7 @@ CREATE TABLE [dbo].[AutoRevCalc] (
     [ProfileWhere] ntext NULL,
     [Formula] ntext NULL,
     [ItemNum] int NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [Notes] nvarchar(max) NULL,
     [ChangedBy] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
@@ -541,7 +541,7 @@ GO
 CREATE TABLE [dbo].[Alerts] (
     [AlertID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Descr] nvarchar(4000) NULL,
-    [IsOpen] bit NULL,
+    [IsOpen] bit NULL DEFAULT 0,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL
 )
@@ -587,7 +587,7 @@ CREATE TABLE [dbo].[ListingSubCategory] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(50) NULL,
     [RedirectToURL] nvarchar(max) NULL,
-    [Expires] bit NULL,
+    [Expires] bit NULL DEFAULT 0,
     [DateExpires] datetime NULL
 )
 GO
@@ -604,14 +604,14 @@ CREATE TABLE [dbo].[ListingCategory] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(50) NULL,
     [RedirectToURL] nvarchar(max) NULL,
-    [Expires] bit NULL,
+    [Expires] bit NULL DEFAULT 0,
     [DateExpires] datetime NULL,
     [StandardCategoryID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Profile] (
     [ProfileId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [OrgInd] bit NULL,
+    [OrgInd] bit NULL DEFAULT 0,
     [OrgName] nvarchar(max) NULL,
     [FirstName] nvarchar(max) NULL,
     [LastName] nvarchar(max) NULL,
@@ -635,10 +635,10 @@ CREATE TABLE [dbo].[Profile] (
     [Fax] nvarchar(max) NULL,
     [Email] nvarchar(max) NULL,
     [Website] nvarchar(max) NULL,
-    [Member] bit NULL,
-    [Prospect] bit NULL,
-    [Employee] bit NULL,
-    [Vendor] bit NULL,
+    [Member] bit NULL DEFAULT 0,
+    [Prospect] bit NULL DEFAULT 0,
+    [Employee] bit NULL DEFAULT 0,
+    [Vendor] bit NULL DEFAULT 0,
     [ReportName] nvarchar(max) NULL,
     [ASF] nvarchar(150) NULL,
     [EmployeesFT] money NULL,
@@ -671,18 +671,18 @@ CREATE TABLE [dbo].[Profile] (
     [Username] nvarchar(max) NULL,
     [Password] nvarchar(max) NULL,
     [PreferedContact] nvarchar(max) NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [DateInactive] datetime NULL,
     [CustStatus] nvarchar(max) NULL,
     [SoldBy] int NULL,
     [AssignedTo] int NULL,
-    [BillManually] bit NULL,
+    [BillManually] bit NULL DEFAULT 0,
     [PreferredPaymentMethod] nvarchar(max) NULL,
     [CreditRating] nvarchar(max) NULL,
     [DBA] nvarchar(max) NULL,
-    [NoEmail] bit NULL,
+    [NoEmail] bit NULL DEFAULT 0,
     [ImageURL] nvarchar(max) NULL,
-    [NoFax] bit NULL,
+    [NoFax] bit NULL DEFAULT 0,
     [InheritAddressFrom] int NULL,
     [PreferredEmailType] nvarchar(max) NULL,
     [InheritPhoneFrom] int NULL,
@@ -728,7 +728,7 @@ CREATE TABLE [dbo].[Contact] (
     [TaskID] int NULL,
     [TalkedWithEmail] nvarchar(max) NULL,
     [ContacteeEmail] nvarchar(max) NULL,
-    [IsPublic] bit NULL,
+    [IsPublic] bit NULL DEFAULT 0,
     [ProjectID] int NULL,
     [ContactId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -747,7 +747,7 @@ CREATE TABLE [dbo].[Coupon] (
     [City] nvarchar(max) NULL,
     [State] nvarchar(max) NULL,
     [Zip] nvarchar(max) NULL,
-    [Approved] bit NULL,
+    [Approved] bit NULL DEFAULT 0,
     [ApprovedBy] nvarchar(max) NULL,
     [Price] float NULL,
     [Notes] ntext NULL,
@@ -774,13 +774,13 @@ CREATE TABLE [dbo].[PaymentTypes] (
     [DateChanged] datetime NULL,
     [DebitAccount] nvarchar(max) NULL,
     [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
+    [CashBasis] bit NULL DEFAULT 0,
     [CreditCardType] bit NULL DEFAULT 0,
     [AccountingPackageID] int NULL,
     [CCGatewayID] int NULL,
-    [CheckType] nvarchar(max) NULL,
-    [CashType] nvarchar(max) NULL,
-    [ACHType] nvarchar(max) NULL,
+    [CheckType] bit NULL DEFAULT 0,
+    [CashType] bit NULL DEFAULT 0,
+    [ACHType] bit NULL DEFAULT 0,
     [PaymentTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -795,34 +795,34 @@ CREATE TABLE [dbo].[EventPrice] (
     [FlatFee] float NULL,
     [Descr] nvarchar(254) NULL,
     [AttendeesForItem] int NULL,
-    [Taxable] bit NULL,
-    [IsPublic] bit NULL,
-    [IsSponsorShip] bit NULL,
+    [Taxable] bit NULL DEFAULT 0,
+    [IsPublic] bit NULL DEFAULT 0,
+    [IsSponsorShip] bit NULL DEFAULT 0,
     [MaxItemsAvail] int NULL,
     [InvoiceDateDue] datetime NULL,
-    [MembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
-    [Expires] bit NULL,
+    [MembersOnly] bit NULL DEFAULT 0,
+    [RestrictForAffiliations] bit NULL DEFAULT 0,
+    [Expires] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [ShowAsTeaserIfRestricted] bit NULL,
+    [ShowAsTeaserIfRestricted] bit NULL DEFAULT 0,
     [TeaserMessage] nvarchar(max) NULL,
     [RestrictedMessage] nvarchar(max) NULL,
     [SurveyID] int NULL,
     [AttachSurveyTo] int NULL,
     [MemberPrice] float NULL,
     [NonMemberPrice] float NULL,
-    [HasMemberPricing] bit NULL,
-    [AllowRelateProfileMemberPrice] bit NULL,
+    [HasMemberPricing] bit NULL DEFAULT 0,
+    [AllowRelateProfileMemberPrice] bit NULL DEFAULT 0,
     [DisplayOrder] int NULL,
     [PaymentTypeID] int NULL,
     [StartTime] nvarchar(max) NULL,
     [EndTime] nvarchar(max) NULL,
-    [AcceptBillMeLaterPaymentMethod] bit NULL,
-    [AcceptPayAtDoorPaymentMethod] bit NULL,
-    [AcceptCreditCardPaymentMethod] bit NULL,
-    [AcceptPurchaseOrderPaymentMethod] bit NULL,
-    [EnablePaymentMethodOverride] bit NULL
+    [AcceptBillMeLaterPaymentMethod] bit NULL DEFAULT 0,
+    [AcceptPayAtDoorPaymentMethod] bit NULL DEFAULT 0,
+    [AcceptCreditCardPaymentMethod] bit NULL DEFAULT 0,
+    [AcceptPurchaseOrderPaymentMethod] bit NULL DEFAULT 0,
+    [EnablePaymentMethodOverride] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[EventList] (
@@ -849,24 +849,24 @@ CREATE TABLE [dbo].[EventList] (
     [State] nvarchar(max) NULL,
     [Zip] nvarchar(max) NULL,
     [ZipExt] nvarchar(max) NULL,
-    [OrgEvent] bit NULL,
-    [IsPublic] bit NULL,
-    [MembersOnly] bit NULL,
-    [Internal] bit NULL,
+    [OrgEvent] bit NULL DEFAULT 0,
+    [IsPublic] bit NULL DEFAULT 0,
+    [MembersOnly] bit NULL DEFAULT 0,
+    [Internal] bit NULL DEFAULT 0,
     [EndTime] nvarchar(max) NULL,
     [ProfileID] int NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [AssignedTo] int NULL,
-    [DisableRegistration] bit NULL,
+    [DisableRegistration] bit NULL DEFAULT 0,
     [SendQuestionsToEmail] nvarchar(max) NULL,
     [SpecialRegistrationURL] nvarchar(max) NULL,
-    [FreeEvent] bit NULL,
-    [AcceptAmex] bit NULL,
-    [AcceptMastercard] bit NULL,
-    [AcceptVisa] bit NULL,
-    [AcceptDiscover] bit NULL,
-    [AcceptBillSignUp] bit NULL,
-    [AcceptPayAtDoor] bit NULL,
+    [FreeEvent] bit NULL DEFAULT 0,
+    [AcceptAmex] bit NULL DEFAULT 0,
+    [AcceptMastercard] bit NULL DEFAULT 0,
+    [AcceptVisa] bit NULL DEFAULT 0,
+    [AcceptDiscover] bit NULL DEFAULT 0,
+    [AcceptBillSignUp] bit NULL DEFAULT 0,
+    [AcceptPayAtDoor] bit NULL DEFAULT 0,
     [MapLink] nvarchar(max) NULL,
     [WeatherLink] nvarchar(max) NULL,
     [ConfirmationMessage] nvarchar(max) NULL,
@@ -878,11 +878,11 @@ CREATE TABLE [dbo].[EventList] (
     [ImageFileName] nvarchar(max) NULL,
     [ImageCaption] nvarchar(max) NULL,
     [ShortDescr] nvarchar(max) NULL,
-    [ShowMap] bit NULL,
-    [UseOrgAddress] bit NULL,
+    [ShowMap] bit NULL DEFAULT 0,
+    [UseOrgAddress] bit NULL DEFAULT 0,
     [ImageURL] nvarchar(max) NULL,
     [RepeatingEventID] int NULL,
-    [FeaturedEvent] bit NULL,
+    [FeaturedEvent] bit NULL DEFAULT 0,
     [CCGatewayID] int NULL,
     [RegEmailVisible] int NULL,
     [RegEmailRequired] int NULL,
@@ -902,18 +902,20 @@ CREATE TABLE [dbo].[EventList] (
     [RegPhoneRequired] int NULL,
     [RegMobileVisible] int NULL,
     [RegMobileRequired] int NULL,
-    [ShowAttendeeDetail] bit NULL,
+    [ShowAttendeeDetail] bit NULL DEFAULT 0,
     [AttendeeDetailThreshold] int NULL,
     [Venue] nvarchar(max) NULL,
-    [AcceptCreditCard] bit NULL,
-    [AcceptPO] bit NULL,
+    [AcceptCreditCard] bit NULL DEFAULT 0,
+    [AcceptPO] bit NULL DEFAULT 0,
     [AttendeeGoal] int NULL,
     [SalesGoal] float NULL,
     [RegTitleVisible] int NULL,
     [RegTitleRequired] int NULL,
-    [ShareEnabled] bit NULL,
+    [ShareEnabled] bit NULL DEFAULT 0,
     [ShareInstructions] nvarchar(max) NULL,
-    [SpecialDetailsPageURL] nvarchar(max) NULL
+    [SpecialDetailsPageURL] nvarchar(max) NULL,
+    [Instructor] nvarchar(max) NULL,
+    [CourseNum] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[RevenueItems] (
@@ -922,21 +924,21 @@ CREATE TABLE [dbo].[RevenueItems] (
     [UnitPrice] float NULL,
     [BasePrice] float NULL,
     [FlatFee] float NULL,
-    [Taxable] bit NULL,
-    [DuesType] bit NULL,
+    [Taxable] bit NULL DEFAULT 0,
+    [DuesType] bit NULL DEFAULT 0,
     [GLAccountNum] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [NormalBalance] nvarchar(max) NULL,
-    [DeferredRevenue] bit NULL,
+    [DeferredRevenue] bit NULL DEFAULT 0,
     [DebitAccount] nvarchar(max) NULL,
     [CreditAccount] nvarchar(max) NULL,
-    [CashBasis] bit NULL,
-    [TaxType] bit NULL,
+    [CashBasis] bit NULL DEFAULT 0,
+    [TaxType] bit NULL DEFAULT 0,
     [TaxPercent] float NULL,
     [TaxFlatAmount] float NULL,
-    [Pledge] bit NULL,
-    [Inactive] bit NULL,
+    [Pledge] bit NULL DEFAULT 0,
+    [Inactive] bit NULL DEFAULT 0,
     [ProposalDescr] nvarchar(max) NULL,
     [ProposalPriceFormula] nvarchar(max) NULL,
     [ProposalRenewalFormula] nvarchar(max) NULL,
@@ -964,7 +966,7 @@ CREATE TABLE [dbo].[Users] (
     [Email] nvarchar(254) NULL,
     [Role] nvarchar(max) NULL,
     [UserRoleID] int NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [Rate] money NULL,
     [DateStarted] datetime NULL,
     [DateInactive] datetime NULL,
@@ -973,7 +975,7 @@ CREATE TABLE [dbo].[Users] (
     [PELNOVELContact] bit NULL DEFAULT 0,
     [ContactType] nvarchar(max) NULL,
     [iPadUser] bit NULL DEFAULT 0,
-    [ShowPasswords] bit NULL
+    [ShowPasswords] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[PledgeCampaign] (
@@ -1007,7 +1009,7 @@ CREATE TABLE [dbo].[DataView] (
     [UserNum] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [DefaultView] bit NULL,
+    [DefaultView] bit NULL DEFAULT 0,
     [Version] int NULL,
     [AllUsers] bit NULL DEFAULT 0,
     [SearchParamDto] nvarchar(max) NULL
@@ -1016,14 +1018,14 @@ GO
 CREATE TABLE [dbo].[Affiliation] (
     [AffCode] nvarchar(254) NULL,
     [Descr] nvarchar(254) NULL,
-    [PublicDisplay] bit NULL,
+    [PublicDisplay] bit NULL DEFAULT 0,
     [Icon] nvarchar(max) NULL,
     [AffCodeTypeID] int NULL,
     [IconText] nvarchar(max) NULL,
     [IconURL] nvarchar(max) NULL,
-    [ListIsAvailableOnWebsite] bit NULL,
-    [IsAffinity] bit NULL,
-    [IsEntity] bit NULL,
+    [ListIsAvailableOnWebsite] bit NULL DEFAULT 0,
+    [IsAffinity] bit NULL DEFAULT 0,
+    [IsEntity] bit NULL DEFAULT 0,
     [AffID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1046,7 +1048,7 @@ CREATE TABLE [dbo].[ProfileAddress] (
     [Country] nvarchar(75) NULL,
     [AddressTypeID] int NULL,
     [AddressType] nvarchar(100) NULL,
-    [ProfileDefault] bit NULL,
+    [ProfileDefault] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
     [Descr] nvarchar(254) NULL,
@@ -1100,11 +1102,11 @@ CREATE TABLE [dbo].[RevenueItemsOptional] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(50) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [IsOptional] bit NULL,
-    [IsHidden] bit NULL,
-    [IsCustomAmount] bit NULL,
-    [UseLineItemApplyDate] bit NULL,
-    [Inactive] bit NULL,
+    [IsOptional] bit NULL DEFAULT 0,
+    [IsHidden] bit NULL DEFAULT 0,
+    [IsCustomAmount] bit NULL DEFAULT 0,
+    [UseLineItemApplyDate] bit NULL DEFAULT 0,
+    [Inactive] bit NULL DEFAULT 0,
     [RebalanceAdjustmentTypeId] int NULL
 )
 GO
@@ -1112,7 +1114,7 @@ CREATE TABLE [dbo].[Survey] (
     [SurveyID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Title] nvarchar(254) NULL,
     [Descr] varchar(max) NULL,
-    [IsOpen] bit NULL,
+    [IsOpen] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
     [DateCreated] datetime NULL,
@@ -1149,8 +1151,8 @@ CREATE TABLE [dbo].[COM_CommunicationQueue] (
     [ProfileID] int NULL,
     [ContactID] int NULL,
     [FaxNum] varchar(50) NULL,
-    [Email] bit NULL,
-    [Fax] bit NULL,
+    [Email] bit NULL DEFAULT 0,
+    [Fax] bit NULL DEFAULT 0,
     [SendTO] varchar(255) NULL,
     [SendTODisplayName] varchar(255) NULL,
     [SendCC] varchar(255) NULL,
@@ -1169,12 +1171,12 @@ CREATE TABLE [dbo].[COM_SentLog] (
     [ProfileID] int NULL,
     [ContactID] int NULL,
     [ExpandedMessage] nvarchar(max) NULL,
-    [FaxReceived] nvarchar(max) NULL,
-    [EmailReceived] nvarchar(max) NULL,
-    [MessageRead] nvarchar(max) NULL,
-    [FirstRead] nvarchar(max) NULL,
-    [LastRead] nvarchar(max) NULL,
-    [TotalRead] nvarchar(max) NULL,
+    [FaxReceived] bit NULL DEFAULT 0,
+    [EmailReceived] bit NULL DEFAULT 0,
+    [MessageRead] bit NULL DEFAULT 0,
+    [FirstRead] datetime NULL,
+    [LastRead] datetime NULL,
+    [TotalRead] int NULL DEFAULT 0,
     [SentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1232,7 +1234,7 @@ CREATE TABLE [dbo].[AdCampaign] (
     [AssignedTo] int NULL,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [WorkingWithProfileID] int NULL,
     [Status] nvarchar(max) NULL,
     [AdAgreementYearID] int NULL,
@@ -1254,7 +1256,7 @@ CREATE TABLE [dbo].[AdCampaignAgreement] (
     [AssignedTo] int NULL,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [WorkingWithProfileID] int NULL,
     [ContractDate] datetime NULL,
     [ProjectID] int NULL,
@@ -1268,8 +1270,8 @@ GO
 CREATE TABLE [dbo].[AccountingPackages] (
     [EntityID] int NULL,
     [Name] nvarchar(max) NULL,
-    [UseQB] bit NULL,
-    [UseMDGP] bit NULL,
+    [UseQB] bit NULL DEFAULT 0,
+    [UseMDGP] bit NULL DEFAULT 0,
     [QB_ApplicationDirectory] nvarchar(max) NULL,
     [QB_CompanyFile] nvarchar(max) NULL,
     [MDGP_ConnectionString] nvarchar(max) NULL,
@@ -1293,9 +1295,9 @@ CREATE TABLE [dbo].[Accounts] (
     [Descr] nvarchar(max) NULL,
     [AccountingPackageID] int NULL,
     [CheckBookID] int NULL,
-    [ExternalAccountId] int NULL,
+    [ExternalAccountId] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Active] bit NULL
+    [Active] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[AdAgreementClass] (
@@ -1318,7 +1320,7 @@ CREATE TABLE [dbo].[AdCampaignItem] (
     [Rate] money NULL,
     [TaxPercent] float NULL,
     [TaxFlatFee] money NULL,
-    [DefaultServicePeriodMonths] nvarchar(max) NULL,
+    [DefaultServicePeriodMonths] int NULL DEFAULT 0,
     [AdCampaignItemID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1335,7 +1337,7 @@ CREATE TABLE [dbo].[AdCampaignOrderImplementation] (
     [FollowUpCount] int NULL,
     [Notes] nvarchar(max) NULL,
     [OrderDetailsID] int NULL,
-    [Completed] bit NULL,
+    [Completed] bit NULL DEFAULT 0,
     [OrderImplementationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1354,7 +1356,7 @@ GO
 CREATE TABLE [dbo].[AdUnitType] (
     [AdUnitType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [AdUnitTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1366,8 +1368,8 @@ GO
 CREATE TABLE [dbo].[AddressType] (
     [AddressType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [BillingDefault] nvarchar(max) NULL,
-    [MailingDefault] nvarchar(max) NULL,
+    [BillingDefault] bit NULL DEFAULT 0,
+    [MailingDefault] bit NULL DEFAULT 0,
     [Public] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
@@ -1451,7 +1453,7 @@ CREATE TABLE [dbo].[AssociationInfo] (
 GO
 CREATE TABLE [dbo].[Audit] (
     [TableName] nvarchar(max) NULL,
-    [KeyValue] nvarchar(max) NULL,
+    [KeyValue] int NULL,
     [KeyName] nvarchar(max) NULL,
     [AuditAction] nvarchar(max) NULL,
     [AuditDate] datetime NULL,
@@ -1519,9 +1521,9 @@ CREATE TABLE [dbo].[CC_ContactInfo] (
     [Phone] nvarchar(max) NULL,
     [Ext] nvarchar(max) NULL,
     [Email] nvarchar(max) NULL,
-    [IsCCAddress] bit NULL,
+    [IsCCAddress] bit NULL DEFAULT 0,
     [CC_TransactionID] int NULL,
-    [IsRefund] bit NULL,
+    [IsRefund] bit NULL DEFAULT 0,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CC_CreditCardNum] nvarchar(max) NULL,
     [CC_Contact] nvarchar(max) NULL
@@ -1550,7 +1552,7 @@ CREATE TABLE [dbo].[CC_Payment] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [TransactionResult] nvarchar(max) NULL,
-    [Processed] bit NULL,
+    [Processed] bit NULL DEFAULT 0,
     [CC_PaymentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1567,7 +1569,7 @@ CREATE TABLE [dbo].[CC_RefundContactInfo] (
     [Phone] nvarchar(max) NULL,
     [Ext] nvarchar(max) NULL,
     [Email] nvarchar(max) NULL,
-    [IsCCAddress] bit NULL,
+    [IsCCAddress] bit NULL DEFAULT 0,
     [CC_TransactionID] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -1587,7 +1589,7 @@ CREATE TABLE [dbo].[CC_Transaction] (
     [AuthorizationCode] nvarchar(max) NULL,
     [RefundRequired] bit NULL DEFAULT 0,
     [RefundReason] nvarchar(max) NULL,
-    [PaymentTransactionID] nvarchar(max) NULL,
+    [PaymentTransactionID] int NULL,
     [PurchaseDescr] nvarchar(max) NULL,
     [EventSignUpID] int NULL,
     [WebInputResponseID] int NULL,
@@ -1597,8 +1599,8 @@ CREATE TABLE [dbo].[CC_Transaction] (
     [Void] bit NULL DEFAULT 0,
     [BelbenixTransactionResponse] nvarchar(max) NULL,
     [SubscriptionKey] nvarchar(max) NULL,
-    [CustomerProfileID] nvarchar(max) NULL,
-    [CustomerPaymentProfileID] nvarchar(max) NULL,
+    [CustomerProfileID] int NULL,
+    [CustomerPaymentProfileID] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1619,11 +1621,11 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [Message] nvarchar(max) NULL,
     [SendFrom] nvarchar(max) NULL,
     [DateAndTimeToSend] datetime NULL,
-    [MessageSent] bit NULL,
+    [MessageSent] bit NULL DEFAULT 0,
     [DateAndTimeActuallySent] datetime NULL,
     [SendConfirmationTo] nvarchar(max) NULL,
-    [HTML] nvarchar(max) NULL,
-    [Text] bit NULL,
+    [HTML] bit NULL DEFAULT 0,
+    [Text] bit NULL DEFAULT 0,
     [Priority] int NULL,
     [QuantityOfMessagesSent] int NULL,
     [QuantityOfEmailsSent] int NULL,
@@ -1648,23 +1650,23 @@ CREATE TABLE [dbo].[COM_MessageQueue] (
     [ALT_Website] nvarchar(max) NULL,
     [ALT_OpenInvoicesLink] nvarchar(max) NULL,
     [ALT_PortalLoginLink] nvarchar(max) NULL,
-    [CommunicationRecordsCreated] bit NULL,
-    [CreateContact] nvarchar(max) NULL,
+    [CommunicationRecordsCreated] bit NULL DEFAULT 0,
+    [CreateContact] bit NULL DEFAULT 0,
     [ContactType] nvarchar(max) NULL,
     [Contactee] nvarchar(max) NULL,
     [SMTPServer] nvarchar(max) NULL,
     [SelectSQL] nvarchar(max) NULL,
-    [IgnoreDoNotEmail] nvarchar(max) NULL,
-    [ReplaceGeneralInfoAndMainContactInfo] nvarchar(max) NULL,
-    [EliminateDupEmails] nvarchar(max) NULL,
-    [SendLocally] bit NULL,
+    [IgnoreDoNotEmail] bit NULL DEFAULT 0,
+    [ReplaceGeneralInfoAndMainContactInfo] bit NULL DEFAULT 0,
+    [EliminateDupEmails] bit NULL DEFAULT 0,
+    [SendLocally] bit NULL DEFAULT 0,
     [SendFromDisplayName] nvarchar(max) NULL,
-    [ALT_ExternalID] int NULL,
+    [ALT_ExternalID] nvarchar(max) NULL,
     [ALT_CustomField] nvarchar(max) NULL,
     [ALT_DuesAnchorMonth] int NULL,
     [ALT_DuesAmount] money NULL,
     [ALT_MembershipLevel] nvarchar(max) NULL,
-    [ALT_NoOfUnits] nvarchar(max) NULL,
+    [ALT_NoOfUnits] int NULL,
     [ALT_ProfileType] nvarchar(max) NULL,
     [ALT_ManagementCompany] nvarchar(max) NULL,
     [ALT_Owner] nvarchar(max) NULL,
@@ -1757,15 +1759,15 @@ GO
 CREATE TABLE [dbo].[CouponType] (
     [CouponType] nvarchar(max) NULL,
     [Description] datetime NULL,
-    [MembersOnly] bit NULL,
-    [Active] bit NULL,
-    [Expires] bit NULL,
+    [MembersOnly] bit NULL DEFAULT 0,
+    [Active] bit NULL DEFAULT 0,
+    [Expires] bit NULL DEFAULT 0,
     [DirectoryIcon] datetime NULL,
     [TemplateName] nvarchar(max) NULL,
     [OrgLogo] nvarchar(max) NULL,
     [Comments] nvarchar(max) NULL,
     [AdminEmailAdd] nvarchar(max) NULL,
-    [ShowInDirectory] bit NULL,
+    [ShowInDirectory] bit NULL DEFAULT 0,
     [MaxCouponsPerProfile] nvarchar(max) NULL,
     [CouponTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -1779,7 +1781,7 @@ CREATE TABLE [dbo].[CUSTOMFIELDS] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [CustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [AvailableOnWebsite] bit NULL
+    [AvailableOnWebsite] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[CUSTOMFIELDVALUES] (
@@ -1792,9 +1794,9 @@ CREATE TABLE [dbo].[DashboardReports] (
     [TabName] nvarchar(max) NULL,
     [TabPosition] int NULL,
     [ReportPath] nvarchar(max) NULL,
-    [IsWebPage] bit NULL,
-    [PassuserNum] int NULL,
-    [OpenInBrowser] bit NULL,
+    [IsWebPage] bit NULL DEFAULT 0,
+    [PassuserNum] bit NULL DEFAULT 0,
+    [OpenInBrowser] bit NULL DEFAULT 0,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -1813,7 +1815,7 @@ CREATE TABLE [dbo].[dashboardSettings] (
     [MembershipDistributionByEmployeeCountGroup4Label] nvarchar(max) NULL,
     [MembershipDistributionByEmployeeCountGroup5Label] nvarchar(max) NULL,
     [MembershipDistributionByEmployeeCountGroupOthersLabel] nvarchar(max) NULL,
-    [ShowReferralSummary] bit NULL,
+    [ShowReferralSummary] bit NULL DEFAULT 0,
     [ReferralSummaryDashboardTitle] nvarchar(max) NULL,
     [ReferralSummaryTopN] nvarchar(max) NULL,
     [ReferralSummaryOthersGroupName] nvarchar(max) NULL,
@@ -1833,7 +1835,7 @@ CREATE TABLE [dbo].[EntityDomains] (
     [PathFromRootToEntityPagesFolder] nvarchar(max) NULL,
     [DomainTypeID] int NULL,
     [RedirectToDomain] nvarchar(max) NULL,
-    [AdvancedCMS] nvarchar(max) NULL,
+    [AdvancedCMS] bit NULL DEFAULT 0,
     [SettingBatch] nvarchar(max) NULL,
     [EntityDomainID] int NULL
 )
@@ -1843,7 +1845,8 @@ CREATE TABLE [dbo].[EntityRelation] (
     [ProfileID] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [ChangedBy] nvarchar(max) NULL
+    [ChangedBy] nvarchar(max) NULL,
+    [EntityMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EntityType] (
@@ -1874,8 +1877,8 @@ CREATE TABLE [dbo].[EVENTLISTHT] (
     [SpecialRegistrationURL] nvarchar(max) NULL,
     [RelatedWebsite] nvarchar(max) NULL,
     [EventID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Approved] bit NULL,
-    [Rejected] bit NULL,
+    [Approved] bit NULL DEFAULT 0,
+    [Rejected] bit NULL DEFAULT 0,
     [MaxAttendees] int NULL,
     [SponsorMessage] nvarchar(max) NULL,
     [SponsorLogoURL] nvarchar(max) NULL,
@@ -1918,11 +1921,11 @@ CREATE TABLE [dbo].[EventSignUps] (
     [DateChanged] datetime NULL,
     [Attendees] int NULL,
     [OrgProfileID] int NULL,
-    [Paid] bit NULL,
-    [Attended] bit NULL,
+    [Paid] bit NULL DEFAULT 0,
+    [Attended] bit NULL DEFAULT 0,
     [EventPriceID] int NULL,
     [Amount] float NULL,
-    [OrgInd] bit NULL,
+    [OrgInd] bit NULL DEFAULT 0,
     [OrgName] nvarchar(max) NULL,
     [Quantity] float NULL,
     [CC_NameOnCard] nvarchar(max) NULL,
@@ -1936,8 +1939,8 @@ CREATE TABLE [dbo].[EventSignUps] (
     [CC_YearExpire] int NULL,
     [CC_TypeOfCard] nvarchar(max) NULL,
     [PaymentOption] int NULL,
-    [Comp] bit NULL,
-    [DoNotInvoice] bit NULL,
+    [Comp] bit NULL DEFAULT 0,
+    [DoNotInvoice] bit NULL DEFAULT 0,
     [PaymentTypeID] int NULL,
     [CheckNum] nvarchar(max) NULL,
     [Refno] nvarchar(max) NULL,
@@ -1945,7 +1948,7 @@ CREATE TABLE [dbo].[EventSignUps] (
     [Title] nvarchar(max) NULL,
     [SurveyResponseID] int NULL,
     [CommunicateWithProfileID] int NULL,
-    [Reviewed] bit NULL,
+    [Reviewed] bit NULL DEFAULT 0,
     [RegistrationHeaderID] int NULL,
     [Country] nvarchar(max) NULL,
     [EventSignUpID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -1968,7 +1971,7 @@ CREATE TABLE [dbo].[EventTypes] (
     [Descr] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [IsPublic] bit NULL
+    [IsPublic] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[HTMLTemplates] (
@@ -1990,7 +1993,7 @@ CREATE TABLE [dbo].[InvoiceLineItem] (
     [FlatFee] float NULL,
     [Descr] nvarchar(max) NULL,
     [Amount] float NULL,
-    [Taxable] bit NULL,
+    [Taxable] bit NULL DEFAULT 0,
     [Options] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
@@ -2013,7 +2016,7 @@ CREATE TABLE [dbo].[InvoiceLineItem] (
     [PostedBy] nvarchar(max) NULL,
     [SalesID] int NULL,
     [TaxAppliedToLineItemID] int NULL,
-    [DoNotInvoice] bit NULL,
+    [DoNotInvoice] bit NULL DEFAULT 0,
     [EventID] int NULL,
     [RevenueItems_ItemNum] int NULL,
     [RevenueItems_ItemName] nvarchar(max) NULL,
@@ -2024,10 +2027,10 @@ CREATE TABLE [dbo].[InvoiceLineItem] (
     [RevenueItems_FlatFee] money NULL,
     [RevenueItems_GLAccountNum] int NULL,
     [RevenueItems_NormalBalance] money NULL,
-    [RevenueItems_DuesType] bit NULL,
+    [RevenueItems_DuesType] bit NULL DEFAULT 0,
     [RevenueItems_DateCreated] datetime NULL,
     [RevenueItems_DateChanged] datetime NULL,
-    [RevenueItems_DeferredRevenue] bit NULL,
+    [RevenueItems_DeferredRevenue] bit NULL DEFAULT 0,
     [RevenueItems_DebitAccount] int NULL,
     [RevenueItems_CreditAccount] int NULL,
     [RevenueItems_CashBasis] nvarchar(max) NULL,
@@ -2046,17 +2049,17 @@ CREATE TABLE [dbo].[Jobs] (
     [DeliveryType] nvarchar(max) NULL,
     [DisplayType] nvarchar(max) NULL,
     [SQL] nvarchar(max) NULL,
-    [ValidateSQL] bit NULL,
+    [ValidateSQL] bit NULL DEFAULT 0,
     [Email] nvarchar(max) NULL,
     [URL] nvarchar(max) NULL,
     [Frequency] nvarchar(max) NULL,
     [DayOfWeek] int NULL,
     [DayOfMonth] int NULL,
-    [NoEndDate] bit NULL,
+    [NoEndDate] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [Inactive] bit NULL,
-    [ShowSummary] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
+    [ShowSummary] bit NULL DEFAULT 0,
     [CronSchedule] nvarchar(max) NULL,
     [DataQueryID] int NULL,
     [ReportPath] nvarchar(max) NULL,
@@ -2088,7 +2091,7 @@ CREATE TABLE [dbo].[ConversationHeader] (
     [Subject] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [LicenseKey] nvarchar(max) NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [ConversationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -2116,8 +2119,8 @@ CREATE TABLE [dbo].[Member] (
     [DuesCalcMonth] int NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [Inactive] bit NULL,
-    [EnhancedListing] bit NULL
+    [Inactive] bit NULL DEFAULT 0,
+    [EnhancedListing] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[MemberActivity] (
@@ -2132,16 +2135,16 @@ CREATE TABLE [dbo].[MemberActivity] (
     [ChangedBy] nvarchar(max) NULL,
     [EntityID] int NULL,
     [ExternalID] nvarchar(max) NULL,
-    [PrimaryEntity] bit NULL,
-    [Member] bit NULL,
-    [Prospect] bit NULL,
+    [PrimaryEntity] bit NULL DEFAULT 0,
+    [Member] bit NULL DEFAULT 0,
+    [Prospect] bit NULL DEFAULT 0,
     [Source] nvarchar(max) NULL,
     [Status] nvarchar(max) NULL,
     [MemberSince] datetime NULL,
     [ActivityStartDate] datetime NULL,
     [ActivityEndDate] datetime NULL,
     [BillingID] int NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [DateInactive] datetime NULL,
     [ActivityValue] nvarchar(max) NULL
 )
@@ -2228,7 +2231,7 @@ CREATE TABLE [dbo].[Pledge] (
     [PledgeLevel] nvarchar(max) NULL,
     [AssignedTo] int NULL,
     [PledgeTotal] money NULL,
-    [PledgeYears] nvarchar(max) NULL,
+    [PledgeYears] float NULL DEFAULT 0,
     [Notes] nvarchar(max) NULL,
     [ItemNum] int NULL,
     [BillingCycle] nvarchar(max) NULL,
@@ -2286,13 +2289,13 @@ CREATE TABLE [dbo].[ProfileRelations] (
     [InvRelationType] nvarchar(max) NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
-    [MainContact] bit NULL,
-    [ReceivesCommunication] bit NULL,
+    [MainContact] bit NULL DEFAULT 0,
+    [ReceivesCommunication] bit NULL DEFAULT 0,
     [Title] nvarchar(max) NULL,
     [RoleID] int NULL,
     [RelationTypeID] int NULL,
     [InvRelationTypeID] int NULL,
-    [BillingContact] bit NULL,
+    [BillingContact] bit NULL DEFAULT 0,
     [RelationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -2325,9 +2328,9 @@ CREATE TABLE [dbo].[Project] (
     [ProjectName] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [DateDue] datetime NULL,
-    [Started] bit NULL,
+    [Started] bit NULL DEFAULT 0,
     [DateStarted] datetime NULL,
-    [Completed] bit NULL,
+    [Completed] bit NULL DEFAULT 0,
     [DateCompleted] datetime NULL,
     [NotesA] nvarchar(max) NULL,
     [NotesB] nvarchar(max) NULL,
@@ -2368,13 +2371,13 @@ CREATE TABLE [dbo].[ProjectTemplate] (
     [ProjectType] nvarchar(max) NULL,
     [ProjectTypeID] int NULL,
     [TaskType] nvarchar(max) NULL,
-    [MustConfirm] bit NULL,
+    [MustConfirm] bit NULL DEFAULT 0,
     [Priority] int NULL,
     [DateDueDays] int NULL DEFAULT 0,
     [ReminderDateDays] int NULL DEFAULT 0,
     [Descr] nvarchar(max) NULL,
     [GlobalTask] int NULL,
-    [IsPublic] bit NULL,
+    [IsPublic] bit NULL DEFAULT 0,
     [AssignedTo] int NULL,
     [AssignedBy] int NULL,
     [Notes] nvarchar(max) NULL,
@@ -2382,7 +2385,7 @@ CREATE TABLE [dbo].[ProjectTemplate] (
     [HoursProjected] float NULL,
     [Budget] float NULL,
     [Actual] float NULL,
-    [MileStone] bit NULL,
+    [MileStone] bit NULL DEFAULT 0,
     [ParentTaskTemplateID] int NULL,
     [DaysDueFromParentTaskClosed] int NULL,
     [NotifyEmail] nvarchar(max) NULL,
@@ -2399,7 +2402,7 @@ CREATE TABLE [dbo].[RelationType] (
     [PrimaryRelation] bit NULL DEFAULT 0,
     [InvRelationTypeID] int NULL,
     [ViewMembersOnly] bit NULL DEFAULT 0,
-    [IsPublic] bit NULL,
+    [IsPublic] bit NULL DEFAULT 0,
     [RelationTypeId] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -2417,9 +2420,10 @@ CREATE TABLE [dbo].[RevenueItemTaxItems] (
 GO
 CREATE TABLE [dbo].[RoleSecurity] (
     [UserRoleID] int NULL,
-    [AccessType] nvarchar(max) NULL,
+    [AccessType] int NULL DEFAULT 0,
     [SecurityElement] nvarchar(max) NULL,
-    [RoleSecurityID] int NULL
+    [RoleSecurityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RoleID] int NULL
 )
 GO
 CREATE TABLE [dbo].[SalesOpportunity] (
@@ -2432,15 +2436,15 @@ CREATE TABLE [dbo].[SalesOpportunity] (
     [EstimatedAmount] float NULL,
     [Descr] nvarchar(max) NULL,
     [AssignedTo] int NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [closedDate] datetime NULL,
-    [Expired] bit NULL,
+    [Expired] bit NULL DEFAULT 0,
     [ExpireDate] datetime NULL,
     [ActualAmount] float NULL,
     [Source] nvarchar(max) NULL,
     [LostDate] datetime NULL,
     [LostReason] nvarchar(max) NULL,
-    [Started] bit NULL,
+    [Started] bit NULL DEFAULT 0,
     [DateStarted] datetime NULL,
     [DateCreated] datetime NULL,
     [Datechanged] datetime NULL,
@@ -2451,7 +2455,7 @@ CREATE TABLE [dbo].[SalesOpportunity] (
     [AgreementDescr] nvarchar(max) NULL,
     [LastChangedBy] nvarchar(max) NULL,
     [ActualRenewalAmount] float NULL,
-    [Lost] bit NULL,
+    [Lost] bit NULL DEFAULT 0,
     [LastChangeDate] datetime NULL,
     [PaymentTerms] nvarchar(max) NULL,
     [ProposalURL] nvarchar(max) NULL,
@@ -2472,16 +2476,16 @@ CREATE TABLE [dbo].[SalesOpportunityHistory] (
     [EstimatedAmount] float NULL,
     [Descr] nvarchar(max) NULL,
     [AssignedTo] int NULL,
-    [Closed] bit NULL,
+    [Closed] bit NULL DEFAULT 0,
     [ClosedDate] datetime NULL,
-    [Expired] bit NULL,
+    [Expired] bit NULL DEFAULT 0,
     [ExpireDate] datetime NULL,
     [ActualAmount] float NULL,
     [Source] nvarchar(max) NULL,
-    [Lost] bit NULL,
+    [Lost] bit NULL DEFAULT 0,
     [LostDate] datetime NULL,
     [LostReason] nvarchar(max) NULL,
-    [Started] bit NULL,
+    [Started] bit NULL DEFAULT 0,
     [DateStarted] datetime NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
@@ -2533,7 +2537,8 @@ CREATE TABLE [dbo].[SurveyQuestionPickList] (
     [SurveyID] int NULL,
     [QuestionID] int NULL,
     [Sequence] int NULL,
-    [Response] nvarchar(max) NULL
+    [Response] nvarchar(max) NULL,
+    [PickListID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[TasksUserTime] (
@@ -2567,7 +2572,7 @@ CREATE TABLE [dbo].[Transactions] (
     [DebitAmount] float NULL,
     [CreditAmount] float NULL,
     [AccountingPackageID] int NULL,
-    [DefRevRecog] bit NULL,
+    [DefRevRecog] bit NULL DEFAULT 0,
     [ClassType] nvarchar(max) NULL,
     [TransactionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -2610,7 +2615,7 @@ CREATE TABLE [dbo].[UnappliedPayments] (
     [Batch_Posting] nvarchar(max) NULL,
     [ApplyDate] datetime NULL,
     [AppliedToPaymentID] int NULL,
-    [Posted] bit NULL,
+    [Posted] bit NULL DEFAULT 0,
     [DatePosted] datetime NULL,
     [PostedBy] nvarchar(max) NULL,
     [PaymentSource] nvarchar(max) NULL,
@@ -2627,7 +2632,7 @@ CREATE TABLE [dbo].[VirtualURLs] (
     [VirtualPath] nvarchar(max) NULL,
     [ActualPath] nvarchar(max) NULL,
     [EntityID] int NULL,
-    [Issue301Redirect] bit NULL,
+    [Issue301Redirect] bit NULL DEFAULT 0,
     [StandardVirtualURL] nvarchar(max) NULL,
     [URLID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -2668,13 +2673,13 @@ CREATE TABLE [dbo].[WebContent] (
     [HTML] ntext NULL,
     [ReferralType] nvarchar(max) NULL,
     [ProfileID] int NULL,
-    [Expires] bit NULL,
+    [Expires] bit NULL DEFAULT 0,
     [DateExpires] datetime NULL,
-    [Approved] bit NULL,
+    [Approved] bit NULL DEFAULT 0,
     [ApprovedBy] int NULL,
     [ApprovedDate] datetime NULL,
-    [RestrictForMembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
+    [RestrictForMembersOnly] bit NULL DEFAULT 0,
+    [RestrictForAffiliations] bit NULL DEFAULT 0,
     [MenuText] nvarchar(max) NULL,
     [MetaKeywords] nvarchar(max) NULL,
     [MetaDescription] nvarchar(max) NULL,
@@ -2684,14 +2689,14 @@ CREATE TABLE [dbo].[WebContent] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [RestrictedMessage] nvarchar(max) NULL,
-    [ShowRestrictedAsTeaser] bit NULL,
+    [ShowRestrictedAsTeaser] bit NULL DEFAULT 0,
     [NotifyEmail] nvarchar(max) NULL,
     [StartDate] datetime NULL,
     [SQL] nvarchar(max) NULL,
     [SQLDirectExportType] nvarchar(max) NULL,
-    [Internal] bit NULL,
+    [Internal] bit NULL DEFAULT 0,
     [RoleID] int NULL,
-    [ReportDirectExport] bit NULL,
+    [ReportDirectExport] bit NULL DEFAULT 0,
     [ReportDirectExportType] nvarchar(max) NULL,
     [ContentID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -2738,7 +2743,7 @@ CREATE TABLE [dbo].[WebMenu] (
     [NavigateURL] nvarchar(max) NULL,
     [PopOutImageURL] nvarchar(max) NULL,
     [SeperatorImageURL] nvarchar(max) NULL,
-    [Hide] bit NULL,
+    [Hide] bit NULL DEFAULT 0,
     [AutoCreateSubMenusFromContentTypeID] int NULL,
     [SortIndex] int NULL DEFAULT 0,
     [NavigateURLTarget] nvarchar(max) NULL,
@@ -2774,7 +2779,8 @@ CREATE TABLE [dbo].[eCom_ItemOptions] (
     [AddToShippingPrice] float NULL,
     [SortOrder] int NULL,
     [ItemOptionTypeID] int NULL,
-    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [OptionID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [OptionTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[eCom_Categories] (
@@ -2797,7 +2803,7 @@ CREATE TABLE [dbo].[eCom_ItemOptionTypes] (
     [ItemID] int NULL,
     [OptionTypeID] int NULL,
     [SortOrder] int NULL,
-    [Required] bit NULL,
+    [Required] bit NULL DEFAULT 0,
     [Title] nvarchar(max) NULL,
     [ItemOptionTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -2823,7 +2829,7 @@ CREATE TABLE [dbo].[eCom_ItemType] (
 )
 GO
 CREATE TABLE [dbo].[eCOM_Items] (
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [ItemTypeID] int NULL,
     [CategoryID] int NULL,
     [Title] nvarchar(max) NULL,
@@ -2836,25 +2842,25 @@ CREATE TABLE [dbo].[eCOM_Items] (
     [ImageLink] nvarchar(max) NULL,
     [SmallImageURL] nvarchar(max) NULL,
     [SmallImageLink] nvarchar(max) NULL,
-    [SalesTax] bit NULL,
+    [SalesTax] bit NULL DEFAULT 0,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [RestrictForMembersOnly] bit NULL,
-    [RestrictForAffiliations] bit NULL,
-    [Expires] bit NULL,
+    [RestrictForMembersOnly] bit NULL DEFAULT 0,
+    [RestrictForAffiliations] bit NULL DEFAULT 0,
+    [Expires] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [EndDate] datetime NULL,
-    [ShowAsTeaserIfRestricted] bit NULL,
+    [ShowAsTeaserIfRestricted] bit NULL DEFAULT 0,
     [TeaserMessage] nvarchar(max) NULL,
     [RestrictedMessage] nvarchar(max) NULL,
     [ItemNum] int NULL,
-    [ShippingAllowDownload] bit NULL,
+    [ShippingAllowDownload] bit NULL DEFAULT 0,
     [ContentID] int NULL,
     [DownloadAccessDays] int NULL,
     [Keywords] nvarchar(max) NULL,
     [ItemNum_SalesTax] int NULL,
-    [LimitedInventory] bit NULL,
+    [LimitedInventory] bit NULL DEFAULT 0,
     [UnitOfMeasure] nvarchar(max) NULL,
     [MinOrder] int NULL,
     [ProfileID] int NULL,
@@ -2896,8 +2902,8 @@ CREATE TABLE [dbo].[ReferralSummary] (
     [BCRequestID] int NULL,
     [InquiryID] int NULL,
     [EventID] int NULL,
-    [OKToShare] bit NULL,
-    [MembersOnly] bit NULL,
+    [OKToShare] bit NULL DEFAULT 0,
+    [MembersOnly] bit NULL DEFAULT 0,
     [ReferralNotes] nvarchar(max) NULL,
     [UserName] nvarchar(max) NULL,
     [PageName] nvarchar(max) NULL,
@@ -2930,8 +2936,8 @@ CREATE TABLE [dbo].[CCGateways] (
     [TPN_EncryptKey] nvarchar(max) NULL,
     [PayPal_Username] nvarchar(max) NULL,
     [PayPal_IP] nvarchar(max) NULL,
-    [AuthNet_ARB] bit NULL,
-    [AuthNet_eCheck] bit NULL,
+    [AuthNet_ARB] bit NULL DEFAULT 0,
+    [AuthNet_eCheck] bit NULL DEFAULT 0,
     [Beanstream_Username] nvarchar(max) NULL,
     [Beanstream_Password] nvarchar(max) NULL,
     [Beanstream_CAMerchantID] int NULL,
@@ -2940,7 +2946,7 @@ CREATE TABLE [dbo].[CCGateways] (
     [Beanstream_ReportingPasscode] nvarchar(max) NULL,
     [PayPoint_ApplicationID] nvarchar(max) NULL,
     [PayPoint_SecurityKey] nvarchar(max) NULL,
-    [IsSandbox] bit NULL,
+    [IsSandbox] bit NULL DEFAULT 0,
     [CardConnectMerchId] nvarchar(max) NULL,
     [CardConnectUsername] nvarchar(max) NULL,
     [CardConnectPassword] nvarchar(max) NULL,
@@ -3013,9 +3019,9 @@ CREATE TABLE [dbo].[Checkbooks] (
 GO
 CREATE TABLE [dbo].[WebMenuStyle] (
     [FontName] nvarchar(max) NULL,
-    [FontBold] bit NULL,
-    [FontItalic] bit NULL,
-    [FontUnderline] bit NULL,
+    [FontBold] bit NULL DEFAULT 0,
+    [FontItalic] bit NULL DEFAULT 0,
+    [FontUnderline] bit NULL DEFAULT 0,
     [FontSize] int NULL,
     [ForeColor] nvarchar(max) NULL,
     [BackColor] nvarchar(max) NULL,
@@ -3028,7 +3034,7 @@ CREATE TABLE [dbo].[WebMenuStyle] (
     [BottomSeperatorImageURL] nvarchar(max) NULL,
     [TopSeperatorImageURL] nvarchar(max) NULL,
     [PopOutImageURL] nvarchar(max) NULL,
-    [EnableDefaultPopOutImage] bit NULL,
+    [EnableDefaultPopOutImage] bit NULL DEFAULT 0,
     [HorizontalOffSet] int NULL,
     [VerticalOffSet] int NULL,
     [HoverStyleBackColor] nvarchar(max) NULL,
@@ -3036,9 +3042,9 @@ CREATE TABLE [dbo].[WebMenuStyle] (
     [HoverStyleBorderStyle] nvarchar(max) NULL,
     [HoverStyleBorderWidth] int NULL,
     [HoverStyleFontName] nvarchar(max) NULL,
-    [HoverStyleFontBold] bit NULL,
-    [HoverStyleFontItalic] bit NULL,
-    [HoverStyleFontUnderline] bit NULL,
+    [HoverStyleFontBold] bit NULL DEFAULT 0,
+    [HoverStyleFontItalic] bit NULL DEFAULT 0,
+    [HoverStyleFontUnderline] bit NULL DEFAULT 0,
     [HoverStyleFontSize] int NULL,
     [HoverStyleForeColor] nvarchar(max) NULL,
     [HoverStyleHeight] int NULL,
@@ -3048,9 +3054,9 @@ CREATE TABLE [dbo].[WebMenuStyle] (
     [MenuStyleBorderStyle] nvarchar(max) NULL,
     [MenuStyleBorderWidth] int NULL,
     [MenuStyleFontName] nvarchar(max) NULL,
-    [MenuStyleFontBold] bit NULL,
-    [MenuStyleFontItalic] bit NULL,
-    [MenuStyleFontUnderline] bit NULL,
+    [MenuStyleFontBold] bit NULL DEFAULT 0,
+    [MenuStyleFontItalic] bit NULL DEFAULT 0,
+    [MenuStyleFontUnderline] bit NULL DEFAULT 0,
     [MenuStyleFontSize] int NULL,
     [MenuStyleForeColor] nvarchar(max) NULL,
     [MenuStyleHeight] int NULL,
@@ -3061,7 +3067,7 @@ GO
 CREATE TABLE [dbo].[BenefitType] (
     [Name] nvarchar(max) NULL,
     [Value] nvarchar(max) NULL,
-    [IsEventBenefit] bit NULL,
+    [IsEventBenefit] bit NULL DEFAULT 0,
     [Id] int NULL
 )
 GO
@@ -3088,10 +3094,12 @@ CREATE TABLE [dbo].[ARB] (
     [CCType] nvarchar(max) NULL,
     [PaymentTypeID] int NULL,
     [ProfileID] int NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [CC_ContactInfoID] int NULL,
     [AmountPerCycle] float NULL,
-    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ARBID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ExpireMonth] int NULL,
+    [ExpireYear] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
@@ -3108,16 +3116,16 @@ CREATE TABLE [dbo].[AdCampaignOrderDetails] (
     [BillingCycle] nvarchar(max) NULL,
     [BannerID] int NULL,
     [ListingID] int NULL,
-    [Completed] bit NULL,
+    [Completed] bit NULL DEFAULT 0,
     [CompletedBy] int NULL,
     [DateCompleted] datetime NULL,
     [BillingID] int NULL,
     [URL] nvarchar(max) NULL,
-    [Comp] bit NULL,
+    [Comp] bit NULL DEFAULT 0,
     [CompReason] nvarchar(max) NULL,
     [Override_AmountInvoiced] float NULL,
     [Override_AmountPaid] float NULL,
-    [Cancelled] bit NULL,
+    [Cancelled] bit NULL DEFAULT 0,
     [DateCancelled] datetime NULL,
     [AdUnitTypeID] int NULL,
     [OrderPackageID] int NULL,
@@ -3185,7 +3193,7 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderRenewals] (
     [Notes] nvarchar(max) NULL,
     [StatusID] int NULL,
-    [Action] datetime NULL,
+    [Action] nvarchar(max) NULL,
     [OrderID] int NULL,
     [RenewalOrderID] int NULL,
     [AdCampaignOrderRenewalsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3194,16 +3202,16 @@ GO
 CREATE TABLE [dbo].[AdCampaignOrderStatus] (
     [OrderStatusName] nvarchar(max) NULL,
     [OrderStatusDescr] nvarchar(max) NULL,
-    [Orders] nvarchar(max) NULL,
-    [Renewals] nvarchar(max) NULL,
-    [Inactive] bit NULL,
+    [Orders] bit NULL DEFAULT 0,
+    [Renewals] bit NULL DEFAULT 0,
+    [Inactive] bit NULL DEFAULT 0,
     [SortOrder] int NULL,
     [OrderStatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AdProfileAttributes] (
     [Status] nvarchar(max) NULL,
-    [Hot] nvarchar(max) NULL,
+    [Hot] bit NULL DEFAULT 0,
     [Notes] nvarchar(max) NULL,
     [ProfileID] int NULL,
     [AdProfileAttributesID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3274,7 +3282,7 @@ CREATE TABLE [dbo].[CategoryLog] (
     [SubCategoryID] int NULL,
     [DisplayDate] datetime NULL,
     [TotalListed] nvarchar(max) NULL,
-    [MembersOnly] bit NULL,
+    [MembersOnly] bit NULL DEFAULT 0,
     [Source] nvarchar(max) NULL,
     [ID] int NULL
 )
@@ -3341,7 +3349,7 @@ CREATE TABLE [dbo].[DataQuery] (
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
     [XMLDefinition] nvarchar(max) NULL,
-    [IsRawSQL] bit NULL,
+    [IsRawSQL] bit NULL DEFAULT 0,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3349,7 +3357,7 @@ CREATE TABLE [dbo].[ViewNames] (
     [ParentViewNameID] int NULL,
     [OriginalName] nvarchar(max) NULL,
     [ReplacementName] nvarchar(max) NULL,
-    [Hide] bit NULL,
+    [Hide] bit NULL DEFAULT 0,
     [TableName] nvarchar(max) NULL,
     [ColumnName] nvarchar(max) NULL,
     [ViewNameID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -3371,7 +3379,7 @@ CREATE TABLE [dbo].[DirectorySearches] (
     [CategoryID] int NULL,
     [SubCategoryID] int NULL,
     [SearchDate] datetime NULL,
-    [MembersOnly] bit NULL,
+    [MembersOnly] bit NULL DEFAULT 0,
     [Source] nvarchar(max) NULL,
     [IPAddress] nvarchar(max) NULL,
     [ReferringURL] nvarchar(max) NULL,
@@ -3385,9 +3393,9 @@ CREATE TABLE [dbo].[eCom_ItemTypeCustomField] (
     [Name] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
     [DataType] nvarchar(max) NULL,
-    [Searchable] bit NULL,
-    [ShowOnListPages] bit NULL,
-    [ShowOnDetailPage] bit NULL,
+    [Searchable] bit NULL DEFAULT 0,
+    [ShowOnListPages] bit NULL DEFAULT 0,
+    [ShowOnDetailPage] bit NULL DEFAULT 0,
     [ItemTypeCustomFieldID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3415,7 +3423,7 @@ CREATE TABLE [dbo].[EventCustomRegField] (
     [FieldName] nvarchar(max) NULL,
     [Visible] int NULL,
     [Required] int NULL,
-    [StaffOnly] bit NULL,
+    [StaffOnly] bit NULL DEFAULT 0,
     [DisplayOrder] int NULL,
     [AvailValues] nvarchar(max) NULL,
     [EventPriceID] int NULL,
@@ -3427,7 +3435,7 @@ CREATE TABLE [dbo].[EventFee] (
     [EventID] int NULL,
     [FeeType] nvarchar(max) NULL,
     [FeeSubType] nvarchar(max) NULL,
-    [IsFlat] bit NULL,
+    [IsFlat] bit NULL DEFAULT 0,
     [Amount] float NULL,
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
@@ -3441,13 +3449,14 @@ GO
 CREATE TABLE [dbo].[EventPricePromoCode] (
     [EventPriceID] int NULL,
     [EventPromoCodeID] int NULL,
-    [Enabled] bit NULL
+    [Enabled] bit NULL DEFAULT 0,
+    [EventPricePromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[GatewayType] (
     [GatewayTypeName] nvarchar(max) NULL,
     [GatewayTypeNumber] int NULL,
-    [Inactive] bit NULL,
+    [Inactive] bit NULL DEFAULT 0,
     [GatewayTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3456,11 +3465,11 @@ CREATE TABLE [dbo].[GridState] (
     [FormName] nvarchar(max) NULL,
     [GridName] nvarchar(max) NULL,
     [FieldName] nvarchar(max) NULL,
-    [VisibleIndex] nvarchar(max) NULL,
+    [VisibleIndex] int NULL,
     [Height] int NULL,
     [Width] int NULL,
-    [SortColumn] nvarchar(max) NULL,
-    [SortDirection] datetime NULL,
+    [SortColumn] bit NULL DEFAULT 0,
+    [SortDirection] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3515,15 +3524,15 @@ CREATE TABLE [dbo].[Invoice] (
     [DatePosted] datetime NULL,
     [Batch_Creation] nvarchar(max) NULL,
     [Batch_Posting] nvarchar(max) NULL,
-    [InvoiceSent] bit NULL,
+    [InvoiceSent] bit NULL DEFAULT 0,
     [DateSent] datetime NULL,
     [SentBy] nvarchar(max) NULL,
     [CollectionRep] int NULL,
     [PostedBy] nvarchar(max) NULL,
     [CommunicateWithProfileID] int NULL,
-    [ShowMessage] bit NULL,
-    [ShowPayLink] bit NULL,
-    [DisableAccess] bit NULL,
+    [ShowMessage] bit NULL DEFAULT 0,
+    [ShowPayLink] bit NULL DEFAULT 0,
+    [DisableAccess] bit NULL DEFAULT 0,
     [NotificationMessage] nvarchar(max) NULL,
     [TrackingNumber] nvarchar(max) NULL,
     [EstimatedCollectionDate] datetime NULL,
@@ -3587,7 +3596,7 @@ CREATE TABLE [dbo].[JobApplication] (
     [Salary] nvarchar(max) NULL,
     [HireDate] datetime NULL,
     [ReleaseDate] datetime NULL,
-    [Active] bit NULL,
+    [Active] bit NULL DEFAULT 0,
     [ChangedBy] nvarchar(max) NULL,
     [ChangedDate] datetime NULL,
     [ApplicationID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -3608,15 +3617,15 @@ CREATE TABLE [dbo].[JobListing] (
     [WageSalary] nvarchar(max) NULL,
     [WageSalaryFrequency] nvarchar(max) NULL,
     [Commitment] nvarchar(max) NULL,
-    [Hours] float NULL,
+    [Hours] nvarchar(max) NULL,
     [HowToApply] nvarchar(max) NULL,
     [CustomRegistrationURL] nvarchar(max) NULL,
     [Directions] nvarchar(max) NULL,
     [PostingStartDate] datetime NULL,
     [PostingEndDate] datetime NULL,
     [InvoiceNum] int NULL,
-    [HideEmployer] bit NULL,
-    [Active] bit NULL,
+    [HideEmployer] bit NULL DEFAULT 0,
+    [Active] bit NULL DEFAULT 0,
     [ChangedBy] nvarchar(max) NULL,
     [ChangedDate] datetime NULL,
     [RelatedProfileIdOverride] nvarchar(max) NULL,
@@ -3646,15 +3655,15 @@ CREATE TABLE [dbo].[PDITActionBoard] (
     [Notes] nvarchar(max) NULL,
     [TargetedClientCount] int NULL,
     [IncidentCount] int NULL,
-    [Started] bit NULL,
+    [Started] bit NULL DEFAULT 0,
     [DateStarted] datetime NULL,
-    [Completed] bit NULL,
+    [Completed] bit NULL DEFAULT 0,
     [DateCompleted] datetime NULL,
     [Usernum] int NULL,
     [DateCreated] datetime NULL,
     [DateUpdated] datetime NULL,
     [ParentActionBoardID] int NULL,
-    [Action] datetime NULL,
+    [Action] nvarchar(max) NULL,
     [PDITActionBoardID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3702,7 +3711,7 @@ CREATE TABLE [dbo].[PE_LayoutContainers] (
     [LayoutDescription] datetime NULL,
     [LayoutDisplayName] nvarchar(max) NULL,
     [Pending] nvarchar(max) NULL,
-    [Approved] bit NULL,
+    [Approved] bit NULL DEFAULT 0,
     [PendingBy] nvarchar(max) NULL,
     [ApprovedBy] nvarchar(max) NULL,
     [ChangedBy] nvarchar(max) NULL,
@@ -3732,7 +3741,7 @@ GO
 CREATE TABLE [dbo].[ProfileType] (
     [Name] nvarchar(max) NULL,
     [Description] nvarchar(max) NULL,
-    [IsLocked] bit NULL,
+    [IsLocked] bit NULL DEFAULT 0,
     [AssociationVerticalId] int NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [AssociationVerticalTypeId] int NULL
@@ -3744,8 +3753,8 @@ CREATE TABLE [dbo].[PromoCode] (
     [DiscountType] int NULL,
     [Discount] float NULL,
     [MaxUses] int NULL,
-    [StartsNow] bit NULL,
-    [Expires] bit NULL,
+    [StartsNow] bit NULL DEFAULT 0,
+    [Expires] bit NULL DEFAULT 0,
     [StartDate] datetime NULL,
     [StartTime] nvarchar(max) NULL,
     [EndDate] datetime NULL,
@@ -3770,14 +3779,14 @@ CREATE TABLE [dbo].[Reports] (
     [HelpLink] nvarchar(max) NULL,
     [ThumbnailURL] nvarchar(max) NULL,
     [IconURL] nvarchar(max) NULL,
-    [TopReport] bit NULL,
-    [ShowMetaData] bit NULL,
+    [TopReport] bit NULL DEFAULT 0,
+    [ShowMetaData] bit NULL DEFAULT 0,
     [SortPrefix] nvarchar(max) NULL,
     [CurrentMenuText] nvarchar(max) NULL,
     [CodeMenuName] nvarchar(max) NULL,
-    [HideForSyvaTixCore] bit NULL,
-    [HideForSyvaTixUnify] bit NULL,
-    [HideForSyvaTixAccelerate] bit NULL,
+    [HideForSyvaTixCore] bit NULL DEFAULT 0,
+    [HideForSyvaTixUnify] bit NULL DEFAULT 0,
+    [HideForSyvaTixAccelerate] bit NULL DEFAULT 0,
     [ReportID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3810,7 +3819,7 @@ CREATE TABLE [dbo].[SocialMedia] (
     [DateUpdated] datetime NULL,
     [AddedBy] nvarchar(max) NULL,
     [UpdatedBy] nvarchar(max) NULL,
-    [Active] bit NULL,
+    [Active] bit NULL DEFAULT 0,
     [SocialMediaID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3821,8 +3830,8 @@ CREATE TABLE [dbo].[TaskType] (
     [FontColor] nvarchar(max) NULL,
     [BackColor] nvarchar(max) NULL,
     [CostCenterID] int NULL,
-    [Inactive] bit NULL,
-    [TaskType] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [Inactive] bit NULL DEFAULT 0,
+    [TaskType] nvarchar(50) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Adjustments] (
@@ -3857,9 +3866,9 @@ CREATE TABLE [dbo].[UserData] (
     [WCVersionCurrent] nvarchar(max) NULL,
     [WCVersionNew] nvarchar(max) NULL,
     [DaysUntilAbsoluteUpdate] datetime NULL,
-    [SelectedUpdateNow] datetime NULL,
-    [SelectedUpdateLater] datetime NULL,
-    [ReceivedMustUpdateNotice] datetime NULL,
+    [SelectedUpdateNow] bit NULL DEFAULT 0,
+    [SelectedUpdateLater] bit NULL DEFAULT 0,
+    [ReceivedMustUpdateNotice] bit NULL DEFAULT 0,
     [UserDataID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3897,7 +3906,7 @@ GO
 CREATE TABLE [dbo].[VertAptAssoc_ProfileType_ManagementCompany] (
     [ProfileId] int NULL,
     [TotalUnitsInPortfolio] int NULL,
-    [TotalUnitsInPortfolioOverridden] bit NULL,
+    [TotalUnitsInPortfolioOverridden] bit NULL DEFAULT 0,
     [VELVETIXId] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -3906,7 +3915,7 @@ CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Owner] (
     [ProfileId] int NULL,
     [OwnerStatusTypeId] int NULL,
     [TotalUnitsInPortfolio] int NULL,
-    [TotalUnitsInPortfolioOverridden] bit NULL,
+    [TotalUnitsInPortfolioOverridden] bit NULL DEFAULT 0,
     [VELVETIXId] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -3931,28 +3940,28 @@ CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Property] (
     [LeaseContact] int NULL,
     [LeaseContactName] nvarchar(max) NULL,
     [LeaseContactPhone] nvarchar(max) NULL,
-    [HousingCategoryAffordable] bit NULL,
-    [HousingCategoryCorporate] bit NULL,
-    [HousingCategoryStudent] bit NULL,
-    [HousingCategoryConventional] bit NULL,
-    [HousingCategoryMixedUse] bit NULL,
-    [HousingCategoryMilitary] bit NULL,
-    [HousingCategoryTaxCredit] bit NULL,
-    [HousingCategorySenior] bit NULL,
-    [HousingCategoryOther] bit NULL,
+    [HousingCategoryAffordable] bit NULL DEFAULT 0,
+    [HousingCategoryCorporate] bit NULL DEFAULT 0,
+    [HousingCategoryStudent] bit NULL DEFAULT 0,
+    [HousingCategoryConventional] bit NULL DEFAULT 0,
+    [HousingCategoryMixedUse] bit NULL DEFAULT 0,
+    [HousingCategoryMilitary] bit NULL DEFAULT 0,
+    [HousingCategoryTaxCredit] bit NULL DEFAULT 0,
+    [HousingCategorySenior] bit NULL DEFAULT 0,
+    [HousingCategoryOther] bit NULL DEFAULT 0,
     [HousingCategoryOtherValue] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyClassType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[VertAptAssoc_PropertyType] (
     [Name] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -3997,7 +4006,7 @@ CREATE TABLE [dbo].[WebPreferences] (
     [GENHyperlink_BorderColor] nvarchar(max) NULL,
     [GENHyperlink_BorderWidth] nvarchar(max) NULL,
     [GENHyperlink_BorderStyle] nvarchar(max) NULL,
-    [OverrideCSS] bit NULL,
+    [OverrideCSS] bit NULL DEFAULT 0,
     [CSS] nvarchar(max) NULL,
     [EVTLISTHeader_ForeColor] nvarchar(max) NULL,
     [EVTLISTHeader_BackColor] nvarchar(max) NULL,
@@ -4222,7 +4231,8 @@ CREATE TABLE [dbo].[WebSettings] (
     [ECOM_EnableGlobalSH] bit NULL DEFAULT 0,
     [ECOM_GlobalSHFormula] nvarchar(max) NULL DEFAULT '',
     [ECOM_GlobalSHItemNum] int NULL DEFAULT 0,
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ECOM_EnableAdvancedDetailPage] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[eCom_CartItem] (
@@ -4279,7 +4289,7 @@ CREATE TABLE [dbo].[SocialMediaSettings] (
 )
 GO
 CREATE TABLE [dbo].[Customer] (
-    [UserLicenses] bit NULL,
+    [UserLicenses] bit NULL DEFAULT 0,
     [CustomerID] int NULL,
     [WC_Corp_ProfileID] int NULL,
     [LicKey] nvarchar(max) NULL
@@ -4304,21 +4314,26 @@ CREATE TABLE [dbo].[ProfileAffCodeHt] (
 )
 GO
 CREATE TABLE [dbo].[WebInput] (
-    [WC_ProfileID1] nvarchar(max) NULL,
+    [WC_ProfileID1] int NULL,
     [WC_InvoiceNum] int NULL,
     [WC_PaymentHeaderID] int NULL,
-    [ResponseID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ResponseID] int NULL,
     [CreditCardNumber] nvarchar(max) NULL,
     [PageName] nvarchar(max) NULL,
     [Question] nvarchar(max) NULL,
     [ResponseDate] datetime NULL,
     [Response] nvarchar(max) NULL,
     [Approved] bit NULL DEFAULT 0,
-    [Inactive] bit NULL DEFAULT 0
+    [Inactive] bit NULL DEFAULT 0,
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WC_ProfileID2] nvarchar(max) NULL,
+    [Encrypted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Segmentation_View] (
-    [Profile_ProfileID] int NULL
+    [Profile_ProfileID] int NULL,
+    [AnnualDuesBilling] float NULL,
+    [FTE] float NULL
 )
 GO
 CREATE TABLE [dbo].[Community_UserMaster] (
@@ -4373,21 +4388,21 @@ CREATE TABLE [dbo].[uscc] (
     [id] int NULL,
     [id2] nvarchar(max) NULL,
     [desc] nvarchar(max) NULL,
-    [isdeleted] bit NULL
+    [isdeleted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[naics] (
     [id] int NULL,
     [id2] nvarchar(max) NULL,
     [desc] nvarchar(max) NULL,
-    [isdeleted] bit NULL
+    [isdeleted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[rep] (
     [fname] nvarchar(max) NULL,
     [lname] nvarchar(max) NULL,
     [id] int NULL,
-    [isdeleted] bit NULL
+    [isdeleted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[acct] (
@@ -4395,7 +4410,7 @@ CREATE TABLE [dbo].[acct] (
     [id2] nvarchar(max) NULL,
     [title] nvarchar(max) NULL,
     [type] nvarchar(max) NULL,
-    [isdeleted] bit NULL
+    [isdeleted] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[tbat] (
@@ -4485,7 +4500,7 @@ GO
 CREATE TABLE [dbo].[glma] (
     [gl_acct] nvarchar(max) NULL,
     [gl_desc] nvarchar(max) NULL,
-    [inactive] bit NULL
+    [inactive] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[memb] (
@@ -4730,7 +4745,7 @@ CREATE TABLE [dbo].[ServerConfig] (
 )
 GO
 CREATE TABLE [dbo].[ProductLicenseCorpRevenueItem] (
-    [ProductLicenseNumber] nvarchar(max) NULL,
+    [ProductLicenseNumber] int NULL,
     [CorpRevenueItemNum] int NULL
 )
 GO
@@ -4756,10 +4771,10 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
     [Prefix] nvarchar(max) NULL,
     [Suffix] nvarchar(max) NULL,
     [Attendees] int NULL,
-    [Paid] bit NULL,
+    [Paid] bit NULL DEFAULT 0,
     [Amount] float NULL,
     [Quantity] float NULL,
-    [OrgInd] bit NULL,
+    [OrgInd] bit NULL DEFAULT 0,
     [OrgName] nvarchar(max) NULL,
     [PaymentType] nvarchar(max) NULL,
     [CC_NameOnCard] nvarchar(max) NULL,
@@ -4771,12 +4786,14 @@ CREATE TABLE [dbo].[EventSignUpsHT] (
     [CC_SecurityCode] nvarchar(max) NULL,
     [CC_MonthExpire] int NULL,
     [CC_YearExpire] int NULL,
-    [CC_TypeOfCard] nvarchar(max) NULL
+    [CC_TypeOfCard] nvarchar(max) NULL,
+    [SurveyResponseID] int NULL,
+    [PaymentTypeID] int NULL
 )
 GO
 CREATE TABLE [dbo].[Tokens] (
     [Id] int NULL,
-    [Expires] bit NULL,
+    [Expires] datetime NULL,
     [Token] nvarchar(max) NULL
 )
 GO
@@ -4839,14 +4856,15 @@ CREATE TABLE [dbo].[TaskHours_View] (
     [TaskHours_DateCreated] datetime NULL,
     [TaskHours_DateChanged] datetime NULL,
     [TaskHours_ChangedBy] nvarchar(max) NULL,
-    [Users_UserName] bit NULL,
-    [Users_FullName] bit NULL,
-    [Users_Email] bit NULL
+    [Users_UserName] bit NULL DEFAULT 0,
+    [Users_FullName] bit NULL DEFAULT 0,
+    [Users_Email] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[SerializedSettings] (
     [Dto] nvarchar(max) NULL,
-    [Name] nvarchar(max) NULL
+    [Name] nvarchar(max) NULL,
+    [SettingBatch] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[EventPromoCode] (
@@ -4942,6 +4960,232 @@ CREATE TABLE [dbo].[eCom_ItemTypeCustomFieldItemValue] (
     [ItemTypeID] int NULL,
     [ItemTypeCustomFieldID] int NULL,
     [Value] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventPriceCreditType] (
+    [EventPriceCreditTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CECreditTypeID] int NULL,
+    [EventPriceID] int NULL,
+    [Credits] float NULL,
+    [IRSProgramNumber] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[EventSignUpEventPricePromoCode] (
+    [EventSignUpEventPricePromoCodeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventSignupID] int NULL,
+    [EventPricePromoCodeID] int NULL,
+    [AdjustmentID] int NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_OtherAssociation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Association] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileDesignation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Designation] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual_Designation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [DesignationID] int NULL,
+    [IndividualID] int NULL
+)
+GO
+CREATE TABLE [dbo].[VertAptAssoc_ProfileType_Individual_OtherAssociation] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [IndividualID] int NULL,
+    [OtherAssociationID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileCertificationType] (
+    [ProfileCertificationTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CertificationTypeID] int NULL,
+    [ProfileId] int NULL,
+    [CertificationNumber] nvarchar(max) NULL,
+    [CertificationDate] datetime NULL,
+    [ReinstatedDate] datetime NULL,
+    [ExpirationDate] datetime NULL
+)
+GO
+CREATE TABLE [dbo].[EventRegistrationHeader] (
+    [RegistrationHeaderId] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] int NULL,
+    [ProfileID] int NULL,
+    [OrgProfileID] int NULL,
+    [OrgName] nvarchar(max) NULL,
+    [CommunicateWithProfileID] int NULL,
+    [FName] nvarchar(max) NULL,
+    [LName] nvarchar(max) NULL,
+    [Phone] nvarchar(max) NULL,
+    [Ext] nvarchar(max) NULL,
+    [Email] nvarchar(max) NULL,
+    [Address1] nvarchar(max) NULL,
+    [Address2] nvarchar(max) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(max) NULL,
+    [Zip] nvarchar(max) NULL,
+    [ZipExt] nvarchar(max) NULL,
+    [Comments] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [DateChanged] datetime NULL,
+    [ReminderType] nvarchar(max) NULL,
+    [Prefix] nvarchar(max) NULL,
+    [Suffix] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL,
+    [RefNo] nvarchar(max) NULL,
+    [SignUpDate] datetime NULL,
+    [Reviewed] bit NULL DEFAULT 0,
+    [PaymentOption] int NULL,
+    [PaymentTypeId] int NULL,
+    [CheckNum] nvarchar(max) NULL,
+    [Comp] bit NULL DEFAULT 0,
+    [DoNotInvoice] bit NULL DEFAULT 0,
+    [CCTranID] nvarchar(max) NULL,
+    [Country] nvarchar(max) NULL,
+    [ForceMemberPricing] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[CertificationRequirement] (
+    [CertificationRequirementID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CertificationTypeID] int NULL,
+    [CECreditTypeID] int NULL,
+    [NumberOfUnitsRequired] money NULL
+)
+GO
+CREATE TABLE [dbo].[SystemURLCache] (
+    [SystemURLCacheID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [SystemURLType] int NULL,
+    [ObjectID] int NULL,
+    [ProfileID] int NULL,
+    [URL] nvarchar(max) NULL,
+    [DateCreated] datetime NULL,
+    [RedirectURL] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileBenefit] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileBenefitActivity] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileBenefitId] int NULL
+)
+GO
+CREATE TABLE [dbo].[VoterVoiceProfile] (
+    [ProfileID] int NULL,
+    [OfficeUniqueId] nvarchar(max) NULL,
+    [OfficialUniqueId] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[OrderDetailBannerAdMapping] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [OrderDetailID] int NULL,
+    [BannerAdID] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileUpdateHT] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileID] int NULL,
+    [ApprovalState] int NULL DEFAULT 0
+)
+GO
+CREATE TABLE [dbo].[ZipCodes] (
+    [ZipCode] nvarchar(10) NULL,
+    [City] nvarchar(max) NULL,
+    [State] nvarchar(10) NULL,
+    [County] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[TwitterSettings] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Twitter_Token] nvarchar(max) NULL,
+    [Twitter_TokenSecret] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[WebContentViews] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ContentID] int NULL,
+    [DateAndTime] datetime NULL,
+    [ProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[CivicProfileReps] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RepOffice] nvarchar(max) NULL,
+    [RepParty] nvarchar(max) NULL,
+    [RepDisplayName] nvarchar(max) NULL,
+    [RepPhone] nvarchar(max) NULL,
+    [RepAddress1] nvarchar(max) NULL,
+    [RepAddress2] nvarchar(max) NULL,
+    [RepCity] nvarchar(max) NULL,
+    [RepState] nvarchar(max) NULL,
+    [RepZip] nvarchar(max) NULL,
+    [RepZipExt] nvarchar(max) NULL,
+    [Ocid] nvarchar(max) NULL,
+    [OcidDescr] nvarchar(max) NULL,
+    [RepFirstName] nvarchar(max) NULL,
+    [RepLastName] nvarchar(max) NULL,
+    [RepUrl] nvarchar(max) NULL,
+    [RepPhotoUrl] nvarchar(max) NULL,
+    [RepFacebook] nvarchar(max) NULL,
+    [RepTwitter] nvarchar(max) NULL,
+    [RepType] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[CivicProfiles] (
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProfileId] int NULL,
+    [CivicProfileRepId] int NULL
+)
+GO
+CREATE TABLE [dbo].[ProfileRelationRole] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Role] nvarchar(max) NULL,
+    [Descr] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityGroup] (
+    [AffinityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffCode] nvarchar(max) NULL,
+    [Title] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityInvitationBatchHeader] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityInvitations] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityMember] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityWorkGroup] (
+    [WorkGroupID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AffinityID] int NULL
+)
+GO
+CREATE TABLE [dbo].[AffinityWorkGroupMembers] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WorkGroupID] int NULL
+)
+GO
+CREATE TABLE [dbo].[PageModule] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WebMenuID] int NULL,
+    [PageModuleID] int NULL,
+    [PageRegionID] int NULL,
+    [Active] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[StandardCategory] (
@@ -5075,10 +5319,12 @@ SELECT
     MC.[Prospect] AS [MC_Prospect],
     MC.[PhoneDefault] AS [MC_PhoneDefault],
     MC.[OrgInd] AS [MC_OrgInd],
-    MC.[DateChanged] AS [MC_DateChanged]
+    MC.[DateChanged] AS [MC_DateChanged],
+    ProfileMember.[MemberSince] AS [Member_MemberSince]
 FROM [dbo].[Profile]
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Profile.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
+    LEFT JOIN [dbo].[Member] ProfileMember ON ProfileMember.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Profile.ProfileID)
 GO
 CREATE VIEW [dbo].[Listing_View] AS
 SELECT
@@ -5287,16 +5533,106 @@ SELECT
     ListingType.[ListingType] AS [ListingType_ListingType],
     StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory],
     Member.[MemberSince] AS [Member_MemberSince],
-    MC.[ReportName] AS [MC_ReportName]
+    MC.[ReportName] AS [MC_ReportName],
+    ListingTypeDetails.[ListingType] AS [ListingTypeDetails_ListingType],
+    (SELECT MAX(ma.ActivityDate) FROM MemberActivity ma WHERE ma.ProfileID = Listing.ProfileID) AS [MemberActivity_LastActivityDate]
 FROM [dbo].[Listing]
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Listing.ProfileID
     LEFT JOIN [dbo].[ListingCategory] ON ListingCategory.CategoryID = Listing.CategoryID
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.SubCategoryID = Listing.SubCategoryID
     LEFT JOIN [dbo].[ListingType] ON ListingType.ListingTypeID = Listing.ListingTypeID
+    LEFT JOIN [dbo].[ListingType] ListingTypeDetails ON ListingTypeDetails.ListingTypeID = Listing.DetailsListingTypeID
     LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
     LEFT JOIN [dbo].[Member] ON Member.MemberID = (SELECT MIN(m.MemberID) FROM Member m WHERE m.ProfileID = Listing.ProfileID)
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
+GO
+CREATE VIEW [dbo].[Task_View] AS
+SELECT
+    Tasks.[ProfileID] AS [Tasks_ProfileID],
+    Tasks.[DateStarted] AS [Tasks_DateStarted],
+    Tasks.[DateChanged] AS [Tasks_DateChanged],
+    Tasks.[ChangedBy] AS [Tasks_ChangedBy],
+    Tasks.[DateDue] AS [Tasks_DateDue],
+    Tasks.[Closed] AS [Tasks_Closed],
+    Tasks.[DateClosed] AS [Tasks_DateClosed],
+    Tasks.[ClosedBy] AS [Tasks_ClosedBy],
+    Tasks.[UserNum] AS [Tasks_UserNum],
+    Tasks.[Descr] AS [Tasks_Descr],
+    Tasks.[Priority] AS [Tasks_Priority],
+    Tasks.[MustConfirm] AS [Tasks_MustConfirm],
+    Tasks.[Confirmed] AS [Tasks_Confirmed],
+    Tasks.[ConfirmedDate] AS [Tasks_ConfirmedDate],
+    Tasks.[ConfirmedBy] AS [Tasks_ConfirmedBy],
+    Tasks.[TaskType] AS [Tasks_TaskType],
+    Tasks.[DateCreated] AS [Tasks_DateCreated],
+    Tasks.[ReminderFlag] AS [Tasks_ReminderFlag],
+    Tasks.[Reminder] AS [Tasks_Reminder],
+    Tasks.[Started] AS [Tasks_Started],
+    Tasks.[StartedBy] AS [Tasks_StartedBy],
+    Tasks.[GlobalTask] AS [Tasks_GlobalTask],
+    Tasks.[ContactID] AS [Tasks_ContactID],
+    Tasks.[Notes] AS [Tasks_Notes],
+    Tasks.[ProjectID] AS [Tasks_ProjectID],
+    Tasks.[Hours] AS [Tasks_Hours],
+    Tasks.[IsPublic] AS [Tasks_IsPublic],
+    Tasks.[AssignedBy] AS [Tasks_AssignedBy],
+    Tasks.[DateAssigned] AS [Tasks_DateAssigned],
+    Tasks.[HoursProjected] AS [Tasks_HoursProjected],
+    Tasks.[NotifyWhenComplete] AS [Tasks_NotifyWhenComplete],
+    Tasks.[Budget] AS [Tasks_Budget],
+    Tasks.[Actual] AS [Tasks_Actual],
+    Tasks.[CreateContactOnClose] AS [Tasks_CreateContactOnClose],
+    Tasks.[PublicNotes] AS [Tasks_PublicNotes],
+    Tasks.[URL] AS [Tasks_URL],
+    Tasks.[ParentTaskID] AS [Tasks_ParentTaskID],
+    Tasks.[OriginalDateDue] AS [Tasks_OriginalDateDue],
+    Tasks.[EstimatedStartDate] AS [Tasks_EstimatedStartDate],
+    Tasks.[DaysDueFromParentTaskClosed] AS [Tasks_DaysDueFromParentTaskClosed],
+    Tasks.[Milestone] AS [Tasks_Milestone],
+    Tasks.[FirstResponse] AS [Tasks_FirstResponse],
+    Tasks.[InitialRequest] AS [Tasks_InitialRequest],
+    Tasks.[TaskIsError] AS [Tasks_TaskIsError],
+    Tasks.[PhoneCall] AS [Tasks_PhoneCall],
+    Tasks.[DidNotRespond] AS [Tasks_DidNotRespond],
+    Tasks.[FirstTimeResolution] AS [Tasks_FirstTimeResolution],
+    Tasks.[HowTo] AS [Tasks_HowTo],
+    Tasks.[Technical] AS [Tasks_Technical],
+    Tasks.[ContactProfileID] AS [Tasks_ContactProfileID],
+    Tasks.[PercentComplete] AS [Tasks_PercentComplete],
+    Tasks.[ClosedSurveyResponse] AS [Tasks_ClosedSurveyResponse],
+    Tasks.[ClosedSurveyResponseDate] AS [Tasks_ClosedSurveyResponseDate],
+    Tasks.[SalesID] AS [Tasks_SalesID],
+    Tasks.[Impact] AS [Tasks_Impact],
+    Tasks.[Severity] AS [Tasks_Severity],
+    Tasks.[LevelOfEffort] AS [Tasks_LevelOfEffort],
+    Tasks.[FYIOnly] AS [Tasks_FYIOnly],
+    Tasks.[Magnitude] AS [Tasks_Magnitude],
+    Tasks.[Release] AS [Tasks_Release],
+    Tasks.[NoAction] AS [Tasks_NoAction],
+    Tasks.[RelatedTaskID] AS [Tasks_RelatedTaskID],
+    Tasks.[Custom1] AS [Tasks_Custom1],
+    Tasks.[Custom2] AS [Tasks_Custom2],
+    Tasks.[Custom3] AS [Tasks_Custom3],
+    Tasks.[Custom4] AS [Tasks_Custom4],
+    Tasks.[Custom5] AS [Tasks_Custom5],
+    Tasks.[TaskId] AS [Tasks_TaskId],
+    Tasks.[UserName] AS [Tasks_UserName],
+    Project.[ProjectName] AS [Project_ProjectName]
+FROM [dbo].[Tasks]
+    LEFT JOIN [dbo].[Project] ON Project.ProjectID = Tasks.ProjectID
+GO
+CREATE VIEW [dbo].[ProfileAffiliation_View] AS
+SELECT
+    Profile.[ProfileID] AS [Profile_ProfileID],
+    Profile.[ReportName] AS [Profile_ReportName],
+    AffPro.[AffProID] AS [AffPro_AffProID],
+    AffPro.[AffCode] AS [AffPro_AffCode],
+    Affiliation.[AffCode] AS [Affiliation_AffCode],
+    Affiliation.[Descr] AS [Affiliation_Descr]
+FROM [dbo].[AffPro]
+    JOIN [dbo].[Profile] ON Profile.ProfileID = AffPro.ProfileID
+    LEFT JOIN [dbo].[Affiliation] ON Affiliation.AffCode = AffPro.AffCode
 GO
 CREATE VIEW [dbo].[Category_View] AS
 SELECT
@@ -5325,9 +5661,11 @@ SELECT
     ListingSubCategory.[ChangedBy] AS [ListingSubCategory_ChangedBy],
     ListingSubCategory.[RedirectToURL] AS [ListingSubCategory_RedirectToURL],
     ListingSubCategory.[Expires] AS [ListingSubCategory_Expires],
-    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires]
+    ListingSubCategory.[DateExpires] AS [ListingSubCategory_DateExpires],
+    StandardCategory.[StandardCategory] AS [StandardCategory_StandardCategory]
 FROM [dbo].[ListingCategory]
     LEFT JOIN [dbo].[ListingSubCategory] ON ListingSubCategory.CategoryID = ListingCategory.CategoryID
+    LEFT JOIN [dbo].[StandardCategory] ON StandardCategory.StandardCategoryID = ListingCategory.StandardCategoryID
 GO
 CREATE VIEW [dbo].[Invoice_View] AS
 SELECT
@@ -5571,7 +5909,10 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedLineItemAmount],
+    (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedPaymentAmount],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) - (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedAmountDue]
 FROM [dbo].[InvoiceLineItem]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoiceLineItem.InvoiceNum
     LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.ItemNum = InvoiceLineItem.ItemNum
@@ -5764,10 +6105,22 @@ SELECT
     Profile.[LogoURL] AS [Profile_LogoURL],
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
-    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup]
+    Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    Profile.[ReportName] AS [Profile_View_Profile_ReportName],
+    PaymentHeader.[CC_TypeOfCard] AS [PaymentHeader_CC_TypeOfCard],
+    PaymentTypes.[PaymentType] AS [PaymentTypes_PaymentType],
+    PaymentTypes.[CreditCardType] AS [PaymentTypes_CreditCardType],
+    InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
+    RevenueItems.[ItemName] AS [RevenueItems_ItemName],
+    PaymentTypes.[Descr] AS [PaymentTypes_Descr],
+    ISNULL(InvoicePayments.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = InvoicePayments.PaymentID) AS [AdjustedInvoicePaymentAmount]
 FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
+    LEFT JOIN [dbo].[PaymentHeader] ON PaymentHeader.PaymentHeaderID = InvoicePayments.PaymentHeaderID
+    LEFT JOIN [dbo].[PaymentTypes] ON PaymentTypes.PaymentTypeID = InvoicePayments.PaymentTypeID
+    LEFT JOIN [dbo].[InvoiceLineItem] ON InvoiceLineItem.LineItemID = InvoicePayments.InvoiceLineItemID
+    LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.itemNum = InvoiceLineItem.ItemNum
 GO
 -- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions,
 -- frmProfilesMainTransactions).
@@ -5881,6 +6234,16 @@ BEGIN
         JOIN RevenueItems t ON t.ItemNum = rt.TaxItemNum
     WHERE li.LineItemID = @LineItemID AND ISNULL(li.Taxable, 0) = 1 AND ISNULL(t.Inactive, 0) = 0 AND ISNULL(t.TaxType, 0) = 1
         AND NOT EXISTS (SELECT 1 FROM InvoiceLineItem x WHERE x.TaxAppliedToLineItemID = li.LineItemID AND x.ItemNum = t.ItemNum)
+END
+GO
+
+-- The rows of the web responses that a filter picks (016 frmWebInputBrowser, frmCreditCardRefunds): the caller passes the
+-- WHERE clause as text; one row per question of a response, in response order.
+CREATE PROCEDURE [dbo].[WC_WebInput2]
+    @Where nvarchar(max)
+AS
+BEGIN
+    EXEC ('SELECT * FROM WebInput WHERE ' + @Where + ' ORDER BY ResponseID, ID')
 END
 GO
 
