@@ -248,7 +248,7 @@ namespace SqlServer
                 while (true)
                 {
                     var (type, status, data) = ReadMessage();
-                    if ((status & 0x08) != 0 && InTran) { Exec("ROLLBACK"); InTran = false; }
+                    if ((status & 0x08) != 0) ResetConnection();
                     var w = new Tds();
                     try
                     {
@@ -273,6 +273,15 @@ namespace SqlServer
             }
             catch (IOException) { }
             catch (ObjectDisposedException) { }
+        }
+
+        // A pooled connection taken again: its transaction is rolled back and its #temp tables dropped.
+        void ResetConnection()
+        {
+            if (InTran) { Exec("ROLLBACK"); InTran = false; }
+            var temps = new List<string>();
+            using (var c = Db.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table'"; using var rd = c.ExecuteReader(); while (rd.Read()) temps.Add(rd.GetString(0)); }
+            foreach (var t in temps) Exec("DROP TABLE temp.\"" + t.Replace("\"", "\"\"") + "\"");
         }
 
         static int SkipHeaders(byte[] d) => d.Length >= 4 ? BitConverter.ToInt32(d, 0) : 0;
@@ -506,7 +515,8 @@ namespace SqlServer
                     var (type, pk) = DeclType(db, bt, bc);
                     if (type != null) { decl[i] = type; tables[i] = bt; baseCols[i] = bc; keys[i] = pk > 0; }
                 }
-                if (names[i].IndexOfAny("(|+'*/".ToCharArray()) >= 0) names[i] = "";
+                // an expression without a name: SQL Server gives it none (SQLite names it after its text)
+                if (names[i].IndexOfAny("(|+'*/".ToCharArray()) >= 0 || System.Text.RegularExpressions.Regex.IsMatch(names[i], @"^(-?[\d.]+|NULL)$", System.Text.RegularExpressions.RegexOptions.IgnoreCase)) names[i] = "";
             }
             var rows = new List<object[]>();
             while (!metaOnly && rd.Read()) { var row = new object[n]; rd.GetValues(row); rows.Add(row); }
