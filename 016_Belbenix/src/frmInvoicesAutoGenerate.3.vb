@@ -229,7 +229,7 @@ Partial Public Class frmInvoicesAutoGenerate
         
         ' The handler is removed after each completion, so the AddHandler in SendOffBillingRecords
         ' attaches it exactly once per request.
-        RemoveHandler WC_WindowsFormApplication.ApplicationInstance.WCInternalService().AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
+        RemoveHandler WC_ApplicationManager.ApplicationInstance.WCInternalService().AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
     End Sub
 
     Private Sub SendOffBillingRecords(ByVal ds As DataSet)
@@ -240,7 +240,7 @@ Partial Public Class frmInvoicesAutoGenerate
 
             ' The handler is attached before the call starts so that a fast completion is not
             ' missed.
-            AddHandler WC_WindowsFormApplication.ApplicationInstance.WCInternalService().AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
+            AddHandler WC_ApplicationManager.ApplicationInstance.WCInternalService().AutoGenerateInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
             ' The month is parsed the same way as in GetBillingWhereClause. The memo is
             ' HTML-encoded before sending.
             WC_ApplicationManager.ApplicationInstance.WCInternalService().AutoGenerateInvoicesAsync("evrator_request", ds, WC_ApplicationManager.ApplicationInstance.LicKey, WC_ApplicationManager.ApplicationInstance.InitialCatalog, txtEmail.Text, WC_ApplicationManager.ApplicationInstance.WC_Username, WC_ApplicationManager.ApplicationInstance.ConnectionString, txtCreationBatchNum.Text, dteInvoiceDatePicker.Value, CInt(Strings.Left(ddAnchorMonth.Text, 2).Trim), CInt(txtApplyYear.Text), System.Web.HttpUtility.HtmlEncode(txtMemo.Text.Trim), chkIncludeManual.Checked, v)

@@ -356,7 +356,7 @@ Public Class frmInvoicesInsert
             Next
 
             'below here we just launch it and let it run
-            AddHandler WC_WindowsFormApplication.ApplicationInstance.WCInternalService().AutoGenerateOneTimeInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
+            AddHandler WC_ApplicationManager.ApplicationInstance.WCInternalService().AutoGenerateOneTimeInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
             WC_ApplicationManager.ApplicationInstance.WCInternalService().AutoGenerateOneTimeInvoicesAsync("evrator_request", DsOneTimeInvoice1, WC_ApplicationManager.ApplicationInstance.LicKey, WC_ApplicationManager.ApplicationInstance.InitialCatalog, txtEmail.Text, WC_ApplicationManager.ApplicationInstance.WC_Username, WC_ApplicationManager.ApplicationInstance.ConnectionString)
             MessageBox.Show("The Invoices are being processed.  An email will be sent to " & txtEmail.Text & " when they are complete.", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
@@ -383,7 +383,7 @@ Public Class frmInvoicesInsert
         End If
         ' The handler is removed after each completion, so the next save does not receive a second
         ' callback.
-        RemoveHandler WC_WindowsFormApplication.ApplicationInstance.WCInternalService().AutoGenerateOneTimeInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
+        RemoveHandler WC_ApplicationManager.ApplicationInstance.WCInternalService().AutoGenerateOneTimeInvoicesCompleted, AddressOf AutoGenerateInvoicesCompletedHandler
     End Sub
 
     Private Sub txtAmountFields_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -67,6 +67,11 @@ Public Class InvoicesAutoGenerateTests
         Return watcher
     End Function
 
+    ''' <summary>The call's completion is posted to this thread's WinForms queue: it runs when the thread pumps.</summary>
+    Private Shared Sub DoEvents()
+        Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089").GetMethod("DoEvents").Invoke(Nothing, Nothing)
+    End Sub
+
     Private Function Scalar(sql As String, Optional id As Integer = 0) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -115,6 +120,13 @@ Public Class InvoicesAutoGenerateTests
             If count = 2 Then Exit For
             System.Threading.Thread.Sleep(500)
         Next
+        ' The screen's completion step (it takes its handler off the service client) runs before the next run starts.
+        Dim client As Object = WC_ApplicationManager.ApplicationInstance.WCInternalService()
+        For i As Integer = 1 To 100
+            DoEvents()
+            If client.GetType().GetField("AutoGenerateInvoicesCompletedEvent", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(client) Is Nothing Then Exit For
+            System.Threading.Thread.Sleep(200)
+        Next
         watcher.Abort()
 
         Assert.Equal(2, count)
@@ -127,6 +139,36 @@ Public Class InvoicesAutoGenerateTests
             Assert.Equal("Dues for 2026", CStr(Scalar("Select Memo From Invoice Where InvoiceNum = @ID", invoiceNum)))
         Next
         Assert.Contains(messages, Function(m) m.StartsWith("The Billing Items you selected are being processed."))
+    End Sub
+
+    <Fact>
+    Public Sub A_run_the_service_cannot_take_is_reported_when_the_call_completes()
+        ' The screen's completion handler shows the service's error; the service here is a port that nothing answers.
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim probe As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        probe.Start()
+        WC_ApplicationManager.ApplicationInstance.SSL_HTTPS_URL = "http://127.0.0.1:" & CType(probe.LocalEndpoint, System.Net.IPEndPoint).Port
+        probe.Stop()
+        Call New WC_WebserviceLocator().SetWebServiceURLs()
+
+        Dim form As Object = Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix.frmInvoicesAutoGenerate", True))
+        Member(form, "ddAnchorMonth").SelectedIndex = 2
+        Member(form, "txtApplyYear").Text = "2026"
+        Member(form, "txtEmail").Text = "billing@example.org"
+        Run(form, "SendOffBillingRecords", CType(Member(form, "DsBillingsAndProfiles1"), DataSet))
+        Dim reported As Boolean = False
+        For i As Integer = 1 To 100
+            DoEvents()
+            SyncLock messages
+                reported = messages.Any(Function(m) Not m.StartsWith("The Billing Items you selected are being processed."))
+            End SyncLock
+            If reported Then Exit For
+            System.Threading.Thread.Sleep(200)
+        Next
+        watcher.Abort()
+
+        Assert.True(reported, String.Join(" | ", messages))
     End Sub
 
 End Class
