@@ -1,13 +1,16 @@
-// Stand-in for the program's internal Web API and the sign-in server's token and userinfo endpoints:
+// Stand-in for the program's internal Web API and the sign-in server's authorize, token and userinfo endpoints:
 // an HttpListener on 127.0.0.1 that keeps the entities posted to any route in memory. A route is
 // a collection ("ProfileRelations/Roles"); "route/{id}" is one of its entities, and a route's singular
 // and plural ("Certifications/Type", "Certifications/Types") name the same collection. A GET with
 // PageNumber/PageSize (the entity clients' search) answers a WC_SearchResult; one without, a bare list.
 // A posted entity gets its key: its first property named ...ID (or "ID"). Errors come back with the
 // WC_API_Error header, as the real service sends them. The sign-in server knows the users it is given:
-// /connect/token gives a token for a known user's name and password (password grant) or for the client
-// (client credentials), and /connect/userinfo answers the user's claims for a token it gave; it refuses
-// unknown users and tokens.
+// /connect/authorize shows a sign-in form and, for a known user's name and password, sends the browser to the
+// redirect URI with the access token in the fragment (as 026 frmLogin reads it from /sclogin.aspx, whose page
+// gives its address to the program's getUrl call); /connect/token gives a token for a known user (password grant)
+// or for the client (client credentials); /connect/userinfo answers the user's claims for a token it gave.
+// It refuses unknown users and tokens. Run on its own: WebApi.exe PORT [USER:PASSWORD:USERNUM[:NAME] ...]
+// (mono WebApi.exe on Linux); the program finds it through the environment file's WebApiUrl and BelbenixAuthUrl.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -37,18 +40,37 @@ namespace WebApi
 
         public string BaseUrl { get; }
 
-        public WebApiStandIn(params User[] users)
+        public WebApiStandIn(params User[] users) : this(FreePort(), users) { }
+
+        public WebApiStandIn(int port, params User[] users)
         {
             _users = users;
-            var probe = new TcpListener(IPAddress.Loopback, 0);
-            probe.Start();
-            int port = ((IPEndPoint)probe.LocalEndpoint).Port;
-            probe.Stop();
             BaseUrl = "http://127.0.0.1:" + port + "/";
             _listener.Prefixes.Add(BaseUrl);
             _listener.Start();
             _thread = new Thread(Serve) { IsBackground = true };
             _thread.Start();
+        }
+
+        static int FreePort()
+        {
+            var probe = new TcpListener(IPAddress.Loopback, 0);
+            probe.Start();
+            int port = ((IPEndPoint)probe.LocalEndpoint).Port;
+            probe.Stop();
+            return port;
+        }
+
+        static int Main(string[] args)
+        {
+            var users = args.Skip(1).Select(a => a.Split(new[] { ':' }, 4)).Select(u => new User { UserName = u[0], Password = u[1], UserNum = int.Parse(u[2]), Name = u.Length > 3 ? u[3] : u[0] }).ToArray();
+            using (var server = new WebApiStandIn(int.Parse(args[0]), users))
+            {
+                Console.WriteLine("ready");
+                Console.Out.Flush();
+                Thread.Sleep(Timeout.Infinite);
+            }
+            return 0;
         }
 
         void Serve()
@@ -68,6 +90,27 @@ namespace WebApi
             string path = request.Url.AbsolutePath.Trim('/');
             string body = new StreamReader(request.InputStream, Encoding.UTF8).ReadToEnd();
 
+            if (path.Equals("connect/authorize", StringComparison.OrdinalIgnoreCase))
+            {
+                var form = System.Web.HttpUtility.ParseQueryString(body);
+                User user = _users.FirstOrDefault(u => u.UserName == form["username"] && u.Password == form["password"]);
+                if (request.HttpMethod == "POST" && user != null)
+                {
+                    string token = Guid.NewGuid().ToString("N");
+                    lock (_tokens) _tokens[token] = user;
+                    context.Response.Redirect(request.QueryString["redirect_uri"] + "#access_token=" + token + "&token_type=Bearer&expires_in=3600&state=" + Uri.EscapeDataString(request.QueryString["state"] ?? ""));
+                    context.Response.Close();
+                    return;
+                }
+                string refused = request.HttpMethod == "POST" ? "<p>The user name or password is not valid.</p>" : "";
+                Page(context.Response, "<form method=\"post\">" + refused + "<p>User name <input name=\"username\"></p><p>Password <input name=\"password\" type=\"password\"></p><p><input type=\"submit\" value=\"Sign in\"></p></form>");
+                return;
+            }
+            if (path.Equals("sclogin.aspx", StringComparison.OrdinalIgnoreCase))
+            {
+                Page(context.Response, "<script>function getUrl() { return window.location.href; }</script>");
+                return;
+            }
             if (path.Equals("connect/token", StringComparison.OrdinalIgnoreCase))
             {
                 var form = System.Web.HttpUtility.ParseQueryString(body);
@@ -142,6 +185,15 @@ namespace WebApi
                 }
             }
             Reply(context.Response, 404, null, "No entity " + id + " at " + route + ".");
+        }
+
+        static void Page(HttpListenerResponse response, string body)
+        {
+            byte[] bytes = Encoding.UTF8.GetBytes("<html><head><title>Sign in</title></head><body>" + body + "</body></html>");
+            response.ContentType = "text/html";
+            response.ContentLength64 = bytes.Length;
+            response.OutputStream.Write(bytes, 0, bytes.Length);
+            response.OutputStream.Close();
         }
 
         static void Reply(HttpListenerResponse response, int status, string json, string error)

@@ -1,4 +1,3 @@
-Imports System.Collections.Specialized
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -8,8 +7,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The login's user step against the sign-in stand-in (stubs/WebApi). frmLogin (026) sends the access token that the
-''' sign-in page hands back to BelbenixAuthUrl/connect/userinfo and takes the user's number from the claims
-''' (pelnovel_usernum); its handler also opens the WPF LoginWindow, so Mono cannot compile it. The same request is made
+''' sign-in page hands back (in the address it sends the browser on to) to BelbenixAuthUrl/connect/userinfo and takes
+''' the user's number from the claims (pelnovel_usernum); its handler also opens the WPF LoginWindow, so Mono cannot compile it. The same request is made
 ''' here by the program's WC_IdentityServerManager.RequestUserInfoFromAccessToken: the endpoint from the environment
 ''' file, the Bearer token, the reply read as WC_UserInfoResponse.
 ''' </summary>
@@ -32,12 +31,21 @@ Public Class WC_IdentityServerManagerTests
 
     <Fact>
     Public Sub TheUserInfoForASignedInUsersTokenGivesTheUsersNumber()
-        ' What the sign-in page does when the user signs in: a token for the name and password.
-        Dim sToken As String
-        Using client As New WebClient()
-            Dim reply As Byte() = client.UploadValues(mobj_SignIn.BaseUrl & "connect/token", New NameValueCollection From {{"grant_type", "password"}, {"username", "pat"}, {"password", "s3cret"}})
-            sToken = WC_JSONUtilities.GetObject(Of WelviNo.WC_AccessTokenRequestResponse)(Encoding.UTF8.GetString(reply)).access_token
+        ' The user signs in on the page that frmLogin's browser opens; the page sends the browser on to the redirect URI,
+        ' and frmLogin reads the token from that address as ExtractTokensFromUrlAndLogin does.
+        Dim authUrl As String = mobj_SignIn.BaseUrl.TrimEnd("/"c)
+        Dim request As HttpWebRequest = CType(WebRequest.Create(authUrl & "/connect/authorize?client_id=YOUR_CLIENT_ID&redirect_uri=" & Uri.EscapeDataString(authUrl & "/sclogin.aspx") & "&prompt=login&response_type=code%20id_token%20token&scope=InternalWebApi%20PublicWebApi%20openid&state=177&nonce=212&acr_values=tenant:assoc"), HttpWebRequest)
+        request.Method = "POST"
+        request.AllowAutoRedirect = False
+        request.ContentType = "application/x-www-form-urlencoded"
+        Dim form As Byte() = Encoding.UTF8.GetBytes("username=pat&password=s3cret")
+        request.GetRequestStream().Write(form, 0, form.Length)
+        Dim landedOn As String
+        Using response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+            landedOn = response.Headers("Location")
         End Using
+        Assert.Contains("sclogin.aspx", landedOn.ToLower)
+        Dim sToken As String = WC_QueryStringHelper.GetQueryStringParameterValueIfExists("access_token", WC_QueryStringHelper.ExpectedType.StringType, landedOn.Replace("#", "?"))
 
         Dim info As WelviNo.WC_UserInfoResponse = New WC_IdentityServerManager().RequestUserInfoFromAccessToken(sToken)
 
