@@ -1399,7 +1399,7 @@ GO
 CREATE TABLE [dbo].[AffinityMemberType] (
     [AffinityMemberType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [AffinityMemberTypeID] int NULL
+    [AffinityMemberTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[AffinityType] (
@@ -1416,7 +1416,7 @@ GO
 CREATE TABLE [dbo].[AnnonymousWebInterestType] (
     [InterestType] nvarchar(max) NULL,
     [Descr] nvarchar(max) NULL,
-    [InterestTypeID] int NULL
+    [InterestTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ArticleType] (
@@ -1479,7 +1479,8 @@ CREATE TABLE [dbo].[BannerType] (
 GO
 CREATE TABLE [dbo].[Batch] (
     [BatchNum] int NULL,
-    [BatchYear] int NULL
+    [BatchYear] int NULL,
+    [BatchID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Budget] (
@@ -1686,7 +1687,7 @@ CREATE TABLE [dbo].[CapWiz_ProfileReps] (
     [full_description] datetime NULL,
     [seat_id] int NULL,
     [RepType] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[capWiz_Profiles] (
@@ -1753,7 +1754,7 @@ CREATE TABLE [dbo].[CostCenter] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [CostCenterID] int NULL
+    [CostCenterID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[CouponType] (
@@ -1837,7 +1838,7 @@ CREATE TABLE [dbo].[EntityDomains] (
     [RedirectToDomain] nvarchar(max) NULL,
     [AdvancedCMS] bit NULL DEFAULT 0,
     [SettingBatch] nvarchar(max) NULL,
-    [EntityDomainID] int NULL
+    [EntityDomainID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EntityRelation] (
@@ -2306,7 +2307,7 @@ CREATE TABLE [dbo].[ProfileURL] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ProfileURLID] int NULL
+    [ProfileURLID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProfileWidgets] (
@@ -2317,7 +2318,7 @@ CREATE TABLE [dbo].[ProfileWidgets] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [WidgetID] int NULL
+    [WidgetID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[Project] (
@@ -2364,7 +2365,7 @@ CREATE TABLE [dbo].[ProjectStatus] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [ProjectStatusID] int NULL
+    [ProjectStatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[ProjectTemplate] (
@@ -2410,7 +2411,7 @@ CREATE TABLE [dbo].[RestrictedFeatureAccessLog] (
     [UserNum] int NULL,
     [AccessDate] datetime NULL,
     [FeatureName] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[RevenueItemTaxItems] (
@@ -2584,7 +2585,7 @@ CREATE TABLE [dbo].[URLType] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [URLTypeID] int NULL
+    [URLTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[UnappliedPayments] (
@@ -2704,13 +2705,13 @@ GO
 CREATE TABLE [dbo].[WebContentAffCodes] (
     [ContentID] int NULL,
     [AffCode] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WebContentAnnonymousWebInterestTypes] (
     [ContentID] int NULL,
     [InterestTypeID] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WebContentDataExportParameters] (
@@ -2720,14 +2721,14 @@ CREATE TABLE [dbo].[WebContentDataExportParameters] (
     [DataType] nvarchar(max) NULL,
     [PickListItems] nvarchar(max) NULL,
     [PickListSQL] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WebContentReportParameters] (
     [ContentID] int NULL,
     [ParameterName] nvarchar(max) NULL,
     [ParameterValues] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[WebContentType] (
@@ -2767,7 +2768,7 @@ CREATE TABLE [dbo].[WidgetType] (
     [DateCreated] datetime NULL,
     [DateChanged] datetime NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [WidgetTypeID] int NULL
+    [WidgetTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[eCom_ItemOptions] (
@@ -3068,7 +3069,7 @@ CREATE TABLE [dbo].[BenefitType] (
     [Name] nvarchar(max) NULL,
     [Value] nvarchar(max) NULL,
     [IsEventBenefit] bit NULL DEFAULT 0,
-    [Id] int NULL
+    [Id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[UsersLoggedIn] (
@@ -3337,7 +3338,7 @@ CREATE TABLE [dbo].[AdtempContacts] (
     [ContactDate] datetime NULL,
     [Status] nvarchar(max) NULL,
     [Hot] nvarchar(max) NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[DataQuery] (
@@ -3443,7 +3444,7 @@ CREATE TABLE [dbo].[EventFee] (
     [ChangedBy] nvarchar(max) NULL,
     [Description] datetime NULL,
     [ItemNum] int NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
 CREATE TABLE [dbo].[EventPricePromoCode] (

@@ -339,7 +339,7 @@ namespace SqlServer
             Is(first, "SELECT") ? (ushort)0xC1 : Is(first, "INSERT") ? (ushort)0xC3 : Is(first, "DELETE") ? (ushort)0xC4 : Is(first, "UPDATE") ? (ushort)0xC5 : (ushort)0;
 
         // @@IDENTITY and SCOPE_IDENTITY(): the last value given to an IDENTITY column; an insert into a table
-        // without one leaves it as it was.
+        // without one makes them NULL, as SQL Server does.
         static void NoteIdentity(Session s, List<string> st)
         {
             int i = st.FindIndex(x => Is(x, "INTO")); if (i < 0) i = st.FindIndex(x => Is(x, "INSERT"));
@@ -347,9 +347,9 @@ namespace SqlServer
             int k = i + 1; while (k + 2 < st.Count && st[k + 1] == ".") k += 2;
             string table = Bare(st[k]);
             using var c = s.Db.CreateCommand();
-            c.CommandText = "SELECT CASE WHEN EXISTS (SELECT 1 FROM sqlite_master WHERE type = 'table' AND name = $t COLLATE NOCASE AND sql LIKE '%AUTOINCREMENT%') THEN last_insert_rowid() END";
+            c.CommandText = "SELECT CASE WHEN EXISTS (SELECT 1 FROM (SELECT name, type, sql FROM sqlite_master UNION ALL SELECT name, type, sql FROM sqlite_temp_master) WHERE type = 'table' AND name = $t COLLATE NOCASE AND sql LIKE '%AUTOINCREMENT%') THEN last_insert_rowid() END";
             c.Parameters.AddWithValue("$t", table);
-            if (c.ExecuteScalar() is long id) s.LastIdentity = id;
+            s.LastIdentity = c.ExecuteScalar() is long id ? id : null;
         }
 
         // SELECT @a = expr, @b = expr [FROM ...]: the values of the last row go into the variables.
