@@ -1684,7 +1684,7 @@ CREATE TABLE [dbo].[CapWiz_ProfileReps] (
     [office] nvarchar(max) NULL,
     [district] nvarchar(max) NULL,
     [url] nvarchar(max) NULL,
-    [full_description] datetime NULL,
+    [full_description] nvarchar(max) NULL,
     [seat_id] int NULL,
     [RepType] nvarchar(max) NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
@@ -1759,7 +1759,7 @@ CREATE TABLE [dbo].[CostCenter] (
 GO
 CREATE TABLE [dbo].[CouponType] (
     [CouponType] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [MembersOnly] bit NULL DEFAULT 0,
     [Active] bit NULL DEFAULT 0,
     [Expires] bit NULL DEFAULT 0,
@@ -3442,7 +3442,7 @@ CREATE TABLE [dbo].[EventFee] (
     [DateChanged] datetime NULL,
     [CreatedBy] nvarchar(max) NULL,
     [ChangedBy] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [ItemNum] int NULL,
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
@@ -3672,7 +3672,7 @@ CREATE TABLE [dbo].[PE_ControlProperties] (
     [ControlID] int NULL,
     [PropertyName] nvarchar(max) NULL,
     [DisplayName] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [PropertyType] nvarchar(max) NULL,
     [PropertyValue] nvarchar(max) NULL,
     [PropertyValue_LargeText] nvarchar(max) NULL,
@@ -3688,7 +3688,7 @@ CREATE TABLE [dbo].[PE_Controls] (
     [LayoutContainerID] int NULL,
     [ControlName] nvarchar(max) NULL,
     [DisplayName] nvarchar(max) NULL,
-    [Description] datetime NULL,
+    [Description] nvarchar(max) NULL,
     [ControlType] nvarchar(max) NULL,
     [ControlID] int NULL
 )
@@ -3706,10 +3706,10 @@ GO
 CREATE TABLE [dbo].[PE_LayoutContainers] (
     [PageID] int NULL,
     [LayoutContainerName] nvarchar(max) NULL,
-    [LayoutContainerDescription] datetime NULL,
+    [LayoutContainerDescription] nvarchar(max) NULL,
     [LayoutDirectory] nvarchar(max) NULL,
     [LayoutFileName] nvarchar(max) NULL,
-    [LayoutDescription] datetime NULL,
+    [LayoutDescription] nvarchar(max) NULL,
     [LayoutDisplayName] nvarchar(max) NULL,
     [Pending] nvarchar(max) NULL,
     [Approved] bit NULL DEFAULT 0,
@@ -4576,12 +4576,12 @@ CREATE TABLE [dbo].[product] (
 GO
 CREATE TABLE [dbo].[vw_agency_cat] (
     [code] nvarchar(max) NULL,
-    [description] datetime NULL
+    [description] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[vw_assoc_cat] (
     [code] nvarchar(max) NULL,
-    [description] datetime NULL
+    [description] nvarchar(max) NULL
 )
 GO
 CREATE TABLE [dbo].[_2015_dues] (
