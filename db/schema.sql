@@ -4336,9 +4336,73 @@ CREATE TABLE [dbo].[Segmentation_View] (
     [FTE] float NULL
 )
 GO
+-- The online community's users, profiles, groups and activity (frmManageCommunity, WC_Community, the profile's web
+-- tab): a community user (Community_UserMaster.ProfileID) is linked to the program's profile by WC_ProfileID (0: none).
 CREATE TABLE [dbo].[Community_UserMaster] (
-    [ProfileID] int NULL,
-    [WC_ProfileID] int NULL
+    [ProfileID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [WC_ProfileID] int NULL DEFAULT 0,
+    [EmailID] nvarchar(150) NULL,
+    [Password] nvarchar(50) NULL
+)
+GO
+CREATE TABLE [dbo].[Community_UserProfile] (
+    [UserProfileID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [UserID] int NULL,
+    [Username] nvarchar(150) NULL,
+    [Companyname] nvarchar(150) NULL,
+    [IsStatus] bit NULL DEFAULT 0,
+    [StateID] int NULL,
+    [CountryID] int NULL,
+    [ZipCode] nvarchar(20) NULL
+)
+GO
+CREATE TABLE [dbo].[Community_StateMaster] (
+    [StateID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [StateCode] nvarchar(10) NULL
+)
+GO
+CREATE TABLE [dbo].[Community_CountryMaster] (
+    [CountryID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [CountryCode] nvarchar(10) NULL
+)
+GO
+CREATE TABLE [dbo].[Community_GroupMember] (
+    [GroupMemberID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [GroupID] int NULL,
+    [UserProfileID] int NULL
+)
+GO
+CREATE TABLE [dbo].[Community_GroupAffCode] (
+    [GroupID] int NULL,
+    [AffCode] nvarchar(50) NULL
+)
+GO
+CREATE TABLE [dbo].[Community_FeaturesMaster] (
+    [FeatureID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [FeatureName] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [dbo].[Community_LatestActivity] (
+    [ActivityID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ActivityByUserID] int NULL,
+    [ActivityByUserName] nvarchar(150) NULL,
+    [FeatureID] int NULL,
+    [FeatureTitle] nvarchar(250) NULL,
+    [DisplayActivityDate] nvarchar(50) NULL,
+    [Activity] nvarchar(max) NULL,
+    [Comment] nvarchar(max) NULL
+)
+GO
+-- The categories of the chambers' ad profiles (the ad renewals list, WC_AdCampaignOrderManager)
+CREATE TABLE [dbo].[ChamberCategoryMapping] (
+    [ChamberCategoryMappingID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ChamberCategory] nvarchar(150) NULL
+)
+GO
+CREATE TABLE [dbo].[AdProfileCategoryMapping] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdProfileMappingID] int NULL,
+    [ChamberCategoryMappingID] int NULL
 )
 GO
 CREATE TABLE [dbo].[ProfileUserCodes] (
@@ -5547,6 +5611,29 @@ FROM [dbo].[Listing]
     LEFT JOIN [dbo].[ProfileRelations] MCRelation ON MCRelation.RelationID = (SELECT MIN(r.RelationID) FROM ProfileRelations r WHERE r.ProfileID = Listing.ProfileID AND r.MainContact = 1)
     LEFT JOIN [dbo].[Profile] MC ON MC.ProfileID = MCRelation.RelProfileID
 GO
+CREATE VIEW [dbo].[ListingURL_View] AS
+-- A listing's web paths as the URL rewriting matches them (WC_URLRewriteManager2.GetPath...MatchListingID): each
+-- name stripped of the restricted URL characters and of spaces (GetURLSafeSQLFieldValue), the path with and without
+-- the listing ID that the site's URLs end in ("/Category/Name-42" arrives as "/Category/Name42").
+SELECT u.*,
+    '/' + u.SafeName AS [ProperNamePath],
+    '/' + u.SafeName + CAST(u.Listing_ListingID AS nvarchar(20)) AS [ProperNameWithListingIDPath],
+    '/' + u.SafeCategory + '/' + u.SafeName AS [ProperCategoryNamePath],
+    '/' + u.SafeCategory + '/' + u.SafeName + CAST(u.Listing_ListingID AS nvarchar(20)) AS [ProperCategoryNameWithListingIDPath],
+    '/' + u.SafeCategory + '/' + NULLIF(u.SafeDBA, '') AS [ProperDBANamePath],
+    '/' + u.SafeCategory + '/' + NULLIF(u.SafeDBA, '') + CAST(u.Listing_ListingID AS nvarchar(20)) AS [ProperDBANameWithListingIDPath],
+    '/' + u.SafeCategory + '/' + u.SafeSubCategory + '/' + u.SafeName AS [ProperCategorySubCategoryNamePath],
+    '/' + u.SafeCategory + '/' + u.SafeSubCategory + '/' + u.SafeName + CAST(u.Listing_ListingID AS nvarchar(20)) AS [ProperCategorySubCategoryNameWithListingIDPath]
+FROM (SELECT Listing_ListingID, ISNULL(Listing_ProfileID, 0) AS [Listing_ProfileID], Listing_Active, Listing_WebListing,
+        ISNULL(ListingCategory_Category, '') AS [ListingCategory_Category],
+        ISNULL(ListingSubCategory_SubCategory, '') AS [ListingSubCategory_SubCategory],
+        ISNULL(ProperDisplayName, '') AS [ProperDisplayName], ISNULL(Profile_DBA, '') AS [Profile_DBA],
+        REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(ISNULL(ProperDisplayName, ''), '%', ''), '&', ''), '/', ''), '.', ''), '|', ''), '?', ''), '-', ''), '"', ''), ':', ''), '@', ''), '=', ''), '^', ''), '#', ''), '+', ''), ';', ''), '*', ''), ' ', '') AS [SafeName],
+        REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(ISNULL(ListingCategory_Category, ''), '%', ''), '&', ''), '/', ''), '.', ''), '|', ''), '?', ''), '-', ''), '"', ''), ':', ''), '@', ''), '=', ''), '^', ''), '#', ''), '+', ''), ';', ''), '*', ''), ' ', '') AS [SafeCategory],
+        REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(ISNULL(ListingSubCategory_SubCategory, ''), '%', ''), '&', ''), '/', ''), '.', ''), '|', ''), '?', ''), '-', ''), '"', ''), ':', ''), '@', ''), '=', ''), '^', ''), '#', ''), '+', ''), ';', ''), '*', ''), ' ', '') AS [SafeSubCategory],
+        REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(ISNULL(Profile_DBA, ''), '%', ''), '&', ''), '/', ''), '.', ''), '|', ''), '?', ''), '-', ''), '"', ''), ':', ''), '@', ''), '=', ''), '^', ''), '#', ''), '+', ''), ';', ''), '*', ''), ' ', '') AS [SafeDBA]
+    FROM [dbo].[Listing_View]) u
+GO
 CREATE VIEW [dbo].[Task_View] AS
 SELECT
     Tasks.[ProfileID] AS [Tasks_ProfileID],
@@ -5910,13 +5997,60 @@ SELECT
     Profile.[LogoIcon] AS [Profile_LogoIcon],
     Profile.[MapURL] AS [Profile_MapURL],
     Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
+    (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [LineItemAdjustmentAmount],
+    (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a INNER JOIN InvoicePayments ip ON ip.PaymentID = a.PaymentID WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [PaymentAdjustmentAmount],
     ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedLineItemAmount],
-    (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedPaymentAmount],
-    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) - (SELECT ISNULL(SUM(ip.Amount), 0) + ISNULL(SUM((SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = ip.PaymentID)), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedAmountDue]
+    (SELECT ISNULL(SUM(ip.Amount), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a INNER JOIN InvoicePayments ip ON ip.PaymentID = a.PaymentID WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedPaymentAmount],
+    ISNULL(InvoiceLineItem.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.InvoiceLineItemID = InvoiceLineItem.LineItemID) - (SELECT ISNULL(SUM(ip.Amount), 0) FROM InvoicePayments ip WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) - (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a INNER JOIN InvoicePayments ip ON ip.PaymentID = a.PaymentID WHERE ip.InvoiceLineItemID = InvoiceLineItem.LineItemID) AS [AdjustedAmountDue]
 FROM [dbo].[InvoiceLineItem]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoiceLineItem.InvoiceNum
     LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.ItemNum = InvoiceLineItem.ItemNum
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = Invoice.ProfileID
+GO
+CREATE VIEW [dbo].[RevenueRecognition_View] AS
+-- The rows of the revenue recognition report (frmRevenueRecognition; columns of dsRevenueRecognition): each invoice
+-- line item, and each adjustment of one, with its service period and the amounts the form spreads over the months:
+-- the share the revenue item does not defer (PercentNotToDefer, in percent) and the first month's part of the rest
+-- are recognized in the first month, the rest in equal parts over the period's months (the last takes what is left).
+SELECT r.*,
+    r.DeferralAmount / (DATEDIFF(MONTH, r.ServicePeriod_StartPeriod, r.ServicePeriod_EndPeriod) + 1) AS [MonthlyDeferredRecognizedAmount],
+    r.NonDeferralAmount + r.DeferralAmount / (DATEDIFF(MONTH, r.ServicePeriod_StartPeriod, r.ServicePeriod_EndPeriod) + 1) AS [FirstMonthRecognizedAmount],
+    CAST(0 AS float) AS [RecognizedAmount],
+    CAST(0 AS float) AS [UnrecognizedAmount]
+FROM (SELECT a.*,
+        CASE WHEN a.RevenueItems_DeferredRevenue = 1 THEN a.Amount * (100 - a.PercentNotToDefer) / 100 ELSE 0 END AS [DeferralAmount],
+        CASE WHEN a.RevenueItems_DeferredRevenue = 1 THEN a.Amount * a.PercentNotToDefer / 100 ELSE a.Amount END AS [NonDeferralAmount],
+        CASE WHEN a.RevenueItems_DeferredRevenue = 1 THEN 100 - a.PercentNotToDefer ELSE 0 END AS [PercentToDefer]
+    FROM (SELECT 'Invoice' AS [TranType], 0 AS [AdjustmentID], ISNULL(li.Amount, 0) AS [Amount], li.ApplyDate AS [ApplyDate],
+            ISNULL(li.Posted, 0) AS [Posted], li.DatePosted AS [DatePosted],
+            li.LineItemID AS [InvoiceLineItem_LineItemID], li.InvoiceNum AS [InvoiceLineItem_InvoiceNum], li.ItemNum AS [InvoiceLineItem_ItemNum],
+            li.ServicePeriod_StartPeriod AS [ServicePeriod_StartPeriod], ISNULL(li.ServicePeriod_EndPeriod, li.ServicePeriod_StartPeriod) AS [ServicePeriod_EndPeriod],
+            li.SalesID AS [SalesID], ISNULL(i.ProfileID, 0) AS [Invoice_ProfileID],
+            ISNULL(p.ReportName, '') AS [Profile_View_Profile_ReportName], ISNULL(p.ASF, '') AS [Profile_View_Profile_ASF],
+            ISNULL(ri.ItemName, '') AS [RevenueItems_ItemName], ISNULL(ri.DeferredRevenue, 0) AS [RevenueItems_DeferredRevenue],
+            ISNULL(ri.DuesType, 0) AS [RevenueItems_DuesType], ISNULL(ri.PercentNotToDefer, 0) AS [PercentNotToDefer],
+            rg.RevenueGroupID AS [RevenueGroup_RevenueGroupID], rg.RevenueGroup AS [RevenueGroup_RevenueGroup]
+        FROM [dbo].[InvoiceLineItem] li
+            LEFT JOIN [dbo].[Invoice] i ON i.InvoiceNum = li.InvoiceNum
+            LEFT JOIN [dbo].[Profile] p ON p.ProfileID = i.ProfileID
+            LEFT JOIN [dbo].[RevenueItems] ri ON ri.ItemNum = li.ItemNum
+            LEFT JOIN [dbo].[RevenueGroup] rg ON rg.RevenueGroupID = ri.RevenueGroupID
+        UNION ALL
+        SELECT 'Adjustment', adj.AdjustmentID, ISNULL(adj.AdjustmentAmount, 0), adj.applydate,
+            ISNULL(adj.Posted, 0), adj.DatePosted,
+            li.LineItemID, li.InvoiceNum, li.ItemNum,
+            li.ServicePeriod_StartPeriod, ISNULL(li.ServicePeriod_EndPeriod, li.ServicePeriod_StartPeriod),
+            li.SalesID, ISNULL(i.ProfileID, 0),
+            ISNULL(p.ReportName, ''), ISNULL(p.ASF, ''),
+            ISNULL(ri.ItemName, ''), ISNULL(ri.DeferredRevenue, 0),
+            ISNULL(ri.DuesType, 0), ISNULL(ri.PercentNotToDefer, 0),
+            rg.RevenueGroupID, rg.RevenueGroup
+        FROM [dbo].[Adjustments] adj
+            INNER JOIN [dbo].[InvoiceLineItem] li ON li.LineItemID = adj.InvoiceLineItemID
+            LEFT JOIN [dbo].[Invoice] i ON i.InvoiceNum = li.InvoiceNum
+            LEFT JOIN [dbo].[Profile] p ON p.ProfileID = i.ProfileID
+            LEFT JOIN [dbo].[RevenueItems] ri ON ri.ItemNum = li.ItemNum
+            LEFT JOIN [dbo].[RevenueGroup] rg ON rg.RevenueGroupID = ri.RevenueGroupID) a) r
 GO
 CREATE VIEW [dbo].[Payment_View] AS
 SELECT
@@ -6111,6 +6245,7 @@ SELECT
     PaymentTypes.[PaymentType] AS [PaymentTypes_PaymentType],
     PaymentTypes.[CreditCardType] AS [PaymentTypes_CreditCardType],
     InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
+    InvoiceLineItem.[InvoiceNum] AS [InvoiceLineItem_InvoiceNum],
     RevenueItems.[ItemName] AS [RevenueItems_ItemName],
     PaymentTypes.[Descr] AS [PaymentTypes_Descr],
     ISNULL(InvoicePayments.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = InvoicePayments.PaymentID) AS [AdjustedInvoicePaymentAmount]
@@ -6266,3 +6401,21 @@ INSERT INTO ConfigSettings (SettingGroup, SettingName, SettingValue, SettingBatc
     ('ProfilePortal', 'AccountLoginRestrictionType', '0', '', '', '', '')
 GO
 
+-- A community user made from a profile (frmManageCommunity's add, WC_Community.AddProfileToCommunity): the login is
+-- the profile's e-mail and password, the community profile its name, organization, state, country and postal code.
+CREATE PROCEDURE [dbo].[WC_Community_SP_UserMaster_CreateFromProfileID]
+    @ProfileID int
+AS
+BEGIN
+    DECLARE @UserID int
+    INSERT INTO Community_UserMaster (WC_ProfileID, EmailID, Password)
+        SELECT ProfileID, ISNULL(Email, ''), ISNULL(Password, '') FROM Profile WHERE ProfileID = @ProfileID
+    SET @UserID = SCOPE_IDENTITY()
+    INSERT INTO Community_UserProfile (UserID, Username, Companyname, IsStatus, StateID, CountryID, ZipCode)
+        SELECT @UserID, ISNULL(p.ReportName, ''), ISNULL(p.OrgName, ''), 1,
+            (SELECT MIN(StateID) FROM Community_StateMaster WHERE StateCode = p.State),
+            (SELECT MIN(CountryID) FROM Community_CountryMaster WHERE CountryCode = p.Country),
+            ISNULL(p.Zip, '')
+        FROM Profile p WHERE p.ProfileID = @ProfileID AND @UserID IS NOT NULL
+END
+GO
