@@ -6242,6 +6242,7 @@ SELECT
     Profile.[AffiliationGroup] AS [Profile_AffiliationGroup],
     Profile.[ReportName] AS [Profile_View_Profile_ReportName],
     PaymentHeader.[CC_TypeOfCard] AS [PaymentHeader_CC_TypeOfCard],
+    PaymentHeader.[PaymentTypeID] AS [PaymentHeader_PaymentTypeID],
     PaymentTypes.[PaymentType] AS [PaymentTypes_PaymentType],
     PaymentTypes.[CreditCardType] AS [PaymentTypes_CreditCardType],
     InvoiceLineItem.[ApplyDate] AS [InvoiceLineItem_ApplyDate],
