@@ -150,7 +150,12 @@ namespace SqlServer
                 var t = Tokens(body);
                 // CREATE PROCEDURE is the whole batch.
                 if (t.Count > 1 && Is(t[0], "CREATE", "ALTER") && Is(t[1], "PROC", "PROCEDURE")) { StoreProc(t, null); w.Done(ctx.DoneTok, 1, 0, 0); }
-                else ExecAll(ctx, Parse(t));
+                else
+                {
+                    // A procedure's name as the batch's first statement runs it, as EXEC does.
+                    if (!inProc && t.Count > 0 && Procs.ContainsKey(Bare(t[0]))) t.Insert(0, "EXEC");
+                    ExecAll(ctx, Parse(t));
+                }
             }
             catch (Exception ex) when (!(ex is System.IO.IOException))
             {

@@ -406,8 +406,9 @@ namespace Xceed.Grid
             }
             if (SourceList == null) { OnDataRowsChanged(); return; }
             var props = SourceList is ITypedList tl ? tl.GetItemProperties(null) : (SourceList.Count > 0 ? TypeDescriptor.GetProperties(SourceList[0]) : null);
-            if (Columns.Count == 0 && props != null)
-                foreach (PropertyDescriptor p in props) Columns.Add(new DataBoundColumn(p.Name) { DataType = p.PropertyType });
+            // A field of the source that no column shows gets its column, as in a grid whose columns came from the designer.
+            if (props != null)
+                foreach (PropertyDescriptor p in props) if (Columns[p.Name] == null) Columns.Add(new DataBoundColumn(p.Name) { DataType = p.PropertyType });
             foreach (var item in SourceList)
             {
                 var r = DataRowTemplate.CloneTemplate(this);
