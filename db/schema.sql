@@ -6013,8 +6013,8 @@ CREATE VIEW [dbo].[RevenueRecognition_View] AS
 -- the share the revenue item does not defer (PercentNotToDefer, in percent) and the first month's part of the rest
 -- are recognized in the first month, the rest in equal parts over the period's months (the last takes what is left).
 SELECT r.*,
-    r.DeferralAmount / (DATEDIFF(MONTH, r.ServicePeriod_StartPeriod, r.ServicePeriod_EndPeriod) + 1) AS [MonthlyDeferredRecognizedAmount],
-    r.NonDeferralAmount + r.DeferralAmount / (DATEDIFF(MONTH, r.ServicePeriod_StartPeriod, r.ServicePeriod_EndPeriod) + 1) AS [FirstMonthRecognizedAmount],
+    r.DeferralAmount / (CASE WHEN r.ServicePeriod_EndPeriod > r.ServicePeriod_StartPeriod THEN DATEDIFF(MONTH, r.ServicePeriod_StartPeriod, r.ServicePeriod_EndPeriod) + 1 ELSE 1 END) AS [MonthlyDeferredRecognizedAmount],
+    r.NonDeferralAmount + r.DeferralAmount / (CASE WHEN r.ServicePeriod_EndPeriod > r.ServicePeriod_StartPeriod THEN DATEDIFF(MONTH, r.ServicePeriod_StartPeriod, r.ServicePeriod_EndPeriod) + 1 ELSE 1 END) AS [FirstMonthRecognizedAmount],
     CAST(0 AS float) AS [RecognizedAmount],
     CAST(0 AS float) AS [UnrecognizedAmount]
 FROM (SELECT a.*,
