@@ -465,6 +465,47 @@ Partial Class frmWebContentMain
         Me.TabControl1.Controls.Add(Me.TabPage10)
         Me.TabPage11.Name = "TabPage11"
         Me.TabControl1.Controls.Add(Me.TabPage11)
+        '
+        ' the content rows that GetWebContent fills and the save (bsWebContent.EndEdit, daWebContent.Update) writes back:
+        ' the navigator moves through them, and each box shows and edits its column of the current row
+        '
+        Me.bsWebContent.DataSource = Me.DsWebContent1
+        Me.bsWebContent.DataMember = "WebContent"
+        Me.ddNavigator.DataSource = Me.bsWebContent
+        Me.ddNavigator.DisplayMember = "ContentTitle"
+        Me.ddNavigator.ValueMember = "ContentID"
+        Me.ddContentFormat.Items.AddRange(New Object() {"HTML", "Report", "Document", "Media", "RSS", "Image", "Export"})
+        Me.txtContentID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ContentID", True))
+        Me.txtContentTitle.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ContentTitle", True))
+        Me.txtContentDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ContentDescr", True))
+        Me.txtProfileID.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ProfileID", True))
+        Me.chkExpires.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "Expires", True))
+        Me.dteDateExpires.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bsWebContent, "DateExpires", True))
+        Me.chkRestrictForMembersOnly.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "RestrictForMembersOnly", True))
+        Me.chkRestrictForAffiliations.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "RestrictForAffiliations", True))
+        Me.txtMenuText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "MenuText", True))
+        Me.txtPageTitle.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "PageTitle", True))
+        Me.ddContentFormat.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ContentFormat", True))
+        Me.ddContentType.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsWebContent, "ContentTypeID", True))
+        Me.ddReferralType.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ReferralType", True))
+        Me.txtHTML.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "HTML", True))
+        Me.txtMetaDescr.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "MetaDescription", True))
+        Me.txtMetaKeywords.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "MetaKeywords", True))
+        Me.txtFileType.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "FileType", True))
+        Me.dteContentDate.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bsWebContent, "ContentDate", True))
+        Me.txtrestrictedAccessMessage.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "RestrictedMessage", True))
+        Me.chkShowRestrictedAsTeaser.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "ShowRestrictedAsTeaser", True))
+        Me.chkApproved.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "Approved", True))
+        Me.ddApprovedBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsWebContent, "ApprovedBy", True))
+        Me.dteApprovedDate.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bsWebContent, "ApprovedDate", True))
+        Me.txtNotifyEmail.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "NotifyEmail", True))
+        Me.chkReportDirectExport.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "ReportDirectExport", True))
+        Me.ddReportDirectExportType.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "ReportDirectExportType", True))
+        Me.txtSQL.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "SQl", True))
+        Me.ddDatExportType.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsWebContent, "SQLDirectExportType", True))
+        Me.dteStartDate.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bsWebContent, "StartDate", True))
+        Me.chkInternal.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsWebContent, "Internal", True))
+        Me.ddUserRole.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsWebContent, "RoleID", True))
         Me.Controls.Add(pnlLayout)
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Name = "frmWebContentMain"

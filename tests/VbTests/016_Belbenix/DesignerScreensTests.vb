@@ -270,4 +270,44 @@ Public Class DesignerScreensTests
         Assert.Equal(125.0, CDbl(line.Cells("Amount").Value))
         Assert.Equal(125.0, CDbl(Member(Of DataSet)(form, "DsOneTimeInvoice1").Tables("InvoiceLineItem").Rows(0)("Amount")))
     End Sub
+    <Fact>
+    Public Sub TwoWebContentRecordsAreBrowsedAndOneIsEdited()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim ids As New List(Of Integer)
+        For Each title As String In {"Welcome", "Contact us"}
+            ids.Add(CInt(Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, HTML, Approved, Expires, Internal, RoleID, ContentDate, DateExpires, ApprovedDate, StartDate, DateCreated) VALUES ('" & title & "', 'HTML', '', 0, '<p>" & title & "</p>', 0, 0, 0, 0, GETDATE(), GETDATE(), GETDATE(), GETDATE(), GETDATE()); SELECT SCOPE_IDENTITY()")))
+        Next
+
+        ' What the web content browser's "open" does: the records' IDs, then the screen.
+        Dim form As Object = Create("frmWebContentMain")
+        For Each id As Integer In ids
+            Invoke(form, "AddContentID", id)
+        Next
+        ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the connections and records.
+        Member(Of Object)(form, "SqlConnection2").ConnectionString = mstr_ConnectionString
+        ' (Mono connects the boxes to their binding source once their binding context is asked for, as showing the form does.)
+        Dim context As Object = Member(Of Object)(form, "txtContentID").BindingContext
+        Invoke(form, "GetWebContent")
+        Assert.Equal(ids(0).ToString(), CStr(Member(Of Object)(form, "txtContentID").Text))
+        Assert.Equal("Welcome", CStr(Member(Of Object)(form, "txtContentTitle").Text))
+        ' "Next" shows the second record; its title and page title are edited and saved.
+        Invoke(form, "cmdNext_Click", form, EventArgs.Empty)
+        Assert.Equal(ids(1).ToString(), CStr(Member(Of Object)(form, "txtContentID").Text))
+        ' (Windows' binding source takes the boxes' text at EndEdit; Mono's binding only as the box is left, and only once
+        ' the box has its window, as showing the form gives it: both are done here.)
+        For Each edit As String() In {New String() {"txtContentTitle", "Contact the office"}, New String() {"txtPageTitle", "Contact"}}
+            Dim box As Object = Member(Of Object)(form, edit(0))
+            Dim window As Object = box.Handle
+            box.Text = edit(1)
+            box.DataBindings("Text").WriteValue()
+        Next
+        Invoke(form, "cmdSave_Click", form, EventArgs.Empty)
+        watcher.Abort()
+
+        Assert.Contains("Web Content Saved.", messages)
+        Assert.Equal("Contact the office", CStr(Scalar("SELECT ContentTitle FROM WebContent WHERE ContentID = @ID", ids(1))))
+        Assert.Equal("Contact", CStr(Scalar("SELECT PageTitle FROM WebContent WHERE ContentID = @ID", ids(1))))
+        Assert.Equal("Welcome", CStr(Scalar("SELECT ContentTitle FROM WebContent WHERE ContentID = @ID", ids(0))))
+    End Sub
 End Class
