@@ -310,4 +310,45 @@ Public Class DesignerScreensTests
         Assert.Equal("Contact", CStr(Scalar("SELECT PageTitle FROM WebContent WHERE ContentID = @ID", ids(1))))
         Assert.Equal("Welcome", CStr(Scalar("SELECT ContentTitle FROM WebContent WHERE ContentID = @ID", ids(0))))
     End Sub
+    <Fact>
+    Public Sub WebPreferencesEditedInTheirBoxesAreSaved()
+        Dim messages As New List(Of String)
+        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        ' The settings row that the database is set up with.
+        Dim settings As Integer = CInt(Scalar("SELECT MIN(ID) FROM WebSettings"))
+        Dim preferences As Integer = CInt(Scalar("INSERT INTO WebPreferences (GENHeader_ForeColor, OverrideCSS) VALUES ('#000000', 0); SELECT SCOPE_IDENTITY()"))
+        Dim menu As Integer = CInt(Scalar("INSERT INTO WebMenuStyle (FontName, FontSize) VALUES ('Arial', 10); SELECT SCOPE_IDENTITY()"))
+
+        Dim form As Object = Create("frmWebPreferences")
+        ' Its opening (GetSetUp) less FormSetUp.ApplyDefaults, which needs WPF (not on Mono): the stored values.
+        Member(Of Object)(form, "SqlConnection1").ConnectionString = mstr_ConnectionString
+        ' Mono's ComboBox lists nothing for a DataSet with a "Table.Column" member: the directory formats show the table directly.
+        Dim formats As Object = Member(Of Object)(form, "ddDirectoryFormat")
+        formats.DataSource = Member(Of DataSet)(form, "dsDirectoryFormats").Tables("Table1") : formats.DisplayMember = "Column1" : formats.ValueMember = "Column2"
+        Invoke(form, "GetDirectoryFormats")
+        Invoke(form, "GetDatabaseValues")
+        ' The administrator's e-mail, news on, the general header's colour and the menu's font size are changed.
+        ' (Mono's bindings take a box's value back only as the box is left, and only once it has its window, as showing the
+        ' form gives it; Windows takes them at the saves' EndCurrentEdit: both are done here.)
+        Dim edits As New List(Of Object())
+        edits.Add(New Object() {"txtAdminEmail", "Text", "office@example.org"})
+        edits.Add(New Object() {"chkEnableNews", "Checked", True})
+        edits.Add(New Object() {"txtGSHeaderForeColor", "Text", "#336699"})
+        edits.Add(New Object() {"FontSizeTextBox", "Text", "12"})
+        For Each edit As Object() In edits
+            Dim box As Object = Member(Of Object)(form, CStr(edit(0)))
+            Dim window As Object = box.Handle
+            Assert.NotEqual(CStr(edit(2)), CStr(CallByName(box, CStr(edit(1)), CallType.Get)))
+            CallByName(box, CStr(edit(1)), CallType.Let, edit(2))
+            box.DataBindings(CStr(edit(1))).WriteValue()
+        Next
+        Invoke(form, "cmdSave_Click", form, EventArgs.Empty)
+        watcher.Abort()
+
+        Assert.Contains("Web Preferences Saved", messages)
+        Assert.Equal("office@example.org", CStr(Scalar("SELECT MO_AdminEmail FROM WebSettings WHERE ID = @ID", settings)))
+        Assert.True(CBool(Scalar("SELECT MO_EnableNews FROM WebSettings WHERE ID = @ID", settings)))
+        Assert.Equal("#336699", CStr(Scalar("SELECT GENHeader_ForeColor FROM WebPreferences WHERE ID = @ID", preferences)))
+        Assert.Equal(12, CInt(Scalar("SELECT FontSize FROM WebMenuStyle WHERE ID = @ID", menu)))
+    End Sub
 End Class
