@@ -366,6 +366,9 @@ Partial Class frmTemplateManager2
         Me.ddWebContent.DataSource = Me.DsWebContent1.Tables("WebContent")
         Me.ddWebContent.DisplayMember = "ContentTitle"
         Me.ddWebContent.ValueMember = "ContentID"
+        ' the content rows whose edits UpdateAssociatedContentRecords ends (bsWebContent.EndEdit) and writes back
+        Me.bsWebContent.DataSource = Me.DsWebContent1
+        Me.bsWebContent.DataMember = "WebContent"
         pnlLayout.Controls.Add(Me.ddWebContent)
         Me.Label11.Name = "Label11"
         pnlLayout.Controls.Add(Me.Label11)

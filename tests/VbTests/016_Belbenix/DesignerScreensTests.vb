@@ -8,8 +8,9 @@ Imports Xunit
 ''' <summary>
 ''' Screens whose designer code reads resources, binds lists or casts stand-in controls, created and run through their
 ''' own handlers against the SQL Server and Web API stand-ins: a relation added between two profiles, a payment of two
-''' invoices, two coupons, the membership distribution dashboard, the main window and the web content browser, and a
-''' one-time invoice's line filled from its revenue item.
+''' invoices, two coupons, the membership distribution dashboard, the main window and the web content browser, a
+''' one-time invoice's line filled from its revenue item, a web content record and the web preferences edited in their
+''' bound boxes and saved.
 ''' </summary>
 Public Class DesignerScreensTests
     Implements IClassFixture(Of SqlServerFixture), IDisposable
