@@ -493,6 +493,8 @@ Partial Class frmBillingMain
         Me.txtSTState.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STState", True))
         Me.txtSTZip.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STZip", True))
         Me.txtSTZipExt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "STZipExt", True))
+        Me.txtStartPeriod.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "ServicePeriod_StartPeriodDay", True))
+        Me.txtEndPeriod.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "ServicePeriod_EndPeriodDay", True))
         Me.ddRevenueItem.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsBilling, "ItemNum", True))
         Me.ddSoldBy.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.bsBilling, "SoldBy", True))
         Me.ddBillingCycle.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsBilling, "BillingCycle", True))

@@ -118,6 +118,8 @@ Public Class BillingMainTests
         Assert.Equal("Acme", Member(Of Object)(form, "txtProfileName").Text)
         Assert.Equal("Renews in January", Member(Of Object)(form, "txtNotes").Text)
         Assert.Equal("Dover", Member(Of Object)(form, "txtBTCity").Text)
+        Assert.Equal("1", Member(Of Object)(form, "txtStartPeriod").Text) ' the service period's days
+        Assert.Equal("31", Member(Of Object)(form, "txtEndPeriod").Text)
         Assert.Equal(itemNum, CInt(Member(Of Object)(form, "ddRevenueItem").SelectedValue))
 
         ' An edit typed into the notes box is what the Save button's work (UpdateBillingTable) writes.
