@@ -415,6 +415,12 @@ Partial Class frmSalesOpportunityMain
         Me.chkLost.DataBindings("Checked").DataSourceNullValue = False
         Me.chkStarted.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bsSalesOpportunity, "Started", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
         Me.chkStarted.DataBindings("Checked").DataSourceNullValue = False
+        ' the opportunity's dates, which the save writes from the row (the column is named EsitmatedClose in the table)
+        Me.BindDatePicker(Me.dteEstimatedClose, Me.bsSalesOpportunity, "EsitmatedClose")
+        Me.BindDatePicker(Me.DteDateStarted, Me.bsSalesOpportunity, "DateStarted")
+        Me.BindDatePicker(Me.dteDateClosed, Me.bsSalesOpportunity, "ClosedDate")
+        Me.BindDatePicker(Me.dteLostDate, Me.bsSalesOpportunity, "LostDate")
+        Me.BindDatePicker(Me.dteExpireDate, Me.bsSalesOpportunity, "ExpireDate")
     End Sub
 
 End Class

@@ -90,8 +90,8 @@ Public Class SalesOpportunityMainTests
         Dim itemNum As Integer = 7201
         Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Inactive) VALUES (@ID, 'Consulting', 0)", itemNum)
         ' The history copy writes the numbers as SQL text, so the opportunity has them all (a NULL one gives no copy).
-        Dim salesID As Integer = CInt(Scalar("INSERT INTO SalesOpportunity (ProfileID, WorkingWithProfileID, ReferredByProfileID, ItemNum, Probability, EstimatedAmount, Descr, AssignedTo, Closed, Expired, ActualAmount, Source, Lost, Started, DateCreated, InitialPayment, RenewalAmount, ProjectID, ActualRenewalAmount) " &
-                                             "VALUES (@ID, 0, 0, " & itemNum & ", '50', 1200, 'Website redesign', 0, 0, 0, 0, 'Referral', 0, 0, GETDATE(), 0, 0, 0, 0); SELECT SCOPE_IDENTITY()", profileID))
+        Dim salesID As Integer = CInt(Scalar("INSERT INTO SalesOpportunity (ProfileID, WorkingWithProfileID, ReferredByProfileID, ItemNum, Probability, EstimatedAmount, Descr, AssignedTo, Closed, Expired, ActualAmount, Source, Lost, Started, DateCreated, InitialPayment, RenewalAmount, ProjectID, ActualRenewalAmount, EsitmatedClose) " &
+                                             "VALUES (@ID, 0, 0, " & itemNum & ", '50', 1200, 'Website redesign', 0, 0, 0, 0, 'Referral', 0, 0, GETDATE(), 0, 0, 0, 0, '2026-03-31'); SELECT SCOPE_IDENTITY()", profileID))
         Scalar("UPDATE Settings SET Sales_ProspectProtection = 0", 0)
 
         Dim form As Object = Activator.CreateInstance(GetType(IG_Invoice).Assembly.GetType("Belbenix.frmSalesOpportunityMain", True))
@@ -114,6 +114,7 @@ Public Class SalesOpportunityMainTests
         Dim descrBox As Object = Member(Of Object)(form, "txtDescr")
         Dim boxWindow As IntPtr = descrBox.Handle
         Assert.Equal("Website redesign", CStr(descrBox.Text))
+        Assert.Equal(New Date(2026, 3, 31), CDate(Member(Of Object)(form, "dteEstimatedClose").Value).Date) ' and its date picker
         descrBox.Text = "Website redesign and hosting"
         descrBox.DataBindings("Text").WriteValue() ' what leaving the box (its validation) does
         ' The Save button's work once its question is answered Yes.
