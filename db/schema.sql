@@ -3130,6 +3130,9 @@ CREATE TABLE [dbo].[AdCampaignOrderDetails] (
     [DateCancelled] datetime NULL,
     [AdUnitTypeID] int NULL,
     [OrderPackageID] int NULL,
+    [WebMenuID] int NULL,
+    [MemberCategoryID] int NULL,
+    [StandardCategoryID] int NULL,
     [OrderDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
@@ -6250,7 +6253,8 @@ SELECT
     InvoiceLineItem.[InvoiceNum] AS [InvoiceLineItem_InvoiceNum],
     RevenueItems.[ItemName] AS [RevenueItems_ItemName],
     PaymentTypes.[Descr] AS [PaymentTypes_Descr],
-    ISNULL(InvoicePayments.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = InvoicePayments.PaymentID) AS [AdjustedInvoicePaymentAmount]
+    ISNULL(InvoicePayments.[Amount], 0) + (SELECT ISNULL(SUM(a.AdjustmentAmount), 0) FROM Adjustments a WHERE a.PaymentID = InvoicePayments.PaymentID) AS [AdjustedInvoicePaymentAmount],
+    Billing.[BillingID] AS [Billing_BillingID]
 FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[Invoice] ON Invoice.InvoiceNum = InvoicePayments.InvoiceNumber
     LEFT JOIN [dbo].[Profile] ON Profile.ProfileID = InvoicePayments.ProfileID
@@ -6258,6 +6262,7 @@ FROM [dbo].[InvoicePayments]
     LEFT JOIN [dbo].[PaymentTypes] ON PaymentTypes.PaymentTypeID = InvoicePayments.PaymentTypeID
     LEFT JOIN [dbo].[InvoiceLineItem] ON InvoiceLineItem.LineItemID = InvoicePayments.InvoiceLineItemID
     LEFT JOIN [dbo].[RevenueItems] ON RevenueItems.itemNum = InvoiceLineItem.ItemNum
+    LEFT JOIN [dbo].[Billing] ON Billing.BillingID = InvoiceLineItem.BillingID
 GO
 -- Stored procedures, written from their callers (021 WC_EventManager, WC_TransactionDetailManager; 016 frmPostTransactions,
 -- frmProfilesMainTransactions).
