@@ -218,8 +218,10 @@ Partial Class frmBillingInsert
         Me.txtYearlyAmount.Name = "txtYearlyAmount"
         pnlLayout.Controls.Add(Me.txtYearlyAmount)
         Me.txtFlatFee.Name = "txtFlatFee"
+        Me.txtFlatFee.Text = "0.00"
         pnlLayout.Controls.Add(Me.txtFlatFee)
         Me.txtBasePrice.Name = "txtBasePrice"
+        Me.txtBasePrice.Text = "0.00"
         pnlLayout.Controls.Add(Me.txtBasePrice)
         Me.Label26.Name = "Label26"
         pnlLayout.Controls.Add(Me.Label26)
@@ -234,12 +236,14 @@ Partial Class frmBillingInsert
         Me.Label21.Name = "Label21"
         pnlLayout.Controls.Add(Me.Label21)
         Me.txtQuantity.Name = "txtQuantity"
+        Me.txtQuantity.Text = "1.00"
         pnlLayout.Controls.Add(Me.txtQuantity)
         Me.ddRevenueItem.Name = "ddRevenueItem"
         pnlLayout.Controls.Add(Me.ddRevenueItem)
         Me.Label2.Name = "Label2"
         pnlLayout.Controls.Add(Me.Label2)
         Me.txtUnitPrice.Name = "txtUnitPrice"
+        Me.txtUnitPrice.Text = "0.00"
         pnlLayout.Controls.Add(Me.txtUnitPrice)
         Me.Label3.Name = "Label3"
         pnlLayout.Controls.Add(Me.Label3)
@@ -498,6 +502,7 @@ Partial Class frmBillingInsert
         Me.lblTaxAmount.Name = "lblTaxAmount"
         pnlLayout.Controls.Add(Me.lblTaxAmount)
         Me.txtTaxAmount.Name = "txtTaxAmount"
+        Me.txtTaxAmount.Text = "0.00"
         pnlLayout.Controls.Add(Me.txtTaxAmount)
         Me.Label66.Name = "Label66"
         pnlLayout.Controls.Add(Me.Label66)
