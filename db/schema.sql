@@ -3104,6 +3104,7 @@ CREATE TABLE [dbo].[ARB] (
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrderDetails] (
+    [OrderDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [OrderID] int NULL,
     [Descr] nvarchar(max) NULL,
     [ItemNum] int NULL,
@@ -3132,8 +3133,7 @@ CREATE TABLE [dbo].[AdCampaignOrderDetails] (
     [OrderPackageID] int NULL,
     [WebMenuID] int NULL,
     [MemberCategoryID] int NULL,
-    [StandardCategoryID] int NULL,
-    [OrderDetailID] int IDENTITY(1,1) NOT NULL PRIMARY KEY
+    [StandardCategoryID] int NULL
 )
 GO
 CREATE TABLE [dbo].[AdCampaignOrder] (
