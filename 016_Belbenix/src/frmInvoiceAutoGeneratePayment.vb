@@ -85,7 +85,7 @@ Partial Public Class frmInvoiceAutoGeneratePayment
     ''' The DataTable field is Nothing until assigned. Reading Rows or Columns before then throws a
     ''' NullReferenceException.
     ''' </summary>
-    Private mdt_PaymentTypes As DataTable
+    Private mdt_PaymentTypes As New DataTable
     Private mbol_InitialLoop As Boolean
     Private mbol_IncludeNone As Boolean
 
