@@ -140,7 +140,11 @@ namespace WebApi
             string last = path.Split('/').Last();
             bool hasId = int.TryParse(last, out id);
             string route = hasId ? path.Substring(0, path.Length - last.Length).TrimEnd('/') : path;
-            string collection = route.EndsWith("ies") ? route.Substring(0, route.Length - 3) + "y" : route.TrimEnd('s');
+            // "…/LastBatch" is the newest entity of "…/Batches" (null while there is none)
+            bool newest = !hasId && request.HttpMethod == "GET" && last.StartsWith("Last") && last.Length > 4;
+            if (newest) route = route.Substring(0, route.Length - last.Length) + last.Substring(4);
+            string collection = route.EndsWith("ies") ? route.Substring(0, route.Length - 3) + "y"
+                : System.Text.RegularExpressions.Regex.Replace(route, "(?<=(ss|ch|sh|x))es$|(?<!s)s$", "");
             SortedDictionary<int, JObject> items;
             lock (_routes)
             {
@@ -149,6 +153,7 @@ namespace WebApi
                 switch (request.HttpMethod)
                 {
                     case "GET":
+                        if (newest) { Reply(context.Response, 200, items.Count == 0 ? "null" : items.Values.Last().ToString(), null); return; }
                         var query = request.QueryString;
                         if (!hasId && query["PageSize"] == null) { Reply(context.Response, 200, new JArray(items.Values).ToString(), null); return; }
                         if (!hasId)

@@ -45,32 +45,6 @@ Public Class BillingMainTests
         End Try
     End Sub
 
-    ''' <summary>
-    ''' The form reports its errors and its "saved" notice in message boxes; under test nobody clicks them, so this
-    ''' closes each one and keeps its text for the test to check.
-    ''' </summary>
-    Private Shared Function CloseMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Do
-                    System.Threading.Thread.Sleep(2000)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(Sub() box.Close()))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     Private Function Scalar(sql As String, id As Integer) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -84,7 +58,7 @@ Public Class BillingMainTests
     <Fact>
     Public Sub ABillingRecordIsShownInItsBoxesAndAnEditTypedIntoOneIsSaved()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Dim itemNum As Integer = 7101
         Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Inactive) VALUES (@ID, 'Annual dues', 0)", itemNum)
         Dim profileID As Integer = CInt(Scalar("INSERT INTO Profile (OrgInd, OrgName, ASF) VALUES (1, 'Acme', 'Acme'); SELECT SCOPE_IDENTITY()", 0))

@@ -50,33 +50,6 @@ Public Class DesignerDataTests
         End Try
     End Function
 
-    ''' <summary>
-    ''' The forms report errors and notices in message boxes; under test nobody clicks them, so this closes each one
-    ''' and keeps its text for the test to check.
-    ''' </summary>
-    Private Shared Function CloseMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Dim seen As New HashSet(Of Object)
-                Do
-                    System.Threading.Thread.Sleep(500)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" AndAlso seen.Add(f) Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(Sub() box.Close()))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     Private Function Scalar(sql As String, Optional id As Integer = 0) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -90,7 +63,7 @@ Public Class DesignerDataTests
     <Fact>
     Public Sub AnOrganizationAndItsMainContactAreMadeThroughTheWizardsPages()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Dim employer As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, InvRelationType) VALUES ('Employer', 'Employee'); SELECT SCOPE_IDENTITY()"))
         Dim employee As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, InvRelationType, InvRelationTypeID) VALUES ('Employee', 'Employer', @ID); SELECT SCOPE_IDENTITY()", employer))
         Scalar("UPDATE RelationType SET InvRelationTypeID = @ID WHERE RelationTypeID = " & employer, employee)
@@ -150,7 +123,7 @@ Public Class DesignerDataTests
         Dim app As WC_ApplicationManager = WC_ApplicationManager.ApplicationInstance
         Dim old As String() = {app.FTPRoot, app.FTPUsername, app.FTPPassword, app.FTPRoot2}
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Using server As New FtpTestServer()
             server.PutFile("site/about.html", "<html><body>About the association</body></html>")
             app.FTPRoot = "127.0.0.1:" & server.Port
@@ -246,7 +219,7 @@ Public Class DesignerDataTests
     <Fact>
     Public Sub TheEventSignUpScreenIsSetUpAndPayingInAdvanceByCardPicksTheCardType()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Scalar("INSERT INTO PaymentTypes (PaymentType, CreditCardType) VALUES ('Check (sign-up)', 0)")
         Dim cardType As Integer = CInt(Scalar("INSERT INTO PaymentTypes (PaymentType, CreditCardType) VALUES ('Visa (sign-up)', 1); SELECT SCOPE_IDENTITY()"))
         Scalar("INSERT INTO EventPrice (EventID, Descr, AttendeesForItem, UnitPrice, BasePrice, FlatFee, ItemNum, Taxable) VALUES (@ID, 'Dinner', 1, 40, 0, 0, 0, 0)", 8101)
@@ -281,7 +254,7 @@ Public Class DesignerDataTests
     <Fact>
     Public Sub AMailMergeDataFileOfTwoProfilesIsWritten()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Dim first As Integer = InsertProfile("Merge One")
         Dim second As Integer = InsertProfile("Merge Two")
         Scalar("UPDATE Profile SET City = 'Dover', Address1 = '1 Main St, Suite 2' WHERE ProfileID = @ID", first)

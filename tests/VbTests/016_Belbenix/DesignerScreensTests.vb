@@ -61,37 +61,6 @@ Public Class DesignerScreensTests
         End Try
     End Function
 
-    ''' <summary>
-    ''' The forms ask and report in message boxes; under test nobody clicks them, so this answers each question Yes and
-    ''' closes each report, keeping their texts for the test to show.
-    ''' </summary>
-    Private Shared Function AnswerMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Do
-                    System.Threading.Thread.Sleep(1000)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(
-                                Sub()
-                                    ' the Yes button of a question, else the box's close
-                                    Dim yes As Object = CType(box.Controls, IEnumerable).Cast(Of Object)().FirstOrDefault(Function(c) c.GetType().Name = "Button" AndAlso CStr(c.Text).Replace("&", "") = "Yes")
-                                    If yes IsNot Nothing Then yes.PerformClick() Else box.Close()
-                                End Sub))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     Private Function Scalar(sql As String, Optional id As Integer = 0) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -109,7 +78,7 @@ Public Class DesignerScreensTests
     <Fact>
     Public Sub ARelationIsAddedBetweenTwoProfiles()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         Dim company As Integer = NewProfile("Acme Tools")
         Dim person As Integer = NewProfile("Jane Doe")
         Dim employer As Integer = CInt(Scalar("INSERT INTO RelationType (RelationType, RelationDescr, InvRelationType, InvRelationDescr, DateCreated, DateChanged) VALUES ('Employer', '', 'Employee', '', GETDATE(), GETDATE()); SELECT SCOPE_IDENTITY()"))
@@ -144,7 +113,7 @@ Public Class DesignerScreensTests
     <Fact>
     Public Sub APaymentOfTwoInvoicesIsSavedWithItsPaymentType()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         Dim profile As Integer = NewProfile("Bolt Supply")
         Dim itemNum As Integer = 7301
         Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Descr, UnitPrice, Taxable, Inactive, DuesType) VALUES (@ID, 'Dues', 'Annual dues', 100, 0, 0, 1)", itemNum)
@@ -187,7 +156,7 @@ Public Class DesignerScreensTests
     <Fact>
     Public Sub TwoCouponsAreApprovedAndSaved()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         Dim profile As Integer = NewProfile("Corner Cafe")
         For Each title As String In {"Free coffee", "Half-price lunch"}
             Scalar("INSERT INTO Coupon (ProfileID, Title, Approved, CouponTypeID, DateCreated, DateChanged) VALUES (@ID, '" & title & "', 0, 0, GETDATE(), GETDATE())", profile)
@@ -251,7 +220,7 @@ Public Class DesignerScreensTests
     <Fact>
     Public Sub AOneTimeInvoiceLineTakesItsAmountFromItsRevenueItem()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         Dim itemNum As Integer = 7401
         Scalar("INSERT INTO RevenueItems (ItemNum, ItemName, Descr, UnitPrice, Taxable, Inactive) VALUES (@ID, 'Booth', 'Trade show booth', 125, 0, 0)", itemNum)
 
@@ -274,7 +243,7 @@ Public Class DesignerScreensTests
     <Fact>
     Public Sub TwoWebContentRecordsAreBrowsedAndOneIsEdited()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         Dim ids As New List(Of Integer)
         For Each title As String In {"Welcome", "Contact us"}
             ids.Add(CInt(Scalar("INSERT INTO WebContent (ContentTitle, ContentFormat, FileType, ContentTypeID, HTML, Approved, Expires, Internal, RoleID, ContentDate, DateExpires, ApprovedDate, StartDate, DateCreated) VALUES ('" & title & "', 'HTML', '', 0, '<p>" & title & "</p>', 0, 0, 0, 0, GETDATE(), GETDATE(), GETDATE(), GETDATE(), GETDATE()); SELECT SCOPE_IDENTITY()")))
@@ -314,7 +283,7 @@ Public Class DesignerScreensTests
     <Fact>
     Public Sub WebPreferencesEditedInTheirBoxesAreSaved()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         ' The settings row that the database is set up with.
         Dim settings As Integer = CInt(Scalar("SELECT MIN(ID) FROM WebSettings"))
         Dim preferences As Integer = CInt(Scalar("INSERT INTO WebPreferences (GENHeader_ForeColor, OverrideCSS) VALUES ('#000000', 0); SELECT SCOPE_IDENTITY()"))

@@ -41,30 +41,6 @@ Public Class IdentityKeysTests
         End Try
     End Sub
 
-    ''' <summary>Closes each message box the screen shows (as OK) and keeps its text.</summary>
-    Private Shared Function CloseMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Dim seen As New HashSet(Of Object)
-                Do
-                    System.Threading.Thread.Sleep(500)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" AndAlso seen.Add(f) Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(Sub() box.Close()))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     Private Function Scalar(sql As String) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -82,7 +58,7 @@ Public Class IdentityKeysTests
         Invoke(form, "GetURLType")
 
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         For Each url As String In {"http://one.example", "http://two.example"}
             Member(form, "rdoNew").Checked = True
             Member(form, "txtProfileURL").Text = url

@@ -44,29 +44,6 @@ Public Class InvoicesAutoGenerateTests
         End Try
     End Sub
 
-    ''' <summary>The form tells that the billings were sent in a message box; under test nobody clicks it, so this closes it.</summary>
-    Private Shared Function CloseMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Do
-                    System.Threading.Thread.Sleep(1000)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(Sub() box.Close()))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     ''' <summary>The call's completion is posted to this thread's WinForms queue: it runs when the thread pumps.</summary>
     Private Shared Sub DoEvents()
         Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089").GetMethod("DoEvents").Invoke(Nothing, Nothing)
@@ -93,7 +70,7 @@ Public Class InvoicesAutoGenerateTests
     <Fact>
     Public Sub Generating_the_invoices_of_two_billings_writes_two_invoices()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Dim itemNum As Integer = 7201
         Scalar("Insert Into RevenueItems (ItemNum, ItemName, Inactive, DuesType) Values (@ID, 'Annual dues', 0, 1)", itemNum)
         Dim billings As Integer() = {AddBilling("Acme Supply", itemNum, 120), AddBilling("Bay Traders", itemNum, 80)}
@@ -145,7 +122,7 @@ Public Class InvoicesAutoGenerateTests
     Public Sub A_run_the_service_cannot_take_is_reported_when_the_call_completes()
         ' The screen's completion handler shows the service's error; the service here is a port that nothing answers.
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Dim probe As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
         probe.Start()
         WC_ApplicationManager.ApplicationInstance.SSL_HTTPS_URL = "http://127.0.0.1:" & CType(probe.LocalEndpoint, System.Net.IPEndPoint).Port

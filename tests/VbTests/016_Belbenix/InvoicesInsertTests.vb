@@ -43,34 +43,6 @@ Public Class InvoicesInsertTests
         End Try
     End Sub
 
-    ''' <summary>Answers the screen's message boxes as its user would: Yes to its question, OK to its notices.</summary>
-    Private Shared Function AnswerMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Do
-                    System.Threading.Thread.Sleep(1000)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(
-                                Sub()
-                                    Dim buttons = CType(box.Controls, IEnumerable).Cast(Of Object)().Where(Function(c) c.GetType().Name = "Button").ToList()
-                                    Dim yes = buttons.FirstOrDefault(Function(b) CStr(b.Text).Replace("&", "") = "Yes")
-                                    If yes IsNot Nothing Then yes.PerformClick() Else box.Close()
-                                End Sub))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     Private Function Scalar(sql As String, Optional id As Integer = 0) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -84,7 +56,7 @@ Public Class InvoicesInsertTests
     <Fact>
     Public Sub Saving_a_one_time_invoice_for_two_profiles_writes_an_invoice_for_each()
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages, True)
         Dim itemNum As Integer = 7301
         Scalar("Insert Into RevenueItems (ItemNum, ItemName, Inactive) Values (@ID, 'Conference booth', 0)", itemNum)
         Dim profiles As New List(Of Integer)

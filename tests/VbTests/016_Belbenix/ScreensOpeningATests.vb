@@ -47,30 +47,6 @@ Public Class ScreensOpeningATests
         End Try
     End Sub
 
-    ''' <summary>The screens report a failed step in a message box: this closes each one and keeps its text.</summary>
-    Private Shared Function CloseMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Dim seen As New HashSet(Of Object)
-                Do
-                    System.Threading.Thread.Sleep(500)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" AndAlso seen.Add(f) Then
-                            Dim box As Object = f
-                            SyncLock messages
-                                messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                            End SyncLock
-                            box.BeginInvoke(New Action(Sub() box.Close()))
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     Private Function Scalar(sql As String) As Object
         Using cn As New SqlConnection(mstr_ConnectionString)
             cn.Open()
@@ -86,7 +62,7 @@ Public Class ScreensOpeningATests
         Dim orderID As Integer = CInt(Scalar("INSERT INTO AdCampaignOrder (AdCampaignID, OrgName, OrderDate) VALUES (" & campaignID & ", 'Acme', GETDATE()); SELECT SCOPE_IDENTITY()"))
         Scalar("INSERT INTO AdCampaignOrderDetails (OrderID, Descr, AdCampaignItemID, Quantity, Rate) VALUES (" & orderID & ", 'Banner', 0, 4, 25)")
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Using form As IDisposable = CType(Screen("frmAdCampaign"), IDisposable)
             Invoke(form, "GetAdCampaignOrders", campaignID)
             System.Threading.Thread.Sleep(1200)
@@ -103,7 +79,7 @@ Public Class ScreensOpeningATests
     Public Sub TheCreditCardPaymentsScreenLoadsAGatewaysPayments()
         Scalar("INSERT INTO CCGateways (Name) VALUES ('Main gateway')")
         Dim messages As New List(Of String)
-        Dim watcher As System.Threading.Thread = CloseMessageBoxes(messages)
+        Dim watcher As System.Threading.Thread = MessageBoxes.Watch(messages)
         Using form As IDisposable = CType(Screen("frmCreditCardPayments"), IDisposable)
             ' Load's steps less ApplyDefaults: the connection, the gateway list, then the payments of the first gateway.
             Member(form, "SqlConnection1").ConnectionString = mstr_ConnectionString

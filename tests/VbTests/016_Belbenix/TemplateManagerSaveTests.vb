@@ -40,34 +40,6 @@ Public Class TemplateManagerSaveTests
         End Try
     End Sub
 
-    ''' <summary>Answers each message box the screen shows: Yes to a question, OK to the rest; keeps their texts.</summary>
-    Private Shared Function AnswerMessageBoxes(messages As List(Of String)) As System.Threading.Thread
-        Dim watcher As New System.Threading.Thread(
-            Sub()
-                Dim app As Type = Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-                Do
-                    System.Threading.Thread.Sleep(1000)
-                    For Each f As Object In CType(app.GetProperty("OpenForms").GetValue(Nothing, Nothing), IEnumerable).Cast(Of Object)().ToList()
-                        If f.GetType().Name = "MessageBoxForm" Then
-                            Dim box As Object = f
-                            Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
-                            SyncLock messages
-                                messages.Add(text)
-                            End SyncLock
-                            If text.EndsWith("?") Then
-                                box.BeginInvoke(New Action(Sub() box.DialogResult = 6)) ' DialogResult.Yes
-                            Else
-                                box.BeginInvoke(New Action(Sub() box.Close()))
-                            End If
-                        End If
-                    Next
-                Loop
-            End Sub)
-        watcher.IsBackground = True
-        watcher.Start()
-        Return watcher
-    End Function
-
     <Fact>
     Public Sub APageEditedInTheTemplateManagerIsSavedToTheFtpServer()
         Dim app As WC_ApplicationManager = WC_ApplicationManager.ApplicationInstance
@@ -100,7 +72,7 @@ Public Class TemplateManagerSaveTests
                 ' An edit typed into the source box, then Save Changes (answered Yes).
                 Dim source As Object = Member(form, "txtSource")
                 source.Text = "<html><body>About the association and its members</body></html>"
-                watcher = AnswerMessageBoxes(messages)
+                watcher = MessageBoxes.Watch(messages, True)
                 Invoke(form, "MenuItem22_Click", Member(form, "MenuItem22"), EventArgs.Empty)
                 watcher.Abort()
 
