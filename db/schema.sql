@@ -1107,7 +1107,12 @@ CREATE TABLE [dbo].[RevenueItemsOptional] (
     [IsCustomAmount] bit NULL DEFAULT 0,
     [UseLineItemApplyDate] bit NULL DEFAULT 0,
     [Inactive] bit NULL DEFAULT 0,
-    [RebalanceAdjustmentTypeId] int NULL
+    [RebalanceAdjustmentTypeId] int NULL,
+    [ItemNum_Optional] int NULL,
+    [OptIn] bit NULL DEFAULT 0,
+    [Action] int NULL,
+    [PaymentTypeID] int NULL,
+    [ForceModification] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [dbo].[Survey] (
@@ -6384,9 +6389,10 @@ BEGIN
 END
 GO
 
--- The one row of the program's settings tables, which it reads at start and edits on its settings screens.
+-- The one row of the program's settings tables (and of the web site's styles, WebPreferences), which it reads at start and edits on its settings screens.
 INSERT INTO Settings DEFAULT VALUES
 INSERT INTO WebSettings DEFAULT VALUES
+INSERT INTO WebPreferences DEFAULT VALUES
 INSERT INTO AssociationInfo DEFAULT VALUES
 -- Config settings that the program reads as Boolean (or as an enum) and that no group builder gives a default,
 -- so an empty value would stop their readers. The group is stored under the name that WC_ConfigSettingManager reads
