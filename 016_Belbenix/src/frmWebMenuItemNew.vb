@@ -527,7 +527,7 @@ Public Class frmWebMenuItemNew
             ddContentType.DataSource = dsContentType.Tables(0)
             ddWebContentType.DataSource = dsContentType2.Tables(0)
             If dsContentType.Tables(0).Rows.Count > 0 Then ddContentType.SelectedIndex = 0
-            If dsContentType.Tables(0).Rows.Count > 0 Then ddWebContentType.SelectedIndex = 0
+            If dsContentType2.Tables(0).Rows.Count > 0 Then ddWebContentType.SelectedIndex = 0
             ddContentType.DisplayMember = "ContentType"
             ddContentType.ValueMember = "ContentTypeID"
             ddWebContentType.DisplayMember = "ContentType"
