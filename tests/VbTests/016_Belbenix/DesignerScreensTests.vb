@@ -315,9 +315,10 @@ Public Class DesignerScreensTests
     Public Sub WebPreferencesEditedInTheirBoxesAreSaved()
         Dim messages As New List(Of String)
         Dim watcher As System.Threading.Thread = AnswerMessageBoxes(messages)
-        ' The settings row that the database is set up with.
+        ' The settings and styles rows that the database is set up with.
         Dim settings As Integer = CInt(Scalar("SELECT MIN(ID) FROM WebSettings"))
-        Dim preferences As Integer = CInt(Scalar("INSERT INTO WebPreferences (GENHeader_ForeColor, OverrideCSS) VALUES ('#000000', 0); SELECT SCOPE_IDENTITY()"))
+        Dim preferences As Integer = CInt(Scalar("SELECT MIN(ID) FROM WebPreferences"))
+        Scalar("UPDATE WebPreferences SET GENHeader_ForeColor = '#000000' WHERE ID = @ID", preferences)
         Dim menu As Integer = CInt(Scalar("INSERT INTO WebMenuStyle (FontName, FontSize) VALUES ('Arial', 10); SELECT SCOPE_IDENTITY()"))
 
         Dim form As Object = Create("frmWebPreferences")
